@@ -1,0 +1,9 @@
+Namespace Maestros.Otros
+    ''' <summary>
+    ''' Entrada is 0, so an unset Byte field reads as Entrada.
+    ''' </summary>
+    Public Enum TipoMovimientos As Byte
+        Entrada
+        Salida
+    End Enum
+End Namespace

@@ -1,0 +1,87 @@
+Namespace Maestros.Produccion
+''' <summary>
+''' Material lines of a formula. Each row ties an article, an optional variant, a unit of measure
+''' and a quantity to one formula through the Formula field.
+''' </summary>
+<FENLEREN.Data.Common.Auditable("Maestros de Producción", "Detalle de materiales del escandallo", "MateriasEscandallo")>
+Public Class MateriasEscandallo
+    Inherits FENLEREN.Data.Common.DataTable
+    Public Sub New()
+        Me.TableName = "MateriasEscandallo"
+        Me.Schema = GlobalCompoments.Preferences.CurrentSchema
+        Me.MaxIdLenght = 6
+        'Campos de la tabla
+        'Fórmula
+        Dim newField As Pribeza.Data.DbField
+        newField = Me.FieldCollection.AddText("Formula", 6)
+        ' Marks Formula as a foreign key. It holds the ID of the formula this line belongs to, up
+        ' to six characters.
+        newField.IsForeignKey = True
+        Me.FieldCollection.AddText("Articulo", 50)
+        Me.FieldCollection.AddText("Variante", 4, True)
+        Me.FieldCollection.AddText("UndMedida", 2)
+        ' Quantity with three decimals. The second argument is the decimal count, as with the
+        ' eight decimals of TipoCambio in Divisas.
+        Me.FieldCollection.AddNumeric("Unidades", 3)
+        Me.FieldCollection.AddBoolean("CopiaVariante")
+    End Sub
+
+#Region "Propiedades"
+    <ComponentModel.Browsable(False), ComponentModel.ReadOnly(True)>
+    Public Property Formula() As String
+        Get
+            Return Me("Formula")
+        End Get
+        Set(ByVal Value As String)
+            Me("Formula") = Value
+        End Set
+    End Property
+    <ComponentModel.Browsable(False), ComponentModel.ReadOnly(True)>
+    Public Property Articulo() As String
+        Get
+            Return Me("Articulo")
+        End Get
+        Set(ByVal Value As String)
+            Me("Articulo") = Value
+        End Set
+    End Property
+    <ComponentModel.Browsable(False), ComponentModel.ReadOnly(True)>
+    Public Property Variante() As String
+        Get
+            Return Me("Variante")
+        End Get
+        Set(ByVal Value As String)
+            Me("Variante") = Value
+        End Set
+    End Property
+    <ComponentModel.Browsable(False), ComponentModel.ReadOnly(True)>
+    Public Property UndMedida() As String
+        Get
+            Return Me("UndMedida")
+        End Get
+        Set(ByVal Value As String)
+            Me("UndMedida") = Value
+        End Set
+    End Property
+    <ComponentModel.Browsable(False), ComponentModel.ReadOnly(True)>
+    Public Property Unidades() As Decimal
+        Get
+            Return Me("Unidades")
+        End Get
+        Set(ByVal Value As Decimal)
+            Me("Unidades") = Value
+        End Set
+    End Property
+    <ComponentModel.Browsable(False), ComponentModel.ReadOnly(True)>
+    Public Property CopiaVariante() As Boolean
+        Get
+            Return Me("CopiaVariante")
+        End Get
+        Set(ByVal Value As Boolean)
+            Me("CopiaVariante") = Value
+        End Set
+    End Property
+#End Region 'Propiedades de clase
+
+End Class
+End Namespace

@@ -1,0 +1,10 @@
+Namespace MainTables
+    ''' <summary>
+    ''' AsientoDirecto = 0, CuentaUnica = 1, CuentaEspecifica = 2, by position.
+    ''' </summary>
+    Public Enum TiposCtaRemesas As Byte
+        AsientoDirecto
+        CuentaUnica
+        CuentaEspecifica
+    End Enum
+End Namespace

@@ -1,0 +1,12 @@
+Namespace Movimientos.Contabilidad
+Public Enum EstadosSII As Byte
+    Pendiente
+    Aceptada
+    Errores
+    Rechazada
+    ''' <summary>
+    ''' Shares code 3 with Rechazada, so the two compare equal.
+    ''' </summary>
+    [Error] = 3
+End Enum
+End Namespace

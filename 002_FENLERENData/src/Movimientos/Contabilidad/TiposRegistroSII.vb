@@ -1,0 +1,9 @@
+Namespace Movimientos.Contabilidad
+''' <summary>
+''' Emitida = 0, Recibida = 1; an unset field reads Emitida.
+''' </summary>
+Public Enum TiposRegistroSII As Byte
+    Emitida
+    Recibida
+End Enum
+End Namespace

@@ -1,0 +1,66 @@
+Imports Guifreaks.NavigationBar
+Partial Public Class FrmInicio
+    Inherits System.Windows.Forms.Form
+
+    Protected Friend WithEvents NavigationBar As NaviBar
+    Protected Friend WithEvents BandMaestos As NaviBand
+    Protected Friend WithEvents BandAlmacen As NaviBand
+    Protected Friend WithEvents MnuSelectUsuario As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuSeparator01 As System.Windows.Forms.ToolStripSeparator
+    Protected Friend WithEvents MnuSalir As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuMaestrosClientes As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuSeparator02 As System.Windows.Forms.ToolStripSeparator
+    Protected Friend WithEvents MnuMaestrosArticulos As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuSeparator04 As System.Windows.Forms.ToolStripSeparator
+    Protected Friend WithEvents MnuMaestrosOtros As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuEntradaAlmacen As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuSalidaAlmacen As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuFacturacion As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuOtrosMovimientos As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuSeparator08 As System.Windows.Forms.ToolStripSeparator
+    Protected Friend WithEvents MnuCarteraCobros As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuCarteraPagos As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuMaximize As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuRestore As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Protected Friend WithEvents MnuCascade As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuVerticalMosaic As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuHorizontalMosaic As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuArrangeIcons As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Protected Friend WithEvents MnuCloseWindow As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuCloseAll As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuHelpContent As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuHelpIndex As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuHelpSearch As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Protected Friend WithEvents BandTPV As NaviBand
+    Protected Friend WithEvents BandTesoreria As NaviBand
+    Protected Friend WithEvents MnuInformesArticulos As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuSeparator05 As System.Windows.Forms.ToolStripSeparator
+    Protected Friend WithEvents MnuClientes As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuProveedores As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuSectores As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuZonas As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuTiposPago As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuFPagos As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuPeriodos As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuPoblaciones As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuPaises As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuGruposFact As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuArticulos As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuFamilias As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuSubFamilias As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuAlmacenes As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuTarifas As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuUdMedida As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuVendedores As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuRuteros As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuAlbcompra As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuDevolucionesCompra As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuPedProveedor As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuPresupuestos As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuTickets As FENLEREN.Windows.Components.AutomatedMenuItem
+    Protected Friend WithEvents MnuPreciosyTarifas As System.Windows.Forms.ToolStripMenuItem
+    Protected Friend WithEvents MnuSeparator14 As System.Windows.Forms.ToolStripSeparator
+End Class

@@ -1,0 +1,71 @@
+Namespace Herramientas
+Partial Class FrmConfiguracion
+    Inherits Pribeza.WinForms.DataForm
+
+    Protected Friend WithEvents CmdOk As System.Windows.Forms.Button
+    Protected Friend WithEvents CmdCancel As System.Windows.Forms.Button
+    Protected Friend WithEvents GbTPV As System.Windows.Forms.GroupBox
+    Protected Friend WithEvents LblClienteTpv As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtNombreCliente As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TxtClienteTpv As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents CmdSearchCliente As Pribeza.WinForms.SearchButton
+    Protected Friend WithEvents LblNombreCliente As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents ChkLineaRapida As Pribeza.WinForms.CheckBox
+    Protected Friend WithEvents ChkUnirLineas As Pribeza.WinForms.CheckBox
+    Protected Friend WithEvents ChkAutoPrint As Pribeza.WinForms.CheckBox
+    Protected Friend WithEvents LblSerieTickets As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtSerieTickets As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents GbSeries As System.Windows.Forms.GroupBox
+    Protected Friend WithEvents CmbGroups As FENLEREN.Windows.BaseControls.ComboBox
+    Protected Friend WithEvents LblProvincia As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblGrupo As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblEmail As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblNif As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblFax As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtEmail As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TxtNif As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents LblTelefono As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblCodPostal As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblDomicilio As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtFax As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TxtTelefono As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents LblNombreFiscal As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtDomicilio As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TxtNombreFiscal As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents LblPoblacion As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtProvincia As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TxtPoblacion As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TxtNombreComercial As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TxtCodPostal As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents LblNombreComercial As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TabEmpresa As System.Windows.Forms.TabControl
+    Protected Friend WithEvents TbpDatosGenerales As System.Windows.Forms.TabPage
+    Protected Friend WithEvents TbpConfiguracion As System.Windows.Forms.TabPage
+    Protected Friend WithEvents TxtCdarChars As Pribeza.WinForms.NumericUpdown
+    Protected Friend WithEvents TxtDtoVenta As Pribeza.WinForms.NumericUpdown
+    Protected Friend WithEvents LblPrecioCompra As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtDtoCompra As Pribeza.WinForms.NumericUpdown
+    Protected Friend WithEvents LblPrecioVenta As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblUds As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtDecimalesUds As Pribeza.WinForms.NumericUpdown
+    Protected Friend WithEvents LblDtoCompra As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtDecimalesVenta As Pribeza.WinForms.NumericUpdown
+    Protected Friend WithEvents TxtDecimalesCompra As Pribeza.WinForms.NumericUpdown
+    Protected Friend WithEvents LblDtoVenta As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents CmbIvaPortes As FENLEREN.Windows.BaseControls.ComboBox
+    Protected Friend WithEvents LblIvaPortes As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TClientes As FENLEREN.Data.Maestros.Clientes.Clientes
+    Protected Friend WithEvents TArticulos As FENLEREN.Data.Maestros.Articulos.Articulos
+    Protected Friend WithEvents TGrupos As FENLEREN.Data.MainTables.GruposEmpresas
+    Protected Friend WithEvents LblFPago As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtNombreFPago As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TxtFPago As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TFPago As FENLEREN.Data.Maestros.Tesoreria.FPagos
+    Protected Friend WithEvents CmdSearchFPago As Pribeza.WinForms.SearchButton
+    Protected Friend WithEvents LblNombreFPago As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblTarifa As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtNombreTarifa As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TxtTarifa As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TTarifas As FENLEREN.Data.Maestros.Articulos.Tarifas
+End Class
+End Namespace

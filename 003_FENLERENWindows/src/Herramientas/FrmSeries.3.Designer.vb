@@ -1,0 +1,74 @@
+Namespace Herramientas
+Partial Class FrmSeries
+    Inherits FENLEREN.Windows.Components.BaseWindow
+
+    Public WithEvents LblCodigo As BaseControls.Label
+    Public WithEvents TxtCodigo As BaseControls.IDTextBox
+    Public WithEvents LblDescripcion As BaseControls.Label
+    Public WithEvents TxtDescripcion As BaseControls.TextBox
+    Public WithEvents TSeries As FENLEREN.Data.Maestros.Otros.Series
+    Public WithEvents GbTicketsNormal As System.Windows.Forms.GroupBox
+    Public WithEvents CmbTemplateTicket As BaseControls.ComboBox
+    Public WithEvents LblTemplateTicket As BaseControls.Label
+    Public WithEvents CmbPrinterTicket As BaseControls.ComboBox
+    Public WithEvents CmbTemplateRegalo As BaseControls.ComboBox
+    Public WithEvents LblTemplateRegalo As BaseControls.Label
+    Public WithEvents LblPrinterTicket As BaseControls.Label
+    Public WithEvents GbTicketsA4 As System.Windows.Forms.GroupBox
+    Public WithEvents CmbPrinterTicketA4 As BaseControls.ComboBox
+    Public WithEvents CmbTemplateTicketA4 As BaseControls.ComboBox
+    Public WithEvents LblPrinterTicketA4 As BaseControls.Label
+    Public WithEvents LblTemplateTicketA4 As BaseControls.Label
+    Public WithEvents GbPresupuestoVenta As System.Windows.Forms.GroupBox
+    Public WithEvents CmbPrinterPresupVenta As BaseControls.ComboBox
+    Public WithEvents CmbTemplatePresupVenta As BaseControls.ComboBox
+    Public WithEvents LblPrinterPresupVenta As BaseControls.Label
+    Public WithEvents LblTemplatePresupVenta As BaseControls.Label
+    Public WithEvents GbPedidoCliente As System.Windows.Forms.GroupBox
+    Public WithEvents CmbPrinterPedCli As BaseControls.ComboBox
+    Public WithEvents CmbTemplatePedCli As BaseControls.ComboBox
+    Public WithEvents LblPrinterPedCli As BaseControls.Label
+    Public WithEvents LblTemplatePedCli As BaseControls.Label
+    Public WithEvents GbAlbaranVenta As System.Windows.Forms.GroupBox
+    Public WithEvents CmbPrinterAlbVenta As BaseControls.ComboBox
+    Public WithEvents CmbTemplateAlbVenta As BaseControls.ComboBox
+    Public WithEvents LblPrinterAlbVenta As BaseControls.Label
+    Public WithEvents LblTemplateAlbVenta As BaseControls.Label
+    Public WithEvents GbFacturaVenta As System.Windows.Forms.GroupBox
+    Public WithEvents CmbPrinterFactVenta As BaseControls.ComboBox
+    Public WithEvents CmbTemplateFactVenta As BaseControls.ComboBox
+    Public WithEvents LblPrinterFactVenta As BaseControls.Label
+    Public WithEvents LblTemplateFactVenta As BaseControls.Label
+    Public WithEvents GbPedidoProveedor As System.Windows.Forms.GroupBox
+    Public WithEvents CmbPrinterPedProv As BaseControls.ComboBox
+    Public WithEvents CmbTemplatePedProv As BaseControls.ComboBox
+    Public WithEvents LblPrinterPedProv As BaseControls.Label
+    Public WithEvents LblTemplatePedProv As BaseControls.Label
+    Public WithEvents GbAlbaranCompra As System.Windows.Forms.GroupBox
+    Public WithEvents CmbPrinterAlbCompra As BaseControls.ComboBox
+    Public WithEvents CmbTemplateAlbCompra As BaseControls.ComboBox
+    Public WithEvents LblPrinterAlbCompra As BaseControls.Label
+    Public WithEvents LblTemplateAlbCompra As BaseControls.Label
+    Public WithEvents GbDevolucionCompra As System.Windows.Forms.GroupBox
+    Public WithEvents CmbPrinterDevCompra As BaseControls.ComboBox
+    Public WithEvents CmbTemplateDevCompra As BaseControls.ComboBox
+    Public WithEvents LblPrinterDevCompra As BaseControls.Label
+    Public WithEvents LblTemplateDevCompra As BaseControls.Label
+    Public WithEvents MainLayout As System.Windows.Forms.TableLayoutPanel
+    Public WithEvents PnVentas As System.Windows.Forms.Panel
+    Public WithEvents PnCompras As System.Windows.Forms.Panel
+    Public WithEvents PnTpv As System.Windows.Forms.Panel
+    Public WithEvents TxtCajon As BaseControls.TextBox
+    Public WithEvents LblCajon As BaseControls.Label
+    Public WithEvents BgTraspasosMovimientos As System.Windows.Forms.GroupBox
+    Public WithEvents CmbPrinterMovimientos As BaseControls.ComboBox
+    Public WithEvents CmbTemplateMovAlmacen As BaseControls.ComboBox
+    Public WithEvents LblPrinterTraspMovto As BaseControls.Label
+    Public WithEvents Label2 As BaseControls.Label
+    Public WithEvents GbTraspasosAlmacen As System.Windows.Forms.GroupBox
+    Public WithEvents CmbPrinterTraspasos As BaseControls.ComboBox
+    Public WithEvents CmbTemplateTraspasoAlm As BaseControls.ComboBox
+    Public WithEvents Label1 As BaseControls.Label
+    Public WithEvents Label3 As BaseControls.Label
+End Class
+End Namespace

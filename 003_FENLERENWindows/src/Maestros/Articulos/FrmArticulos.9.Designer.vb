@@ -1,0 +1,69 @@
+Namespace Maestros.Articulos
+    Partial Class FrmArticulos
+        Inherits Components.BaseWindow
+
+        Protected Friend WithEvents TMarcas As FENLEREN.Data.Maestros.Articulos.Marcas
+        Protected Friend WithEvents Row03 As System.Windows.Forms.TableLayoutPanel
+        Protected Friend WithEvents TxtMarca As BaseControls.TextBox
+        Protected Friend WithEvents LblMarca As BaseControls.Label
+        Protected Friend WithEvents TxtNombreMarca As BaseControls.TextBox
+        Protected Friend WithEvents LblNombreMarca As BaseControls.Label
+        Protected Friend WithEvents CmdMarca As Pribeza.WinForms.SearchButton
+        Protected Friend WithEvents TbHistCompra As System.Windows.Forms.TabPage
+        Protected Friend WithEvents LoHistCompra As System.Windows.Forms.TableLayoutPanel
+        Protected Friend WithEvents ClHcAlbaran As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents LstDetalleCompras As BaseControls.ListView
+        Protected Friend WithEvents ClDcFecha As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDcPrecio As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDcDto1 As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDcDto2 As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDcDto3 As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDcPvpOrigen As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDcPvpDestino As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDcAlbaran As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDcRef As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents TbHistVentas As System.Windows.Forms.TabPage
+        Protected Friend WithEvents LoHistVentas As System.Windows.Forms.TableLayoutPanel
+        Protected Friend WithEvents LstHistoricoVentas As BaseControls.ListView
+        Protected Friend WithEvents ClHvAlbaran As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClHvFecha As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClHvCliente As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClHvNombre As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClHvPrecio As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClHvDto1 As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClHvDto2 As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClHvDto3 As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClHvImporte As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents LstDetalleVentas As BaseControls.ListView
+        Protected Friend WithEvents ClDvAlbaran As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDvFecha As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDvPrecio As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDvDto1 As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDvDto2 As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDvDto3 As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDvImporte As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDvPNeto As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClHcUnidades As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClDcUnidades As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents ClHvUnidades As ColumnHeader
+        Protected Friend WithEvents ClDvReferencia As ColumnHeader
+        Protected Friend WithEvents ClDvUnidades As ColumnHeader
+        Protected Friend WithEvents ClHcImporte As ColumnHeader
+        Protected Friend WithEvents ClDcImporte As System.Windows.Forms.ColumnHeader
+        Protected Friend WithEvents CmdWeb As Pribeza.WinForms.SearchButton
+        Protected Friend WithEvents ClHvComercial As ColumnHeader
+        Protected Friend WithEvents ClStockLote As ColumnHeader
+        Protected Friend WithEvents ClStockCaducidad As ColumnHeader
+        Protected Friend WithEvents RbgLote As Pribeza.WinForms.RadioBoxGroup
+        Protected Friend WithEvents TxtTipo As BaseControls.TextBox
+        Protected Friend WithEvents TxtNombreTipo As BaseControls.TextBox
+        Protected Friend WithEvents LblNombreTipo As BaseControls.Label
+        Protected Friend WithEvents LblTipo As BaseControls.Label
+        Protected Friend WithEvents CmdSearchTipo As Pribeza.WinForms.SearchButton
+        Protected Friend WithEvents LblModelo As BaseControls.Label
+        Protected Friend WithEvents TxtModelo As BaseControls.TextBox
+        Protected Friend WithEvents CmdSearchModelo As Pribeza.WinForms.SearchButton
+        Protected Friend WithEvents LblNombreModelo As BaseControls.Label
+        Protected Friend WithEvents TxtNombreModelo As BaseControls.TextBox
+    End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace Maestros.CRM
+Partial Class FrmClientesPot
+    Inherits FENLEREN.Windows.Components.BaseWindow
+
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace Maestros.Clientes
+Partial Class FrmProveedores
+	Inherits FrmAcreedores
+
+End Class
+End Namespace

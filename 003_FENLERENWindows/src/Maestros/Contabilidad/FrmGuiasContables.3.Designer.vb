@@ -1,0 +1,6 @@
+Namespace Maestros.Contabilidad
+Partial Class FrmGuiasContables
+    Inherits FENLEREN.Windows.Components.BaseWindow
+
+End Class
+End Namespace

@@ -1,0 +1,70 @@
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Shared
+Imports CrystalDecisions.Windows.Forms
+Imports System.ComponentModel
+
+Namespace Maestros.Contabilidad.ReportFiles
+	
+    ''' <summary>
+    ''' Caching wrapper that hands the GruposInmovilizado report to the viewer through
+    ''' ICachedReport.
+    ''' </summary>
+    <ToolboxBitmap(GetType(ExportOptions), "report.bmp")>
+    <ToolboxItem(False)> _
+	Public Class CachedGruposInmovilizado
+        Inherits Component
+		Implements ICachedReport
+	
+	Public Sub New()
+		MyBase.New
+	End Sub
+	
+		''' <summary>
+		''' Always True, and the setter discards any value assigned to it.
+		''' </summary>
+		Public Overridable Property IsCacheable() As Boolean Implements ICachedReport.IsCacheable
+			Get
+				Return True
+			End Get
+			Set
+			End Set
+		End Property
+		
+		''' <summary>
+		''' Always False, so this report does not share database logon info; assignments are
+		''' ignored.
+		''' </summary>
+		Public Overridable Property ShareDBLogonInfo() As Boolean Implements ICachedReport.ShareDBLogonInfo
+			Get
+				Return False
+			End Get
+			Set
+			End Set
+		End Property
+		
+		Public Overridable Property CacheTimeOut() As TimeSpan Implements ICachedReport.CacheTimeOut
+			Get
+				Return CachedReportConstants.DEFAULT_TIMEOUT
+			End Get
+			Set
+			End Set
+		End Property
+		
+	Public Overridable Function CreateReport() As ReportDocument Implements ICachedReport.CreateReport
+		' Each call builds a new report that carries this component's Site.
+		Dim report As GruposInmovilizado = New GruposInmovilizado
+		report.Site = Me.Site
+		Return report
+	End Function
+	
+	Public Overridable Function GetCustomizedCacheKey(ByVal request As RequestContext) As String Implements ICachedReport.GetCustomizedCacheKey
+		' The key returned by this method is used to match
+		' future requests so that we can pick the report from the
+		' cache.  If we return nothing, The CacheKey is automatically
+		' generated based on the ParameterFields and the RecordSelectionFormula.
+		Return Nothing
+	End Function
+	End Class
+	
+End Namespace

@@ -1,0 +1,69 @@
+Namespace Movimientos.Compras
+Partial Class FrmAlbaranesCompra
+    Inherits FENLEREN.Windows.Components.BaseWindow
+
+    Protected Friend WithEvents TxtAlmacen As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TAlmacenes As FENLEREN.Data.Maestros.Articulos.Almacenes
+    Protected Friend WithEvents TxtFecha As Pribeza.WinForms.DatePicker
+    Protected Friend WithEvents CmdBuscaAlmacen As Pribeza.WinForms.SearchButton
+    Protected Friend WithEvents TProveedores As FENLEREN.Data.Maestros.Clientes.Proveedores
+    Protected Friend WithEvents TVendedores As FENLEREN.Data.Maestros.Otros.Vendedores
+    Protected Friend WithEvents LblNombreTarifa As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtNombreTarifa As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents TxtTarifa As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents LblTarifa As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents CmdBuscaTarifa As Pribeza.WinForms.SearchButton
+    Protected Friend WithEvents TTarifas As FENLEREN.Data.Maestros.Articulos.Tarifas
+    Protected Friend WithEvents TxtGasFinan As FENLEREN.Windows.BaseControls.NumericTextBox
+    Protected Friend WithEvents LblGasFinan As FENLEREN.Windows.BaseControls.Label
+    'Tab
+    Protected Friend WithEvents MainTabControl As System.Windows.Forms.TabControl
+    Protected Friend WithEvents TbpAlbaran As System.Windows.Forms.TabPage
+    Protected Friend WithEvents TbpDocumentacion As System.Windows.Forms.TabPage
+    Protected Friend WithEvents DcDocumentos As FENLEREN.Windows.BaseControls.DocumentControl
+    Protected Friend WithEvents ClNeto As Pribeza.WinForms.DGVNumericColumn
+    Protected Friend WithEvents ClUndMedida As Pribeza.WinForms.DGVComboBoxColumn
+    Protected Friend WithEvents ClVariante As Pribeza.WinForms.DGVTextBoxColumn
+    Protected Friend WithEvents ClNombreVariante As Pribeza.WinForms.DGVTextBoxColumn
+    Protected Friend WithEvents TVariantes As FENLEREN.Data.Maestros.Articulos.Variantes
+    Protected Friend WithEvents LblBruto As FENLEREN.Windows.BaseControls.TotalsTitle
+    Protected Friend WithEvents LblImpDtoGen As FENLEREN.Windows.BaseControls.TotalsTitle
+    Protected Friend WithEvents LblImpDtoPp As FENLEREN.Windows.BaseControls.TotalsTitle
+    Protected Friend WithEvents LblLiquido As FENLEREN.Windows.BaseControls.TotalsTitle
+    Protected Friend WithEvents LblImpGasFinan As FENLEREN.Windows.BaseControls.TotalsTitle
+    Protected Friend WithEvents TxtImpuestosEspeciales As FENLEREN.Windows.BaseControls.NumericTextBox
+    Protected Friend WithEvents LblImpuestosEspeciales As FENLEREN.Windows.BaseControls.TotalsTitle
+    Protected Friend WithEvents LblImporteNeto As FENLEREN.Windows.BaseControls.TotalsTitle
+    Protected Friend WithEvents LblImpuestos As FENLEREN.Windows.BaseControls.TotalsTitle
+    Protected Friend WithEvents TxtImporteIRPF As FENLEREN.Windows.BaseControls.NumericTextBox
+    Protected Friend WithEvents LblImporteIRPF As FENLEREN.Windows.BaseControls.TotalsTitle
+    Protected Friend WithEvents TxtImpRappel As FENLEREN.Windows.BaseControls.NumericTextBox
+    Protected Friend WithEvents LblImpRappel As FENLEREN.Windows.BaseControls.TotalsTitle
+
+    'Tab
+    Protected Friend WithEvents MoreDataTabControl As FENLEREN.Windows.BaseControls.CustomTabControl
+    Protected Friend WithEvents TbpDatosGenerales As System.Windows.Forms.TabPage
+    Protected Friend WithEvents TbpObservaciones As System.Windows.Forms.TabPage
+
+    Protected Friend WithEvents Row10 As TableLayoutPanel
+    'Tab
+    Protected Friend WithEvents TbpDatosProveedor As System.Windows.Forms.TabPage
+    Protected Friend WithEvents Row20 As TableLayoutPanel
+    Protected Friend WithEvents Row23 As TableLayoutPanel
+    Protected Friend WithEvents CmbProvincia As FENLEREN.Windows.BaseControls.ComboBox
+    Protected Friend WithEvents CmbPoblacion As FENLEREN.Windows.BaseControls.ComboBox
+    Protected Friend WithEvents LblCodPostal As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblPoblacion As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtCodPostal As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents LblProvincia As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblTelefonos As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtTelefonos As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents Row21 As TableLayoutPanel
+    Protected Friend WithEvents TxtNif As FENLEREN.Windows.BaseControls.TextBox
+    Protected Friend WithEvents LblNif As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblNombre As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblApellido1 As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents LblApellido2 As FENLEREN.Windows.BaseControls.Label
+    Protected Friend WithEvents TxtNombre As FENLEREN.Windows.BaseControls.TextBox
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace Movimientos.Contabilidad
+Partial Class DlgPeriodoMedioPago
+    Inherits Pribeza.Language.LanguageForm
+
+End Class
+End Namespace

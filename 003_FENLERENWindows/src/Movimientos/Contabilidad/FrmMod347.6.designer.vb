@@ -1,0 +1,71 @@
+Namespace Movimientos.Contabilidad
+Partial Class FrmMod347
+    Inherits Components.BaseWindow
+
+    Friend WithEvents TxtEjercicio As BaseControls.NumericTextBox
+    Friend WithEvents LblEjercicio As BaseControls.Label
+    Friend WithEvents LblCodigo As BaseControls.Label
+    Friend WithEvents TxtCodigo As BaseControls.IDTextBox
+    Friend WithEvents MainLayout As TableLayoutPanel
+    Friend WithEvents LblModelo349 As Label
+    Friend WithEvents TBancos As Data.Maestros.Tesoreria.NuestrosBancos
+    Friend WithEvents MainTabControl As TabControl
+    Friend WithEvents TbpLiquidacion As TabPage
+    Friend WithEvents TbpFacturas As TabPage
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents LblFacturasEmitidas As BaseControls.DgvTitle
+    Friend WithEvents LblFacturasRecibidas As BaseControls.DgvTitle
+    Friend WithEvents LstEmitidas As BaseControls.ListView
+    Friend WithEvents ClEmision As ColumnHeader
+    Friend WithEvents ClFraEmitida As ColumnHeader
+    Friend WithEvents ClFechaEmitida As ColumnHeader
+    Friend WithEvents ClFechaOperacion As ColumnHeader
+    Friend WithEvents ClLsCliente As ColumnHeader
+    Friend WithEvents ClNombreCliente As ColumnHeader
+    Friend WithEvents ClRegimenEmitida As ColumnHeader
+    Friend WithEvents ClTipoEmitida As ColumnHeader
+    Friend WithEvents ClBaseEmitida As ColumnHeader
+    Friend WithEvents ClReqEmitida As ColumnHeader
+    Friend WithEvents ClCuotaEmitida As ColumnHeader
+    Friend WithEvents LstRecibidas As BaseControls.ListView
+    Friend WithEvents ClRecibida As ColumnHeader
+    Friend WithEvents ClFraRecibida As ColumnHeader
+    Friend WithEvents ClFechaRecibida As ColumnHeader
+    Friend WithEvents ClFechaValor As ColumnHeader
+    Friend WithEvents ClFechaContable As ColumnHeader
+    Friend WithEvents ClTipoTercero As ColumnHeader
+    Friend WithEvents ClLsProveedor As ColumnHeader
+    Friend WithEvents ClNombreProveedor As ColumnHeader
+    Friend WithEvents ClRegimenRecibida As ColumnHeader
+    Friend WithEvents ClTipoRecibida As ColumnHeader
+    Friend WithEvents ClBaseRecibida As ColumnHeader
+    Friend WithEvents ClReqRecibida As ColumnHeader
+    Friend WithEvents ClCuotaRecibida As ColumnHeader
+    Friend WithEvents CmbTipoDeclaracion As BaseControls.ComboBox
+    Friend WithEvents LblTipoDeclaracion As BaseControls.Label
+    Friend WithEvents LblEntregas As Pribeza.WinForms.Label
+    Friend WithEvents TxtTTTAdquisiciones As Pribeza.WinForms.Label
+    Friend WithEvents LblTotal As Pribeza.WinForms.Label
+    Friend WithEvents TxtTTTA As Pribeza.WinForms.NumericTextBox
+    Friend WithEvents TxtTotal As Pribeza.WinForms.NumericTextBox
+    Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
+    Friend WithEvents LblLeyenda2 As Pribeza.WinForms.Label
+    Friend WithEvents LblLeyenda1 As Pribeza.WinForms.Label
+    Friend WithEvents DgvOperadores As BaseControls.DataGridView
+    Friend WithEvents ClNumero As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClNombre As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClCdPais As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClDescPais As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClImporte As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents Tpaises As Data.Maestros.Clientes.Paises
+    Friend WithEvents ClApellidos As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClClave As Pribeza.WinForms.DGVComboBoxColumn
+    Friend WithEvents ClCliente As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClProveedor As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents TClientes As Data.Maestros.Clientes.Clientes
+    Friend WithEvents ClEsAcreedor As Pribeza.WinForms.DGVComboBoxColumn
+    Friend WithEvents TProveedores As Data.Maestros.Clientes.Proveedores
+    Friend WithEvents ClRecEsAcreedor As Pribeza.WinForms.DGVComboBoxColumn
+    Friend WithEvents ClRecCliente As Pribeza.WinForms.DGVTextBoxColumn
+End Class
+End Namespace

@@ -1,0 +1,74 @@
+Namespace Movimientos.Contabilidad
+Partial Class FrmMod347
+    Inherits FENLEREN.Windows.Components.BaseWindow
+
+    Friend WithEvents ClRecProveedor As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClRecNumero As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClRecNombre As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClRecCdPais As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClRecNombrePais As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClRecEjercicioRec As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClRecPeriodoRec As Pribeza.WinForms.DGVComboBoxColumn
+    Friend WithEvents ClRecBaseImponibleAnt As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClRecBaseImponibleRec As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClRecClave As Pribeza.WinForms.DGVComboBoxColumn
+    Friend WithEvents ClTercero As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents TxtTTTE As Pribeza.WinForms.NumericTextBox
+    Friend WithEvents ClTotalEmitida As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClTotalRecibida As System.Windows.Forms.ColumnHeader
+    Friend WithEvents LstFacturasOperacion As FENLEREN.Windows.BaseControls.ListView
+    Friend WithEvents ClFN As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNFac As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNFecFac As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNFecValor As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNFecCont As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNTipoTercero As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNCodigoTercero As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNNombre As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNRegimenIva As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNTipoFactura As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNBase As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNRec As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNIva As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ClNTotal As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TxtIdAnt As FENLEREN.Windows.BaseControls.TextBox
+    Friend WithEvents LblIdAnt As FENLEREN.Windows.BaseControls.Label
+    Friend WithEvents TModelo347 As FENLEREN.Data.Movimientos.Contabilidad.Modelo347
+    Friend WithEvents TDetalleInmuebles347 As FENLEREN.Data.Movimientos.Contabilidad.DetalleInmuebles347
+    Friend WithEvents TDetalleOperadores347 As FENLEREN.Data.Movimientos.Contabilidad.DetalleOperadores347
+    Friend WithEvents ClCodigoProvincia As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClOperacionSeguro As Pribeza.WinForms.DGVCheckBoxColumn
+    Friend WithEvents ClArrendamientoLocal As Pribeza.WinForms.DGVCheckBoxColumn
+    Friend WithEvents ClImporteMetalico As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClImporteInmueble As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClEjercicioMetalico As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClImporteOperaciones1T As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClImporteInmueble1T As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClImporteOperaciones2T As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClImporteInmueble2T As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClImporteOperaciones3T As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClImporteInmueble3T As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClImporteOperaciones4T As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClImporteInmueble4T As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents ClNifComunitario As Pribeza.WinForms.DGVTextBoxColumn
+    Friend WithEvents ClCriterioCaja As Pribeza.WinForms.DGVCheckBoxColumn
+    Friend WithEvents ClInvSujPas As Pribeza.WinForms.DGVCheckBoxColumn
+    Friend WithEvents ClRegDepositoAduanero As Pribeza.WinForms.DGVCheckBoxColumn
+    Friend WithEvents ClImporteCriterioCaja As Pribeza.WinForms.DGVNumericColumn
+    Friend WithEvents TbpInmuebles As System.Windows.Forms.TabPage
+    Friend WithEvents Layout_inmuebles As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents LstFacturasInmueble As FENLEREN.Windows.BaseControls.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+End Class
+End Namespace

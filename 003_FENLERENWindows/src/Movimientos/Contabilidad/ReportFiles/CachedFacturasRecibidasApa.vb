@@ -1,0 +1,60 @@
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.Shared
+Imports CrystalDecisions.CrystalReports.Engine
+
+Namespace Movimientos.Contabilidad.ReportFiles
+
+''' <summary>
+''' Cache wrapper for FacturasRecibidasApa; its property setters discard their values.
+''' </summary>
+<System.Drawing.ToolboxBitmap(GetType(ExportOptions), "report.bmp"), _
+     System.ComponentModel.ToolboxItem(False)> _
+Public Class CachedFacturasRecibidasApa
+    Inherits System.ComponentModel.Component
+    Implements ICachedReport
+
+    Public Overridable Function [GetCustomizedCacheKey](ByVal request As RequestContext) As String Implements ICachedReport.GetCustomizedCacheKey
+        ' By default, return Nothing to use the default cache key.
+        Return Nothing
+    End Function
+
+    Public Overridable Function [CreateReport]() As ReportDocument Implements ICachedReport.CreateReport
+        ' Builds a fresh report on every call, never reusing an earlier instance.
+        Dim rpt As New FacturasRecibidasApa
+        ' Site is Nothing when this component is not sited.
+        rpt.Site = Me.Site
+        Return rpt
+    End Function
+
+    Public Overridable Property [IsCacheable]() As Boolean Implements ICachedReport.IsCacheable
+        Get
+            ' Always True, whatever is assigned.
+            Return True
+        End Get
+        Set(ByVal Value As Boolean)
+            ' do nothing
+        End Set
+    End Property
+
+    Public Overridable Property [ShareDBLogonInfo]() As Boolean Implements ICachedReport.ShareDBLogonInfo
+        Get
+            Return False
+        End Get
+        Set(ByVal Value As Boolean)
+            ' do nothing
+        End Set
+    End Property
+
+    Public Overridable Property [CacheTimeOut]() As System.TimeSpan Implements ICachedReport.CacheTimeOut
+        Get
+            ' Always the shared default; assigning another timeout has no effect.
+            Return CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal Value As System.TimeSpan)
+            ' do nothing
+        End Set
+    End Property
+
+End Class
+
+End Namespace

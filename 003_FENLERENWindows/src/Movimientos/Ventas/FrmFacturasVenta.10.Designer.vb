@@ -1,0 +1,77 @@
+Namespace Movimientos.Ventas
+Partial Class FrmFacturasVenta
+    Inherits Components.BaseWindow
+
+    Protected Friend WithEvents TxtTarifa As BaseControls.TextBox
+    Protected Friend WithEvents LblTarifa As BaseControls.Label
+    Protected Friend WithEvents TTarifas As Data.Maestros.Articulos.Tarifas
+    Protected Friend WithEvents TxtGasFinan As BaseControls.NumericTextBox
+    Protected Friend WithEvents LblGasFinan As BaseControls.Label
+    Protected Friend WithEvents MainTabControl As TabControl
+    Protected Friend WithEvents TbpFactura As TabPage
+    Protected Friend WithEvents TbpDocumentacion As TabPage
+    Protected Friend WithEvents DcDocumentos As BaseControls.DocumentControl
+    Protected Friend WithEvents ClNeto As Pribeza.WinForms.DGVNumericColumn
+    Protected Friend WithEvents ClUndMedida As Pribeza.WinForms.DGVComboBoxColumn
+    Protected Friend WithEvents ClVariante As Pribeza.WinForms.DGVTextBoxColumn
+    Protected Friend WithEvents ClNombreVariante As Pribeza.WinForms.DGVTextBoxColumn
+    Protected Friend WithEvents TVariantes As Data.Maestros.Articulos.Variantes
+    Protected Friend WithEvents LblBruto As BaseControls.TotalsTitle
+    Protected Friend WithEvents LblImpDtoGen As BaseControls.TotalsTitle
+    Protected Friend WithEvents LblImpDtoPp As BaseControls.TotalsTitle
+    Protected Friend WithEvents LblLiquido As BaseControls.TotalsTitle
+    Protected Friend WithEvents LblImpGasFinan As BaseControls.TotalsTitle
+    Protected Friend WithEvents TxtImpuestosEspeciales As BaseControls.NumericTextBox
+    Protected Friend WithEvents LblImpuestosEspeciales As BaseControls.TotalsTitle
+    Protected Friend WithEvents LblImporteNeto As BaseControls.TotalsTitle
+    Protected Friend WithEvents LblImpuestos As BaseControls.TotalsTitle
+    Protected Friend WithEvents TxtImporteIRPF As BaseControls.NumericTextBox
+    Protected Friend WithEvents LblImporteIRPF As BaseControls.TotalsTitle
+    Protected Friend WithEvents TxtImpRappel As BaseControls.NumericTextBox
+    Protected Friend WithEvents LblImpRappel As BaseControls.TotalsTitle
+    Protected Friend WithEvents MoreDataTabControl As BaseControls.CustomTabControl
+    Protected Friend WithEvents TbpDatosGenerales As TabPage
+    Protected Friend WithEvents TbpObservaciones As TabPage
+    Protected Friend WithEvents Row10 As TableLayoutPanel
+    Protected Friend WithEvents TbpDatosCliente As TabPage
+    Protected Friend WithEvents Row20 As TableLayoutPanel
+    Protected Friend WithEvents Row23 As TableLayoutPanel
+    Protected Friend WithEvents CmbProvincia As BaseControls.ComboBox
+    Protected Friend WithEvents CmbPoblacion As BaseControls.ComboBox
+    Protected Friend WithEvents LblCodPostal As BaseControls.Label
+    Protected Friend WithEvents LblPoblacion As BaseControls.Label
+    Protected Friend WithEvents TxtCodPostal As BaseControls.TextBox
+    Protected Friend WithEvents LblProvincia As BaseControls.Label
+    Protected Friend WithEvents LblTelefonos As BaseControls.Label
+    Protected Friend WithEvents TxtTelefonos As BaseControls.TextBox
+    Protected Friend WithEvents Row21 As TableLayoutPanel
+    Protected Friend WithEvents TxtNif As BaseControls.TextBox
+    Protected Friend WithEvents LblNif As BaseControls.Label
+    Protected Friend WithEvents LblNombre As BaseControls.Label
+    Protected Friend WithEvents LblApellido1 As BaseControls.Label
+    Protected Friend WithEvents LblApellido2 As BaseControls.Label
+    Protected Friend WithEvents TxtNombre As BaseControls.TextBox
+    Protected Friend WithEvents TxtApellido1 As BaseControls.TextBox
+    Protected Friend WithEvents TxtApellido2 As BaseControls.TextBox
+    Protected Friend WithEvents Row22 As TableLayoutPanel
+    Protected Friend WithEvents LblNombreComercial As BaseControls.Label
+    Protected Friend WithEvents TxtNombreComercial As BaseControls.TextBox
+    Protected Friend WithEvents LblDomicilio As BaseControls.Label
+    Protected Friend WithEvents TxtDomicilio As BaseControls.TextBox
+    Protected Friend WithEvents Row00 As TableLayoutPanel
+    Protected Friend WithEvents Row24 As TableLayoutPanel
+    Protected Friend WithEvents Row12 As TableLayoutPanel
+    Protected Friend WithEvents TxtVto1 As BaseControls.NumericTextBox
+    Protected Friend WithEvents TxtVto3 As BaseControls.NumericTextBox
+    Protected Friend WithEvents TxtVto2 As BaseControls.NumericTextBox
+    Protected Friend WithEvents Row13 As TableLayoutPanel
+    Protected Friend WithEvents LblRappel As BaseControls.Label
+    Protected Friend WithEvents TxtRappel As BaseControls.NumericTextBox
+    Protected Friend WithEvents TbpCosteRiego As TabPage
+    Protected Friend WithEvents Row04 As TableLayoutPanel
+    Protected Friend WithEvents Row53 As TableLayoutPanel
+    Protected Friend WithEvents Row30 As TableLayoutPanel
+    Protected Friend WithEvents LblObservacionesPantalla As BaseControls.Label
+    Protected Friend WithEvents TxtObservacionesImpresora As BaseControls.TextBox
+End Class
+End Namespace

@@ -1,0 +1,58 @@
+Imports System
+Imports System.ComponentModel
+Imports System.Drawing
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.Shared
+
+
+Namespace Movimientos.Ventas.ReportFiles
+<ToolboxBitmapAttribute(GetType(ExportOptions), "report.bmp"), ToolboxItem(False)> _
+Public Class CachedAlbaranesVentaPendientesPorCliente
+    Inherits Component
+    Implements ICachedReport
+    ''' <summary>
+    ''' Assignments to this property and the next two are discarded, so reads always give True,
+    ''' False and the default timeout.
+    ''' </summary>
+    Public Overridable Property IsCacheable() As Boolean Implements ICachedReport.IsCacheable
+        Get
+            Return True
+        End Get
+        Set(value As Boolean)
+            ' do nothing
+        End Set
+    End Property
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements ICachedReport.ShareDBLogonInfo
+        Get
+            Return False
+        End Get
+        Set(value As Boolean)
+            ' do nothing
+        End Set
+    End Property
+    Public Overridable Property CacheTimeOut() As System.TimeSpan Implements ICachedReport.CacheTimeOut
+        Get
+            Return CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(value As System.TimeSpan)
+            ' do nothing
+        End Set
+    End Property
+    ''' <summary>
+    ''' Each call builds a new AlbaranesVentaPendientesPorCliente and sets its Site to this
+    ''' wrapper's Site before returning it.
+    ''' </summary>
+    Public Overridable Function CreateReport() As ReportDocument Implements ICachedReport.CreateReport
+        Dim rpt As AlbaranesVentaPendientesPorCliente = New AlbaranesVentaPendientesPorCliente
+        rpt.Site = Me.Site
+        Return rpt
+    End Function
+    ''' <summary>
+    ''' The request is never read; the result is always Nothing.
+    ''' </summary>
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As RequestContext) As String Implements ICachedReport.GetCustomizedCacheKey
+        Return Nothing
+    End Function
+End Class
+End Namespace

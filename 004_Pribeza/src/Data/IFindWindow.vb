@@ -1,0 +1,17 @@
+Namespace Data
+    ''' <summary>
+    ''' Contract for a find dialog. Filters carry a FilterKind, and ShowDialog takes an owner form.
+    ''' </summary>
+    Public Interface IFindWindow
+        Sub AddSort(ByVal Sort As SortField)
+        ReadOnly Property DgvFiltros As WinForms.DGV
+        Sub AddFilter(ByVal Filter As SearchField, ByVal Kind As FilterKind)
+        Sub UpdateFilterValues()
+        Sub UpdateSortFields()
+        Property Title As String
+        Property Report As ReportDefinition
+
+        Function ShowDialog(Parent As Form) As DialogResult
+        Sub Dispose()
+    End Interface
+End Namespace

@@ -1,0 +1,41 @@
+Imports System.Text
+
+Namespace IO.Stream
+Public Module Stream
+    Public Sub CopyStream(ByVal source As System.IO.Stream, ByVal target As System.IO.Stream)
+        ' The bound given is the upper index, so the buffer holds 10485761 bytes.
+        Dim buffer As Byte() = New Byte(10485760) {} '10MB por buffer
+        Dim bytesRead As Long
+
+        While True
+            bytesRead = source.Read(buffer, 0, buffer.Length)
+            If bytesRead = 0 Then Exit While
+            target.Write(buffer, 0, bytesRead)
+            ' Flushes each chunk before the next read.
+            target.Flush()
+        End While
+    End Sub
+    Public Function ReadFromStream(ByVal Source As System.IO.Stream) As String
+        Dim Buffer As New StringBuilder
+        Dim Data() As Byte = New Byte(10485760) {} '10MB por buffer
+        Dim BytesRead As Long
+
+        While True
+            BytesRead = Source.Read(Data, 0, Data.Length)
+            If BytesRead = 0 Then
+                Return Buffer.ToString
+            End If
+
+            ' Decodes each chunk on its own with the system default code page.
+            Buffer.Append(System.Text.Encoding.Default.GetString(Data, 0, BytesRead))
+        End While
+    End Function
+    Public Sub WriteToStream(ByVal Text As String, ByVal target As System.IO.Stream)
+        ' Uses the same default encoding as ReadFromStream, so text written here reads back the
+        ' same.
+        Dim buffer As Byte() = System.Text.Encoding.Default.GetBytes(text)
+        target.Write(buffer, 0, buffer.Length)
+        target.Flush()
+    End Sub
+End Module
+End Namespace

@@ -1,0 +1,215 @@
+Imports System.ComponentModel
+
+Namespace WinForms
+''' <summary>
+''' Unset values (Color.Empty, NotSet, Inherit, a Nothing font) mean "take from the lower layer";
+''' InheritFrom copies only the values that are set.
+''' </summary>
+Public Class DGVCellStyle
+    Implements IDisposable
+    Implements ICloneable
+
+#Region " BorderStyles enumeration "
+
+    ''' <summary>
+    ''' Tipos de bordes de las cabeceras
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Enum BorderStyles As Byte
+        ''' <summary>
+        ''' El borde se hereda
+        ''' </summary>
+        ''' <remarks></remarks>
+        Inherit
+
+        ''' <summary>
+        ''' Sin borde
+        ''' </summary>
+        ''' <remarks></remarks>
+        None
+
+        ''' <summary>
+        ''' Línea de borde sólida
+        ''' </summary>
+        ''' <remarks></remarks>
+        Solid
+
+        ''' <summary>
+        ''' Línea de borde formada por guiones
+        ''' </summary>
+        ''' <remarks></remarks>
+        Dash
+
+        ''' <summary>
+        ''' Línea de borde formada por puntos
+        ''' </summary>
+        ''' <remarks></remarks>
+        Dots
+    End Enum
+#End Region
+
+#Region " Private Members "
+    Private _BackColor As Drawing.Color
+    Private _ForeColor As Drawing.Color
+    Private _ReadOnlyBackColor As Drawing.Color
+
+    Private _BorderStyle As BorderStyles
+
+    Private _Font As Drawing.Font
+    Private _Align As DGVContentAlignment
+
+#End Region
+
+#Region " Constructor "
+    Public Sub New()
+        MyBase.New()
+        ForeColor = Drawing.Color.Empty
+        BackColor = Drawing.Color.Empty
+        BorderStyle = BorderStyles.Inherit
+    End Sub
+#End Region
+
+#Region " Properties "
+    <Description("Indica el tipo de borde que se aplica a toda la fila cuando está siendo editada"), Category("Apariencia"), DefaultValue(GetType(BorderStyles), "Inherit")>
+    Public Overridable Property BorderStyle As BorderStyles
+        Get
+            Return Me._BorderStyle
+        End Get
+        Set(ByVal value As BorderStyles)
+            Me._BorderStyle = value
+        End Set
+    End Property
+
+    <Description("Indica la fuente utilizada para dibujar texto en la celda"), Category("Apariencia")>
+    Public Overridable Property Font As Drawing.Font
+        Get
+            Return Me._Font
+        End Get
+        Set(ByVal value As Drawing.Font)
+            Me._Font = value
+        End Set
+    End Property
+
+    <Description("Indica la alineación que se usará para dibujar texto en la celda"), Category("Apariencia"), DefaultValue(GetType(DGVContentAlignment), "NotSet")>
+    Public Overridable Property Align As DGVContentAlignment
+        Get
+            Return _Align
+        End Get
+        Set(ByVal Value As DGVContentAlignment)
+            _Align = Value
+        End Set
+    End Property
+
+    <Description("Indica el color usado para dibujar el texto de la celda"), Category("Apariencia"), DefaultValue(GetType(Drawing.Color), "Empty")>
+    Public Overridable Property ForeColor As Drawing.Color
+        Get
+            Return _ForeColor
+        End Get
+        Set(ByVal Value As Drawing.Color)
+            ' Color equality also compares name and known-color state, so Color.FromArgb(0)
+            ' differs from Color.Empty. Normalising it here makes it count as unset in
+            ' InheritFrom.
+            If Value.ToArgb() = Drawing.Color.Empty.ToArgb() Then Value = Drawing.Color.Empty
+            _ForeColor = Value
+        End Set
+    End Property
+
+    <Description("Indica el color usado para dibujar el fondo de la celda"), Category("Apariencia"), DefaultValue(GetType(Drawing.Color), "Empty")>
+    Public Overridable Property BackColor As Drawing.Color
+        Get
+            Return _BackColor
+        End Get
+        Set(ByVal Value As Drawing.Color)
+            If Value.ToArgb() = Drawing.Color.Empty.ToArgb() Then Value = Drawing.Color.Empty
+            _BackColor = Value
+        End Set
+    End Property
+
+    <Description("Indica el color usado para dibujar el fondo de la celda cuando esta se marca como Solo Lectura"), Category("Apariencia"), DefaultValue(GetType(Drawing.Color), "Empty")>
+    Public Overridable Property ReadonlyBackColor As Drawing.Color
+        Get
+            Return _ReadOnlyBackColor
+        End Get
+        Set(ByVal value As Drawing.Color)
+            If value.ToArgb() = Drawing.Color.Empty.ToArgb() Then value = Drawing.Color.Empty
+            _ReadOnlyBackColor = value
+        End Set
+    End Property
+
+
+#End Region
+
+#Region " InheritFrom Method "
+
+    ''' <summary>
+    ''' Overlays the other style's set values onto this one. The font is cloned so each style
+    ''' disposes only its own.
+    ''' </summary>
+    Friend Sub InheritFrom(ByVal Other As DGVCellStyle)
+        If Other Is Nothing Then Exit Sub
+        If Other.Align <> DGVContentAlignment.NotSet Then Align = Other.Align
+        If Other.BackColor <> Drawing.Color.Empty Then BackColor = Other.BackColor
+        If Other.ReadonlyBackColor <> Drawing.Color.Empty Then ReadonlyBackColor = Other.ReadonlyBackColor
+        If Other.ForeColor <> Drawing.Color.Empty Then ForeColor = Other.ForeColor
+        If Other.Font IsNot Nothing Then Font = CType(Other.Font.Clone, Drawing.Font)
+        If Other.BorderStyle <> BorderStyles.Inherit Then BorderStyle = Other.BorderStyle
+    End Sub
+#End Region
+
+#Region " Clear Method "
+    Friend Sub Clear()
+        Align = DGVContentAlignment.NotSet
+        BackColor = Drawing.Color.Empty
+        ForeColor = Drawing.Color.Empty
+        BorderStyle = BorderStyles.Inherit
+        Font = Nothing
+    End Sub
+#End Region
+
+#Region " IDisposable Support "
+    Private disposedValue As Boolean ' Para detectar llamadas redundantes
+
+    ''' <summary>
+    ''' A font assigned to Font is disposed with the style.
+    ''' </summary>
+    Protected Overridable Sub Dispose(disposing As Boolean)
+        If Not Me.disposedValue Then
+            If disposing Then
+                If Font IsNot Nothing Then
+                    Font.Dispose()
+                    Font = Nothing
+                End If
+            End If
+        End If
+        Me.disposedValue = True
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ' No cambie este código. Coloque el código de limpieza en Dispose(disposing As Boolean).
+        Dispose(True)
+        GC.SuppressFinalize(Me)
+    End Sub
+#End Region
+
+#Region " Clone Method "
+
+    Public Function Clone() As Object Implements ICloneable.Clone
+
+        Dim NewComponentStyle As New DGVCellStyle
+        If Font IsNot Nothing Then
+            ' The font is cloned so the copy and the original can be disposed independently.
+            NewComponentStyle.Font = CType(Font.Clone, Drawing.Font)
+        End If
+
+        NewComponentStyle.ForeColor = ForeColor
+        NewComponentStyle.BackColor = BackColor
+        NewComponentStyle.Align = Align
+        NewComponentStyle.BorderStyle = BorderStyle
+
+        Return NewComponentStyle
+
+    End Function
+#End Region
+
+End Class
+End Namespace

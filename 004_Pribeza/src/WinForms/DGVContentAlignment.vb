@@ -1,0 +1,17 @@
+Namespace WinForms
+    ''' <summary>
+    ''' NotSet is 0. The alignments follow alphabetically from 1 to 9.
+    ''' </summary>
+    Public Enum DGVContentAlignment As Byte
+        NotSet
+        BottomCenter
+        BottomLeft
+        BottomRight
+        MiddleCenter
+        MiddleLeft
+        MiddleRight
+        TopCenter
+        TopLeft
+        TopRight
+    End Enum
+End Namespace

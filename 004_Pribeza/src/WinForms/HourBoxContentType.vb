@@ -1,0 +1,12 @@
+Namespace WinForms
+    ''' <summary>
+    ''' Byte values 0 to 4 in order. String is the default, 0.
+    ''' </summary>
+    Public Enum HourBoxContentType As Byte
+        [String]
+        Minutes
+        Seconds
+        DateTime
+        TimeSpan
+    End Enum
+End Namespace
