@@ -21,7 +21,7 @@ namespace es.solrorix.javasign.xml
         }
 
         public XmlException(Exception cause)
-            : base(cause == null ? null : cause.ToString(), cause)
+            : base(cause == null ? null : cause.GetType().FullName + ": " + cause.Message, cause)
         {
         }
 
