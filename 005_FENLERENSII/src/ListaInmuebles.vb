@@ -22,7 +22,7 @@ Public Class ListaInmuebles
 		Else
 			ReDim arr(Me.Count - 1)
 			For i As Integer = 0 To Me.Count - 1
-				arr(i) = Me.Item(i).b
+				arr(i) = Me.Item(i).I
 			Next
 		End If
 		Return arr
