@@ -181,11 +181,11 @@ Public Class SiiBienesInv
         ' Case Else covers 2, because the setter rejects values above 2.
         Select Case Me.ServiceEndPoint
             Case 0
-                epa = New EndpointAddress(SrvLocationCert)
+                epa = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationCert))
             Case 1
-                epa = New EndpointAddress(SrvLocationSelo)
+                epa = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationSelo))
             Case Else
-                epa = New EndpointAddress(SrvLocationDemo)
+                epa = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationDemo))
         End Select
 
         ' Transport mode means HTTPS, with the client certificate presented during the TLS

@@ -235,10 +235,10 @@ Namespace Emitidas
             Compilar()
             Dim eURL As ServiceModel.EndpointAddress
             Select Case ServiceEndPoint
-                Case Common.EndPointList.CertificadoDigital : eURL = New ServiceModel.EndpointAddress("https://www1.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/fe/SiiFactFEV1SOAP")
-                Case Common.EndPointList.CertificadoSello : eURL = New ServiceModel.EndpointAddress("https://www10.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/fe/SiiFactFEV1SOAP")
+                Case Common.EndPointList.CertificadoDigital : eURL = New ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://www1.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/fe/SiiFactFEV1SOAP"))
+                Case Common.EndPointList.CertificadoSello : eURL = New ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://www10.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/fe/SiiFactFEV1SOAP"))
                 ' Any other value of ServiceEndPoint goes to the prewww1 address.
-                Case Else : eURL = New ServiceModel.EndpointAddress("https://prewww1.aeat.es/wlpl/SSII-FACT/ws/fe/SiiFactFEV1SOAP")
+                Case Else : eURL = New ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://prewww1.aeat.es/wlpl/SSII-FACT/ws/fe/SiiFactFEV1SOAP"))
             End Select
             Dim Bnd As New ServiceModel.BasicHttpBinding(ServiceModel.BasicHttpSecurityMode.Transport)
             Bnd.Security.Transport.ClientCredentialType = ServiceModel.HttpClientCredentialType.Certificate

@@ -150,11 +150,11 @@ Namespace Emitidas
             Dim EndPoint As EndpointAddress
             Select Case ServiceEndPoint
                 Case 0
-                    EndPoint = New EndpointAddress(SrvLocationCert)
+                    EndPoint = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationCert))
                 Case 1
-                    EndPoint = New EndpointAddress(SrvLocationSelo)
+                    EndPoint = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationSelo))
                 Case Else
-                    EndPoint = New EndpointAddress(SrvLocationDemo)
+                    EndPoint = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationDemo))
             End Select
 
             Dim Binding As New BasicHttpBinding(BasicHttpSecurityMode.Transport)

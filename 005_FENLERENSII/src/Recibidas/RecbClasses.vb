@@ -160,11 +160,11 @@ Namespace Recibidas
             Dim EP As System.ServiceModel.EndpointAddress
             Select Case ServiceEndPoint
                 Case 0
-                    EP = New System.ServiceModel.EndpointAddress("https://www1.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/fr/SiiFactFRV1SOAP")
+                    EP = New System.ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://www1.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/fr/SiiFactFRV1SOAP"))
                 Case 1
-                    EP = New System.ServiceModel.EndpointAddress("https://www10.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/fr/SiiFactFRV1SOAP")
+                    EP = New System.ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://www10.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/fr/SiiFactFRV1SOAP"))
                 Case Else
-                    EP = New System.ServiceModel.EndpointAddress("https://prewww1.aeat.es/wlpl/SSII-FACT/ws/fr/SiiFactFRV1SOAP")
+                    EP = New System.ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://prewww1.aeat.es/wlpl/SSII-FACT/ws/fr/SiiFactFRV1SOAP"))
             End Select
 
             ' With Transport mode and a certificate credential, the certificate assigned below is
@@ -374,9 +374,9 @@ Namespace Recibidas
 
             Dim EP As System.ServiceModel.EndpointAddress
             Select Case ServiceEndPoint
-                Case Common.EndPointList.CertificadoDigital : EP = New System.ServiceModel.EndpointAddress(SrvLocationCert)
-                Case Common.EndPointList.CertificadoSello : EP = New System.ServiceModel.EndpointAddress(SrvLocationSelo)
-                Case Else : EP = New System.ServiceModel.EndpointAddress(SrvLocationDemo)
+                Case Common.EndPointList.CertificadoDigital : EP = New System.ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationCert))
+                Case Common.EndPointList.CertificadoSello : EP = New System.ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationSelo))
+                Case Else : EP = New System.ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationDemo))
             End Select
 
             Dim B As New System.ServiceModel.BasicHttpBinding(System.ServiceModel.BasicHttpSecurityMode.Transport)

@@ -155,11 +155,11 @@ Namespace Recibidas
 			Dim Endpoint As EndpointAddress
 			Select Case ServiceEndPoint
 				Case SII.Common.EndPointList.CertificadoDigital
-					Endpoint = New EndpointAddress(SrvLocationCert)
+					Endpoint = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationCert))
 				Case SII.Common.EndPointList.CertificadoSello
-					Endpoint = New EndpointAddress(SrvLocationSelo)
+					Endpoint = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationSelo))
 				Case Else
-					Endpoint = New EndpointAddress(SrvLocationDemo)
+					Endpoint = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationDemo))
 			End Select
 
 			Dim Binding As New BasicHttpBinding(BasicHttpSecurityMode.Transport)

@@ -212,7 +212,8 @@ Namespace SumCobrosEmitidas
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class SuministroLRCobrosEmitidasRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public SuministroLRCobrosEmitidas As SuministroLRCobrosEmitidas
 
         Public Sub New()
@@ -228,7 +229,8 @@ Namespace SumCobrosEmitidas
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class SuministroLRCobrosEmitidasResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRCobrosEmitidas As RespuestaLRCobrosEmitidasType
 
         Public Sub New()

@@ -887,6 +887,9 @@ Namespace SumFactEmi
         <System.Xml.Serialization.XmlElementAttribute(Order:=14)>  _
         Public Property VariosDestinatarios As VariosDestinatariosType
 
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property VariosDestinatariosSpecified As Boolean
+
         <System.Xml.Serialization.XmlElementAttribute(Order:=15)>  _
         Public Property Contraparte As PersonaFisicaJuridicaType
 
@@ -1121,7 +1124,8 @@ Namespace SumFactEmi
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class SuministroLRFacturasEmitidasRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public SuministroLRFacturasEmitidas As SuministroLRFacturasEmitidas
 
         Public Sub New()
@@ -1137,7 +1141,8 @@ Namespace SumFactEmi
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class SuministroLRFacturasEmitidasResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRFacturasEmitidas As RespuestaLRFEmitidasType
 
         Public Sub New()
@@ -1153,7 +1158,8 @@ Namespace SumFactEmi
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class AnulacionLRFacturasEmitidasRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public BajaLRFacturasEmitidas As BajaLRFacturasEmitidas
 
         Public Sub New()
@@ -1169,7 +1175,8 @@ Namespace SumFactEmi
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class AnulacionLRFacturasEmitidasResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRBajaFacturasEmitidas As RespuestaLRBajaFEmitidasType
 
         Public Sub New()
@@ -1185,7 +1192,8 @@ Namespace SumFactEmi
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRFacturasEmitidasRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaLRFacturasEmitidas As LRConsultaEmitidasType
 
         Public Sub New()
@@ -1201,7 +1209,8 @@ Namespace SumFactEmi
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRFacturasEmitidasResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaLRFacturasEmitidas As RespuestaConsultaLRFacturasEmitidasType
 
         Public Sub New()
@@ -1217,7 +1226,8 @@ Namespace SumFactEmi
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRFactInformadasClienteRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaLRFactInformadasCliente As ConsultaLRFactInformadasClienteType
 
         Public Sub New()
@@ -1233,7 +1243,8 @@ Namespace SumFactEmi
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRFactInformadasClienteResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaLRFactInformadasCliente As RespuestaConsultaLRFactInformadasClienteType
 
         Public Sub New()
@@ -1249,7 +1260,8 @@ Namespace SumFactEmi
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRFactInformadasAgrupadasClienteRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaLRFactInformadasAgrupadasCliente As ConsultaLRFactInformadasAgrupadasClienteType
 
         Public Sub New()
@@ -1265,7 +1277,8 @@ Namespace SumFactEmi
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRFactInformadasAgrupadasClienteResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaLRFactInformadasAgrupadasCliente As RespuestaConsultaLRFactInformadasAgrupadasClienteType
 
         Public Sub New()

@@ -907,7 +907,8 @@ Namespace SumFactRecb
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class SuministroLRFacturasRecibidasRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public SuministroLRFacturasRecibidas As SuministroLRFacturasRecibidas
 
         Public Sub New()
@@ -923,7 +924,8 @@ Namespace SumFactRecb
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class SuministroLRFacturasRecibidasResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRFacturasRecibidas As RespuestaLRFRecibidasType
 
         Public Sub New()
@@ -939,7 +941,8 @@ Namespace SumFactRecb
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class AnulacionLRFacturasRecibidasRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public BajaLRFacturasRecibidas As BajaLRFacturasRecibidas
 
         Public Sub New()
@@ -955,7 +958,8 @@ Namespace SumFactRecb
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class AnulacionLRFacturasRecibidasResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRBajaFacturasRecibidas As RespuestaLRBajaFRecibidasType
 
         Public Sub New()
@@ -971,7 +975,8 @@ Namespace SumFactRecb
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRFacturasRecibidasRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaLRFacturasRecibidas As LRConsultaRecibidasType
 
         Public Sub New()
@@ -987,7 +992,8 @@ Namespace SumFactRecb
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRFacturasRecibidasResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaLRFacturasRecibidas As RespuestaConsultaLRFacturasRecibidasType
 
         Public Sub New()
@@ -1003,7 +1009,8 @@ Namespace SumFactRecb
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRFactInformadasProveedorRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaLRFactInformadasProveedor As ConsultaLRFactInformadasProveedorType
 
         Public Sub New()
@@ -1019,7 +1026,8 @@ Namespace SumFactRecb
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRFactInformadasProveedorResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaLRFactInformadasProveedor As RespuestaConsultaLRFactInformadasProveedorType
 
         Public Sub New()
@@ -1035,7 +1043,8 @@ Namespace SumFactRecb
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRFactInformadasAgrupadasProveedorRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaLRFactInformadasAgrupadasProveedor As ConsultaLRFactInformadasAgrupadasProveedorType
 
         Public Sub New()
@@ -1051,7 +1060,8 @@ Namespace SumFactRecb
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRFactInformadasAgrupadasProveedorResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaLRFactInformadasAgrupadasProveedor As RespuestaConsultaLRFactInformadasAgrupadasProveedorType
 
         Public Sub New()

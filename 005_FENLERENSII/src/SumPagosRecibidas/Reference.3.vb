@@ -464,7 +464,8 @@ Namespace SumPagosRecibidas
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class SuministroLRPagosRecibidasRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public SuministroLRPagosRecibidas As SuministroLRPagosRecibidas
 
         Public Sub New()
@@ -480,7 +481,8 @@ Namespace SumPagosRecibidas
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class SuministroLRPagosRecibidasResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRPagosRecibidas As RespuestaLRPagosRecibidasType
 
         Public Sub New()
@@ -496,7 +498,8 @@ Namespace SumPagosRecibidas
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRPagosRecibidasRequest
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaPagos As ConsultaPagosType
 
         Public Sub New()
@@ -512,7 +515,8 @@ Namespace SumPagosRecibidas
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
     Partial Public Class ConsultaLRPagosRecibidasResponse
 
-        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0)>  _
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaPagos As RespuestaConsultaPagosType
 
         Public Sub New()

@@ -67,5 +67,19 @@ Friend Module Tools
         Return Res.ToString()
     End Function
 
+    ''' <summary>
+    ''' Dirección del servicio SII que se usa para Address, una de las de la AEAT. El ajuste SiiServidor
+    ''' (appSettings del programa; si falta, la variable de entorno SII_SERVIDOR) cambia esquema, host y
+    ''' puerto y conserva la ruta: con "https://127.0.0.1:8443" la dirección
+    ''' "https://www1.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/fe/SiiFactFEV1SOAP" pasa a ser
+    ''' "https://127.0.0.1:8443/wlpl/SSII-FACT/ws/fe/SiiFactFEV1SOAP". Sin ajuste se usa la de la AEAT.
+    ''' </summary>
+    Public Function ServiceAddress(Address As String) As String
+        Dim Servidor As String = Configuration.ConfigurationManager.AppSettings("SiiServidor")
+        If String.IsNullOrEmpty(Servidor) Then Servidor = Environment.GetEnvironmentVariable("SII_SERVIDOR")
+        If String.IsNullOrEmpty(Servidor) Then Return Address
+        Return New Uri(New Uri(Servidor), New Uri(Address).PathAndQuery).ToString()
+    End Function
+
 End Module
 End Namespace

@@ -1,0 +1,19 @@
+#!/bin/sh
+# Starts the SII stand-in (Program.cs) on https://127.0.0.1:${SII_PORT:-8443} and lets Mono trust its
+# self-signed certificate (cert-sync --user). Point the program at it with the app setting SiiServidor
+# or the environment variable SII_SERVIDOR, e.g. SII_SERVIDOR=https://127.0.0.1:8443
+# Stop it with: kill $(cat ${SII_STATE:-/tmp/fenleren-sii}/standin.pid)
+set -e
+dir=$(cd "$(dirname "$0")" && pwd)
+state=${SII_STATE:-/tmp/fenleren-sii}
+port=${SII_PORT:-8443}
+mkdir -p "$state"
+dotnet build "$dir/SiiStandIn.csproj" -c Release -o "$state/bin" -v q -nologo >/dev/null
+dotnet "$state/bin/SiiStandIn.dll" --port "$port" --cert "$state/standin.pfx" --pem "$state/standin.crt" >"$state/standin.log" 2>&1 &
+echo $! >"$state/standin.pid"
+i=0
+until grep -q listening "$state/standin.log" 2>/dev/null; do
+  i=$((i + 1)); [ $i -gt 100 ] && { cat "$state/standin.log"; exit 1; }; sleep 0.1
+done
+cert-sync --user "$state/standin.crt" >/dev/null
+echo "SII stand-in on https://127.0.0.1:$port (pid $(cat "$state/standin.pid"), log $state/standin.log)"
