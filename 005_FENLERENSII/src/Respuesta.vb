@@ -19,6 +19,9 @@ Public Class Respuesta
         Incorrecto = 2
         Excepcion = 3
         Cancelled = 4
+        ''' <summary>Nombres con que los usa el programa (FrmSII).</summary>
+        CorrectoParcial = Parcial
+        SinRespuesta = Excepcion
     End Enum
     Private _EstadoEnvio As Estados
     Private _MensajeError As String = String.Empty

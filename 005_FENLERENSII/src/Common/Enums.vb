@@ -27,6 +27,9 @@ Public Enum TipoComunicacion As Byte
     ''' <remarks></remarks>
     Bajas = 2
 
+    ''' <summary>Nombres con que los usa el programa (FrmSII).</summary>
+    Modificación = Modificaciones
+    Baja = Bajas
 End Enum
 
 ''' ----------------------------------------------------------------------------
@@ -53,6 +56,9 @@ Public Enum TiposDeDocumentoIVA As Byte
     CertificadoResidencia = 4
     DocumentoProbatorio = 5
     NoCensado = 6
+    ''' <summary>Nombres con que los usa el programa (FrmSII).</summary>
+    NIF = NIF_DNI
+    Otro_NoCensado = DocumentoProbatorio
 End Enum
 
 ''' ----------------------------------------------------------------------------
@@ -73,6 +79,9 @@ Public Enum EndPointList As Byte
     CertificadoDigital = 0
     CertificadoSello = 1
     Pruebas = 2
+    ''' <summary>Nombres con que los usa el programa (FrmSII).</summary>
+    Production = CertificadoDigital
+    TEST = Pruebas
 End Enum
 
 ''' ----------------------------------------------------------------------------
@@ -92,6 +101,9 @@ Public Enum TiposNoExento As Byte
     ''' </summary>
     Normal = 0
     ISV = 1
+    ''' <summary>Nombres con que los usa el programa (FrmSII).</summary>
+    S1 = Normal
+    SiExenta = Normal
 End Enum
 
 ''' ----------------------------------------------------------------------------
@@ -142,5 +154,10 @@ Public Enum CausasExención As Short
     Articulo_24_Regimenes_Aduaneros = 3
     Articulo_25_Intracomunitarias = 4
     Otros = 5
+    ''' <summary>Nombres con que los usa el programa (FrmSII).</summary>
+    PorArticulo = Articulo_20_Operaciones_Internas
+    Exportaciones = Articulo_21_Exportaciones_Bienes
+    ArticulosReg12_13 = Articulo_25_Intracomunitarias
+    ArticulosDeterminadosTiposExentos = Otros
 End Enum
 End Namespace

@@ -34,6 +34,9 @@ Public Enum ClaveRegimenEspecial As Byte
 
     IVA_Devengo_Administracion = 13
     IVA_Devengo_TractoSucesivo = 14
+    ''' <summary>Nombres con que los usa el programa (FrmSII).</summary>
+    RegimenAutonomos = IPSI_IGIC
+    RegimenMOSS = 16 ' clave 17: regímenes especiales OSS e IOSS
 End Enum
 
 
@@ -62,5 +65,9 @@ Public Enum TiposFacturas As Byte
     Sustitutiva = 7
     Resumen = 8
 
+    ''' <summary>Nombres con que los usa el programa (FrmSII).</summary>
+    FacturaCompleta = Factura
+    FacturaSinIdent = Simplificada_SinNIF
+    AsientoResumenFacturas = Resumen
 End Enum
 End Namespace

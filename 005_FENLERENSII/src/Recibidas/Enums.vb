@@ -26,6 +26,11 @@ Public Enum ClaveRegimenEspecial As Byte
     ''' </summary>
     Arrendamiento = 11
     Importación_sin_DUA = 12
+    ''' <summary>Nombres con que los usa el programa (FrmSII).</summary>
+    RegimenAutonomos = IPSI_IGIC
+    IVAcaja = CriterioCaja
+    RegimenIntracomunitario = Intracomunitarias
+    RegimenImportaciones = Importación_sin_DUA
 End Enum
 
 ''' ----------------------------------------------------------------------------
@@ -56,5 +61,7 @@ Public Enum TiposFacturas As Byte
     DUA = 9
     Justificaciones = 10
     Aduanas_Complementaria = 11
+    ''' <summary>Nombres con que los usa el programa (FrmSII).</summary>
+    Asiento = Justificaciones
 End Enum
 End Namespace
