@@ -3,7 +3,9 @@ Option Explicit On
 
 ' Types of the SII web service reference SumBienInv (investment goods, /ws/bi/SiiFactBIV1SOAP), written from the calls the
 ' project makes: only the members it uses. XML names and namespaces follow the SII records
-' (SuministroInformacion.xsd, SuministroLR.xsd, RespuestaSuministro.xsd).
+' (SuministroInformacion.xsd, SuministroLR.xsd, RespuestaSuministro.xsd). The message body members
+' carry their namespace also in an XmlElementAttribute: Mono's WCF takes it from there, not from
+' MessageBodyMemberAttribute.
 
 Namespace SumBienInv
 
@@ -311,15 +313,6 @@ Namespace SumBienInv
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public SuministroLRBienesInversion As SuministroLRBienesInversion
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal SuministroLRBienesInversion As SuministroLRBienesInversion)
-            MyBase.New
-            Me.SuministroLRBienesInversion = SuministroLRBienesInversion
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -328,15 +321,6 @@ Namespace SumBienInv
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRBienesInversion As RespuestaLRBienesInversionType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaLRBienesInversion As RespuestaLRBienesInversionType)
-            MyBase.New
-            Me.RespuestaLRBienesInversion = RespuestaLRBienesInversion
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -345,15 +329,6 @@ Namespace SumBienInv
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public BajaLRBienesInversion As BajaLRBienesInversion
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal BajaLRBienesInversion As BajaLRBienesInversion)
-            MyBase.New
-            Me.BajaLRBienesInversion = BajaLRBienesInversion
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -362,15 +337,6 @@ Namespace SumBienInv
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRBajaBienesInversion As RespuestaLRBajaBienesInversionType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaLRBajaBienesInversion As RespuestaLRBajaBienesInversionType)
-            MyBase.New
-            Me.RespuestaLRBajaBienesInversion = RespuestaLRBajaBienesInversion
-        End Sub
     End Class
 
     ''' <summary>

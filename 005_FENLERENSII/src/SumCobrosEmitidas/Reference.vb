@@ -3,7 +3,9 @@ Option Explicit On
 
 ' Types of the SII web service reference SumCobrosEmitidas (collections of issued invoices, /ws/fe/SiiFactCOBV1SOAP), written from the calls the
 ' project makes: only the members it uses. XML names and namespaces follow the SII records
-' (SuministroInformacion.xsd, SuministroLR.xsd, RespuestaSuministro.xsd).
+' (SuministroInformacion.xsd, SuministroLR.xsd, RespuestaSuministro.xsd). The message body members
+' carry their namespace also in an XmlElementAttribute: Mono's WCF takes it from there, not from
+' MessageBodyMemberAttribute.
 
 Namespace SumCobrosEmitidas
 
@@ -215,15 +217,6 @@ Namespace SumCobrosEmitidas
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public SuministroLRCobrosEmitidas As SuministroLRCobrosEmitidas
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal SuministroLRCobrosEmitidas As SuministroLRCobrosEmitidas)
-            MyBase.New
-            Me.SuministroLRCobrosEmitidas = SuministroLRCobrosEmitidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -232,15 +225,6 @@ Namespace SumCobrosEmitidas
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRCobrosEmitidas As RespuestaLRCobrosEmitidasType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaLRCobrosEmitidas As RespuestaLRCobrosEmitidasType)
-            MyBase.New
-            Me.RespuestaLRCobrosEmitidas = RespuestaLRCobrosEmitidas
-        End Sub
     End Class
 
     ''' <summary>

@@ -3,7 +3,9 @@ Option Explicit On
 
 ' Types of the SII web service reference SumFactEmi (issued invoices, /ws/fe/SiiFactFEV1SOAP), written from the calls the
 ' project makes: only the members it uses. XML names and namespaces follow the SII records
-' (SuministroInformacion.xsd, SuministroLR.xsd, RespuestaSuministro.xsd).
+' (SuministroInformacion.xsd, SuministroLR.xsd, RespuestaSuministro.xsd). The message body members
+' carry their namespace also in an XmlElementAttribute: Mono's WCF takes it from there, not from
+' MessageBodyMemberAttribute.
 
 Namespace SumFactEmi
 
@@ -1127,15 +1129,6 @@ Namespace SumFactEmi
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public SuministroLRFacturasEmitidas As SuministroLRFacturasEmitidas
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal SuministroLRFacturasEmitidas As SuministroLRFacturasEmitidas)
-            MyBase.New
-            Me.SuministroLRFacturasEmitidas = SuministroLRFacturasEmitidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1144,15 +1137,6 @@ Namespace SumFactEmi
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRFacturasEmitidas As RespuestaLRFEmitidasType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaLRFacturasEmitidas As RespuestaLRFEmitidasType)
-            MyBase.New
-            Me.RespuestaLRFacturasEmitidas = RespuestaLRFacturasEmitidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1161,15 +1145,6 @@ Namespace SumFactEmi
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public BajaLRFacturasEmitidas As BajaLRFacturasEmitidas
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal BajaLRFacturasEmitidas As BajaLRFacturasEmitidas)
-            MyBase.New
-            Me.BajaLRFacturasEmitidas = BajaLRFacturasEmitidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1178,15 +1153,6 @@ Namespace SumFactEmi
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRBajaFacturasEmitidas As RespuestaLRBajaFEmitidasType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaLRBajaFacturasEmitidas As RespuestaLRBajaFEmitidasType)
-            MyBase.New
-            Me.RespuestaLRBajaFacturasEmitidas = RespuestaLRBajaFacturasEmitidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1195,15 +1161,6 @@ Namespace SumFactEmi
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaLRFacturasEmitidas As LRConsultaEmitidasType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal ConsultaLRFacturasEmitidas As LRConsultaEmitidasType)
-            MyBase.New
-            Me.ConsultaLRFacturasEmitidas = ConsultaLRFacturasEmitidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1212,15 +1169,6 @@ Namespace SumFactEmi
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaLRFacturasEmitidas As RespuestaConsultaLRFacturasEmitidasType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaConsultaLRFacturasEmitidas As RespuestaConsultaLRFacturasEmitidasType)
-            MyBase.New
-            Me.RespuestaConsultaLRFacturasEmitidas = RespuestaConsultaLRFacturasEmitidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1229,15 +1177,6 @@ Namespace SumFactEmi
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaLRFactInformadasCliente As ConsultaLRFactInformadasClienteType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal ConsultaLRFactInformadasCliente As ConsultaLRFactInformadasClienteType)
-            MyBase.New
-            Me.ConsultaLRFactInformadasCliente = ConsultaLRFactInformadasCliente
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1246,15 +1185,6 @@ Namespace SumFactEmi
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaLRFactInformadasCliente As RespuestaConsultaLRFactInformadasClienteType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaConsultaLRFactInformadasCliente As RespuestaConsultaLRFactInformadasClienteType)
-            MyBase.New
-            Me.RespuestaConsultaLRFactInformadasCliente = RespuestaConsultaLRFactInformadasCliente
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1263,15 +1193,6 @@ Namespace SumFactEmi
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaLRFactInformadasAgrupadasCliente As ConsultaLRFactInformadasAgrupadasClienteType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal ConsultaLRFactInformadasAgrupadasCliente As ConsultaLRFactInformadasAgrupadasClienteType)
-            MyBase.New
-            Me.ConsultaLRFactInformadasAgrupadasCliente = ConsultaLRFactInformadasAgrupadasCliente
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1280,15 +1201,6 @@ Namespace SumFactEmi
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaLRFactInformadasAgrupadasCliente As RespuestaConsultaLRFactInformadasAgrupadasClienteType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaConsultaLRFactInformadasAgrupadasCliente As RespuestaConsultaLRFactInformadasAgrupadasClienteType)
-            MyBase.New
-            Me.RespuestaConsultaLRFactInformadasAgrupadasCliente = RespuestaConsultaLRFactInformadasAgrupadasCliente
-        End Sub
     End Class
 
 End Namespace

@@ -3,7 +3,9 @@ Option Explicit On
 
 ' Types of the SII web service reference SumFactRecb (received invoices, /ws/fr/SiiFactFRV1SOAP), written from the calls the
 ' project makes: only the members it uses. XML names and namespaces follow the SII records
-' (SuministroInformacion.xsd, SuministroLR.xsd, RespuestaSuministro.xsd).
+' (SuministroInformacion.xsd, SuministroLR.xsd, RespuestaSuministro.xsd). The message body members
+' carry their namespace also in an XmlElementAttribute: Mono's WCF takes it from there, not from
+' MessageBodyMemberAttribute.
 
 Namespace SumFactRecb
 
@@ -910,15 +912,6 @@ Namespace SumFactRecb
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public SuministroLRFacturasRecibidas As SuministroLRFacturasRecibidas
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal SuministroLRFacturasRecibidas As SuministroLRFacturasRecibidas)
-            MyBase.New
-            Me.SuministroLRFacturasRecibidas = SuministroLRFacturasRecibidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -927,15 +920,6 @@ Namespace SumFactRecb
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRFacturasRecibidas As RespuestaLRFRecibidasType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaLRFacturasRecibidas As RespuestaLRFRecibidasType)
-            MyBase.New
-            Me.RespuestaLRFacturasRecibidas = RespuestaLRFacturasRecibidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -944,15 +928,6 @@ Namespace SumFactRecb
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public BajaLRFacturasRecibidas As BajaLRFacturasRecibidas
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal BajaLRFacturasRecibidas As BajaLRFacturasRecibidas)
-            MyBase.New
-            Me.BajaLRFacturasRecibidas = BajaLRFacturasRecibidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -961,15 +936,6 @@ Namespace SumFactRecb
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRBajaFacturasRecibidas As RespuestaLRBajaFRecibidasType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaLRBajaFacturasRecibidas As RespuestaLRBajaFRecibidasType)
-            MyBase.New
-            Me.RespuestaLRBajaFacturasRecibidas = RespuestaLRBajaFacturasRecibidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -978,15 +944,6 @@ Namespace SumFactRecb
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaLRFacturasRecibidas As LRConsultaRecibidasType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal ConsultaLRFacturasRecibidas As LRConsultaRecibidasType)
-            MyBase.New
-            Me.ConsultaLRFacturasRecibidas = ConsultaLRFacturasRecibidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -995,15 +952,6 @@ Namespace SumFactRecb
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaLRFacturasRecibidas As RespuestaConsultaLRFacturasRecibidasType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaConsultaLRFacturasRecibidas As RespuestaConsultaLRFacturasRecibidasType)
-            MyBase.New
-            Me.RespuestaConsultaLRFacturasRecibidas = RespuestaConsultaLRFacturasRecibidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1012,15 +960,6 @@ Namespace SumFactRecb
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaLRFactInformadasProveedor As ConsultaLRFactInformadasProveedorType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal ConsultaLRFactInformadasProveedor As ConsultaLRFactInformadasProveedorType)
-            MyBase.New
-            Me.ConsultaLRFactInformadasProveedor = ConsultaLRFactInformadasProveedor
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1029,15 +968,6 @@ Namespace SumFactRecb
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaLRFactInformadasProveedor As RespuestaConsultaLRFactInformadasProveedorType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaConsultaLRFactInformadasProveedor As RespuestaConsultaLRFactInformadasProveedorType)
-            MyBase.New
-            Me.RespuestaConsultaLRFactInformadasProveedor = RespuestaConsultaLRFactInformadasProveedor
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1046,15 +976,6 @@ Namespace SumFactRecb
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaLRFactInformadasAgrupadasProveedor As ConsultaLRFactInformadasAgrupadasProveedorType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal ConsultaLRFactInformadasAgrupadasProveedor As ConsultaLRFactInformadasAgrupadasProveedorType)
-            MyBase.New
-            Me.ConsultaLRFactInformadasAgrupadasProveedor = ConsultaLRFactInformadasAgrupadasProveedor
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -1063,15 +984,6 @@ Namespace SumFactRecb
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaLRFactInformadasAgrupadasProveedor As RespuestaConsultaLRFactInformadasAgrupadasProveedorType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaConsultaLRFactInformadasAgrupadasProveedor As RespuestaConsultaLRFactInformadasAgrupadasProveedorType)
-            MyBase.New
-            Me.RespuestaConsultaLRFactInformadasAgrupadasProveedor = RespuestaConsultaLRFactInformadasAgrupadasProveedor
-        End Sub
     End Class
 
 End Namespace

@@ -3,7 +3,9 @@ Option Explicit On
 
 ' Types of the SII web service reference SumPagosRecibidas (payments of received invoices, /ws/fr/SiiFactPAGV1SOAP), written from the calls the
 ' project makes: only the members it uses. XML names and namespaces follow the SII records
-' (SuministroInformacion.xsd, SuministroLR.xsd, RespuestaSuministro.xsd).
+' (SuministroInformacion.xsd, SuministroLR.xsd, RespuestaSuministro.xsd). The message body members
+' carry their namespace also in an XmlElementAttribute: Mono's WCF takes it from there, not from
+' MessageBodyMemberAttribute.
 
 Namespace SumPagosRecibidas
 
@@ -467,15 +469,6 @@ Namespace SumPagosRecibidas
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")>  _
         Public SuministroLRPagosRecibidas As SuministroLRPagosRecibidas
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal SuministroLRPagosRecibidas As SuministroLRPagosRecibidas)
-            MyBase.New
-            Me.SuministroLRPagosRecibidas = SuministroLRPagosRecibidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -484,15 +477,6 @@ Namespace SumPagosRecibidas
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaSuministro.xsd")>  _
         Public RespuestaLRPagosRecibidas As RespuestaLRPagosRecibidasType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaLRPagosRecibidas As RespuestaLRPagosRecibidasType)
-            MyBase.New
-            Me.RespuestaLRPagosRecibidas = RespuestaLRPagosRecibidas
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -501,15 +485,6 @@ Namespace SumPagosRecibidas
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/ConsultaLR.xsd")>  _
         Public ConsultaPagos As ConsultaPagosType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal ConsultaPagos As ConsultaPagosType)
-            MyBase.New
-            Me.ConsultaPagos = ConsultaPagos
-        End Sub
     End Class
 
     <System.ServiceModel.MessageContractAttribute(IsWrapped:=False)>  _
@@ -518,15 +493,6 @@ Namespace SumPagosRecibidas
         <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd", Order:=0),  _
          System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
         Public RespuestaConsultaPagos As RespuestaConsultaPagosType
-
-        Public Sub New()
-            MyBase.New
-        End Sub
-
-        Public Sub New(ByVal RespuestaConsultaPagos As RespuestaConsultaPagosType)
-            MyBase.New
-            Me.RespuestaConsultaPagos = RespuestaConsultaPagos
-        End Sub
     End Class
 
 End Namespace
