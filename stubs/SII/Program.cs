@@ -11,7 +11,9 @@
 // self-signed certificate for 127.0.0.1/localhost (kept in --cert, created on first start, its public part
 // written to --pem so that the caller can trust it); any client certificate is accepted and logged.
 //
-//   dotnet SiiStandIn.dll [--port 8443] [--cert sii-standin.pfx] [--pem sii-standin.crt] [--http]
+// With --store the accepted records are kept in that file, so a restart remembers them.
+//
+//   dotnet SiiStandIn.dll [--port 8443] [--cert sii-standin.pfx] [--pem sii-standin.crt] [--store file] [--http]
 using System.Net;
 using System.Net.Security;
 using System.Net.Sockets;
@@ -47,6 +49,7 @@ public static class Program
     // Records accepted so far, per book: key NIF|number|date.
     static readonly Dictionary<string, HashSet<string>> Registered = new();
     static readonly object Gate = new();
+    static string StorePath;
 
     public static async Task<int> Main(string[] args)
     {
@@ -60,11 +63,22 @@ public static class Program
                 case "--port": port = int.Parse(args[++i]); break;
                 case "--cert": certPath = args[++i]; break;
                 case "--pem": pemPath = args[++i]; break;
+                case "--store": StorePath = args[++i]; break;
                 case "--http": tls = false; break;
                 default: Console.Error.WriteLine("unknown argument " + args[i]); return 2;
             }
         }
         X509Certificate2 cert = tls ? LoadOrCreateCertificate(certPath, pemPath) : null;
+        if (StorePath != null && File.Exists(StorePath))
+        {
+            foreach (var l in File.ReadAllLines(StorePath))
+            {
+                var p = l.Split('\t');
+                if (p.Length != 2) continue;
+                if (!Registered.TryGetValue(p[0], out var set)) Registered[p[0]] = set = new HashSet<string>();
+                set.Add(p[1]);
+            }
+        }
         var listener = new TcpListener(IPAddress.Loopback, port);
         listener.Start();
         Console.WriteLine($"SII stand-in listening on {(tls ? "https" : "http")}://127.0.0.1:{port}/");
@@ -285,10 +299,12 @@ public static class Program
             if (kind == "Baja")
             {
                 if (!set.Remove(key)) return (3001, "El registro de factura no existe.");
+                Save();
             }
             else if (tipoCom == "A0")
             {
                 if (!set.Add(key)) return (3000, "Registro de factura duplicado.");
+                Save();
             }
             else if (!set.Contains(key))
             {
@@ -296,6 +312,13 @@ public static class Program
             }
         }
         return (0, null);
+    }
+
+    // Called under Gate.
+    static void Save()
+    {
+        if (StorePath == null) return;
+        File.WriteAllLines(StorePath, Registered.SelectMany(b => b.Value.Select(k => b.Key + "\t" + k)));
     }
 
     // True when the path leads to an element with text or children; "A|B" takes either.

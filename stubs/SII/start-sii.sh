@@ -9,7 +9,7 @@ state=${SII_STATE:-/tmp/fenleren-sii}
 port=${SII_PORT:-8443}
 mkdir -p "$state"
 dotnet build "$dir/SiiStandIn.csproj" -c Release -o "$state/bin" -v q -nologo >/dev/null
-dotnet "$state/bin/SiiStandIn.dll" --port "$port" --cert "$state/standin.pfx" --pem "$state/standin.crt" >"$state/standin.log" 2>&1 &
+dotnet "$state/bin/SiiStandIn.dll" --port "$port" --cert "$state/standin.pfx" --pem "$state/standin.crt" --store "$state/registros.txt" >"$state/standin.log" 2>&1 &
 echo $! >"$state/standin.pid"
 i=0
 until grep -q listening "$state/standin.log" 2>/dev/null; do
