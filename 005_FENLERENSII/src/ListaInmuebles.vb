@@ -12,7 +12,7 @@ Public Class ListaInmuebles
 		Return Obj
 	End Function
 	''' <summary>
-	''' Returns Nothing for an empty list; otherwise one element per item, taken from its b
+	''' Returns Nothing for an empty list; otherwise one element per item, taken from its I
 	''' member in list order.
 	''' </summary>
 	Public Function ToArray() As SumFactEmi.DatosInmuebleType()
