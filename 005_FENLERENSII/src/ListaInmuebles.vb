@@ -12,7 +12,7 @@ Public Class ListaInmuebles
 		Return Obj
 	End Function
 	''' <summary>
-	''' Returns Nothing for an empty list; otherwise one element per item, taken from its b
+	''' Returns Nothing for an empty list; otherwise one element per item, taken from its I
 	''' member in list order.
 	''' </summary>
 	Public Function ToArray() As SumFactEmi.DatosInmuebleType()
@@ -22,7 +22,7 @@ Public Class ListaInmuebles
 		Else
 			ReDim arr(Me.Count - 1)
 			For i As Integer = 0 To Me.Count - 1
-				arr(i) = Me.Item(i).b
+				arr(i) = Me.Item(i).I
 			Next
 		End If
 		Return arr
