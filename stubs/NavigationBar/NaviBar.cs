@@ -73,6 +73,7 @@ namespace Guifreaks.NavigationBar
         private int dragStartY = -1, dragStartCount;
         private NaviBand hot;
         private Font boldFont;
+        private ToolTip toolTip;
 
         private Font BoldFont => boldFont ?? (boldFont = new Font(Font, FontStyle.Bold));
 
@@ -85,7 +86,11 @@ namespace Guifreaks.NavigationBar
 
         protected override void Dispose(bool disposing)
         {
-            if (disposing) boldFont?.Dispose();
+            if (disposing)
+            {
+                boldFont?.Dispose();
+                toolTip?.Dispose();
+            }
             base.Dispose(disposing);
         }
 
@@ -310,6 +315,9 @@ namespace Guifreaks.NavigationBar
             if (band != hot)
             {
                 hot = band;
+                // Small and collapsed buttons show only an image: their band's name comes as a tip.
+                if (toolTip == null) toolTip = new ToolTip();
+                toolTip.SetToolTip(this, band?.Text ?? string.Empty);
                 Invalidate();
             }
         }

@@ -207,6 +207,11 @@ namespace CrystalDecisions.CrystalReports.Engine
         public FieldFormat FieldFormat { get; } = new FieldFormat();
     }
 
+    /// <summary>Display format of a field object.</summary>
+    public class FieldFormat
+    {
+    }
+
     /// <summary>The data side of the layout: its formulas.</summary>
     public class DataDefinition
     {

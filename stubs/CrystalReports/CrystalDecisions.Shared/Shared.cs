@@ -1,7 +1,7 @@
 // Stand-in for CrystalDecisions.Shared (Crystal Reports for .NET), which cannot be had here.
 // It holds only what FENLEREN.Windows names: the export formats it asks for, the export options
 // type (named in the report wrappers' ToolboxBitmap attribute; Export(ExportOptions) reads it),
-// the request context of ICachedReport.GetCustomizedCacheKey and a field object's format.
+// and the request context of ICachedReport.GetCustomizedCacheKey.
 using System;
 
 namespace CrystalDecisions.Shared
@@ -40,11 +40,6 @@ namespace CrystalDecisions.Shared
 
     /// <summary>The request a cached report is asked for (ICachedReport.GetCustomizedCacheKey).</summary>
     public class RequestContext
-    {
-    }
-
-    /// <summary>Display format of a field object in a report.</summary>
-    public class FieldFormat
     {
     }
 }

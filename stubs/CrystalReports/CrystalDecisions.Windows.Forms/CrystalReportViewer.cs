@@ -319,8 +319,10 @@ namespace CrystalDecisions.Windows.Forms
             {
                 // The page is pageW x pageH points; on screen one point is 96/72 pixels at 100%.
                 float px = 96f / 72f;
-                if (zoom == 1) scale = Math.Max(0.1f, (ClientSize.Width - 40) / (pageW * px));
-                else if (zoom == 2) scale = Math.Max(0.1f, Math.Min((ClientSize.Width - 40) / (pageW * px), (ClientSize.Height - 40) / (pageH * px)));
+                // Page width leaves room for the vertical scroll bar that a long page brings.
+                float width = Width - 40 - SystemInformation.VerticalScrollBarWidth;
+                if (zoom == 1) scale = Math.Max(0.1f, width / (pageW * px));
+                else if (zoom == 2) scale = Math.Max(0.1f, Math.Min(width / (pageW * px), (Height - 40) / (pageH * px)));
                 else scale = Math.Max(10, zoom) / 100f;
                 AutoScrollMinSize = page == null ? Size.Empty : new Size((int)(pageW * px * scale) + 40, (int)(pageH * px * scale) + 40);
                 Invalidate();
