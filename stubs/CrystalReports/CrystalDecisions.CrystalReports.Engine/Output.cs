@@ -42,6 +42,7 @@ namespace CrystalDecisions.CrystalReports.Engine
         private static void Draw(XGraphics g, ReportPage page)
         {
             var pen = new XPen(XColors.Black, 0.5);
+            var fonts = new Dictionary<(float, bool), XFont>();
             foreach (var op in page.Ops)
             {
                 switch (op.Kind)
@@ -54,7 +55,8 @@ namespace CrystalDecisions.CrystalReports.Engine
                         break;
                     default:
                         if (string.IsNullOrEmpty(op.Text)) break;
-                        var font = new XFont(ReportFontResolver.Family, op.Size, op.Bold ? XFontStyleEx.Bold : XFontStyleEx.Regular);
+                        if (!fonts.TryGetValue((op.Size, op.Bold), out var font))
+                            fonts[(op.Size, op.Bold)] = font = new XFont(ReportFontResolver.Family, op.Size, op.Bold ? XFontStyleEx.Bold : XFontStyleEx.Regular);
                         string text = Fit(g, op.Text, font, op.W);
                         g.DrawString(text, font, XBrushes.Black, new XRect(op.X, op.Y, op.W, op.H + 2),
                             op.AlignRight ? XStringFormats.TopRight : XStringFormats.TopLeft);

@@ -188,25 +188,39 @@ namespace CrystalDecisions.CrystalReports.Engine
         /// <summary>Draws the page on a GDI+ surface whose world unit is the point.</summary>
         public void Draw(Graphics g)
         {
-            using (var pen = new Pen(Color.Black, 0.5f))
-                foreach (var op in Ops)
+            var fonts = new Dictionary<(float, bool), Font>();
+            try
+            {
+                using (var pen = new Pen(Color.Black, 0.5f))
+                    DrawOps(g, pen, fonts);
+            }
+            finally
+            {
+                foreach (var f in fonts.Values) f.Dispose();
+            }
+        }
+
+        private void DrawOps(Graphics g, Pen pen, Dictionary<(float, bool), Font> fonts)
+        {
+            foreach (var op in Ops)
+            {
+                switch (op.Kind)
                 {
-                    switch (op.Kind)
-                    {
-                        case DrawKind.Fill:
-                            using (var b = new SolidBrush(Color.FromArgb(op.Gray, op.Gray, op.Gray))) g.FillRectangle(b, op.X, op.Y, op.W, op.H);
-                            break;
-                        case DrawKind.Line:
-                            g.DrawLine(pen, op.X, op.Y, op.X + op.W, op.Y + op.H);
-                            break;
-                        default:
-                            if (string.IsNullOrEmpty(op.Text)) break;
-                            using (var font = new Font(FontFamily.GenericSansSerif, op.Size, op.Bold ? FontStyle.Bold : FontStyle.Regular, GraphicsUnit.World))
-                            using (var sf = new StringFormat(StringFormatFlags.NoWrap) { Trimming = StringTrimming.EllipsisCharacter, Alignment = op.AlignRight ? StringAlignment.Far : StringAlignment.Near })
-                                g.DrawString(op.Text, font, Brushes.Black, new RectangleF(op.X, op.Y, op.W, op.H + 2), sf);
-                            break;
-                    }
+                    case DrawKind.Fill:
+                        using (var b = new SolidBrush(Color.FromArgb(op.Gray, op.Gray, op.Gray))) g.FillRectangle(b, op.X, op.Y, op.W, op.H);
+                        break;
+                    case DrawKind.Line:
+                        g.DrawLine(pen, op.X, op.Y, op.X + op.W, op.Y + op.H);
+                        break;
+                    default:
+                        if (string.IsNullOrEmpty(op.Text)) break;
+                        if (!fonts.TryGetValue((op.Size, op.Bold), out var font))
+                            fonts[(op.Size, op.Bold)] = font = new Font(FontFamily.GenericSansSerif, op.Size, op.Bold ? FontStyle.Bold : FontStyle.Regular, GraphicsUnit.World);
+                        using (var sf = new StringFormat(StringFormatFlags.NoWrap) { Trimming = StringTrimming.EllipsisCharacter, Alignment = op.AlignRight ? StringAlignment.Far : StringAlignment.Near })
+                            g.DrawString(op.Text, font, Brushes.Black, new RectangleF(op.X, op.Y, op.W, op.H + 2), sf);
+                        break;
                 }
+            }
         }
     }
 }
