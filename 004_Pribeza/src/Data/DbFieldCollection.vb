@@ -257,7 +257,7 @@ Namespace Data
         Friend Function GetKeysClausule() As String
             Return GetKeysClausule(TipoConsulta.Parametro)
         End Function
-        Friend Function GetKeysClausule(Parameters As IList(Of Common.DbParameter)) As String
+        Friend Function GetKeysClausule(Parameters As IList(Of System.Data.Common.DbParameter)) As String
             Return GetKeysClausule(TipoConsulta.Parametro, True, Parameters)
         End Function
         ''' <summary>
@@ -267,7 +267,7 @@ Namespace Data
         Friend Function GetKeysClausule(Modo As TipoConsulta) As String
             'Para no tener que repetir el código, utilizamos este sistema
             If Modo = TipoConsulta.Parametro Then
-                Dim Parameters As New List(Of Common.DbParameter)
+                Dim Parameters As New List(Of System.Data.Common.DbParameter)
                 Dim Where As String = GetKeysClausule(TipoConsulta.Parametro, True, Parameters)
                 Table.Command.Parameters.AddRange(Parameters.ToArray())
                 Return Where
@@ -278,7 +278,7 @@ Namespace Data
         Friend Function GetKeysClausule(Modo As TipoConsulta, NewValues As Boolean) As String
             'Para no tener que repetir el código, utilizamos este sistema
             If Modo = TipoConsulta.Parametro Then
-                Dim Parameters As New List(Of Common.DbParameter)
+                Dim Parameters As New List(Of System.Data.Common.DbParameter)
                 Dim Where As String = GetKeysClausule(TipoConsulta.Parametro, NewValues, Parameters)
                 Table.Command.Parameters.AddRange(Parameters.ToArray())
                 Return Where
@@ -287,7 +287,7 @@ Namespace Data
             End If
         End Function
 
-        Friend Function GetKeysClausule(Modo As TipoConsulta, NewValues As Boolean, Parameters As IList(Of Common.DbParameter)) As String
+        Friend Function GetKeysClausule(Modo As TipoConsulta, NewValues As Boolean, Parameters As IList(Of System.Data.Common.DbParameter)) As String
             'Si no existen campos Clave, Retorna nada
             If KeyList.Count = 0 Then
                 Return String.Empty
@@ -336,20 +336,20 @@ Namespace Data
         Friend Function GetFilterClausule() As String
             ' Always uses parameter mode and appends to Table.Command, so repeated calls add the
             ' parameters again.
-            Dim Parameters As New List(Of Common.DbParameter)
+            Dim Parameters As New List(Of System.Data.Common.DbParameter)
             Dim Where As String = GetFilterClausule(TipoConsulta.Parametro, Parameters)
             Table.Command.Parameters.AddRange(Parameters.ToArray())
             Return Where
         End Function
 
-        Friend Function GetFilterClausule(Parameters As IList(Of Common.DbParameter)) As String
+        Friend Function GetFilterClausule(Parameters As IList(Of System.Data.Common.DbParameter)) As String
             Return GetFilterClausule(TipoConsulta.Parametro, Parameters)
         End Function
         ''' <summary>
         ''' Same shape as the key clause: empty string without filter fields, and a leading " AND "
         ''' otherwise. Filter values always use NewValues = True.
         ''' </summary>
-        Friend Function GetFilterClausule(modo As TipoConsulta, Parameters As IList(Of Common.DbParameter)) As String
+        Friend Function GetFilterClausule(modo As TipoConsulta, Parameters As IList(Of System.Data.Common.DbParameter)) As String
             'Si no existen índices, Retorna nada
             If FilterList.Count = 0 Then
                 Return String.Empty

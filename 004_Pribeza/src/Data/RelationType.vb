@@ -9,5 +9,12 @@ Namespace Data
         CrossJoin
         OuterApply
         FullJoin
+        ' Other names the callers use for the same joins. Inner and Join name the inner join;
+        ' the rest keep the rows of the current table when the related one has no match.
+        Inner = InnerJoin : Join = InnerJoin
+        Left = LeftJoin : Left_Join = LeftJoin : LeftOuterJoin = LeftJoin : OuterJoin = LeftJoin
+        McbLeftJoin = LeftJoin : SearchLeft = LeftJoin : SearchRelation = LeftJoin
+        Many2One = LeftJoin : ManyToOne = LeftJoin : OneToOne = LeftJoin : eRepeat = LeftJoin
+        Cmp = LeftJoin : WithOutDependences = LeftJoin : ExcludeResultsOfRelatedTable = LeftJoin
     End Enum
 End Namespace

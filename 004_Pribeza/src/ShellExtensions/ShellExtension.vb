@@ -6,41 +6,6 @@ Imports System.ComponentModel
 
 Namespace ShellExtensions
 
-    Namespace Attributes
-        ''<summary>This attributes permits to specify file types that will be associated to the Shell extension.</summary>
-        ''<remarks>This attribute applies to Shell classes that derive from <see cref="DropHandlerBase">DropHandlerBase</see></remarks>
-        <AttributeUsage(AttributeTargets.Class, AllowMultiple:=False)> _
-        Public NotInheritable Class ExtensionFileTypesAttribute
-            Inherits Attribute
-            ''<summary>Creates a new ExtensionFileTypesAttribute</summary>
-            ''<param name="fileTypes">The list of file types
-            Public Sub New(ByVal fileTypes As String)
-                ' Splits on commas without trimming. Example: "txt, doc" keeps the leading space
-                ' in " doc".
-                m_FileTypes = fileTypes.Split(","c)
-            End Sub
-
-            ''<summary>Gets or sets the file types of the Shell extension</summary>
-            Public Property FileTypes() As String
-                Get
-                    Return String.Join(",", m_FileTypes)
-                End Get
-                Set(ByVal value As String)
-                    m_FileTypes = value.Split(","c)
-                End Set
-            End Property
-
-            Public Function GetFileTypesArray() As String()
-                ' Returns the internal array itself, so changing its elements changes the
-                ' attribute's file types.
-                Return m_FileTypes
-            End Function
-
-
-            <EditorBrowsable(EditorBrowsableState.Never)> _
-            Private m_FileTypes() As String
-        End Class
-    End Namespace
 
 
     ''' <summary>Base class for drop handlers or shell extensions</summary>

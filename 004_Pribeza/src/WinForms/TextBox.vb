@@ -125,7 +125,7 @@ Namespace WinForms
             MyBase.OnLostFocus(e)
         End Sub
 
-        Protected Overrides Sub OnValidating(ByVal e As ComponentModel.CancelEventArgs)
+        Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
             ' The control's own checks run first. Validating handlers are only raised when those
             ' pass, and LastValue is only updated when no handler cancels either.
             e.Cancel = Not Validar()

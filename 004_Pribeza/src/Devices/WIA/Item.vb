@@ -62,17 +62,17 @@ Namespace Devices.WIA
             Return Drawing.Image.FromStream(New System.IO.MemoryStream(Datos))
         End Function
 
-        Friend Function Transfer(Stream As System.IO.Stream, FileFormat As Pribeza.ScanFileFormats) As Boolean
+        Friend Function Transfer(Stream As System.IO.Stream, FileFormat As ScanFileFormats) As Boolean
             Dim Img As Image = Transfer()
             If Img Is Nothing Then Return False
             Select Case FileFormat
-                Case Pribeza.ScanFileFormats.BMP
+                Case ScanFileFormats.BMP
                     Img.Save(Stream, Drawing.Imaging.ImageFormat.Bmp)
-                Case Pribeza.ScanFileFormats.GIF
+                Case ScanFileFormats.GIF
                     Img.Save(Stream, Drawing.Imaging.ImageFormat.Gif)
-                Case Pribeza.ScanFileFormats.JPEG
+                Case ScanFileFormats.JPEG
                     Img.Save(Stream, Drawing.Imaging.ImageFormat.Jpeg)
-                Case Pribeza.ScanFileFormats.PDF
+                Case ScanFileFormats.PDF
                     ' Fits the image to an A4 page of 595 x 842 points, keeping the aspect ratio.
                     ' For example, 2480 x 3508 gives 595 x 841, while 1000 x 2000 gives H = 1190,
                     ' which is capped to 842 with W = 421.
@@ -80,9 +80,9 @@ Namespace Devices.WIA
                     Dim H As Integer = (595 * Img.Height) \ Img.Width
                     If H > 842 Then H = 842 : W = (842 * Img.Width) \ Img.Height
                     ImageToPDF(Stream, W, H, Img)
-                Case Pribeza.ScanFileFormats.PNG
+                Case ScanFileFormats.PNG
                     Img.Save(Stream, Drawing.Imaging.ImageFormat.Png)
-                Case Pribeza.ScanFileFormats.TIFF
+                Case ScanFileFormats.TIFF
                     Img.Save(Stream, Drawing.Imaging.ImageFormat.Tiff)
             End Select
             ' Img is owned by this method and is disposed once it has been written.

@@ -245,7 +245,7 @@ Namespace Devices.WIA
 		End Function
 
 
-		Friend Function Transfer(Stream As IO.Stream, FileFormat As ScanFileFormats) As Boolean
+		Friend Function Transfer(Stream As System.IO.Stream, FileFormat As ScanFileFormats) As Boolean
 			Return Items(0).Transfer(Stream, FileFormat)
 		End Function
 
