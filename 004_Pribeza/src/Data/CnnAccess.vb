@@ -201,7 +201,7 @@ Namespace Data
 
         Public Overrides Function ListTables(Transaction As DbTransaction) As StringCollection
             Dim Ret As StringCollection
-            Dim Dt As DataTable
+            Dim Dt As System.Data.DataTable
 
             Try
                 Ret = New StringCollection
@@ -235,7 +235,7 @@ Namespace Data
 
         Public Overrides Function ListTables(FilterName As String, FilterType As SearchCondition, Transaction As DbTransaction) As StringCollection
             Dim Ret As StringCollection
-            Dim Dt As DataTable
+            Dim Dt As System.Data.DataTable
 
             Try
                 Ret = New StringCollection

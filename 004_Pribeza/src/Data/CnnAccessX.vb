@@ -121,7 +121,7 @@ Public Class CnnAccessX
             ' The restrictions are catalog, schema, table name and table type; only type TABLE is
             ' requested, so views and system tables are not listed. The Transaction argument is
             ' not used by this query.
-            Dim Data As DataTable = Conn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables,
+            Dim Data As System.Data.DataTable = Conn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables,
                                                                       New Object() {Nothing, Nothing, Nothing, "TABLE"})
             For Each Row As DataRow In Data.Rows
                 List.Add(Row("TABLE_NAME").ToString)
@@ -146,7 +146,7 @@ Public Class CnnAccessX
     Public Overrides Function ListTables(ByVal FilterName As String, ByVal FilterType As SearchCondition, ByVal Transaction As DbTransaction) As StringCollection
         Try
             Dim List As New StringCollection
-            Dim Data As DataTable = Conn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables,
+            Dim Data As System.Data.DataTable = Conn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables,
                                                                       New Object() {Nothing, Nothing, Nothing, "TABLE"})
             For Each Row As DataRow In Data.Rows
                 ' Name comparisons here ignore case, except Like and StartsWith, which are

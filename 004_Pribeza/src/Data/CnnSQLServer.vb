@@ -199,7 +199,7 @@ Namespace Data
 			Catch ex As Exception
 				' A partly written backup file is deleted on failure. Errors from the delete are
 				' ignored, so the original error is the one reported.
-				Try : IO.File.Delete(FilePath) : Catch : End Try
+				Try : System.IO.File.Delete(FilePath) : Catch : End Try
 				Cmd.Dispose()
 				LastErrorMsg = ex
 				Return False
@@ -232,13 +232,13 @@ Namespace Data
 				With Cmd
 					.CommandText &= "WITH MOVE @DataFile TO @DataPath," & vbCrLf
 					.Parameters.AddWithValue("@DataFile", Reader(0))
-					.Parameters.AddWithValue("@DataPath", IO.Path.Combine(DefaultPath, ToDataBase & ".mdf"))
+					.Parameters.AddWithValue("@DataPath", System.IO.Path.Combine(DefaultPath, ToDataBase & ".mdf"))
 				End With
 				Reader.Read()
 				With Cmd
 					.CommandText &= "MOVE @LogFile TO @LogPath"
 					.Parameters.AddWithValue("@LogFile", Reader(0))
-					.Parameters.AddWithValue("@LogPath", IO.Path.Combine(DefaultPath, ToDataBase & "_log.ldf"))
+					.Parameters.AddWithValue("@LogPath", System.IO.Path.Combine(DefaultPath, ToDataBase & "_log.ldf"))
 				End With
 				' The reader must be closed before the restore runs, because the same connection
 				' cannot execute another command while a reader is open on it. @FromFile stays in
@@ -379,7 +379,7 @@ Namespace Data
 		''' <param name="Command">Consulta SQL</param>
 		''' <param name="Transaction">Transacción opcional</param>
 		''' <param name="Parameters">Parámetros de la consulta (Opcional)</param>
-		Public Function ExecuteScalar(ByVal Command As String, ByVal Transaction As SqlTransaction, SavedTransactionName As String, ByVal ParamArray Parameters() As DbParameter) As Object
+		Public Overloads Function ExecuteScalar(ByVal Command As String, ByVal Transaction As SqlTransaction, SavedTransactionName As String, ByVal ParamArray Parameters() As DbParameter) As Object
 			Using Cmd As DbCommand = Me.NewCommand
 				If Not Transaction Is Nothing Then Cmd.Transaction = Transaction
 				If Not Parameters Is Nothing Then Cmd.Parameters.AddRange(Parameters)
@@ -439,10 +439,10 @@ Namespace Data
 				End Try
 			End Using
 		End Function
-		Public Overloads Function ExecuteReadToTable(ByVal Query As String, ByVal Transaction As DbTransaction, SavedTransactionName As String, ByVal ParamArray Parameters() As DbParameter) As DataTable
+		Public Overloads Function ExecuteReadToTable(ByVal Query As String, ByVal Transaction As DbTransaction, SavedTransactionName As String, ByVal ParamArray Parameters() As DbParameter) As System.Data.DataTable
 			Using Reader As DbDataReader = Me.ExecuteRead(Query, CType(Transaction, SqlTransaction), SavedTransactionName, Parameters)
 				If Reader Is Nothing Then Return Nothing
-				Dim Tabla As New DataTable
+				Dim Tabla As New System.Data.DataTable
 				Tabla.Load(Reader)
 				Return Tabla
 			End Using
@@ -595,7 +595,7 @@ Namespace Data
 		''' </summary>
 		Public Shared Function GetInstances() As Specialized.StringCollection
 			Dim Instances As New Specialized.StringCollection
-			Dim Table As DataTable
+			Dim Table As System.Data.DataTable
 			Try
 				Table = SqlDataSourceEnumerator.Instance.GetDataSources()
 			Catch ex As Exception

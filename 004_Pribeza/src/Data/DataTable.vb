@@ -165,7 +165,7 @@ Namespace Data
                 If Not GetFreeID(NewId, Cmd.Transaction) Then Throw ICONN.LastErrorMsg
 
                 Dim ListaIDs As New List(Of String)
-                For Each id In IDs
+                For Each id As String In IDs
                     ' Parameter names follow the current count, which GetFreeID leaves at zero.
                     ' The source codes therefore become @ID0, @ID1 and so on.
                     Dim Parametro = "@ID" & Cmd.Parameters.Count.ToString

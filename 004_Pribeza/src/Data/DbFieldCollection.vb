@@ -47,6 +47,10 @@ Namespace Data
         Friend Enum TipoConsulta As Byte
             Parametro = 0
             Valor
+            ' SQL: the command's own text, with its values as parameters. Key: a text that
+            ' identifies the row, with the values written in.
+            SQL = Parametro
+            Key = Valor
         End Enum
 
 #End Region

@@ -67,7 +67,7 @@ Namespace Data
             ElseIf IsNumericType(value.GetType()) Then
                 ' Numbers are rounded to the configured decimals. Midpoints go to the even digit,
                 ' so a Decimal 2.345 with 2 decimals is stored as 2.34.
-                value = Math.Round(value, Decimales)
+                value = System.Math.Round(value, Decimales)
                 Return value
             ElseIf TypeOf (value) Is String Then
                 Dim iValue As Integer = CInt(value)

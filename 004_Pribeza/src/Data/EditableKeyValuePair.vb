@@ -111,7 +111,7 @@ Namespace Data
             End Property
 
             Public Overrides Function GetEditor(editorBaseType As Type) As Object
-                Return TypeDescriptor.GetEditor(PropertyType, GetType(Drawing.Design.UITypeEditor))
+                Return TypeDescriptor.GetEditor(PropertyType, GetType(System.Drawing.Design.UITypeEditor))
             End Function
 
             Public Overrides ReadOnly Property Attributes() As System.ComponentModel.AttributeCollection

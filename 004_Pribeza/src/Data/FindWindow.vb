@@ -162,7 +162,7 @@ Public Class FindWindow
         Window.SortBy.Add(New Tuple(Of SortField, DGVRow)(Sort, Row))
 
     End Sub
-    Protected Overridable Property SortBy As New List(Of Tuple(Of SortField, DGVRow))
+    Protected Overridable Property SortBy As New List(Of Tuple(Of SortField, DGVRow)) Implements IFindWindow.SortBy
     Public ReadOnly Property DgvFiltros As DGV Implements IFindWindow.DgvFiltros
         Get
             Return Me.GrFiltros
@@ -178,7 +178,7 @@ Public Class FindWindow
         AddFilter(Me, Filter, Kind)
     End Sub
 
-    Protected Overridable Property FilterFields As New List(Of DGVRow)
+    Protected Overridable Property FilterFields As New List(Of DGVRow) Implements IFindWindow.FilterFields
 
     Public Overridable Sub UpdateFilterValues() Implements IFindWindow.UpdateFilterValues
         UpdateFilterValues(Me)

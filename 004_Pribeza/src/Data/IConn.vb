@@ -246,19 +246,19 @@ Public MustInherit Class IConn
         End Using
     End Function
 
-    Public Overridable Function ExecuteReadToTable(ByVal Query As String, ByVal ParamArray Parameters As DbParameter()) As DataTable
+    Public Overridable Function ExecuteReadToTable(ByVal Query As String, ByVal ParamArray Parameters As DbParameter()) As System.Data.DataTable
         Return ExecuteReadToTable(Query, CType(Nothing, DbTransaction), Parameters)
     End Function
     ''' <summary>
     ''' A failure inside Load returns Nothing and records the error, but unlike a failure in
     ''' ExecuteRead it does not roll back the transaction.
     ''' </summary>
-    Public Overridable Function ExecuteReadToTable(ByVal Query As String, ByVal Transaction As DbTransaction, ByVal ParamArray Parameters As DbParameter()) As DataTable
+    Public Overridable Function ExecuteReadToTable(ByVal Query As String, ByVal Transaction As DbTransaction, ByVal ParamArray Parameters As DbParameter()) As System.Data.DataTable
         Using Reader As DbDataReader = ExecuteRead(Query, Transaction, Parameters)
             If Reader Is Nothing Then
                 Return Nothing
             End If
-            Dim Table As New DataTable
+            Dim Table As New System.Data.DataTable
             Try
                 Table.Load(Reader)
                 Return Table

@@ -5,6 +5,8 @@ Namespace Data
     Public Interface IFindWindow
         Sub AddSort(ByVal Sort As SortField)
         ReadOnly Property DgvFiltros As WinForms.DGV
+        Property FilterFields As List(Of WinForms.DGVRow)
+        Property SortBy As List(Of Tuple(Of SortField, WinForms.DGVRow))
         Sub AddFilter(ByVal Filter As SearchField, ByVal Kind As FilterKind)
         Sub UpdateFilterValues()
         Sub UpdateSortFields()

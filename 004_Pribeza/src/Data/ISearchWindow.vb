@@ -19,6 +19,7 @@ Namespace Data
 
         Sub AddFilter(ByVal Filter As SearchField)
         ReadOnly Property DgvFiltros As DGV
+        Property FilterFields As List(Of DGVRow)
 
         Property Table As DataTable
 

@@ -76,7 +76,7 @@ Public Class Pivot
                 End If
             End If
         Next
-        For Each PV In PivotValues
+        For Each PV As PivotValue In PivotValues
             ' The bracketed value goes into the IN list before any alias is appended, because the
             ' IN list cannot carry AS. Only the SELECT list gets the alias.
             Dim Values As String = String.Format("[{0}]", EscapeName(PV.FieldValue))

@@ -598,7 +598,7 @@ Public Class ReportDefinition
     ''' </summary>
     ''' <param name="ShowDialog">Indica si mostrar el formulario de Búsqueda.</param>
     ''' <returns><see cref="Data.DataTable"/></returns>
-    Public Function CreateDataTable(ShowDialog As Boolean, Optional Parent As Form = Nothing) As DataTable
+    Public Function CreateDataTable(ShowDialog As Boolean, Optional Parent As Form = Nothing) As System.Data.DataTable
         Dim Params As New List(Of DbParameter)
         Dim SQL As String = GetSQLSentence(ShowDialog, Parent, Params)
         If SQL Is Nothing Then Return Nothing
@@ -607,7 +607,7 @@ Public Class ReportDefinition
             ' A reader of Nothing from the connection gives Nothing instead of an empty table.
             If dr Is Nothing Then Return Nothing
             ''Obtenemos un DataTable con los datos obtenidos del DataReader...
-            Dim dt As New DataTable(TableName)
+            Dim dt As New System.Data.DataTable(TableName)
             dt.Load(dr)
             Return dt
         End Using
@@ -763,7 +763,7 @@ Public Class ReportDefinition
             If Ventana.Lista.Items.Count = 0 Then
                 ' For an empty list the window is 100 wide and two header heights tall, each
                 ' limited by MaxSize.
-                Ventana.ClientSize = New Size(Math.Min(100, MaxSize.Width), Math.Min(Ventana.Lista.GetHeaderHeight * 2, MaxSize.Height))
+                Ventana.ClientSize = New Size(System.Math.Min(100, MaxSize.Width), System.Math.Min(Ventana.Lista.GetHeaderHeight * 2, MaxSize.Height))
             Else 'Calculamos el tamaño de la ventana hasta 20 registros
                 Dim RectCanguro = Ventana.Lista.GetItemRect(0)
                 ' The height covers every loaded row (up to 100), the header and the list's
@@ -778,7 +778,7 @@ Public Class ReportDefinition
                 For Each c As ColumnHeader In Ventana.Lista.Columns
                     w += c.Width
                 Next
-                Ventana.ClientSize = New Size(Math.Min(w, MaxSize.Width), Math.Min(h, MaxSize.Height))
+                Ventana.ClientSize = New Size(System.Math.Min(w, MaxSize.Width), System.Math.Min(h, MaxSize.Height))
                 If buscado IsNot Nothing Then
                     buscado.Focused = True : buscado.Selected = True : buscado.EnsureVisible()
                 Else
@@ -1245,10 +1245,10 @@ Public Class ReportDefinition
             SearchDialog.Report = Me
             SearchDialog.Title = Titulo
             SearchDialog.DgvFiltros.BeginUpdate()
-            For Each Filter In FiltrosWhere
+            For Each Filter As SearchField In FiltrosWhere
                 SearchDialog.AddFilter(Filter, FilterKind.Where)
             Next
-            For Each filter In FiltrosHaving
+            For Each filter As SearchField In FiltrosHaving
                 SearchDialog.AddFilter(filter, FilterKind.Having)
             Next
             For Each ordfield In Orden

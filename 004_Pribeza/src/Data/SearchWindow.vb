@@ -12,7 +12,7 @@ Public Class SearchWindow
     Public Overridable ReadOnly Property Formats As New List(Of SearchResult.ResultFormat) Implements ISearchWindow.Formats
     Public Overridable Property Joins As Collections.ObjectModel.Collection(Of SearchRelation) Implements ISearchWindow.Joins
     Public Overridable Property Variables As List(Of String) Implements ISearchWindow.Variables
-    Protected Overridable Property FilterFields As New List(Of WinForms.DGVRow)
+    Protected Overridable Property FilterFields As New List(Of WinForms.DGVRow) Implements ISearchWindow.FilterFields
 
     Public Property Title As String Implements ISearchWindow.Title
         Get

@@ -5,9 +5,9 @@ Public Module Drawing
 #End Region
 #Region "Public Methods"
     Public Function GetThumbnail(ByVal Image As Byte(), ByVal Width As Integer, ByVal Height As Integer) As Byte()
-        Dim originalImage As Bitmap = CType(System.Drawing.Image.FromStream(New IO.MemoryStream(Image)), Bitmap)
+        Dim originalImage As Bitmap = CType(System.Drawing.Image.FromStream(New System.IO.MemoryStream(Image)), Bitmap)
         Dim thumbnailImage As Bitmap = GetThumbnail(originalImage, Width, Height)
-        Dim result As New IO.MemoryStream
+        Dim result As New System.IO.MemoryStream
         ' PNG keeps the alpha channel, so the margins stay transparent.
         thumbnailImage.Save(result, Imaging.ImageFormat.Png)
         thumbnailImage.Dispose()

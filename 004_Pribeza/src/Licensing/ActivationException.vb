@@ -47,6 +47,13 @@ Namespace Licensing
 			InvalidOpetation = 5
 			WmiFailure = 6
 			NotActivated = 16
+			' Other names Licensing uses for the same kinds.
+			GeneralError = Unknown
+			LicenseError = Hacked
+			AtivatioError = ActivationError
+			BadResponse = ActivationError
+			InvalidOpperation = InvalidOpetation
+			WMI_Disabled = WmiFailure
 		End Enum
 	End Class
 

@@ -53,7 +53,7 @@ Namespace Licensing
 				If Me.Total = 0 Then
 					Return 0
 				Else
-					Return Math.Min(Completed * 100 / Total, 100)
+					Return System.Math.Min(Completed * 100 / Total, 100)
 				End If
 			End Get
 		End Property

@@ -32,7 +32,7 @@ Public Overridable Property DataBaseField As String Implements IDbControl.DataBa
     End Set
 End Property
 
-Public Overridable Property DataBaseValue As Object
+Public Overridable Property DataBaseValue As Object Implements IDbControl.DataBaseValue
     Get
         ' Returns a Boolean, not 0/1.
         Return Checked

@@ -27,7 +27,7 @@ Namespace WinForms
         ''' These starting colours match the DefaultValue attributes of BackColor and
         ''' FocusedBackColor.
         ''' </summary>
-        Dim ColorFondoNormal As Color = System.Drawing.Color.FromKnownColor(Drawing.KnownColor.Window)
+        Dim ColorFondoNormal As Color = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Window)
         Dim ColorFondoFoco As Color = System.Drawing.Color.Azure
 
 
@@ -154,7 +154,7 @@ Namespace WinForms
         End Property
         Private _DataBaseField As String = Nothing
 
-        Public Overridable Property DataBaseValue As Object
+        Public Overridable Property DataBaseValue As Object Implements IDbControl.DataBaseValue
             Get
                 ' With Index, an empty selection is stored as -1. With NullableIndex it is stored
                 ' as Nothing. ForeignKey stores an empty string when nothing is selected, while

@@ -13,8 +13,8 @@ Namespace WinForms
         ''' These defaults match the DefaultValue attributes "Window" and "Azure", so the designer
         ''' does not serialise them.
         ''' </summary>
-        Private ColorFondoNormal As Color = Drawing.Color.FromKnownColor(KnownColor.Window),
-                ColorFondoFoco As Color = Drawing.Color.Azure
+        Private ColorFondoNormal As Color = System.Drawing.Color.FromKnownColor(KnownColor.Window),
+                ColorFondoFoco As Color = System.Drawing.Color.Azure
 
         Private ReadOnly CalendarHost As ToolStripControlHost
 
@@ -474,7 +474,7 @@ Namespace WinForms
 
         Private Campo As String
 
-        Friend Property DataBaseValue As Object
+        Friend Property DataBaseValue As Object Implements IDbControl.DataBaseValue
             Get
                 Return Me.DateValue
             End Get

@@ -8,5 +8,35 @@ Namespace WinForms
         ForeignKey
         NullForeignKey
         NullableIndex
+        ' Other names the callers use. Each takes the value of the kind it stores: the text
+        ' (String), the position (Index), the item's code (ForeignKey) or the code or Nothing
+        ' (NullForeignKey).
+        Text = [String] : Cadena = [String] : Caracter = [String] : CharType = [String] : C = [String] : AlfaNumeric = [String]
+        DbString = [String] : DbText = [String] : LongString = [String] : LongText = [String] : MediumText = [String] : ShortString = [String]
+        StringField = [String] : StringType = [String] : StringValue = [String] : TextValue = [String] : Textos = [String] : UnicodeText = [String]
+        VarChar = [String] : s_string = [String] : StringDb = [String] : FreeText = [String] : Free = [String] : LiteralString = [String]
+        ReturnText = [String] : UpperCase = [String] : InitialCap_ON = [String] : InitialCap_OFF = [String] : EmployeeName = [String] : Simple = [String]
+        AutoWildCard = [String] : AutoDiccionario = [String] : Filtrado = [String] : SearchString = [String] : Value = [String] : AnyValue = [String]
+        All = [String] : None = [String] : Ninguno = [String] : NoContent = [String] : Undefined = [String] : Otro = [String]
+        Self = [String] : Separator = [String] : Tabulator = [String] : CustomContent = [String] : ExtendedCustomContent = [String] : Predefined = [String]
+        StaticData = [String] : DatosInternos = [String] : SystemTranslationTable = [String] : Combinado = [String] : Combo = [String] : ComboBox = [String]
+        ConstantComboBox = [String] : ConstantEditableCombo = [String] : EditableCombo = [String] : CreateAndSearch = [String] : FechaHora = [String] : [DATE] = [String]
+        Date_ON = [String] : Image = [String]
+        [Integer] = Index : Int = Index : Int16 = Index : Int32 = Index : Entero = Index : Enteros = Index
+        EnteroSimple = Index : CTInteger = Index : dctInteger = Index : DbInt = Index : DbIntop = Index : IntegerData = Index
+        IntegerField = Index : IntegerNumber = Index : IntegerValue = Index : TinyInt = Index : Number = Index : Numbers = Index
+        Numeric = Index : NumericContent = Index : NumericValue = Index : NumericList = Index : DbNumeric = Index : [Decimal] = Index
+        Bit = Index : Bool = Index : [Boolean] = Index : BooleanValue = Index : CheckBox = Index : YesNoSelection = Index
+        IsFalse = Index : [Enum] = Index : Enums = Index : Enumeration = Index : ListIndex = Index : IndexID = Index
+        Options = Index : Selection = Index : Discrete = Index : Sequence = Index : List = Index : Listas = Index
+        ListBased = Index : Items = Index : Array = Index : LiteralList = Index : StaticList = Index : StringList = Index
+        CustomList = Index : ListItemLabel = Index : Fixed = Index : Moneda = Index
+        Code = ForeignKey : SqlString = ForeignKey : Sql = ForeignKey : ID = ForeignKey : Key = ForeignKey : PrimaryKey = ForeignKey
+        ItemCode = ForeignKey : Lookup = ForeignKey : Relacion = ForeignKey : MasterTable = ForeignKey : Table = ForeignKey : Tabla = ForeignKey
+        DataTable = ForeignKey : DbObject = ForeignKey : OjbectRelation = ForeignKey : SearchBox = ForeignKey : DbSearch = ForeignKey : CustomSearch = ForeignKey
+        Numerical_ID = ForeignKey : String_IdString = ForeignKey : NameID = ForeignKey : SortKey_ID = ForeignKey : CuentaContable = ForeignKey : Iva = ForeignKey
+        Paises = ForeignKey : TipoNif = ForeignKey : SIITipoNif = ForeignKey : UnidadMedida = ForeignKey : Viasdato = ForeignKey : StringContent = ForeignKey
+        Main = ForeignKey
+        IsNull = NullForeignKey
     End Enum
 End Namespace

@@ -478,7 +478,7 @@ Namespace WinForms
     <Description("Indica el campo de la base de datos que se relaciona con el control. El campo debe estar en la base de datos asociada al formulario."), Category("Datos"), TypeConverter(GetType(Data.FieldKeySelector))>
     Public Overridable Property DataBaseField As String Implements IDbControl.DataBaseField
 
-    Public Overridable Property DataBaseValue As Object
+    Public Overridable Property DataBaseValue As Object Implements IDbControl.DataBaseValue
       Get
         ' Empty returns Nothing for every type except the string form, which returns an empty
         ' string.

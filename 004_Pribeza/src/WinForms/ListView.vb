@@ -53,7 +53,7 @@ Namespace WinForms
 
         Private ListViewHeader As ListViewHeaderControl
 
-        Protected Friend VirtualData As DataTable
+        Protected Friend VirtualData As System.Data.DataTable
 
         Friend _Grupos As Dictionary(Of Object, VirtualGroup)
         Friend _GroupKeys As List(Of Object)
@@ -947,11 +947,11 @@ Namespace WinForms
             Return ColumnIndex
         End Function
 
-        Public Sub SetVirtualData(VirtualData As DataTable)
+        Public Sub SetVirtualData(VirtualData As System.Data.DataTable)
             SetVirtualData(VirtualData, Nothing)
         End Sub
 
-        Public Sub SetVirtualData(VirtualData As DataTable, VirtualFormats As IEnumerable(Of ResultFormat))
+        Public Sub SetVirtualData(VirtualData As System.Data.DataTable, VirtualFormats As IEnumerable(Of ResultFormat))
             ' Selection, check list, sort column and cache all refer to the old rows and are
             ' reset.
             SelectedIndices.Clear()

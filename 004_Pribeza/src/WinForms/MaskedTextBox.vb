@@ -150,7 +150,7 @@ Namespace WinForms
             End Set
         End Property
 
-        Public Overridable Property DataBaseValue() As Object
+        Public Overridable Property DataBaseValue() As Object Implements IDbControl.DataBaseValue
             Get
                 Return Text
             End Get

@@ -71,7 +71,7 @@ Public Class NumericUpdown
 
     Private _DataBaseField As String = String.Empty
 
-    Public Overridable Property DataBaseValue As Object
+    Public Overridable Property DataBaseValue As Object Implements IDbControl.DataBaseValue
         Get
             Return Value
         End Get

@@ -190,7 +190,7 @@ Public Class PreviewHandlerHost
         Protected Overrides Sub OnMouseWheel(ByVal e As System.Windows.Forms.MouseEventArgs)
             ' Each wheel notch is 120: a Delta of -240 clicks "Reducir Zoom" twice. The division
             ' is floating-point and is rounded when converted, so a Delta of 60 gives 0 steps.
-            Dim n As Integer = Math.Abs(e.Delta / 120)
+            Dim n As Integer = System.Math.Abs(e.Delta / 120)
             Dim zz As Byte = If(e.Delta > 0, 3, 4) 'Indice del Menú.
             For t As Integer = 1 To n
                 Menu.Items(zz).PerformClick()
@@ -275,7 +275,7 @@ Public Class PreviewHandlerHost
         PnText = New TextPanel With {.Dock = DockStyle.Fill, .Visible = False}
         PnContent.Controls.Add(PnText)
         ' Background thread, so it does not keep the process alive after the forms close.
-        Thread = New Threading.Thread(AddressOf OpenFileLoop)
+        Thread = New System.Threading.Thread(AddressOf OpenFileLoop)
         Thread.IsBackground = True
         Thread.Name = "Preview handler Loader"
         Thread.Start()
@@ -471,7 +471,7 @@ Public Class PreviewHandlerHost
         Dim Params As Params = Nothing
 Inicio:
         Try
-            Threading.Thread.Sleep(100)
+            System.Threading.Thread.Sleep(100)
             If IsDisposing Then Exit Sub
             If Tareas.Count = 0 Then GoTo Inicio
             Monitor.Enter(Me)
@@ -617,7 +617,7 @@ Lab2:
         End If
         ' The icon and label are centred as one 64-pixel-high block with a total width between 90
         ' and 470. Example: Width 300 gives 290, the icon at x 5 and a 220-wide label at x 75.
-        Dim c = Math.Min(Math.Max(20, Me.Width - 80), 400) + 70
+        Dim c = System.Math.Min(System.Math.Max(20, Me.Width - 80), 400) + 70
         Dim v As Integer = (Me.Width - c) / 2
         Dim y As Integer = (Height - 64) / 2
         IconBox.Location = New Point(v, y)

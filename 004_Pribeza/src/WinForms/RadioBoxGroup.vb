@@ -60,8 +60,8 @@ Public Class RadioBoxGroup
     Dim Index As Integer = 0
     ' Every option gets the size of the largest button, so rows and columns line up.
     For Each Item As RadioBoxGroupItem In Items
-      MaxButtonWidth = Math.Max(Item.RadioButton.Size.Width, MaxButtonWidth)
-      MaxButtonHeight = Math.Max(Item.RadioButton.Size.Height, MaxButtonHeight)
+      MaxButtonWidth = System.Math.Max(Item.RadioButton.Size.Width, MaxButtonWidth)
+      MaxButtonHeight = System.Math.Max(Item.RadioButton.Size.Height, MaxButtonHeight)
       ' If several buttons are checked, the last one in the collection wins.
       If (Item.RadioButton.Checked) Then
         _Index = Index
@@ -245,7 +245,7 @@ Public Class RadioBoxGroup
   ''' <summary>
   ''' Propiedad para escribir los valores en la base de datos
   ''' </summary>
-  Public Overridable Property DataBaseValue As Object
+  Public Overridable Property DataBaseValue As Object Implements IDbControl.DataBaseValue
     Get
       ' The stored value is the position, -1 when nothing is selected.
       Return SelectedIndex

@@ -464,7 +464,7 @@ Public Class RichTextBox
         }
             If ThisSaveFileDialog.ShowDialog() = DialogResult.OK Then
                 Try
-                    IO.File.WriteAllText(ThisSaveFileDialog.FileName, RTF)
+                    System.IO.File.WriteAllText(ThisSaveFileDialog.FileName, RTF)
                 Catch ex As Exception
                     MessageBox.Show("No se ha podido guardar el archivo seleccionado", "Error de lectura", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 End Try
@@ -485,7 +485,7 @@ Public Class RichTextBox
                 Try
                     ' A file that is not valid RTF makes the Rtf setter throw, which is reported
                     ' as the open error, and the current content stays.
-                    RTF = IO.File.ReadAllText(ThisOpenFileDialog.FileName)
+                    RTF = System.IO.File.ReadAllText(ThisOpenFileDialog.FileName)
                 Catch ex As Exception
                     MessageBox.Show("No se ha podido abrir el archivo seleccionado", "Error de lectura", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 End Try
@@ -922,7 +922,7 @@ Public Class RichTextBox
     <TypeConverterAttribute(GetType(FieldKeySelector))>
     Public Property DataBaseField As String Implements IDbControl.DataBaseField
 
-    Public Property DataBaseValue As Object
+    Public Property DataBaseValue As Object Implements IDbControl.DataBaseValue
         Get
             Return Me.RTF
         End Get

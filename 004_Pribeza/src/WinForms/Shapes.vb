@@ -109,7 +109,7 @@ Namespace WinForms
             If Shape = ShapesEnum.HorizontalLine Then
                 ' The line sits just above the middle: Height 10 gives rows 4 and 5 (and 6 with
                 ' MiddlePen); Height 7 gives rows 2, 3 and 4.
-                Dim Row As Integer = CInt(Math.Floor(Height / 2) - 1)
+                Dim Row As Integer = CInt(System.Math.Floor(Height / 2) - 1)
                 G.DrawLine(LightPen, 0, Row, Width, Row)
                 G.DrawLine(DarkPen, 0, Row + 1, Width, Row + 1)
                 If MiddlePen IsNot Nothing Then
@@ -119,7 +119,7 @@ Namespace WinForms
                 Exit Sub
             Else
                 ' Same centring as the horizontal case: Width 10 gives columns 4, 5 and 6.
-                Dim Column As Integer = CInt(Math.Floor(Width / 2) - 1)
+                Dim Column As Integer = CInt(System.Math.Floor(Width / 2) - 1)
                 G.DrawLine(LightPen, Column, 0, Column, Height)
                 G.DrawLine(DarkPen, Column + 1, 0, Column + 1, Height)
                 If MiddlePen IsNot Nothing Then

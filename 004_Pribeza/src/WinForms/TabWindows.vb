@@ -168,7 +168,7 @@ Namespace WinForms
             End Get
             Set(value As UInteger)
                 ' TabMaxWidth never goes below TabMinWidth.
-                _TabMaxWidth = Math.Max(_TabMinWidth, value)
+                _TabMaxWidth = System.Math.Max(_TabMinWidth, value)
                 PerformLayout()
             End Set
         End Property
@@ -189,7 +189,7 @@ Namespace WinForms
                 ' needed.
                 If value < 60 Then value = 60
                 _TabMinWidth = value
-                _TabMaxWidth = Math.Max(_TabMaxWidth, _TabMinWidth)
+                _TabMaxWidth = System.Math.Max(_TabMaxWidth, _TabMinWidth)
                 PerformLayout()
             End Set
         End Property
@@ -262,7 +262,7 @@ Namespace WinForms
                     ' end up a few pixels narrower than the control. Example: widths 200, 200 and
                     ' 120 in a 400 px control give an excess of 120. The decrement is Ceiling(120
                     ' / 2) = 60, so the widths become 140, 140 and 120.
-                    Dim Decremento As Integer = Math.Ceiling(Exceso / ÍndicesOrdenados(Valor).Count)
+                    Dim Decremento As Integer = System.Math.Ceiling(Exceso / ÍndicesOrdenados(Valor).Count)
 
                     ' The decrement is capped at the next smaller width. Example: widths 200, 200
                     ' and 180 with an excess of 180 give Ceiling(90), which is capped to 20.
@@ -529,7 +529,7 @@ Namespace WinForms
             ' content area.
             If Index = SelectedIndex Then
                 Using Pluma As New Pen(pestañas(index).ActiveTabColor)
-                    G.DrawLine(Pluma, Math.Max(0, Bounds.X) + 1, Bounds.Bottom, Bounds.Right - 1, Bounds.Bottom)
+                    G.DrawLine(Pluma, System.Math.Max(0, Bounds.X) + 1, Bounds.Bottom, Bounds.Right - 1, Bounds.Bottom)
                 End Using
             End If
 

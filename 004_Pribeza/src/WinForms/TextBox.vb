@@ -19,7 +19,7 @@ Namespace WinForms
         Private FormRelacionado As Type = Nothing
         Friend OpenedForm As DataForm = Nothing
         Private ColorFondoNormal As Color = Color.FromKnownColor(KnownColor.Window)
-        Private ColorFondoFoco As Color = Drawing.Color.Azure
+        Private ColorFondoFoco As Color = System.Drawing.Color.Azure
         Private ColorFondoSl As Color = Color.FromKnownColor(KnownColor.Info)
         Private TeclaBuscar As Keys = Windows.Forms.Keys.F3
         Private TeclaEditar As Keys = Keys.F2
@@ -561,7 +561,7 @@ Namespace WinForms
             End Set
         End Property
 
-        Public Overridable Property DataBaseValue As Object
+        Public Overridable Property DataBaseValue As Object Implements IDbControl.DataBaseValue
             Get
                 Return Me.Text
             End Get
@@ -619,7 +619,7 @@ Namespace WinForms
             If Not IsNumeric(ClipBoardText) Then Return False
             ' Only whole numbers written in their plain form pass. "12" is accepted, while "12.5"
             ' and "012" are rejected because their floor prints as "12".
-            If Math.Floor(CType(ClipBoardText, Decimal)).ToString <> ClipBoardText Then Return False
+            If System.Math.Floor(CType(ClipBoardText, Decimal)).ToString <> ClipBoardText Then Return False
             Return True
         End Function
 
@@ -719,7 +719,7 @@ Namespace WinForms
                     MyBase.Text = _RelatedTable.ID
                     For Each TextSearch As FieldRelation In CamposRelacionados
                         If TextSearch.RelatedControl IsNot Nothing AndAlso TextSearch.FieldName <> String.Empty AndAlso TextSearch.OverWrite AndAlso IsNew Then
-                            TextSearch.RelatedControl.DataBaseValue = _RelatedTable.FieldCollection(TextSearch.FieldName).Value
+                            TextSearch.RelatedControl.DataBaseValue = _RelatedTable.FieldCollection(TextSearch.FieldName).Before
                         End If
                     Next
 

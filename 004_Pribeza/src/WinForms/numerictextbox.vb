@@ -487,7 +487,7 @@ Public Class NumericTextBox
                 Try
                     ' Math.Round uses banker's rounding by default, so with 2 decimals 2.345 reads
                     ' as 2.34 and 2.355 reads as 2.36.
-                    Valor = Math.Round(CDec(P), Decimales)
+                    Valor = System.Math.Round(CDec(P), Decimales)
                 Catch ex As OverflowException
                     If P.StartsWith(GlobalProperties.NegativeChar) Then
                         ' When the text is too large for Decimal, the nearer limit is returned,
@@ -510,7 +510,7 @@ Public Class NumericTextBox
                 ' which raises OnTextChanged and therefore ValueChanged.
                 If NewValue > Maximo Then NewValue = Maximo
                 If NewValue < Minimo Then NewValue = Minimo
-                NewValue = Math.Round(NewValue.Value, Decimales)
+                NewValue = System.Math.Round(NewValue.Value, Decimales)
                 ' Grouping follows focus, matching OnEnter and OnLeave.
                 MyBase.Text = FormatNumber(NewValue, Decimales, TriState.True, TriState.False, IIf(Focused, TriState.False, TriState.True))
             Else
@@ -543,7 +543,7 @@ Public Class NumericTextBox
         End Set
     End Property
 
-    Public Overridable Property DataBaseValue As Object
+    Public Overridable Property DataBaseValue As Object Implements IDbControl.DataBaseValue
         Get
             Return Value
         End Get

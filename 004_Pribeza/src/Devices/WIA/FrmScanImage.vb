@@ -64,7 +64,7 @@ Friend Class FrmScanImage
             ' 429 high with a 8500 by 11000 maximum size gives 429*8500/11000 = 331.5, stored as
             ' 332. The panel then grows by 332-268 = 64, capped at the client width.
             Dim newWidth As Integer = PbPreview.Height * Device.MaxHorizontalSize / Device.MaxVerticalSize
-            MainPanel.Width = Math.Min(MainPanel.Width + (newWidth - PbPreview.Width), ClientSize.Width)
+            MainPanel.Width = System.Math.Min(MainPanel.Width + (newWidth - PbPreview.Width), ClientSize.Width)
             MainPanel.Left = (ClientSize.Width - MainPanel.Width) / 2
         End If
     End Sub

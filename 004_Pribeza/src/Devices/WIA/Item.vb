@@ -59,7 +59,7 @@ Namespace Devices.WIA
             Dim Datos As Byte() = Item.FileData.BinaryData
             ' The MemoryStream is left open because GDI+ needs the source stream for the whole
             ' lifetime of an Image created from it.
-            Return Drawing.Image.FromStream(New System.IO.MemoryStream(Datos))
+            Return System.Drawing.Image.FromStream(New System.IO.MemoryStream(Datos))
         End Function
 
         Friend Function Transfer(Stream As System.IO.Stream, FileFormat As ScanFileFormats) As Boolean
@@ -67,11 +67,11 @@ Namespace Devices.WIA
             If Img Is Nothing Then Return False
             Select Case FileFormat
                 Case ScanFileFormats.BMP
-                    Img.Save(Stream, Drawing.Imaging.ImageFormat.Bmp)
+                    Img.Save(Stream, System.Drawing.Imaging.ImageFormat.Bmp)
                 Case ScanFileFormats.GIF
-                    Img.Save(Stream, Drawing.Imaging.ImageFormat.Gif)
+                    Img.Save(Stream, System.Drawing.Imaging.ImageFormat.Gif)
                 Case ScanFileFormats.JPEG
-                    Img.Save(Stream, Drawing.Imaging.ImageFormat.Jpeg)
+                    Img.Save(Stream, System.Drawing.Imaging.ImageFormat.Jpeg)
                 Case ScanFileFormats.PDF
                     ' Fits the image to an A4 page of 595 x 842 points, keeping the aspect ratio.
                     ' For example, 2480 x 3508 gives 595 x 841, while 1000 x 2000 gives H = 1190,
@@ -81,9 +81,9 @@ Namespace Devices.WIA
                     If H > 842 Then H = 842 : W = (842 * Img.Width) \ Img.Height
                     ImageToPDF(Stream, W, H, Img)
                 Case ScanFileFormats.PNG
-                    Img.Save(Stream, Drawing.Imaging.ImageFormat.Png)
+                    Img.Save(Stream, System.Drawing.Imaging.ImageFormat.Png)
                 Case ScanFileFormats.TIFF
-                    Img.Save(Stream, Drawing.Imaging.ImageFormat.Tiff)
+                    Img.Save(Stream, System.Drawing.Imaging.ImageFormat.Tiff)
             End Select
             ' Img is owned by this method and is disposed once it has been written.
             Img.Dispose()
@@ -114,8 +114,8 @@ Namespace Devices.WIA
             XREF.Add(Stream.Length.ToString.PadLeft(10, "0") & " 00000 n ")
             For Each Image In Images
                 ' Each frame of a multipage image, such as a multipage TIFF, becomes its own page.
-                For I As Integer = 0 To Image.GetFrameCount(Drawing.Imaging.FrameDimension.Page) - 1
-                    Image.SelectActiveFrame(Drawing.Imaging.FrameDimension.Page, I)
+                For I As Integer = 0 To Image.GetFrameCount(System.Drawing.Imaging.FrameDimension.Page) - 1
+                    Image.SelectActiveFrame(System.Drawing.Imaging.FrameDimension.Page, I)
                     pages.Add((cnt + 1).ToString & " 0 R")
                     Dim T2 As String
                     T2 = "{0} 0 obj{3}<<{3}/Contents {1} 0 R {3}/MediaBox [0 0 595 842] {3}/Parent 2 0 R {3}/Type /Page "
@@ -141,7 +141,7 @@ Namespace Devices.WIA
                     Dim SubStream As New System.IO.MemoryStream()
                     ' Each frame is re-encoded as JPEG so it can be embedded as is with
                     ' /DCTDecode.
-                    Image.Save(SubStream, Drawing.Imaging.ImageFormat.Jpeg)
+                    Image.Save(SubStream, System.Drawing.Imaging.ImageFormat.Jpeg)
                     ' Save leaves the position at the end, and rewinding lets the copy start at
                     ' the first JPEG byte.
                     SubStream.Position = 0
@@ -180,8 +180,8 @@ Namespace Devices.WIA
             XREF.Add(Stream.Length.ToString.PadLeft(10, "0") & " 00000 n ")
             sw.Write(String.Format("1 0 obj{0}<<{0}/Type /Catalog {0}/Pages 2 0 R{0}>>{0}endobj{0}", vbLf))
             XREF.Add(Stream.Length.ToString.PadLeft(10, "0") & " 00000 n ")
-            For I As Integer = 0 To Image.GetFrameCount(Drawing.Imaging.FrameDimension.Page) - 1
-                Image.SelectActiveFrame(Drawing.Imaging.FrameDimension.Page, I)
+            For I As Integer = 0 To Image.GetFrameCount(System.Drawing.Imaging.FrameDimension.Page) - 1
+                Image.SelectActiveFrame(System.Drawing.Imaging.FrameDimension.Page, I)
                 pages.Add((cnt + 1).ToString & " 0 R")
                 Dim T2 As String
                 T2 = "{0} 0 obj{3}<<{3}/Contents {1} 0 R {3}/MediaBox [0 0 595 842] {3}/Parent 2 0 R {3}/Type /Page "
@@ -198,7 +198,7 @@ Namespace Devices.WIA
                 sw.Write(String.Format(T3C, cnt + 2, vbLf, T3.Length.ToString, T3))
                 XREF.Add(Stream.Length.ToString.PadLeft(10, "0") & " 00000 n ")
                 Dim SubStream As New System.IO.MemoryStream()
-                Image.Save(SubStream, Drawing.Imaging.ImageFormat.Jpeg)
+                Image.Save(SubStream, System.Drawing.Imaging.ImageFormat.Jpeg)
                 Dim T4 As String = "{0} 0 obj{4}<<{4}/Subtype /Image {4}/Length {1}{4}/Filter /DCTDecode {4}/BitsPerComponent 8 {4}"
                 T4 &= "/ColorSpace /DeviceRGB {4}/Width {2} {4}/Height {3} {4}/Type /XObject{4}>>{4}stream{4}"
                 sw.Write(String.Format(T4, cnt + 3, SubStream.Length, Image.Width, Image.Height, vbLf))

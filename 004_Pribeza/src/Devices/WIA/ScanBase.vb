@@ -152,14 +152,14 @@ Namespace Devices.WIA
 		''' </summary>
 		Public ReadOnly Property MaxHorizontalSize As Integer
 			Get
-				Return Math.Floor(MaxHorizontalSizeInch * CurrentHorizontalResolution)
+				Return System.Math.Floor(MaxHorizontalSizeInch * CurrentHorizontalResolution)
 			End Get
 		End Property
 
 
 		Public ReadOnly Property MaxVerticalSize As Integer
 			Get
-				Return Math.Floor(MaxVerticalSizeInch * CurrentVerticalResolution)
+				Return System.Math.Floor(MaxVerticalSizeInch * CurrentVerticalResolution)
 			End Get
 		End Property
 

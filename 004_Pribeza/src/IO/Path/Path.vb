@@ -155,7 +155,7 @@ Namespace IO.Path
 
         Private Sub ApplicationExit(sender As Object, e As EventArgs)
             Dim Temp = System.IO.Directory.GetFiles(TempFolder)
-            For Each File In Temp
+            For Each File As String In Temp
                 Try
                     System.IO.File.Delete(File)
                 Catch ex As Exception

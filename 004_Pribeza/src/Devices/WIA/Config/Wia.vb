@@ -127,7 +127,7 @@ Public Class WiaProfile
             ' Sorting picks the highest number only while all names have the same eight-digit
             ' length.
             L.Sort()
-            FilePath = IO.Path.GetFileNameWithoutExtension(L(L.Count - 1))
+            FilePath = System.IO.Path.GetFileNameWithoutExtension(L(L.Count - 1))
             Pribeza.Data.DataTable.BuscaProx(FilePath)
             FilePath &= ".xml"
         End If
@@ -142,7 +142,7 @@ Public Class WiaProfile
         DOC = New XmlDocument
         ' A corrupt file gives an empty profile, which Save then overwrites.
         Try
-            If IO.File.Exists(File) Then DOC.Load(File)
+            If System.IO.File.Exists(File) Then DOC.Load(File)
         Catch ex As Exception
         End Try
         ROOT = DOC("ROOT")
@@ -264,7 +264,7 @@ Public Class WiaProfile
         ' Matching uses List.Contains, which is an exact, case-sensitive comparison against the
         ' connected device names.
         L2.AddRange(DeviceManager.GetDeviceNames(DeviceTypes.ScannerDeviceType))
-        For Each F As String In System.IO.Directory.GetFiles(ProfilesFolder, "*.xml", IO.SearchOption.TopDirectoryOnly)
+        For Each F As String In System.IO.Directory.GetFiles(ProfilesFolder, "*.xml", System.IO.SearchOption.TopDirectoryOnly)
             Dim P As New WiaProfile(F)
             ' Profiles with no Scanner value, or whose scanner is disconnected, are left out.
             If L2.Contains(P.Scanner) Then L.Add(P)
