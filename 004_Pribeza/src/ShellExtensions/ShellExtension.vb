@@ -233,6 +233,8 @@ Namespace ShellExtensions
 
 
 #Region "DragQueryFile"
+        ''' <summary>Longest path, in characters, that DragQueryFile writes.</summary>
+        Private Const MAX_PATH As Integer = 260
         ''' <summary>
         ''' Uses the ANSI entry point, so file names pass through the system ANSI code page.
         ''' </summary>

@@ -18,7 +18,7 @@ Namespace WinForms
         ''' Screen origin of the source TabWindows. Adding it to that control's mouse coordinates
         ''' gives screen coordinates.
         ''' </summary>
-        Private ReferencePoint As Point
+        Private ReferencePoint As System.Drawing.Point
 
         Sub New()
             InitializeComponent()
@@ -30,7 +30,7 @@ Namespace WinForms
         ''' </summary>
         ''' <param name="TabControl"></param>
         ''' <param name="Addition"></param>
-        Friend Sub AttachEvents(TabControl As TabWindows, Addition As Size, ReferencePoint As Point)
+        Friend Sub AttachEvents(TabControl As TabWindows, Addition As Size, ReferencePoint As System.Drawing.Point)
             Me.Addition = Addition
             Me.Size = TabControl.Size
             Me.ReferencePoint = ReferencePoint

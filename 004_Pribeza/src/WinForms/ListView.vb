@@ -101,10 +101,10 @@ Namespace WinForms
             Dim unchecked As Bitmap = New Bitmap(16, 16, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
             Dim Checked As Bitmap = New Bitmap(16, 16, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
             Using gr1 As Graphics = Graphics.FromImage(unchecked)
-                CheckBoxRenderer.DrawCheckBox(gr1, New Point(2, 2), System.Windows.Forms.VisualStyles.CheckBoxState.UncheckedNormal)
+                CheckBoxRenderer.DrawCheckBox(gr1, New System.Drawing.Point(2, 2), System.Windows.Forms.VisualStyles.CheckBoxState.UncheckedNormal)
             End Using
             Using gr2 As Graphics = Graphics.FromImage(Checked)
-                CheckBoxRenderer.DrawCheckBox(gr2, New Point(2, 2), System.Windows.Forms.VisualStyles.CheckBoxState.CheckedNormal)
+                CheckBoxRenderer.DrawCheckBox(gr2, New System.Drawing.Point(2, 2), System.Windows.Forms.VisualStyles.CheckBoxState.CheckedNormal)
             End Using
             InternalStateImages.Images.Add(unchecked)
             InternalStateImages.Images.Add(Checked)
@@ -558,7 +558,7 @@ Namespace WinForms
                 If m.Msg = ListViewMessage.WM_LeftButtonDoubleClick Then
                     ' X comes from the low word of LParam and Y from the high word, each masked to
                     ' 0-4095. For example, &H00320014 gives (20, 50).
-                    Dim point2 As New Point(m.LParam.ToInt32() And &HFFF, m.LParam.ToInt32() >> 16 And &HFFF)
+                    Dim point2 As New System.Drawing.Point(m.LParam.ToInt32() And &HFFF, m.LParam.ToInt32() >> 16 And &HFFF)
                     Dim Info As LVHITTESTINFO = New LVHITTESTINFO
                     Info.pt_x = point2.X
                     Info.pt_y = point2.Y
@@ -590,7 +590,7 @@ Namespace WinForms
                         m.Msg = 0
                     End If
                 ElseIf m.Msg = ListViewMessage.WM_LeftButtonDown Then
-                    Dim point2 As New Point(m.LParam.ToInt32() And &HFFF, m.LParam.ToInt32() >> 16 And &HFFF)
+                    Dim point2 As New System.Drawing.Point(m.LParam.ToInt32() And &HFFF, m.LParam.ToInt32() >> 16 And &HFFF)
                     ' Clicks in the first 20 pixels count as hits on the state image. The native
                     ' click is swallowed only when the toggle actually happened; otherwise
                     ' selection proceeds normally.
@@ -854,7 +854,7 @@ Namespace WinForms
                             data = String.Empty
                         ElseIf TypeOf data Is Date Then
                             ' Dates are written unquoted in a culture-neutral form.
-                            data = Format(data, "yyyy-MM-dd HH:mm:ss")
+                            data = Strings.Format(data, "yyyy-MM-dd HH:mm:ss")
                         ElseIf TypeOf data Is Decimal OrElse TypeOf data Is Double OrElse TypeOf data Is Single Then
                             ' The shown text decides how many decimals to keep, and the output
                             ' always uses "." with no grouping. For example, "1.234,50" in a
@@ -1009,7 +1009,7 @@ Namespace WinForms
                         If Row.IsNull(Count) Then
                             Lvw.SubItems.Add(String.Empty)
                         ElseIf Not RowFormat.CustomFormat = String.Empty Then
-                            Lvw.SubItems.Add(Format(Row(Count), RowFormat.CustomFormat))
+                            Lvw.SubItems.Add(Strings.Format(Row(Count), RowFormat.CustomFormat))
                         ElseIf VirtualData.Columns(Count).DataType.Equals(GetType(Date)) Then
                             Lvw.SubItems.Add(FormatDateTime(CDate(Row(Count)), RowFormat.DateFormat))
                         ElseIf VirtualData.Columns(Count).DataType.Equals(GetType(Decimal)) Then

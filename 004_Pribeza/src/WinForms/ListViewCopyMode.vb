@@ -5,5 +5,7 @@ Namespace WinForms
     Public Enum ListViewCopyMode As Byte
         [Excel]
         [CSV]
+        ' Tab-separated text, as Excel pastes it.
+        FormatText = Excel
     End Enum
 End Namespace

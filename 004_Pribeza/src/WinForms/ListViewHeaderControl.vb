@@ -12,7 +12,7 @@ Friend Class ListViewHeaderControl
 
     Private HorizontalOffset As Int32 = 0
     Private HoverColumn As Int32 = -1
-    Private LastLocation As Point
+    Private LastLocation As System.Drawing.Point
     Friend TT As New ToolTip
     Private WithEvents Reloj As Timer
 
@@ -29,7 +29,7 @@ Friend Class ListViewHeaderControl
     Protected Overrides Sub WndProc(ByRef m As Message)
         Select Case m.Msg
             Case &H200 ' WM_MOUSEMOVE
-                Dim Position As Point = GetPoint(m.LParam)
+                Dim Position As System.Drawing.Point = GetPoint(m.LParam)
                 ' Repeated moves to the same point are ignored, so the hover timer keeps running.
                 If Not Position.Equals(Me.LastLocation) Then
                     Me.LastLocation = Position
@@ -64,7 +64,7 @@ Friend Class ListViewHeaderControl
     Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
         Me.Reloj.Stop()
         If Me.HoverColumn >= 0 Then
-            Dim Position As Point = Me.ListView.PointToClient(Control.MousePosition)
+            Dim Position As System.Drawing.Point = Me.ListView.PointToClient(Control.MousePosition)
             ' The tooltip shows only if the mouse, moved into header X values, is still where the
             ' last move left it.
             Position.X = Position.X - HorizontalOffset
@@ -74,7 +74,7 @@ Friend Class ListViewHeaderControl
             End If
         End If
     End Sub
-    Private Function GetHoverColumnHeader(ByVal Location As Point) As Int32
+    Private Function GetHoverColumnHeader(ByVal Location As System.Drawing.Point) As Int32
         If Location.Y > ListView.GetHeaderHeight OrElse Location.Y < 0 OrElse Location.X < 0 Then
             Return -1
         End If

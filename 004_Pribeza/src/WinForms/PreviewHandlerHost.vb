@@ -199,7 +199,7 @@ Public Class PreviewHandlerHost
         End Sub
     End Class
     Private Class TextPanel
-        Inherits RichTextBox
+        Inherits Windows.Forms.RichTextBox
         Public Sub New()
             Me.ReadOnly = True
             Menu = New ContextMenuStrip
@@ -645,12 +645,12 @@ Lab2:
         End If
         MyBase.OnPaint(e)
     End Sub
-    Private _BorderStyle As BorderStyle = BorderStyle.FixedSingle
-    Public Property BorderStyle As BorderStyle
+    Private _BorderStyle As Windows.Forms.BorderStyle = BorderStyle.FixedSingle
+    Public Property BorderStyle As Windows.Forms.BorderStyle
         Get
             Return _BorderStyle
         End Get
-        Set(ByVal value As BorderStyle)
+        Set(ByVal value As Windows.Forms.BorderStyle)
             _BorderStyle = value
             If value = BorderStyle.None Then
                 PnContent.Location = New Point(0, 0)

@@ -266,7 +266,7 @@ Partial Friend Class FrmScanImage
         '
         Me.Shapes1.Location = New System.Drawing.Point(12, 243)
         Me.Shapes1.Name = "Shapes1"
-        Me.Shapes1.Shape = Pribeza.WinForms.Shapes.d.HorizontalLine
+        Me.Shapes1.Shape = Pribeza.WinForms.Shapes.ShapesEnum.HorizontalLine
         Me.Shapes1.Size = New System.Drawing.Size(312, 6)
         Me.Shapes1.TabIndex = 17
         '
@@ -290,7 +290,7 @@ Partial Friend Class FrmScanImage
         '
         Me.HorizontalLine1.Location = New System.Drawing.Point(12, 69)
         Me.HorizontalLine1.Name = "HorizontalLine1"
-        Me.HorizontalLine1.Shape = Pribeza.WinForms.Shapes.d.HorizontalLine
+        Me.HorizontalLine1.Shape = Pribeza.WinForms.Shapes.ShapesEnum.HorizontalLine
         Me.HorizontalLine1.Size = New System.Drawing.Size(312, 6)
         Me.HorizontalLine1.TabIndex = 3
         '
