@@ -350,29 +350,29 @@ Public MustInherit Class DGVCell
 #End Region
 
 #Region " Paint Methods "
-    Protected Overridable Sub PaintBackground(ByVal Graphics As Drawing.Graphics, ByVal CellBounds As Drawing.Rectangle, ByVal CellStyle As DGVCellStyle)
-        Dim BackColor As Drawing.Color = CellStyle.BackColor
+    Protected Overridable Sub PaintBackground(ByVal Graphics As System.Drawing.Graphics, ByVal CellBounds As System.Drawing.Rectangle, ByVal CellStyle As DGVCellStyle)
+        Dim BackColor As System.Drawing.Color = CellStyle.BackColor
         ' ReadonlyBackColor applies only when the cell is read-only and that color is set.
-        If [ReadOnly] AndAlso CellStyle.ReadonlyBackColor <> Drawing.Color.Empty Then
+        If [ReadOnly] AndAlso CellStyle.ReadonlyBackColor <> System.Drawing.Color.Empty Then
             BackColor = CellStyle.ReadonlyBackColor
         End If
-        Using BackBrush As New Drawing.SolidBrush(BackColor)
+        Using BackBrush As New System.Drawing.SolidBrush(BackColor)
             Graphics.FillRectangle(BackBrush, CellBounds)
         End Using
     End Sub
-    Protected Overridable Sub PaintBorder(ByVal Graphics As Drawing.Graphics, ByVal CellBounds As Drawing.Rectangle, ByVal CellStyle As DGVCellStyle)
+    Protected Overridable Sub PaintBorder(ByVal Graphics As System.Drawing.Graphics, ByVal CellBounds As System.Drawing.Rectangle, ByVal CellStyle As DGVCellStyle)
         ' Inherit (0) and None (1) draw no border.
         If CellStyle.BorderStyle <= DGVCellStyle.BorderStyles.None Then Exit Sub
-        Using BorderPen As New Drawing.Pen(Drawing.Color.Black, 1.0F)
+        Using BorderPen As New System.Drawing.Pen(System.Drawing.Color.Black, 1.0F)
             ' This maps Solid, Dash and Dots (2, 3, 4) onto DashStyle Solid, Dash and Dot (0, 1,
             ' 2). Reordering BorderStyles changes the mapping.
-            BorderPen.DashStyle = CType(CellStyle.BorderStyle - 2, Drawing.Drawing2D.DashStyle)
+            BorderPen.DashStyle = CType(CellStyle.BorderStyle - 2, System.Drawing.Drawing2D.DashStyle)
             ' Only the top and bottom edges are drawn, with no vertical lines.
             Graphics.DrawLine(BorderPen, CellBounds.X, CellBounds.Top, CellBounds.Right, CellBounds.Top)
             Graphics.DrawLine(BorderPen, CellBounds.X, CellBounds.Bottom, CellBounds.Right, CellBounds.Bottom)
         End Using
     End Sub
-    Protected Overridable Sub PaintContent(ByVal Graphics As Drawing.Graphics, ByVal CellBounds As Drawing.Rectangle, ByVal CellStyle As DGVCellStyle)
+    Protected Overridable Sub PaintContent(ByVal Graphics As System.Drawing.Graphics, ByVal CellBounds As System.Drawing.Rectangle, ByVal CellStyle As DGVCellStyle)
         If DrawErrorIcon Then
             ' Example: Top 100 and Height 30 give y = 100 + 15 - 8 = 107. The icon's left edge
             ' sits 19 px inside the right border.
@@ -384,39 +384,39 @@ Public MustInherit Class DGVCell
             End Select
         End If
 
-        Using sf As New Drawing.StringFormat
+        Using sf As New System.Drawing.StringFormat
             ' LineLimit draws only whole lines, so a line cut off by the rectangle's bottom is
             ' omitted.
-            sf.FormatFlags = sf.FormatFlags Or Drawing.StringFormatFlags.LineLimit
+            sf.FormatFlags = sf.FormatFlags Or System.Drawing.StringFormatFlags.LineLimit
             Select Case CellStyle.Align
                 Case DGVContentAlignment.TopLeft
-                    sf.LineAlignment = Drawing.StringAlignment.Near
-                    sf.Alignment = Drawing.StringAlignment.Near
+                    sf.LineAlignment = System.Drawing.StringAlignment.Near
+                    sf.Alignment = System.Drawing.StringAlignment.Near
                 Case DGVContentAlignment.TopCenter
-                    sf.LineAlignment = Drawing.StringAlignment.Near
-                    sf.Alignment = Drawing.StringAlignment.Center
+                    sf.LineAlignment = System.Drawing.StringAlignment.Near
+                    sf.Alignment = System.Drawing.StringAlignment.Center
                 Case DGVContentAlignment.TopRight
-                    sf.LineAlignment = Drawing.StringAlignment.Near
-                    sf.Alignment = Drawing.StringAlignment.Far
+                    sf.LineAlignment = System.Drawing.StringAlignment.Near
+                    sf.Alignment = System.Drawing.StringAlignment.Far
                 ' NotSet is drawn as MiddleLeft.
                 Case DGVContentAlignment.MiddleLeft, DGVContentAlignment.NotSet
-                    sf.LineAlignment = Drawing.StringAlignment.Center
-                    sf.Alignment = Drawing.StringAlignment.Near
+                    sf.LineAlignment = System.Drawing.StringAlignment.Center
+                    sf.Alignment = System.Drawing.StringAlignment.Near
                 Case DGVContentAlignment.MiddleCenter
-                    sf.LineAlignment = Drawing.StringAlignment.Center
-                    sf.Alignment = Drawing.StringAlignment.Center
+                    sf.LineAlignment = System.Drawing.StringAlignment.Center
+                    sf.Alignment = System.Drawing.StringAlignment.Center
                 Case DGVContentAlignment.MiddleRight
-                    sf.LineAlignment = Drawing.StringAlignment.Center
-                    sf.Alignment = Drawing.StringAlignment.Far
+                    sf.LineAlignment = System.Drawing.StringAlignment.Center
+                    sf.Alignment = System.Drawing.StringAlignment.Far
                 Case DGVContentAlignment.BottomLeft
-                    sf.LineAlignment = Drawing.StringAlignment.Far
-                    sf.Alignment = Drawing.StringAlignment.Near
+                    sf.LineAlignment = System.Drawing.StringAlignment.Far
+                    sf.Alignment = System.Drawing.StringAlignment.Near
                 Case DGVContentAlignment.BottomCenter
-                    sf.LineAlignment = Drawing.StringAlignment.Far
-                    sf.Alignment = Drawing.StringAlignment.Center
+                    sf.LineAlignment = System.Drawing.StringAlignment.Far
+                    sf.Alignment = System.Drawing.StringAlignment.Center
                 Case DGVContentAlignment.BottomRight
-                    sf.LineAlignment = Drawing.StringAlignment.Far
-                    sf.Alignment = Drawing.StringAlignment.Far
+                    sf.LineAlignment = System.Drawing.StringAlignment.Far
+                    sf.Alignment = System.Drawing.StringAlignment.Far
             End Select
 
             ' Cells of the new row draw background, border and icon but no text; column-attached
@@ -431,7 +431,7 @@ Public MustInherit Class DGVCell
 
                 ' Insets are 2 px on the left, top and bottom, and 4 px on the right.
                 Dim TextRect As New Rectangle(CellBounds.X + 2, CellBounds.Y + 2, CellBounds.Width - 6, CellBounds.Height - 4)
-                Using ForeBrush As New Drawing.SolidBrush(CellStyle.ForeColor)
+                Using ForeBrush As New System.Drawing.SolidBrush(CellStyle.ForeColor)
                     Graphics.DrawString(FormattedValue, CellStyle.Font, ForeBrush, TextRect, sf)
                 End Using
             End If
@@ -440,7 +440,7 @@ Public MustInherit Class DGVCell
     ''' <summary>
     ''' The content is drawn last, so text and icon lie over the border lines.
     ''' </summary>
-    Public Overridable Sub Paint(ByVal Graphics As Drawing.Graphics, ByVal CellBounds As Drawing.Rectangle, ByVal CellStyle As DGVCellStyle)
+    Public Overridable Sub Paint(ByVal Graphics As System.Drawing.Graphics, ByVal CellBounds As System.Drawing.Rectangle, ByVal CellStyle As DGVCellStyle)
         PaintBackground(Graphics, CellBounds, CellStyle)
         PaintBorder(Graphics, CellBounds, CellStyle)
         PaintContent(Graphics, CellBounds, CellStyle)

@@ -49,13 +49,13 @@ Public Class DGVCellStyle
 #End Region
 
 #Region " Private Members "
-    Private _BackColor As Drawing.Color
-    Private _ForeColor As Drawing.Color
-    Private _ReadOnlyBackColor As Drawing.Color
+    Private _BackColor As System.Drawing.Color
+    Private _ForeColor As System.Drawing.Color
+    Private _ReadOnlyBackColor As System.Drawing.Color
 
     Private _BorderStyle As BorderStyles
 
-    Private _Font As Drawing.Font
+    Private _Font As System.Drawing.Font
     Private _Align As DGVContentAlignment
 
 #End Region
@@ -63,8 +63,8 @@ Public Class DGVCellStyle
 #Region " Constructor "
     Public Sub New()
         MyBase.New()
-        ForeColor = Drawing.Color.Empty
-        BackColor = Drawing.Color.Empty
+        ForeColor = System.Drawing.Color.Empty
+        BackColor = System.Drawing.Color.Empty
         BorderStyle = BorderStyles.Inherit
     End Sub
 #End Region
@@ -81,11 +81,11 @@ Public Class DGVCellStyle
     End Property
 
     <Description("Indica la fuente utilizada para dibujar texto en la celda"), Category("Apariencia")>
-    Public Overridable Property Font As Drawing.Font
+    Public Overridable Property Font As System.Drawing.Font
         Get
             Return Me._Font
         End Get
-        Set(ByVal value As Drawing.Font)
+        Set(ByVal value As System.Drawing.Font)
             Me._Font = value
         End Set
     End Property
@@ -100,38 +100,38 @@ Public Class DGVCellStyle
         End Set
     End Property
 
-    <Description("Indica el color usado para dibujar el texto de la celda"), Category("Apariencia"), DefaultValue(GetType(Drawing.Color), "Empty")>
-    Public Overridable Property ForeColor As Drawing.Color
+    <Description("Indica el color usado para dibujar el texto de la celda"), Category("Apariencia"), DefaultValue(GetType(System.Drawing.Color), "Empty")>
+    Public Overridable Property ForeColor As System.Drawing.Color
         Get
             Return _ForeColor
         End Get
-        Set(ByVal Value As Drawing.Color)
+        Set(ByVal Value As System.Drawing.Color)
             ' Color equality also compares name and known-color state, so Color.FromArgb(0)
             ' differs from Color.Empty. Normalising it here makes it count as unset in
             ' InheritFrom.
-            If Value.ToArgb() = Drawing.Color.Empty.ToArgb() Then Value = Drawing.Color.Empty
+            If Value.ToArgb() = System.Drawing.Color.Empty.ToArgb() Then Value = System.Drawing.Color.Empty
             _ForeColor = Value
         End Set
     End Property
 
-    <Description("Indica el color usado para dibujar el fondo de la celda"), Category("Apariencia"), DefaultValue(GetType(Drawing.Color), "Empty")>
-    Public Overridable Property BackColor As Drawing.Color
+    <Description("Indica el color usado para dibujar el fondo de la celda"), Category("Apariencia"), DefaultValue(GetType(System.Drawing.Color), "Empty")>
+    Public Overridable Property BackColor As System.Drawing.Color
         Get
             Return _BackColor
         End Get
-        Set(ByVal Value As Drawing.Color)
-            If Value.ToArgb() = Drawing.Color.Empty.ToArgb() Then Value = Drawing.Color.Empty
+        Set(ByVal Value As System.Drawing.Color)
+            If Value.ToArgb() = System.Drawing.Color.Empty.ToArgb() Then Value = System.Drawing.Color.Empty
             _BackColor = Value
         End Set
     End Property
 
-    <Description("Indica el color usado para dibujar el fondo de la celda cuando esta se marca como Solo Lectura"), Category("Apariencia"), DefaultValue(GetType(Drawing.Color), "Empty")>
-    Public Overridable Property ReadonlyBackColor As Drawing.Color
+    <Description("Indica el color usado para dibujar el fondo de la celda cuando esta se marca como Solo Lectura"), Category("Apariencia"), DefaultValue(GetType(System.Drawing.Color), "Empty")>
+    Public Overridable Property ReadonlyBackColor As System.Drawing.Color
         Get
             Return _ReadOnlyBackColor
         End Get
-        Set(ByVal value As Drawing.Color)
-            If value.ToArgb() = Drawing.Color.Empty.ToArgb() Then value = Drawing.Color.Empty
+        Set(ByVal value As System.Drawing.Color)
+            If value.ToArgb() = System.Drawing.Color.Empty.ToArgb() Then value = System.Drawing.Color.Empty
             _ReadOnlyBackColor = value
         End Set
     End Property
@@ -148,10 +148,10 @@ Public Class DGVCellStyle
     Friend Sub InheritFrom(ByVal Other As DGVCellStyle)
         If Other Is Nothing Then Exit Sub
         If Other.Align <> DGVContentAlignment.NotSet Then Align = Other.Align
-        If Other.BackColor <> Drawing.Color.Empty Then BackColor = Other.BackColor
-        If Other.ReadonlyBackColor <> Drawing.Color.Empty Then ReadonlyBackColor = Other.ReadonlyBackColor
-        If Other.ForeColor <> Drawing.Color.Empty Then ForeColor = Other.ForeColor
-        If Other.Font IsNot Nothing Then Font = CType(Other.Font.Clone, Drawing.Font)
+        If Other.BackColor <> System.Drawing.Color.Empty Then BackColor = Other.BackColor
+        If Other.ReadonlyBackColor <> System.Drawing.Color.Empty Then ReadonlyBackColor = Other.ReadonlyBackColor
+        If Other.ForeColor <> System.Drawing.Color.Empty Then ForeColor = Other.ForeColor
+        If Other.Font IsNot Nothing Then Font = CType(Other.Font.Clone, System.Drawing.Font)
         If Other.BorderStyle <> BorderStyles.Inherit Then BorderStyle = Other.BorderStyle
     End Sub
 #End Region
@@ -159,8 +159,8 @@ Public Class DGVCellStyle
 #Region " Clear Method "
     Friend Sub Clear()
         Align = DGVContentAlignment.NotSet
-        BackColor = Drawing.Color.Empty
-        ForeColor = Drawing.Color.Empty
+        BackColor = System.Drawing.Color.Empty
+        ForeColor = System.Drawing.Color.Empty
         BorderStyle = BorderStyles.Inherit
         Font = Nothing
     End Sub
@@ -198,7 +198,7 @@ Public Class DGVCellStyle
         Dim NewComponentStyle As New DGVCellStyle
         If Font IsNot Nothing Then
             ' The font is cloned so the copy and the original can be disposed independently.
-            NewComponentStyle.Font = CType(Font.Clone, Drawing.Font)
+            NewComponentStyle.Font = CType(Font.Clone, System.Drawing.Font)
         End If
 
         NewComponentStyle.ForeColor = ForeColor

@@ -26,7 +26,7 @@ Public Class DGVCheckBoxEditingControl
   Public Sub ApplyCellStyleToEditingControl(CellStyle As DGVCellStyle) Implements IDGVEditingControl.ApplyCellStyleToEditingControl
   End Sub
 
-  Public Property DataGrid As DGV
+  Public Property DataGrid As DGV Implements IDGVEditingControl.DataGrid
 
   Public Property EditingControlFormattedValue As Object Implements IDGVEditingControl.EditingControlFormattedValue
     Get

@@ -20,7 +20,7 @@ Public Class DGVDatePickerEditingControl
       Font = CType(DGVCellStyle.Font.Clone, Font)
       ForeColor = DGVCellStyle.ForeColor
    End Sub
-   Public Property DataGrid As DGV
+   Public Property DataGrid As DGV Implements IDGVEditingControl.DataGrid
       Get
          Return _EditingControlDataGridView
       End Get

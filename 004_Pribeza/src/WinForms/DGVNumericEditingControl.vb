@@ -346,7 +346,7 @@ Public Class DGVNumericEditingControl
         Me.BackColor = dataGridViewCellStyle.BackColor
     End Sub
 
-    Public Property DataGrid() As DGV
+    Public Property DataGrid() As DGV Implements IDGVEditingControl.DataGrid
         Get
             Return Grid
         End Get

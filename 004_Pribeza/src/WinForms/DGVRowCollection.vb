@@ -28,9 +28,11 @@ Public Class DGVRowCollection
 
     Friend Sub Sort(ByVal ColumnIndex As Integer, Direction As System.ComponentModel.ListSortDirection)
 
-        ' An empty collection yields an empty array, because the upper bound is -1.
-        Dim arreglo(Me.Count - 1) As DGVRow
-        Me.CopyTo(arreglo, 0)
+        ' An empty collection yields an empty array, because the upper bound is -1. The
+        ' placeholder for new entries stays out of the sort, so it is still last afterwards.
+        Dim Nueva As DGVRow = Me.NewRow
+        Dim arreglo(Me.Count - 1 - If(Nueva Is Nothing, 0, 1)) As DGVRow
+        Internal.CopyTo(0, arreglo, 0, arreglo.Length)
 
         Dim Comp = New RowsComparer(ColumnIndex, Direction)
 
@@ -43,6 +45,7 @@ Public Class DGVRowCollection
             For Each Fila In arreglo
                 Internal.Add(Fila)
             Next
+            If Nueva IsNot Nothing Then Internal.Add(Nueva)
         End SyncLock
 
         DataGrid.Invalidate()

@@ -293,7 +293,7 @@ Namespace WinForms
 #Region " Implementación de IDGVEditingControl "
 
         <Category("Comportamiento"), Description("Indica el control Padre (DGV) de la Célula")>
-        Public Property DataGrid As DGV
+        Public Property DataGrid As DGV Implements IDGVEditingControl.DataGrid
 
         Friend Function Validate() As ValidationFailsReason Implements IDGVEditingControl.Validate
             ' An empty required field is allowed on the grid's new row, so leaving that row blank

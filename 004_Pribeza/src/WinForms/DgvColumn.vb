@@ -248,7 +248,7 @@ Public Class DgvColumn : Inherits Component : Implements IDataGridViewColumn
 			PerformLayout() : Invalidate()
 		End Set
 	End Property
-	<Description("Indica el texto que se mostrará en la cabecera de la columna"), Category("Apariencia"), DefaultValue(""), Editor(GetType(System.ComponentModel.Design.MultilineStringEditor), GetType(Drawing.Design.UITypeEditor))>
+	<Description("Indica el texto que se mostrará en la cabecera de la columna"), Category("Apariencia"), DefaultValue(""), Editor(GetType(System.ComponentModel.Design.MultilineStringEditor), GetType(System.Drawing.Design.UITypeEditor))>
 	Public Property ColumnTitle As String
 		Get
 			Return Me.Titulo
@@ -257,7 +257,7 @@ Public Class DgvColumn : Inherits Component : Implements IDataGridViewColumn
 			If Me.Titulo <> value Then Me.Titulo = value : Invalidate()
 		End Set
 	End Property
-	<Description("Indica el texto que se mostrará como tooltip en la cabecera de la columna"), Category("Comportamiento"), DefaultValue(""), Editor(GetType(System.ComponentModel.Design.MultilineStringEditor), GetType(Drawing.Design.UITypeEditor))>
+	<Description("Indica el texto que se mostrará como tooltip en la cabecera de la columna"), Category("Comportamiento"), DefaultValue(""), Editor(GetType(System.ComponentModel.Design.MultilineStringEditor), GetType(System.Drawing.Design.UITypeEditor))>
 	Public Property ToolTipText As String
 	<Browsable(False), [ReadOnly](True)>
 	Public ReadOnly Property ColumnIndex As Integer

@@ -323,7 +323,7 @@ Public Class DgvHourBoxEditingControl
         End Select
     End Sub
 
-    Public Property DataGrid As DGV
+    Public Property DataGrid As DGV Implements IDGVEditingControl.DataGrid
 
     ''' <summary>
     ''' This class only ever sets it to True, so clearing it is left to the caller.

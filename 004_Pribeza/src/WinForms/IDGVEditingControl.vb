@@ -13,5 +13,9 @@ Namespace WinForms
         Sub PrepareEditingControlForEdit(ByVal Cell As DGVCell)
         Sub SelectAllText()
         Sub SetFocus()
+        ''' <summary>
+        ''' Cuadrícula que abre el editor; la asigna antes de PrepareEditingControlForEdit.
+        ''' </summary>
+        Property DataGrid As DGV
     End Interface
 End Namespace
