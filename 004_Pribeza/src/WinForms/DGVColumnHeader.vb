@@ -260,7 +260,7 @@ Namespace WinForms
             Dim NewHT As DGV.HitTestInfo
             ' Shows a tooltip only if the pointer is still within the system hover size of the
             ' last move and is not where the last tooltip appeared.
-            If pt <> LastShownLocation AndAlso Math.Abs(MouseHoverLocation.X - pt.X) <= SystemInformation.MouseHoverSize.Width AndAlso Math.Abs(MouseHoverLocation.Y - pt.Y) <= SystemInformation.MouseHoverSize.Height Then
+            If pt <> LastShownLocation AndAlso System.Math.Abs(MouseHoverLocation.X - pt.X) <= SystemInformation.MouseHoverSize.Width AndAlso System.Math.Abs(MouseHoverLocation.Y - pt.Y) <= SystemInformation.MouseHoverSize.Height Then
                 NewHT = HitTest(pt.X, pt.Y)
 
                 If NewHT.RecoveringColumn < 0 AndAlso NewHT.SizingColumn < 0 AndAlso NewHT.Type = DGVHitTypes.ColumnHeader AndAlso NewHT.ColumnIndex < DGV.Columns.Count Then

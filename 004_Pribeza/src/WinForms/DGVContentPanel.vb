@@ -92,10 +92,10 @@ Friend Class DGVContentPanel
         Dim Primera As Integer = DGV.FirstRow
         Dim Region As Rectangle = New Rectangle(0, 0, Width, AltoFilas)
         G.SetClip(Region)
-        For r As Integer = Primera To DGV.Rows.Count - 1
-            Dim Y As Integer = (r - Primera) * Alto
+        For i As Integer = Primera To DGV.Rows.Count - 1
+            Dim Y As Integer = (i - Primera) * Alto
             If Y >= AltoFilas Then Exit For
-            Dim Fila As DGVRow = DGV.Rows(r)
+            Dim Fila As DGVRow = DGV.Rows(i)
             For c As Integer = 0 To System.Math.Min(DGV.Columns.Count, Fila.Cells.Count) - 1
                 Dim Col As DgvColumn = DGV.Columns(c)
                 If Not Col.Draw Then Continue For
@@ -109,8 +109,8 @@ Friend Class DGVContentPanel
         Next
         ' Marca de la celda actual cuando la cuadrícula tiene el foco y no hay editor.
         If DGV.Focused AndAlso Not IsOnEdit AndAlso DGV.CurrentCell IsNot Nothing Then
-            Dim R As Rectangle = DGV.GetContentCellBounds(DGV.Row, DGV.Column)
-            If R.Width > 0 Then ControlPaint.DrawFocusRectangle(G, R)
+            Dim Actual As Rectangle = DGV.GetContentCellBounds(DGV.Row, DGV.Column)
+            If Actual.Width > 0 Then ControlPaint.DrawFocusRectangle(G, Actual)
         End If
         G.ResetClip()
 

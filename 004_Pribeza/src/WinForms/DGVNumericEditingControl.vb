@@ -267,9 +267,9 @@ Public Class DGVNumericEditingControl
                 End If
             Else
                 Try
-                    ' Math.Round on Decimal rounds half to even, so with 2 decimals 2.345 becomes
+                    ' System.Math.Round on Decimal rounds half to even, so with 2 decimals 2.345 becomes
                     ' 2.34.
-                    D = Math.Round(CDec(s), Decimales)
+                    D = System.Math.Round(CDec(s), Decimales)
                 Catch ex As OverflowException
                     If s.StartsWith(GlobalProperties.NegativeChar) Then
                         Return Minimo
@@ -289,7 +289,7 @@ Public Class DGVNumericEditingControl
             If Value.HasValue Then
                 If Value > Maximo Then Value = Maximo
                 If Value < Minimo Then Value = Minimo
-                Value = Math.Round(Value.Value, Decimales)
+                Value = System.Math.Round(Value.Value, Decimales)
                 ' Digits are grouped only while the control is unfocused. In en-US, 1234.5 with 2
                 ' decimals shows as "1,234.50" unfocused and "1234.50" while editing.
                 MyBase.Text = FormatNumber(Value, Decimales, TriState.True, TriState.False, CType(Not Me.Focused, TriState))

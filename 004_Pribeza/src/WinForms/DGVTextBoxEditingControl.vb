@@ -220,7 +220,7 @@ Namespace WinForms
             ' Text that parses but is not written as a plain whole number is rejected. "12.0" and
             ' "007" fail because the floor prints as "12" and "7". Parsing uses the current
             ' culture.
-            If Math.Floor(CDec(ClipMS)).ToString() <> ClipMS Then Return False
+            If System.Math.Floor(CDec(ClipMS)).ToString() <> ClipMS Then Return False
             Return True
         End Function
 

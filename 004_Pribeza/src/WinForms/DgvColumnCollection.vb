@@ -70,7 +70,7 @@ Public NotInheritable Class DGVColumnCollection : Inherits System.Windows.Forms.
 					col.Ancho = NuevoAncho 'No se usa la propiedad Width, porque habría que llamar al método PerformLayout muchas veces
 					' A minimum width can push the remainder below zero. Clamping it keeps the
 					' following columns from getting negative widths.
-					RemainingWidth = Math.Max(RemainingWidth, 0)
+					RemainingWidth = System.Math.Max(RemainingWidth, 0)
 					If col.Ancho > RemainingWidth Then col.Ancho = RemainingWidth
 					If col.Ancho < col.MinimumWidth Then col.Ancho = col.MinimumWidth
 
