@@ -136,8 +136,7 @@ Partial Public Class DGV
         BeginUpdate()
         Try
             Filas.Clear(False)
-            Datos.Clear()
-            Datos.Columns.Clear()
+            Datos.Reset()
             If Reader IsNot Nothing Then Datos.Load(Reader)
             For r As Integer = 0 To Datos.Rows.Count - 1
                 Dim DR As System.Data.DataRow = Datos.Rows(r)
@@ -279,6 +278,7 @@ Partial Public Class DGV
                     Datos.Columns.Add(Valor.Key, If(Valor.Value Is Nothing OrElse IsDBNull(Valor.Value), GetType(Object), Valor.Value.GetType))
                 End If
                 Datos.Columns(Valor.Key).ReadOnly = False
+                Datos.Columns(Valor.Key).AllowDBNull = True
             Next
             If Nueva Then DR = Datos.NewRow()
             For Each Valor In Par.Value

@@ -862,6 +862,9 @@ Public Class DGV
             Dim Original As Object = Editor.EditingControlFormattedValue
             Dim Args As New DGVCellValidatingEventArgs(Fila, Columna, Original)
             RaiseEvent CellValidating(Me, Args)
+            ' Un manejador que cierra el editor (CancelEdit) y sitúa él mismo la edición en otra
+            ' celda deja la cuadrícula donde la ha puesto.
+            If PanelContenido.EditorControl IsNot Editor Then Return False
             If Args.Cancel Then Return False
             Dim Valor As Object
             If Args.Handled Then

@@ -150,12 +150,15 @@ Public Class DGVComboBoxEditingControl
     ''' DataForm.
     ''' </summary>
     Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
-        DataGrid.CurrentCell.Value = EditingControlFormattedValue
-        If DataGrid.MarkFormAsModified Then
-            Dim Frm As Form = DataGrid.FindForm
-            If Tools.FindType(Frm, GetType(DataForm)) Then CType(Frm, DataForm).Modified = True
+        ' Showing the cell's own value when the editor opens is no change.
+        If Not Object.Equals(DataGrid.CurrentCell.Value, EditingControlFormattedValue) Then
+            DataGrid.CurrentCell.Value = EditingControlFormattedValue
+            If DataGrid.MarkFormAsModified Then
+                Dim Frm As Form = DataGrid.FindForm
+                If Tools.FindType(Frm, GetType(DataForm)) Then CType(Frm, DataForm).Modified = True
+            End If
+            EditingControlValueChanged = True
         End If
-        EditingControlValueChanged = True
         MyBase.OnSelectedIndexChanged(e)
     End Sub
 
