@@ -5,5 +5,7 @@ Namespace Data
     Public Enum FilterKind As Byte
         Where = 0
         Having = 1
+        WhereClause = Where
+        HavingClause = Having
     End Enum
 End Namespace

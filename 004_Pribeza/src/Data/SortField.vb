@@ -162,6 +162,10 @@ Public Class SortField
   Public Enum SortType
     Ascending = 0
     Descending = 1
+    ' Other names the listings pass as the default order; they all sort ascending.
+    ASC = Ascending : Manual = Ascending : NotSpecified = Ascending : ComboBox = Ascending
+    None = Ascending : stUsuario = Ascending : Text = Ascending : Categorizadas = Ascending
+    Numeric = Ascending : Alfanumeric = Ascending : Dual = Ascending
   End Enum
 End Class
 End Namespace

@@ -6,5 +6,9 @@ Namespace WinForms
         Save
         NoSave
         Cancel
+        ' Spanish names the forms use: save first, leave without saving, stay.
+        Continuar = Save
+        Salir = NoSave
+        Cancelar = Cancel
     End Enum
 End Namespace

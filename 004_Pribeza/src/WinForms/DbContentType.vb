@@ -38,5 +38,6 @@ Namespace WinForms
         Paises = ForeignKey : TipoNif = ForeignKey : SIITipoNif = ForeignKey : UnidadMedida = ForeignKey : Viasdato = ForeignKey : StringContent = ForeignKey
         Main = ForeignKey
         IsNull = NullForeignKey
+        [Byte] = Index : Características = Index : [JOIN] = ForeignKey
     End Enum
 End Namespace

@@ -8,5 +8,7 @@ Namespace WinForms
         Seconds
         DateTime
         TimeSpan
+        ' Hour boxes bound to datetime columns.
+        Time = DateTime : Hours = DateTime : Hour24 = DateTime
     End Enum
 End Namespace

@@ -6,5 +6,6 @@ Namespace WinForms
         Info
         Warning
         [Error]
+        ErrMsg = [Error]
     End Enum
 End Namespace
