@@ -866,10 +866,10 @@ Public Class ReportDefinition
     ''' <returns>Objeto añadido</returns>
     Public Function AddNumericFilter(Text As String,
                                      Condition As SearchCondition,
-                                    Decimals As Byte,
+                                    Decimals As Integer,
                                     ParamArray Fields As String()
                             ) As SearchNumericField
-        Dim sc As New SearchNumericField(Text, Condition, Decimals, Fields)
+        Dim sc As New SearchNumericField(Text, Condition, CByte(Decimals), Fields)
         FiltrosWhere.Add(sc)
         Return sc
     End Function
@@ -885,10 +885,10 @@ Public Class ReportDefinition
     ''' <returns>Objeto añadido</returns>
     Public Function AddNumericFilter(Text As String,
                                      Condition As SearchCondition,
-                                    Decimals As Byte,
+                                    Decimals As Integer,
                                     Field As String, DefaultValue As Decimal
                                 ) As SearchNumericField
-        Dim sc As New SearchNumericField(Text, Condition, Decimals, Field, DefaultValue)
+        Dim sc As New SearchNumericField(Text, Condition, CByte(Decimals), Field, DefaultValue)
         FiltrosWhere.Add(sc)
         Return sc
     End Function

@@ -397,7 +397,7 @@ Namespace Data
         ''' <param name="AutoFill">Indica si el valor se debe rellenar automáticamente por la izquierda.</param>
         ''' <param name="Length">Espacio que ocupa el valor.</param>
         ''' <param name="Fields">Campos a buscar</param>
-        Public Sub New(Text As String, Condition As SearchCondition, AutoFill As Boolean, Length As Byte, ParamArray Fields() As String)
+        Public Sub New(Text As String, Condition As SearchCondition, AutoFill As Boolean, Length As Integer, ParamArray Fields() As String)
             Me.AutoFill = AutoFill
             MaxLength = Length
             Me.Text = Text
@@ -413,7 +413,7 @@ Namespace Data
         ''' <param name="Length">Espacio que ocupa el valor.</param>
         ''' <param name="DefaultValue">Valor por defecto</param>
         ''' <param name="Fields">Campos a buscar</param>
-        Public Sub New(Text As String, DefaultValue As String, Condition As SearchCondition, AutoFill As Boolean, Length As Byte, ParamArray Fields() As String)
+        Public Sub New(Text As String, DefaultValue As String, Condition As SearchCondition, AutoFill As Boolean, Length As Integer, ParamArray Fields() As String)
             Me.AutoFill = AutoFill
             MaxLength = Length
             Me.Text = Text
@@ -430,7 +430,7 @@ Namespace Data
         ''' <param name="Length">Espacio que ocupa el valor.</param>
         ''' <param name="FillingChar">Caracter de relleno del lado izquierdo del valor.</param>
         ''' <param name="Fields">Campos a buscar</param>
-        Public Sub New(Text As String, Condition As SearchCondition, AutoFill As Boolean, Length As Byte, FillingChar As Char, ParamArray Fields() As String)
+        Public Sub New(Text As String, Condition As SearchCondition, AutoFill As Boolean, Length As Integer, FillingChar As Char, ParamArray Fields() As String)
             Me.AutoFill = AutoFill
             MaxLength = Length
             Me.FillingChar = FillingChar

@@ -206,14 +206,14 @@ Namespace Data
         Public Function AddNumericFilter(ByVal Text As String, ByVal Condition As SearchCondition, ByVal ParamArray Fields() As String) As SearchNumericField
             Return Campos.AddNumericFilter(Text, Condition, Fields)
         End Function
-        Public Function AddNumericFilter(ByVal Text As String, ByVal Condition As SearchCondition, ByVal Decimals As Byte, ByVal ParamArray Fields() As String) As SearchNumericField
-            Return Campos.AddNumericFilter(Text, Condition, Decimals, Fields)
+        Public Function AddNumericFilter(ByVal Text As String, ByVal Condition As SearchCondition, ByVal Decimals As Integer, ByVal ParamArray Fields() As String) As SearchNumericField
+            Return Campos.AddNumericFilter(Text, Condition, CByte(Decimals), Fields)
         End Function
         ''' <summary>
         ''' Single-field overload with a starting value for the numeric filter.
         ''' </summary>
-        Public Function AddNumericFilter(ByVal Text As String, ByVal Condition As SearchCondition, ByVal Decimals As Byte, ByVal Field As String, ByVal DefaultValue As Decimal) As SearchNumericField
-            Return Campos.AddNumericFilter(Text, Condition, Decimals, Field, DefaultValue)
+        Public Function AddNumericFilter(ByVal Text As String, ByVal Condition As SearchCondition, ByVal Decimals As Integer, ByVal Field As String, ByVal DefaultValue As Decimal) As SearchNumericField
+            Return Campos.AddNumericFilter(Text, Condition, CByte(Decimals), Field, DefaultValue)
         End Function
 #End Region
 
