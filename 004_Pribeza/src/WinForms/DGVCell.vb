@@ -450,7 +450,13 @@ Public MustInherit Class DGVCell
     Private Sub Blink()
         For n As Integer = 0 To 7
             Dim DoInvalidate As New InvalidateCallBack(AddressOf Invalidate)
-            DoInvalidate.Invoke()
+            ' The blink runs on its own thread, so the repaint is handed to the grid's thread.
+            Dim Grid As DGV = DataGrid
+            If Grid IsNot Nothing AndAlso Grid.IsHandleCreated AndAlso Not Grid.IsDisposed AndAlso Grid.InvokeRequired Then
+                Grid.BeginInvoke(DoInvalidate)
+            Else
+                DoInvalidate.Invoke()
+            End If
             ErrorVisible = Not ErrorVisible
             Thread.Sleep(500)
         Next

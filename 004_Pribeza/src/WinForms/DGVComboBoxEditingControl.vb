@@ -114,12 +114,12 @@ Public Class DGVComboBoxEditingControl
     End Property
 
     ''' <summary>
-    ''' Cell must be a DGVComboBoxCell in a DGVComboBoxColumn, and DataGrid must already be set, or
-    ''' the casts fail.
+    ''' Cell must be a DGVComboBoxCell and DataGrid must already be set, or the cast fails. A
+    ''' combo cell with its own items can sit in another kind of column (the search windows).
     ''' </summary>
     Public Sub PrepareEditingControlForEdit(Cell As DGVCell) Implements IDGVEditingControl.PrepareEditingControlForEdit
         Dim CellCb As DGVComboBoxCell = CType(Cell, DGVComboBoxCell)
-        Dim Column As DGVComboBoxColumn = CType(Me.DataGrid.Columns(Cell.ColumnIndex), DGVComboBoxColumn)
+        Dim Column As DGVComboBoxColumn = TryCast(Me.DataGrid.Columns(Cell.ColumnIndex), DGVComboBoxColumn)
 
         ' Carga las propiedades específicas del tipo de columna
         With DataGrid
