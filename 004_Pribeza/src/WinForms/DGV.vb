@@ -786,6 +786,13 @@ Public Class DGV
             Dim Primera As Integer = SiguienteColumna(-1, True, False)
             If Primera >= 0 Then _Columna = Primera
         End If
+        ' En una cuadrícula editable la edición empieza en la primera celda editable de la fila
+        ' desde la actual.
+        If Not _ReadOnly AndAlso Not EsEditable(_Fila, _Columna) Then
+            Dim Otra As Integer = SiguienteColumnaEnFila(_Fila, _Columna, True)
+            If Otra < 0 Then Otra = SiguienteColumnaEnFila(_Fila, -1, True)
+            If Otra >= 0 Then _Columna = Otra
+        End If
         CerrarEditor()
         Invalidate()
         If Not EsEditable(_Fila, _Columna) Then
