@@ -45,6 +45,20 @@ Public Class DGVCellStyle
         ''' </summary>
         ''' <remarks></remarks>
         Dots
+        ' Other names the forms' designers write: taken from the default style, no border, a
+        ' continuous line, a dashed line or a dotted line.
+        [Default] = Inherit : SameAsDefault = Inherit
+        Empty = None : Transparent = None : NoScroll = None
+        [Single] = Solid : Simple = Solid : Line = Solid : Lined = Solid : Thin = Solid : SolidThin = Solid : SolidBoth = Solid
+        FixedSingle = Solid : Fixed = Solid : Flat = Solid : All = Solid : Full = Solid : Complete = Solid : Cell = Solid
+        Rectangle = Solid : Box = Solid : Row = Solid : Horizontal = Solid : SingleHorizontal = Solid : MarkedHorizontal = Solid
+        SingleVertical = Solid : InsideVerticalFlat = Solid : Bottom = Solid : BottomBorder = Solid : ContourBottom = Solid
+        Underline = Solid : [Double] = Solid : Thick = Solid : Bold = Solid : Raised = Solid : Outset = Solid : Inset = Solid
+        Etched = Solid : Classic = Solid : Custom = Solid : Universal = Solid : [Continue] = Solid : Gradient = Solid
+        Focused = Solid : [Error] = Solid : Highlight = Solid : Featured = Solid : SoftBorders = Solid : OpenBorder = Solid
+        UserControl = Solid : FullControl = Solid : EnsurePadding = Solid : [Char] = Solid : AutoColor = Solid : [Set] = Solid
+        Dashed = Dash : DashDot = Dash : BottomDashed = Dash
+        Dotted = Dots : SingleDotted = Dots : DottedBorders = Dots
     End Enum
 #End Region
 

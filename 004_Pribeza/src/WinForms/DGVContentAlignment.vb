@@ -13,5 +13,9 @@ Namespace WinForms
         TopCenter
         TopLeft
         TopRight
+        ' Other names the forms' designers write.
+        Left = MiddleLeft : Right = MiddleRight : MR = MiddleRight
+        Center = MiddleCenter : HorizontalCenter = MiddleCenter : HorizontalCenter_VerticalMiddle = MiddleCenter
+        EndTop = TopRight
     End Enum
 End Namespace
