@@ -121,13 +121,13 @@ Namespace Data
         ''' <summary>
         ''' The field name doubles as the column title.
         ''' </summary>
-        Public Function AddColumn(ByVal FieldName As String) As SearchResult
-            Dim F As SearchResult = New SearchResult(FieldName)
+        Public Function AddColumn(ByVal Columns As String) As SearchResult
+            Dim F As SearchResult = New SearchResult(Columns)
             Me.Columns.Add(F)
             Return F
         End Function
-        Public Function AddColumn(ByVal Title As String, ByVal FieldName As String) As SearchResult
-            Dim F As SearchResult = New SearchResult(Title, FieldName)
+        Public Function AddColumn(ByVal Columns As String, ByVal Content As String) As SearchResult
+            Dim F As SearchResult = New SearchResult(Columns, Content)
             Me.Columns.Add(F)
             Return F
         End Function
