@@ -1,0 +1,47 @@
+Imports Xunit
+Imports System.Security.Cryptography.X509Certificates
+Imports FENLEREN.SII
+Imports FENLEREN.SII.Emitidas
+
+''' <summary>
+''' Sends records through FENLEREN.SII to the tax agency's stand-in (stubs/SII), which tests/run starts and
+''' points SII_SERVIDOR at. The client certificate is made by tests/run (SII_CERTIFICADO).
+''' </summary>
+Public Class SiiTests
+
+    <Fact>
+    Public Sub EnviaFacturasEmitidasYLeeElEstadoDeCadaRegistro()
+        Dim Cert As New X509Certificate2(Environment.GetEnvironmentVariable("SII_CERTIFICADO"), "x")
+        Dim Numero As String = "T-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim Envio As New SiiEmitidas With {.NifTitular = "B12345678", .NombreTitular = "EMPRESA DE PRUEBA"}
+
+        Dim Completa As FactEmi = Envio.CreateFactura(2026, 12)
+        Completa.Numero = Numero & "-1" : Completa.Fecha = New Date(2026, 12, 1)
+        Completa.NifCliente = "A87654321" : Completa.NombreCliente = "CLIENTE SA"
+        Completa.Descripcion = "Venta" : Completa.ImporteTotal = 121D
+        Completa.AddIva(100D, 21D, 21D)
+
+        Dim SinNif As FactEmi = Envio.CreateFactura(2026, 12)
+        SinNif.Numero = Numero & "-2" : SinNif.Fecha = New Date(2026, 12, 1)
+        SinNif.Descripcion = "Venta" : SinNif.ImporteTotal = 121D
+        SinNif.AddIva(100D, 21D, 21D)
+
+        Dim R As Respuesta = Envio.Send(Cert)
+        Assert.Equal(Respuesta.Estados.Parcial, R.EstadoEnvio)
+        Assert.False(String.IsNullOrEmpty(R.CSV))
+        Assert.Equal(SumFactEmi.EstadoRegistroType.Correcto, Completa.Estado)
+        Assert.Equal(SumFactEmi.EstadoRegistroType.Incorrecto, SinNif.Estado)
+        Assert.Equal("4102", SinNif.ErrNumber)
+
+        ' The same invoice sent again is refused as a duplicate.
+        Dim Otra As New SiiEmitidas With {.NifTitular = "B12345678", .NombreTitular = "EMPRESA DE PRUEBA"}
+        Dim Repetida As FactEmi = Otra.CreateFactura(2026, 12)
+        Repetida.Numero = Completa.Numero : Repetida.Fecha = Completa.Fecha
+        Repetida.NifCliente = "A87654321" : Repetida.NombreCliente = "CLIENTE SA"
+        Repetida.Descripcion = "Venta" : Repetida.ImporteTotal = 121D
+        Repetida.AddIva(100D, 21D, 21D)
+        Otra.Send(Cert)
+        Assert.Equal("3000", Repetida.ErrNumber)
+    End Sub
+
+End Class
