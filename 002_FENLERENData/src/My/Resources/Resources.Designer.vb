@@ -354,4 +354,290 @@ Namespace My.Resources
             End Get
         End Property
     End Class
+    
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "17.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Partial Public Class CreateDB
+        
+        Private Shared resourceMan As Global.System.Resources.ResourceManager
+        
+        Private Shared resourceCulture As Global.System.Globalization.CultureInfo
+        
+        <Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1811:AvoidUncalledPrivateCode")>  _
+        Friend Sub New()
+            MyBase.New
+        End Sub
+        
+        '''<summary>
+        '''  Returns the cached ResourceManager instance used by this class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("FENLEREN.Data.CreateDB", GetType(CreateDB).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Overrides the current thread's CurrentUICulture property for all
+        '''  resource lookups using this strongly typed resource class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+        
+        Public Shared ReadOnly Property CleanUpSchema() As String
+            Get
+                Return ResourceManager.GetString("CleanUpSchema", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property CreateMainFunctions() As String
+            Get
+                Return ResourceManager.GetString("CreateMainFunctions", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property CreateMainTables() As String
+            Get
+                Return ResourceManager.GetString("CreateMainTables", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property CreateMainTypes() As String
+            Get
+                Return ResourceManager.GetString("CreateMainTypes", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property InsertAranceles() As String
+            Get
+                Return ResourceManager.GetString("InsertAranceles", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property paises() As String
+            Get
+                Return ResourceManager.GetString("paises", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property Poblaciones() As String
+            Get
+                Return ResourceManager.GetString("Poblaciones", resourceCulture)
+            End Get
+        End Property
+    End Class
+    
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "17.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Partial Public Class DBUpdates
+        
+        Private Shared resourceMan As Global.System.Resources.ResourceManager
+        
+        Private Shared resourceCulture As Global.System.Globalization.CultureInfo
+        
+        <Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1811:AvoidUncalledPrivateCode")>  _
+        Friend Sub New()
+            MyBase.New
+        End Sub
+        
+        '''<summary>
+        '''  Returns the cached ResourceManager instance used by this class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("FENLEREN.Data.DBUpdates", GetType(DBUpdates).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Overrides the current thread's CurrentUICulture property for all
+        '''  resource lookups using this strongly typed resource class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+        
+        Public Shared ReadOnly Property Update_1_111() As String
+            Get
+                Return ResourceManager.GetString("Update_1_111", resourceCulture)
+            End Get
+        End Property
+    End Class
+    
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "17.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Partial Public Class DbQueriesAuditTrail
+        
+        Private Shared resourceMan As Global.System.Resources.ResourceManager
+        
+        Private Shared resourceCulture As Global.System.Globalization.CultureInfo
+        
+        <Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1811:AvoidUncalledPrivateCode")>  _
+        Friend Sub New()
+            MyBase.New
+        End Sub
+        
+        '''<summary>
+        '''  Returns the cached ResourceManager instance used by this class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("FENLEREN.Data.DbQueriesAuditTrail", GetType(DbQueriesAuditTrail).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Overrides the current thread's CurrentUICulture property for all
+        '''  resource lookups using this strongly typed resource class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+        
+        Public Shared ReadOnly Property DropTrigger() As String
+            Get
+                Return ResourceManager.GetString("DropTrigger", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property TriggerBegin_Delete() As String
+            Get
+                Return ResourceManager.GetString("TriggerBegin_Delete", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property TriggerBegin_Insert() As String
+            Get
+                Return ResourceManager.GetString("TriggerBegin_Insert", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property TriggerBegin_Update() As String
+            Get
+                Return ResourceManager.GetString("TriggerBegin_Update", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property TriggerStep_Delete() As String
+            Get
+                Return ResourceManager.GetString("TriggerStep_Delete", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property TriggerStep_Insert() As String
+            Get
+                Return ResourceManager.GetString("TriggerStep_Insert", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property TriggerStep_Update() As String
+            Get
+                Return ResourceManager.GetString("TriggerStep_Update", resourceCulture)
+            End Get
+        End Property
+    End Class
+    
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "17.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Partial Public Class DbQueriesContabilidad
+        
+        Private Shared resourceMan As Global.System.Resources.ResourceManager
+        
+        Private Shared resourceCulture As Global.System.Globalization.CultureInfo
+        
+        <Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1811:AvoidUncalledPrivateCode")>  _
+        Friend Sub New()
+            MyBase.New
+        End Sub
+        
+        '''<summary>
+        '''  Returns the cached ResourceManager instance used by this class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("FENLEREN.Data.DbQueriesContabilidad", GetType(DbQueriesContabilidad).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Overrides the current thread's CurrentUICulture property for all
+        '''  resource lookups using this strongly typed resource class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+        
+        Public Shared ReadOnly Property SelectContabilizarFactEmi() As String
+            Get
+                Return ResourceManager.GetString("SelectContabilizarFactEmi", resourceCulture)
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property SelectContabilizarFactRcb() As String
+            Get
+                Return ResourceManager.GetString("SelectContabilizarFactRcb", resourceCulture)
+            End Get
+        End Property
+    End Class
 End Namespace

@@ -1,0 +1,1 @@
+-- GetDiagCompraArt_Det

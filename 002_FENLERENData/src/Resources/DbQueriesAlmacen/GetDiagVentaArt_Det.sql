@@ -1,0 +1,1 @@
+-- GetDiagVentaArt_Det

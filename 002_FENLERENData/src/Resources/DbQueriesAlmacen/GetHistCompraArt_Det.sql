@@ -1,0 +1,1 @@
+-- GetHistCompraArt_Det

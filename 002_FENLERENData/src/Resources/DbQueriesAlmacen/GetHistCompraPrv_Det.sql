@@ -1,0 +1,1 @@
+-- GetHistCompraPrv_Det

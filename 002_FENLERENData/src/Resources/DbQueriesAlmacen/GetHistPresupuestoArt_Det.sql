@@ -1,0 +1,1 @@
+-- GetHistPresupuestoArt_Det

@@ -1,0 +1,1 @@
+-- GetHistVentaArt_Det

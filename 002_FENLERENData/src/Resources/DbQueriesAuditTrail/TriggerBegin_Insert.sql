@@ -1,0 +1,1 @@
+-- TriggerBegin_Insert

@@ -1,0 +1,1 @@
+-- TriggerStep_Update
