@@ -1,1 +1,465 @@
--- CreateTriggers
+-- Company schema CODEMP: triggers. The stock triggers keep CODEMP.Existencias (stock, reserved and pending
+-- units per article, variant, warehouse, location and lot, in the article's base unit) in step with
+-- every document line that moves stock; RecalStock rebuilds the same figures from scratch.
+CREATE TRIGGER CODEMP.TR_LineasAlbaranesVenta_Stock ON CODEMP.LineasAlbaranesVenta
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, (-L.Unidades * ISNULL(F.Factor, 1)), (0), (0), NULL
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE L.NoMueveStock = 0
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, -(-L.Unidades * ISNULL(F.Factor, 1)), -(0), -(0), NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE L.NoMueveStock = 0
+	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
+	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Entradas numeric(28,6) NOT NULL, ValorEntradas numeric(38,6) NOT NULL)
+	INSERT INTO @Sum (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Entradas, ValorEntradas)
+		SELECT Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
+			SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END)
+		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
+	UPDATE E SET
+		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
+		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
+	FROM CODEMP.Existencias E
+	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
+			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
+		FROM @Sum S
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+CREATE TRIGGER CODEMP.TR_LineasTickets_Stock ON CODEMP.LineasTickets
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(LEFT(ISNULL(L.Ubicacion, N''), 10), N''), ISNULL(LEFT(L.Lote, 25), N''), L.Caducidad, (-L.Unidades * ISNULL(F.Factor, 1)), (0), (0), NULL
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(LEFT(ISNULL(L.Ubicacion, N''), 10), N''), ISNULL(LEFT(L.Lote, 25), N''), L.Caducidad, -(-L.Unidades * ISNULL(F.Factor, 1)), -(0), -(0), NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
+	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Entradas numeric(28,6) NOT NULL, ValorEntradas numeric(38,6) NOT NULL)
+	INSERT INTO @Sum (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Entradas, ValorEntradas)
+		SELECT Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
+			SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END)
+		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
+	UPDATE E SET
+		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
+		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
+	FROM CODEMP.Existencias E
+	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
+			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
+		FROM @Sum S
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+CREATE TRIGGER CODEMP.TR_LineasAlbaranesCompra_Stock ON CODEMP.LineasAlbaranesCompra
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, (L.Unidades * ISNULL(F.Factor, 1)), (0), (0), CASE WHEN L.Unidades * ISNULL(F.Factor, 1) = 0 THEN NULL ELSE L.Neto / (L.Unidades * ISNULL(F.Factor, 1)) END
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, -(L.Unidades * ISNULL(F.Factor, 1)), -(0), -(0), NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
+	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Entradas numeric(28,6) NOT NULL, ValorEntradas numeric(38,6) NOT NULL)
+	INSERT INTO @Sum (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Entradas, ValorEntradas)
+		SELECT Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
+			SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END)
+		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
+	UPDATE E SET
+		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
+		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
+	FROM CODEMP.Existencias E
+	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
+			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
+		FROM @Sum S
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+CREATE TRIGGER CODEMP.TR_LineasDevolucionesCompra_Stock ON CODEMP.LineasDevolucionesCompra
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, (-L.Unidades * ISNULL(F.Factor, 1)), (0), (0), NULL
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, -(-L.Unidades * ISNULL(F.Factor, 1)), -(0), -(0), NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
+	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Entradas numeric(28,6) NOT NULL, ValorEntradas numeric(38,6) NOT NULL)
+	INSERT INTO @Sum (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Entradas, ValorEntradas)
+		SELECT Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
+			SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END)
+		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
+	UPDATE E SET
+		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
+		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
+	FROM CODEMP.Existencias E
+	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
+			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
+		FROM @Sum S
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+CREATE TRIGGER CODEMP.TR_LineasMovimientosAlmacen_Stock ON CODEMP.LineasMovimientosAlmacen
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, (CASE WHEN T.Tipo = 1 THEN -1 ELSE 1 END * L.Unidades * ISNULL(F.Factor, 1)), (0), (0), CASE WHEN T.Tipo = 1 OR T.PMP = 0 THEN NULL ELSE L.Coste END
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida LEFT JOIN CODEMP.TiposMovimientosAlmacen T ON T.ID = L.TipoMovimiento
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, -(CASE WHEN T.Tipo = 1 THEN -1 ELSE 1 END * L.Unidades * ISNULL(F.Factor, 1)), -(0), -(0), NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida LEFT JOIN CODEMP.TiposMovimientosAlmacen T ON T.ID = L.TipoMovimiento
+		WHERE 1 = 1
+	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
+	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Entradas numeric(28,6) NOT NULL, ValorEntradas numeric(38,6) NOT NULL)
+	INSERT INTO @Sum (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Entradas, ValorEntradas)
+		SELECT Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
+			SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END)
+		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
+	UPDATE E SET
+		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
+		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
+	FROM CODEMP.Existencias E
+	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
+			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
+		FROM @Sum S
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+CREATE TRIGGER CODEMP.TR_LineasTraspasosAlmacen_Stock ON CODEMP.LineasTraspasosAlmacen
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.AlmacenOrigen, ISNULL(L.UbicacionOrigen, N''), ISNULL(L.Lote, N''), L.Caducidad, (-L.Unidades * ISNULL(F.Factor, 1)), (0), (0), NULL
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.AlmacenOrigen, ISNULL(L.UbicacionOrigen, N''), ISNULL(L.Lote, N''), L.Caducidad, -(-L.Unidades * ISNULL(F.Factor, 1)), -(0), -(0), NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.AlmacenDestino, ISNULL(L.UbicacionDestino, N''), ISNULL(L.Lote, N''), L.Caducidad, (L.Unidades * ISNULL(F.Factor, 1)), (0), (0), NULL
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.AlmacenDestino, ISNULL(L.UbicacionDestino, N''), ISNULL(L.Lote, N''), L.Caducidad, -(L.Unidades * ISNULL(F.Factor, 1)), -(0), -(0), NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
+	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Entradas numeric(28,6) NOT NULL, ValorEntradas numeric(38,6) NOT NULL)
+	INSERT INTO @Sum (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Entradas, ValorEntradas)
+		SELECT Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
+			SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END)
+		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
+	UPDATE E SET
+		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
+		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
+	FROM CODEMP.Existencias E
+	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
+			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
+		FROM @Sum S
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+CREATE TRIGGER CODEMP.TR_LineasRegularizacionesAlmacen_Stock ON CODEMP.LineasRegularizacionesAlmacen
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, (L.Diferencia * ISNULL(F.Factor, 1)), (0), (0), NULL
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, -(L.Diferencia * ISNULL(F.Factor, 1)), -(0), -(0), NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
+	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Entradas numeric(28,6) NOT NULL, ValorEntradas numeric(38,6) NOT NULL)
+	INSERT INTO @Sum (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Entradas, ValorEntradas)
+		SELECT Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
+			SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END)
+		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
+	UPDATE E SET
+		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
+		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
+	FROM CODEMP.Existencias E
+	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
+			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
+		FROM @Sum S
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+CREATE TRIGGER CODEMP.TR_ConsumosPartesProduccion_Stock ON CODEMP.ConsumosPartesProduccion
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), NULL, (-L.Unidades * ISNULL(F.Factor, 1)), (0), (0), NULL
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), NULL, -(-L.Unidades * ISNULL(F.Factor, 1)), -(0), -(0), NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
+	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Entradas numeric(28,6) NOT NULL, ValorEntradas numeric(38,6) NOT NULL)
+	INSERT INTO @Sum (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Entradas, ValorEntradas)
+		SELECT Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
+			SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END)
+		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
+	UPDATE E SET
+		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
+		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
+	FROM CODEMP.Existencias E
+	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
+			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
+		FROM @Sum S
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+CREATE TRIGGER CODEMP.TR_SubProductosProduccion_Stock ON CODEMP.SubProductosProduccion
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), NULL, (L.Unidades * ISNULL(F.Factor, 1)), (0), (0), L.Coste
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), NULL, -(L.Unidades * ISNULL(F.Factor, 1)), -(0), -(0), NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
+	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Entradas numeric(28,6) NOT NULL, ValorEntradas numeric(38,6) NOT NULL)
+	INSERT INTO @Sum (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Entradas, ValorEntradas)
+		SELECT Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
+			SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END)
+		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
+	UPDATE E SET
+		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
+		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
+	FROM CODEMP.Existencias E
+	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
+			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
+		FROM @Sum S
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+CREATE TRIGGER CODEMP.TR_LineasPedCli_Stock ON CODEMP.LineasPedCli
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(N'', N''), ISNULL(N'', N''), NULL, (0), (L.Pendientes * ISNULL(F.Factor, 1)), (0), NULL
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(N'', N''), ISNULL(N'', N''), NULL, -(0), -(L.Pendientes * ISNULL(F.Factor, 1)), -(0), NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
+	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Entradas numeric(28,6) NOT NULL, ValorEntradas numeric(38,6) NOT NULL)
+	INSERT INTO @Sum (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Entradas, ValorEntradas)
+		SELECT Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
+			SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END)
+		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
+	UPDATE E SET
+		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
+		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
+	FROM CODEMP.Existencias E
+	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
+			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
+		FROM @Sum S
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+CREATE TRIGGER CODEMP.TR_LineasPedidosAProveedor_Stock ON CODEMP.LineasPedidosAProveedor
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(N'', N''), ISNULL(N'', N''), NULL, (0), (0), (L.Pendientes * ISNULL(F.Factor, 1)), NULL
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(N'', N''), ISNULL(N'', N''), NULL, -(0), -(0), -(L.Pendientes * ISNULL(F.Factor, 1)), NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		WHERE 1 = 1
+	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
+	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Entradas numeric(28,6) NOT NULL, ValorEntradas numeric(38,6) NOT NULL)
+	INSERT INTO @Sum (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Entradas, ValorEntradas)
+		SELECT Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
+			SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END)
+		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
+	UPDATE E SET
+		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
+		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
+	FROM CODEMP.Existencias E
+	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
+			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
+		FROM @Sum S
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+CREATE TRIGGER CODEMP.TR_PartesProduccion_Stock ON CODEMP.PartesProduccion
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT O.Articulo, O.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, (L.Unidades), 0, 0, L.Coste
+		FROM inserted L INNER JOIN CODEMP.OrdenesProduccion O ON O.ID = L.Orden
+		WHERE 1 = 1
+	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
+		SELECT O.Articulo, O.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, -(L.Unidades), 0, 0, NULL
+		FROM deleted L INNER JOIN CODEMP.OrdenesProduccion O ON O.ID = L.Orden
+		WHERE 1 = 1
+	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
+	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
+		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Entradas numeric(28,6) NOT NULL, ValorEntradas numeric(38,6) NOT NULL)
+	INSERT INTO @Sum (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Entradas, ValorEntradas)
+		SELECT Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
+			SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END)
+		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
+	UPDATE E SET
+		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
+		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
+	FROM CODEMP.Existencias E
+	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
+			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
+		FROM @Sum S
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+-- Matching of purchase delivery notes and returns with received invoices: NetoConformado is the
+-- sum of the amounts matched to each document.
+CREATE TRIGGER CODEMP.TR_Conformacion ON CODEMP.Conformacion
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	UPDATE A SET NetoConformado = ISNULL((SELECT SUM(C.Neto) FROM CODEMP.Conformacion C WHERE C.Albaran = A.ID), 0)
+	FROM CODEMP.AlbaranesCompra A
+	WHERE A.ID IN (SELECT Albaran FROM inserted WHERE Albaran IS NOT NULL UNION SELECT Albaran FROM deleted WHERE Albaran IS NOT NULL)
+	UPDATE D SET NetoConformado = ISNULL((SELECT SUM(C.Neto) FROM CODEMP.Conformacion C WHERE C.Devolucion = D.ID), 0)
+	FROM CODEMP.DevolucionesCompra D
+	WHERE D.ID IN (SELECT Devolucion FROM inserted WHERE Devolucion IS NOT NULL UNION SELECT Devolucion FROM deleted WHERE Devolucion IS NOT NULL)
+END
+GO
+-- A received invoice that is deleted, or moved to another year or number, releases its tax lines
+-- and the delivery notes matched to them. Conformación switches it off while it writes an invoice.
+CREATE TRIGGER CODEMP.UpdateFactRec ON CODEMP.FacturasRecibidas
+AFTER UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Quitadas TABLE (Ejercicio int NOT NULL, ID nchar(6) NOT NULL)
+	INSERT INTO @Quitadas (Ejercicio, ID)
+		SELECT D.Ejercicio, D.ID FROM deleted D
+		WHERE NOT EXISTS (SELECT 1 FROM inserted I WHERE I.Ejercicio = D.Ejercicio AND I.ID = D.ID)
+	IF NOT EXISTS (SELECT 1 FROM @Quitadas) RETURN
+	DELETE C FROM CODEMP.Conformacion C
+		INNER JOIN CODEMP.DetalleFacturasRecibidas DF ON DF.ID = C.DetalleFactura
+		INNER JOIN @Quitadas Q ON Q.Ejercicio = DF.Ejercicio AND Q.ID = DF.FacturaRecibida
+	DELETE DF FROM CODEMP.DetalleFacturasRecibidas DF
+		INNER JOIN @Quitadas Q ON Q.Ejercicio = DF.Ejercicio AND Q.ID = DF.FacturaRecibida
+END
+GO
