@@ -114,6 +114,7 @@ CREATE TABLE CODEMP.[AlbaranesCompra] (
 	[NoConformar] bit NOT NULL DEFAULT (0),
 	[NetoConformado] numeric(18,2) NOT NULL DEFAULT (0),
 	[Conformado] AS (CAST(CASE WHEN NoConformar = 1 OR NetoConformado = Neto THEN 1 ELSE 0 END AS bit)),
+	EsAcreedor bit NOT NULL DEFAULT (0),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_AlbaranesCompra PRIMARY KEY (ID)
 )
@@ -174,6 +175,7 @@ CREATE TABLE CODEMP.[DevolucionesCompra] (
 	[NoConformar] bit NOT NULL DEFAULT (0),
 	[NetoConformado] numeric(18,2) NOT NULL DEFAULT (0),
 	[Conformado] AS (CAST(CASE WHEN NoConformar = 1 OR NetoConformado = Neto THEN 1 ELSE 0 END AS bit)),
+	EsAcreedor bit NOT NULL DEFAULT (0),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_DevolucionesCompra PRIMARY KEY (ID)
 )

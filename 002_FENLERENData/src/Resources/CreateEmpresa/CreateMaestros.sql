@@ -107,7 +107,7 @@ CREATE TABLE CODEMP.[Proveedores] (
 	[Provincia] nvarchar(100) NOT NULL DEFAULT (N''),
 	[CP] nvarchar(10) NOT NULL DEFAULT (N''),
 	[Pais] nvarchar(2) NULL,
-	[Telfs] nvarchar(25) NOT NULL DEFAULT (N''),
+	[Tlfs] nvarchar(25) NOT NULL DEFAULT (N''),
 	[Fax] nvarchar(25) NOT NULL DEFAULT (N''),
 	[Movil] nvarchar(25) NOT NULL DEFAULT (N''),
 	[Email] nvarchar(50) NOT NULL DEFAULT (N''),

@@ -84,7 +84,7 @@ CREATE TABLE CODEMP.[DetalleFacturasEmitidas] (
 	[ImpReq] numeric(18,2) NOT NULL DEFAULT (0),
 	[Retencion] numeric(18,2) NOT NULL DEFAULT (0),
 	[IRPF] numeric(18,2) NOT NULL DEFAULT (0),
-	[Total] AS (BaseImponible + ImpIVA + ImpReq - Retencion),
+	[Total] AS (BaseImponible + ImpIVA + ImpReq - Retencion - IRPF),
 	[Portes] numeric(18,2) NOT NULL DEFAULT (0),
 	[DtoPp] numeric(18,2) NOT NULL DEFAULT (0),
 	[Rappel] numeric(18,2) NOT NULL DEFAULT (0),

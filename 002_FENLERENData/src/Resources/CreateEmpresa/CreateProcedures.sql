@@ -533,7 +533,7 @@ BEGIN
 	INSERT INTO CODEMP.DetalleFacturasEmitidas (ID, SortIndex, Ejercicio, FacturaEmitida, IDIva, BaseImponible, ImpIVA, ImpReq, Retencion, IRPF, Portes,
 		DtoPp, Rappel, TipoDesglose, CCoste)
 	SELECT RIGHT(N'0000000000' + CAST(@Base + ROW_NUMBER() OVER (ORDER BY B.IDIVA) AS nvarchar(20)), 10), ROW_NUMBER() OVER (ORDER BY B.IDIVA),
-		YEAR(@Fecha), @IdFactEmi, B.IDIVA, B.Neto, B.ImpIva, B.ImpReq, B.ImpIRPF, B.IRPF, B.Porte, B.ImpDtoPp, B.ImpRappel,
+		YEAR(@Fecha), @IdFactEmi, B.IDIVA, B.Neto, B.ImpIva, B.ImpReq, 0, B.ImpIRPF, B.Porte, B.ImpDtoPp, B.ImpRappel,
 		CASE WHEN ISNULL(@ClPais, N'ES') IN (N'', N'ES') THEN 0 ELSE 1 END, NULL
 	FROM CODEMP.BasesFacturasVenta B
 	WHERE B.Albaran = @Factura

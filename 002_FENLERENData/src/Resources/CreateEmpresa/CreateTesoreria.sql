@@ -163,12 +163,10 @@ CREATE TABLE CODEMP.[DetallePagos] (
 )
 GO
 CREATE TABLE CODEMP.[DetalleAnticipoPedAlb] (
-	ID nchar(10) NOT NULL,
 	[Pedido] nvarchar(10) NOT NULL DEFAULT (N''),
 	[Albaran] nvarchar(10) NOT NULL DEFAULT (N''),
 	[Importe] numeric(18,2) NOT NULL DEFAULT (0),
-	[Version] rowversion NOT NULL,
-	CONSTRAINT PK_DetalleAnticipoPedAlb PRIMARY KEY (ID)
+	[Version] rowversion NOT NULL
 )
 GO
 CREATE TABLE CODEMP.[MovsCaja] (
