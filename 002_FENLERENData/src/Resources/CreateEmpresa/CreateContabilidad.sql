@@ -154,7 +154,7 @@ GO
 CREATE TABLE CODEMP.[Saldos] (
 	[Ejercicio] int NOT NULL DEFAULT (0),
 	[Mes] int NOT NULL DEFAULT (0),
-	[Cuenta] nvarchar(12) NOT NULL DEFAULT (N''),
+	[Cuenta] nvarchar(12) NULL,
 	[CCoste] nvarchar(4) NULL,
 	[Debe] numeric(18,2) NOT NULL DEFAULT (0),
 	[Haber] numeric(18,2) NOT NULL DEFAULT (0),

@@ -56,7 +56,7 @@ CREATE TABLE CODEMP.[Existencias] (
 	[Almacen] nvarchar(2) NOT NULL DEFAULT (N''),
 	[Ubicacion] nvarchar(10) NOT NULL DEFAULT (N''),
 	[Lote] nvarchar(25) NOT NULL DEFAULT (N''),
-	[Caducidad] date NULL,
+	[FechaCaducidad] date NULL,
 	[Entrada] date NULL,
 	[Stock] numeric(18,6) NOT NULL DEFAULT (0),
 	[Reservado] numeric(18,6) NOT NULL DEFAULT (0),

@@ -29,6 +29,7 @@ CREATE TABLE CODEMP.[DetalleAsientos] (
 	[Debe] numeric(18,2) NOT NULL DEFAULT (0),
 	[Haber] numeric(18,2) NOT NULL DEFAULT (0),
 	[Punteado] bit NOT NULL DEFAULT (0),
+	[Mes] AS (MONTH(Fecha)),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_DetalleAsientos PRIMARY KEY (ID)
 )

@@ -81,27 +81,27 @@ BEGIN
 		ImpuestosEspeciales, Neto, Impuestos, Liquido, TotalGasFinan, Coste, Centimo, Tipo, Vinculado, Pagado, Exportada, FechaEnvioFrae)
 	SELECT @Factura, @Fecha, A.Referencia, NULLIF(A.Vendedor, N''), @ObsPantalla, @ObsImprimir, YEAR(@Fecha), NULL, NULL, NULL,
 		@Cliente, @Delegacion,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.RegimenIVA ELSE A.RegimenIVA END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.NIF ELSE A.ClNif END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.TipoNIF ELSE A.ClTipoNIF END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.Nombre ELSE A.ClNombre END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.Apellido1 ELSE A.ClApellido1 END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.Apellido2 ELSE A.ClApellido2 END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.NombreFiscal ELSE A.ClNombreFiscal END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.NombreComercial ELSE A.ClNombreComercial END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.Domicilio ELSE A.ClDomicilio END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.Poblacion ELSE A.ClPoblacion END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.Provincia ELSE A.ClProvincia END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.CP ELSE A.ClCP END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.Telfs ELSE A.ClTelfs END,
-		CASE WHEN @DatosFiscalesClienteDestino = 1 THEN C.Pais ELSE A.Pais END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.RegimenIVA, A.RegimenIVA) ELSE A.RegimenIVA END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.NIF, A.ClNif) ELSE A.ClNif END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.TipoNIF, A.ClTipoNIF) ELSE A.ClTipoNIF END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.Nombre, A.ClNombre) ELSE A.ClNombre END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.Apellido1, A.ClApellido1) ELSE A.ClApellido1 END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.Apellido2, A.ClApellido2) ELSE A.ClApellido2 END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.NombreFiscal, A.ClNombreFiscal) ELSE A.ClNombreFiscal END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.NombreComercial, A.ClNombreComercial) ELSE A.ClNombreComercial END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.Domicilio, A.ClDomicilio) ELSE A.ClDomicilio END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.Poblacion, A.ClPoblacion) ELSE A.ClPoblacion END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.Provincia, A.ClProvincia) ELSE A.ClProvincia END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.CP, A.ClCP) ELSE A.ClCP END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.Telfs, A.ClTelfs) ELSE A.ClTelfs END,
+		CASE WHEN @DatosFiscalesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.Pais, A.Pais) ELSE A.Pais END,
 		A.IBAN, A.Banco, A.DomicilioEnvio, A.PoblacionEnvio, A.ProvinciaEnvio, A.CPEnvio, A.PaisEnvio,
 		CASE WHEN @CondicionesClienteDestino = 1 AND C.FPago IS NOT NULL THEN C.FPago ELSE A.FPago END,
-		CASE WHEN @CondicionesClienteDestino = 1 THEN C.DiaPago1 ELSE A.DiaVcto1 END,
-		CASE WHEN @CondicionesClienteDestino = 1 THEN C.DiaPago2 ELSE A.DiaVcto2 END,
-		CASE WHEN @CondicionesClienteDestino = 1 THEN C.DiaPago3 ELSE A.DiaVcto3 END,
+		CASE WHEN @CondicionesClienteDestino = 1 AND C.ID IS NOT NULL THEN C.DiaPago1 ELSE A.DiaVcto1 END,
+		CASE WHEN @CondicionesClienteDestino = 1 AND C.ID IS NOT NULL THEN C.DiaPago2 ELSE A.DiaVcto2 END,
+		CASE WHEN @CondicionesClienteDestino = 1 AND C.ID IS NOT NULL THEN C.DiaPago3 ELSE A.DiaVcto3 END,
 		NULLIF(A.Tarifa, N''), A.Rappel, A.IRPF, A.GasFinan, A.DtoGen,
-		CASE WHEN @CondicionesClienteDestino = 1 THEN C.DtoPpag ELSE A.DtoPp END,
+		CASE WHEN @CondicionesClienteDestino = 1 AND C.ID IS NOT NULL THEN ISNULL(C.DtoPpag, A.DtoPp) ELSE A.DtoPp END,
 		T.Portes, A.TipoPortes, ISNULL(A.IvaPortes, N''), T.Bruto, T.TotalDtoGen, T.TotalDtoPp, T.TotalRappel, T.TotalIRPF,
 		T.ImpuestosEspeciales, T.Neto, T.Impuestos, T.Liquido, T.TotalGasFinan, T.Coste, T.Centimo, 0, 0, T.Pagado, 0, NULL
 	FROM CODEMP.AlbaranesVenta A
@@ -334,7 +334,7 @@ BEGIN
 	IF @Destino = N'[CODEMP].[Existencias]'
 	BEGIN
 		-- Expiry and first entry dates of each lot, for the lot pickers
-		UPDATE E SET Caducidad = X.Caducidad
+		UPDATE E SET FechaCaducidad = X.Caducidad
 		FROM CODEMP.Existencias E
 		INNER JOIN (SELECT Articulo, ISNULL(Variante, N'') AS Variante, Almacen, Ubicacion, Lote, MIN(Caducidad) AS Caducidad FROM #Mov
 					GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote) X

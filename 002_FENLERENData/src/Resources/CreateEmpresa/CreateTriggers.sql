@@ -25,11 +25,11 @@ BEGIN
 		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 	UPDATE E SET
 		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
-		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		FechaCaducidad = ISNULL(E.FechaCaducidad, S.Caducidad),
 		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
 	FROM CODEMP.Existencias E
 	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
-	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
 		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
 			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
 		FROM @Sum S
@@ -60,11 +60,11 @@ BEGIN
 		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 	UPDATE E SET
 		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
-		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		FechaCaducidad = ISNULL(E.FechaCaducidad, S.Caducidad),
 		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
 	FROM CODEMP.Existencias E
 	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
-	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
 		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
 			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
 		FROM @Sum S
@@ -95,11 +95,11 @@ BEGIN
 		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 	UPDATE E SET
 		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
-		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		FechaCaducidad = ISNULL(E.FechaCaducidad, S.Caducidad),
 		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
 	FROM CODEMP.Existencias E
 	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
-	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
 		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
 			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
 		FROM @Sum S
@@ -130,11 +130,11 @@ BEGIN
 		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 	UPDATE E SET
 		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
-		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		FechaCaducidad = ISNULL(E.FechaCaducidad, S.Caducidad),
 		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
 	FROM CODEMP.Existencias E
 	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
-	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
 		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
 			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
 		FROM @Sum S
@@ -165,11 +165,11 @@ BEGIN
 		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 	UPDATE E SET
 		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
-		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		FechaCaducidad = ISNULL(E.FechaCaducidad, S.Caducidad),
 		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
 	FROM CODEMP.Existencias E
 	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
-	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
 		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
 			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
 		FROM @Sum S
@@ -208,11 +208,11 @@ BEGIN
 		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 	UPDATE E SET
 		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
-		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		FechaCaducidad = ISNULL(E.FechaCaducidad, S.Caducidad),
 		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
 	FROM CODEMP.Existencias E
 	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
-	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
 		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
 			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
 		FROM @Sum S
@@ -243,11 +243,11 @@ BEGIN
 		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 	UPDATE E SET
 		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
-		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		FechaCaducidad = ISNULL(E.FechaCaducidad, S.Caducidad),
 		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
 	FROM CODEMP.Existencias E
 	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
-	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
 		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
 			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
 		FROM @Sum S
@@ -278,11 +278,11 @@ BEGIN
 		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 	UPDATE E SET
 		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
-		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		FechaCaducidad = ISNULL(E.FechaCaducidad, S.Caducidad),
 		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
 	FROM CODEMP.Existencias E
 	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
-	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
 		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
 			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
 		FROM @Sum S
@@ -313,11 +313,11 @@ BEGIN
 		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 	UPDATE E SET
 		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
-		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		FechaCaducidad = ISNULL(E.FechaCaducidad, S.Caducidad),
 		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
 	FROM CODEMP.Existencias E
 	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
-	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
 		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
 			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
 		FROM @Sum S
@@ -348,11 +348,11 @@ BEGIN
 		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 	UPDATE E SET
 		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
-		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		FechaCaducidad = ISNULL(E.FechaCaducidad, S.Caducidad),
 		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
 	FROM CODEMP.Existencias E
 	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
-	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
 		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
 			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
 		FROM @Sum S
@@ -383,11 +383,11 @@ BEGIN
 		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 	UPDATE E SET
 		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
-		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		FechaCaducidad = ISNULL(E.FechaCaducidad, S.Caducidad),
 		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
 	FROM CODEMP.Existencias E
 	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
-	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
 		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
 			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
 		FROM @Sum S
@@ -418,15 +418,41 @@ BEGIN
 		FROM @Mov GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 	UPDATE E SET
 		PMP = CASE WHEN S.Entradas > 0 THEN (CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END + S.ValorEntradas) / (CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END + S.Entradas) ELSE E.PMP END,
-		Caducidad = ISNULL(E.Caducidad, S.Caducidad),
+		FechaCaducidad = ISNULL(E.FechaCaducidad, S.Caducidad),
 		Stock = E.Stock + S.Stock, Reservado = E.Reservado + S.Reservado, Pendiente = E.Pendiente + S.Pendiente
 	FROM CODEMP.Existencias E
 	INNER JOIN @Sum S ON S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote
-	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+	INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
 		SELECT S.Articulo, NULLIF(S.Variante, N''), S.Almacen, S.Ubicacion, S.Lote, S.Caducidad, CONVERT(date, GETDATE()), S.Stock, S.Reservado, S.Pendiente,
 			CASE WHEN S.Entradas > 0 THEN S.ValorEntradas / S.Entradas ELSE 0 END
 		FROM @Sum S
 		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
+END
+GO
+-- Account balances (Saldos) per year, month, account of the chart and cost centre: each line of an
+-- entry adds to every account of the chart that is a prefix of its account, as PGC.RecalcularSaldos.
+CREATE TRIGGER CODEMP.TR_DetalleAsientos_Saldos ON CODEMP.DetalleAsientos
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DECLARE @Mov TABLE (Ejercicio int NOT NULL, Mes int NOT NULL, Cuenta nvarchar(12) NOT NULL, CCoste nvarchar(4) NOT NULL, Debe numeric(18,2) NOT NULL, Haber numeric(18,2) NOT NULL)
+	INSERT INTO @Mov (Ejercicio, Mes, Cuenta, CCoste, Debe, Haber)
+		SELECT A.Ejercicio, MONTH(A.Fecha), P.ID, ISNULL(A.Ccoste, N''), A.Debe, A.Haber
+		FROM inserted A INNER JOIN CODEMP.PGC P ON P.ID = LEFT(A.Cuenta, LEN(P.ID))
+	INSERT INTO @Mov (Ejercicio, Mes, Cuenta, CCoste, Debe, Haber)
+		SELECT A.Ejercicio, MONTH(A.Fecha), P.ID, ISNULL(A.Ccoste, N''), -A.Debe, -A.Haber
+		FROM deleted A INNER JOIN CODEMP.PGC P ON P.ID = LEFT(A.Cuenta, LEN(P.ID))
+	DECLARE @Sum TABLE (Ejercicio int NOT NULL, Mes int NOT NULL, Cuenta nvarchar(12) NOT NULL, CCoste nvarchar(4) NOT NULL, Debe numeric(18,2) NOT NULL, Haber numeric(18,2) NOT NULL)
+	INSERT INTO @Sum (Ejercicio, Mes, Cuenta, CCoste, Debe, Haber)
+		SELECT Ejercicio, Mes, Cuenta, CCoste, SUM(Debe), SUM(Haber) FROM @Mov GROUP BY Ejercicio, Mes, Cuenta, CCoste
+	UPDATE S SET Debe = S.Debe + M.Debe, Haber = S.Haber + M.Haber
+	FROM CODEMP.Saldos S
+	INNER JOIN @Sum M ON M.Ejercicio = S.Ejercicio AND M.Mes = S.Mes AND M.Cuenta = S.Cuenta AND M.CCoste = ISNULL(S.CCoste, N'')
+	INSERT INTO CODEMP.Saldos (Ejercicio, Mes, Cuenta, CCoste, Debe, Haber)
+		SELECT M.Ejercicio, M.Mes, M.Cuenta, NULLIF(M.CCoste, N''), M.Debe, M.Haber
+		FROM @Sum M
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Saldos S WHERE M.Ejercicio = S.Ejercicio AND M.Mes = S.Mes AND M.Cuenta = S.Cuenta AND M.CCoste = ISNULL(S.CCoste, N''))
 END
 GO
 -- Matching of purchase delivery notes and returns with received invoices: NetoConformado is the

@@ -2,7 +2,7 @@ SELECT X.Almacen, X.NombreAlmacen, X.Variante, X.NombreVariante, X.Ubicacion, X.
 	LEAD(X.Variante) OVER (ORDER BY X.Almacen, X.Variante, X.Ubicacion, X.Lote) AS NextVar,
 	LEAD(X.Almacen) OVER (ORDER BY X.Almacen, X.Variante, X.Ubicacion, X.Lote) AS NextAlm
 FROM (SELECT E.Almacen, ISNULL(A.Nombre, N'') AS NombreAlmacen, ISNULL(E.Variante, N'') AS Variante, ISNULL(V.Nombre, N'') AS NombreVariante,
-		E.Ubicacion, E.Lote, MIN(E.Caducidad) AS Caducidad, MAX(E.Entrada) AS Entrada, SUM(E.Stock) AS Stock, SUM(E.Reservado) AS Reservado,
+		E.Ubicacion, E.Lote, MIN(E.FechaCaducidad) AS Caducidad, MAX(E.Entrada) AS Entrada, SUM(E.Stock) AS Stock, SUM(E.Reservado) AS Reservado,
 		SUM(E.Pendiente) AS Pendiente, ISNULL(SUM(CASE WHEN E.Stock > 0 THEN E.Stock * E.PMP ELSE 0 END) / NULLIF(SUM(CASE WHEN E.Stock > 0 THEN E.Stock ELSE 0 END), 0), MAX(E.PMP)) AS PMP
 	  FROM CODEMP.Existencias E
 	  LEFT JOIN CODEMP.Almacenes A ON A.ID = E.Almacen

@@ -4,7 +4,7 @@ SELECT X.Lote, C.Caducidad,
 FROM (SELECT Lote, SUM(Stock) AS Stock FROM [{0}].Existencias
 	  WHERE Articulo = @Articulo AND Almacen = @Almacen AND ISNULL(Variante, N'') = ISNULL(@Variante, N'')
 	  GROUP BY Lote) X
-OUTER APPLY (SELECT MIN(Caducidad) AS Caducidad FROM {0}.Existencias
+OUTER APPLY (SELECT MIN(FechaCaducidad) AS Caducidad FROM {0}.Existencias
 			 WHERE Articulo = @Articulo AND Almacen = @Almacen AND Lote = X.Lote AND ISNULL(Variante, N'') = ISNULL(@Variante, N'')) C
 CROSS APPLY (SELECT ISNULL(NULLIF(MAX(Factor), 0), 1) AS Factor FROM {0}.ArticulosUdMedida WHERE Articulo = @Articulo AND UdMedida = @UdMedida) U
 OUTER APPLY (SELECT SUM(L.Unidades * ISNULL(NULLIF(F.Factor, 0), 1)) AS Unidades

@@ -3,7 +3,7 @@ SELECT X.Lote, X.Caducidad,
 	CAST((X.Origen + ISNULL(GOR.Unidades, 0) + ISNULL(PO.Unidades, 0)) / U.Factor AS numeric(28,6)) AS DspOrigen,
 	CAST(X.Destino / U.Factor AS numeric(28,6)) AS Destino,
 	CAST((X.Destino - ISNULL(GD.Unidades, 0) + ISNULL(PD.Unidades, 0)) / U.Factor AS numeric(28,6)) AS DspDestino
-FROM (SELECT Lote, MIN(Caducidad) AS Caducidad, SUM(CASE WHEN Almacen = @AlmacenOrigen THEN Stock ELSE 0 END) AS Origen, SUM(CASE WHEN Almacen = @AlmacenDestino THEN Stock ELSE 0 END) AS Destino
+FROM (SELECT Lote, MIN(FechaCaducidad) AS Caducidad, SUM(CASE WHEN Almacen = @AlmacenOrigen THEN Stock ELSE 0 END) AS Origen, SUM(CASE WHEN Almacen = @AlmacenDestino THEN Stock ELSE 0 END) AS Destino
 	  FROM {0}.Existencias
 	  WHERE Articulo = @Articulo AND Almacen IN (@AlmacenOrigen, @AlmacenDestino) AND ISNULL(Variante, N'') = ISNULL(@Variante, N'')
 	  GROUP BY Lote) X
