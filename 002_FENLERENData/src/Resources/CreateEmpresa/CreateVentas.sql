@@ -414,7 +414,6 @@ CREATE TABLE CODEMP.[ValesAbono] (
 	[Importe] numeric(18,2) NOT NULL DEFAULT (0),
 	[Pagado] numeric(18,2) NOT NULL DEFAULT (0),
 	[Observaciones] nvarchar(200) NOT NULL DEFAULT (N''),
-	[Pendiente] AS (Importe - Pagado),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_ValesAbono PRIMARY KEY (ID)
 )
