@@ -139,8 +139,7 @@ BEGIN
 	FROM @Albaranes L INNER JOIN CODEMP.ImpuestosEspAlbVenta I ON I.Albaran = L.ID
 	GROUP BY I.Impuesto
 
-	UPDATE A SET Factura = @Factura, FechaFra = @Fecha
-	FROM CODEMP.AlbaranesVenta A INNER JOIN @Albaranes L ON L.ID = A.ID
+	UPDATE CODEMP.AlbaranesVenta SET Factura = @Factura, FechaFra = @Fecha WHERE ID IN (SELECT ID FROM @Albaranes)
 	RETURN 0
 END
 GO
@@ -238,17 +237,6 @@ CREATE PROCEDURE CODEMP.RecalStock
 AS
 BEGIN
 	SET NOCOUNT ON
-	DECLARE @Destino nvarchar(600)
-	IF PARSENAME(@TableName, 2) IS NULL
-		SET @Destino = QUOTENAME(PARSENAME(@TableName, 1))
-	ELSE
-		SET @Destino = QUOTENAME(PARSENAME(@TableName, 2)) + N'.' + QUOTENAME(PARSENAME(@TableName, 1))
-	IF OBJECT_ID(CASE WHEN LEFT(@TableName, 1) = N'#' THEN N'tempdb..' + @TableName ELSE @TableName END) IS NULL
-	BEGIN
-		RAISERROR(N'No existe la tabla de destino %s.', 16, 1, @TableName)
-		RETURN 1
-	END
-
 	RAISERROR(N'05Leyendo los movimientos de almacén...', 0, 20) WITH NOWAIT
 	CREATE TABLE #Mov (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL,
 		Lote nvarchar(25) NOT NULL, Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL,
@@ -327,11 +315,11 @@ BEGIN
 	FROM #Mov
 	GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 
-	DECLARE @Sql nvarchar(max) = N'DELETE FROM ' + @Destino + N'
-		INSERT INTO ' + @Destino + N' (Articulo, Variante, Almacen, Ubicacion, Lote, Stock, Reservado, Pendiente, PMP)
+	DECLARE @Sql nvarchar(max) = N'DELETE FROM ' + @TableName + N'
+		INSERT INTO ' + @TableName + N' (Articulo, Variante, Almacen, Ubicacion, Lote, Stock, Reservado, Pendiente, PMP)
 		SELECT Articulo, Variante, Almacen, Ubicacion, Lote, Stock, Reservado, Pendiente, PMP FROM #Stock'
 	EXEC sp_executesql @Sql
-	IF @Destino = N'[CODEMP].[Existencias]'
+	IF @TableName = N'CODEMP.Existencias'
 	BEGIN
 		-- Expiry and first entry dates of each lot, for the lot pickers
 		UPDATE E SET FechaCaducidad = X.Caducidad
