@@ -308,27 +308,28 @@ BEGIN
 	RAISERROR(N'75Movimientos de PartesProduccion leídos.', 0, 20) WITH NOWAIT
 	RAISERROR(N'80Guardando las existencias...', 0, 20) WITH NOWAIT
 	CREATE TABLE #Stock (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL,
-		Lote nvarchar(25) NOT NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, PMP numeric(28,6) NOT NULL)
-	INSERT INTO #Stock (Articulo, Variante, Almacen, Ubicacion, Lote, Stock, Reservado, Pendiente, PMP)
-	SELECT Articulo, NULLIF(ISNULL(Variante, N''), N''), Almacen, Ubicacion, Lote, SUM(Stock), SUM(Reservado), SUM(Pendiente),
+		Lote nvarchar(25) NOT NULL, Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL,
+		PMP numeric(28,6) NOT NULL)
+	INSERT INTO #Stock (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, PMP)
+	SELECT Articulo, NULLIF(ISNULL(Variante, N''), N''), Almacen, Ubicacion, Lote, MIN(Caducidad), SUM(Stock), SUM(Reservado), SUM(Pendiente),
 		ISNULL(SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock * Coste ELSE 0 END) / NULLIF(SUM(CASE WHEN Coste IS NOT NULL AND Stock > 0 THEN Stock ELSE 0 END), 0), 0)
 	FROM #Mov
 	GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote
 
-	DECLARE @Sql nvarchar(max) = N'DELETE FROM ' + @TableName + N'
-		INSERT INTO ' + @TableName + N' (Articulo, Variante, Almacen, Ubicacion, Lote, Stock, Reservado, Pendiente, PMP)
-		SELECT Articulo, Variante, Almacen, Ubicacion, Lote, Stock, Reservado, Pendiente, PMP FROM #Stock'
-	EXEC sp_executesql @Sql
 	IF @TableName = N'CODEMP.Existencias'
 	BEGIN
-		-- Expiry and first entry dates of each lot, for the lot pickers
-		UPDATE E SET FechaCaducidad = X.Caducidad
-		FROM CODEMP.Existencias E
-		INNER JOIN (SELECT Articulo, ISNULL(Variante, N'') AS Variante, Almacen, Ubicacion, Lote, MIN(Caducidad) AS Caducidad FROM #Mov
-					GROUP BY Articulo, ISNULL(Variante, N''), Almacen, Ubicacion, Lote) X
-			ON X.Articulo = E.Articulo AND X.Variante = ISNULL(E.Variante, N'') AND X.Almacen = E.Almacen AND X.Ubicacion = E.Ubicacion AND X.Lote = E.Lote
-		UPDATE CODEMP.Existencias SET Entrada = CONVERT(date, GETDATE()) WHERE Entrada IS NULL
+		DELETE FROM CODEMP.Existencias
+		INSERT INTO CODEMP.Existencias (Articulo, Variante, Almacen, Ubicacion, Lote, FechaCaducidad, Entrada, Stock, Reservado, Pendiente, PMP)
+		SELECT Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, CONVERT(date, GETDATE()), Stock, Reservado, Pendiente, PMP FROM #Stock
 		IF @UpdateStatistics = 1 UPDATE STATISTICS CODEMP.Existencias
+	END
+	ELSE
+	BEGIN
+		-- The ##T table of a stock-to-date query (Articulos.StockToDate)
+		DECLARE @Sql nvarchar(max) = N'DELETE FROM ' + @TableName + N'
+			INSERT INTO ' + @TableName + N' (Articulo, Variante, Almacen, Ubicacion, Lote, Stock, Reservado, Pendiente, PMP)
+			SELECT Articulo, Variante, Almacen, Ubicacion, Lote, Stock, Reservado, Pendiente, PMP FROM #Stock'
+		EXEC sp_executesql @Sql
 	END
 	DROP TABLE #Stock
 	DROP TABLE #Mov
