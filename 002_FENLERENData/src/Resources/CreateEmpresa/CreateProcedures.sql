@@ -379,7 +379,7 @@ CREATE PROCEDURE CODEMP.RenumeracionAsientos
 AS
 BEGIN
 	SET NOCOUNT ON
-	DECLARE @Mapa TABLE (Viejo nchar(6) NOT NULL PRIMARY KEY, Nuevo nchar(6) NOT NULL)
+	DECLARE @Mapa TABLE (Viejo nchar(6) NOT NULL, Nuevo nchar(6) NOT NULL)
 	INSERT INTO @Mapa (Viejo, Nuevo)
 	SELECT ID, RIGHT(N'000000' + CAST(ROW_NUMBER() OVER (ORDER BY Fecha, ID) AS nvarchar(10)), 6)
 	FROM CODEMP.Asientos WHERE Ejercicio = @Ejercicio
