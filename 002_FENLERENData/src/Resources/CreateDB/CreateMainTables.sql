@@ -340,10 +340,10 @@ CREATE TABLE Main.[Usuarios] (
 )
 GO
 CREATE TABLE Main.Aranceles (
-	ID nvarchar(12) NOT NULL,
-	Parent nvarchar(12) NULL,
-	CodigoOficial nvarchar(20) NOT NULL DEFAULT (N''),
-	Nombre nvarchar(200) NOT NULL DEFAULT (N''),
+	ID nchar(12) NOT NULL,
+	Parent nchar(12) NULL,
+	CodigoOficial nvarchar(10) NOT NULL DEFAULT (N''),
+	Nombre nvarchar(2000) NOT NULL DEFAULT (N''),
 	Descripcion nvarchar(2000) NOT NULL DEFAULT (N''),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_Aranceles PRIMARY KEY (ID)

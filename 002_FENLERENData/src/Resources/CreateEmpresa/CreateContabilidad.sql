@@ -99,8 +99,8 @@ CREATE TABLE CODEMP.[TablasAmortizacion] (
 )
 GO
 CREATE TABLE CODEMP.[Naturalezas] (
-	ID nchar(3) NOT NULL,
-	[Nombre] nvarchar(100) NOT NULL DEFAULT (N''),
+	ID nchar(4) NOT NULL,
+	[Nombre] nvarchar(50) NOT NULL DEFAULT (N''),
 	[Tipo] int NOT NULL DEFAULT (0),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_Naturalezas PRIMARY KEY (ID)

@@ -287,8 +287,8 @@ BEGIN
 		WHERE 1 = 1 AND (@Limite IS NULL OR CONVERT(date, H.Fecha) <= @Limite)
 	RAISERROR(N'53Movimientos de ConsumosPartesProduccion leídos.', 0, 20) WITH NOWAIT
 	INSERT INTO #Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
-		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), NULL, (L.Unidades * ISNULL(F.Factor, 1)), (0), (0), L.Coste
-		FROM CODEMP.SubProductosProduccion L INNER JOIN CODEMP.PartesProduccion H ON H.ID = L.ParteProduccion LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, (L.Unidades * ISNULL(F.Factor, 1)), (0), (0), L.Coste
+		FROM CODEMP.SubProductosProduccion L INNER JOIN CODEMP.PartesProduccion H ON H.ID = L.Parte LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
 		WHERE 1 = 1 AND (@Limite IS NULL OR CONVERT(date, H.Fecha) <= @Limite)
 	RAISERROR(N'58Movimientos de SubProductosProduccion leídos.', 0, 20) WITH NOWAIT
 	INSERT INTO #Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
@@ -302,8 +302,8 @@ BEGIN
 		WHERE 1 = 1 AND (@Limite IS NULL OR CONVERT(date, H.Fecha) <= @Limite)
 	RAISERROR(N'69Movimientos de LineasPedidosAProveedor leídos.', 0, 20) WITH NOWAIT
 	INSERT INTO #Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
-		SELECT O.Articulo, O.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, (L.Unidades), 0, 0, L.Coste
-		FROM CODEMP.PartesProduccion L INNER JOIN CODEMP.OrdenesProduccion O ON O.ID = L.Orden
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, (L.Fabricadas * ISNULL(F.Factor, 1)), 0, 0, CASE WHEN L.Fabricadas = 0 THEN NULL ELSE L.CosteNeto / (L.Fabricadas * ISNULL(F.Factor, 1)) END
+		FROM CODEMP.PartesProduccion L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
 		WHERE 1 = 1 AND (@Limite IS NULL OR CONVERT(date, L.Fecha) <= @Limite)
 	RAISERROR(N'75Movimientos de PartesProduccion leídos.', 0, 20) WITH NOWAIT
 	RAISERROR(N'80Guardando las existencias...', 0, 20) WITH NOWAIT
@@ -447,6 +447,7 @@ BEGIN
 	UPDATE CODEMP.Operarios SET ArticuloKilometros = @NuevoID WHERE ArticuloKilometros = @ViejoID
 	UPDATE CODEMP.Operarios SET ArticuloDietas = @NuevoID WHERE ArticuloDietas = @ViejoID
 	UPDATE CODEMP.OrdenesProduccion SET Articulo = @NuevoID WHERE Articulo = @ViejoID
+	UPDATE CODEMP.PartesProduccion SET Articulo = @NuevoID WHERE Articulo = @ViejoID
 	UPDATE CODEMP.SubProductoEscandallo SET Articulo = @NuevoID WHERE Articulo = @ViejoID
 	UPDATE CODEMP.SubProductosProduccion SET Articulo = @NuevoID WHERE Articulo = @ViejoID
 	UPDATE CODEMP.TarifasCli SET Articulo = @NuevoID WHERE Articulo = @ViejoID

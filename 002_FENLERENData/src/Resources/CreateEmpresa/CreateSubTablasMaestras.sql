@@ -319,22 +319,19 @@ CREATE TABLE CODEMP.[DetalleImpuestos] (
 )
 GO
 CREATE TABLE CODEMP.[SubRutas] (
-	ID nchar(10) NOT NULL,
-	[Ruta] nchar(3) NOT NULL DEFAULT (N''),
+	ID nchar(6) NOT NULL,
+	[Ruta] nchar(4) NOT NULL DEFAULT (N''),
 	[SortIndex] int NOT NULL DEFAULT (0),
 	[Cliente] nvarchar(6) NOT NULL DEFAULT (N''),
-	[Delegacion] nvarchar(4) NULL,
-	[Observaciones] nvarchar(200) NOT NULL DEFAULT (N''),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_SubRutas PRIMARY KEY (ID)
 )
 GO
 CREATE TABLE CODEMP.[RutasPorVendedor] (
-	ID nchar(10) NOT NULL,
+	ID nchar(6) NOT NULL,
 	[Vendedor] nvarchar(3) NOT NULL DEFAULT (N''),
 	[SortIndex] int NOT NULL DEFAULT (0),
-	[Ruta] nvarchar(3) NOT NULL DEFAULT (N''),
-	[DiaSemana] int NOT NULL DEFAULT (0),
+	[Ruta] nvarchar(4) NOT NULL DEFAULT (N''),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_RutasPorVendedor PRIMARY KEY (ID)
 )

@@ -120,12 +120,12 @@ GO
 CREATE TABLE CODEMP.[Transferencias] (
 	ID nchar(8) NOT NULL,
 	[Fecha] date NOT NULL DEFAULT (CONVERT(date, GETDATE())),
+	[Descripcion] nvarchar(250) NOT NULL DEFAULT (N''),
 	[Banco] nvarchar(4) NOT NULL DEFAULT (N''),
-	[Descripcion] nvarchar(200) NOT NULL DEFAULT (N''),
 	[TipoOperacion] int NOT NULL DEFAULT (0),
-	[Concepto] int NOT NULL DEFAULT (0),
 	[Gastos] int NOT NULL DEFAULT (0),
-	[Fichero] int NOT NULL DEFAULT (0),
+	[Concepto] int NOT NULL DEFAULT (0),
+	[Fichero] bit NOT NULL DEFAULT (0),
 	[Importe] numeric(18,2) NOT NULL DEFAULT (0),
 	[Ejercicio] int NULL,
 	[Asiento] nvarchar(6) NULL,
@@ -137,14 +137,14 @@ CREATE TABLE CODEMP.[DetalleTransferencias] (
 	ID nchar(10) NOT NULL,
 	[Transferencia] nchar(8) NOT NULL DEFAULT (N''),
 	[SortIndex] int NOT NULL DEFAULT (0),
-	[Referencia] nvarchar(50) NOT NULL DEFAULT (N''),
+	[Referencia] nvarchar(35) NOT NULL DEFAULT (N''),
 	[Nombre] nvarchar(200) NOT NULL DEFAULT (N''),
 	[Nif] nvarchar(15) NOT NULL DEFAULT (N''),
 	[Iban] nvarchar(40) NOT NULL DEFAULT (N''),
-	[Banco] nvarchar(11) NOT NULL DEFAULT (N''),
+	[Banco] nvarchar(4) NULL,
+	[Importe] numeric(18,2) NOT NULL DEFAULT (0),
 	[Concepto] nvarchar(140) NOT NULL DEFAULT (N''),
 	[CuentaContable] nvarchar(12) NULL,
-	[Importe] numeric(18,2) NOT NULL DEFAULT (0),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_DetalleTransferencias PRIMARY KEY (ID)
 )
@@ -152,12 +152,10 @@ GO
 CREATE TABLE CODEMP.[DetallePagos] (
 	ID nchar(10) NOT NULL,
 	[Recibo] nvarchar(10) NOT NULL DEFAULT (N''),
-	[DetalleTransferencia] nvarchar(10) NULL,
-	[Fecha] date NOT NULL DEFAULT (CONVERT(date, GETDATE())),
 	[Importe] numeric(18,2) NOT NULL DEFAULT (0),
 	[Ejercicio] int NULL,
 	[Asiento] nvarchar(6) NULL,
-	[Remesa] nvarchar(8) NULL,
+	[DetalleTransferencia] nvarchar(10) NULL,
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_DetallePagos PRIMARY KEY (ID)
 )

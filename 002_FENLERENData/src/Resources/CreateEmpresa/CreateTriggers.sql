@@ -297,11 +297,11 @@ BEGIN
 	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
 		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
 	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
-		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), NULL, (L.Unidades * ISNULL(F.Factor, 1)), (0), (0), L.Coste
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, (L.Unidades * ISNULL(F.Factor, 1)), (0), (0), L.Coste
 		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
 		WHERE 1 = 1
 	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
-		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), NULL, -(L.Unidades * ISNULL(F.Factor, 1)), -(0), -(0), NULL
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, -(L.Unidades * ISNULL(F.Factor, 1)), -(0), -(0), NULL
 		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
 		WHERE 1 = 1
 	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
@@ -402,12 +402,12 @@ BEGIN
 	DECLARE @Mov TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
 		Caducidad date NULL, Stock numeric(28,6) NOT NULL, Reservado numeric(28,6) NOT NULL, Pendiente numeric(28,6) NOT NULL, Coste numeric(28,6) NULL)
 	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
-		SELECT O.Articulo, O.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, (L.Unidades), 0, 0, L.Coste
-		FROM inserted L INNER JOIN CODEMP.OrdenesProduccion O ON O.ID = L.Orden
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, (L.Fabricadas * ISNULL(F.Factor, 1)), 0, 0, CASE WHEN L.Fabricadas = 0 THEN NULL ELSE L.CosteNeto / (L.Fabricadas * ISNULL(F.Factor, 1)) END
+		FROM inserted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
 		WHERE 1 = 1
 	INSERT INTO @Mov (Articulo, Variante, Almacen, Ubicacion, Lote, Caducidad, Stock, Reservado, Pendiente, Coste)
-		SELECT O.Articulo, O.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, -(L.Unidades), 0, 0, NULL
-		FROM deleted L INNER JOIN CODEMP.OrdenesProduccion O ON O.ID = L.Orden
+		SELECT L.Articulo, L.Variante, L.Almacen, ISNULL(L.Ubicacion, N''), ISNULL(L.Lote, N''), L.Caducidad, -(L.Fabricadas * ISNULL(F.Factor, 1)), 0, 0, NULL
+		FROM deleted L LEFT JOIN CODEMP.ArticulosUdMedida F ON F.Articulo = L.Articulo AND F.UdMedida = L.UndMedida
 		WHERE 1 = 1
 	-- Totals per stock key; entries with a cost revalue the average cost (PMP).
 	DECLARE @Sum TABLE (Articulo nvarchar(50) NOT NULL, Variante nvarchar(4) NOT NULL, Almacen nvarchar(2) NOT NULL, Ubicacion nvarchar(10) NOT NULL, Lote nvarchar(25) NOT NULL,
