@@ -2,7 +2,7 @@ Imports Pribeza.Data
 Imports System.Collections.ObjectModel
 Imports System.Data.Common
 Imports System.Data.SqlClient
-Imports System.Data.IDbTransaction
+Imports System.Data
 Imports FENLEREN.Data.Maestros.Otros
 
 Namespace Cache

@@ -1,7 +1,7 @@
 Imports FENLEREN.Data.Maestros
 Imports Pribeza.Data
 Imports System.Data.Common
-Imports System.Data.IDbTransaction
+Imports System.Data
 
 Namespace Cache
 

@@ -194,7 +194,7 @@ Namespace DataTools
                             i = 0
                             CMD.Parameters.Clear()
                             CmdTexts.Clear()
-                            If ProgressBar IsNot Nothing Then ProgressBar.Value = Math.Min(m, ProgressBar.Maximum)
+                            If ProgressBar IsNot Nothing Then ProgressBar.Value = System.Math.Min(m, ProgressBar.Maximum)
                             Application.DoEvents()
                         End If
                     Next
@@ -228,7 +228,7 @@ Namespace DataTools
                             i = 0
                             CMD.Parameters.Clear()
                             CmdTexts.Clear()
-                            If ProgressBar IsNot Nothing Then ProgressBar.Value = Math.Min(m, ProgressBar.Maximum)
+                            If ProgressBar IsNot Nothing Then ProgressBar.Value = System.Math.Min(m, ProgressBar.Maximum)
                             Application.DoEvents()
                         End If
                     Next
@@ -247,7 +247,7 @@ Namespace DataTools
                     For m As Integer = 0 To DBLines.Length - 1
                         CMD.CommandText = DBLines(m)
                         CMD.ExecuteNonQuery()
-                        If ProgressBar IsNot Nothing Then ProgressBar.Value = Math.Min(m, ProgressBar.Maximum)
+                        If ProgressBar IsNot Nothing Then ProgressBar.Value = System.Math.Min(m, ProgressBar.Maximum)
                         Application.DoEvents()
                     Next
 

@@ -157,12 +157,12 @@ Partial Public Module Extensions
     Public Function FixedLenght(Value As [Decimal], Lenght As Integer, DecimalPlaces As [Byte], Signo As TipoSigno, FillChar As Char, DotChar As Char?) As String
         ' Both parts are truncated, not rounded. Values outside the Integer range throw
         ' OverflowException here, and DecimalPlaces above 9 can overflow the Decimales conversion.
-        Dim Entero As Integer = CInt(Math.Truncate(Value))
-        Dim Decimales As Integer = CInt(Math.Truncate(Math.Abs(Value - Entero) * CDec(Math.Pow(10, DecimalPlaces))))
+        Dim Entero As Integer = CInt(System.Math.Truncate(Value))
+        Dim Decimales As Integer = CInt(System.Math.Truncate(System.Math.Abs(Value - Entero) * CDec(System.Math.Pow(10, DecimalPlaces))))
         ' Both parts are built from absolute values, so only Signo adds a sign and None drops it.
         ' Example: -12.345 with Lenght 8, 2 places and Normal gives "-0012.34", or "-0001234" when
         ' DotChar is Nothing.
-        Dim Ret As String = Math.Abs(Entero).ToString
+        Dim Ret As String = System.Math.Abs(Entero).ToString
         If DotChar IsNot Nothing Then
             Ret &= DotChar.Value
         End If
@@ -206,19 +206,19 @@ Partial Public Module Extensions
         ' integer digit, so the width stays the same. Example: with 5 and 2, -123.45 gives
         ' "N012345" and 123.45 gives "0012345".
         Dim Entero As Long = Decimal.ToInt64(Number)
-        Dim Decimales As Long = Math.Abs(Decimal.ToInt64(CDec((Number - Entero) * Math.Pow(10, LenDecimales))))
+        Dim Decimales As Long = System.Math.Abs(Decimal.ToInt64(CDec((Number - Entero) * System.Math.Pow(10, LenDecimales))))
         ' PadLeft never cuts, so an integer part wider than LenEntero makes the result longer than
         ' LenEntero plus LenDecimales.
-        Return If(Number >= 0, Entero.ToString.PadLeft(LenEntero, "0"c), "N" & Math.Abs(Entero).ToString.PadLeft(LenEntero - 1, "0"c)) & Decimales.ToString.PadLeft(LenDecimales, "0"c)
+        Return If(Number >= 0, Entero.ToString.PadLeft(LenEntero, "0"c), "N" & System.Math.Abs(Entero).ToString.PadLeft(LenEntero - 1, "0"c)) & Decimales.ToString.PadLeft(LenDecimales, "0"c)
     End Function
 
     <Extension>
     Public Function AdjustAeat347(Number As Decimal, LenEntero As [Byte], LenDecimales As [Byte]) As String
         Dim Entero As Long = Decimal.ToInt64(Number)
-        Dim Decimales As Long = Math.Abs(Decimal.ToInt64(CDec((Number - Entero) * Math.Pow(10, LenDecimales))))
+        Dim Decimales As Long = System.Math.Abs(Decimal.ToInt64(CDec((Number - Entero) * System.Math.Pow(10, LenDecimales))))
         ' Positives take a leading space where negatives take "N", so the integer part is
         ' LenEntero wide either way when it fits. Example: 123.45 with 5 and 2 gives " 012345".
-        Dim val1 As String = If(Number >= 0, " " & Entero.ToString.PadLeft(LenEntero - 1, "0"c), "N" & Math.Abs(Entero).ToString.PadLeft(LenEntero - 1, "0"c))
+        Dim val1 As String = If(Number >= 0, " " & Entero.ToString.PadLeft(LenEntero - 1, "0"c), "N" & System.Math.Abs(Entero).ToString.PadLeft(LenEntero - 1, "0"c))
         Dim val2 As String = Decimales.ToString.PadLeft(LenDecimales, "0"c)
         Return val1 & val2
     End Function

@@ -569,10 +569,10 @@ Public Class Empresas
 		Get
 			' Both getter and setter cap the value at 5. Setting 8 stores 5, and a stored 9 reads
 			' as 5.
-			Return Math.Min(Me("DecVenta"), 5)
+			Return System.Math.Min(Me("DecVenta"), 5)
 		End Get
 		Set(ByVal value As Byte)
-			Me("DecVenta") = Math.Min(value, 5)
+			Me("DecVenta") = System.Math.Min(value, 5)
 		End Set
 	End Property
 
@@ -581,10 +581,10 @@ Public Class Empresas
 	Public Property	DecimalesCompra() As Byte
 		Get
 			' Both getter and setter cap the value at 6. Setting 7 stores 6.
-			Return Math.Min(Me("DecCompra"), 6)
+			Return System.Math.Min(Me("DecCompra"), 6)
 		End Get
 		Set(ByVal value As Byte)
-			Me("DecCompra") = Math.Min(value, 6)
+			Me("DecCompra") = System.Math.Min(value, 6)
 		End Set
 	End Property
 
@@ -593,10 +593,10 @@ Public Class Empresas
 	Public Property	DecimalesUnidades() As Byte
 		Get
 			' Both getter and setter cap the value at 3, so a stored 4 reads as 3.
-			Return Math.Min(Me("DecUds"), 3)
+			Return System.Math.Min(Me("DecUds"), 3)
 		End Get
 		Set(ByVal value As Byte)
-			Me("DecUds") = Math.Min(value, 3)
+			Me("DecUds") = System.Math.Min(value, 3)
 		End Set
 	End Property
 
@@ -605,10 +605,10 @@ Public Class Empresas
 	Public Property	DescuentosVenta() As Byte
 		Get
 			' Both getter and setter cap the number of sales discounts at 3.
-			Return Math.Min(Me("DtosVenta"), 3)
+			Return System.Math.Min(Me("DtosVenta"), 3)
 		End Get
 		Set(ByVal value As Byte)
-			Me("DtosVenta") = Math.Min(value, 3)
+			Me("DtosVenta") = System.Math.Min(value, 3)
 		End Set
 	End Property
 
@@ -617,10 +617,10 @@ Public Class Empresas
 	Public Property	DescuentosCompra() As Byte
 		Get
 			' Both getter and setter cap the number of purchase discounts at 3.
-			Return Math.Min(Me("DtosCompra"), 3)
+			Return System.Math.Min(Me("DtosCompra"), 3)
 		End Get
 		Set(ByVal value As Byte)
-			Me("DtosCompra") = Math.Min(value, 3)
+			Me("DtosCompra") = System.Math.Min(value, 3)
 		End Set
 	End Property
 

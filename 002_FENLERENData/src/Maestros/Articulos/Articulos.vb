@@ -1541,19 +1541,19 @@ Public Class Articulos
         ' The discount amount is rounded to the company's sale decimals before subtracting, away
         ' from zero. For example, 121 × 10 / 100 = 12.10. These decimals come from
         ' GlobalCompoments.Preferences, not from this instance's Preferences.
-        Neto = PVP - Math.Round((PVP * Dto) / 100, CInt(GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta), MidpointRounding.AwayFromZero)
+        Neto = PVP - System.Math.Round((PVP * Dto) / 100, CInt(GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta), MidpointRounding.AwayFromZero)
         IncluyeIVA = Cache.Cache.Tarifas.GetIvaIncluido(CodTarifa)
         LeftMrgNeto = Neto
 
         ' VAT is stripped only for VAT-inclusive tariffs, so both margins are always worked on a
         ' VAT-free amount. The returned Neto is not changed by this step.
-        If IncluyeIVA Then LeftMrgNeto = Math.Round(Neto / (1 + (ValueIVA / 100.0)), CInt(GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta), MidpointRounding.AwayFromZero)
+        If IncluyeIVA Then LeftMrgNeto = System.Math.Round(Neto / (1 + (ValueIVA / 100.0)), CInt(GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta), MidpointRounding.AwayFromZero)
         ' The cost is PMP scaled by FactorConversion. With factor 1 the cost is PMP itself.
         LeftMrgPMP = PMP * FactorConversion
         ' A zero net price gives margin 0 instead of dividing by zero.
-        MrgNeto = If(LeftMrgNeto = 0, 0, Math.Round((((LeftMrgNeto - LeftMrgPMP) * 100) / LeftMrgNeto), 2, MidpointRounding.AwayFromZero))
+        MrgNeto = If(LeftMrgNeto = 0, 0, System.Math.Round((((LeftMrgNeto - LeftMrgPMP) * 100) / LeftMrgNeto), 2, MidpointRounding.AwayFromZero))
         ' A zero cost gives markup 0 instead of dividing by zero.
-        MrgPMP = If(LeftMrgPMP = 0, 0, Math.Round((((LeftMrgNeto - LeftMrgPMP) * 100) / LeftMrgPMP), 2, MidpointRounding.AwayFromZero))
+        MrgPMP = If(LeftMrgPMP = 0, 0, System.Math.Round((((LeftMrgNeto - LeftMrgPMP) * 100) / LeftMrgPMP), 2, MidpointRounding.AwayFromZero))
     End Sub
 
     ''' <summary>

@@ -126,7 +126,7 @@ Public Class Clientes
     End Sub
 
 #Region "Datos Generales"
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Nombre As String
         Get
             Return MyBase.Item("Nombre")
@@ -135,7 +135,7 @@ Public Class Clientes
             MyBase.Item("Nombre") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Apellido1 As String
         Get
             Return MyBase.Item("Apellido1")
@@ -144,7 +144,7 @@ Public Class Clientes
             MyBase.Item("Apellido1") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Apellido2 As String
         Get
             Return MyBase.Item("Apellido2")
@@ -153,7 +153,7 @@ Public Class Clientes
             MyBase.Item("Apellido2") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property NombreFiscal As String
         Get
             Return MyBase.Item("NombreFiscal")
@@ -162,7 +162,7 @@ Public Class Clientes
             MyBase.Item("NombreFiscal") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property NombreComercial As String
         Get
             Return MyBase.Item("NombreComercial")
@@ -171,7 +171,7 @@ Public Class Clientes
             MyBase.Item("NombreComercial") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Domicilio As String
         Get
             Return MyBase.Item("Domicilio")
@@ -180,7 +180,7 @@ Public Class Clientes
             MyBase.Item("Domicilio") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Poblacion As String
         Get
             Return MyBase.Item("Poblacion")
@@ -189,7 +189,7 @@ Public Class Clientes
             MyBase.Item("Poblacion") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Provincia As String
         Get
             Return MyBase.Item("Provincia")
@@ -198,7 +198,7 @@ Public Class Clientes
             MyBase.Item("Provincia") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property CP As String
         Get
             Return MyBase.Item("CP")
@@ -207,7 +207,7 @@ Public Class Clientes
             MyBase.Item("CP") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Fax As String
         Get
             Return MyBase.Item("Fax")
@@ -216,7 +216,7 @@ Public Class Clientes
             MyBase.Item("Fax") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Telfs As String
         Get
             Return MyBase.Item("Telfs")
@@ -225,7 +225,7 @@ Public Class Clientes
             MyBase.Item("Telfs") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Movil As String
         Get
             Return MyBase.Item("Movil")
@@ -234,7 +234,7 @@ Public Class Clientes
             MyBase.Item("Movil") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property NIF As String
         Get
             Return MyBase.Item("NIF")
@@ -243,7 +243,7 @@ Public Class Clientes
             MyBase.Item("NIF") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property TipoNIF As TiposDeDocumentoIVA?
         Get
             If MyBase.Item("TipoNIF") Is Nothing Then Return Nothing
@@ -257,7 +257,7 @@ Public Class Clientes
             End If
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Email As String
         Get
             Return MyBase.Item("Email")
@@ -266,7 +266,7 @@ Public Class Clientes
             MyBase.Item("Email") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Web As String
         Get
             Return MyBase.Item("Web")
@@ -275,7 +275,7 @@ Public Class Clientes
             MyBase.Item("Web") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Pais As String
         Get
             Return MyBase.Item("Pais")
@@ -284,7 +284,7 @@ Public Class Clientes
             MyBase.Item("Pais") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Observaciones As String
         Get
             Return MyBase.Item("Observaciones")
@@ -293,7 +293,7 @@ Public Class Clientes
             MyBase.Item("Observaciones") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property NoPublicidad As Boolean
         Get
             Return MyBase.Item("NoPublicidad")
@@ -302,7 +302,7 @@ Public Class Clientes
             MyBase.Item("NoPublicidad") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property NoSumaPuntos As Boolean
         Get
             Return MyBase.Item("NoSumaPuntos")
@@ -311,7 +311,7 @@ Public Class Clientes
             MyBase.Item("NoSumaPuntos") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property FirmaSepa As Boolean
         Get
             Return MyBase.Item("FirmaSepa")
@@ -320,7 +320,7 @@ Public Class Clientes
             MyBase.Item("FirmaSepa") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property FirmaB2B As Boolean
         Get
             Return MyBase.Item("FirmaB2B")
@@ -329,7 +329,7 @@ Public Class Clientes
             MyBase.Item("FirmaB2B") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property FirmaLOPD As Boolean
         Get
             Return MyBase.Item("FirmaLOPD")
@@ -338,7 +338,7 @@ Public Class Clientes
             MyBase.Item("FirmaLOPD") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property FacturaEmail As Boolean
         Get
             Return MyBase.Item("FacturaEmail")
@@ -347,7 +347,7 @@ Public Class Clientes
             MyBase.Item("FacturaEmail") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property AccesoWeb As Boolean
         Get
             Return MyBase.Item("AccesoWeb")
@@ -356,7 +356,7 @@ Public Class Clientes
             MyBase.Item("AccesoWeb") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property PasswordWeb As String
         Get
             If MyBase.Item("PasswordWeb") Is Nothing Then Return String.Empty
@@ -366,7 +366,7 @@ Public Class Clientes
             MyBase.Item("PasswordWeb") = If(String.IsNullOrEmpty(value), Nothing, Rijndael.EncryptToBytes(value, "PRIBEZA Gestion", "Password Save"))
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property FacturaElectronica As Boolean
         Get
             Return MyBase.Item("FacturaElectronica")
@@ -375,7 +375,7 @@ Public Class Clientes
             MyBase.Item("FacturaElectronica") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Vendedor As String
         Get
             Return MyBase.Item("Vendedor")
@@ -384,13 +384,13 @@ Public Class Clientes
             MyBase.Item("Vendedor") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public ReadOnly Property ComputedVendedor As String
         Get
             If Me.Vendedor <> String.Empty Then Return Me.Vendedor Else Return Preferences.CurrentVendedor
         End Get
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Zona As String
         Get
             Return MyBase.Item("Zona")
@@ -399,7 +399,7 @@ Public Class Clientes
             MyBase.Item("Zona") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Sector As String
         Get
             Return MyBase.Item("Sector")
@@ -408,7 +408,7 @@ Public Class Clientes
             MyBase.Item("Sector") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property SubSector As String
         Get
             Return MyBase.Item("SubSector")
@@ -417,7 +417,7 @@ Public Class Clientes
             MyBase.Item("SubSector") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property FechaUltVent As Date?
         Get
             Return MyBase.Item("FechaUltVent")
@@ -426,7 +426,7 @@ Public Class Clientes
             MyBase.Item("FechaUltVent") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property FechaCrea As Date
         Get
             Return MyBase.Item("FechaCrea")
@@ -438,7 +438,7 @@ Public Class Clientes
 #End Region
 
 #Region "Riesgo"
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property RiesgoCompañia As String
         Get
             Return MyBase.Item("RiesgoCompañia")
@@ -447,7 +447,7 @@ Public Class Clientes
             MyBase.Item("RiesgoCompañia") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property RiesgoFecha As Date?
         Get
             Return MyBase.Item("RiesgoFecha")
@@ -456,7 +456,7 @@ Public Class Clientes
             MyBase.Item("RiesgoFecha") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property RiesgoSolicitado As Decimal?
         Get
             Return MyBase.Item("RiesgoSolicitado")
@@ -465,7 +465,7 @@ Public Class Clientes
             MyBase.Item("RiesgoSolicitado") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property RiesgoConcedido As Decimal?
         Get
             Return MyBase.Item("RiesgoConcedido")
@@ -474,7 +474,7 @@ Public Class Clientes
             MyBase.Item("RiesgoConcedido") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property RiesgoAutorizado As Decimal?
         Get
             Return MyBase.Item("RiesgoAutorizado")
@@ -483,7 +483,7 @@ Public Class Clientes
             MyBase.Item("RiesgoAutorizado") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property RiesgoUtilizado As Decimal?
         Get
             Return MyBase.Item("RiesgoUtilizado")
@@ -492,7 +492,7 @@ Public Class Clientes
             MyBase.Item("RiesgoUtilizado") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public ReadOnly Property RiesgoDisponible As Decimal?
         Get
             Dim A As Decimal? = RiesgoAutorizado, U As Decimal? = RiesgoUtilizado
@@ -503,7 +503,7 @@ Public Class Clientes
             End If
         End Get
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property RiesgoDiasVcto As Short?
         Get
             Return MyBase.Item("RiesgoDiasVcto")
@@ -512,7 +512,7 @@ Public Class Clientes
             MyBase.Item("RiesgoDiasVcto") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property RiesgoReferencia As String
         Get
             Return MyBase.Item("RiesgoReferencia")
@@ -524,7 +524,7 @@ Public Class Clientes
 #End Region
 
 #Region "Precios y descuentos"
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Tarifa As String
         Get
             Return MyBase.Item("Tarifa")
@@ -533,13 +533,13 @@ Public Class Clientes
             MyBase.Item("Tarifa") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public ReadOnly Property ComputedTarifa As String
         Get
             If Me.Tarifa <> String.Empty Then Return Me.Tarifa Else Return Preferences.CurrentEmpresa.Tarifa
         End Get
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property DtoGral As Decimal
         Get
             Return MyBase.Item("DtoGral")
@@ -548,7 +548,7 @@ Public Class Clientes
             MyBase.Item("DtoGral") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property DtoPPag As Decimal
         Get
             Return MyBase.Item("DtoPPag")
@@ -557,7 +557,7 @@ Public Class Clientes
             MyBase.Item("DtoPPag") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property TarjetaDTo As String
         Get
             Return MyBase.Item("TarjetaDTo")
@@ -566,7 +566,7 @@ Public Class Clientes
             MyBase.Item("TarjetaDTo") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property RappelPeriodo As Byte
         Get
             Return MyBase.Item("RappelPeriodo")
@@ -575,7 +575,7 @@ Public Class Clientes
             MyBase.Item("RappelPeriodo") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property RappelAlbaran As Decimal
         Get
             Return MyBase.Item("RappelAlbaran")
@@ -584,7 +584,7 @@ Public Class Clientes
             MyBase.Item("RappelAlbaran") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Grupo As String
         Get
             Return MyBase.Item("Grupo")
@@ -596,7 +596,7 @@ Public Class Clientes
 #End Region
 
 #Region "Bloqueos"
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property TipoBloqueo As LockTypes
         Get
             Return MyBase.Item("TipoBloqueo")
@@ -605,7 +605,7 @@ Public Class Clientes
             MyBase.Item("TipoBloqueo") = CByte(value)
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property TextoBloqueo As String
         Get
             Return MyBase.Item("TextoBloqueo")
@@ -617,7 +617,7 @@ Public Class Clientes
 #End Region
 
 #Region "Cuentas"
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property RegimenIVA As RegimenesDeIva
         Get
             Return MyBase.Item("RegimenIVA")
@@ -626,7 +626,7 @@ Public Class Clientes
             MyBase.Item("RegimenIVA") = CType(CByte(value), Integer)
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Periodo As String
         Get
             Return MyBase.Item("Periodo")
@@ -635,7 +635,7 @@ Public Class Clientes
             MyBase.Item("Periodo") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property NuCopFact As Byte?
         Get
             Return MyBase.Item("NuCopFact")
@@ -644,7 +644,7 @@ Public Class Clientes
             MyBase.Item("NuCopFact") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property SerieFact As String
         Get
             Return MyBase.Item("SerieFact")
@@ -653,7 +653,7 @@ Public Class Clientes
             MyBase.Item("SerieFact") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property EmailFacturas As String
         Get
             Return MyBase.Item("EmailFacturas")
@@ -665,7 +665,7 @@ Public Class Clientes
 #End Region
 
 #Region "Forma de page y bancos"
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property FPago As String
         Get
             Return MyBase.Item("FPago")
@@ -674,13 +674,13 @@ Public Class Clientes
             MyBase.Item("FPago") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public ReadOnly Property ComputedFPago As Object
         Get
             If Me.FPago <> String.Empty Then Return Me.FPago Else Return Preferences.CurrentEmpresa.FPago
         End Get
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property DiaPago1 As Byte?
         Get
             If MyBase.Item("DiaPago1") Is Nothing Then Return Nothing
@@ -690,7 +690,7 @@ Public Class Clientes
             MyBase.Item("DiaPago1") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property DiaPago2 As Byte?
         Get
             If MyBase.Item("DiaPago2") Is Nothing Then Return Nothing
@@ -700,7 +700,7 @@ Public Class Clientes
             MyBase.Item("DiaPago2") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property DiaPago3 As Byte?
         Get
             If MyBase.Item("DiaPago3") Is Nothing Then Return Nothing
@@ -710,7 +710,7 @@ Public Class Clientes
             MyBase.Item("DiaPago3") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property MesSinPago As Byte
         Get
             Return MyBase.Item("MesSinPago")
@@ -719,7 +719,7 @@ Public Class Clientes
             MyBase.Item("MesSinPago") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property TarjetaNumero As String
         Get
             If MyBase.Item("TarjetaNumero") Is Nothing Then Return String.Empty
@@ -729,7 +729,7 @@ Public Class Clientes
             MyBase.Item("TarjetaNumero") = If(String.IsNullOrEmpty(value), Nothing, Rijndael.EncryptToBytes(value, "PRIBEZA Gestion", "Password Save"))
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property TarjetaCVC As String
         Get
             If MyBase.Item("TarjetaCVC") Is Nothing Then Return String.Empty
@@ -739,7 +739,7 @@ Public Class Clientes
             MyBase.Item("TarjetaCVC") = If(String.IsNullOrEmpty(value), Nothing, Rijndael.EncryptToBytes(value, "PRIBEZA Gestion", "Password Save"))
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property TarjetaCaduca As Date?
         Get
             Return MyBase.Item("TarjetaCaduca")
@@ -751,7 +751,7 @@ Public Class Clientes
 #End Region
 
 #Region "Puntos"
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property CodigoAlternativo As String
         Get
             Return MyBase.Item("CodigoAlternativo")
@@ -760,7 +760,7 @@ Public Class Clientes
             MyBase.Item("CodigoAlternativo") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property PuntosAcumulados As Integer
         Get
             Return MyBase.Item("PuntosAcumulados")
@@ -769,7 +769,7 @@ Public Class Clientes
             MyBase.Item("PuntosAcumulados") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property PuntosConsumidos As Integer
         Get
             Return MyBase.Item("PuntosConsumidos")
@@ -781,7 +781,7 @@ Public Class Clientes
 #End Region
 
 #Region "Administraciones Públicas"
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property OficinaContable As String
         Get
             Return MyBase.Item("CA_OficinaContable")
@@ -790,7 +790,7 @@ Public Class Clientes
             MyBase.Item("CA_OficinaContable") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property OrganoGestor As String
         Get
             Return MyBase.Item("CA_OrganoGestor")
@@ -799,7 +799,7 @@ Public Class Clientes
             MyBase.Item("CA_OrganoGestor") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property UnidadTramitadora As String
         Get
             Return MyBase.Item("CA_UndTramitadora")
@@ -808,7 +808,7 @@ Public Class Clientes
             MyBase.Item("CA_UndTramitadora") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property OrganoProponente As String
         Get
             Return MyBase.Item("CA_OrganoProponente")
@@ -820,7 +820,7 @@ Public Class Clientes
 #End Region
 
 #Region "Impresion"
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property PlantillaPresupuesto As String
         Get
             Return MyBase.Item("PlantillaPresupuesto")
@@ -829,7 +829,7 @@ Public Class Clientes
             MyBase.Item("PlantillaPresupuesto") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property PlantillaPedido As String
         Get
             Return MyBase.Item("PlantillaPedido")
@@ -838,7 +838,7 @@ Public Class Clientes
             MyBase.Item("PlantillaPedido") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property PlantillaAlbaran As String
         Get
             Return MyBase.Item("PlantillaAlbaran")
@@ -847,7 +847,7 @@ Public Class Clientes
             MyBase.Item("PlantillaAlbaran") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property PlantillaFactura As String
         Get
             Return MyBase.Item("PlantillaFactura")
@@ -859,7 +859,7 @@ Public Class Clientes
 #End Region
 
 #Region "Portes y transporte"
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property TipoPortes As Movimientos.Almacen.TiposDePortes
         Get
             Return CByte(MyBase.Item("TipoPortes"))
@@ -868,7 +868,7 @@ Public Class Clientes
             MyBase.Item("TipoPortes") = CByte(value)
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property Transporte As String
         Get
             Return MyBase.Item("Transporte")
@@ -880,7 +880,7 @@ Public Class Clientes
 #End Region
 
 #Region "Cuentas contables"
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property CuentaCliente As String
         Get
             Return MyBase.Item("CuentaCliente")
@@ -889,7 +889,7 @@ Public Class Clientes
             MyBase.Item("CuentaCliente") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property CuentaContrapartida As String
         Get
             Return MyBase.Item("CuentaContrapartida")
@@ -898,7 +898,7 @@ Public Class Clientes
             MyBase.Item("CuentaContrapartida") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property CuentaEfectos As String
         Get
             Return MyBase.Item("CuentaEfectos")
@@ -907,7 +907,7 @@ Public Class Clientes
             MyBase.Item("CuentaEfectos") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property CuentaIRPF As String
         Get
             Return MyBase.Item("CuentaIRPF")
@@ -916,7 +916,7 @@ Public Class Clientes
             MyBase.Item("CuentaIRPF") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property ComentCtaCliente As String
         Get
             Return MyBase.Item("ComentCtaCliente")
@@ -925,7 +925,7 @@ Public Class Clientes
             MyBase.Item("ComentCtaCliente") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property ComentCtaContrapartida As String
         Get
             Return MyBase.Item("ComentCtaContrapartida")
@@ -934,7 +934,7 @@ Public Class Clientes
             MyBase.Item("ComentCtaContrapartida") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property ComentCtaEfectos As String
         Get
             Return MyBase.Item("ComentCtaEfectos")
@@ -943,7 +943,7 @@ Public Class Clientes
             MyBase.Item("ComentCtaEfectos") = value
         End Set
     End Property
-    <ComponentModel.ReadOnly(True), ComponentModel.Browsable(False)>
+    <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
     Public Property ComentCtaIRPF As String
         Get
             Return MyBase.Item("ComentCtaIRPF")

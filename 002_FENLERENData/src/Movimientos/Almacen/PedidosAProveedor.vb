@@ -104,8 +104,8 @@ Public Class PedidosAProveedor
     ''' Browsable(False) and ReadOnly(True) only affect designers and property grids. Every setter
     ''' below still writes the field.
     ''' </summary>
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Fecha() As Date
         Get
             Return CDate(Me("Fecha"))
@@ -114,8 +114,8 @@ Public Class PedidosAProveedor
             Me("Fecha") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Almacen() As String
         Get
             Return CStr(Me("Almacen"))
@@ -124,8 +124,8 @@ Public Class PedidosAProveedor
             Me("Almacen") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-   <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+   <System.ComponentModel.[ReadOnly](True)> _
     Public Property Vendedor() As String
         Get
             Return CStr(Me("Vendedor"))
@@ -134,8 +134,8 @@ Public Class PedidosAProveedor
             Me("Vendedor") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-   <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+   <System.ComponentModel.[ReadOnly](True)> _
     Public Property FechaEntrega() As Date?
         Get
             ' The field must hold a Date or Nothing, or DirectCast throws.
@@ -145,8 +145,8 @@ Public Class PedidosAProveedor
             Me("FechaEntrega") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Estado() As Integer
         Get
             Return CInt(Me("Estado"))
@@ -155,8 +155,8 @@ Public Class PedidosAProveedor
             Me("Estado") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-     <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+     <System.ComponentModel.[ReadOnly](True)> _
     Public Property Referencia() As String
         Get
             Return CStr(Me("Referencia"))
@@ -165,8 +165,8 @@ Public Class PedidosAProveedor
             Me("Referencia") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-     <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+     <System.ComponentModel.[ReadOnly](True)> _
     Public Property ObsPantalla() As String
         Get
             Return CStr(Me("ObsPantalla"))
@@ -175,8 +175,8 @@ Public Class PedidosAProveedor
             Me("ObsPantalla") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-     <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+     <System.ComponentModel.[ReadOnly](True)> _
     Public Property ObsImprimir() As String
         Get
             Return CStr(Me("ObsImprimir"))
@@ -185,8 +185,8 @@ Public Class PedidosAProveedor
             Me("ObsImprimir") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-     <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+     <System.ComponentModel.[ReadOnly](True)> _
     Public Property Proveedor() As String
         Get
             Return CStr(Me("Proveedor"))
@@ -195,8 +195,8 @@ Public Class PedidosAProveedor
             Me("Proveedor") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-     <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+     <System.ComponentModel.[ReadOnly](True)> _
     Public Property PrNif() As String
         Get
             Return CStr(Me("PrNif"))
@@ -205,8 +205,8 @@ Public Class PedidosAProveedor
             Me("PrNif") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-     <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+     <System.ComponentModel.[ReadOnly](True)> _
     Public Property PrTipoNIF() As FENLEREN.Data.Maestros.Clientes.TiposDeDocumentoIVA?
         Get
             ' The type is stored as a Byte. A missing value reads back as Nothing, not as the
@@ -223,8 +223,8 @@ Public Class PedidosAProveedor
             End If
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property PrNombre() As String
         Get
             Return CStr(Me("PrNombre"))
@@ -233,8 +233,8 @@ Public Class PedidosAProveedor
             Me("PrNombre") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property PrApellido1() As String
         Get
             Return CStr(Me("PrApellido1"))
@@ -243,8 +243,8 @@ Public Class PedidosAProveedor
             Me("PrApellido1") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property PrApellido2() As String
         Get
             Return CStr(Me("PrApellido2"))
@@ -253,8 +253,8 @@ Public Class PedidosAProveedor
             Me("PrApellido2") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property PrNombreFiscal() As String
         Get
             Return CStr(Me("PrNombreFiscal"))
@@ -263,8 +263,8 @@ Public Class PedidosAProveedor
             Me("PrNombreFiscal") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property PrNombreComercial() As String
         Get
             Return CStr(Me("PrNombreComercial"))
@@ -273,8 +273,8 @@ Public Class PedidosAProveedor
             Me("PrNombreComercial") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property PrDomicilio() As String
         Get
             Return CStr(Me("PrDomicilio"))
@@ -283,8 +283,8 @@ Public Class PedidosAProveedor
             Me("PrDomicilio") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property PrPoblacion() As String
         Get
             Return CStr(Me("PrPoblacion"))
@@ -293,8 +293,8 @@ Public Class PedidosAProveedor
             Me("PrPoblacion") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property PrProvincia() As String
         Get
             Return CStr(Me("PrProvincia"))
@@ -303,8 +303,8 @@ Public Class PedidosAProveedor
             Me("PrProvincia") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property PrCP() As String
         Get
             Return CStr(Me("PrCP"))
@@ -313,8 +313,8 @@ Public Class PedidosAProveedor
             Me("PrCP") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property PrTelfs() As String
         Get
             Return CStr(Me("PrTelfs"))
@@ -323,8 +323,8 @@ Public Class PedidosAProveedor
             Me("PrTelfs") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Pais() As String
         Get
             Return CStr(Me("Pais"))
@@ -333,8 +333,8 @@ Public Class PedidosAProveedor
             Me("Pais") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property RegimenIva() As Integer
         Get
             Return CInt(Me("RegimenIVA"))
@@ -343,8 +343,8 @@ Public Class PedidosAProveedor
             Me("RegimenIVA") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property FPago() As String
         Get
             Return CStr(Me("FPago"))
@@ -353,8 +353,8 @@ Public Class PedidosAProveedor
             Me("FPago") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-   <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+   <System.ComponentModel.[ReadOnly](True)> _
     Public Property DiaVcto1() As Byte?
         Get
             ' A missing due day reads as Nothing. When set, the stored value must fit a Byte.
@@ -365,8 +365,8 @@ Public Class PedidosAProveedor
             Me("DiaVcto1") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-  <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+  <System.ComponentModel.[ReadOnly](True)> _
     Public Property DiaVcto2() As Byte?
         Get
             If Me("DiaVcto2") Is Nothing Then Return Nothing
@@ -376,8 +376,8 @@ Public Class PedidosAProveedor
             Me("DiaVcto2") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-  <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+  <System.ComponentModel.[ReadOnly](True)> _
     Public Property DiaVcto3() As Byte?
         Get
             If Me("DiaVcto3") Is Nothing Then Return Nothing
@@ -387,8 +387,8 @@ Public Class PedidosAProveedor
             Me("DiaVcto3") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Tarifa() As String
         Get
             Return CStr(Me("Tarifa"))
@@ -397,8 +397,8 @@ Public Class PedidosAProveedor
             Me("Tarifa") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property DtoGen() As Decimal
         Get
             Return CDec(Me("DtoGen"))
@@ -407,8 +407,8 @@ Public Class PedidosAProveedor
             Me("DtoGen") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property DtoPpg() As Decimal
         Get
             Return CDec(Me("DtoPp"))
@@ -417,8 +417,8 @@ Public Class PedidosAProveedor
             Me("DtoPp") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property GasFinan() As Decimal
         Get
             Return CDec(Me("GasFinan"))
@@ -427,8 +427,8 @@ Public Class PedidosAProveedor
             Me("GasFinan") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Rappel() As Decimal
         Get
             Return CDec(Me("Rappel"))
@@ -437,8 +437,8 @@ Public Class PedidosAProveedor
             Me("Rappel") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property IRPF() As Decimal
         Get
             Return CDec(Me("IRPF"))
@@ -447,8 +447,8 @@ Public Class PedidosAProveedor
             Me("IRPF") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Portes() As Decimal
         Get
             Return CDec(Me("Portes"))
@@ -457,8 +457,8 @@ Public Class PedidosAProveedor
             Me("Portes") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property TipoPortes() As TiposDePortes
         Get
             ' The stored value must be 0 to 255, or CByte throws OverflowException.
@@ -470,8 +470,8 @@ Public Class PedidosAProveedor
             Me("TipoPortes") = CInt(CByte(value))
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property OtrosPortes() As Decimal
         Get
             Return CDec(Me("OtrosPortes"))
@@ -480,8 +480,8 @@ Public Class PedidosAProveedor
             Me("OtrosPortes") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Paquetes() As Integer
         Get
             Return CInt(Me("Paquetes"))
@@ -490,8 +490,8 @@ Public Class PedidosAProveedor
             Me("Paquetes") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Peso() As Decimal
         Get
             Return CDec(Me("Peso"))
@@ -500,8 +500,8 @@ Public Class PedidosAProveedor
             Me("Peso") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property IvaPortes() As String
         Get
             Return CStr(Me("IvaPortes"))
@@ -510,8 +510,8 @@ Public Class PedidosAProveedor
             Me("IvaPortes") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Transporte() As String
         Get
             Return CStr(Me("Transporte"))
@@ -520,8 +520,8 @@ Public Class PedidosAProveedor
             Me("Transporte") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Bruto() As Decimal
         Get
             Return CDec(Me("Bruto"))
@@ -530,8 +530,8 @@ Public Class PedidosAProveedor
             Me("Bruto") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property TotalDtoGen() As Decimal
         Get
             Return CDec(Me("TotalDtoGen"))
@@ -540,8 +540,8 @@ Public Class PedidosAProveedor
             Me("TotalDtoGen") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property TotalDtoPP() As Decimal
         Get
             Return CDec(Me("TotalDtoPP"))
@@ -550,8 +550,8 @@ Public Class PedidosAProveedor
             Me("TotalDtoPP") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property TotalRappel() As Decimal
         Get
             Return CDec(Me("TotalRappel"))
@@ -560,8 +560,8 @@ Public Class PedidosAProveedor
             Me("TotalRappel") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property TotalGasFinan() As Decimal
         Get
             Return CDec(Me("TotalGasFinan"))
@@ -570,8 +570,8 @@ Public Class PedidosAProveedor
             Me("TotalGasFinan") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property TotalIRPF() As Decimal
         Get
             Return CDec(Me("TotalIRPF"))
@@ -580,8 +580,8 @@ Public Class PedidosAProveedor
             Me("TotalIRPF") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property ImpuestosEspeciales() As Decimal
         Get
             Return CDec(Me("ImpuestosEspeciales"))
@@ -590,8 +590,8 @@ Public Class PedidosAProveedor
             Me("ImpuestosEspeciales") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Neto() As Decimal
         Get
             Return CDec(Me("Neto"))
@@ -600,8 +600,8 @@ Public Class PedidosAProveedor
             Me("Neto") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Impuestos() As Decimal
         Get
             Return CDec(Me("Impuestos"))
@@ -610,8 +610,8 @@ Public Class PedidosAProveedor
             Me("Impuestos") = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
-    <ComponentModel.[ReadOnly](True)> _
+    <System.ComponentModel.Browsable(False)> _
+    <System.ComponentModel.[ReadOnly](True)> _
     Public Property Liquido() As Decimal
         Get
             Return CDec(Me("Liquido"))

@@ -43,7 +43,7 @@ Namespace Movimientos.Contabilidad
 
 #Region "Fields Declarations"
 
-        <ComponentModel.Browsable(False)> <ComponentModel.ReadOnly(True)> _
+        <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> _
         Public Property Ejercicio() As Short
             Get
                 ' The getter returns the cached _Ejercicio, not the stored field. Only the setter
@@ -57,7 +57,7 @@ Namespace Movimientos.Contabilidad
         End Property
         Dim _Ejercicio As Int16
 
-        <ComponentModel.Browsable(False)> <ComponentModel.ReadOnly(True)> _
+        <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> _
         Public Property Fecha() As Date
             Get
                 Return Me("Fecha")
@@ -67,7 +67,7 @@ Namespace Movimientos.Contabilidad
             End Set
         End Property
 
-        <ComponentModel.Browsable(False)> <ComponentModel.ReadOnly(True)> _
+        <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> _
         Public Property FechaValor() As Date
             Get
                 Return Me("FechaValor")
@@ -77,7 +77,7 @@ Namespace Movimientos.Contabilidad
             End Set
         End Property
 
-        <ComponentModel.Browsable(False)> <ComponentModel.ReadOnly(True)> _
+        <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> _
         Public Property NumDocumento() As String
             Get
                 Return Me("NumDocumento")
@@ -87,7 +87,7 @@ Namespace Movimientos.Contabilidad
             End Set
         End Property
 
-        <ComponentModel.Browsable(False)> <ComponentModel.ReadOnly(True)> _
+        <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> _
         Public Property Debe() As Decimal
             Get
                 Return Me("Debe")
@@ -97,7 +97,7 @@ Namespace Movimientos.Contabilidad
             End Set
         End Property
 
-        <ComponentModel.Browsable(False)> <ComponentModel.ReadOnly(True)> _
+        <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> _
         Public Property Haber() As Decimal
             Get
                 Return Me("Haber")
@@ -107,7 +107,7 @@ Namespace Movimientos.Contabilidad
             End Set
         End Property
 
-        <ComponentModel.Browsable(False)> <ComponentModel.ReadOnly(True)> _
+        <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> _
         Public Property Observaciones() As String
             Get
                 Return Me("Observaciones")
@@ -117,7 +117,7 @@ Namespace Movimientos.Contabilidad
             End Set
         End Property
 
-        <ComponentModel.Browsable(False)> <ComponentModel.ReadOnly(True)> _
+        <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> _
         Public Property Tipo() As TiposAsiento
             Get
                 Return Me("Tipo")
@@ -129,7 +129,7 @@ Namespace Movimientos.Contabilidad
             End Set
         End Property
 
-        <ComponentModel.Browsable(False)> <ComponentModel.ReadOnly(True)> _
+        <System.ComponentModel.Browsable(False)> <System.ComponentModel.ReadOnly(True)> _
         Public Property Manual() As Boolean
             Get
                 Return Me("Manual")

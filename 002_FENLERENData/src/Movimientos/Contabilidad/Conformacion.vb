@@ -26,8 +26,8 @@ Namespace Movimientos.Contabilidad
 
         End Sub
 
-        <ComponentModel.Browsable(False)>
-        <ComponentModel.[ReadOnly](True)>
+        <System.ComponentModel.Browsable(False)>
+        <System.ComponentModel.[ReadOnly](True)>
         Public Property DetalleFactura() As String
             Get
                 Return Me("DetalleFactura")
@@ -37,8 +37,8 @@ Namespace Movimientos.Contabilidad
             End Set
         End Property
 
-        <ComponentModel.Browsable(False)>
-        <ComponentModel.[ReadOnly](True)>
+        <System.ComponentModel.Browsable(False)>
+        <System.ComponentModel.[ReadOnly](True)>
         Public Property Albaran() As String
             Get
                 Return Me("Albaran")
@@ -48,8 +48,8 @@ Namespace Movimientos.Contabilidad
             End Set
         End Property
 
-        <ComponentModel.Browsable(False)>
-        <ComponentModel.[ReadOnly](True)>
+        <System.ComponentModel.Browsable(False)>
+        <System.ComponentModel.[ReadOnly](True)>
         Public Property Devolucion() As String
             Get
                 Return Me("Devolucion")
@@ -62,8 +62,8 @@ Namespace Movimientos.Contabilidad
         ''' <summary>
         ''' Recargo is stored in the column named Req.
         ''' </summary>
-        <ComponentModel.Browsable(False)>
-        <ComponentModel.[ReadOnly](True)>
+        <System.ComponentModel.Browsable(False)>
+        <System.ComponentModel.[ReadOnly](True)>
         Public Property Recargo() As Decimal
             Get
                 Return Me("Req")
@@ -73,8 +73,8 @@ Namespace Movimientos.Contabilidad
             End Set
         End Property
 
-        <ComponentModel.Browsable(False)>
-        <ComponentModel.[ReadOnly](True)>
+        <System.ComponentModel.Browsable(False)>
+        <System.ComponentModel.[ReadOnly](True)>
         Public Property Neto() As Decimal
             Get
                 Return Me("Neto")
