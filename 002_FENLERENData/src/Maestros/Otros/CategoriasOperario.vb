@@ -1,0 +1,36 @@
+Namespace Maestros.Otros
+''' <summary>
+''' Categories of the production operators (Operarios.Categoria).
+''' </summary>
+<Common.Auditable("Otros Maestros", "Categorías de Operario", "CategoriasOperario")>
+Public Class CategoriasOperario
+    Inherits FENLEREN.Data.Common.DataTable
+
+    Public Sub New()
+        Me.MaxIdLenght = 4
+        Me.Schema = GlobalCompoments.Preferences.CurrentSchema
+        Me.TableName = "CategoriasOperario"
+        Me.FieldCollection.AddText("Nombre", 200)
+        Me.QuickSearchFields.Add("Nombre")
+        Me.QuickSearchResults.Add(New Pribeza.Data.SearchResult("Nombre"))
+    End Sub
+
+    <System.ComponentModel.Browsable(False), System.ComponentModel.ReadOnly(True)>
+    Public Property Nombre As String
+        Get
+            Return Me.Item("Nombre")
+        End Get
+        Set(ByVal value As String)
+            Me.Item("Nombre") = value
+        End Set
+    End Property
+
+    Protected Overrides Sub OnSearchBegin(ByVal e As Pribeza.Data.SearchEventArgs)
+        e.Title = "Búsqueda de Categorías de Operario"
+        e.AddTextFilter("Descripción", Pribeza.Data.SearchCondition.Contains, {"Nombre"})
+        e.AddColumn("Descripción", "Nombre")
+        MyBase.OnSearchBegin(e)
+    End Sub
+
+End Class
+End Namespace
