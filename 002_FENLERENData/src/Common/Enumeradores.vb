@@ -30,6 +30,11 @@ Namespace Common
         AccesoInformes = 1
         AccesoCampos = 2
         AccesoEmpresas = 3
+        Forms = AccesoVentanas
+        Informes = AccesoInformes
+        Control = AccesoCampos
+        Objetos = AccesoCampos
+        Empresas = AccesoEmpresas
     End Enum
 
 End Namespace
@@ -43,6 +48,7 @@ Namespace Maestros.Articulos
         Unknown = 0
         Png = 1
         Jpeg = 2
+        Jpg = Jpeg
         Gif = 3
         Tiff = 4
     End Enum

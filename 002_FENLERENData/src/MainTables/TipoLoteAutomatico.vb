@@ -6,5 +6,9 @@ Namespace MainTables
         None
         FIFO
         Caducidad
+        Nunca = None
+        Ninguno = None
+        Deshabilitado = None
+        NoLoteAutomatico = None
     End Enum
 End Namespace

@@ -6,5 +6,6 @@ Namespace MainTables
         AsientoDirecto
         CuentaUnica
         CuentaEspecifica
+        SinContabilizar = AsientoDirecto
     End Enum
 End Namespace

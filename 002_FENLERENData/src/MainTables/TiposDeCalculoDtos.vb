@@ -5,5 +5,6 @@ Namespace MainTables
 Public Enum TiposDeCalculoDtos As Byte
     SobrePrecio
     SobreImporte
+    RedondearTotal = SobrePrecio
 End Enum
 End Namespace

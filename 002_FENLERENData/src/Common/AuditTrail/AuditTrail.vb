@@ -20,16 +20,16 @@ Public Module AuditTrail
         Dim Query As String = "SELECT C.name AS Esquema, B.name AS Tabla, A.name AS Nombre" & vbCrLf &
                               Space(32) & vbTab & "FROM sys.triggers A" & vbTab & "LEFT JOIN sys.tables B ON B.object_id = A.parent_id" & vbCrLf &
                               vbTab & Space(32) & "LEFT JOIN sys.schemas C ON C.schema_id = B.schema_id WHERE A.name LIKE '%_AuditTrail_%'"
-        Return CurrentConection.ExecuteRead(Query)
+        Return Preferences.CurrentConection.ExecuteRead(Query)
     End Function
 
     Public Function GetColumns() As SqlDataReader
-        Return CurrentConection.ExecuteRead("SELECT * FROM Main.AuditTrail_Config")
+        Return Preferences.CurrentConection.ExecuteRead("SELECT * FROM Main.AuditTrail_Config")
     End Function
 
     Public Function DropTrigger(ByVal TRS As SqlTransaction, ByVal Schema As String, ByVal Table As String, ByVal Type As TriggerTypes) As Boolean
         Dim Query As String = String.Format(My.Resources.DbQueriesAuditTrail.DropTrigger, Schema, Table, Type.ToString)
-        Return CurrentConection.ExecuteNonQuery(Query, TRS)
+        Return Preferences.CurrentConection.ExecuteNonQuery(Query, TRS)
     End Function
 
     Public Function CreateTrigger(ByVal TRS As SqlTransaction, ByVal Schema As String, ByVal Table As String, ByVal Type As TriggerTypes, ByVal ParamArray Fields As String()) As Boolean
@@ -56,14 +56,14 @@ Public Module AuditTrail
         ' These lines close the body that the TriggerBegin template opened.
         str.AppendLine("SET NOCOUNT OFF")
         str.AppendLine("END")
-        Return CurrentConection.ExecuteNonQuery(str.ToString, TRS)
+        Return Preferences.CurrentConection.ExecuteNonQuery(str.ToString, TRS)
     End Function
 
     Public Function UpdateColumns(ByVal TRS As SqlTransaction, ByVal Schema As String, ByVal Table As String, ByVal ParamArray Fields As String()) As Boolean
         Dim Query As String = "DELETE FROM Main.AuditTrail_Config WHERE Esquema = @Esquema AND Tabla = @Tabla"
         ' Old rows are deleted first so the stored list is replaced, not merged; with no fields
         ' the table's configuration is just cleared.
-        If Not CurrentConection.ExecuteNonQuery(Query, TRS, New SqlParameter("@Esquema", If(Schema, String.Empty)), New SqlParameter("@Tabla", If(Table, String.Empty))) Then Return False
+        If Not Preferences.CurrentConection.ExecuteNonQuery(Query, TRS, New SqlParameter("@Esquema", If(Schema, String.Empty)), New SqlParameter("@Tabla", If(Table, String.Empty))) Then Return False
 
         ' With no fields the INSERT is skipped, since it would have no VALUES rows.
         If Fields.Length = 0 Then Return True
@@ -82,11 +82,11 @@ Public Module AuditTrail
 
         Query = String.Format("INSERT INTO Main.AuditTrail_Config (Esquema, Tabla, Columna) {0}{1}VALUES ", vbNewLine, vbTab) & String.Join(", " & vbNewLine & vbTab, Columns.ToArray())
 
-        Return CurrentConection.ExecuteNonQuery(Query, TRS, Params.ToArray())
+        Return Preferences.CurrentConection.ExecuteNonQuery(Query, TRS, Params.ToArray())
     End Function
 
     Public Function EnsureAuditID(ByVal TRS As SqlTransaction, ByVal Comentario As String) As Boolean
-        Using cmd As SqlCommand = CurrentConection.NewCommand
+        Using cmd As SqlCommand = Preferences.CurrentConection.NewCommand
             cmd.CommandType = CommandType.StoredProcedure
             cmd.Transaction = TRS
             cmd.CommandText = "Main.GetAuditID"
@@ -100,7 +100,7 @@ Public Module AuditTrail
                 cmd.ExecuteNonQuery()
                 Return True
             Catch ex As Exception
-                CurrentConection.LastErrorMsg = ex
+                Preferences.CurrentConection.LastErrorMsg = ex
                 Return False
             End Try
         End Using

@@ -18,7 +18,7 @@ Public Class Familias
         Me.MaxIdLenght = 6
         Me.FixedLenght = True
         Me.TableName = "Familias"
-        Me.Schema = Data.Singleton.GlobalCompoments.Preferences.CurrentSchema
+        Me.Schema = GlobalCompoments.Preferences.CurrentSchema
 
         'AÑADIMOS LOS CAMPOS DE LA TABLA
         Me.FieldCollection.AddText("Nombre", 50)

@@ -13,7 +13,7 @@ Public Class Imagenes
     Public Sub New()
         Me.MaxIdLenght = 10
         Me.TableName = "Imagenes"
-        Me.Schema = Data.Singleton.GlobalCompoments.Preferences.CurrentSchema
+        Me.Schema = GlobalCompoments.Preferences.CurrentSchema
 
         Me.FieldCollection.AddText("Articulo", 50)
         ' Imagen holds the encoded picture. ThumbNail holds a PNG written only through the private
@@ -23,7 +23,7 @@ Public Class Imagenes
         Me.FieldCollection.AddText("Titulo", 200)
         ' The default format is supplied through a function. The company's DefaultImageFormat is
         ' read when the default is applied, not when the table is built.
-        Me.FieldCollection.AddNumeric("ImageFormat").DefaultFunction = Function() CInt(Data.Singleton.GlobalCompoments.Preferences.CurrentEmpresa.DefaultImageFormat)
+        Me.FieldCollection.AddNumeric("ImageFormat").DefaultFunction = Function() CInt(GlobalCompoments.Preferences.CurrentEmpresa.DefaultImageFormat)
     End Sub
 
     <[ReadOnly](True)> _

@@ -12,7 +12,7 @@ Public Class Tarifas
     Public Sub New()
         Me.MaxIdLenght = 2
         Me.TableName = "Tarifas"
-        Me.Schema = Data.Singleton.GlobalCompoments.Preferences.CurrentSchema
+        Me.Schema = GlobalCompoments.Preferences.CurrentSchema
 
         Me.FieldCollection.AddText("Nombre", 45)
         Me.FieldCollection.AddBoolean("IvaIncluido")

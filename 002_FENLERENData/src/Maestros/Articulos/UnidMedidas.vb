@@ -9,7 +9,7 @@ Public Class UnidMedidas
     Public Sub New()
         ' The parameterless form uses the global preferences. The other form lets the connection
         ' and schema come from a given AppPreferences.
-        Me.New(Data.Singleton.GlobalCompoments.Preferences)
+        Me.New(GlobalCompoments.Preferences)
     End Sub
 
     Public Sub New(ByVal Preferences As Singleton.AppPreferences)

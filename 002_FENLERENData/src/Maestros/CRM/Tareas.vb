@@ -15,7 +15,7 @@ Namespace Maestros.CRM
             MyBase.TableName = "CrmTareas"
             ' The schema is read once, when the object is built. An instance keeps the schema that
             ' was current then, even if the preference changes later.
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
 
             ' The cast is needed to reach IsForeignKey on the field returned by AddText.
@@ -203,7 +203,7 @@ Namespace Maestros.CRM
         Public Sub New()
             MyBase.MaxIdLenght = 4
             MyBase.TableName = "CrmResultados"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
             MyBase.FieldCollection.AddText("Nombre", 50)
         End Sub
@@ -242,7 +242,7 @@ Namespace Maestros.CRM
         Public Sub New()
             MyBase.MaxIdLenght = 3
             MyBase.TableName = "CrmCategorias"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
             MyBase.FieldCollection.AddText("Nombre", 50)
         End Sub
@@ -280,7 +280,7 @@ Namespace Maestros.CRM
         Public Sub New()
             MyBase.MaxIdLenght = 10
             MyBase.TableName = "CrmCliPotContacto"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
             ' The length of 6 matches MaxIdLenght of ClientesPotenciales, so any prospect ID fits
             ' here.
@@ -391,7 +391,7 @@ Namespace Maestros.CRM
         Public Sub New()
             MyBase.MaxIdLenght = 6
             MyBase.TableName = "ClientesPotenciales"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
 
             MyBase.FieldCollection.AddText("Nombre", 50)
@@ -710,7 +710,7 @@ Namespace Maestros.CRM
         Public Sub New()
             MyBase.MaxIdLenght = 3
             MyBase.TableName = "CrmCanalEntrada"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
             MyBase.FieldCollection.AddText("Nombre", 50)
         End Sub
@@ -745,7 +745,7 @@ Namespace Maestros.CRM
         Public Sub New()
             MyBase.MaxIdLenght = 3
             MyBase.TableName = "CrmEstado"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
 
             MyBase.FieldCollection.AddText("Nombre", 50)
@@ -786,7 +786,7 @@ Namespace Maestros.CRM
             ' 3-character MaxIdLenght.
             MyBase.FixedLenght = True
             MyBase.TableName = "CrmMotivoCierre"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
 
             MyBase.FieldCollection.AddText("Nombre", 50)

@@ -65,7 +65,7 @@ Namespace Maestros.Clientes
         ''' matches, the record is cleared and True is still returned, so True alone does not mean
         ''' an account was found.
         ''' </summary>
-        Public Function Read(ByVal [Cliente] As String, ByVal [Banco] As String) As Boolean
+        Public Overloads Function Read(ByVal [Cliente] As String, ByVal [Banco] As String) As Boolean
             Dim sql As String = String.Format("SELECT * FROM {0} WHERE Cliente = @Cliente AND IBAN = @Banco", TableName)
             Dim cliparam As New SqlParameter("@Cliente", [Cliente])
             Dim bancoparam As New SqlParameter("@Banco", [Banco])

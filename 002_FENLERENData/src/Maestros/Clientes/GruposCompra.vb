@@ -8,7 +8,7 @@ Public Class GruposCompra
 
     Public Sub New()
         Me.MaxIdLenght = 3
-        Me.Schema = Data.Singleton.GlobalCompoments.Preferences.CurrentSchema
+        Me.Schema = GlobalCompoments.Preferences.CurrentSchema
         Me.TableName = "GruposCompra"
 
         Me.FieldCollection.AddText("Nombre", 50)

@@ -11,7 +11,7 @@ Public Class HorariosProveedor
     Public Sub New()
         Me.MaxIdLenght = 6
         Me.TableName = "Horarios"
-        Me.Schema = Data.Singleton.GlobalCompoments.Preferences.CurrentSchema
+        Me.Schema = GlobalCompoments.Preferences.CurrentSchema
 
         ' EsAcreedor and Proveedor together form the parent key. A supplier and a creditor sharing
         ' the same 6-character code keep separate schedules.

@@ -11,7 +11,7 @@ Public Class Rappels
     ''' </summary>
     Public Sub New()
         Me.MaxIdLenght = 8
-        Me.Schema = Data.Singleton.GlobalCompoments.Preferences.CurrentSchema
+        Me.Schema = GlobalCompoments.Preferences.CurrentSchema
         Me.TableName = "Rappels"
 
         Me.FieldCollection.AddText("Cliente", 6).IsForeignKey = True

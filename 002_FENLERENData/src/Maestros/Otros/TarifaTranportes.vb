@@ -11,6 +11,7 @@ Public Class TarifaTranportes
     Public Enum TiposDePrecio As Byte
         ImporteFijo = 0
         PrecioPorKilo = 1
+        Unitario = ImporteFijo
     End Enum
     Public Sub New()
         Me.MaxIdLenght = 6

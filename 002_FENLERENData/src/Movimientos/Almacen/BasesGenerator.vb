@@ -1377,6 +1377,78 @@ Namespace Movimientos.Almacen
                             ByVal DF As Dictionary(Of Common.Tuple(Of String, String), Decimal), ByVal Status As Byte) As Byte
 
         ''' <summary>
+        ''' Gives a lot to row Fila when it has positive units, no lot and a lot-tracked article. Lots
+        ''' are taken from Stack in the order the lot query returned them (by expiry or by entry), and
+        ''' what a row takes is subtracted from Stack, in base units through the factor in DF. When the
+        ''' first lot with stock cannot cover the row, the row keeps what that lot holds and a copy
+        ''' inserted below takes the rest, which sets bit 1 (recalculation). A row left without stock
+        ''' in any lot gets an error text and sets bit 2 (lot errors).
+        ''' </summary>
+        Private Function RevisaLoteGrid(ByVal DgvArticulos As DGV, ByVal Fila As Integer, _
+                            ByVal TRS As SqlClient.SqlTransaction, ByVal Stack As Dictionary(Of Common.Tuple(Of String, String, String), List(Of Lote)), _
+                            ByVal DF As Dictionary(Of Common.Tuple(Of String, String), Decimal), ByVal Status As Byte) As Byte
+            Dim ClArticulo As Integer = RequiredValues.ClArticulo.ColumnIndex
+            Dim ClVariante As Integer = RequiredValues.ClVariante.ColumnIndex
+            Dim ClUdMedida As Integer = RequiredValues.ClUdMedida.ColumnIndex
+            Dim ClAlmacen As Integer = RequiredValues.ClAlmacen.ColumnIndex
+            Dim ClLote As Integer = RequiredValues.ClLote.ColumnIndex
+            Dim ClUnidades As Integer = RequiredValues.ClUnidades.ColumnIndex
+
+            Dim Row As DGVRow = DgvArticulos.Rows(Fila)
+            If Row.IsNewRow Then Return Status
+            Dim Unidades As Decimal = If(Row.Cells(ClUnidades).Value Is Nothing, 0D, CDec(Row.Cells(ClUnidades).Value))
+            If Unidades <= 0 OrElse Row.Cells(ClLote).Value <> String.Empty Then Return Status
+            Dim Articulo As String = CStr(Row.Cells(ClArticulo).Value)
+            If Not CacheArticulos.TipoLote(Articulo) Then Return Status
+
+            Dim Clave As New Common.Tuple(Of String, String, String)(Articulo, If(CStr(Row.Cells(ClVariante).Value), String.Empty).Trim, CStr(Row.Cells(ClAlmacen).Value))
+            Dim ClaveFactor As New Common.Tuple(Of String, String)(Articulo, CStr(Row.Cells(ClUdMedida).DataValue))
+            Dim Factor As Decimal = 1
+            If DF.ContainsKey(ClaveFactor) AndAlso DF(ClaveFactor) <> 0 Then Factor = DF(ClaveFactor)
+            Dim Escala As Decimal = CDec(System.Math.Pow(10, Preferences.CurrentEmpresa.DecimalesUnidades))
+
+            If Stack.ContainsKey(Clave) Then
+                For Each ElLote As Lote In Stack(Clave)
+                    ' What the lot still holds, in the row's measure, cut down to the unit decimals
+                    ' so the row never takes more than the lot has.
+                    Dim Disponible As Decimal = Decimal.Truncate(ElLote.Stock / Factor * Escala) / Escala
+                    If Disponible <= 0 Then Continue For
+
+                    If Disponible >= Unidades Then
+                        AsignaLote(Row, ElLote)
+                        ElLote.Stock -= Unidades * Factor
+                        Row.Cells(ClLote).ErrorText = Nothing
+                        Return Status
+                    End If
+
+                    ' The lot falls short: the copy below carries the remaining units and looks for
+                    ' the next lots.
+                    Dim Copia As DGVRow = DirectCast(Row.Clone, DGVRow)
+                    DgvArticulos.Rows.Insert(Fila + 1, Copia)
+                    Copia.Cells(ClUnidades).Value = Unidades - Disponible
+                    Row.Cells(ClUnidades).Value = Disponible
+                    AsignaLote(Row, ElLote)
+                    ElLote.Stock -= Disponible * Factor
+                    Row.Cells(ClLote).ErrorText = Nothing
+                    Return RevisaLoteGrid(DgvArticulos, Fila + 1, TRS, Stack, DF, Status Or CByte(1))
+                Next
+            End If
+
+            Row.Cells(ClLote).ErrorText = "No hay existencias de ningún lote para servir las unidades del artículo"
+            Return Status Or CByte(2)
+        End Function
+
+        ''' <summary>
+        ''' Writes the lot, its location and, where the grid has the column, its expiry date into the
+        ''' row.
+        ''' </summary>
+        Private Sub AsignaLote(ByVal Row As DGVRow, ByVal ElLote As Lote)
+            Row.Cells(RequiredValues.ClLote.ColumnIndex).Value = ElLote.Lote
+            If RequiredValues.ClUbicacion IsNot Nothing Then Row.Cells(RequiredValues.ClUbicacion.ColumnIndex).Value = ElLote.Ubicacion
+            If RequiredValues.ClCaducidad IsNot Nothing Then Row.Cells(RequiredValues.ClCaducidad.ColumnIndex).Value = ElLote.Caducidad
+        End Sub
+
+        ''' <summary>
         ''' Checks lot numbers on lines with units and no lot. Returns False when a lot-tracked line
         ''' lacks one and cannot get one automatically, or when the stock query cannot be read.
         ''' RecalculoRequerido is both read and written: it goes into the Status bits and is taken

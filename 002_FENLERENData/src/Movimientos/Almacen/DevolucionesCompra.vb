@@ -17,7 +17,7 @@ Namespace Movimientos.Almacen
       Public Sub New()
          ' New IDs, including those built from a series, must fit in 10 characters.
          MaxIdLenght = 10
-         Schema = CurrentSchema
+         Schema = Preferences.CurrentSchema
          TableName = "DevolucionesCompra"
 
          FieldCollection.AddText("Almacen", 2, True)
@@ -84,7 +84,7 @@ Namespace Movimientos.Almacen
 
          ' The defaults are attached only when user preferences exist. Without them, Almacen,
          ' Vendedor, IvaPortes and Fecha get no default.
-         If Not UserPreferences Is Nothing Then
+         If Not Preferences.UserPreferences Is Nothing Then
             ' Each default is a function, so it reads the current preference when a value is
             ' needed, not when the record is built.
             FieldCollection.Item("Almacen").DefaultFunction = Function() Preferences.CurrentAlmacen
@@ -670,7 +670,7 @@ Namespace Movimientos.Almacen
 
          ' Lines, articles, variants and barcodes are left-joined, so returns with no lines or no
          ' barcodes can still be found. A return can match through any of its lines.
-         e.AddRelation(CurrentSchema, "LineasDevolucionesCompra", "ID", "Devolucion", RelationType.LeftJoin, "L", New SearchRelation() _
+         e.AddRelation(Preferences.CurrentSchema, "LineasDevolucionesCompra", "ID", "Devolucion", RelationType.LeftJoin, "L", New SearchRelation() _
          {
             New SearchRelation(Schema, "Articulos", "Articulo", "ID", RelationType.LeftJoin, "A", New SearchRelation() _
             {
@@ -734,12 +734,12 @@ Namespace Movimientos.Almacen
                                  Porte, Centimo, Neto, Iva, ImpIva, Req, ImpReq, IRPF, ImpIRPF)
 	                    SELECT   @DestID, IDIVA, Bruto, DtoGral, ImpDtoGral, DtoPp, ImpDtoPp, Rappel, ImpRappel,
 		                         GasFin, ImpGasFin, ImpEsp, Porte, Centimo, Neto, Iva, ImpIva, Req, ImpReq, IRPF, ImpIRPF
-		                FROM {1}.BasesDevolucionesCompra WHERE Albaran = @SourceID", CurrentSchema, CurrentSchema)
+		                FROM {1}.BasesDevolucionesCompra WHERE Albaran = @SourceID", Preferences.CurrentSchema, Preferences.CurrentSchema)
 
          If Not (ICONN.ExecuteNonQuery(SQL, e.Transaction, New System.Data.IDataParameter() {P, P2})) Then GoTo Cancel
 
          SQL = String.Format("INSERT INTO {0}.ImpuestosEspDevCompra (Albaran, Impuesto, Importe)
-	                    SELECT @DestID, Impuesto, Importe FROM {1}.ImpuestosEspDevCompra WHERE Albaran = @SourceID", CurrentSchema, CurrentSchema)
+	                    SELECT @DestID, Impuesto, Importe FROM {1}.ImpuestosEspDevCompra WHERE Albaran = @SourceID", Preferences.CurrentSchema, Preferences.CurrentSchema)
 
          ' Special taxes are copied only after the base rows succeed. A failure here still cancels
          ' the whole copy.
@@ -790,8 +790,8 @@ Cancel:
 
                         ' The series falls back in a fixed order: warehouse, then user
                         ' preferences, then company. The first one that is not empty wins.
-                        If Serie = "" Then Serie = UserPreferences.SerieDevCompra
-                        If Serie = "" Then Serie = CurrentEmpresa.SerieDevCompra
+                        If Serie = "" Then Serie = Preferences.UserPreferences.SerieDevCompra
+                        If Serie = "" Then Serie = Preferences.CurrentEmpresa.SerieDevCompra
 
                         ' The resolved value becomes the record's ID, so it must fit within
                         ' MaxIdLenght (10).

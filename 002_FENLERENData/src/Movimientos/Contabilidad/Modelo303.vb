@@ -19,7 +19,7 @@ Namespace Movimientos.Contabilidad
 
       FixedLenght = True
       MaxIdLenght = 4
-      Schema = FENLEREN.GlobalCompoments.Preferences.CurrentSchema
+      Schema = GlobalCompoments.Preferences.CurrentSchema
       TableName = NameOf(Modelo303)
 
       FieldCollection.AddNumeric("Ejercicio").IsKey = True

@@ -293,7 +293,7 @@ Public Class RecibosCobro
     ''' <summary>
     ''' No remittance: each receipt gets delivery links to the grouped receipt.
     ''' </summary>
-    Public Shared Sub Agrupar(TRS As SqlClient.SqlTransaction, Lista As List(Of Tuple(Of String, Decimal)), FechaVcto As TipoAgrupacionVcto)
+    Public Shared Sub Agrupar(TRS As SqlClient.SqlTransaction, Lista As List(Of System.Tuple(Of String, Decimal)), FechaVcto As TipoAgrupacionVcto)
         Agrupar(TRS, Lista, FechaVcto, String.Empty)
     End Sub
 
@@ -302,7 +302,7 @@ Public Class RecibosCobro
     ''' delivery links for each receipt. With IDRemesa it replaces the receipts' remittance lines
     ''' with one line for the grouped receipt and moves their links.
     ''' </summary>
-    Public Shared Sub Agrupar(TRS As SqlClient.SqlTransaction, Lista As List(Of Tuple(Of String, Decimal)), FechaVcto As TipoAgrupacionVcto, IDRemesa As String)
+    Public Shared Sub Agrupar(TRS As SqlClient.SqlTransaction, Lista As List(Of System.Tuple(Of String, Decimal)), FechaVcto As TipoAgrupacionVcto, IDRemesa As String)
         Using rpt1 As New RecibosCobro,
               rpt2 As New RecibosCobro,
               drem As New DetalleRemesas,
@@ -313,7 +313,7 @@ Public Class RecibosCobro
             Dim ListaObservaciones As New List(Of String)
             Dim FVto As Date? = Nothing
             Dim TotalImporte As Decimal = 0
-            Dim dct As New Dictionary(Of Tuple(Of String, Decimal), Tuple(Of String, FENLEREN.Data.Movimientos.Almacen.TiposFactura))
+            Dim dct As New Dictionary(Of System.Tuple(Of String, Decimal), System.Tuple(Of String, FENLEREN.Data.Movimientos.Almacen.TiposFactura))
 
             For Each tup In Lista
                 ' Read failing and the receipt not existing are treated separately. Both throw,
@@ -323,12 +323,12 @@ Public Class RecibosCobro
 
                 ' Default entry with an empty invoice and type 0. Receipts without SuFactura keep
                 ' it and take the single-link branch further down.
-                dct(tup) = New Tuple(Of String, FENLEREN.Data.Movimientos.Almacen.TiposFactura)(String.Empty, 0)
+                dct(tup) = New System.Tuple(Of String, FENLEREN.Data.Movimientos.Almacen.TiposFactura)(String.Empty, 0)
 
                 If rpt1.SuFactura <> String.Empty Then
                     ListaFacturas.Add(rpt1.SuFactura)
                     If Not fcs.Read(rpt1.SuFactura, TRS) Then Throw rpt1.ICONN.LastErrorMsg
-                    dct.Item(tup) = New Tuple(Of String, FENLEREN.Data.Movimientos.Almacen.TiposFactura)(rpt1.SuFactura, fcs.Tipo)
+                    dct.Item(tup) = New System.Tuple(Of String, FENLEREN.Data.Movimientos.Almacen.TiposFactura)(rpt1.SuFactura, fcs.Tipo)
                 End If
 
                 If rpt1.Observaciones <> String.Empty Then ListaObservaciones.Add(rpt1.Observaciones)

@@ -153,7 +153,7 @@ Namespace Movimientos.Tesoreria
         Private Function Modelo97_10(Value As String) As String
             Dim sb As New Text.StringBuilder
             Dim ValUP As String = Value.ToUpper
-            For Each chr In ValUP
+            For Each chr As Char In ValUP
                 If Char.IsDigit(chr) Then sb.Append(chr)
                 If Char.IsLetter(chr) Then sb.Append((Asc(chr) - 55).ToString)
             Next

@@ -535,7 +535,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                 ' IndexOutOfRangeException.
                 Daux = String.Format(My.Resources.DbQueriesContabilidad.SelectContabilizarFactRcb, TRecibida.Schema).Split(New String() {vbCrLf & "GO" & vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
 
-                Using BDetalles As DataTable = TRecibida.ICONN.ExecuteReadToTable(Daux(1), TRS, New SqlParameter("@Ejercicio", TRecibida.Ejercicio), New SqlParameter("@Factura", TRecibida.ID))
+                Using BDetalles As System.Data.DataTable = TRecibida.ICONN.ExecuteReadToTable(Daux(1), TRS, New SqlParameter("@Ejercicio", TRecibida.Ejercicio), New SqlParameter("@Factura", TRecibida.ID))
                     If BDetalles Is Nothing Then Return ResultadoContabilizacion.Fail
                     For Each DDrw As DataRow In BDetalles.Rows
                         ' Cargando datos de la linea
@@ -884,7 +884,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                     ComentarioGrp = String.Empty
                     Dim Daux = String.Format(My.Resources.DbQueriesContabilidad.SelectContabilizarFactEmi, TFactura.Schema).Split(New String() {vbCrLf & "GO" & vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
 
-                    Using BDetalles As DataTable = TFactura.ICONN.ExecuteReadToTable(Daux(1), TRS,
+                    Using BDetalles As System.Data.DataTable = TFactura.ICONN.ExecuteReadToTable(Daux(1), TRS,
                                                                                       New SqlParameter("@Ejercicio", Ejercicio),
                                                                                       New SqlParameter("@Factura", TFactura.ID))
                         If BDetalles Is Nothing Then Return ResultadoContabilizacion.Fail
@@ -1247,7 +1247,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                             TDEntrega.Asiento = TAsiento.ID
                             If Not TDEntrega.Update(TRS) Then Return ResultadoContabilizacion.Fail
                         Else
-                            Using BAlbaranes As DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(String.Format("SELECT ID, Pendiente FROM {0}.AlbaranesVenta WHERE Factura = @Factura AND Pendiente <> 0 ORDER BY Fecha ASC, ID ASC", GlobalCompoments.Preferences.CurrentSchema),
+                            Using BAlbaranes As System.Data.DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(String.Format("SELECT ID, Pendiente FROM {0}.AlbaranesVenta WHERE Factura = @Factura AND Pendiente <> 0 ORDER BY Fecha ASC, ID ASC", GlobalCompoments.Preferences.CurrentSchema),
                                                                                              TRS, New SqlParameter("@Factura", TRecibo.Factura))
                                 For Each ALM As DataRow In BAlbaranes.Rows
                                     Daux = RelativeMin(ImporteCobro, CDec(ALM.Item("Pendiente")))
@@ -1464,7 +1464,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                     TNuestroBanco As New Maestros.Tesoreria.NuestrosBancos,
                     TPGC As New Maestros.Contabilidad.PGC
 
-                Using BRecibos As DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(Squeri, TRS,
+                Using BRecibos As System.Data.DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(Squeri, TRS,
                             {RemeParam})
                     If BRecibos Is Nothing Then Return ResultadoContabilizacion.Fail
                     If Not TRemesa.Read(Remesa, TRS) Then Return ResultadoContabilizacion.Fail
@@ -1698,7 +1698,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                             TDEntrega.Asiento = TAsiento.ID
                             If Not TDEntrega.Update(TRS) Then Return ResultadoContabilizacion.Fail
                         Else
-                            Using BAlbaranes As DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(String.Format("SELECT ID, Pendiente FROM {0}.AlbaranesVenta WHERE Factura = @Factura AND Pendiente <> 0 ORDER BY Fecha ASC, ID ASC", GlobalCompoments.Preferences.CurrentSchema),
+                            Using BAlbaranes As System.Data.DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(String.Format("SELECT ID, Pendiente FROM {0}.AlbaranesVenta WHERE Factura = @Factura AND Pendiente <> 0 ORDER BY Fecha ASC, ID ASC", GlobalCompoments.Preferences.CurrentSchema),
                                                                                              TRS, New SqlParameter("@Factura", TReciboCobro.Factura))
                                 Dim Daux As Decimal
                                 For Each ALM As DataRow In BAlbaranes.Rows
@@ -1767,7 +1767,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                     TNuestroBanco As New Maestros.Tesoreria.NuestrosBancos,
                     TPGC As New Maestros.Contabilidad.PGC
 
-                Using BTransferencias As DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(Squeri, TRS,
+                Using BTransferencias As System.Data.DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(Squeri, TRS,
                             {RemeParam})
                     If BTransferencias Is Nothing Then Return ResultadoContabilizacion.Fail
                     If Not TTransferencia.Read(Transferencia, TRS) Then Return ResultadoContabilizacion.Fail
