@@ -305,7 +305,7 @@ Public Class PedidosCliente
         e.AddTextFilter("Código de cliente", Pribeza.Data.SearchCondition.Equals, True, 6, New String() {TableName & ".Cliente"}).RelatedTable = CCliente
         e.AddTextFilter("Código de almacén", Pribeza.Data.SearchCondition.Equals, True, 2, New String() {TableName & ".Almacen"}).RelatedTable = CAlmacen
         Dim cmb As Pribeza.Data.SearchComboBoxField = e.AddComboBoxFilter("Estado del pedido", Pribeza.Data.SearchCondition.Equals, New String() {"Pendientes", "Parciales", "Finalizados"}, New String() {TableName & ".Estado"})
-        cmb.ResultType = Pribeza.WinForms.DbContentType.[Byte]
+        cmb.ResultType = Pribeza.WinForms.DbContentType.TinyInt
         cmb.CanDelete = True
 
         e.AddColumn("Fecha", TableName & ".Fecha")
