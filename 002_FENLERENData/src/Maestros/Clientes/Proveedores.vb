@@ -38,15 +38,15 @@ Public Class Proveedores
         Me.FieldCollection.AddText("Provincia", 100)
         Me.FieldCollection.AddText("CP", 10)
         Me.FieldCollection.AddText("Pais", 2, True)
-        Me.FieldCollection.AddText("Tlfs", 45)
+        Me.FieldCollection.AddText("Tlfs", 25)
         Me.FieldCollection.AddText("Movil", 25)
-        Me.FieldCollection.AddText("Fax", 45)
+        Me.FieldCollection.AddText("Fax", 25)
         Me.FieldCollection.AddText("Email", 50)
         Me.FieldCollection.AddText("Web", 500)
         Me.FieldCollection.AddText("Observaciones")
         Me.FieldCollection.AddText("ISO9001", 40)
         Me.FieldCollection.AddNumeric("RegimenIva")
-        Me.FieldCollection.AddText("Zona", 4, True)
+        Me.FieldCollection.AddText("Zona", 6, True)
         Me.FieldCollection.AddText("Sector", 6, True)
         Me.FieldCollection.AddText("SubSector", 6, True)
         Me.FieldCollection.AddText("GrupoCompras", 3, True)
@@ -474,7 +474,7 @@ Public Class Proveedores
     End Function
 
     Public Sub FillHistCompras(ByVal Control As Pribeza.WinForms.ListView)
-        Dim SQL As String = My.Resources.DbQueriesAlmacen.GetHistCompraProv.Replace("CODEMP", Me.Schema)
+        Dim SQL As String = String.Format(My.Resources.DbQueriesAlmacen.GetHistCompraProv, [Schema])
         Dim PRV As New SqlClient.SqlParameter("@Proveedor", Me.ID)
         Dim ACR As New SqlClient.SqlParameter("@EsAcreedor", Me.EsAcreedor)
         Dim FMT As New List(Of SearchResult.ResultFormat)
@@ -617,7 +617,8 @@ Public Class Proveedores
                 End If
                 NII.SubItems.Add(FormatNumber(RDR("Unidades"), Preferences.CurrentEmpresa.DecimalesUnidades))
                 NII.SubItems.Add(FormatNumber(RDR("Importe"), 2))
-                NII.SubItems.Add(FormatNumber(RDR("PMC"), Preferences.CurrentEmpresa.DecimalesCompra))
+                ' The average purchase price is the amount over the units of the month.
+                NII.SubItems.Add(FormatNumber(If(RDR("Unidades") = 0, 0, RDR("Importe") / RDR("Unidades")), Preferences.CurrentEmpresa.DecimalesCompra))
                 NII.SubItems.Add(If(RDR("Desviacion") = 0, String.Empty, FormatNumber(RDR("Desviacion"), 2)))
 
                 If Not GRS.ContainsKey(RDR("Año")) Then
