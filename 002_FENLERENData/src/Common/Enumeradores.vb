@@ -23,6 +23,12 @@ Namespace Common
         Permitido = 1
         Denegado = 2
         Password = 3
+        SinAsignar = Heredado
+        Permitir = Permitido
+        Denegar = Denegado
+        Negado = Denegado
+        PedirClave = Password
+        RequiereContraseña = Password
     End Enum
 
     Public Enum TiposDePermiso As Byte
@@ -87,6 +93,16 @@ Namespace Maestros.Clientes
         None = 0
         Warning = 1
         Locked = 2
+        Aviso = Warning
+        Advertencia = Warning
+        SoftLock = Warning
+        Bloqueado = Locked
+        Bloqueo = Locked
+        Block = Locked
+        HardLock = Locked
+        CompleteLock = Locked
+        Disable = Locked
+        Disabled = Locked
     End Enum
 
     Public Enum RegimenesDeIva As Byte

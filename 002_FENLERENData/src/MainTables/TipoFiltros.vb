@@ -8,5 +8,9 @@ Namespace MainTables
         ''' NoControlado is 4; a member inserted before it would renumber it.
         ''' </summary>
         NoControlado
+        Simple = TextFilter
+        Fecha = DateFilter
+        Numerico = NumericFilter
+        DesplegableCorto = ComboBoxFilter
     End Enum
 End Namespace

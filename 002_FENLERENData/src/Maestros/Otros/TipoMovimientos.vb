@@ -5,5 +5,10 @@ Namespace Maestros.Otros
     Public Enum TipoMovimientos As Byte
         Entrada
         Salida
+        Venta = Salida
+        Ventas = Salida
+        CargoAbono = Salida
+        FaltasAlmacen = Salida
+        DevolucionCompra = Salida
     End Enum
 End Namespace

@@ -3,6 +3,7 @@ Public Enum TiposFactura As Byte
     Normal
     Vinculada
     Servicios
+    FacturaVinculada = Vinculada
 End Enum
 Public Enum TiposDePortes As Byte
     Debidos
@@ -14,6 +15,7 @@ Public Enum EstadoPresupuestos As Byte
     Creado
     Aceptado
     Rechazado
+    Pendiente = Creado
 End Enum
 ''' <summary>
 ''' Pendiente is 0, so an unset order state reads Pendiente; Finalizado is 2.
@@ -22,6 +24,9 @@ Public Enum EstadoPedidos As Byte
     Pendiente
     Parcial
     Finalizado
+    ParcialmenteServido = Parcial
+    Servido = Finalizado
+    Total = Finalizado
 End Enum
 Public Enum TiposRegularizacion As Byte
     Absoluta

@@ -8,5 +8,9 @@ Public Enum EstadosSII As Byte
     ''' Shares code 3 with Rechazada, so the two compare equal.
     ''' </summary>
     [Error] = 3
+    [Nothing] = Pendiente
+    OK = Aceptada
+    Warning = Errores
+    Err = Rechazada
 End Enum
 End Namespace

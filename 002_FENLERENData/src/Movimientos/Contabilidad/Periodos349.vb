@@ -20,5 +20,10 @@ Public Enum Periodos349 As Short
     Octubre
     Noviembre
     Diciembre
+    NoAplica = NotSet
+    Primero = PrimerTrimestre
+    Segundo = SegundoTrimestre
+    Tercero = TercerTrimestre
+    Cuarto = CuartoTrimestre
 End Enum
 End Namespace

@@ -7,5 +7,19 @@ Public Enum ResultadoContabilizacion As Byte
     Fail
     Manual
     Cancel
+    Correcta = OK
+    Correcto = OK
+    ContabilizacionCorrecta = OK
+    [Error] = Fail
+    Errores = Fail
+    ErrorContabilizacion = Fail
+    ErrorEnContabilizacion = Fail
+    ErrorGeneral = Fail
+    Fallo = Fail
+    Incorrecta = Fail
+    AsientoEditado = Manual
+    Cancelada = Cancel
+    Cancelado = Cancel
+    Salir = Cancel
 End Enum
 End Namespace

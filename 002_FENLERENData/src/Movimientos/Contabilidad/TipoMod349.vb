@@ -7,5 +7,7 @@ Public Enum TipoMod349 As Short
     Proveedor
     Acreedor
     cliente
+    A = Acreedor
+    B = cliente
 End Enum
 End Namespace

@@ -6,5 +6,8 @@ Public Enum TiposDeclaracionMod349 As Byte
     N
     C
     S
+    Normal = N
+    Complementaria = C
+    Sustitutiva = S
 End Enum
 End Namespace

@@ -5,5 +5,7 @@ Namespace Movimientos.Contabilidad
 Public Enum TiposRegistroSII As Byte
     Emitida
     Recibida
+    SII_Emitidas = Emitida
+    SII_Recibidas = Recibida
 End Enum
 End Namespace

@@ -2,6 +2,10 @@ Namespace Movimientos.Tesoreria
 Public Enum TipoAgrupacionVcto As Byte
     FechaMasBaja
     FechaMasAlta
+    MasCercana = FechaMasBaja
+    Menor = FechaMasBaja
+    MasLejana = FechaMasAlta
+    Ultimo = FechaMasAlta
 End Enum
 Public Enum TipoOperacion As Byte
     Transferencia
@@ -20,6 +24,11 @@ Public Enum TipoFichero As Byte
     SEPA = 1
     B2B = 2
     Anticipo = 4
+    Ninguno = None
+    SEPACore = SEPA
+    B2BNormal = B2B
+    SEPAAnticipos = SEPA Or Anticipo
+    B2BAnticipos = B2B Or Anticipo
 End Enum
 Public Enum TipoGastos As Byte
     CuentaOrdenante
@@ -33,5 +42,6 @@ Public Enum TipoConceptoTransferencia As Byte
     PagoNomina
     PagoProveedor
     PagoPensiones
+    PAGO = PagoProveedor
 End Enum
 End Namespace
