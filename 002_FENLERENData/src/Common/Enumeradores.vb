@@ -77,6 +77,20 @@ Namespace Maestros.Articulos
         Lote = 1
         Fcad = 2
         Serie = 3
+        PorLote = Lote
+        ConLote = Lote
+        ObligatorioLote = Lote
+        Partida = Lote
+        LoteSerieObligatorio = Lote
+        Caducidad = Fcad
+        ConLoteYCaducidad = Fcad
+        LoteCalidad = Fcad
+        SoloSerie = Fcad
+        NumeroSerie = Serie
+        NumSerie = Serie
+        ConNumDeSerie = Serie
+        ObligatorioSerie = Serie
+        PartidaUnitaria = Serie
     End Enum
 
     Public Enum TiposSincronismoWeb As Byte

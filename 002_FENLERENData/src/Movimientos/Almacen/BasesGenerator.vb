@@ -34,6 +34,19 @@ Namespace Movimientos.Almacen
             VerticalDocument04
             VerticalDocument05
             VerticalDocument06
+            Venta = Presupuesto_Venta
+            Pedido = Pedido_Venta
+            Albaranes = Albaran_Venta
+            PedidoCompra = Pedido_Compra
+            PedidosCompra = Pedido_Compra
+            AlbaranCompra = Albaran_Compra
+            DevolucionesCompra = Devolucion_Compra
+            LineaFacturaVinculadaVenta = Factura_Venta
+            Tickets = Ticket
+            ReservaTPV = Reserva
+            Almacen = Movimientos_Almacen
+            PARTESPRODUCCIONCONSUMOS = Partes_Consumos
+            PARTESPRODUCCIONSUBPRODUCTOS = Partes_SubProductos
         End Enum
 
         ''' <summary>
