@@ -162,7 +162,7 @@ Namespace Movimientos.Ventas
             ' reads it by ID.
             If Not AskForSave(SaveReasons.ExportPDF) Then Exit Sub
 
-            If Not FENLEREN.Windows.PrintHelper.ExportToDisk(Me.TPresupuestos.ID, CrystalDecisions.Shared.ExportFormatType.PortableDocFormat) Then
+            If Not Me.PrintHelper.ExportToDisk(Me.TPresupuestos.ID, CrystalDecisions.Shared.ExportFormatType.PortableDocFormat) Then
                 Exit Sub
             End If
             MessageBox.Show("El documento se ha exportado correctamente",
@@ -174,7 +174,7 @@ Namespace Movimientos.Ventas
 
             If Not AskForSave(SaveReasons.ExportPDF) Then Exit Sub
 
-            If Not FENLEREN.Windows.PrintHelper.ExportToDisk(Me.TPresupuestos.ID, CrystalDecisions.Shared.ExportFormatType.PortableDocFormat,
+            If Not Me.PrintHelper.ExportToDisk(Me.TPresupuestos.ID, CrystalDecisions.Shared.ExportFormatType.PortableDocFormat,
                                                             FENLEREN.Windows.Cache.Plantillas.CachePlantillas.GetPlantilla(e.ClickedItem.Tag)) Then
                 Exit Sub
             End If
@@ -183,26 +183,26 @@ Namespace Movimientos.Ventas
         End Sub
         Private Sub CmdPrint_Click(sender As Object, e As EventArgs) Handles CmdPrint.ButtonClick
             If AskForSave(SaveReasons.Print) Then
-                FENLEREN.Windows.PrintHelper.Print(Me.TPresupuestos.ID)
+                Me.PrintHelper.Print(Me.TPresupuestos.ID)
             End If
         End Sub
         Private Sub CmdPrint_DropDownItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles CmdPrint.DropDownItemClicked
             Me.CmdPrint.DropDown.Close()
 
             If AskForSave(SaveReasons.Print) Then
-                FENLEREN.Windows.PrintHelper.Print(Me.TPresupuestos.ID, FENLEREN.Windows.Cache.Plantillas.CachePlantillas.GetPlantilla(e.ClickedItem.Tag))
+                Me.PrintHelper.Print(Me.TPresupuestos.ID, FENLEREN.Windows.Cache.Plantillas.CachePlantillas.GetPlantilla(e.ClickedItem.Tag))
             End If
         End Sub
         Private Sub CmdPrintPreview_Click(sender As Object, e As EventArgs) Handles CmdPrintPreview.ButtonClick
             If AskForSave(SaveReasons.PrintPreview) Then
-                FENLEREN.Windows.PrintHelper.PrintPreview(Me.TPresupuestos.ID)
+                Me.PrintHelper.PrintPreview(Me.TPresupuestos.ID)
             End If
         End Sub
         Private Sub CmdPrintPreview_DropDownItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles CmdPrintPreview.DropDownItemClicked
             Me.CmdPrintPreview.DropDown.Close()
 
             If AskForSave(SaveReasons.PrintPreview) Then
-                FENLEREN.Windows.PrintHelper.PrintPreview(Me.TPresupuestos.ID, FENLEREN.Windows.Cache.Plantillas.CachePlantillas.GetPlantilla(e.ClickedItem.Tag))
+                Me.PrintHelper.PrintPreview(Me.TPresupuestos.ID, FENLEREN.Windows.Cache.Plantillas.CachePlantillas.GetPlantilla(e.ClickedItem.Tag))
             End If
         End Sub
 
@@ -214,7 +214,7 @@ Namespace Movimientos.Ventas
                     ' disposes it.
                     If Recipients Is Nothing Then Exit Sub
 
-                    FENLEREN.Windows.PrintHelper.SendByEmail(Me.TPresupuestos.ID, CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, Recipients)
+                    Me.PrintHelper.SendByEmail(Me.TPresupuestos.ID, CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, Recipients)
                 End Using
             End If
         End Sub
@@ -226,7 +226,7 @@ Namespace Movimientos.Ventas
                     Dim Recipients As Pribeza.IO.MAPI.Recipient() = Dlg.ShowClientes(Me.TClientes.ID, Me.TDelegaciones.ID, Me.TDelegaciones.email, Me.TClientes.Email)
                     If Recipients Is Nothing Then Exit Sub
 
-                    FENLEREN.Windows.PrintHelper.SendByEmail(Me.TPresupuestos.ID, CrystalDecisions.Shared.ExportFormatType.PortableDocFormat,
+                    Me.PrintHelper.SendByEmail(Me.TPresupuestos.ID, CrystalDecisions.Shared.ExportFormatType.PortableDocFormat,
                                                          FENLEREN.Windows.Cache.Plantillas.CachePlantillas.GetPlantilla(e.ClickedItem.Tag), Recipients)
                 End Using
             End If
@@ -325,7 +325,7 @@ Namespace Movimientos.Ventas
         End Sub
 
         Private Sub TsPrintMany_Click(sender As Object, e As EventArgs) Handles TsPrintMany.Click
-            FENLEREN.Windows.PrintHelper.PrintMany()
+            Me.PrintHelper.PrintMany()
         End Sub
 
 #End Region
