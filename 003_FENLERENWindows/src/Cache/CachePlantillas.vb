@@ -155,6 +155,9 @@ Public NotInheritable Class CachePlantillas
     ''' </summary>
     Private Shared Function GetValorSerie(ByVal ID As String, ByVal Tipo As TipoPlantillas, ByVal Prefijo As String) As String
         Dim Sufijo As String = SufijoSerie(Tipo)
+        ' Gift tickets have their own template but print on the ticket printer (Series has no
+        ' Impresora_Regalo).
+        If Tipo = TipoPlantillas.TicketRegalo AndAlso Prefijo = "Impresora" Then Sufijo = "Tickets"
         If Sufijo Is Nothing OrElse String.IsNullOrEmpty(ID) Then Return String.Empty
         Dim Columna As String = Prefijo & "_" & Sufijo
         Dim SQL As String = String.Format("SELECT TOP 1 {0} FROM {1}.Series WHERE ID = @ID OR @ID LIKE RTRIM(ID) + '%' ORDER BY CASE WHEN ID = @ID THEN 0 ELSE 1 END, LEN(ID) DESC", Columna, Preferences.CurrentSchema)

@@ -77,6 +77,10 @@ Public Class PrintHelper
         Public Total As String
         ''' <summary>Columna del detalle que FiltroEspecial limita, o Nothing.</summary>
         Public CampoFiltro As String
+        ''' <summary>Columna de la fecha del documento, o Nothing.</summary>
+        Public Fecha As String = "Fecha"
+        ''' <summary>Si la cabecera tiene la columna Referencia.</summary>
+        Public Referencia As Boolean = True
 
         Sub New(Tabla As String, TablaLineas As String, CampoLineas As String, Titulo As String, Plural As String,
                 Optional Tercero As String = Nothing, Optional PlantillaCliente As String = Nothing,
@@ -98,7 +102,7 @@ Public Class PrintHelper
             Case TipoPlantillas.Ticket, TipoPlantillas.TicketA4, TipoPlantillas.TicketRegalo
                 Return New Definicion("Tickets", "LineasTickets", "Ticket", "Ticket", "Tickets", "Cliente", Nothing, "Total")
             Case TipoPlantillas.Vale
-                Return New Definicion("ValesAbono", Nothing, Nothing, "Vale", "Vales")
+                Return New Definicion("ValesAbono", Nothing, Nothing, "Vale", "Vales") With {.Referencia = False}
             Case TipoPlantillas.Reserva
                 Return New Definicion("Reservas", "LineasReservas", "Reserva", "Reserva", "Reservas", "Cliente", Nothing, "Total")
             Case TipoPlantillas.PresupuestoDeVenta
@@ -120,17 +124,17 @@ Public Class PrintHelper
             Case TipoPlantillas.TraspasoDeAlmacen
                 Return New Definicion("TraspasosAlmacen", "LineasTraspasosAlmacen", "Movimiento", "Traspaso de almacén", "Traspasos de almacén")
             Case TipoPlantillas.RegularizacionAlmacen
-                Return New Definicion("RegularizacionesAlmacen", "LineasRegularizacionesAlmacen", "Regularizacion", "Regularización de almacén", "Regularizaciones de almacén")
+                Return New Definicion("RegularizacionesAlmacen", "LineasRegularizacionesAlmacen", "Regularizacion", "Regularización de almacén", "Regularizaciones de almacén") With {.Referencia = False}
             Case TipoPlantillas.Remesa
-                Return New Definicion("Remesas", "DetalleRemesas", "Remesa", "Remesa", "Remesas")
+                Return New Definicion("Remesas", "DetalleRemesas", "Remesa", "Remesa", "Remesas") With {.Referencia = False}
             Case TipoPlantillas.ReciboCobro
-                Return New Definicion("RecibosCobro", Nothing, Nothing, "Recibo", "Recibos", "Cliente", Nothing, "Importe")
+                Return New Definicion("RecibosCobro", Nothing, Nothing, "Recibo", "Recibos", "Cliente", Nothing, "Importe") With {.Fecha = "FechaEmision", .Referencia = False}
             Case TipoPlantillas.Transferencia
                 Return New Definicion("Transferencias", "DetalleTransferencias", "Transferencia", "Transferencia", "Transferencias")
             Case TipoPlantillas.OrdenProduccion
-                Return New Definicion("OrdenesProduccion", Nothing, Nothing, "Orden de producción", "Órdenes de producción")
+                Return New Definicion("OrdenesProduccion", Nothing, Nothing, "Orden de producción", "Órdenes de producción") With {.Fecha = "FechaAlta", .Referencia = False}
             Case TipoPlantillas.Carta347
-                Return New Definicion("Modelo347", "DetalleOperadores347", "Mod347", "Modelo 347", "Modelos 347", Nothing, Nothing, Nothing, "Numero")
+                Return New Definicion("Modelo347", "DetalleOperadores347", "Mod347", "Modelo 347", "Modelos 347", Nothing, Nothing, Nothing, "Numero") With {.Fecha = Nothing, .Referencia = False}
         End Select
         Return Nothing
     End Function
@@ -487,7 +491,13 @@ Public Class PrintHelper
                     MAPI.AddRecipientTo(R.Address)
                 Next
                 MAPI.AddAttachment(Archivo)
-                MAPI.SendMailPopup(Titulo, Cuerpo)
+                ' Simple MAPI answers 0 when sent and 1 when the user cancels; anything else
+                ' (no mail client here) is a failure.
+                Dim Resultado As Integer = MAPI.SendMailPopup(Titulo, Cuerpo)
+                If Resultado <> 0 AndAlso Resultado <> 1 Then
+                    MessageBox.Show("No se ha podido abrir el cliente de correo del equipo (MAPI, código " & Resultado.ToString & ")." & vbCrLf &
+                                    "El documento está en " & Archivo, "Error enviando el correo", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
             Else
                 SendSmtp(Destinos, Titulo, Cuerpo, Archivo)
             End If
@@ -554,12 +564,14 @@ Public Class PrintHelper
                              "CAST(NULL AS nvarchar(100)) AS Plantilla, CAST(NULL AS nvarchar(200)) AS Impresora, CAST(NULL AS nvarchar(200)) AS email, CAST(NULL AS nvarchar(3)) AS IDPlantilla WHERE 1 = 0"
         Else
             Dim Prefijo As String = If(Def.Tercero = "Proveedor", "Pr", "Cl")
-            Dim Tercero As String = If(Def.Tercero Is Nothing, "CAST(NULL AS nvarchar(6))", "D." & Def.Tercero)
-            Dim NombreFiscal As String = If(Def.Tercero Is Nothing, "CAST(NULL AS nvarchar(200))", "D." & Prefijo & "NombreFiscal")
-            Dim NombreComercial As String = If(Def.Tercero Is Nothing, "CAST(NULL AS nvarchar(200))", "D." & Prefijo & "NombreComercial")
-            Dim Referencia As String = If(Def.Tercero Is Nothing, "CAST(NULL AS nvarchar(100))", "D.Referencia")
+            ' DlgPrintDocuments puts these texts straight into the list, so none may be NULL.
+            Dim Tercero As String = If(Def.Tercero Is Nothing, "''", "ISNULL(D." & Def.Tercero & ", '')")
+            Dim NombreFiscal As String = If(Def.Tercero Is Nothing, "''", "ISNULL(D." & Prefijo & "NombreFiscal, '')")
+            Dim NombreComercial As String = If(Def.Tercero Is Nothing, "''", "ISNULL(D." & Prefijo & "NombreComercial, '')")
+            Dim Referencia As String = If(Def.Referencia, "ISNULL(D.Referencia, '')", "''")
+            Dim Fecha As String = If(Def.Fecha Is Nothing, "CAST(NULL AS date)", "D." & Def.Fecha)
             Dim Liquido As String = If(Def.Total Is Nothing, "CAST(NULL AS decimal(18,2))", "D." & Def.Total)
-            Dim Email As String = "CAST(NULL AS nvarchar(200))"
+            Dim Email As String = "''"
             Dim PlantillaCliente As String = "CAST(NULL AS nvarchar(3))"
             If Def.Tercero = "Cliente" Then
                 Email = String.Format("ISNULL((SELECT TOP 1 ISNULL(NULLIF(C.EmailFacturas, ''), C.Email) FROM {0}.Clientes C WHERE C.ID = D.Cliente), '')", Schema)
@@ -569,14 +581,16 @@ Public Class PrintHelper
             End If
             RD.CustomQuery = String.Format(
                 "SELECT X.*, (SELECT PL.Nombre FROM {0}.Plantillas PL WHERE PL.ID = X.IDPlantilla) AS Plantilla FROM (" &
-                "SELECT D.ID, D.Fecha, {1} AS Tercero, {2} AS NombreFiscal, {3} AS NombreComercial, {4} AS Referencia, {5} AS Liquido, " &
+                "SELECT D.ID, {9} AS Fecha, {1} AS Tercero, {2} AS NombreFiscal, {3} AS NombreComercial, {4} AS Referencia, {5} AS Liquido, " &
                 "CAST(NULL AS nvarchar(200)) AS Impresora, {6} AS email, " &
                 "ISNULL({7}, (SELECT TOP 1 PT.ID FROM {0}.Plantillas PT WHERE PT.Tipo = @TipoPlantilla ORDER BY PT.ID)) AS IDPlantilla " &
                 "FROM {0}.{8} D) X",
-                Schema, Tercero, NombreFiscal, NombreComercial, Referencia, Liquido, Email, PlantillaCliente, Def.Tabla)
+                Schema, Tercero, NombreFiscal, NombreComercial, Referencia, Liquido, Email, PlantillaCliente, Def.Tabla, Fecha)
             RD.CustomParams.Add(New SqlParameter("@TipoPlantilla", CInt(_Type)))
-            RD.AddDatePickerFilter("Desde Fecha", Pribeza.Data.SearchCondition.GreaterEqualThanDateOf, "A.Fecha")
-            RD.AddDatePickerFilter("Hasta Fecha", Pribeza.Data.SearchCondition.LessEqualThanDateOf, "A.Fecha")
+            If Def.Fecha IsNot Nothing Then
+                RD.AddDatePickerFilter("Desde Fecha", Pribeza.Data.SearchCondition.GreaterEqualThanDateOf, "A.Fecha")
+                RD.AddDatePickerFilter("Hasta Fecha", Pribeza.Data.SearchCondition.LessEqualThanDateOf, "A.Fecha")
+            End If
             RD.AddTextFilter("Documento", Pribeza.Data.SearchCondition.EqualTo, "A.ID")
             If Def.Tercero IsNot Nothing Then
                 RD.AddTextFilter(Def.Tercero, Pribeza.Data.SearchCondition.EqualTo, "A.Tercero")
