@@ -132,7 +132,7 @@ Public Class DlgPrintDocuments
             Dim Search As String = String.Join("?", IdList)
             TsBuscar.Visible = False
             ToolStripSeparator1.Visible = False
-            RD.AddTextFilter("Filtro IDs", Search, 1, "A.ID")
+            RD.AddTextFilter("Filtro IDs", Search, Pribeza.Data.SearchCondition.Equal, "A.ID")
             LstDocumentos.AllowRemove = False
             ' The handler is called directly here. PerformClick in OnShown raises Click only while
             ' the button is enabled and available, so with search hidden the list is not reloaded.
