@@ -342,7 +342,8 @@ Public Class PrintHelper
         Catch ex As Exception
             MessageBox.Show("Error de impresión: " & ex.Message, "Error de impresión", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            Report.Dispose()
+            ' A template passed in belongs to the caller, which may use it again.
+            If Plantilla Is Nothing Then Report.Dispose()
         End Try
     End Sub
 
@@ -425,7 +426,8 @@ Public Class PrintHelper
             MessageBox.Show("No se ha podido exportar el documento:" & vbCrLf & ex.Message, "Error exportando", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         Finally
-            Report.Dispose()
+            ' A template passed in belongs to the caller, which may use it again.
+            If Plantilla Is Nothing Then Report.Dispose()
         End Try
     End Function
 
