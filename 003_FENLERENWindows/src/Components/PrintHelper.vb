@@ -581,13 +581,23 @@ Public Class PrintHelper
             ElseIf Def.Tercero = "Proveedor" Then
                 Email = String.Format("ISNULL((SELECT TOP 1 P.Email FROM {0}.Proveedores P WHERE P.ID = D.Proveedor), '')", Schema)
             End If
+            ' The series of a document is the one whose ID is the longest start of the document's ID;
+            ' it gives the printer, and the template when the customer has none (as in Print).
+            Dim Impresora As String = "CAST(NULL AS nvarchar(200))"
+            Dim PlantillaSerie As String = "CAST(NULL AS nvarchar(3))"
+            Dim Sufijo As String = CachePlantillas.SufijoSerie(_Type)
+            If Sufijo IsNot Nothing Then
+                Dim SerieDe As String = String.Format("FROM {0}.Series S WHERE D.ID LIKE RTRIM(S.ID) + '%' ORDER BY LEN(S.ID) DESC", Schema)
+                If _Type <> TipoPlantillas.TicketRegalo Then Impresora = String.Format("(SELECT TOP 1 NULLIF(S.Impresora_{0}, '') {1})", Sufijo, SerieDe)
+                PlantillaSerie = String.Format("(SELECT TOP 1 NULLIF(S.Plantilla_{0}, '') {1})", Sufijo, SerieDe)
+            End If
             RD.CustomQuery = String.Format(
                 "SELECT X.*, (SELECT PL.Nombre FROM {0}.Plantillas PL WHERE PL.ID = X.IDPlantilla) AS Plantilla FROM (" &
                 "SELECT D.ID, {9} AS Fecha, {1} AS Tercero, {2} AS NombreFiscal, {3} AS NombreComercial, {4} AS Referencia, {5} AS Liquido, " &
-                "CAST(NULL AS nvarchar(200)) AS Impresora, {6} AS email, " &
-                "ISNULL({7}, (SELECT TOP 1 PT.ID FROM {0}.Plantillas PT WHERE PT.Tipo = @TipoPlantilla ORDER BY PT.ID)) AS IDPlantilla " &
+                "{10} AS Impresora, {6} AS email, " &
+                "COALESCE({7}, {11}, (SELECT TOP 1 PT.ID FROM {0}.Plantillas PT WHERE PT.Tipo = @TipoPlantilla ORDER BY PT.ID)) AS IDPlantilla " &
                 "FROM {0}.{8} D) X",
-                Schema, Tercero, NombreFiscal, NombreComercial, Referencia, Liquido, Email, PlantillaCliente, Def.Tabla, Fecha)
+                Schema, Tercero, NombreFiscal, NombreComercial, Referencia, Liquido, Email, PlantillaCliente, Def.Tabla, Fecha, Impresora, PlantillaSerie)
             RD.CustomParams.Add(New SqlParameter("@TipoPlantilla", CInt(_Type)))
             If Def.Fecha IsNot Nothing Then
                 RD.AddDatePickerFilter("Desde Fecha", Pribeza.Data.SearchCondition.GreaterEqualThanDateOf, "A.Fecha")
