@@ -306,7 +306,8 @@ Public Class PrintHelper
         Dim Lista As List(Of String) = If(IDs, New String() {}).Where(Function(I) Not String.IsNullOrEmpty(I)).Select(Function(I) I.Trim).Distinct().ToList
         Dim Titulo As String = If(Def Is Nothing, "Documento", Def.Titulo)
         Dim Plural As String = If(Def Is Nothing, "Documentos", Def.Plural)
-        If Lista.Count <= 1 Then Return Titulo & " " & If(Lista.Count = 1, Lista(0), String.Empty).TrimEnd
+        If Lista.Count = 0 Then Return Titulo
+        If Lista.Count = 1 Then Return Titulo & " " & Lista(0)
         If Lista.Count <= 5 Then Return Plural & " " & String.Join(", ", Lista)
         Return Plural & " " & Lista(0) & " - " & Lista(Lista.Count - 1) & " (" & Lista.Count.ToString & ")"
     End Function
