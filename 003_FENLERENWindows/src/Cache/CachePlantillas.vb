@@ -180,6 +180,8 @@ Public NotInheritable Class CachePlantillas
     Public Shared Function GetPrinter(ByVal ID As String, ByVal Tipo As TipoPlantillas) As PrinterSettings
         Dim Nombre As String = GetValorSerie(ID, Tipo, "Impresora")
         If Nombre = String.Empty Then Return Nothing
+        ' Only an installed printer is given (Mono throws when asked for the settings of another).
+        If Not PrinterSettings.InstalledPrinters.Cast(Of String).Contains(Nombre, StringComparer.OrdinalIgnoreCase) Then Return Nothing
         Dim Printer As New PrinterSettings With {.PrinterName = Nombre}
         If Not Printer.IsValid Then Return Nothing
         Return Printer
