@@ -1,0 +1,163 @@
+// Part of the SQL Server stand-in (see Program.cs): scalar user functions (T-SQL → PL/pgSQL), triggers, system procedures.
+using System.Text;
+using Microsoft.SqlServer.TransactSql.ScriptDom;
+using Npgsql;
+
+namespace SqlServerStandIn;
+
+static class Functions
+{
+    static string V(string name) => "v_" + name.TrimStart('@').ToLowerInvariant();
+
+    /// <summary>CREATE FUNCTION schema.f(@p type…) RETURNS type AS BEGIN … END → CREATE OR REPLACE FUNCTION … LANGUAGE plpgsql.</summary>
+    public static string Translate(SchemaObjectName name, IList<ProcedureParameter> pars, FunctionReturnType ret, StatementList body, bool replace)
+    {
+        string schema = name.SchemaIdentifier?.Value;
+        string fname = (schema == null || schema.Equals("dbo", StringComparison.OrdinalIgnoreCase) ? "public" : Translator.Id(schema)) + "." + Translator.Id(name.BaseIdentifier.Value);
+        var ps = string.Join(", ", pars.Select(p => V(p.VariableName.Value) + " " + Type(p.DataType)
+            + (p.Value != null ? " DEFAULT " + Tr(p.Value) : "")));
+        if (ret is SelectFunctionReturnType sel)
+        {
+            // inline table-valued function: RETURNS TABLE AS RETURN (SELECT …) → SETOF record is unusable without a column list, so build RETURNS TABLE from a probe
+            throw new SqlError(50001, 1, 16, "Inline table-valued functions are not supported by the stand-in.");
+        }
+        if (ret is not ScalarFunctionReturnType sr) throw new SqlError(50001, 1, 16, "Only scalar functions are supported by the stand-in.");
+        string rtype = Type(sr.DataType);
+        var sb = new StringBuilder();
+        var decls = new List<string>();
+        foreach (var st in body.Statements) Stmt(st, sb, decls, 1);
+        return $"CREATE OR REPLACE FUNCTION {fname}({ps}) RETURNS {rtype} LANGUAGE plpgsql AS $tdsfn$\n"
+            + (decls.Count > 0 ? "DECLARE\n" + string.Concat(decls.Select(d => "  " + d + ";\n")) : "")
+            + "BEGIN\n" + sb + "END $tdsfn$";
+    }
+
+    static string Type(DataTypeReference t)
+    {
+        if (t is SqlDataTypeReference s) return Translator.PgType(s);
+        return "text";
+    }
+
+    static string Tr(TSqlFragment f) => Translator.Do(f, null, V).Sql;
+
+    static void Stmt(TSqlStatement st, StringBuilder sb, List<string> decls, int ind)
+    {
+        string pad = new string(' ', ind * 2);
+        switch (st)
+        {
+            case BeginEndBlockStatement b:
+                foreach (var s in b.StatementList.Statements) Stmt(s, sb, decls, ind);
+                break;
+            case DeclareVariableStatement dv:
+                foreach (var d in dv.Declarations)
+                {
+                    decls.Add(V(d.VariableName.Value) + " " + Type(d.DataType));
+                    if (d.Value != null) sb.Append(pad).Append(V(d.VariableName.Value)).Append(" := ").Append(Tr(d.Value)).Append(";\n");
+                }
+                break;
+            case SetVariableStatement sv:
+                {
+                    string v = V(sv.Variable.Name), e = Tr(sv.Expression);
+                    string op = sv.AssignmentKind switch { AssignmentKind.AddEquals => v + " + ", AssignmentKind.SubtractEquals => v + " - ", AssignmentKind.MultiplyEquals => v + " * ", AssignmentKind.DivideEquals => v + " / ", _ => "" };
+                    sb.Append(pad).Append(v).Append(" := ").Append(op).Append('(').Append(e).Append(");\n");
+                    break;
+                }
+            case IfStatement ifs:
+                sb.Append(pad).Append("IF ").Append(Tr(ifs.Predicate)).Append(" THEN\n");
+                Stmt(ifs.ThenStatement, sb, decls, ind + 1);
+                if (ifs.ElseStatement != null) { sb.Append(pad).Append("ELSE\n"); Stmt(ifs.ElseStatement, sb, decls, ind + 1); }
+                sb.Append(pad).Append("END IF;\n");
+                break;
+            case WhileStatement ws:
+                sb.Append(pad).Append("WHILE ").Append(Tr(ws.Predicate)).Append(" LOOP\n");
+                Stmt(ws.Statement, sb, decls, ind + 1);
+                sb.Append(pad).Append("END LOOP;\n");
+                break;
+            case BreakStatement: sb.Append(pad).Append("EXIT;\n"); break;
+            case ContinueStatement: sb.Append(pad).Append("CONTINUE;\n"); break;
+            case ReturnStatement rs:
+                sb.Append(pad).Append("RETURN ").Append(rs.Expression != null ? Tr(rs.Expression) : "NULL").Append(";\n");
+                break;
+            case SelectStatement sel when sel.QueryExpression is QuerySpecification qs && qs.SelectElements.All(e => e is SelectSetVariable):
+                {
+                    // SELECT @a = x, @b = y FROM … → SELECT x, y INTO v_a, v_b FROM …
+                    var full = Translator.Do(sel, null, V).Sql;
+                    var elems = qs.SelectElements.Cast<SelectSetVariable>().ToList();
+                    var sel2 = new StringBuilder("SELECT ");
+                    sel2.Append(string.Join(", ", elems.Select(e => Tr(e.Expression))));
+                    sel2.Append(" INTO ").Append(string.Join(", ", elems.Select(e => V(e.Variable.Name))));
+                    var toks = sel.ScriptTokenStream;
+                    int last = elems[^1].LastTokenIndex;
+                    string restT = string.Concat(toks.Skip(last + 1).Take(sel.LastTokenIndex - last).Select(t => t.Text));
+                    if (restT.Trim().Length > 0)
+                    {
+                        var parser = new TSql160Parser(false);
+                        var probe = (TSqlScript)parser.Parse(new StringReader("SELECT 1 AS x " + restT), out var errs);
+                        if (errs.Count == 0)
+                        {
+                            var t = Translator.Do(probe.Batches[0].Statements[0], null, V).Sql;
+                            sel2.Append(t.Substring(t.IndexOf("1 AS \"x\"", StringComparison.Ordinal) + 8));
+                        }
+                    }
+                    sb.Append(pad).Append(sel2).Append(";\n");
+                    break;
+                }
+            default:
+                sb.Append(pad).Append(Translator.Do(st, null, V).Sql).Append(";\n");
+                break;
+        }
+    }
+}
+
+static class Triggers
+{
+    /// <summary>Triggers are kept in the stand-in's catalog (tds_meta.triggers) and can be enabled/disabled/dropped; their bodies are not run.</summary>
+    public static void Handle(Session s, TSqlStatement st, Ctx c)
+    {
+        var pg = s.Pg;
+        switch (st)
+        {
+            case TriggerStatementBody tb:
+                {
+                    string text = string.Concat(st.ScriptTokenStream.Skip(st.FirstTokenIndex).Take(st.LastTokenIndex - st.FirstTokenIndex + 1).Select(t => t.Text));
+                    string schema = Sch(tb.Name.SchemaIdentifier?.Value ?? tb.TriggerObject.Name.SchemaIdentifier?.Value);
+                    string table = Sch(tb.TriggerObject.Name.SchemaIdentifier?.Value) + "." + tb.TriggerObject.Name.BaseIdentifier.Value.ToLowerInvariant();
+                    Exec(pg, "INSERT INTO tds_meta.triggers(schema_name, name, table_name, body) VALUES ($1,$2,$3,$4) ON CONFLICT (schema_name, name) DO UPDATE SET body = excluded.body, table_name = excluded.table_name",
+                        schema, tb.Name.BaseIdentifier.Value.ToLowerInvariant(), table, text);
+                    break;
+                }
+            case EnableDisableTriggerStatement ed:
+                foreach (var n in ed.TriggerNames)
+                    Exec(pg, "UPDATE tds_meta.triggers SET disabled = $1 WHERE name = $2", ed.TriggerEnforcement == TriggerEnforcement.Disable, n.BaseIdentifier.Value.ToLowerInvariant());
+                break;
+            case DropTriggerStatement dt:
+                foreach (var n in dt.Objects)
+                    Exec(pg, "DELETE FROM tds_meta.triggers WHERE name = $1", n.BaseIdentifier.Value.ToLowerInvariant());
+                break;
+        }
+    }
+
+    static string Sch(string s) => s == null || s.Equals("dbo", StringComparison.OrdinalIgnoreCase) ? "public" : s.ToLowerInvariant();
+
+    static void Exec(NpgsqlConnection pg, string sql, params object[] ps)
+    {
+        using var cmd = new NpgsqlCommand(sql, pg);
+        foreach (var p in ps) cmd.Parameters.Add(new NpgsqlParameter { Value = p });
+        cmd.ExecuteNonQuery();
+    }
+}
+
+static class SystemProcs
+{
+    /// <summary>The few system procedures the program may call; true when handled.</summary>
+    public static bool Run(Session s, string name, List<(string name, Var v)> args, Ctx c)
+    {
+        switch (name.ToLowerInvariant())
+        {
+            case "sp_configure": case "sp_updatestats": case "sp_reset_connection": case "sp_addextendedproperty":
+                s.Done(c, 0, 0, false); return true;
+            case "sp_spaceused":
+                s.Done(c, 0, 0, false); return true;
+        }
+        return false;
+    }
+}

@@ -1,0 +1,637 @@
+// Part of the SQL Server stand-in (see Program.cs): rewrites one T-SQL statement (ScriptDom AST) into PostgreSQL SQL.
+// It works on the statement's token stream: AST visits register replacements of token ranges, then Render() joins the tokens.
+using System.Text;
+using System.Text.RegularExpressions;
+using Microsoft.SqlServer.TransactSql.ScriptDom;
+
+namespace SqlServerStandIn;
+
+class Translation
+{
+    public string Sql;
+    public List<string> Pre = new(), Post = new();
+    public List<string> Params = new();      // variable names in $n order
+    public List<string> ColumnNames;         // T-SQL result column names (null when unknown)
+    public int CurCmd;                       // DONE token command (0xC1 select, 0xC3 insert...)
+}
+
+class Translator : TSqlFragmentVisitor
+{
+    readonly IList<TSqlParserToken> toks;
+    readonly Dictionary<int, (int last, Func<string> f)> ranges = new();
+    readonly Dictionary<int, string> after = new(), before = new();
+    readonly Translation tr = new();
+    readonly Func<string, string> tableVar; // @t → table name or null when not a table variable
+    public static readonly HashSet<string> FuncMap = new(StringComparer.OrdinalIgnoreCase);
+
+    readonly Func<string, string> varName;  // plpgsql variable name for @x (functions), null = $n parameters
+    Translator(IList<TSqlParserToken> toks, Func<string, string> tableVar, Func<string, string> varName = null) { this.toks = toks; this.tableVar = tableVar; this.varName = varName; }
+
+    public static Translation Translate(TSqlFragment f, Func<string, string> tableVar = null) => Do(f, tableVar);
+
+    // ---------- rendering
+    void Replace(TSqlFragment f, Func<string> text) => ranges[f.FirstTokenIndex] = (f.LastTokenIndex, text);
+    void Replace(int first, int last, Func<string> text) => ranges[first] = (last, text);
+    void Remove(int first, int last) => ranges[first] = (last, () => " ");
+    void After(int i, string s) => after[i] = (after.TryGetValue(i, out var o) ? o : "") + s;
+    void Before(int i, string s) => before[i] = s + (before.TryGetValue(i, out var o) ? o : "");
+    public string R(TSqlFragment f) => f == null ? "" : Render(f.FirstTokenIndex, f.LastTokenIndex);
+
+    public string Render(int first, int last)
+    {
+        var sb = new StringBuilder();
+        for (int i = first; i <= last && i < toks.Count; i++)
+        {
+            if (before.TryGetValue(i, out var b)) sb.Append(b);
+            if (ranges.TryGetValue(i, out var r) && r.last <= last)
+            {
+                sb.Append(r.f());
+                if (after.TryGetValue(r.last, out var a2) && r.last != i) sb.Append(a2);
+                if (r.last == i && after.TryGetValue(i, out var a3)) sb.Append(a3);
+                i = r.last; continue;
+            }
+            var t = toks[i];
+            switch (t.TokenType)
+            {
+                case TSqlTokenType.SingleLineComment: sb.Append(' '); break;
+                case TSqlTokenType.MultilineComment: sb.Append(' '); break;
+                case TSqlTokenType.Identifier:
+                    sb.Append(t.Text); break;
+                case TSqlTokenType.QuotedIdentifier:
+                    sb.Append(Id(Unquote(t.Text))); break;
+                case TSqlTokenType.Variable:
+                    sb.Append(VarRef(t.Text)); break;
+                case TSqlTokenType.UnicodeStringLiteral:
+                    sb.Append(StrLit(t.Text)); break;
+                case TSqlTokenType.AsciiStringLiteral:
+                    sb.Append(StrLit(t.Text)); break;
+                case TSqlTokenType.AsciiStringOrQuotedIdentifier:
+                    sb.Append(t.Text.StartsWith("\"") ? Id(Unquote(t.Text)) : StrLit(t.Text)); break;
+                case TSqlTokenType.HexLiteral:
+                    sb.Append("'\\x").Append(t.Text.Substring(2)).Append("'::bytea"); break;
+                case TSqlTokenType.Collate:
+                    // drop COLLATE name: citext already compares case-insensitively
+                    i++; while (i <= last && toks[i].TokenType == TSqlTokenType.WhiteSpace) i++;
+                    sb.Append(' ');
+                    break;
+                default: sb.Append(t.Text); break;
+            }
+            if (after.TryGetValue(i, out var a)) sb.Append(a);
+        }
+        return sb.ToString();
+    }
+
+    static string StrLit(string text)
+    {
+        if (text.StartsWith("N") || text.StartsWith("n")) text = text.Substring(1);
+        return text;
+    }
+
+    public static string Unquote(string s)
+    {
+        if (s.Length >= 2 && (s[0] == '[' && s[^1] == ']')) return s.Substring(1, s.Length - 2).Replace("]]", "]");
+        if (s.Length >= 2 && s[0] == '"' && s[^1] == '"') return s.Substring(1, s.Length - 2).Replace("\"\"", "\"");
+        return s;
+    }
+
+    public static string Id(string name) => "\"" + name.ToLowerInvariant().Replace("\"", "\"\"") + "\"";
+
+    string VarRef(string name)
+    {
+        var tv = tableVar(name);
+        if (tv != null) return tv;
+        if (varName != null) return varName(name);
+        int i = tr.Params.FindIndex(p => p.Equals(name, StringComparison.OrdinalIgnoreCase));
+        if (i < 0) { tr.Params.Add(name); i = tr.Params.Count - 1; }
+        return "$" + (i + 1);
+    }
+
+    public static string TempName(string name) => Id(name);
+
+    string ObjName(SchemaObjectName n)
+    {
+        string baseName = n.BaseIdentifier?.Value ?? "";
+        if (baseName.StartsWith("##")) return "tds_global." + Id(baseName);
+        if (baseName.StartsWith("#")) return Id(baseName);
+        if (baseName.StartsWith("@")) return tableVar(baseName) ?? Id(baseName);
+        var parts = new List<string>();
+        string schema = n.SchemaIdentifier?.Value;
+        if (schema != null)
+        {
+            if (schema.Equals("dbo", StringComparison.OrdinalIgnoreCase)) schema = "public";
+            else if (schema.Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase)) schema = "tds_is";
+            parts.Add(Id(schema));
+        }
+        parts.Add(Id(baseName));
+        return string.Join(".", parts);
+    }
+
+    // ---------- visitors
+    public override void ExplicitVisit(Identifier node)
+    {
+        if (node.FirstTokenIndex >= 0 && node.FirstTokenIndex == node.LastTokenIndex) Replace(node, () => Id(node.Value));
+    }
+
+    public override void ExplicitVisit(SchemaObjectName node)
+    {
+        if (node.BaseIdentifier == null) return;
+        Replace(node, () => ObjName(node));
+    }
+
+    public override void ExplicitVisit(VariableTableReference node)
+    {
+        base.ExplicitVisit(node);
+    }
+
+    public override void ExplicitVisit(SqlDataTypeReference node)
+    {
+        Replace(node, () => PgType(node));
+    }
+
+    public override void ExplicitVisit(UserDataTypeReference node)
+    {
+        string n = node.Name.BaseIdentifier.Value.ToLowerInvariant();
+        string t = n switch { "sysname" => "citext", "rowversion" => "bytea", "timestamp" => "bytea", _ => null };
+        if (t != null) Replace(node, () => t); else base.ExplicitVisit(node);
+    }
+
+    public static string PgType(SqlDataTypeReference node)
+    {
+        int P(int i) => node.Parameters.Count > i && int.TryParse(node.Parameters[i].Value, out var v) ? v : -1;
+        switch (node.SqlDataTypeOption)
+        {
+            case SqlDataTypeOption.Char: case SqlDataTypeOption.NChar:
+            case SqlDataTypeOption.VarChar: case SqlDataTypeOption.NVarChar:
+            case SqlDataTypeOption.Text: case SqlDataTypeOption.NText:
+                return "citext";
+            case SqlDataTypeOption.Int: return "integer";
+            case SqlDataTypeOption.BigInt: return "bigint";
+            case SqlDataTypeOption.SmallInt: return "smallint";
+            case SqlDataTypeOption.TinyInt: return "smallint";
+            case SqlDataTypeOption.Bit: return "boolean";
+            case SqlDataTypeOption.Money: return "numeric(19,4)";
+            case SqlDataTypeOption.SmallMoney: return "numeric(10,4)";
+            case SqlDataTypeOption.Decimal: case SqlDataTypeOption.Numeric:
+                {
+                    int p = P(0), s = P(1);
+                    if (p < 0) return "numeric(18,0)";
+                    return $"numeric({p},{Math.Max(s, 0)})";
+                }
+            case SqlDataTypeOption.Float: return P(0) > 0 && P(0) <= 24 ? "real" : "double precision";
+            case SqlDataTypeOption.Real: return "real";
+            case SqlDataTypeOption.DateTime: return "timestamp(3)";
+            case SqlDataTypeOption.SmallDateTime: return "timestamp(0)";
+            case SqlDataTypeOption.DateTime2: return "timestamp";
+            case SqlDataTypeOption.DateTimeOffset: return "timestamptz";
+            case SqlDataTypeOption.Date: return "date";
+            case SqlDataTypeOption.Time: return "time";
+            case SqlDataTypeOption.UniqueIdentifier: return "uuid";
+            case SqlDataTypeOption.Binary: case SqlDataTypeOption.VarBinary: case SqlDataTypeOption.Image:
+            case SqlDataTypeOption.Rowversion: case SqlDataTypeOption.Timestamp:
+                return "bytea";
+            case SqlDataTypeOption.Sql_Variant: return "text";
+            default: return "text";
+        }
+    }
+
+    public override void ExplicitVisit(FunctionCall node)
+    {
+        string name = node.FunctionName.Value.ToLowerInvariant();
+        base.ExplicitVisit(node);
+        int ft = node.FunctionName.FirstTokenIndex;
+        if (node.CallTarget == null)
+        {
+            string n2 = name switch
+            {
+                "isnull" => "coalesce",
+                "replicate" => "repeat",
+                "newid" => "gen_random_uuid",
+                "getutcdate" => "tds_getutcdate",
+                "sysdatetime" => "getdate",
+                "len" => "len",
+                "count_big" => "count",
+                "stdev" => "stddev_samp",
+                "var" => "var_samp",
+                _ => name
+            };
+            Replace(ft, ft, () => n2);
+            if (name is "datediff" or "dateadd" or "datepart" or "datename" && node.Parameters.Count > 0)
+            {
+                var p0 = node.Parameters[0];
+                Replace(p0, () => "'" + p0.ScriptTokenStream[p0.FirstTokenIndex].Text.Trim('[', ']').ToLowerInvariant() + "'");
+            }
+        }
+        else
+        {
+            // schema.function(...)
+            Replace(ft, ft, () => Id(node.FunctionName.Value));
+        }
+    }
+
+    public override void ExplicitVisit(IIfCall node)
+    {
+        base.ExplicitVisit(node);
+        Replace(node, () => $"(CASE WHEN {R(node.Predicate)} THEN {R(node.ThenExpression)} ELSE {R(node.ElseExpression)} END)");
+    }
+
+    public override void ExplicitVisit(ConvertCall node)
+    {
+        base.ExplicitVisit(node);
+        Replace(node, () => $"CAST({R(node.Parameter)} AS {R(node.DataType)})");
+    }
+    public override void ExplicitVisit(TryConvertCall node)
+    {
+        base.ExplicitVisit(node);
+        Replace(node, () => $"CAST({R(node.Parameter)} AS {R(node.DataType)})");
+    }
+    public override void ExplicitVisit(TryCastCall node)
+    {
+        base.ExplicitVisit(node);
+        Replace(node, () => $"CAST({R(node.Parameter)} AS {R(node.DataType)})");
+    }
+
+    public override void ExplicitVisit(GlobalVariableExpression node)
+    {
+        Replace(node, () => VarRef(node.Name));
+    }
+
+    public override void ExplicitVisit(QuerySpecification node)
+    {
+        base.ExplicitVisit(node);
+        if (node.TopRowFilter != null)
+        {
+            var top = node.TopRowFilter;
+            Remove(top.FirstTokenIndex, top.LastTokenIndex);
+            After(node.LastTokenIndex, " LIMIT (" + RenderLazy(top.Expression) + ")");
+        }
+        if (node.ForClause is XmlForClause xf)
+        {
+            // (SELECT expr AS [text()] FROM … FOR XML PATH('')) → string_agg
+            int forTok = FindBack(node.ForClause.FirstTokenIndex, "FOR");
+            Remove(forTok, node.ForClause.LastTokenIndex);
+            var elems = node.SelectElements;
+            Replace(elems[0].FirstTokenIndex, elems[^1].LastTokenIndex, () =>
+                "string_agg(" + string.Join(" || ", elems.Select(e => e is SelectScalarExpression s ? "(" + R(s.Expression) + ")::text" : "''")) + ", '')");
+        }
+    }
+
+    string RenderLazy(TSqlFragment f) { var s = new LazyText(() => R(f)); return s.Placeholder(this); }
+
+    // lazily rendered texts inside after[] strings
+    readonly Dictionary<string, Func<string>> lazy = new();
+    class LazyText
+    {
+        readonly Func<string> f; public LazyText(Func<string> f) { this.f = f; }
+        public string Placeholder(Translator t) { string k = "\u0001" + t.lazy.Count + "\u0001"; t.lazy[k] = f; return k; }
+    }
+
+    int FindBack(int i, string text)
+    {
+        while (i > 0 && !toks[i].Text.Equals(text, StringComparison.OrdinalIgnoreCase)) i--;
+        return i;
+    }
+    int NextNonWs(int i)
+    {
+        i++;
+        while (i < toks.Count && (toks[i].TokenType == TSqlTokenType.WhiteSpace || toks[i].TokenType == TSqlTokenType.SingleLineComment || toks[i].TokenType == TSqlTokenType.MultilineComment)) i++;
+        return i;
+    }
+    int PrevNonWs(int i)
+    {
+        i--;
+        while (i > 0 && (toks[i].TokenType == TSqlTokenType.WhiteSpace || toks[i].TokenType == TSqlTokenType.SingleLineComment || toks[i].TokenType == TSqlTokenType.MultilineComment)) i--;
+        return i;
+    }
+
+    public override void ExplicitVisit(NamedTableReference node)
+    {
+        base.ExplicitVisit(node);
+        if (node.TableHints.Count > 0)
+        {
+            int first = node.TableHints[0].FirstTokenIndex, last = node.TableHints[^1].LastTokenIndex;
+            int open = PrevNonWs(first); if (toks[open].TokenType == TSqlTokenType.LeftParenthesis) first = open;
+            int w = PrevNonWs(first); if (toks[w].TokenType == TSqlTokenType.With) first = w;
+            int close = NextNonWs(last); if (close < toks.Count && toks[close].TokenType == TSqlTokenType.RightParenthesis) last = close;
+            Remove(first, last);
+            if (node.TableHints.Any(h => h.HintKind is TableHintKind.TabLockX or TableHintKind.XLock or TableHintKind.UpdLock or TableHintKind.TabLock))
+                tr.Pre.Add("LOCK TABLE " + ObjName(node.SchemaObject) + " IN EXCLUSIVE MODE");
+        }
+    }
+
+    public override void ExplicitVisit(UnqualifiedJoin node)
+    {
+        base.ExplicitVisit(node);
+        if (node.UnqualifiedJoinType is UnqualifiedJoinType.CrossApply or UnqualifiedJoinType.OuterApply)
+        {
+            int a = node.FirstTableReference.LastTokenIndex + 1, b = node.SecondTableReference.FirstTokenIndex - 1;
+            bool outer = node.UnqualifiedJoinType == UnqualifiedJoinType.OuterApply;
+            Replace(a, b, () => outer ? " LEFT JOIN LATERAL " : " CROSS JOIN LATERAL ");
+            if (outer) After(node.SecondTableReference.LastTokenIndex, " ON TRUE");
+        }
+    }
+
+    public override void ExplicitVisit(InsertSpecification node)
+    {
+        base.ExplicitVisit(node);
+        int ins = node.FirstTokenIndex;
+        if (toks[ins].TokenType == TSqlTokenType.Insert)
+        {
+            int n = NextNonWs(ins);
+            if (toks[n].TokenType != TSqlTokenType.Into) After(ins, " INTO");
+        }
+    }
+
+    public override void ExplicitVisit(AssignmentSetClause node)
+    {
+        base.ExplicitVisit(node);
+        if (node.Column != null && node.Column.MultiPartIdentifier.Count > 1)
+        {
+            var last = node.Column.MultiPartIdentifier.Identifiers[^1];
+            Replace(node.Column, () => Id(last.Value));
+        }
+    }
+
+    public override void ExplicitVisit(UpdateSpecification node)
+    {
+        base.ExplicitVisit(node);
+        // UPDATE alias SET … FROM table alias …  → UPDATE table AS alias SET … FROM (rest)
+        if (node.Target is NamedTableReference nt && nt.SchemaObject.SchemaIdentifier == null && node.FromClause != null)
+        {
+            string alias = nt.SchemaObject.BaseIdentifier.Value;
+            var refs = node.FromClause.TableReferences;
+            if (refs.Count == 1 && refs[0] is QualifiedJoin qj && qj.FirstTableReference is NamedTableReference first
+                && first.Alias != null && first.Alias.Value.Equals(alias, StringComparison.OrdinalIgnoreCase))
+            {
+                // UPDATE t AS a SET … FROM <second> WHERE <join cond> AND <where>  (LEFT JOIN treated as inner join)
+                Replace(nt, () => ObjName(first.SchemaObject) + " AS " + Id(alias));
+                Replace(node.FromClause, () => "FROM " + R(qj.SecondTableReference));
+                string cond = "(" + RenderLazy(qj.SearchCondition) + ")";
+                if (node.WhereClause != null) Replace(node.WhereClause, () => "WHERE " + Lz(cond) + " AND (" + R(node.WhereClause.SearchCondition) + ")");
+                else After(node.FromClause.LastTokenIndex, " WHERE " + cond);
+            }
+            else if (refs.Count == 1 && refs[0] is NamedTableReference only && only.Alias != null && only.Alias.Value.Equals(alias, StringComparison.OrdinalIgnoreCase))
+            {
+                Replace(nt, () => ObjName(only.SchemaObject) + " AS " + Id(alias));
+                Remove(node.FromClause.FirstTokenIndex, node.FromClause.LastTokenIndex);
+            }
+        }
+    }
+
+    string Lz(string s)
+    {
+        foreach (var kv in lazy) if (s.Contains(kv.Key)) s = s.Replace(kv.Key, kv.Value());
+        return s;
+    }
+
+    public override void ExplicitVisit(CreateTableStatement node)
+    {
+        base.ExplicitVisit(node);
+        string tname = node.SchemaObjectName.BaseIdentifier.Value;
+        Names.Add(tname); if (node.SchemaObjectName.SchemaIdentifier != null) Names.Add(node.SchemaObjectName.SchemaIdentifier.Value);
+        if (tname.StartsWith("#") && !tname.StartsWith("##")) After(node.FirstTokenIndex, " TEMP");
+        foreach (var c in node.Definition.ColumnDefinitions)
+        {
+            Names.Add(c.ColumnIdentifier.Value);
+            if (c.DataType is SqlDataTypeReference st && st.SqlDataTypeOption is SqlDataTypeOption.Rowversion or SqlDataTypeOption.Timestamp
+                || c.DataType is UserDataTypeReference ut && ut.Name.BaseIdentifier.Value.Equals("rowversion", StringComparison.OrdinalIgnoreCase))
+                tr.Post.Add($"SELECT tds_meta.add_rowversion('{ObjName(node.SchemaObjectName).Replace("'", "''")}', '{c.ColumnIdentifier.Value.ToLowerInvariant()}')");
+        }
+        if (node.OnFileGroupOrPartitionScheme != null) Remove(node.OnFileGroupOrPartitionScheme.FirstTokenIndex - 0, node.OnFileGroupOrPartitionScheme.LastTokenIndex);
+        if (node.TextImageOn != null) Remove(node.TextImageOn.FirstTokenIndex, node.TextImageOn.LastTokenIndex);
+        RemoveKeywordsIn(node.FirstTokenIndex, node.LastTokenIndex);
+    }
+
+    void RemoveKeywordsIn(int first, int last)
+    {
+        for (int i = first; i <= last; i++)
+        {
+            var t = toks[i];
+            if (t.TokenType == TSqlTokenType.Clustered || t.TokenType == TSqlTokenType.NonClustered) Remove(i, i);
+            else if (t.TokenType == TSqlTokenType.On && i + 2 <= last)
+            {
+                int n = NextNonWs(i);
+                if (n <= last && (toks[n].TokenType == TSqlTokenType.Primary || toks[n].Text.Equals("[PRIMARY]", StringComparison.OrdinalIgnoreCase))) Remove(i, n);
+            }
+            else if (t.TokenType == TSqlTokenType.Not && NextNonWs(i) <= last && toks[NextNonWs(i)].TokenType == TSqlTokenType.For)
+            {
+                int f = NextNonWs(i), r = NextNonWs(f); Remove(i, r);
+            }
+        }
+    }
+
+    public override void ExplicitVisit(ColumnDefinition node)
+    {
+        base.ExplicitVisit(node);
+        if (node.IdentityOptions != null)
+        {
+            var io = node.IdentityOptions;
+            Replace(io, () => "GENERATED BY DEFAULT AS IDENTITY" + (io.IdentitySeed != null ? $" (START WITH {R(io.IdentitySeed)} INCREMENT BY {R(io.IdentityIncrement)})" : ""));
+        }
+        if (node.ComputedColumnExpression != null)
+        {
+            string text = node.ComputedColumnExpression.ScriptTokenStream.Skip(node.ComputedColumnExpression.FirstTokenIndex)
+                .Take(node.ComputedColumnExpression.LastTokenIndex - node.ComputedColumnExpression.FirstTokenIndex + 1).Aggregate("", (s, t) => s + t.Text);
+            bool str = Regex.IsMatch(text, "'") && !Regex.IsMatch(text, @"^\s*\(?\s*CASE", RegexOptions.IgnoreCase) || Regex.IsMatch(text, @"THEN\s+N?'", RegexOptions.IgnoreCase);
+            Replace(node.ColumnIdentifier.LastTokenIndex + 1, node.LastTokenIndex, () =>
+                $" {(str ? "citext" : "numeric")} GENERATED ALWAYS AS (({R(node.ComputedColumnExpression)})::{(str ? "citext" : "numeric")}) STORED");
+        }
+    }
+
+    public override void ExplicitVisit(UniqueConstraintDefinition node)
+    {
+        base.ExplicitVisit(node);
+        foreach (var c in node.Columns)
+            if (c.SortOrder != SortOrder.NotSpecified)
+                Replace(c, () => R(c.Column));
+        if (node.IndexOptions.Count > 0)
+        {
+            int w = FindBack(node.IndexOptions[0].FirstTokenIndex, "WITH");
+            int close = NextNonWs(node.IndexOptions[^1].LastTokenIndex);
+            Remove(w, close);
+        }
+    }
+
+    public override void ExplicitVisit(CreateIndexStatement node)
+    {
+        base.ExplicitVisit(node);
+        string tbl = node.OnName.BaseIdentifier.Value;
+        Replace(node.Name, () => Id(tbl + "_" + node.Name.Value));
+        foreach (var o in node.IndexOptions) { }
+        if (node.IndexOptions.Count > 0)
+        {
+            int w = FindBack(node.IndexOptions[0].FirstTokenIndex, "WITH");
+            int close = NextNonWs(node.IndexOptions[^1].LastTokenIndex);
+            Remove(w, close);
+        }
+        if (node.OnFileGroupOrPartitionScheme != null) Remove(PrevNonWs(node.OnFileGroupOrPartitionScheme.FirstTokenIndex), node.OnFileGroupOrPartitionScheme.LastTokenIndex);
+        RemoveKeywordsIn(node.FirstTokenIndex, node.LastTokenIndex);
+    }
+
+    public override void ExplicitVisit(AlterTableAddTableElementStatement node)
+    {
+        base.ExplicitVisit(node);
+        // WITH CHECK / WITH NOCHECK ADD …
+        for (int i = node.FirstTokenIndex; i <= node.LastTokenIndex; i++)
+        {
+            if (toks[i].TokenType == TSqlTokenType.With)
+            {
+                int n = NextNonWs(i);
+                if (toks[n].TokenType == TSqlTokenType.Check || toks[n].Text.Equals("NOCHECK", StringComparison.OrdinalIgnoreCase)) { Remove(i, n); break; }
+            }
+            if (toks[i].TokenType == TSqlTokenType.Add) break;
+        }
+        // ADD a int, b int → ADD a int, ADD b int
+        var defs = node.Definition.ColumnDefinitions.Cast<TSqlFragment>().Concat(node.Definition.TableConstraints).OrderBy(f => f.FirstTokenIndex).ToList();
+        for (int k = 1; k < defs.Count; k++) Before(defs[k].FirstTokenIndex, " ADD ");
+        foreach (var c in node.Definition.ColumnDefinitions)
+        {
+            Names.Add(c.ColumnIdentifier.Value);
+            if (c.DataType is SqlDataTypeReference st && st.SqlDataTypeOption is SqlDataTypeOption.Rowversion or SqlDataTypeOption.Timestamp)
+                tr.Post.Add($"SELECT tds_meta.add_rowversion('{ObjName(node.SchemaObjectName).Replace("'", "''")}', '{c.ColumnIdentifier.Value.ToLowerInvariant()}')");
+        }
+        // ALTER TABLE t ADD CONSTRAINT DF DEFAULT x FOR col
+        foreach (var dc in node.Definition.TableConstraints.OfType<DefaultConstraintDefinition>())
+        {
+            Replace(node, () => $"ALTER TABLE {ObjName(node.SchemaObjectName)} ALTER COLUMN {Id(dc.Column.Value)} SET DEFAULT {R(dc.Expression)}");
+        }
+        RemoveKeywordsIn(node.FirstTokenIndex, node.LastTokenIndex);
+    }
+
+    public override void ExplicitVisit(AlterTableAlterColumnStatement node)
+    {
+        base.ExplicitVisit(node);
+        if (node.DataType != null)
+            Replace(node, () => $"ALTER TABLE {ObjName(node.SchemaObjectName)} ALTER COLUMN {Id(node.ColumnIdentifier.Value)} TYPE {R(node.DataType)}"
+                + (node.AlterTableAlterColumnOption == AlterTableAlterColumnOption.NoOptionDefined && node.Collation == null ? "" : "")
+                + $"; ALTER TABLE {ObjName(node.SchemaObjectName)} ALTER COLUMN {Id(node.ColumnIdentifier.Value)} "
+                + (toks.Skip(node.FirstTokenIndex).Take(node.LastTokenIndex - node.FirstTokenIndex + 1).Any(t => t.TokenType == TSqlTokenType.Not) ? "SET NOT NULL" : "DROP NOT NULL"));
+    }
+
+    public override void ExplicitVisit(AlterTableDropTableElementStatement node)
+    {
+        base.ExplicitVisit(node);
+        Replace(node, () => $"ALTER TABLE {ObjName(node.SchemaObjectName)} " + string.Join(", ", node.AlterTableDropTableElements.Select(e =>
+            "DROP " + (e.TableElementType == TableElementType.Constraint ? "CONSTRAINT " : "COLUMN ") + (e.IsIfExists ? "IF EXISTS " : "") + Id(e.Name.Value))));
+    }
+
+    public override void ExplicitVisit(DropIndexStatement node)
+    {
+        base.ExplicitVisit(node);
+        Replace(node, () => string.Join("; ", node.DropIndexClauses.OfType<DropIndexClause>().Select(c =>
+            "DROP INDEX " + (node.IsIfExists ? "IF EXISTS " : "") + (c.Object.SchemaIdentifier != null ? Id(c.Object.SchemaIdentifier.Value) + "." : "") + Id(c.Object.BaseIdentifier.Value + "_" + c.Index.Value))));
+    }
+
+    public override void ExplicitVisit(DropTableStatement node)
+    {
+        base.ExplicitVisit(node);
+        After(node.LastTokenIndex, " CASCADE");
+    }
+
+    public override void ExplicitVisit(DropViewStatement node)
+    {
+        base.ExplicitVisit(node);
+        After(node.LastTokenIndex, " CASCADE");
+    }
+
+    public override void ExplicitVisit(DropSchemaStatement node)
+    {
+        base.ExplicitVisit(node);
+        After(node.LastTokenIndex, " CASCADE");
+    }
+
+    public override void ExplicitVisit(CreateViewStatement node)
+    {
+        base.ExplicitVisit(node);
+        foreach (var n in OutputNames(node.SelectStatement.QueryExpression)) if (n != "") Names.Add(n);
+        if (node.ViewOptions.Count > 0) Remove(node.ViewOptions[0].FirstTokenIndex - 2, node.ViewOptions[^1].LastTokenIndex);
+    }
+
+    public override void ExplicitVisit(CreateOrAlterViewStatement node)
+    {
+        base.ExplicitVisit(node);
+        foreach (var n in OutputNames(node.SelectStatement.QueryExpression)) if (n != "") Names.Add(n);
+        Replace(node.FirstTokenIndex, node.SchemaObjectName.FirstTokenIndex - 1, () => "CREATE OR REPLACE VIEW ");
+    }
+
+    public override void ExplicitVisit(AlterViewStatement node)
+    {
+        base.ExplicitVisit(node);
+        foreach (var n in OutputNames(node.SelectStatement.QueryExpression)) if (n != "") Names.Add(n);
+        Replace(node.FirstTokenIndex, node.SchemaObjectName.FirstTokenIndex - 1, () => "CREATE OR REPLACE VIEW ");
+    }
+
+    public override void ExplicitVisit(SelectStatement node)
+    {
+        base.ExplicitVisit(node);
+        if (node.Into != null)
+        {
+            // SELECT … INTO #t FROM … → CREATE TEMP TABLE … AS SELECT …
+            string name = node.Into.BaseIdentifier.Value;
+            int intoTok = FindBack(node.Into.FirstTokenIndex, "INTO");
+            Remove(intoTok, node.Into.LastTokenIndex);
+            Before(node.FirstTokenIndex, "CREATE " + (name.StartsWith("#") && !name.StartsWith("##") ? "TEMP " : "") + "TABLE " + ObjName(node.Into) + " AS ");
+        }
+    }
+
+    public override void ExplicitVisit(BinaryExpression node)
+    {
+        base.ExplicitVisit(node);
+    }
+
+    // ---------- output column names
+    public static List<string> OutputNames(QueryExpression q)
+    {
+        while (q is BinaryQueryExpression b) q = b.FirstQueryExpression;
+        while (q is QueryParenthesisExpression p) q = p.QueryExpression;
+        var res = new List<string>();
+        if (q is not QuerySpecification qs) return null;
+        foreach (var e in qs.SelectElements)
+        {
+            if (e is SelectScalarExpression s)
+            {
+                if (s.ColumnName != null) res.Add(s.ColumnName.Value);
+                else if (s.Expression is ColumnReferenceExpression c && c.MultiPartIdentifier != null) res.Add(c.MultiPartIdentifier.Identifiers[^1].Value);
+                else res.Add("");
+            }
+            else if (e is SelectStarExpression) return null;
+            else if (e is SelectSetVariable) res.Add("");
+        }
+        return res;
+    }
+
+    public static readonly Names Names = new();
+
+    public override void ExplicitVisit(TSqlScript node) => base.ExplicitVisit(node);
+
+    /// <summary>Finishes lazily rendered placeholders.</summary>
+    public static Translation Finish(Translator t, Translation tr) => tr;
+
+    public override void Visit(TSqlFragment node) => base.Visit(node);
+
+    public static Translation Do(TSqlFragment f, Func<string, string> tableVar, Func<string, string> varName = null)
+    {
+        var t = new Translator(f.ScriptTokenStream, tableVar ?? (_ => null), varName);
+        f.Accept(t);
+        string s = t.Render(f.FirstTokenIndex, f.LastTokenIndex).Trim().TrimEnd(';');
+        s = t.Lz(s);
+        t.tr.Sql = s;
+        for (int i = 0; i < t.tr.Pre.Count; i++) t.tr.Pre[i] = t.Lz(t.tr.Pre[i]);
+        return t.tr;
+    }
+}
+
+/// <summary>Original spelling of column names created through the stand-in (PostgreSQL folds them to lower case).</summary>
+class Names
+{
+    readonly System.Collections.Concurrent.ConcurrentDictionary<string, string> map = new();
+    public readonly System.Collections.Concurrent.ConcurrentQueue<string> Pending = new();
+    public void Add(string n)
+    {
+        if (string.IsNullOrEmpty(n)) return;
+        string k = n.ToLowerInvariant();
+        if (map.TryGetValue(k, out var old) && old == n) return;
+        map[k] = n; Pending.Enqueue(n);
+    }
+    public void Load(string n) { if (!string.IsNullOrEmpty(n)) map.TryAdd(n.ToLowerInvariant(), n); }
+    public string Get(string pgName) => map.TryGetValue(pgName, out var v) ? v : pgName;
+}
