@@ -373,7 +373,7 @@ static class Errors
     public static SqlError Map(PostgresException e, string db, NpgsqlConnection pg)
     {
         string table = e.TableName, schema = e.SchemaName;
-        string Obj() => (schema == "public" ? "dbo" : schema) + "." + DisplayName(table);
+        string Obj() => (schema == "public" ? "dbo" : DisplayName(schema)) + "." + DisplayName(table);
         switch (e.SqlState)
         {
             case "23505":
@@ -383,7 +383,7 @@ static class Errors
                     var m = System.Text.RegularExpressions.Regex.Match(e.Detail ?? "", @"\)=\((.*)\) already exists");
                     if (m.Success) key = "(" + m.Groups[1].Value + ")";
                     if (kind == "p" || kind == "u")
-                        return new SqlError(2627, 1, 14, $"Violation of {(kind == "p" ? "PRIMARY KEY" : "UNIQUE KEY")} constraint '{e.ConstraintName}'. Cannot insert duplicate key in object '{Obj()}'. The duplicate key value is {key}.");
+                        return new SqlError(2627, 1, 14, $"Violation of {(kind == "p" ? "PRIMARY KEY" : "UNIQUE KEY")} constraint '{DisplayName(e.ConstraintName)}'. Cannot insert duplicate key in object '{Obj()}'. The duplicate key value is {key}.");
                     string idx = e.ConstraintName ?? "";
                     if (table != null && idx.StartsWith(table + "_", StringComparison.OrdinalIgnoreCase)) idx = idx.Substring(table.Length + 1);
                     return new SqlError(2601, 1, 14, $"Cannot insert duplicate key row in object '{Obj()}' with unique index '{idx}'. The duplicate key value is {key}.");
@@ -399,19 +399,19 @@ static class Errors
                     if (parentSide)
                     {
                         string refCol = FkColumn(pg, e.ConstraintName, true) ?? col;
-                        return new SqlError(547, 0, 16, $"The {(stmt == "UPDATE" ? "UPDATE" : "DELETE")} statement conflicted with the REFERENCE constraint \"{e.ConstraintName}\". The conflict occurred in database \"{db}\", table \"{SchemaOf(pg, e.ConstraintName)}.{DisplayName(otherTable)}\", column '{DisplayName(refCol)}'.");
+                        return new SqlError(547, 0, 16, $"The {(stmt == "UPDATE" ? "UPDATE" : "DELETE")} statement conflicted with the REFERENCE constraint \"{DisplayName(e.ConstraintName)}\". The conflict occurred in database \"{db}\", table \"{DisplayName(SchemaOf(pg, e.ConstraintName))}.{DisplayName(otherTable)}\", column '{DisplayName(refCol)}'.");
                     }
                     string pcol = FkColumn(pg, e.ConstraintName, false) ?? col;
-                    return new SqlError(547, 0, 16, $"The {(stmt == "UPDATE" ? "UPDATE" : "INSERT")} statement conflicted with the FOREIGN KEY constraint \"{e.ConstraintName}\". The conflict occurred in database \"{db}\", table \"{RefSchema(pg, e.ConstraintName) ?? schema}.{DisplayName(otherTable)}\", column '{DisplayName(pcol)}'.");
+                    return new SqlError(547, 0, 16, $"The {(stmt == "UPDATE" ? "UPDATE" : "INSERT")} statement conflicted with the FOREIGN KEY constraint \"{DisplayName(e.ConstraintName)}\". The conflict occurred in database \"{db}\", table \"{DisplayName(RefSchema(pg, e.ConstraintName) ?? schema)}.{DisplayName(otherTable)}\", column '{DisplayName(pcol)}'.");
                 }
             case "23514":
-                return new SqlError(547, 0, 16, $"The {StatementKind(e)} statement conflicted with the CHECK constraint \"{e.ConstraintName}\". The conflict occurred in database \"{db}\", table \"{Obj()}\".");
+                return new SqlError(547, 0, 16, $"The {StatementKind(e)} statement conflicted with the CHECK constraint \"{DisplayName(e.ConstraintName)}\". The conflict occurred in database \"{db}\", table \"{Obj()}\".");
             case "23502":
                 return new SqlError(515, 2, 16, $"Cannot insert the value NULL into column '{DisplayName(e.ColumnName)}', table '{db}.{Obj()}'; column does not allow nulls. {StatementKind(e)} fails.");
             case "42P01":
                 {
                     var m = System.Text.RegularExpressions.Regex.Match(e.MessageText, "relation \"(.*)\" does not exist");
-                    return new SqlError(208, 1, 16, $"Invalid object name '{(m.Success ? m.Groups[1].Value : e.MessageText)}'.");
+                    return new SqlError(208, 1, 16, $"Invalid object name '{(m.Success ? string.Join(".", m.Groups[1].Value.Split('.').Select(DisplayName)) : e.MessageText)}'.");
                 }
             case "42703":
                 {

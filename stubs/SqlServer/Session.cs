@@ -178,11 +178,13 @@ class Session
 
     void Connect(string sqlDb)
     {
-        var cs = new NpgsqlConnectionStringBuilder(Program.PgConn) { Database = PgDbName(sqlDb), Pooling = false, Enlist = false, CommandTimeout = 0, NoResetOnClose = true };
+        var cs = new NpgsqlConnectionStringBuilder(Program.PgConn) { Database = PgDbName(sqlDb), Pooling = false, Enlist = false, CommandTimeout = 0, NoResetOnClose = true, IncludeErrorDetail = true };
         NpgsqlConnection c;
         try { c = new NpgsqlConnection(cs.ToString()); c.Open(); }
         catch (PostgresException e) when (e.SqlState == "3D000") { throw new SqlError(911, 1, 16, $"Database '{sqlDb}' does not exist. Make sure that the name is entered correctly."); }
         Compat.Ensure(c);
+        if (!sqlDb.Equals("master", StringComparison.OrdinalIgnoreCase) && Compat.DbNames.TryGetValue(sqlDb.ToLowerInvariant(), out var disp))
+            using (var cmd = new NpgsqlCommand("INSERT INTO tds_meta.dbnames(n) VALUES ($1) ON CONFLICT DO NOTHING", c)) { cmd.Parameters.Add(new NpgsqlParameter { Value = disp }); cmd.ExecuteNonQuery(); }
         if (pg != null) { try { pg.Dispose(); } catch { } }
         pg = c;
         db = sqlDb.Equals("tempdb", StringComparison.OrdinalIgnoreCase) ? "master" : DbDisplayName(sqlDb);
@@ -415,13 +417,13 @@ class Session
                 CommitTran(); o.Done(0xFD, 0, 0, 0); break;
             case 8: // rollback
                 {
-                    string name = r.Eof ? "" : r.BVarChar();
+                    string name = r.Eof ? "" : r.Ucs(r.B() / 2);
                     if (!string.IsNullOrEmpty(name)) RollbackTran(name); else RollbackTran(null);
                     o.Done(0xFD, 0, 0, 0); break;
                 }
             case 9: // save
                 {
-                    string name = r.BVarChar();
+                    string name = r.Ucs(r.B() / 2);
                     SaveTran(name); o.Done(0xFD, 0, 0, 0); break;
                 }
             default: o.Done(0xFD, 0, 0, 0); break;

@@ -210,11 +210,13 @@ class Translator : TSqlFragmentVisitor
                 "sysdatetime" => "getdate",
                 "len" => "len",
                 "count_big" => "count",
+                "count" => "count",
                 "stdev" => "stddev_samp",
                 "var" => "var_samp",
                 _ => name
             };
             Replace(ft, ft, () => n2);
+            if (name == "count" && node.OverClause == null) After(node.LastTokenIndex, "::int");
             if (name is "datediff" or "dateadd" or "datepart" or "datename" && node.Parameters.Count > 0)
             {
                 var p0 = node.Parameters[0];
@@ -270,8 +272,11 @@ class Translator : TSqlFragmentVisitor
             int forTok = FindBack(node.ForClause.FirstTokenIndex, "FOR");
             Remove(forTok, node.ForClause.LastTokenIndex);
             var elems = node.SelectElements;
+            var ob = node.OrderByClause;
+            if (ob != null) Remove(ob.FirstTokenIndex, ob.LastTokenIndex);
             Replace(elems[0].FirstTokenIndex, elems[^1].LastTokenIndex, () =>
-                "string_agg(" + string.Join(" || ", elems.Select(e => e is SelectScalarExpression s ? "(" + R(s.Expression) + ")::text" : "''")) + ", '')");
+                "string_agg(" + string.Join(" || ", elems.Select(e => e is SelectScalarExpression s ? "(" + R(s.Expression) + ")::text" : "''")) + ", ''"
+                + (ob != null ? " ORDER BY " + string.Join(", ", ob.OrderByElements.Select(R)) : "") + ")");
         }
     }
 
@@ -397,7 +402,7 @@ class Translator : TSqlFragmentVisitor
                 tr.Post.Add($"SELECT tds_meta.add_rowversion('{ObjName(node.SchemaObjectName).Replace("'", "''")}', '{c.ColumnIdentifier.Value.ToLowerInvariant()}')");
         }
         if (node.OnFileGroupOrPartitionScheme != null) Remove(node.OnFileGroupOrPartitionScheme.FirstTokenIndex - 0, node.OnFileGroupOrPartitionScheme.LastTokenIndex);
-        if (node.TextImageOn != null) Remove(node.TextImageOn.FirstTokenIndex, node.TextImageOn.LastTokenIndex);
+        if (node.TextImageOn != null) Remove(PrevNonWs(node.TextImageOn.FirstTokenIndex), node.TextImageOn.LastTokenIndex);
         RemoveKeywordsIn(node.FirstTokenIndex, node.LastTokenIndex);
     }
 
@@ -437,8 +442,30 @@ class Translator : TSqlFragmentVisitor
         }
     }
 
+    public override void Visit(ConstraintDefinition node)
+    {
+        if (node.ConstraintIdentifier != null) Names.Add(node.ConstraintIdentifier.Value);
+        base.Visit(node);
+    }
+
+    public override void ExplicitVisit(ForeignKeyConstraintDefinition node)
+    {
+        base.ExplicitVisit(node);
+        if (node.Columns.Count == 0)
+            for (int i = node.FirstTokenIndex; i < node.LastTokenIndex; i++)
+                if (toks[i].TokenType == TSqlTokenType.Foreign) { Remove(i, NextNonWs(i)); break; }
+        // NOT FOR REPLICATION
+    }
+
+    public override void ExplicitVisit(CreateSchemaStatement node)
+    {
+        Names.Add(node.Name.Value);
+        base.ExplicitVisit(node);
+    }
+
     public override void ExplicitVisit(UniqueConstraintDefinition node)
     {
+        if (node.ConstraintIdentifier != null) Names.Add(node.ConstraintIdentifier.Value);
         base.ExplicitVisit(node);
         foreach (var c in node.Columns)
             if (c.SortOrder != SortOrder.NotSpecified)
@@ -455,6 +482,7 @@ class Translator : TSqlFragmentVisitor
     {
         base.ExplicitVisit(node);
         string tbl = node.OnName.BaseIdentifier.Value;
+        Names.Add(node.Name.Value);
         Replace(node.Name, () => Id(tbl + "_" + node.Name.Value));
         foreach (var o in node.IndexOptions) { }
         if (node.IndexOptions.Count > 0)
@@ -612,7 +640,14 @@ class Translator : TSqlFragmentVisitor
     {
         var t = new Translator(f.ScriptTokenStream, tableVar ?? (_ => null), varName);
         f.Accept(t);
-        string s = t.Render(f.FirstTokenIndex, f.LastTokenIndex).Trim().TrimEnd(';');
+        int first = f.FirstTokenIndex;
+        if (f is ExistsPredicate && t.toks[first].TokenType != TSqlTokenType.Exists)
+        {
+            int k = first - 1;
+            while (k > 0 && t.toks[k].TokenType != TSqlTokenType.Exists) k--;
+            if (k >= 0 && t.toks[k].TokenType == TSqlTokenType.Exists) first = k;
+        }
+        string s = t.Render(first, f.LastTokenIndex).Trim().TrimEnd(';');
         s = t.Lz(s);
         t.tr.Sql = s;
         for (int i = 0; i < t.tr.Pre.Count; i++) t.tr.Pre[i] = t.Lz(t.tr.Pre[i]);
