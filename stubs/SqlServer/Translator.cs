@@ -290,6 +290,13 @@ class Translator : TSqlFragmentVisitor
         public string Placeholder(Translator t) { string k = "\u0001" + t.lazy.Count + "\u0001"; t.lazy[k] = f; return k; }
     }
 
+    int LastReal(TSqlFragment f)
+    {
+        int i = f.LastTokenIndex;
+        while (i > f.FirstTokenIndex && (toks[i].TokenType == TSqlTokenType.Semicolon || toks[i].TokenType == TSqlTokenType.WhiteSpace)) i--;
+        return i;
+    }
+
     int FindBack(int i, string text)
     {
         while (i > 0 && !toks[i].Text.Equals(text, StringComparison.OrdinalIgnoreCase)) i--;
@@ -552,19 +559,19 @@ class Translator : TSqlFragmentVisitor
     public override void ExplicitVisit(DropTableStatement node)
     {
         base.ExplicitVisit(node);
-        After(node.LastTokenIndex, " CASCADE");
+        After(LastReal(node), " CASCADE");
     }
 
     public override void ExplicitVisit(DropViewStatement node)
     {
         base.ExplicitVisit(node);
-        After(node.LastTokenIndex, " CASCADE");
+        After(LastReal(node), " CASCADE");
     }
 
     public override void ExplicitVisit(DropSchemaStatement node)
     {
         base.ExplicitVisit(node);
-        After(node.LastTokenIndex, " CASCADE");
+        After(LastReal(node), " CASCADE");
     }
 
     public override void ExplicitVisit(CreateViewStatement node)
