@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "7";
+    const string Version = "8";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -104,6 +104,12 @@ CREATE TABLE IF NOT EXISTS tds_meta.types(schema_name text, name text, cols text
 CREATE TABLE IF NOT EXISTS tds_meta.triggers(schema_name text, name text, table_name text, body text, disabled boolean DEFAULT false, PRIMARY KEY(schema_name, name));
 CREATE SEQUENCE IF NOT EXISTS tds_meta.rowversion_seq;
 UPDATE pg_cast SET castcontext = 'a' WHERE castsource = 'integer'::regtype AND casttarget = 'boolean'::regtype;
+-- SQL Server converts strings to other types on assignment (INSERT/UPDATE of a string parameter into a bit/int/date column)
+DO $d$ DECLARE t text; BEGIN
+  FOREACH t IN ARRAY ARRAY['boolean','integer','smallint','bigint','numeric','double precision','real','timestamp without time zone','date','time without time zone','uuid'] LOOP
+    BEGIN EXECUTE format('CREATE CAST (text AS %s) WITH INOUT AS ASSIGNMENT', t); EXCEPTION WHEN duplicate_object THEN NULL; END;
+  END LOOP;
+END $d$;
 
 CREATE OR REPLACE FUNCTION tds_meta.rv_trg() RETURNS trigger LANGUAGE plpgsql AS $f$
 BEGIN

@@ -14,7 +14,7 @@ static class Functions
     {
         string schema = name.SchemaIdentifier?.Value;
         string fname = (schema == null || schema.Equals("dbo", StringComparison.OrdinalIgnoreCase) ? "public" : Translator.Id(schema)) + "." + Translator.Id(name.BaseIdentifier.Value);
-        var ps = string.Join(", ", pars.Select(p => V(p.VariableName.Value) + " " + Type(p.DataType)
+        var ps = string.Join(", ", pars.Select(p => V(p.VariableName.Value) + " " + ParamType(p.DataType)
             + (p.Value != null ? " DEFAULT " + Tr(p.Value) : "")));
         if (ret is SelectFunctionReturnType sel)
         {
@@ -29,6 +29,17 @@ static class Functions
         return $"CREATE OR REPLACE FUNCTION {fname}({ps}) RETURNS {rtype} LANGUAGE plpgsql AS $tdsfn$\n"
             + (decls.Count > 0 ? "DECLARE\n" + string.Concat(decls.Select(d => "  " + d + ";\n")) : "")
             + "BEGIN\n" + sb + "END $tdsfn$";
+    }
+
+    // parameters take the widest type of their family, as PostgreSQL does not narrow arguments implicitly
+    static string ParamType(DataTypeReference t)
+    {
+        string s = Type(t);
+        if (s is "smallint" or "integer") return "integer";
+        if (s.StartsWith("numeric")) return "numeric";
+        if (s.StartsWith("timestamp")) return "timestamp";
+        if (s is "real") return "double precision";
+        return s;
     }
 
     static string Type(DataTypeReference t)

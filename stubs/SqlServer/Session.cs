@@ -122,8 +122,10 @@ class Session
                 default: throw new SqlError(0, 1, 16, $"Unsupported TDS message {type}");
             }
         }
-        catch (SqlError e)
+        catch (Exception ex) when (ex is not IOException && ex is not SocketException)
         {
+            var e = ex as SqlError ?? (ex is PostgresException pe ? Errors.Map(pe, db, pg) : new SqlError(50001, 1, 16, ex.Message));
+            if (ex is not SqlError && ex is not PostgresException) Log("request: " + ex);
             o.Message(true, e.Number, e.State, e.Class, e.Message);
             o.Done(0xFD, 0x02, 0, 0);
         }
@@ -534,7 +536,9 @@ class Session
                     var v = new Var { Table = "\"tv_" + Interlocked.Increment(ref tvCounter) + "\"" };
                     var body = dt.Body.Definition;
                     var tr = Translator.Translate(body, TableVars(c));
-                    Exec($"CREATE TEMP TABLE {v.Table} {tr.Sql}");
+                    string cols = tr.Sql.Trim();
+                    if (!cols.StartsWith("(")) cols = "(" + cols + ")";
+                    Exec($"CREATE TEMP TABLE {v.Table} {cols}");
                     c.TempTables.Add(v.Table);
                     c.Vars[dt.Body.VariableName.Value] = v;
                     return;
@@ -606,7 +610,8 @@ class Session
             case DropDatabaseStatement dd:
                 foreach (var n in dd.Databases) DropDatabase(n.Value, dd.IsIfExists);
                 Done(c, 0, 0, false); return;
-            case AlterDatabaseStatement: case BackupDatabaseStatement: case CheckpointStatement: case DbccStatement:
+            case BackupDatabaseStatement bk: Backup(bk, c); return;
+            case AlterDatabaseStatement: case CheckpointStatement: case DbccStatement:
             case UpdateStatisticsStatement: case CreateLoginStatement: case CreateUserStatement:
             case AlterIndexStatement: case GrantStatement: case DenyStatement: case RevokeStatement: case AlterAuthorizationStatement:
                 Done(c, 0, 0, false); return;
@@ -1071,6 +1076,27 @@ class Session
             using var cmd = new NpgsqlCommand($"DROP DATABASE {(ifExists ? "IF EXISTS " : "")}{Translator.Id(name)} WITH (FORCE)", c); cmd.ExecuteNonQuery();
         }
         catch (PostgresException e) when (e.SqlState == "3D000") { throw new SqlError(3701, 11, 16, $"Cannot drop the database '{name}', because it does not exist or you do not have permission."); }
+    }
+
+    /// <summary>BACKUP DATABASE → pg_dump (custom format) of the PostgreSQL database to the given file.</summary>
+    void Backup(BackupDatabaseStatement bk, Ctx c)
+    {
+        string name = bk.DatabaseName.Value ?? Conv.ToStr(Eval(bk.DatabaseName.ValueExpression, c));
+        var dev = bk.Devices.FirstOrDefault();
+        string file = dev == null ? null : dev.PhysicalDevice != null ? Conv.ToStr(Eval(dev.PhysicalDevice, c)) : dev.LogicalDevice?.Value;
+        if (string.IsNullOrEmpty(file)) throw new SqlError(3201, 1, 16, "Cannot open backup device ''.");
+        var cs = new NpgsqlConnectionStringBuilder(Program.PgConn);
+        string bin = Environment.GetEnvironmentVariable("PGBIN") ?? "/usr/lib/postgresql/15/bin";
+        var psi = new System.Diagnostics.ProcessStartInfo(Path.Combine(bin, "pg_dump"))
+        { RedirectStandardError = true, RedirectStandardOutput = true, UseShellExecute = false };
+        foreach (var a in new[] { "-Fc", "-h", cs.Host ?? "127.0.0.1", "-p", cs.Port.ToString(), "-U", cs.Username ?? "postgres", "-f", file, PgDbName(name) }) psi.ArgumentList.Add(a);
+        using var p = System.Diagnostics.Process.Start(psi);
+        string err = p.StandardError.ReadToEnd(); p.WaitForExit();
+        if (p.ExitCode != 0) throw new SqlError(3201, 1, 16, $"Cannot open backup device '{file}'. {err.Trim()}\nBACKUP DATABASE is terminating abnormally.");
+        o.Message(false, 3211, 1, 0, "100 percent processed.");
+        long size = new FileInfo(file).Length;
+        o.Message(false, 3014, 1, 0, $"BACKUP DATABASE successfully processed {size / 8192 + 1} pages.");
+        Done(c, 0, 0, false);
     }
 
     static NpgsqlConnection MasterConnection()

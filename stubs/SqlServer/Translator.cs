@@ -205,6 +205,9 @@ class Translator : TSqlFragmentVisitor
             {
                 "isnull" => "coalesce",
                 "replicate" => "repeat",
+                "char" => "chr",
+                "nchar" => "chr",
+                "unicode" => "ascii",
                 "newid" => "gen_random_uuid",
                 "getutcdate" => "tds_getutcdate",
                 "sysdatetime" => "getdate",
@@ -431,8 +434,15 @@ class Translator : TSqlFragmentVisitor
         }
     }
 
+    public override void ExplicitVisit(SelectScalarExpression node)
+    {
+        if (node.ColumnName != null && node.ColumnName.Value != null) Names.Weak(node.ColumnName.Value);
+        base.ExplicitVisit(node);
+    }
+
     public override void ExplicitVisit(ColumnDefinition node)
     {
+        Names.Weak(node.ColumnIdentifier.Value);
         base.ExplicitVisit(node);
         if (node.IdentityOptions != null)
         {
@@ -675,5 +685,6 @@ class Names
         map[k] = n; Pending.Enqueue(n);
     }
     public void Load(string n) { if (!string.IsNullOrEmpty(n)) map.TryAdd(n.ToLowerInvariant(), n); }
+    public void Weak(string n) => Load(n);
     public string Get(string pgName) => map.TryGetValue(pgName, out var v) ? v : pgName;
 }
