@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "8";
+    const string Version = "9";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -275,6 +275,8 @@ CREATE OR REPLACE FUNCTION public.schema_id(text DEFAULT 'dbo') RETURNS integer 
   $f$SELECT oid::int FROM pg_namespace WHERE nspname = CASE WHEN lower($1) = 'dbo' THEN 'public' ELSE lower($1) END$f$;
 CREATE OR REPLACE FUNCTION public.db_id(text DEFAULT NULL) RETURNS integer LANGUAGE sql STABLE AS
   $f$SELECT oid::int FROM pg_database WHERE datname = coalesce(CASE WHEN lower($1) IN ('master','tempdb') THEN 'postgres' ELSE lower($1) END, current_database())$f$;
+CREATE OR REPLACE FUNCTION public.quotename(text, text DEFAULT '[') RETURNS text LANGUAGE sql IMMUTABLE AS
+  $f$SELECT CASE WHEN $2 = '''' THEN '''' || replace($1, '''', '''''') || '''' WHEN $2 = '"' THEN '"' || replace($1, '"', '""') || '"' ELSE '[' || replace($1, ']', ']]') || ']' END$f$;
 CREATE OR REPLACE FUNCTION public.error_message() RETURNS text LANGUAGE sql AS $f$SELECT NULL::text$f$;
 CREATE OR REPLACE FUNCTION public.error_number() RETURNS integer LANGUAGE sql AS $f$SELECT NULL::int$f$;
 
@@ -433,6 +435,7 @@ static class Errors
                     var m = System.Text.RegularExpressions.Regex.Match(e.MessageText, "\"(.*)\" already exists");
                     return new SqlError(2714, 6, 16, $"There is already an object named '{(m.Success ? m.Groups[1].Value : "")}' in the database.");
                 }
+            case "40001":
             case "40P01": return new SqlError(1205, 51, 13, "Transaction (Process ID 51) was deadlocked on lock resources with another process and has been chosen as the deadlock victim. Rerun the transaction.");
             case "22012": return new SqlError(8134, 1, 16, "Divide by zero error encountered.");
             case "22001": return new SqlError(8152, 14, 16, "String or binary data would be truncated.");

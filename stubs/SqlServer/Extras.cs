@@ -50,11 +50,38 @@ static class Functions
 
     static string Tr(TSqlFragment f) => Translator.Do(f, null, V).Sql;
 
+    [ThreadStatic] static bool inTrigger;
+
+    /// <summary>Trigger body → PL/pgSQL statements (inserted/deleted are the statement's transition tables).</summary>
+    public static string TriggerFunction(string fname, StatementList body, string prefix)
+    {
+        var sb = new StringBuilder(); var decls = new List<string>();
+        inTrigger = true;
+        try { foreach (var st in body.Statements) Stmt(st, sb, decls, 1); }
+        finally { inTrigger = false; }
+        return $"CREATE OR REPLACE FUNCTION {fname}() RETURNS trigger LANGUAGE plpgsql AS $tdsfn$\n"
+            + (decls.Count > 0 ? "DECLARE\n" + string.Concat(decls.Select(d => "  " + d + ";\n")) : "")
+            + "BEGIN\n" + prefix + sb + "  RETURN NULL;\nEND $tdsfn$";
+    }
+
     static void Stmt(TSqlStatement st, StringBuilder sb, List<string> decls, int ind)
     {
         string pad = new string(' ', ind * 2);
         switch (st)
         {
+            case PredicateSetStatement: case SetRowCountStatement: break;
+            case RaiseErrorStatement re:
+                {
+                    int sev = re.SecondParameter is IntegerLiteral il ? int.Parse(il.Value) : 16;
+                    var args = new List<string> { Tr(re.FirstParameter) };
+                    string fmt = "%";
+                    sb.Append(pad).Append(sev > 10 ? "RAISE EXCEPTION '" : "RAISE NOTICE '").Append(fmt).Append("', ")
+                      .Append(args[0]).Append(sev > 10 ? " USING ERRCODE = 'P0001'" : "").Append(";\n");
+                    break;
+                }
+            case RollbackTransactionStatement:
+                sb.Append(pad).Append("RAISE EXCEPTION 'The transaction ended in the trigger. The batch has been aborted.' USING ERRCODE = 'P0003';\n");
+                break;
             case BeginEndBlockStatement b:
                 foreach (var s in b.StatementList.Statements) Stmt(s, sb, decls, ind);
                 break;
@@ -85,6 +112,9 @@ static class Functions
                 break;
             case BreakStatement: sb.Append(pad).Append("EXIT;\n"); break;
             case ContinueStatement: sb.Append(pad).Append("CONTINUE;\n"); break;
+            case ReturnStatement when inTrigger:
+                sb.Append(pad).Append("RETURN NULL;\n");
+                break;
             case ReturnStatement rs:
                 sb.Append(pad).Append("RETURN ").Append(rs.Expression != null ? Tr(rs.Expression) : "NULL").Append(";\n");
                 break;
@@ -127,6 +157,34 @@ static class Triggers
         var pg = s.Pg;
         switch (st)
         {
+            case TriggerStatementBody tb when tb.TriggerType != TriggerType.InsteadOf:
+                {
+                    string tschema = Sch(tb.TriggerObject.Name.SchemaIdentifier?.Value);
+                    string tbl = Translator.Id(tschema) + "." + Translator.Id(tb.TriggerObject.Name.BaseIdentifier.Value);
+                    string tname = tb.Name.BaseIdentifier.Value;
+                    string fn = Translator.Id(tschema) + "." + Translator.Id("tds_trg_" + tname);
+                    var acts = tb.TriggerActions.Select(a => a.TriggerActionType).ToList();
+                    bool ins = acts.Contains(TriggerActionType.Insert), upd = acts.Contains(TriggerActionType.Update), del = acts.Contains(TriggerActionType.Delete);
+                    string events = string.Join(" OR ", new[] { ins ? "INSERT" : null, upd ? "UPDATE" : null, del ? "DELETE" : null }.Where(x => x != null));
+                    string reff = (ins || upd ? " NEW TABLE AS \"inserted\"" : "") + (upd || del ? " OLD TABLE AS \"deleted\"" : "");
+
+                    // PostgreSQL allows transition tables only on single-event triggers: one trigger per event
+                    s.ExecPg($"DROP TRIGGER IF EXISTS {Translator.Id(tname)} ON {tbl}");
+                    foreach (var ev in new[] { ins ? "INSERT" : null, upd ? "UPDATE" : null, del ? "DELETE" : null }.Where(x => x != null))
+                    {
+                        string r = ev == "INSERT" ? " NEW TABLE AS \"inserted\"" : ev == "DELETE" ? " OLD TABLE AS \"deleted\"" : " NEW TABLE AS \"inserted\" OLD TABLE AS \"deleted\"";
+                        string trgName = acts.Count == 1 ? tname : tname + "_" + ev.ToLowerInvariant();
+                        s.ExecPg($"DROP TRIGGER IF EXISTS {Translator.Id(trgName)} ON {tbl}");
+                        // the body may name both inserted and deleted: the one this event lacks is an empty table of the same shape
+                        string fnEv = Translator.Id(tschema) + "." + Translator.Id("tds_trg_" + tname + "_" + ev.ToLowerInvariant());
+                        string missing = ev == "INSERT" ? "deleted" : ev == "DELETE" ? "inserted" : null;
+                        string prefix = missing == null ? "" : $"  DROP TABLE IF EXISTS pg_temp.\"{missing}\";\n  CREATE TEMP TABLE \"{missing}\" (LIKE {tbl});\n";
+                        s.ExecPg(Functions.TriggerFunction(fnEv, tb.StatementList, prefix));
+                        s.ExecPg($"CREATE TRIGGER {Translator.Id(trgName)} AFTER {ev} ON {tbl} REFERENCING{r} FOR EACH STATEMENT EXECUTE FUNCTION {fnEv}()");
+                    }
+                    Translator.Names.Add(tname);
+                    break;
+                }
             case TriggerStatementBody tb:
                 {
                     string text = string.Concat(st.ScriptTokenStream.Skip(st.FirstTokenIndex).Take(st.LastTokenIndex - st.FirstTokenIndex + 1).Select(t => t.Text));
@@ -136,11 +194,35 @@ static class Triggers
                         schema, tb.Name.BaseIdentifier.Value.ToLowerInvariant(), table, text);
                     break;
                 }
+            case EnableDisableTriggerStatement ed when ed.TriggerObject?.Name != null:
+                {
+                    string tbl = Translator.Id(Sch(ed.TriggerObject.Name.SchemaIdentifier?.Value)) + "." + Translator.Id(ed.TriggerObject.Name.BaseIdentifier.Value);
+                    string verb = ed.TriggerEnforcement == TriggerEnforcement.Disable ? "DISABLE" : "ENABLE";
+                    if (ed.All) { s.ExecPg($"ALTER TABLE {tbl} {verb} TRIGGER USER"); break; }
+                    foreach (var n in ed.TriggerNames)
+                    {
+                        string tn = n.BaseIdentifier.Value.ToLowerInvariant();
+                        using var cmd = new NpgsqlCommand("SELECT tgname::text FROM pg_trigger WHERE tgrelid = $1::regclass AND (tgname = $2 OR tgname LIKE $2 || '\\_%')", pg);
+                        cmd.Parameters.Add(new NpgsqlParameter { Value = tbl }); cmd.Parameters.Add(new NpgsqlParameter { Value = tn });
+                        var names = new List<string>();
+                        using (var rd = cmd.ExecuteReader()) while (rd.Read()) names.Add(rd.GetString(0));
+                        foreach (var x in names) s.ExecPg($"ALTER TABLE {tbl} {verb} TRIGGER {Translator.Id(x)}");
+                    }
+                    break;
+                }
             case EnableDisableTriggerStatement ed:
                 foreach (var n in ed.TriggerNames)
                     Exec(pg, "UPDATE tds_meta.triggers SET disabled = $1 WHERE name = $2", ed.TriggerEnforcement == TriggerEnforcement.Disable, n.BaseIdentifier.Value.ToLowerInvariant());
                 break;
             case DropTriggerStatement dt:
+                foreach (var n in dt.Objects)
+                {
+                    using var cmd = new NpgsqlCommand("SELECT tgrelid::regclass::text, tgname::text FROM pg_trigger WHERE tgname = $1 OR tgname LIKE $1 || '\\_%'", pg);
+                    cmd.Parameters.Add(new NpgsqlParameter { Value = n.BaseIdentifier.Value.ToLowerInvariant() });
+                    var list = new List<(string, string)>();
+                    using (var rd = cmd.ExecuteReader()) while (rd.Read()) list.Add((rd.GetString(0), rd.GetString(1)));
+                    foreach (var (t, g) in list) s.ExecPg($"DROP TRIGGER IF EXISTS {Translator.Id(g)} ON {t}");
+                }
                 foreach (var n in dt.Objects)
                     Exec(pg, "DELETE FROM tds_meta.triggers WHERE name = $1", n.BaseIdentifier.Value.ToLowerInvariant());
                 break;

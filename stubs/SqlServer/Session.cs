@@ -54,6 +54,7 @@ class Session
     long rowcount;
     object identity = DBNull.Value;
     TdsBuf o;
+    readonly List<string> globalTemps = new();
 
     public Session(TcpClient c) { client = c; client.NoDelay = true; io = new TdsStream(c.GetStream()); }
 
@@ -72,7 +73,11 @@ class Session
         }
         catch (Exception e) when (e is IOException or SocketException or ObjectDisposedException) { }
         catch (Exception e) { Log("session: " + e); }
-        finally { try { pg?.Dispose(); } catch { } try { client.Close(); } catch { } }
+        finally
+        {
+            try { if (tranId != 0) Exec("ROLLBACK"); foreach (var g in globalTemps) Exec("DROP TABLE IF EXISTS " + g); } catch { }
+            try { pg?.Dispose(); } catch { } try { client.Close(); } catch { }
+        }
     }
 
     void ReadLoop()
@@ -471,6 +476,7 @@ class Session
 
     void Exec(string sql)
     {
+        if (trace) Log("pg-exec: " + sql);
         using var cmd = new NpgsqlCommand(sql, pg);
         cmd.ExecuteNonQuery();
     }
@@ -639,6 +645,31 @@ class Session
             case SelectStatement sel when sel.QueryExpression is QuerySpecification qs && qs.SelectElements.Any(e => e is SelectSetVariable):
                 SelectAssign(sel, qs, c); return;
             case GoToStatement: case LabelStatement: return;
+            case DeclareCursorStatement dc:
+                cursors[dc.Name.Value] = new Cursor { Select = dc.CursorDefinition.Select };
+                return;
+            case OpenCursorStatement oc:
+                {
+                    var cur = FindCursor(oc.Cursor);
+                    var tr = Translator.Translate(cur.Select, TableVars(c));
+                    cur.Rows = Query(tr.Sql, tr, c, out _); cur.Pos = -1;
+                    return;
+                }
+            case FetchCursorStatement fc:
+                {
+                    var cur = FindCursor(fc.Cursor);
+                    if (cur.Rows == null) throw new SqlError(16917, 1, 16, "Cursor is not open.");
+                    var kind = fc.FetchType?.Orientation ?? FetchOrientation.Next;
+                    cur.Pos = kind switch { FetchOrientation.First => 0, FetchOrientation.Last => cur.Rows.Count - 1, FetchOrientation.Prior => cur.Pos - 1, _ => cur.Pos + 1 };
+                    if (cur.Pos < 0 || cur.Pos >= cur.Rows.Count) { fetchStatus = -1; cur.Pos = Math.Clamp(cur.Pos, -1, cur.Rows.Count); return; }
+                    fetchStatus = 0;
+                    var row = cur.Rows[cur.Pos];
+                    for (int i = 0; i < fc.IntoVariables.Count && i < row.Length; i++)
+                        GetVar(fc.IntoVariables[i].Name, c).Value = row[i];
+                    return;
+                }
+            case CloseCursorStatement cc: FindCursor(cc.Cursor).Rows = null; return;
+            case DeallocateCursorStatement dac: cursors.Remove(dac.Cursor.Name.Value ?? ""); return;
             case CreateSchemaStatement cs:
                 RunSql(st, c);
                 return;
@@ -650,6 +681,16 @@ class Session
     }
 
     bool IsSavepointKnown(string name) => true;
+
+    class Cursor { public SelectStatement Select; public List<object[]> Rows; public int Pos; }
+    readonly Dictionary<string, Cursor> cursors = new(StringComparer.OrdinalIgnoreCase);
+    int fetchStatus = -1;
+    Cursor FindCursor(CursorId id)
+    {
+        string n = id.Name.Value ?? "";
+        if (!cursors.TryGetValue(n, out var cur)) throw new SqlError(16916, 1, 16, $"A cursor with the name '{n}' does not exist.");
+        return cur;
+    }
 
     internal void Done(Ctx c, int curCmd, long rows, bool count)
     {
@@ -744,7 +785,7 @@ class Session
                 case "@@ERROR": return new Var { Value = 0 };
                 case "@@SPID": return new Var { Value = spid };
                 case "@@LANGID": return new Var { Value = 0 };
-                case "@@FETCH_STATUS": return new Var { Value = -1 };
+                case "@@FETCH_STATUS": return new Var { Value = fetchStatus };
                 case "@@SERVERNAME": return new Var { Value = "FENLEREN" };
                 case "@@VERSION": return new Var { Value = "Microsoft SQL Server 2019 (stand-in on PostgreSQL)" };
                 case "@@DATEFIRST": return new Var { Value = 7 };
@@ -837,7 +878,7 @@ class Session
         var trAll = new Translation();
         string sql = tr.Sql;
         // Rebuild: SELECT <exprs> <rest after select list>
-        var elemTr = qs.SelectElements.OfType<SelectSetVariable>().Select(e => (e.Variable.Name, e.AssignmentKind, t: Translator.Translate(e.Expression, TableVars(c)))).ToList();
+        var elemTr = qs.SelectElements.OfType<SelectSetVariable>().Select(e => (e.Variable.Name, Kind: aggregateAssign0(e), t: AssignExpr(e, qs, c))).ToList();
         // translate the query with the select list replaced by placeholders: render tail separately
         int lastElem = qs.SelectElements[^1].LastTokenIndex;
         var tailTokens = sel.ScriptTokenStream;
@@ -857,18 +898,61 @@ class Session
         string tsql = "SELECT " + top + " 1 AS x " + restT;
         var restTr = Translator.Translate(Parse(tsql).Batches[0].Statements[0], TableVars(c));
         string rest = restTr.Sql.Substring(restTr.Sql.IndexOf("1 AS \"x\"", StringComparison.Ordinal) + "1 AS \"x\"".Length);
+        if (aggregateAssign) rest = System.Text.RegularExpressions.Regex.Replace(rest, @"\sORDER BY\s.*$", "", System.Text.RegularExpressions.RegexOptions.Singleline);
         sb.Append(Renumber(rest, restTr.Params, allParams));
         var combined = new Translation { Params = allParams };
-        var rows = Query(sb.ToString(), combined, c, out _);
+        string sqlText = sb.ToString();
+        if (aggregateAssign)
+        {
+            aggregateAssign = false;
+            for (int i = 0; i < elemTr.Count; i++) elemTr[i] = (elemTr[i].Name, AssignmentKind.Equals, elemTr[i].t);
+        }
+        var rows = Query(sqlText, combined, c, out _);
         foreach (var row in rows)
             for (int i = 0; i < elemTr.Count; i++)
             {
                 if (!c.Vars.TryGetValue(elemTr[i].Name, out var v)) throw new SqlError(137, 2, 15, $"Must declare the scalar variable \"{elemTr[i].Name}\".");
-                v.Value = Assign(v.Value, row[i], elemTr[i].AssignmentKind);
+                v.Value = Assign(v.Value, row[i], elemTr[i].Kind);
             }
         rowcount = rows.Count;
         Done(c, 0xC1, rows.Count, true);
     }
+
+    static AssignmentKind aggregateAssign0(SelectSetVariable e) => e.AssignmentKind;
+
+    /// <summary>@v = @v + expr over many rows concatenates (or adds) across the rows: done with string_agg/sum.</summary>
+    Translation AssignExpr(SelectSetVariable e, QuerySpecification qs, Ctx c)
+    {
+        string v = e.Variable.Name;
+        ScalarExpression rest = null;
+        if (e.AssignmentKind == AssignmentKind.AddEquals) rest = e.Expression;
+        else if (e.Expression is BinaryExpression be && be.BinaryExpressionType == BinaryExpressionType.Add
+                 && be.FirstExpression is VariableReference vr && vr.Name.Equals(v, StringComparison.OrdinalIgnoreCase)) rest = be.SecondExpression;
+        if (rest == null && e.Expression is BinaryExpression)
+        {
+            // @v + a + b parses as ((@v + a) + b): take the text after the leading "@v +"
+            var toks = e.Expression.ScriptTokenStream;
+            string etext = string.Concat(toks.Skip(e.Expression.FirstTokenIndex).Take(e.Expression.LastTokenIndex - e.Expression.FirstTokenIndex + 1).Select(x => x.Text));
+            var m = System.Text.RegularExpressions.Regex.Match(etext, @"^\s*" + System.Text.RegularExpressions.Regex.Escape(v) + @"\s*\+(.*)$", System.Text.RegularExpressions.RegexOptions.Singleline | System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+            if (m.Success)
+            {
+                var parsed = new TSql160Parser(false).ParseExpression(new StringReader(m.Groups[1].Value), out var errs);
+                if (errs.Count == 0) rest = parsed;
+            }
+        }
+        if (rest == null || qs.FromClause == null) return Translator.Translate(e.Expression, TableVars(c));
+        var t = Translator.Translate(rest, TableVars(c));
+        var cur = c.Vars.TryGetValue(v, out var cv) ? cv.Value : DBNull.Value;
+        string order = qs.OrderByClause != null ? " ORDER BY " + string.Join(", ", qs.OrderByClause.OrderByElements.Select(o => Translator.Translate(o, TableVars(c)).Sql)) : "";
+        bool text = cur is string || cur is DBNull && (cv?.Type == null || cv.Type.Kind is Kind.NVarChar or Kind.VarChar or Kind.NVarMax);
+        if (text) t.Sql = "string_agg((" + t.Sql + ")::text, ''" + order + ")";
+        else t.Sql = "sum(" + t.Sql + ")";
+        t.Params.Add(v);
+        t.Sql = (text ? "($" + t.Params.Count + "::text || " : "($" + t.Params.Count + " + ") + t.Sql + ")";
+        aggregateAssign = true;
+        return t;
+    }
+    bool aggregateAssign;
 
     static string Renumber(string sql, List<string> pars, List<string> all)
     {
@@ -913,6 +997,7 @@ class Session
         {
             string n = ct.SchemaObjectName.BaseIdentifier.Value;
             if (n.StartsWith("#") && !n.StartsWith("##") && c.Proc != "") c.TempTables.Add(Translator.Id(n));
+            if (n.StartsWith("##")) globalTemps.Add("tds_global." + Translator.Id(n));
             foreach (var col in ct.Definition.ColumnDefinitions)
             {
                 string typeText = col.DataType == null ? "" : string.Concat(col.DataType.ScriptTokenStream.Skip(col.DataType.FirstTokenIndex).Take(col.DataType.LastTokenIndex - col.DataType.FirstTokenIndex + 1).Select(t => t.Text)).Replace("[", "").Replace("]", "");
@@ -957,6 +1042,14 @@ class Session
             finally { current = null; }
         }
         foreach (var post in tr.Post) RunGuarded(() => Exec(post));
+        if (st is DropSchemaStatement ds)
+            RunGuarded(() =>
+            {
+                using var cmd = new NpgsqlCommand("DELETE FROM tds_meta.procs WHERE schema_name = $1", pg);
+                cmd.Parameters.Add(new NpgsqlParameter { Value = ds.Schema.BaseIdentifier.Value.ToLowerInvariant() }); cmd.ExecuteNonQuery();
+                cmd.CommandText = "DELETE FROM tds_meta.types WHERE schema_name = $1"; cmd.ExecuteNonQuery();
+                cmd.CommandText = "DELETE FROM tds_meta.triggers WHERE schema_name = $1"; cmd.ExecuteNonQuery();
+            });
         if (st is InsertStatement) TrackIdentity();
     }
 

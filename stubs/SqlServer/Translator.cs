@@ -379,10 +379,8 @@ class Translator : TSqlFragmentVisitor
             {
                 // UPDATE t AS a SET … FROM <second> WHERE <join cond> AND <where>  (LEFT JOIN treated as inner join)
                 Replace(nt, () => ObjName(first.SchemaObject) + " AS " + Id(alias));
-                Replace(node.FromClause, () => "FROM " + R(qj.SecondTableReference));
-                string cond = "(" + RenderLazy(qj.SearchCondition) + ")";
-                if (node.WhereClause != null) Replace(node.WhereClause, () => "WHERE " + Lz(cond) + " AND (" + R(node.WhereClause.SearchCondition) + ")");
-                else After(node.FromClause.LastTokenIndex, " WHERE " + cond);
+                Replace(node.FromClause, () => "FROM " + R(qj.SecondTableReference) + (node.WhereClause == null ? " WHERE (" + R(qj.SearchCondition) + ")" : ""));
+                if (node.WhereClause != null) Replace(node.WhereClause, () => "WHERE (" + R(qj.SearchCondition) + ") AND (" + R(node.WhereClause.SearchCondition) + ")");
             }
             else if (refs.Count == 1 && refs[0] is NamedTableReference only && only.Alias != null && only.Alias.Value.Equals(alias, StringComparison.OrdinalIgnoreCase))
             {
