@@ -26,3 +26,17 @@ Public Class PribezaTests
     End Sub
 
 End Class
+
+Public Class CnnSQLServerTests
+
+    <Fact>
+    Public Sub AbreConLoginSqlYLaCadenaNoLlevaContraseñaVacia()
+        Using Cnn As CnnSQLServer = BaseDeDatos.NuevaBase("Cnn")
+            Assert.Contains("Data Source=" & BaseDeDatos.Instancia & ";", Cnn.ConnectionString)
+            Assert.Contains("User ID=sa;", Cnn.ConnectionString)
+            Assert.DoesNotContain("PassWord", Cnn.ConnectionString)
+            Assert.Equal(1, CInt(Cnn.ExecuteScalar("SELECT 1")))
+        End Using
+    End Sub
+
+End Class
