@@ -235,8 +235,8 @@ Public Class Favoritos
 
     Protected Overrides Sub OnSearchBegin(ByVal e As Pribeza.Data.SearchEventArgs)
         e.Title = "Búsqueda de usuarios"
-        e.AddTextFilter("Nombre de Usuario", , "Nombre")
-        e.AddTextFilter("Poblacion", , "Poblacion")
+        e.AddTextFilter("Nombre de Usuario", Pribeza.Data.SearchCondition.Like, "Nombre")
+        e.AddTextFilter("Poblacion", Pribeza.Data.SearchCondition.Like, "Poblacion")
         e.AddColumn("Nombre de Usuario", "Nombre")
         e.AddColumn("Telefono")
         e.AddColumn("Movil")

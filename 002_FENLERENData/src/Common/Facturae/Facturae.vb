@@ -300,7 +300,7 @@ Public Module Facturae
                             Dim Seller As XmlNode = Parties.AppendChild(xml.CreateElement("SellerParty"))
                             'aunque tienen diferent subnodo según el tipo de persona, coinciden en la definición del tipo de identificación.
                             Dim TaxIdentification As XmlNode = Seller.AppendChild(xml.CreateElement("TaxIdentification"))
-                            If Preferences.CurrentEmpresa.TipoPersona = TiposPersona.Juridica Then
+                            If Preferences.CurrentEmpresa.TipoPersona = MainTables.TiposDeEntidades.Juridica Then
                                 TaxIdentification.AppendChild(xml.CreateElement("PersonTypeCode")).InnerText = "J"
                             Else
                                 TaxIdentification.AppendChild(xml.CreateElement("PersonTypeCode")).InnerText = "F"
@@ -310,7 +310,7 @@ Public Module Facturae
 
                             'Creamos la identificación del como Individuo o Corporación
                             Dim SellerData As XmlNode
-                            If Preferences.CurrentEmpresa.TipoPersona = TiposPersona.Juridica Then
+                            If Preferences.CurrentEmpresa.TipoPersona = MainTables.TiposDeEntidades.Juridica Then
                                 SellerData = Seller.AppendChild(xml.CreateElement("LegalEntity"))
                                 ' Only the legal entity names are cut to 40 characters. Individual
                                 ' names are written in full.
@@ -578,7 +578,7 @@ Public Module Facturae
                                 Loop
                             End Using
 
-                            Using DT As DataTable = Factura.GetRecibos
+                            Using DT As System.Data.DataTable = Factura.GetRecibos
                                 If DT Is Nothing Then
                                     If ShowMessages Then MessageBox.Show("Error al leer en la base de datos:" & vbCrLf &
                                                                          Preferences.CurrentConection.LastErrorMsg.Message, "Error en la BBDD", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -31,7 +31,7 @@ Public Class CrmContactos
 
     Protected Overrides Sub OnSearchBegin(e As Pribeza.Data.SearchEventArgs)
         e.Title = "Búsqueda de Tipos de Contacto"
-        e.AddTextFilter("Nombre", , "Nombre")
+        e.AddTextFilter("Nombre", Pribeza.Data.SearchCondition.Like, "Nombre")
 
         e.AddColumn("Nombre")
 

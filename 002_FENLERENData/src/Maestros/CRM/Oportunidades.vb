@@ -260,23 +260,23 @@ Public Class Oportunidades
 
         ' The CT:= aliases are the prefixes used in the filter and column expressions below, such
         ' as CL.NombreFiscal. Renaming an alias means changing those strings too.
-        e.AddRelation(Schema, "Contactos", "ContactoCliente", "ID", CT:="CT")
-        e.AddRelation(Schema, "Clientes", "Cliente", "ID", CT:="CL")
-        e.AddRelation(Schema, "ClientesPotenciales", "ClientePotencial", "ID", CT:="CP")
-        e.AddRelation(Schema, "Vendedores", "Vendedor", "ID", CT:="VD")
-        e.AddRelation(Schema, "CrmUndNegocio", "UnidadNegocio", "ID", CT:="UN")
-        e.AddRelation(Schema, "CrmCanalEntrada", "CanalEntrada", "ID", CT:="CE")
-        e.AddRelation(Schema, "CrmEstado", "Estado", "ID", CT:="ST")
-        e.AddRelation(Schema, "CrmMotivoCierre", "MotivoCierre", "ID", CT:="MC")
+        e.AddRelation(Schema, "Contactos", "ContactoCliente", "ID", Pribeza.Data.RelationType.LeftJoin, "CT")
+        e.AddRelation(Schema, "Clientes", "Cliente", "ID", Pribeza.Data.RelationType.LeftJoin, "CL")
+        e.AddRelation(Schema, "ClientesPotenciales", "ClientePotencial", "ID", Pribeza.Data.RelationType.LeftJoin, "CP")
+        e.AddRelation(Schema, "Vendedores", "Vendedor", "ID", Pribeza.Data.RelationType.LeftJoin, "VD")
+        e.AddRelation(Schema, "CrmUndNegocio", "UnidadNegocio", "ID", Pribeza.Data.RelationType.LeftJoin, "UN")
+        e.AddRelation(Schema, "CrmCanalEntrada", "CanalEntrada", "ID", Pribeza.Data.RelationType.LeftJoin, "CE")
+        e.AddRelation(Schema, "CrmEstado", "Estado", "ID", Pribeza.Data.RelationType.LeftJoin, "ST")
+        e.AddRelation(Schema, "CrmMotivoCierre", "MotivoCierre", "ID", Pribeza.Data.RelationType.LeftJoin, "MC")
 
         ' Own columns are qualified with TableName because the joined tables are in the same
         ' query. An unqualified name that also exists in a joined table, such as ID, would be
         ' ambiguous.
-        e.AddTextFilter("Descripción de la oferta", , String.Format("{0}.Descripcion", TableName))
+        e.AddTextFilter("Descripción de la oferta", Pribeza.Data.SearchCondition.Like, String.Format("{0}.Descripcion", TableName))
         ' One client-name text is matched against the fiscal and trade names of both real and
         ' potential clients.
-        e.AddTextFilter("Nombre de Cliente", , "CL.NombreFiscal", "CL.NombreComercial", "CP.NombreFiscal", "CP.NombreComercial")
-        e.AddTextFilter("Nombre del Contacto", , "CT.Nombre")
+        e.AddTextFilter("Nombre de Cliente", Pribeza.Data.SearchCondition.Like, "CL.NombreFiscal", "CL.NombreComercial", "CP.NombreFiscal", "CP.NombreComercial")
+        e.AddTextFilter("Nombre del Contacto", Pribeza.Data.SearchCondition.Like, "CT.Nombre")
         ' The Desde/Hasta pairs form a range, and both ends are inclusive. For example, from 01/03
         ' to 31/03 keeps rows dated on either day.
         e.AddDatePickerFilter("Desde Fecha Alta", Pribeza.Data.SearchCondition.EqualsOrBigger, String.Format("{0}.Fecha", TableName))
@@ -284,12 +284,12 @@ Public Class Oportunidades
         e.AddDatePickerFilter("Desde Fecha Cierre", Pribeza.Data.SearchCondition.EqualsOrBigger, String.Format("{0}.FechaCierre", TableName))
         e.AddDatePickerFilter("Hasta Fecha Cierre", Pribeza.Data.SearchCondition.EqualsOrSmaller, String.Format("{0}.FechaCierre", TableName))
         ' vend is created only to serve as the lookup table for this 3-character seller filter.
-        e.AddTextFilter("Vendedor", , True, 3, String.Format("{0}.Vendedor", TableName)).RelatedTable = vend
+        e.AddTextFilter("Vendedor", Pribeza.Data.SearchCondition.Equal, True, 3, String.Format("{0}.Vendedor", TableName)).RelatedTable = vend
 
-        e.AddComboBoxFilter("Unidad de Negocio", , Schema & ".CrmUndNegocio", "Nombre", String.Format("{0}.UnidadNegocio", TableName)).CanDelete = True
-        e.AddComboBoxFilter("Canal de entrada", , Schema & ".CrmCanalEntrada", "Nombre", String.Format("{0}.CanalEntrada", TableName)).CanDelete = True
-        e.AddComboBoxFilter("Estado de la oportunidad", , Schema & ".CrmEstado", "Nombre", String.Format("{0}.Estado", TableName)).CanDelete = True
-        e.AddComboBoxFilter("Motivo de cierre", , Schema & ".CrmMotivoCierre", "Nombre", String.Format("{0}.MotivoCierre", TableName)).CanDelete = True
+        e.AddComboBoxFilter("Unidad de Negocio", Pribeza.Data.SearchCondition.Equal, Schema & ".CrmUndNegocio", "Nombre", String.Format("{0}.UnidadNegocio", TableName)).CanDelete = True
+        e.AddComboBoxFilter("Canal de entrada", Pribeza.Data.SearchCondition.Equal, Schema & ".CrmCanalEntrada", "Nombre", String.Format("{0}.CanalEntrada", TableName)).CanDelete = True
+        e.AddComboBoxFilter("Estado de la oportunidad", Pribeza.Data.SearchCondition.Equal, Schema & ".CrmEstado", "Nombre", String.Format("{0}.Estado", TableName)).CanDelete = True
+        e.AddComboBoxFilter("Motivo de cierre", Pribeza.Data.SearchCondition.Equal, Schema & ".CrmMotivoCierre", "Nombre", String.Format("{0}.MotivoCierre", TableName)).CanDelete = True
 
         Dim CbsCerradas As Pribeza.Data.SearchComboBoxField
         ' The empty item array means the options do not come from a table. Only the two items

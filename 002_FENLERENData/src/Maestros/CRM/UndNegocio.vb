@@ -30,7 +30,7 @@ Public Class UndNegocio
 
     Protected Overrides Sub OnSearchBegin(e As Pribeza.Data.SearchEventArgs)
         e.Title = "Búsqueda de Unidades de negocio"
-        e.AddTextFilter("Nombre", , "Nombre")
+        e.AddTextFilter("Nombre", Pribeza.Data.SearchCondition.Like, "Nombre")
 
         e.AddColumn("Nombre")
 

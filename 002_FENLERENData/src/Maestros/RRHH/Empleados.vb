@@ -35,7 +35,7 @@ Public Class CategoriasLaborales
 
     Protected Overrides Sub OnSearchBegin(e As Pribeza.Data.SearchEventArgs)
         e.Title = "Búsqueda de categorías laborales"
-        e.AddTextFilter("Descripción", , "Nombre")
+        e.AddTextFilter("Descripción", Pribeza.Data.SearchCondition.Like, "Nombre")
 
         e.AddColumn("Descripción", "Nombre")
 
@@ -397,9 +397,9 @@ Public Class Empleados
     Protected Overrides Sub OnSearchBegin(e As Pribeza.Data.SearchEventArgs)
         e.Title = "Búsqueda de Empleados"
 
-        e.AddTextFilter("Nombre", , "Nombre")
-        e.AddTextFilter("DNI", , "DNI")
-        e.AddTextFilter("Población", , "Poblacion")
+        e.AddTextFilter("Nombre", Pribeza.Data.SearchCondition.Like, "Nombre")
+        e.AddTextFilter("DNI", Pribeza.Data.SearchCondition.Like, "DNI")
+        e.AddTextFilter("Población", Pribeza.Data.SearchCondition.Like, "Poblacion")
 
         e.AddColumn("DNI")
         e.AddColumn("Nombre")

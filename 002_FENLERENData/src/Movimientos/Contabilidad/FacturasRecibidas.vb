@@ -463,14 +463,14 @@ Namespace Movimientos.Contabilidad
             e.AddDatePickerFilter("Desde Fecha Valor", SearchCondition.Greater, String.Format("{0}.FechaValor", TableName))
             e.AddDatePickerFilter("Hasta Fecha Valor", SearchCondition.LessOrEqual, String.Format("{0}.FechaValor", TableName))
 
-            e.AddTextFilter("Número Factura", , False, 40, String.Format("{0}.NFra", TableName))
-            e.AddTextFilter("Nombre del Proveedor / Acreedor", , String.Format("{0}.PrNombreFiscal", TableName),
+            e.AddTextFilter("Número Factura", SearchCondition.Like, False, 40, String.Format("{0}.NFra", TableName))
+            e.AddTextFilter("Nombre del Proveedor / Acreedor", SearchCondition.Like, String.Format("{0}.PrNombreFiscal", TableName),
                             String.Format("{0}.PrNombreComercial", TableName))
 
             ' The items are listed as Proveedor first, then Acreedor. This matches the Tipo
             ' column, where EsAcreedor = 0 is shown as Proveedor.
             Dim scbfl1 = e.AddComboBoxFilter("Acreedor o Proveedor",
-                                             ,
+                                             SearchCondition.Equal,
                                              {"Proveedor", "Acreedor"},
                                              String.Format("{0}.EsAcreedor", TableName))
 
@@ -488,7 +488,7 @@ Namespace Movimientos.Contabilidad
             ' Options makes the filter use the item's value instead of its position.
             Dim srfx = e.AddComboBoxFilter("¿Ha sido conformada?",
                                            SearchCondition.IsNull,
-                                           {},
+                                           New String() {},
                                            "CF.Albaran")
             With srfx.ComboBoxItems
                 .Add(New ExtendedComboItem("SI", "NOT NULL"))
@@ -504,7 +504,7 @@ Namespace Movimientos.Contabilidad
             ' for the DUA search, so inserting or reordering entries changes which regime the DUA
             ' search fixes.
             Dim srfx1 = e.AddComboBoxFilter("Régimen de IVA",
-                                            ,
+                                            SearchCondition.Equal,
                                             {"Régimen General", "Recargo de Equivalencia", "Exento: Canarias", "Intracomunitario", "Extranjero, Importación", "Exento: Otros motivos"},
                                             String.Format("{0}.TipoIva", TableName))
 

@@ -181,8 +181,8 @@ Namespace Movimientos.Tesoreria
 
 
             ' Text typed here is matched against both the fiscal and the trade name.
-            e.AddTextFilter("Nombre del cliente", 0, "C.NombreFiscal", "C.NombreComercial")
-            e.AddTextFilter("Cliente", 1, True, 6, "R.Cliente").RelatedTable = Cli
+            e.AddTextFilter("Nombre del cliente", SearchCondition.Like, "C.NombreFiscal", "C.NombreComercial")
+            e.AddTextFilter("Cliente", SearchCondition.Equal, True, 6, "R.Cliente").RelatedTable = Cli
 
 
             ' Each item carries "NOT NULL" or "NULL", tested against this table's Remesa column.
@@ -216,11 +216,11 @@ Namespace Movimientos.Tesoreria
 
             ' The invoice range uses FacturasVenta for lookups. The width of 10 matches the
             ' Factura field length.
-            e.AddTextFilter("Desde Factura", 5, True, 10, "Factura").RelatedTable = FV
-            e.AddTextFilter("Hasta Factura", 4, True, 10, "Factura").RelatedTable = FV
+            e.AddTextFilter("Desde Factura", SearchCondition.MoreOrEqual, True, 10, "Factura").RelatedTable = FV
+            e.AddTextFilter("Hasta Factura", SearchCondition.LessOrEqual, True, 10, "Factura").RelatedTable = FV
 
-            e.AddNumericFilter("Desde Importe", 5, 2, "R.Importe")
-            e.AddNumericFilter("Hasta Importe", 4, 2, "R.Importe")
+            e.AddNumericFilter("Desde Importe", SearchCondition.MoreOrEqual, 2, "R.Importe")
+            e.AddNumericFilter("Hasta Importe", SearchCondition.LessOrEqual, 2, "R.Importe")
 
             ' Cliente and Fpago are columns of RecibosCobro, not of this table, so these relations
             ' are nested under the "R" join. The filters and columns depend on the aliases R, C

@@ -29,7 +29,7 @@ Namespace Movimientos.Tesoreria
             Me.FieldCollection.AddText("RecibosCobroGenerado", 10, True)
             Me.FieldCollection.AddNumeric("Gastos", 2)
             Me.FieldCollection.AddBoolean("CobrarGastosCliente")
-            Me.FieldCollection.AddNumeric("Ejercicio", , True)
+            Me.FieldCollection.AddNumeric("Ejercicio", 0, True)
             Me.FieldCollection.AddText("Asiento", 6, True)
         End Sub
 
@@ -174,8 +174,8 @@ Namespace Movimientos.Tesoreria
 
             ' The join goes through RecibosCobroDevuelto, so R is the returned receipt, never the
             ' generated one.
-            e.AddRelation(GlobalCompoments.Preferences.CurrentSchema, "RecibosCobro", "RecibosCobroDevuelto", "ID", , "R")
-            e.AddRelation(GlobalCompoments.Preferences.CurrentSchema, "Clientes", "Cliente", "ID", , "C")
+            e.AddRelation(GlobalCompoments.Preferences.CurrentSchema, "RecibosCobro", "RecibosCobroDevuelto", "ID", Pribeza.Data.RelationType.LeftJoin, "R")
+            e.AddRelation(GlobalCompoments.Preferences.CurrentSchema, "Clientes", "Cliente", "ID", Pribeza.Data.RelationType.LeftJoin, "C")
 
             e.AddColumn("Nº de Factura", "R.SuFactura") 'campos para la tabla que muestra el resultado en pantalla
             e.AddColumn("Fecha Emisión", "R.FechaEmision") 'campos para la tabla que muestra el resultado en pantalla

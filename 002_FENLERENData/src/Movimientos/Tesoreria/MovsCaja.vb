@@ -136,8 +136,8 @@ Namespace Movimientos.Tesoreria
             e.AddDatePickerFilter("Desde Fecha", 5, "Fecha")
             e.AddDatePickerFilter("Hasta Fecha", 4, "Fecha")
 
-            e.AddTextFilter("Desde Vendedor", 5, True, 3, "Vendedor").RelatedTable = V
-            e.AddTextFilter("Hasta Vendedor", 4, True, 3, "Vendedor").RelatedTable = V
+            e.AddTextFilter("Desde Vendedor", SearchCondition.MoreOrEqual, True, 3, "Vendedor").RelatedTable = V
+            e.AddTextFilter("Hasta Vendedor", SearchCondition.LessOrEqual, True, 3, "Vendedor").RelatedTable = V
 
             e.AddTextFilter("Desde Caja", SearchCondition.GreaterThanOrEqual, True, 2, "Caja").RelatedTable = C
             e.AddTextFilter("Hasta Caja", SearchCondition.LowerThanOrEqual, True, 2, "Caja").RelatedTable = C

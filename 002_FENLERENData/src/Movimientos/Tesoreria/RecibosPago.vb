@@ -249,11 +249,11 @@ Namespace Movimientos.Tesoreria
             Combo2.CanDelete = True
             Combo2.ResultType = Pribeza.WinForms.DbContentType.VarChar
             Combo2.SelectedIndex = 0
-            e.AddRelation(GlobalCompoments.Preferences.CurrentSchema, "FPagos", "FPago", "ID", , "F")
+            e.AddRelation(GlobalCompoments.Preferences.CurrentSchema, "FPagos", "FPago", "ID", Pribeza.Data.RelationType.LeftJoin, "F")
             ' The join uses two columns because one code can name either a supplier or a creditor,
             ' and EsAcreedor tells which row matches. The unqualified NombreFiscal and
             ' NombreComercial come from this join.
-            e.Relations.Add(New Pribeza.Data.SearchRelation(GlobalCompoments.Preferences.CurrentSchema, "Proveedores", {"EsAcreedor", "Proveedor"}, {"EsAcreedor", "ID"}))
+            e.Relations.Add(New Pribeza.Data.SearchRelation(GlobalCompoments.Preferences.CurrentSchema, "Proveedores", {"EsAcreedor", "Proveedor"}, {"EsAcreedor", "ID"}, Pribeza.Data.RelationType.LeftJoin))
 
             e.AddColumn("Nº de Factura", "SuFactura")
             e.AddColumn("Fecha Emisión", "FechaEmision")
