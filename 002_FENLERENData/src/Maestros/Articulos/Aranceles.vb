@@ -8,7 +8,7 @@ Public Class Aranceles
 
     Public Sub New()
         Me.MaxIdLenght = 12
-        Me.Schema = GlobalCompoments.Preferences.CurrentSchema
+        Me.Schema = "Main"
         Me.TableName = "Aranceles"
         Me.FieldCollection.AddText("Parent", 12, True)
         Me.FieldCollection.AddText("CodigoOficial", 10)

@@ -161,9 +161,9 @@ Namespace Maestros.CRM
 
             ' The alias "L" set here is the one the "L.Nombre" column below reads, so the two must
             ' change together. A left join keeps tasks that have no activity type.
-            e.AddRelation(MyBase.Schema, "TipoActividad", "ID", "CrmTipoActividad", RelationType.LeftJoin, "L")
+            e.AddRelation(MyBase.Schema, "CrmTipoActividad", "CrmTipoActividad", "ID", RelationType.LeftJoin, "L")
 
-            With e.AddTextFilter("Oportunidad", SearchCondition.Igual, "Oportunidad")
+            With e.AddTextFilter("Oportunidad", SearchCondition.Igual, "CrmOportunidad")
                 .RelatedTable = oOportunidad
             End With
             ' The date filters use Igual, so each one matches a single day, not a range.
@@ -171,12 +171,12 @@ Namespace Maestros.CRM
             e.AddDatePickerFilter("Fecha Vto", SearchCondition.Igual, "FechaVencimiento")
             e.AddDatePickerFilter("Fecha Realización", SearchCondition.Igual, "FechaRealizacion")
             e.AddNumericFilter("Prioridad", SearchCondition.Igual, "Prioridad")
-            With e.AddTextFilter("Tipo Actividad", SearchCondition.Igual, "Tipo Actividad")
+            With e.AddTextFilter("Tipo Actividad", SearchCondition.Igual, "CrmTipoActividad")
                 .RelatedTable = oTipoActividad
             End With
 
             With e
-                .AddColumn("Oportunidad")
+                .AddColumn("Oportunidad", "CrmOportunidad")
                 .AddColumn("F.Creacion", "FechaCreacion")
                 .AddColumn("F.Vto", "FechaVencimiento")
                 .AddColumn("F. Realización", "FechaRealizacion")

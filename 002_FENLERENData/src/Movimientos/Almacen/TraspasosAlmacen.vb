@@ -201,9 +201,9 @@ Namespace Movimientos.Almacen
         End Sub
 
         Public Shared Function CheckStock(ByVal DT As FENLEREN.Data.SqlDataTypes.LinesOnScreen, ByVal ID As String) As SqlDataReader
-            ' The query text is a format string. Its placeholders take the schema, the header
-            ' table and the column that links lines to it, in that order.
-            Dim CommandText As String = String.Format(My.Resources.DbQueriesAlmacen.CheckMinimoAlmacen, Preferences.CurrentSchema, "TraspasosAlmacen", "Movimiento")
+            ' The query text is a format string. Its placeholders take the schema, the lines
+            ' table and the column that links lines to the header, in that order.
+            Dim CommandText As String = String.Format(My.Resources.DbQueriesAlmacen.CheckMinimoAlmacen, Preferences.CurrentSchema, "LineasTraspasosAlmacen", "Movimiento")
             ' The reader is returned open. The caller owns it and has to close it.
             Return Preferences.CurrentConection.ExecuteRead(CommandText, New SqlParameter("@Albaran", ID), DT.ToSqlParameter("@MiTabla"))
         End Function

@@ -5,6 +5,6 @@ FROM {0}.LineasAlbaranesCompra L
 INNER JOIN {0}.AlbaranesCompra C ON C.ID = L.Albaran
 LEFT JOIN {0}.Articulos B ON B.ID = L.Articulo
 LEFT JOIN {0}.{1} T ON T.ID = B.{2}
-WHERE C.Proveedor = @Proveedor AND YEAR(C.Fecha) BETWEEN @Desde AND @Hasta
+WHERE C.Proveedor = @Proveedor AND C.EsAcreedor = @EsAcreedor AND YEAR(C.Fecha) BETWEEN @Desde AND @Hasta
 GROUP BY T.ID
 ORDER BY Importe DESC

@@ -4,5 +4,5 @@ SELECT C.ID AS Albaran, C.Fecha, C.Vendedor, ISNULL(V.Nombre, N'') AS NombreVend
 FROM {0}.LineasAlbaranesCompra L
 INNER JOIN {0}.AlbaranesCompra C ON C.ID = L.Albaran
 LEFT JOIN {0}.Vendedores V ON V.ID = C.Vendedor
-WHERE L.Articulo = @Articulo AND C.Proveedor = @Proveedor {1}
+WHERE L.Articulo = @Articulo AND C.Proveedor = @Proveedor AND C.EsAcreedor = @EsAcreedor {1}
 ORDER BY C.Fecha DESC, C.ID DESC, L.SortIndex
