@@ -40,3 +40,32 @@ Public Class CnnSQLServerTests
     End Sub
 
 End Class
+
+Public Class SearchConditionTests
+
+    <Fact>
+    Public Sub CadaCondicionDaSuOperadorYSuValorSql()
+        Dim Cnn As New CnnSQLServer(BaseDeDatos.Instancia, False)
+        Dim Campo As New SearchTextField("Nombre", SearchCondition.Contains, "A.Nombre", "B.Alias") With {.Result = "O'Hara"}
+        Assert.Equal("(A.Nombre LIKE '%O''Hara%' OR B.Alias LIKE '%O''Hara%')", Campo.ToSQLClausule(Cnn, Nothing))
+
+        Campo = New SearchTextField("Nombre", SearchCondition.StartsWith, "Nombre") With {.Result = "Ma"}
+        Assert.Equal("(Nombre LIKE 'Ma%')", Campo.ToSQLClausule(Cnn, Nothing))
+
+        ' With a parameter list the value travels as a parameter, not as SQL text.
+        Dim Params As New List(Of System.Data.Common.DbParameter)
+        Campo = New SearchTextField("Nombre", SearchCondition.Contains, "Nombre") With {.Result = "O'Hara"}
+        Assert.Equal("(Nombre LIKE @Param000000)", Campo.ToSQLClausule(Cnn, Nothing, Params))
+        Assert.Equal("%O'Hara%", Params(0).Value)
+
+        Campo = New SearchTextField("Código", SearchCondition.LessOrEqual, "ID") With {.Result = "000010"}
+        Assert.Equal("(ID <= '000010')", Campo.ToSQLClausule(Cnn, Nothing))
+        Campo = New SearchTextField("Baja", SearchCondition.IS, "FechaBaja") With {.Result = "NULL"}
+        Assert.Equal("(FechaBaja  IS  NULL)", Campo.ToSQLClausule(Cnn, Nothing))
+
+        ' An empty value adds no condition.
+        Campo = New SearchTextField("Nombre", SearchCondition.Equal, "Nombre")
+        Assert.Equal("", Campo.ToSQLClausule(Cnn, Nothing))
+    End Sub
+
+End Class
