@@ -46,25 +46,25 @@ Public Class SearchConditionTests
     <Fact>
     Public Sub CadaCondicionDaSuOperadorYSuValorSql()
         Dim Cnn As New CnnSQLServer(BaseDeDatos.Instancia, False)
-        Dim Campo As New SearchTextField("Nombre", SearchCondition.Contains, "A.Nombre", "B.Alias") With {.Result = "O'Hara"}
-        Assert.Equal("(A.Nombre LIKE '%O''Hara%' OR B.Alias LIKE '%O''Hara%')", Campo.ToSQLClausule(Cnn, Nothing))
+        ' "&" joins terms that must all hold and "?" joins alternatives; each term is tried on every field.
+        Dim Campo As New SearchTextField("Nombre", SearchCondition.Equal, New String() {"F1", "F2"}) With {.Result = "ab & cd ? ef"}
+        Assert.Equal("(((F1 = 'ab' OR F2 = 'ab') AND (F1 = 'cd' OR F2 = 'cd')) OR ((F1 = 'ef' OR F2 = 'ef')))", Campo.ToSQLClausule(Cnn, Nothing))
 
-        Campo = New SearchTextField("Nombre", SearchCondition.StartsWith, "Nombre") With {.Result = "Ma"}
-        Assert.Equal("(Nombre LIKE 'Ma%')", Campo.ToSQLClausule(Cnn, Nothing))
+        Campo = New SearchTextField("Nombre", SearchCondition.Contains, New String() {"Nombre"}) With {.Result = "O'Hara"}
+        Assert.Equal("(((Nombre LIKE '%O''Hara%')))", Campo.ToSQLClausule(Cnn, Nothing))
+        Campo = New SearchTextField("Nombre", SearchCondition.StartsWith, New String() {"Nombre"}) With {.Result = "Ma"}
+        Assert.Equal("(((Nombre LIKE 'Ma%')))", Campo.ToSQLClausule(Cnn, Nothing))
+        Campo = New SearchTextField("Baja", SearchCondition.IS, New String() {"FechaBaja"}) With {.Result = "NULL"}
+        Assert.Equal("(((FechaBaja  IS  NULL)))", Campo.ToSQLClausule(Cnn, Nothing))
 
         ' With a parameter list the value travels as a parameter, not as SQL text.
         Dim Params As New List(Of System.Data.Common.DbParameter)
-        Campo = New SearchTextField("Nombre", SearchCondition.Contains, "Nombre") With {.Result = "O'Hara"}
-        Assert.Equal("(Nombre LIKE @Param000000)", Campo.ToSQLClausule(Cnn, Nothing, Params))
+        Campo = New SearchTextField("Nombre", SearchCondition.Contains, New String() {"Nombre"}) With {.Result = "O'Hara"}
+        Assert.Equal("(((Nombre LIKE @Param000000)))", Campo.ToSQLClausule(Cnn, Nothing, Params))
         Assert.Equal("%O'Hara%", Params(0).Value)
 
-        Campo = New SearchTextField("Código", SearchCondition.LessOrEqual, "ID") With {.Result = "000010"}
-        Assert.Equal("(ID <= '000010')", Campo.ToSQLClausule(Cnn, Nothing))
-        Campo = New SearchTextField("Baja", SearchCondition.IS, "FechaBaja") With {.Result = "NULL"}
-        Assert.Equal("(FechaBaja  IS  NULL)", Campo.ToSQLClausule(Cnn, Nothing))
-
-        ' An empty value adds no condition.
-        Campo = New SearchTextField("Nombre", SearchCondition.Equal, "Nombre")
+        ' An empty value, or only separators, adds no condition.
+        Campo = New SearchTextField("Nombre", SearchCondition.Equal, New String() {"Nombre"}) With {.Result = " ? & "}
         Assert.Equal("", Campo.ToSQLClausule(Cnn, Nothing))
     End Sub
 
