@@ -1,4 +1,6 @@
+Imports Xunit
 Imports Pribeza.Data
+Imports FENLEREN.Data
 
 ''' <summary>
 ''' The SQL Server stand-in that tests/run starts (stubs/start-sqlserver.sh): instance 127.0.0.1,PORT with a SQL login.
@@ -16,6 +18,38 @@ Friend Module BaseDeDatos
     ''' <summary>A new, empty database for one test, opened with the program's own connection class.</summary>
     Friend Function NuevaBase(Prefijo As String) As CnnSQLServer
         Return CnnSQLServer.CreateDataBase(False, Instancia, False, Prefijo & Guid.NewGuid.ToString("N").Substring(0, 8), Usuario, "")
+    End Function
+
+    Private Empresa As String
+
+    ''' <summary>
+    ''' One database for the data tests, made as the program makes it: ConfigWizard's page 3 (CreateDataBase and
+    ''' CreateDataBaseMainTables), the login's connection (DataTools.ConnectDb), the Admin user (Preferences.SetUser)
+    ''' and a company made as EmpresaWizard makes it (Empresas.Update in a transaction), then selected (SetCompany).
+    ''' Returns the company's ID.
+    ''' </summary>
+    Friend Function EmpresaDePrueba() As String
+        If Empresa IsNot Nothing Then Return Empresa
+        Licencia.Activar()
+        Dim Cfg As New Common.DbConfig With {.InstanceName = Instancia, .AuthSQL = True, .DbUserName = Usuario, .DbPassword = ""}
+        Using Cnn As CnnSQLServer = NuevaBase("Fen")
+            Cfg.DbName = Cnn.DataBase
+            DataTools.DataTools.CreateDataBaseMainTables(Cnn, Nothing, Nothing)
+        End Using
+        Assert.Equal(Common.DbConnectResult.OK, DataTools.DataTools.ConnectDb(Cfg, False))
+        Assert.True(GlobalCompoments.Preferences.SetUser("Admin", False))
+
+        Using TEmpresas As New MainTables.Empresas
+            Dim Tr = IConn.DefaultConnection.NewTransaction
+            TEmpresas.NIF = "B12345678"
+            TEmpresas.NombreFiscal = "EMPRESA DE PRUEBA SL"
+            TEmpresas.NombreComercial = "PRUEBA"
+            Assert.True(TEmpresas.Update(Tr), If(IConn.DefaultConnection.LastErrorMsg?.ToString, ""))
+            Tr.Commit()
+            Empresa = TEmpresas.ID
+        End Using
+        Assert.True(GlobalCompoments.Preferences.SetCompany(Empresa), If(IConn.DefaultConnection.LastErrorMsg?.ToString, ""))
+        Return Empresa
     End Function
 
 End Module

@@ -3,8 +3,7 @@ Imports Pribeza.Data
 Imports FENLEREN.Data
 
 ''' <summary>
-''' The data layer against the SQL Server stand-in: the database is created by the program's own scripts, as
-''' ConfigWizard's page 3 does (CnnSQLServer.CreateDataBase, then DataTools.CreateDataBaseMainTables).
+''' The data layer against the SQL Server stand-in, with the database the program's own scripts create.
 ''' </summary>
 Public Class DataTests
 
@@ -14,9 +13,22 @@ Public Class DataTests
         Using Cnn As CnnSQLServer = BaseDeDatos.NuevaBase("Fen")
             DataTools.DataTools.CreateDataBaseMainTables(Cnn, Nothing, Nothing)
             Assert.Equal(1.112D, CDec(Cnn.ExecuteScalar("SELECT Version FROM Main.DBV")))
-            Assert.Equal(1, CInt(Cnn.ExecuteScalar("SELECT COUNT(*) FROM Main.Usuarios WHERE Nombre = 'Admin'")))
+            Assert.Equal(1, CInt(Cnn.ExecuteScalar("SELECT COUNT(*) FROM Main.Usuarios WHERE ID = 'Admin'")))
             Assert.True(CInt(Cnn.ExecuteScalar("SELECT COUNT(*) FROM Main.Paises")) > 1)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnaEmpresaNuevaTieneSuEsquemaYQuedaSeleccionada()
+        Dim Id As String = BaseDeDatos.EmpresaDePrueba()
+        Dim P = GlobalCompoments.Preferences
+        Assert.Equal("EMP" & Id, P.CurrentSchema)
+        Assert.Equal(Id, P.CurrentEmpresa.ID)
+        Assert.Equal(Id, P.CurrentUser.Empresa)
+        Assert.True(CInt(P.CurrentConection.ExecuteScalar("SELECT COUNT(*) FROM " & P.CurrentSchema & ".Almacenes")) >= 1)
+        ' A company that does not exist is refused with the program's own message.
+        Assert.False(P.SetCompany("999"))
+        Assert.Contains("999", P.CurrentConection.LastErrorMsg.Message)
     End Sub
 
 End Class
