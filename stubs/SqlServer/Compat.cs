@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "9";
+    const string Version = "10";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -154,6 +154,16 @@ DO $d$ BEGIN
 EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $d$;
 
 -- functions
+CREATE OR REPLACE FUNCTION public.isnull(anycompatible, anycompatible) RETURNS anycompatible LANGUAGE sql IMMUTABLE AS 'SELECT coalesce($1, $2)';
+CREATE OR REPLACE FUNCTION public.isnull(boolean, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT coalesce($1, $2 <> 0)';
+CREATE OR REPLACE FUNCTION public.isnull(text, text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT coalesce($1, $2)';
+CREATE OR REPLACE FUNCTION public.isnull(citext, citext) RETURNS citext LANGUAGE sql IMMUTABLE AS 'SELECT coalesce($1, $2)';
+CREATE OR REPLACE FUNCTION public.tds_citexteqi(citext, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 = $2::text::citext';
+CREATE OR REPLACE FUNCTION public.tds_citextnei(citext, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 <> $2::text::citext';
+DO $d$ BEGIN
+  CREATE OPERATOR public.= (LEFTARG = citext, RIGHTARG = integer, FUNCTION = public.tds_citexteqi);
+  CREATE OPERATOR public.<> (LEFTARG = citext, RIGHTARG = integer, FUNCTION = public.tds_citextnei);
+EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $d$;
 CREATE OR REPLACE FUNCTION public.getdate() RETURNS timestamp(3) LANGUAGE sql STABLE AS 'SELECT localtimestamp(3)';
 CREATE OR REPLACE FUNCTION public.tds_getutcdate() RETURNS timestamp(3) LANGUAGE sql STABLE AS $f$SELECT (now() AT TIME ZONE 'UTC')::timestamp(3)$f$;
 CREATE OR REPLACE FUNCTION public.len(text) RETURNS integer LANGUAGE sql IMMUTABLE AS $f$SELECT length(rtrim($1, ' '))$f$;

@@ -989,6 +989,14 @@ class Session
     void RunSql(TSqlStatement st, Ctx c)
     {
         EnsureConnection();
+        Translator.Probe = (sql, names) =>
+        {
+            using var cmd = new NpgsqlCommand(sql, pg);
+            foreach (var p in names) cmd.Parameters.Add(ToPg(GetVar(p, c)));
+            var res = new List<string>();
+            RunGuarded(() => { using var rd = cmd.ExecuteReader(); for (int i = 0; i < rd.FieldCount; i++) res.Add(rd.GetName(i)); });
+            return res;
+        };
         var tr = Translator.Translate(st, TableVars(c));
         FlushNames();
         int curCmd = st switch { SelectStatement => 0xC1, InsertStatement => 0xC3, DeleteStatement => 0xC4, UpdateStatement => 0xC5, _ => 0 };

@@ -29,6 +29,9 @@ class Translator : TSqlFragmentVisitor
 
     public static Translation Translate(TSqlFragment f, Func<string, string> tableVar = null) => Do(f, tableVar);
 
+    /// <summary>Column names of a PostgreSQL query (with the statement's $n parameters): set by the session for PIVOT.</summary>
+    [ThreadStatic] public static Func<string, List<string>, List<string>> Probe;
+
     // ---------- rendering
     void Replace(TSqlFragment f, Func<string> text) => ranges[f.FirstTokenIndex] = (f.LastTokenIndex, text);
     void Replace(int first, int last, Func<string> text) => ranges[first] = (last, text);
@@ -203,7 +206,7 @@ class Translator : TSqlFragmentVisitor
         {
             string n2 = name switch
             {
-                "isnull" => "coalesce",
+                "isnull" => node.Parameters.Count > 0 && node.Parameters[0] is NullLiteral ? "coalesce" : "isnull",
                 "replicate" => "repeat",
                 "char" => "chr",
                 "nchar" => "chr",
@@ -331,6 +334,24 @@ class Translator : TSqlFragmentVisitor
             if (node.TableHints.Any(h => h.HintKind is TableHintKind.TabLockX or TableHintKind.XLock or TableHintKind.UpdLock or TableHintKind.TabLock))
                 tr.Pre.Add("LOCK TABLE " + ObjName(node.SchemaObject) + " IN EXCLUSIVE MODE");
         }
+    }
+
+    public override void ExplicitVisit(PivotedTableReference node)
+    {
+        base.ExplicitVisit(node);
+        // PIVOT (agg([v]) FOR [p] IN ([a],[b])) AS x → (SELECT <other columns>, agg(CASE WHEN p = 'a' THEN v END) AS "a", … FROM inner GROUP BY <other columns>) AS x
+        Replace(node, () =>
+        {
+            string inner = R(node.TableReference);
+            string agg = node.AggregateFunctionIdentifier.Identifiers[^1].Value.ToLowerInvariant();
+            string val = node.ValueColumns[0].MultiPartIdentifier.Identifiers[^1].Value;
+            string piv = node.PivotColumn.MultiPartIdentifier.Identifiers[^1].Value;
+            var cols = Probe?.Invoke("SELECT * FROM " + inner + " LIMIT 0", tr.Params) ?? new List<string>();
+            var group = cols.Where(c => !c.Equals(val, StringComparison.OrdinalIgnoreCase) && !c.Equals(piv, StringComparison.OrdinalIgnoreCase)).Select(Id).ToList();
+            var aggs = node.InColumns.Select(ic => $"{agg}(CASE WHEN {Id(piv)} = '{ic.Value.Replace("'", "''")}' THEN {Id(val)} END) AS {Id(ic.Value)}");
+            string alias = node.Alias != null ? " AS " + Id(node.Alias.Value) : "";
+            return "(SELECT " + string.Join(", ", group.Concat(aggs)) + " FROM " + inner + (group.Count > 0 ? " GROUP BY " + string.Join(", ", group) : "") + ")" + alias;
+        });
     }
 
     public override void ExplicitVisit(UnqualifiedJoin node)
