@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "10";
+    const string Version = "11";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -103,6 +103,9 @@ CREATE TABLE IF NOT EXISTS tds_meta.procs(schema_name text, name text, body text
 CREATE TABLE IF NOT EXISTS tds_meta.types(schema_name text, name text, cols text, PRIMARY KEY(schema_name, name));
 CREATE TABLE IF NOT EXISTS tds_meta.triggers(schema_name text, name text, table_name text, body text, disabled boolean DEFAULT false, PRIMARY KEY(schema_name, name));
 CREATE SEQUENCE IF NOT EXISTS tds_meta.rowversion_seq;
+CREATE INDEX IF NOT EXISTS names_lower ON tds_meta.names (lower(n));
+CREATE OR REPLACE FUNCTION tds_meta.disp(text) RETURNS citext LANGUAGE sql STABLE AS
+  'SELECT coalesce((SELECT n FROM tds_meta.names WHERE lower(n) = lower($1) ORDER BY n COLLATE "C" LIMIT 1), $1)::citext';
 UPDATE pg_cast SET castcontext = 'a' WHERE castsource = 'integer'::regtype AND casttarget = 'boolean'::regtype;
 -- SQL Server converts strings to other types on assignment (INSERT/UPDATE of a string parameter into a bit/int/date column)
 DO $d$ DECLARE t text; BEGIN
@@ -276,11 +279,14 @@ BEGIN
   RETURN NULL;
 END $f$;
 CREATE OR REPLACE FUNCTION public.object_name(integer, integer DEFAULT NULL) RETURNS citext LANGUAGE sql STABLE AS
-  'SELECT coalesce((SELECT relname::text FROM pg_class WHERE oid = $1::oid), (SELECT conname::text FROM pg_constraint WHERE oid = $1::oid), (SELECT proname::text FROM pg_proc WHERE oid = $1::oid))::citext';
+  'SELECT tds_meta.disp(coalesce((SELECT relname::text FROM pg_class WHERE oid = $1::oid), (SELECT conname::text FROM pg_constraint WHERE oid = $1::oid), (SELECT proname::text FROM pg_proc WHERE oid = $1::oid)))';
 CREATE OR REPLACE FUNCTION public.object_schema_name(integer, integer DEFAULT NULL) RETURNS citext LANGUAGE sql STABLE AS
-  'SELECT nspname::citext FROM pg_class c JOIN pg_namespace n ON n.oid = c.relnamespace WHERE c.oid = $1::oid';
+  'SELECT tds_meta.disp(nspname) FROM pg_class c JOIN pg_namespace n ON n.oid = c.relnamespace WHERE c.oid = $1::oid';
 CREATE OR REPLACE FUNCTION public.col_name(integer, integer) RETURNS citext LANGUAGE sql STABLE AS
   $f$SELECT coalesce((SELECT n FROM tds_meta.names WHERE lower(n) = attname::text LIMIT 1), attname::text)::citext FROM pg_attribute WHERE attrelid = $1::oid AND attnum = $2$f$;
+CREATE OR REPLACE FUNCTION public.columnproperty(integer, text, text) RETURNS integer LANGUAGE sql STABLE AS $f$
+SELECT CASE lower($3) WHEN 'columnid' THEN attnum::int WHEN 'allowsnull' THEN (NOT attnotnull)::int WHEN 'isidentity' THEN (attidentity <> '')::int WHEN 'iscomputed' THEN (attgenerated <> '')::int ELSE NULL END
+FROM pg_attribute WHERE attrelid = $1::oid AND attname = lower($2) AND NOT attisdropped $f$;
 CREATE OR REPLACE FUNCTION public.schema_id(text DEFAULT 'dbo') RETURNS integer LANGUAGE sql STABLE AS
   $f$SELECT oid::int FROM pg_namespace WHERE nspname = CASE WHEN lower($1) = 'dbo' THEN 'public' ELSE lower($1) END$f$;
 CREATE OR REPLACE FUNCTION public.db_id(text DEFAULT NULL) RETURNS integer LANGUAGE sql STABLE AS
@@ -296,13 +302,13 @@ CREATE OR REPLACE VIEW sys.databases AS
          d.oid::int AS database_id, 0 AS state, 'ONLINE'::citext AS state_desc, 0 AS user_access, 'MULTI_USER'::citext AS user_access_desc,
          'Modern_Spanish_CI_AS'::citext AS collation_name, 150 AS compatibility_level, false AS is_read_only, false AS is_trustworthy_on
   FROM pg_database d WHERE NOT d.datistemplate;
-CREATE OR REPLACE VIEW sys.schemas AS SELECT CASE WHEN nspname = 'public' THEN 'dbo' ELSE nspname::text END::citext AS name, oid::int AS schema_id, 1 AS principal_id FROM pg_namespace;
+CREATE OR REPLACE VIEW sys.schemas AS SELECT CASE WHEN nspname = 'public' THEN 'dbo'::citext ELSE tds_meta.disp(nspname) END AS name, oid::int AS schema_id, 1 AS principal_id FROM pg_namespace;
 CREATE OR REPLACE VIEW sys.objects AS
-  SELECT c.relname::citext AS name, c.oid::int AS object_id, c.relnamespace::int AS schema_id, 0 AS parent_object_id,
+  SELECT tds_meta.disp(c.relname) AS name, c.oid::int AS object_id, c.relnamespace::int AS schema_id, 0 AS parent_object_id,
          (CASE c.relkind WHEN 'v' THEN 'V ' ELSE 'U ' END)::citext AS type, (CASE c.relkind WHEN 'v' THEN 'VIEW' ELSE 'USER_TABLE' END)::citext AS type_desc, false AS is_ms_shipped
   FROM pg_class c JOIN pg_namespace n ON n.oid = c.relnamespace WHERE c.relkind IN ('r','v','p') AND n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is')
   UNION ALL
-  SELECT c.conname::citext, c.oid::int, c.connamespace::int, c.conrelid::int, (CASE c.contype WHEN 'f' THEN 'F ' WHEN 'p' THEN 'PK' WHEN 'u' THEN 'UQ' ELSE 'C ' END)::citext,
+  SELECT tds_meta.disp(c.conname), c.oid::int, c.connamespace::int, c.conrelid::int, (CASE c.contype WHEN 'f' THEN 'F ' WHEN 'p' THEN 'PK' WHEN 'u' THEN 'UQ' ELSE 'C ' END)::citext,
          (CASE c.contype WHEN 'f' THEN 'FOREIGN_KEY_CONSTRAINT' WHEN 'p' THEN 'PRIMARY_KEY_CONSTRAINT' WHEN 'u' THEN 'UNIQUE_CONSTRAINT' ELSE 'CHECK_CONSTRAINT' END)::citext, false
   FROM pg_constraint c JOIN pg_namespace n ON n.oid = c.connamespace WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is')
   UNION ALL
@@ -352,8 +358,8 @@ CREATE OR REPLACE VIEW sys.master_files AS SELECT 0 AS database_id, 0 AS file_id
 -- INFORMATION_SCHEMA with SQL Server type names (the T-SQL type is kept as the column comment)
 CREATE OR REPLACE VIEW tds_is.columns AS
   SELECT public.db_name() AS table_catalog,
-         (CASE WHEN c.table_schema = 'public' THEN 'dbo' ELSE c.table_schema END)::citext AS table_schema,
-         c.table_name::citext AS table_name,
+         (CASE WHEN c.table_schema = 'public' THEN 'dbo' ELSE tds_meta.disp(c.table_schema) END)::citext AS table_schema,
+         tds_meta.disp(c.table_name) AS table_name,
          coalesce((SELECT n FROM tds_meta.names WHERE lower(n) = c.column_name LIMIT 1), c.column_name)::citext AS column_name,
          c.ordinal_position::int AS ordinal_position, c.column_default::citext AS column_default, c.is_nullable::citext AS is_nullable,
          lower(coalesce(split_part(col_description((quote_ident(c.table_schema) || '.' || quote_ident(c.table_name))::regclass, c.ordinal_position::int), '(', 1),
@@ -367,7 +373,7 @@ CREATE OR REPLACE VIEW tds_is.columns AS
          c.numeric_precision::smallint AS numeric_precision, c.numeric_scale::int AS numeric_scale
   FROM information_schema.columns c WHERE c.table_schema NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is');
 CREATE OR REPLACE VIEW tds_is.tables AS
-  SELECT public.db_name() AS table_catalog, (CASE WHEN table_schema = 'public' THEN 'dbo' ELSE table_schema END)::citext AS table_schema, table_name::citext AS table_name,
+  SELECT public.db_name() AS table_catalog, (CASE WHEN table_schema = 'public' THEN 'dbo' ELSE tds_meta.disp(table_schema) END)::citext AS table_schema, tds_meta.disp(table_name) AS table_name,
          (CASE table_type WHEN 'VIEW' THEN 'VIEW' ELSE 'BASE TABLE' END)::citext AS table_type
   FROM information_schema.tables WHERE table_schema NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is') AND table_type <> 'LOCAL TEMPORARY';
 CREATE OR REPLACE VIEW tds_is.views AS SELECT table_catalog, table_schema, table_name FROM tds_is.tables WHERE table_type = 'VIEW';
@@ -433,7 +439,7 @@ static class Errors
                 }
             case "42703":
                 {
-                    var m = System.Text.RegularExpressions.Regex.Match(e.MessageText, "column \"?(.*?)\"? does not exist");
+                    var m = System.Text.RegularExpressions.Regex.Match(e.MessageText, "column \"?([^\" ]*)\"?");
                     string c = m.Success ? m.Groups[1].Value : e.MessageText;
                     if (c.Contains('.')) c = c.Substring(c.LastIndexOf('.') + 1);
                     return new SqlError(207, 1, 16, $"Invalid column name '{DisplayName(c)}'.");

@@ -46,6 +46,7 @@ class Session
     NpgsqlConnection pg;
     string db = "master", loginDb = "master";
     volatile bool cancel;
+    int attnAcked;
     volatile NpgsqlCommand current;
     long tranId;              // 0 = no transaction
     int tranCount;
@@ -66,7 +67,12 @@ class Session
         {
             foreach (var m in queue.GetConsumingEnumerable())
             {
-                if (m.type == 6) { cancel = false; var b = new TdsBuf(); b.Done(0xFD, 0x20, 0, 0); b.FinishDone(); io.Send(4, b.Ms.ToArray()); continue; }
+                if (m.type == 6)
+                {
+                    // attention: acknowledged here unless the interrupted request already did
+                    if (attnAcked > 0) { attnAcked--; continue; }
+                    cancel = false; var b = new TdsBuf(); b.Done(0xFD, 0x20, 0, 0); b.FinishDone(); io.Send(4, b.Ms.ToArray()); continue;
+                }
                 if ((m.status & 0x08) != 0 || (m.status & 0x10) != 0) ResetConnection((m.status & 0x10) != 0);
                 Handle(m.type, m.data);
             }
@@ -130,11 +136,11 @@ class Session
         catch (Exception ex) when (ex is not IOException && ex is not SocketException)
         {
             var e = ex as SqlError ?? (ex is PostgresException pe ? Errors.Map(pe, db, pg) : new SqlError(50001, 1, 16, ex.Message));
-            if (ex is not SqlError && ex is not PostgresException) Log("request: " + ex);
+            if (ex is not SqlError && ex is not PostgresException && !cancel) Log("request: " + ex);
             o.Message(true, e.Number, e.State, e.Class, e.Message);
             o.Done(0xFD, 0x02, 0, 0);
         }
-        if (cancel) { cancel = false; o = new TdsBuf(); o.Done(0xFD, 0x20, 0, 0); }
+        if (cancel) { cancel = false; attnAcked++; o = new TdsBuf(); o.Done(0xFD, 0x20, 0, 0); }
         o.FinishDone();
         io.Send(4, o.Ms.ToArray());
     }
@@ -347,8 +353,8 @@ class Session
             bool ok = true;
             try { RunBatch(sql, ctx); }
             catch (SqlError e) { o.Message(true, e.Number, e.State, e.Class, e.Message, ctx.Proc); ok = false; }
-            ReturnValues(pars.Skip(2).ToList(), ctx, 2);
             o.B(0x79); o.I32(ok ? 0 : -6);
+            ReturnValues(pars.Skip(2).ToList(), ctx, 2);
             o.Done(0xFE, ok ? 0 : 0x02, 0xE0, 0);
             return;
         }
@@ -357,8 +363,8 @@ class Session
         int ret = 0; bool failed = false;
         try { ret = CallProcedure(proc, args, ctx); }
         catch (SqlError e) { o.Message(true, e.Number, e.State, e.Class, e.Message, proc); failed = true; }
-        ReturnValues(pars, ctx, 0);
         o.B(0x79); o.I32(ret);
+        ReturnValues(pars, ctx, 0);
         o.Done(0xFE, failed ? 0x02 : 0, 0xE0, 0);
     }
 
@@ -619,7 +625,7 @@ class Session
             case BackupDatabaseStatement bk: Backup(bk, c); return;
             case AlterDatabaseStatement: case CheckpointStatement: case DbccStatement:
             case UpdateStatisticsStatement: case CreateLoginStatement: case CreateUserStatement:
-            case AlterIndexStatement: case GrantStatement: case DenyStatement: case RevokeStatement: case AlterAuthorizationStatement:
+            case AlterTableConstraintModificationStatement: case AlterIndexStatement: case GrantStatement: case DenyStatement: case RevokeStatement: case AlterAuthorizationStatement:
                 Done(c, 0, 0, false); return;
             case CreateProcedureStatement cp: StoreProcedure(cp.ProcedureReference.Name, st, false); Done(c, 0, 0, false); return;
             case AlterProcedureStatement ap: StoreProcedure(ap.ProcedureReference.Name, st, true); Done(c, 0, 0, false); return;

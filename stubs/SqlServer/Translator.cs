@@ -700,10 +700,11 @@ class Names
     {
         if (string.IsNullOrEmpty(n)) return;
         string k = n.ToLowerInvariant();
-        if (map.TryGetValue(k, out var old) && old == n) return;
-        map[k] = n; Pending.Enqueue(n);
+        map[k] = n;
+        if (persisted.TryAdd(n, true)) Pending.Enqueue(n);
     }
-    public void Load(string n) { if (!string.IsNullOrEmpty(n)) map.TryAdd(n.ToLowerInvariant(), n); }
-    public void Weak(string n) => Load(n);
+    readonly System.Collections.Concurrent.ConcurrentDictionary<string, bool> persisted = new();
+    public void Load(string n) { if (!string.IsNullOrEmpty(n)) { map.TryAdd(n.ToLowerInvariant(), n); persisted.TryAdd(n, true); } }
+    public void Weak(string n) { if (!string.IsNullOrEmpty(n)) map.TryAdd(n.ToLowerInvariant(), n); }
     public string Get(string pgName) => map.TryGetValue(pgName, out var v) ? v : pgName;
 }
