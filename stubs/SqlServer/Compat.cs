@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "11";
+    const string Version = "12";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -123,8 +123,18 @@ CREATE OR REPLACE FUNCTION tds_meta.add_rowversion(tbl text, col text) RETURNS v
 BEGIN
   EXECUTE format('CREATE TRIGGER %I BEFORE INSERT OR UPDATE ON %s FOR EACH ROW EXECUTE FUNCTION tds_meta.rv_trg(%L)', 'tds_rv_' || col, tbl, col);
 END $f$;
-CREATE OR REPLACE FUNCTION tds_meta.last_identity() RETURNS bigint LANGUAGE plpgsql AS $f$
-BEGIN RETURN lastval(); EXCEPTION WHEN others THEN RETURN NULL; END $f$;
+CREATE OR REPLACE FUNCTION tds_meta.last_identity(tbl text) RETURNS bigint LANGUAGE plpgsql AS $f$
+DECLARE col text;
+BEGIN
+  SELECT attname INTO col FROM pg_attribute WHERE attrelid = tbl::regclass AND attidentity <> '' AND NOT attisdropped LIMIT 1;
+  IF col IS NULL THEN RETURN NULL; END IF;
+  RETURN currval(pg_get_serial_sequence(tbl, col));
+EXCEPTION WHEN others THEN RETURN NULL; END $f$;
+-- SUM over int/smallint gives int in SQL Server (bigint in PostgreSQL)
+CREATE OR REPLACE FUNCTION tds_meta.sumtype(bigint) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT $1::int';
+CREATE OR REPLACE FUNCTION tds_meta.sumtype(numeric) RETURNS numeric LANGUAGE sql IMMUTABLE AS 'SELECT $1';
+CREATE OR REPLACE FUNCTION tds_meta.sumtype(double precision) RETURNS double precision LANGUAGE sql IMMUTABLE AS 'SELECT $1';
+CREATE OR REPLACE FUNCTION tds_meta.sumtype(real) RETURNS real LANGUAGE sql IMMUTABLE AS 'SELECT $1';
 
 -- operators: + on strings, bit compared with integers
 CREATE OR REPLACE FUNCTION public.tds_textplus(text, text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1 || $2';
@@ -254,7 +264,6 @@ CREATE OR REPLACE FUNCTION public.user_name() RETURNS text LANGUAGE sql STABLE A
 CREATE OR REPLACE FUNCTION public.suser_sname() RETURNS text LANGUAGE sql STABLE AS $f$SELECT 'sa'::text$f$;
 CREATE OR REPLACE FUNCTION public.host_name() RETURNS text LANGUAGE sql STABLE AS $f$SELECT 'localhost'::text$f$;
 CREATE OR REPLACE FUNCTION public.app_name() RETURNS text LANGUAGE sql STABLE AS $f$SELECT ''::text$f$;
-CREATE OR REPLACE FUNCTION public.scope_identity() RETURNS numeric LANGUAGE sql VOLATILE AS 'SELECT tds_meta.last_identity()::numeric';
 CREATE OR REPLACE FUNCTION public.ident_current(text) RETURNS numeric LANGUAGE sql VOLATILE AS 'SELECT NULL::numeric';
 CREATE OR REPLACE FUNCTION public.object_id(name text, kind text DEFAULT NULL) RETURNS integer LANGUAGE plpgsql STABLE AS $f$
 DECLARE n text := lower(replace(replace(name, '[', ''), ']', '')); parts text[]; s text; o text; r oid;

@@ -1064,23 +1064,25 @@ class Session
                 cmd.CommandText = "DELETE FROM tds_meta.types WHERE schema_name = $1"; cmd.ExecuteNonQuery();
                 cmd.CommandText = "DELETE FROM tds_meta.triggers WHERE schema_name = $1"; cmd.ExecuteNonQuery();
             });
-        if (st is InsertStatement) TrackIdentity();
+        if (st is InsertStatement ins && ins.InsertSpecification.Target is NamedTableReference itr) TrackIdentity(TableSql(itr.SchemaObject));
     }
 
     static string TableSql(SchemaObjectName n)
     {
         string b = n.BaseIdentifier.Value;
         if (b.StartsWith("##")) return "tds_global." + Translator.Id(b);
+        if (b.StartsWith("#")) return Translator.Id(b);
         string s = n.SchemaIdentifier?.Value;
         if (s == null || s.Equals("dbo", StringComparison.OrdinalIgnoreCase)) s = "public";
         return Translator.Id(s) + "." + Translator.Id(b);
     }
 
-    void TrackIdentity()
+    void TrackIdentity(string table)
     {
         try
         {
-            using var cmd = new NpgsqlCommand("SELECT tds_meta.last_identity()", pg);
+            using var cmd = new NpgsqlCommand("SELECT tds_meta.last_identity($1)", pg);
+            cmd.Parameters.Add(new NpgsqlParameter { Value = table });
             var v = cmd.ExecuteScalar();
             if (v != null && v is not DBNull) identity = Convert.ToDecimal(v);
         }

@@ -223,6 +223,8 @@ class Translator : TSqlFragmentVisitor
             };
             Replace(ft, ft, () => n2);
             if (name == "count" && node.OverClause == null) After(node.LastTokenIndex, "::int");
+            if (name == "sum") { Before(node.FirstTokenIndex, "tds_meta.sumtype("); After(node.LastTokenIndex, ")"); }
+            if (name is "scope_identity" or "ident_current") Replace(node, () => VarRef("@@IDENTITY"));
             if (name is "datediff" or "dateadd" or "datepart" or "datename" && node.Parameters.Count > 0)
             {
                 var p0 = node.Parameters[0];
