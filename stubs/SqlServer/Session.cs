@@ -651,6 +651,13 @@ class Session
             case SelectStatement sel when sel.QueryExpression is QuerySpecification qs && qs.SelectElements.Any(e => e is SelectSetVariable):
                 SelectAssign(sel, qs, c); return;
             case GoToStatement: case LabelStatement: return;
+            case WaitForStatement wf when wf.WaitForOption == WaitForOption.Delay:
+                {
+                    var span = TimeSpan.Parse(Conv.ToStr(Eval(wf.Parameter, c)), System.Globalization.CultureInfo.InvariantCulture);
+                    var until = DateTime.UtcNow + span;
+                    while (DateTime.UtcNow < until && !cancel) Thread.Sleep(50);
+                    return;
+                }
             case DeclareCursorStatement dc:
                 cursors[dc.Name.Value] = new Cursor { Select = dc.CursorDefinition.Select };
                 return;

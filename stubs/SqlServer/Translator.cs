@@ -138,6 +138,7 @@ class Translator : TSqlFragmentVisitor
     public override void ExplicitVisit(SchemaObjectName node)
     {
         if (node.BaseIdentifier == null) return;
+        foreach (var i in node.Identifiers) Names.Weak(i.Value);
         Replace(node, () => ObjName(node));
     }
 
@@ -225,6 +226,7 @@ class Translator : TSqlFragmentVisitor
             if (name == "count" && node.OverClause == null) After(node.LastTokenIndex, "::int");
             if (name == "sum") { Before(node.FirstTokenIndex, "tds_meta.sumtype("); After(node.LastTokenIndex, ")"); }
             if (name is "scope_identity" or "ident_current") Replace(node, () => VarRef("@@IDENTITY"));
+            if (name is "error_message" or "error_number" or "error_severity" or "error_state" or "error_line" or "error_procedure") Replace(node, () => VarRef("@@" + name));
             if (name is "datediff" or "dateadd" or "datepart" or "datename" && node.Parameters.Count > 0)
             {
                 var p0 = node.Parameters[0];
@@ -247,8 +249,23 @@ class Translator : TSqlFragmentVisitor
     public override void ExplicitVisit(ConvertCall node)
     {
         base.ExplicitVisit(node);
-        Replace(node, () => $"CAST({R(node.Parameter)} AS {R(node.DataType)})");
+        string fmt = null;
+        if (node.Style is IntegerLiteral st && node.DataType is SqlDataTypeReference dt
+            && dt.SqlDataTypeOption is SqlDataTypeOption.VarChar or SqlDataTypeOption.NVarChar or SqlDataTypeOption.Char or SqlDataTypeOption.NChar)
+            fmt = st.Value switch
+            {
+                "101" => "MM/DD/YYYY", "102" => "YYYY.MM.DD", "103" => "DD/MM/YYYY", "104" => "DD.MM.YYYY", "105" => "DD-MM-YYYY",
+                "108" => "HH24:MI:SS", "112" => "YYYYMMDD", "120" => "YYYY-MM-DD HH24:MI:SS", "121" => "YYYY-MM-DD HH24:MI:SS.MS", "23" => "YYYY-MM-DD",
+                "3" => "DD/MM/YY", "1" => "MM/DD/YY", "12" => "YYMMDD", _ => null
+            };
+        if (fmt != null)
+        {
+            int len = dt2(node.DataType);
+            Replace(node, () => len > 0 ? $"left(to_char({R(node.Parameter)}, '{fmt}'), {len})" : $"to_char({R(node.Parameter)}, '{fmt}')");
+        }
+        else Replace(node, () => $"CAST({R(node.Parameter)} AS {R(node.DataType)})");
     }
+    static int dt2(DataTypeReference d) => d is SqlDataTypeReference s && s.Parameters.Count > 0 && int.TryParse(s.Parameters[0].Value, out var n) ? n : 0;
     public override void ExplicitVisit(TryConvertCall node)
     {
         base.ExplicitVisit(node);
@@ -272,7 +289,7 @@ class Translator : TSqlFragmentVisitor
         {
             var top = node.TopRowFilter;
             Remove(top.FirstTokenIndex, top.LastTokenIndex);
-            After(node.LastTokenIndex, " LIMIT (" + RenderLazy(top.Expression) + ")");
+            if (!top.Percent) After(node.LastTokenIndex, " LIMIT (" + RenderLazy(top.Expression) + ")");
         }
         if (node.ForClause is XmlForClause xf)
         {
@@ -393,12 +410,24 @@ class Translator : TSqlFragmentVisitor
     {
         base.ExplicitVisit(node);
         // UPDATE alias SET … FROM table alias …  → UPDATE table AS alias SET … FROM (rest)
-        if (node.Target is NamedTableReference nt && nt.SchemaObject.SchemaIdentifier == null && node.FromClause != null)
+        if (node.Target is NamedTableReference nt && node.FromClause != null)
         {
             string alias = nt.SchemaObject.BaseIdentifier.Value;
             var refs = node.FromClause.TableReferences;
-            if (refs.Count == 1 && refs[0] is QualifiedJoin qj && qj.FirstTableReference is NamedTableReference first
-                && first.Alias != null && first.Alias.Value.Equals(alias, StringComparison.OrdinalIgnoreCase))
+            QualifiedJoin qj0 = refs.Count == 1 ? refs[0] as QualifiedJoin : null;
+            var leftmostJoin = qj0; while (leftmostJoin?.FirstTableReference is QualifiedJoin inner) leftmostJoin = inner;
+            if (leftmostJoin != null && leftmostJoin != qj0 && leftmostJoin.FirstTableReference is NamedTableReference lm
+                && (lm.Alias?.Value ?? lm.SchemaObject.BaseIdentifier.Value).Equals(alias, StringComparison.OrdinalIgnoreCase))
+            {
+                // UPDATE a … FROM ((t a JOIN b ON c1) JOIN c ON c2) → UPDATE t AS a … FROM b JOIN c ON c2 WHERE c1
+                Replace(nt, () => ObjName(lm.SchemaObject) + " AS " + Id(alias));
+                string Strip(QualifiedJoin q) => q == leftmostJoin ? R(q.SecondTableReference)
+                    : Strip((QualifiedJoin)q.FirstTableReference) + JoinWord(q.QualifiedJoinType) + R(q.SecondTableReference) + " ON " + R(q.SearchCondition);
+                Replace(node.FromClause, () => "FROM " + Strip(qj0) + (node.WhereClause == null ? " WHERE (" + R(leftmostJoin.SearchCondition) + ")" : ""));
+                if (node.WhereClause != null) Replace(node.WhereClause, () => "WHERE (" + R(leftmostJoin.SearchCondition) + ") AND (" + R(node.WhereClause.SearchCondition) + ")");
+            }
+            else if (refs.Count == 1 && refs[0] is QualifiedJoin qj && qj.FirstTableReference is NamedTableReference first
+                && (first.Alias?.Value ?? first.SchemaObject.BaseIdentifier.Value).Equals(alias, StringComparison.OrdinalIgnoreCase))
             {
                 // UPDATE t AS a SET … FROM <second> WHERE <join cond> AND <where>  (LEFT JOIN treated as inner join)
                 Replace(nt, () => ObjName(first.SchemaObject) + " AS " + Id(alias));
@@ -412,6 +441,11 @@ class Translator : TSqlFragmentVisitor
             }
         }
     }
+
+    static string JoinWord(QualifiedJoinType t) => t switch
+    {
+        QualifiedJoinType.LeftOuter => " LEFT JOIN ", QualifiedJoinType.RightOuter => " RIGHT JOIN ", QualifiedJoinType.FullOuter => " FULL JOIN ", _ => " INNER JOIN "
+    };
 
     string Lz(string s)
     {
