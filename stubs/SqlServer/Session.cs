@@ -46,6 +46,7 @@ class Session
     NpgsqlConnection pg;
     string db = "master", loginDb = "master";
     volatile bool cancel;
+    int attnAcked;
     volatile NpgsqlCommand current;
     long tranId;              // 0 = no transaction
     int tranCount;
@@ -66,7 +67,12 @@ class Session
         {
             foreach (var m in queue.GetConsumingEnumerable())
             {
-                if (m.type == 6) { cancel = false; var b = new TdsBuf(); b.Done(0xFD, 0x20, 0, 0); b.FinishDone(); io.Send(4, b.Ms.ToArray()); continue; }
+                if (m.type == 6)
+                {
+                    // attention: acknowledged here unless the interrupted request already did
+                    if (attnAcked > 0) { attnAcked--; continue; }
+                    cancel = false; var b = new TdsBuf(); b.Done(0xFD, 0x20, 0, 0); b.FinishDone(); io.Send(4, b.Ms.ToArray()); continue;
+                }
                 if ((m.status & 0x08) != 0 || (m.status & 0x10) != 0) ResetConnection((m.status & 0x10) != 0);
                 Handle(m.type, m.data);
             }
@@ -130,11 +136,11 @@ class Session
         catch (Exception ex) when (ex is not IOException && ex is not SocketException)
         {
             var e = ex as SqlError ?? (ex is PostgresException pe ? Errors.Map(pe, db, pg) : new SqlError(50001, 1, 16, ex.Message));
-            if (ex is not SqlError && ex is not PostgresException) Log("request: " + ex);
+            if (ex is not SqlError && ex is not PostgresException && !cancel) Log("request: " + ex);
             o.Message(true, e.Number, e.State, e.Class, e.Message);
             o.Done(0xFD, 0x02, 0, 0);
         }
-        if (cancel) { cancel = false; o = new TdsBuf(); o.Done(0xFD, 0x20, 0, 0); }
+        if (cancel) { cancel = false; attnAcked++; o = new TdsBuf(); o.Done(0xFD, 0x20, 0, 0); }
         o.FinishDone();
         io.Send(4, o.Ms.ToArray());
     }
@@ -347,8 +353,8 @@ class Session
             bool ok = true;
             try { RunBatch(sql, ctx); }
             catch (SqlError e) { o.Message(true, e.Number, e.State, e.Class, e.Message, ctx.Proc); ok = false; }
-            ReturnValues(pars.Skip(2).ToList(), ctx, 2);
             o.B(0x79); o.I32(ok ? 0 : -6);
+            ReturnValues(pars.Skip(2).ToList(), ctx, 2);
             o.Done(0xFE, ok ? 0 : 0x02, 0xE0, 0);
             return;
         }
@@ -357,8 +363,8 @@ class Session
         int ret = 0; bool failed = false;
         try { ret = CallProcedure(proc, args, ctx); }
         catch (SqlError e) { o.Message(true, e.Number, e.State, e.Class, e.Message, proc); failed = true; }
-        ReturnValues(pars, ctx, 0);
         o.B(0x79); o.I32(ret);
+        ReturnValues(pars, ctx, 0);
         o.Done(0xFE, failed ? 0x02 : 0, 0xE0, 0);
     }
 
@@ -619,7 +625,7 @@ class Session
             case BackupDatabaseStatement bk: Backup(bk, c); return;
             case AlterDatabaseStatement: case CheckpointStatement: case DbccStatement:
             case UpdateStatisticsStatement: case CreateLoginStatement: case CreateUserStatement:
-            case AlterIndexStatement: case GrantStatement: case DenyStatement: case RevokeStatement: case AlterAuthorizationStatement:
+            case AlterTableConstraintModificationStatement: case AlterIndexStatement: case GrantStatement: case DenyStatement: case RevokeStatement: case AlterAuthorizationStatement:
                 Done(c, 0, 0, false); return;
             case CreateProcedureStatement cp: StoreProcedure(cp.ProcedureReference.Name, st, false); Done(c, 0, 0, false); return;
             case AlterProcedureStatement ap: StoreProcedure(ap.ProcedureReference.Name, st, true); Done(c, 0, 0, false); return;
@@ -645,6 +651,13 @@ class Session
             case SelectStatement sel when sel.QueryExpression is QuerySpecification qs && qs.SelectElements.Any(e => e is SelectSetVariable):
                 SelectAssign(sel, qs, c); return;
             case GoToStatement: case LabelStatement: return;
+            case WaitForStatement wf when wf.WaitForOption == WaitForOption.Delay:
+                {
+                    var span = TimeSpan.Parse(Conv.ToStr(Eval(wf.Parameter, c)), System.Globalization.CultureInfo.InvariantCulture);
+                    var until = DateTime.UtcNow + span;
+                    while (DateTime.UtcNow < until && !cancel) Thread.Sleep(50);
+                    return;
+                }
             case DeclareCursorStatement dc:
                 cursors[dc.Name.Value] = new Cursor { Select = dc.CursorDefinition.Select };
                 return;
@@ -989,6 +1002,14 @@ class Session
     void RunSql(TSqlStatement st, Ctx c)
     {
         EnsureConnection();
+        Translator.Probe = (sql, names) =>
+        {
+            using var cmd = new NpgsqlCommand(sql, pg);
+            foreach (var p in names) cmd.Parameters.Add(ToPg(GetVar(p, c)));
+            var res = new List<string>();
+            RunGuarded(() => { using var rd = cmd.ExecuteReader(); for (int i = 0; i < rd.FieldCount; i++) res.Add(rd.GetName(i)); });
+            return res;
+        };
         var tr = Translator.Translate(st, TableVars(c));
         FlushNames();
         int curCmd = st switch { SelectStatement => 0xC1, InsertStatement => 0xC3, DeleteStatement => 0xC4, UpdateStatement => 0xC5, _ => 0 };
@@ -1050,23 +1071,25 @@ class Session
                 cmd.CommandText = "DELETE FROM tds_meta.types WHERE schema_name = $1"; cmd.ExecuteNonQuery();
                 cmd.CommandText = "DELETE FROM tds_meta.triggers WHERE schema_name = $1"; cmd.ExecuteNonQuery();
             });
-        if (st is InsertStatement) TrackIdentity();
+        if (st is InsertStatement ins && ins.InsertSpecification.Target is NamedTableReference itr) TrackIdentity(TableSql(itr.SchemaObject));
     }
 
     static string TableSql(SchemaObjectName n)
     {
         string b = n.BaseIdentifier.Value;
         if (b.StartsWith("##")) return "tds_global." + Translator.Id(b);
+        if (b.StartsWith("#")) return Translator.Id(b);
         string s = n.SchemaIdentifier?.Value;
         if (s == null || s.Equals("dbo", StringComparison.OrdinalIgnoreCase)) s = "public";
         return Translator.Id(s) + "." + Translator.Id(b);
     }
 
-    void TrackIdentity()
+    void TrackIdentity(string table)
     {
         try
         {
-            using var cmd = new NpgsqlCommand("SELECT tds_meta.last_identity()", pg);
+            using var cmd = new NpgsqlCommand("SELECT tds_meta.last_identity($1)", pg);
+            cmd.Parameters.Add(new NpgsqlParameter { Value = table });
             var v = cmd.ExecuteScalar();
             if (v != null && v is not DBNull) identity = Convert.ToDecimal(v);
         }
