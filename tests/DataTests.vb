@@ -32,3 +32,25 @@ Public Class DataTests
     End Sub
 
 End Class
+
+Public Class DbConfigTests
+
+    <Fact>
+    Public Sub UnPerfilExportadoSeImportaIgualYSoloConSuClave()
+        Dim Perfil As New Common.DbConfig With {.Name = "Pruebas", .InstanceName = "127.0.0.1,14330", .DbName = "FENLEREN",
+                                                .AuthSQL = True, .DbUserName = "sa", .DbPassword = "secreta", .LicenseServerPort = 1234}
+        Dim Importado = Common.DbConfig.LoadFromBase64(Perfil.ToBase64(""), "")
+        Assert.Equal(Perfil.ID, Importado.ID)
+        Assert.Equal("127.0.0.1,14330", Importado.InstanceName)
+        Assert.Equal("FENLEREN", Importado.DbName)
+        Assert.True(Importado.AuthSQL)
+        Assert.Equal("secreta", Importado.DbPassword)
+        Assert.Equal(1234, Importado.LicenseServerPort)
+        ' The default export password is the one the default import uses, and no other opens it.
+        Assert.Equal("Pruebas", Common.DbConfig.LoadFromBase64(Perfil.ToBase64()).Name)
+        Assert.ThrowsAny(Of Exception)(Function() Common.DbConfig.LoadFromBase64(Perfil.ToBase64("otra"), ""))
+        ' A missing port reads as the licence server's default.
+        Assert.Equal(55442, New Common.DbConfig().LicenseServerPort)
+    End Sub
+
+End Class
