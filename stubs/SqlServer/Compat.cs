@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "12";
+    const string Version = "13";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -302,6 +302,7 @@ CREATE OR REPLACE FUNCTION public.db_id(text DEFAULT NULL) RETURNS integer LANGU
   $f$SELECT oid::int FROM pg_database WHERE datname = coalesce(CASE WHEN lower($1) IN ('master','tempdb') THEN 'postgres' ELSE lower($1) END, current_database())$f$;
 CREATE OR REPLACE FUNCTION public.quotename(text, text DEFAULT '[') RETURNS text LANGUAGE sql IMMUTABLE AS
   $f$SELECT CASE WHEN $2 = '''' THEN '''' || replace($1, '''', '''''') || '''' WHEN $2 = '"' THEN '"' || replace($1, '"', '""') || '"' ELSE '[' || replace($1, ']', ']]') || ']' END$f$;
+CREATE OR REPLACE FUNCTION public.fulltextserviceproperty(text) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT 0';
 CREATE OR REPLACE FUNCTION public.error_message() RETURNS text LANGUAGE sql AS $f$SELECT NULL::text$f$;
 CREATE OR REPLACE FUNCTION public.error_number() RETURNS integer LANGUAGE sql AS $f$SELECT NULL::int$f$;
 
@@ -362,7 +363,7 @@ CREATE OR REPLACE VIEW sys.syslanguages AS
   SELECT * FROM (VALUES (0::smallint, 1033, 'us_english'::citext, 'English'::citext, 7::smallint, 'mdy'::citext), (5::smallint, 3082, 'Español'::citext, 'Spanish'::citext, 1::smallint, 'dmy'::citext))
   AS l(langid, lcid, name, alias, datefirst, dateformat);
 CREATE OR REPLACE VIEW sys.configurations AS SELECT * FROM (VALUES (1562, 'clr enabled'::citext, 0, 0)) AS c(configuration_id, name, value, value_in_use);
-CREATE OR REPLACE VIEW sys.master_files AS SELECT 0 AS database_id, 0 AS file_id, ''::citext AS name, ''::citext AS physical_name WHERE false;
+CREATE OR REPLACE VIEW sys.master_files AS SELECT 1 AS database_id, 1 AS file_id, 'master'::citext AS name, (current_setting('data_directory') || '/master.mdf')::citext AS physical_name;
 
 -- INFORMATION_SCHEMA with SQL Server type names (the T-SQL type is kept as the column comment)
 CREATE OR REPLACE VIEW tds_is.columns AS
@@ -441,6 +442,8 @@ static class Errors
                 return new SqlError(547, 0, 16, $"The {StatementKind(e)} statement conflicted with the CHECK constraint \"{DisplayName(e.ConstraintName)}\". The conflict occurred in database \"{db}\", table \"{Obj()}\".");
             case "23502":
                 return new SqlError(515, 2, 16, $"Cannot insert the value NULL into column '{DisplayName(e.ColumnName)}', table '{db}.{Obj()}'; column does not allow nulls. {StatementKind(e)} fails.");
+            case "3F000":
+                return new SqlError(208, 1, 16, "Invalid object name: " + e.MessageText);
             case "42P01":
                 {
                     var m = System.Text.RegularExpressions.Regex.Match(e.MessageText, "relation \"(.*)\" does not exist");
