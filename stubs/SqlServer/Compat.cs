@@ -442,6 +442,8 @@ static class Errors
                 return new SqlError(547, 0, 16, $"The {StatementKind(e)} statement conflicted with the CHECK constraint \"{DisplayName(e.ConstraintName)}\". The conflict occurred in database \"{db}\", table \"{Obj()}\".");
             case "23502":
                 return new SqlError(515, 2, 16, $"Cannot insert the value NULL into column '{DisplayName(e.ColumnName)}', table '{db}.{Obj()}'; column does not allow nulls. {StatementKind(e)} fails.");
+            case "3B001":
+                return new SqlError(6401, 1, 16, "Cannot roll back the savepoint. No transaction or savepoint of that name was found.");
             case "3F000":
                 return new SqlError(208, 1, 16, "Invalid object name: " + e.MessageText);
             case "42P01":

@@ -248,8 +248,6 @@ static class SystemProcs
         {
             case "sp_configure": case "sp_updatestats": case "sp_reset_connection": case "sp_addextendedproperty":
                 s.Done(c, 0, 0, false); return true;
-            case "sp_spaceused":
-                s.Done(c, 0, 0, false); return true;
         }
         return false;
     }

@@ -996,6 +996,14 @@ class Session
         });
         if (sev > 10) { o.Message(true, number, state, sev, msg, c.Proc); Done(c, 0, 0, false); if (sev >= 20) throw new SqlError(number, state, sev, msg); }
         else o.Message(false, number, state, sev, msg, c.Proc);
+        if ((re.RaiseErrorOptions & RaiseErrorOptions.NoWait) != 0) Flush();
+    }
+
+    /// <summary>Sends what the response holds so far (progress messages reach the client while the request runs).</summary>
+    void Flush()
+    {
+        io.SendPartial(4, o.Ms.ToArray());
+        o = new TdsBuf();
     }
 
     // ------------------------------------------------------------------ plain statements

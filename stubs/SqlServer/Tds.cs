@@ -431,11 +431,30 @@ class TdsStream
         return (type, firstStatus, ms.ToArray());
     }
 
+    byte nextId = 1;
+
+    /// <summary>Sends part of a response now (packets without end-of-message), e.g. for RAISERROR … WITH NOWAIT.</summary>
+    public void SendPartial(byte type, byte[] payload)
+    {
+        if (payload.Length == 0) return;
+        lock (wlock)
+        {
+            int max = Math.Max(512, PacketSize) - 8; int off = 0;
+            while (off < payload.Length)
+            {
+                int n = Math.Min(max, payload.Length - off);
+                var h = new byte[8] { type, 0, (byte)((n + 8) >> 8), (byte)(n + 8), 0, 0, nextId++, 0 };
+                s.Write(h); s.Write(payload, off, n); off += n;
+            }
+            s.Flush();
+        }
+    }
+
     public void Send(byte type, byte[] payload)
     {
         lock (wlock)
         {
-            int max = Math.Max(512, PacketSize) - 8; int off = 0; byte id = 1;
+            int max = Math.Max(512, PacketSize) - 8; int off = 0; byte id = nextId; nextId = 1;
             do
             {
                 int n = Math.Min(max, payload.Length - off);
