@@ -442,6 +442,58 @@ class Translator : TSqlFragmentVisitor
         }
     }
 
+    public override void ExplicitVisit(DeleteSpecification node)
+    {
+        base.ExplicitVisit(node);
+        // DELETE a FROM t a JOIN b ON c … → DELETE FROM t AS a USING b WHERE c AND …
+        if (node.Target is not NamedTableReference nt || node.FromClause == null || node.FromClause.TableReferences.Count != 1) return;
+        string alias = nt.SchemaObject.BaseIdentifier.Value;
+        var tref = node.FromClause.TableReferences[0];
+        NamedTableReference lm = null; QualifiedJoin top = tref as QualifiedJoin, leftmostJoin = top;
+        while (leftmostJoin?.FirstTableReference is QualifiedJoin inner) leftmostJoin = inner;
+        if (leftmostJoin != null) lm = leftmostJoin.FirstTableReference as NamedTableReference;
+        else lm = tref as NamedTableReference;
+        if (lm == null || !(lm.Alias?.Value ?? lm.SchemaObject.BaseIdentifier.Value).Equals(alias, StringComparison.OrdinalIgnoreCase)) return;
+        Replace(node.FirstTokenIndex + 1, nt.LastTokenIndex, () => " FROM " + ObjName(lm.SchemaObject) + " AS " + Id(alias));
+        if (leftmostJoin == null)
+        {
+            Remove(node.FromClause.FirstTokenIndex, node.FromClause.LastTokenIndex);
+            return;
+        }
+        string Strip(QualifiedJoin q) => q == leftmostJoin ? R(q.SecondTableReference)
+            : Strip((QualifiedJoin)q.FirstTableReference) + JoinWord(q.QualifiedJoinType) + R(q.SecondTableReference) + " ON " + R(q.SearchCondition);
+        Replace(node.FromClause, () => "USING " + Strip(top) + (node.WhereClause == null ? " WHERE (" + R(leftmostJoin.SearchCondition) + ")" : ""));
+        if (node.WhereClause != null) Replace(node.WhereClause, () => "WHERE (" + R(leftmostJoin.SearchCondition) + ") AND (" + R(node.WhereClause.SearchCondition) + ")");
+    }
+
+    // OUTPUT inserted.x / deleted.x → RETURNING x (appended at the end of the statement)
+    public override void ExplicitVisit(OutputClause node)
+    {
+        base.ExplicitVisit(node);
+        foreach (var cr in CollectColumns(node))
+        {
+            var ids = cr.MultiPartIdentifier?.Identifiers;
+            if (ids != null && ids.Count == 2 && ids[0].Value is string q && (q.Equals("inserted", StringComparison.OrdinalIgnoreCase) || q.Equals("deleted", StringComparison.OrdinalIgnoreCase)))
+            {
+                var last = ids[1];
+                Replace(cr, () => Id(last.Value));
+            }
+        }
+        Remove(node.FirstTokenIndex, node.LastTokenIndex);
+        pendingReturning = () => " RETURNING " + string.Join(", ", node.SelectColumns.Select(R));
+    }
+    Func<string> pendingReturning;
+
+    static List<ColumnReferenceExpression> CollectColumns(TSqlFragment f)
+    {
+        var v = new ColCollector(); f.Accept(v); return v.Cols;
+    }
+    class ColCollector : TSqlFragmentVisitor
+    {
+        public List<ColumnReferenceExpression> Cols = new();
+        public override void Visit(ColumnReferenceExpression node) => Cols.Add(node);
+    }
+
     static string JoinWord(QualifiedJoinType t) => t switch
     {
         QualifiedJoinType.LeftOuter => " LEFT JOIN ", QualifiedJoinType.RightOuter => " RIGHT JOIN ", QualifiedJoinType.FullOuter => " FULL JOIN ", _ => " INNER JOIN "
@@ -720,6 +772,7 @@ class Translator : TSqlFragmentVisitor
             if (k >= 0 && t.toks[k].TokenType == TSqlTokenType.Exists) first = k;
         }
         string s = t.Render(first, f.LastTokenIndex).Trim().TrimEnd(';');
+        if (t.pendingReturning != null) s += t.pendingReturning();
         s = t.Lz(s);
         t.tr.Sql = s;
         for (int i = 0; i < t.tr.Pre.Count; i++) t.tr.Pre[i] = t.Lz(t.tr.Pre[i]);
