@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "13";
+    const string Version = "14";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -93,6 +93,7 @@ static class Compat
     // Installed once per database. Functions live in public (on every search_path), the rest in tds_meta/sys/tds_is.
     const string Script = """
 CREATE EXTENSION IF NOT EXISTS citext;
+CREATE EXTENSION IF NOT EXISTS unaccent;
 CREATE SCHEMA IF NOT EXISTS tds_meta;
 CREATE SCHEMA IF NOT EXISTS tds_global;
 CREATE SCHEMA IF NOT EXISTS sys;

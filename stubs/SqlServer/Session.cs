@@ -513,7 +513,24 @@ class Session
 
     Func<string, string> TableVars(Ctx c) => name => c.Vars.TryGetValue(name, out var v) && v.Table != null ? v.Table : null;
 
+    int lastError, prevError, tryDepth;
+    static bool StatementLevel(int n) => n is 547 or 2627 or 2601 or 515 or 8152 or 8134 or 6401 or 3902 or 3903 or 8115 or 245;
+
+    /// <summary>Runs one statement. As in SQL Server, a constraint violation ends only that statement: the error is sent and
+    /// the batch or procedure goes on (@@ERROR tells), unless a TRY block catches it.</summary>
     void Interpret(TSqlStatement st, Ctx c)
+    {
+        if (st is not BeginEndBlockStatement && st is not TryCatchStatement) { prevError = lastError; lastError = 0; }
+        try { InterpretCore(st, c); }
+        catch (SqlError e) when (tryDepth == 0 && StatementLevel(e.Number))
+        {
+            o.Message(true, e.Number, e.State, e.Class, e.Message, c.Proc);
+            o.Done(c.DoneTok, 0x02, 0, 0);
+            lastError = e.Number;
+        }
+    }
+
+    void InterpretCore(TSqlStatement st, Ctx c)
     {
         if (cancel) return;
         switch (st)
@@ -522,14 +539,24 @@ class Session
                 foreach (var s in b.StatementList.Statements) { if (c.Returned || c.Break || c.Continue || cancel) break; Interpret(s, c); }
                 return;
             case TryCatchStatement tc:
-                try { foreach (var s in tc.TryStatements.Statements) { if (c.Returned || c.Break || cancel) break; Interpret(s, c); } }
-                catch (SqlError e)
                 {
-                    c.Vars["@@error_message"] = new Var { Value = e.Message };
-                    c.Vars["@@error_number"] = new Var { Value = e.Number };
-                    foreach (var s in tc.CatchStatements.Statements) { if (c.Returned || c.Break || cancel) break; Interpret(s, c); }
+                    SqlError err = null;
+                    tryDepth++;
+                    try { foreach (var s in tc.TryStatements.Statements) { if (c.Returned || c.Break || cancel) break; Interpret(s, c); } }
+                    catch (SqlError e) { err = e; }
+                    finally { tryDepth--; }
+                    if (err != null)
+                    {
+                        c.Vars["@@error_message"] = new Var { Value = err.Message };
+                        c.Vars["@@error_number"] = new Var { Value = err.Number };
+                        c.Vars["@@error_severity"] = new Var { Value = err.Class };
+                        c.Vars["@@error_state"] = new Var { Value = err.State };
+                        c.Vars["@@error_line"] = new Var { Value = 1 };
+                        c.Vars["@@error_procedure"] = new Var { Value = c.Proc };
+                        foreach (var s in tc.CatchStatements.Statements) { if (c.Returned || c.Break || cancel) break; Interpret(s, c); }
+                    }
+                    return;
                 }
-                return;
             case DeclareVariableStatement dv:
                 foreach (var d in dv.Declarations)
                 {
@@ -795,7 +822,8 @@ class Session
                 case "@@ROWCOUNT": return new Var { Value = (int)rowcount };
                 case "@@TRANCOUNT": return new Var { Value = tranId != 0 ? Math.Max(1, tranCount) : 0 };
                 case "@@IDENTITY": return new Var { Value = identity, Type = new TypeInfo { Kind = Kind.Decimal } };
-                case "@@ERROR": return new Var { Value = 0 };
+                case "@@ERROR": return new Var { Value = prevError };
+                case "@@XACT_STATE": return new Var { Value = tranId != 0 ? 1 : 0 };
                 case "@@SPID": return new Var { Value = spid };
                 case "@@LANGID": return new Var { Value = 0 };
                 case "@@FETCH_STATUS": return new Var { Value = fetchStatus };

@@ -226,6 +226,7 @@ class Translator : TSqlFragmentVisitor
             if (name == "count" && node.OverClause == null) After(node.LastTokenIndex, "::int");
             if (name == "sum") { Before(node.FirstTokenIndex, "tds_meta.sumtype("); After(node.LastTokenIndex, ")"); }
             if (name is "scope_identity" or "ident_current") Replace(node, () => VarRef("@@IDENTITY"));
+            if (name == "xact_state") Replace(node, () => VarRef("@@XACT_STATE"));
             if (name is "error_message" or "error_number" or "error_severity" or "error_state" or "error_line" or "error_procedure") Replace(node, () => VarRef("@@" + name));
             if (name is "datediff" or "dateadd" or "datepart" or "datename" && node.Parameters.Count > 0)
             {
@@ -237,6 +238,17 @@ class Translator : TSqlFragmentVisitor
         {
             // schema.function(...)
             Replace(ft, ft, () => Id(node.FunctionName.Value));
+        }
+    }
+
+    // x COLLATE …_AI (accent-insensitive) → unaccent(x), still case-insensitive
+    public override void Visit(PrimaryExpression node)
+    {
+        base.Visit(node);
+        if (node.Collation != null && node.Collation.Value.ToUpperInvariant().Contains("_AI") && !selectOutputs.Contains(node))
+        {
+            Before(node.FirstTokenIndex, "(public.unaccent((");
+            After(node.LastTokenIndex, ")::text)::citext)");
         }
     }
 
@@ -541,8 +553,10 @@ class Translator : TSqlFragmentVisitor
         }
     }
 
+    readonly HashSet<TSqlFragment> selectOutputs = new();
     public override void ExplicitVisit(SelectScalarExpression node)
     {
+        if (node.Expression != null) selectOutputs.Add(node.Expression);
         if (node.ColumnName != null && node.ColumnName.Value != null) Names.Weak(node.ColumnName.Value);
         base.ExplicitVisit(node);
     }
