@@ -40,6 +40,8 @@ static class Compat
         }
     }
 
+    public static void Forget(string pgDb) => ready.TryRemove(pgDb, out _);
+
     public static void RememberDbName(NpgsqlConnection master, string name)
     {
         DbNames[name.ToLowerInvariant()] = name;

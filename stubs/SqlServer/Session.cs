@@ -675,6 +675,7 @@ class Session
             case EnableDisableTriggerStatement: case DropTriggerStatement:
                 Triggers.Handle(this, st, c); Done(c, 0, 0, false); return;
             case ExecuteStatement ex: Execute(ex, c); return;
+            case InsertStatement ie when ie.InsertSpecification.InsertSource is ExecuteInsertSource eis: InsertExec(ie.InsertSpecification, eis, c); return;
             case SelectStatement sel when sel.QueryExpression is QuerySpecification qs && qs.SelectElements.Any(e => e is SelectSetVariable):
                 SelectAssign(sel, qs, c); return;
             case GoToStatement: case LabelStatement: return;
@@ -1150,7 +1151,8 @@ class Session
     {
         var schema = rd.GetColumnSchema();
         int n = rd.FieldCount;
-        var rows = new List<object[]>();
+        var rows = capture ?? new List<object[]>();
+        int before = rows.Count;
         while (rd.Read())
         {
             if (cancel) break;
@@ -1158,6 +1160,7 @@ class Session
             for (int i = 0; i < n; i++) row[i] = SafeValue(rd, i);
             rows.Add(row);
         }
+        if (capture != null) return rows.Count - before;
         var cols = new List<(string, TypeInfo)>();
         for (int i = 0; i < n; i++)
         {
@@ -1216,6 +1219,7 @@ class Session
             using (var cmd = new NpgsqlCommand($"CREATE DATABASE {Translator.Id(name)} TEMPLATE template0 ENCODING 'UTF8'", c)) cmd.ExecuteNonQuery();
         }
         catch (PostgresException e) when (e.SqlState == "42P04") { throw new SqlError(1801, 3, 16, $"Database '{name}' already exists. Choose a different database name."); }
+        Compat.Forget(PgDbName(name));
         Compat.RememberDbName(c, name);
     }
 
@@ -1226,6 +1230,7 @@ class Session
         try
         {
             using var cmd = new NpgsqlCommand($"DROP DATABASE {(ifExists ? "IF EXISTS " : "")}{Translator.Id(name)} WITH (FORCE)", c); cmd.ExecuteNonQuery();
+            Compat.Forget(PgDbName(name));
         }
         catch (PostgresException e) when (e.SqlState == "3D000") { throw new SqlError(3701, 11, 16, $"Cannot drop the database '{name}', because it does not exist or you do not have permission."); }
     }
@@ -1264,9 +1269,45 @@ class Session
         Compat.StoreProc(pg, name.SchemaIdentifier?.Value ?? "dbo", name.BaseIdentifier.Value, text, replace);
     }
 
-    void Execute(ExecuteStatement ex, Ctx c)
+    void Execute(ExecuteStatement ex, Ctx c) => Execute(ex.ExecuteSpecification, c);
+
+    /// <summary>INSERT [INTO] t [(cols)] EXEC …: the rows the procedure or batch returns go into t.</summary>
+    void InsertExec(InsertSpecification spec, ExecuteInsertSource src, Ctx c)
     {
-        var spec = ex.ExecuteSpecification;
+        var saved = capture; capture = new List<object[]>();
+        List<object[]> rows;
+        var savedOut = o; o = new TdsBuf();   // the inner results are not sent; messages are kept
+        try { Execute(src.Execute, c); rows = capture; }
+        finally
+        {
+            capture = saved;
+            var inner = o; o = savedOut;
+            // keep INFO/ERROR tokens of the inner call, drop its DONE tokens and results
+        }
+        var target = Translator.Translate(spec.Target, TableVars(c)).Sql;
+        string cols = spec.Columns.Count > 0 ? " (" + string.Join(", ", spec.Columns.Select(col => Translator.Id(col.MultiPartIdentifier.Identifiers[^1].Value))) + ")" : "";
+        long n = 0;
+        foreach (var row in rows)
+        {
+            var sb = new StringBuilder($"INSERT INTO {target}{cols} VALUES (");
+            using var cmd = new NpgsqlCommand("", pg);
+            for (int i = 0; i < row.Length; i++)
+            {
+                if (i > 0) sb.Append(", ");
+                sb.Append('$').Append(i + 1);
+                cmd.Parameters.Add(ToPg(new Var { Value = row[i], Type = row[i] is DBNull ? new TypeInfo { Kind = Kind.Null } : TypeInfo.For(row[i]) }));
+            }
+            cmd.CommandText = sb.Append(')').ToString();
+            RunGuarded(() => cmd.ExecuteNonQuery());
+            n++;
+        }
+        rowcount = n;
+        Done(c, 0xC3, n, true);
+    }
+    List<object[]> capture;
+
+    void Execute(ExecuteSpecification spec, Ctx c)
+    {
         if (spec.ExecutableEntity is ExecutableStringList sl)
         {
             string sql = string.Concat(sl.Strings.Select(s => Conv.ToStr(Eval(s, c))));
