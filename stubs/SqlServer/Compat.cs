@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "14";
+    const string Version = "15";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -169,6 +169,17 @@ DO $d$ BEGIN
   CREATE OPERATOR public.<> (LEFTARG = text, RIGHTARG = citext, FUNCTION = public.tds_textcne);
 EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $d$;
 
+-- numbers compared with string parameters: SQL Server converts the string
+DO $d$ DECLARE t text; BEGIN
+  FOREACH t IN ARRAY ARRAY['integer','smallint','bigint','numeric'] LOOP
+    EXECUTE format('CREATE OR REPLACE FUNCTION public.tds_eq_%1$s_text(%1$s, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS ''SELECT $1 = $2::%1$s''', t);
+    EXECUTE format('CREATE OR REPLACE FUNCTION public.tds_ne_%1$s_text(%1$s, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS ''SELECT $1 <> $2::%1$s''', t);
+    BEGIN
+      EXECUTE format('CREATE OPERATOR public.= (LEFTARG = %1$s, RIGHTARG = text, FUNCTION = public.tds_eq_%1$s_text)', t);
+      EXECUTE format('CREATE OPERATOR public.<> (LEFTARG = %1$s, RIGHTARG = text, FUNCTION = public.tds_ne_%1$s_text)', t);
+    EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END;
+  END LOOP;
+END $d$;
 -- functions
 CREATE OR REPLACE FUNCTION public.isnull(anycompatible, anycompatible) RETURNS anycompatible LANGUAGE sql IMMUTABLE AS 'SELECT coalesce($1, $2)';
 CREATE OR REPLACE FUNCTION public.isnull(boolean, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT coalesce($1, $2 <> 0)';
