@@ -131,7 +131,7 @@ static class Functions
                     string restT = string.Concat(toks.Skip(last + 1).Take(sel.LastTokenIndex - last).Select(t => t.Text));
                     if (restT.Trim().Length > 0)
                     {
-                        var parser = new TSql160Parser(false);
+                        var parser = new TSql160Parser(true);
                         var probe = (TSqlScript)parser.Parse(new StringReader("SELECT 1 AS x " + restT), out var errs);
                         if (errs.Count == 0)
                         {

@@ -247,7 +247,7 @@ class Session
     static TSqlScript Parse(string sql)
     {
         if (parseCache.TryGetValue(sql, out var s)) return s;
-        var parser = new TSql160Parser(false);
+        var parser = new TSql160Parser(true);
         var script = (TSqlScript)parser.Parse(new StringReader(sql), out var errors);
         if (errors.Count > 0)
         {
@@ -978,7 +978,7 @@ class Session
             var m = System.Text.RegularExpressions.Regex.Match(etext, @"^\s*" + System.Text.RegularExpressions.Regex.Escape(v) + @"\s*\+(.*)$", System.Text.RegularExpressions.RegexOptions.Singleline | System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             if (m.Success)
             {
-                var parsed = new TSql160Parser(false).ParseExpression(new StringReader(m.Groups[1].Value), out var errs);
+                var parsed = new TSql160Parser(true).ParseExpression(new StringReader(m.Groups[1].Value), out var errs);
                 if (errs.Count == 0) rest = parsed;
             }
         }
@@ -1099,7 +1099,7 @@ class Session
             }
             finally { current = null; }
         }
-        foreach (var post in tr.Post) RunGuarded(() => Exec(post));
+        if (tr.Post.Count > 0) RunGuarded(() => Exec(string.Join(";\n", tr.Post)));
         if (st is DropSchemaStatement ds)
             RunGuarded(() =>
             {
