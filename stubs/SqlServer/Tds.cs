@@ -350,7 +350,7 @@ class TdsReader
             if (t.Plp) bytes = ReadPlp();
             else { int l = U16(); bytes = l == 0xFFFF ? null : Bytes(l); }
             if (bytes == null) return DBNull.Value;
-            return t.Kind == Kind.NVarChar ? Encoding.Unicode.GetString(bytes) : t.Kind == Kind.VarChar ? Encoding.Latin1.GetString(bytes) : bytes;
+            return t.Kind == Kind.NVarChar ? Encoding.Unicode.GetString(bytes).TrimStart('\uFEFF') : t.Kind == Kind.VarChar ? Encoding.Latin1.GetString(bytes) : bytes;
         }
         else if (t.Kind == Kind.Null) return DBNull.Value;
         else n = B();
@@ -360,10 +360,10 @@ class TdsReader
         {
             case Kind.Bit: return D[start] != 0;
             case Kind.Int1: return (int)D[start];
-            case Kind.Int2: return (int)BitConverter.ToInt16(D, start);
+            case Kind.Int2: return BitConverter.ToInt16(D, start);
             case Kind.Int4: return BitConverter.ToInt32(D, start);
             case Kind.Int8: return BitConverter.ToInt64(D, start);
-            case Kind.Float4: return (double)BitConverter.ToSingle(D, start);
+            case Kind.Float4: return BitConverter.ToSingle(D, start);
             case Kind.Float8: return BitConverter.ToDouble(D, start);
             case Kind.Money:
                 if (n == 4) return BitConverter.ToInt32(D, start) / 10000m;
