@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "15";
+    const string Version = "16";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -329,20 +329,20 @@ CREATE OR REPLACE VIEW sys.databases AS
 CREATE OR REPLACE VIEW sys.schemas AS SELECT CASE WHEN nspname = 'public' THEN 'dbo'::citext ELSE tds_meta.disp(nspname) END AS name, oid::int AS schema_id, 1 AS principal_id FROM pg_namespace;
 CREATE OR REPLACE VIEW sys.objects AS
   SELECT tds_meta.disp(c.relname) AS name, c.oid::int AS object_id, c.relnamespace::int AS schema_id, 0 AS parent_object_id,
-         (CASE c.relkind WHEN 'v' THEN 'V ' ELSE 'U ' END)::citext AS type, (CASE c.relkind WHEN 'v' THEN 'VIEW' ELSE 'USER_TABLE' END)::citext AS type_desc, false AS is_ms_shipped
+         (CASE c.relkind WHEN 'v' THEN 'V' ELSE 'U' END)::citext AS type, (CASE c.relkind WHEN 'v' THEN 'VIEW' ELSE 'USER_TABLE' END)::citext AS type_desc, false AS is_ms_shipped
   FROM pg_class c JOIN pg_namespace n ON n.oid = c.relnamespace WHERE c.relkind IN ('r','v','p') AND n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is')
   UNION ALL
-  SELECT tds_meta.disp(c.conname), c.oid::int, c.connamespace::int, c.conrelid::int, (CASE c.contype WHEN 'f' THEN 'F ' WHEN 'p' THEN 'PK' WHEN 'u' THEN 'UQ' ELSE 'C ' END)::citext,
+  SELECT tds_meta.disp(c.conname), c.oid::int, c.connamespace::int, c.conrelid::int, (CASE c.contype WHEN 'f' THEN 'F' WHEN 'p' THEN 'PK' WHEN 'u' THEN 'UQ' ELSE 'C' END)::citext,
          (CASE c.contype WHEN 'f' THEN 'FOREIGN_KEY_CONSTRAINT' WHEN 'p' THEN 'PRIMARY_KEY_CONSTRAINT' WHEN 'u' THEN 'UNIQUE_CONSTRAINT' ELSE 'CHECK_CONSTRAINT' END)::citext, false
   FROM pg_constraint c JOIN pg_namespace n ON n.oid = c.connamespace WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is')
   UNION ALL
-  SELECT p.name::citext, public.object_id(p.schema_name || '.' || p.name), (SELECT oid::int FROM pg_namespace WHERE nspname = p.schema_name), 0, 'P '::citext, 'SQL_STORED_PROCEDURE'::citext, false FROM tds_meta.procs p
+  SELECT p.name::citext, public.object_id(p.schema_name || '.' || p.name), (SELECT oid::int FROM pg_namespace WHERE nspname = p.schema_name), 0, 'P'::citext, 'SQL_STORED_PROCEDURE'::citext, false FROM tds_meta.procs p
   UNION ALL
   SELECT p.proname::citext, p.oid::int, p.pronamespace::int, 0, 'FN'::citext, 'SQL_SCALAR_FUNCTION'::citext, false
   FROM pg_proc p JOIN pg_namespace n ON n.oid = p.pronamespace WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is','public');
-CREATE OR REPLACE VIEW sys.tables AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'U ';
-CREATE OR REPLACE VIEW sys.views AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'V ';
-CREATE OR REPLACE VIEW sys.procedures AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'P ';
+CREATE OR REPLACE VIEW sys.tables AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'U';
+CREATE OR REPLACE VIEW sys.views AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'V';
+CREATE OR REPLACE VIEW sys.procedures AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'P';
 CREATE OR REPLACE VIEW sys.columns AS
   SELECT a.attrelid::int AS object_id, coalesce((SELECT n FROM tds_meta.names WHERE lower(n) = a.attname::text LIMIT 1), a.attname::text)::citext AS name, a.attnum::int AS column_id,
          NOT a.attnotnull AS is_nullable, (a.attidentity <> '') AS is_identity, (a.attgenerated <> '') AS is_computed
@@ -379,6 +379,15 @@ CREATE OR REPLACE VIEW sys.syslanguages AS
 CREATE OR REPLACE VIEW sys.configurations AS SELECT * FROM (VALUES (1562, 'clr enabled'::citext, 0, 0)) AS c(configuration_id, name, value, value_in_use);
 CREATE OR REPLACE VIEW sys.master_files AS SELECT 1 AS database_id, 1 AS file_id, 'master'::citext AS name, (current_setting('data_directory') || '/master.mdf')::citext AS physical_name;
 
+CREATE OR REPLACE FUNCTION public.objectproperty(integer, text) RETURNS integer LANGUAGE sql STABLE AS $f$
+SELECT CASE lower($2)
+  WHEN 'isusertable' THEN (SELECT (relkind IN ('r','p'))::int FROM pg_class WHERE oid = $1::oid)
+  WHEN 'isview' THEN (SELECT (relkind = 'v')::int FROM pg_class WHERE oid = $1::oid)
+  WHEN 'istable' THEN (SELECT (relkind IN ('r','p'))::int FROM pg_class WHERE oid = $1::oid)
+  WHEN 'isprocedure' THEN (SELECT count(*)::int FROM sys.objects WHERE object_id = $1 AND type = 'P')
+  WHEN 'isscalarfunction' THEN (SELECT count(*)::int FROM pg_proc WHERE oid = $1::oid)
+  WHEN 'istrigger' THEN (SELECT count(*)::int FROM pg_trigger WHERE oid = $1::oid)
+  ELSE NULL END $f$;
 -- INFORMATION_SCHEMA with SQL Server type names (the T-SQL type is kept as the column comment)
 CREATE OR REPLACE VIEW tds_is.columns AS
   SELECT public.db_name() AS table_catalog,

@@ -246,6 +246,31 @@ static class SystemProcs
     {
         switch (name.ToLowerInvariant())
         {
+            case "sp_rename":
+                {
+                    // sp_rename 'Schema.Table[.Column]', 'NewName'[, 'COLUMN' | 'OBJECT' | 'INDEX']
+                    var parts = Conv.ToStr(args[0].v.Value).Split('.').Select(Translator.Unquote).ToList();
+                    string newName = Translator.Unquote(Conv.ToStr(args[1].v.Value));
+                    string kind = args.Count > 2 ? Conv.ToStr(args[2].v.Value).ToUpperInvariant() : "OBJECT";
+                    string Sch(string x) => x.Equals("dbo", StringComparison.OrdinalIgnoreCase) ? "public" : x;
+                    if (kind == "COLUMN")
+                    {
+                        if (parts.Count == 2) parts.Insert(0, "dbo");
+                        s.ExecPg($"ALTER TABLE {Translator.Id(Sch(parts[^3]))}.{Translator.Id(parts[^2])} RENAME COLUMN {Translator.Id(parts[^1])} TO {Translator.Id(newName)}");
+                    }
+                    else if (kind == "INDEX")
+                    {
+                        if (parts.Count == 2) parts.Insert(0, "dbo");
+                        s.ExecPg($"ALTER INDEX {Translator.Id(Sch(parts[^3]))}.{Translator.Id(parts[^2] + "_" + parts[^1])} RENAME TO {Translator.Id(parts[^2] + "_" + newName)}");
+                    }
+                    else
+                    {
+                        if (parts.Count == 1) parts.Insert(0, "dbo");
+                        s.ExecPg($"ALTER TABLE {Translator.Id(Sch(parts[^2]))}.{Translator.Id(parts[^1])} RENAME TO {Translator.Id(newName)}");
+                    }
+                    Translator.Names.Add(newName);
+                    s.Done(c, 0, 0, false); return true;
+                }
             case "sp_configure": case "sp_updatestats": case "sp_reset_connection": case "sp_addextendedproperty":
                 s.Done(c, 0, 0, false); return true;
         }
