@@ -28,6 +28,10 @@ static class Compat
                 using var cmd = new NpgsqlCommand(Script.Replace("@VERSION@", Version), c);
                 cmd.ExecuteNonQuery();
                 c.ReloadTypes();
+                // a database made anew (same name) gets the spellings this process already knows
+                using var ins = new NpgsqlCommand("INSERT INTO tds_meta.names(n) SELECT unnest($1) ON CONFLICT DO NOTHING", c);
+                ins.Parameters.Add(new NpgsqlParameter { Value = Translator.Names.Known() });
+                ins.ExecuteNonQuery();
             }
             using (var cmd = new NpgsqlCommand("SELECT n FROM tds_meta.names", c))
             using (var rd = cmd.ExecuteReader())

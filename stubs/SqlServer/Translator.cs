@@ -252,6 +252,9 @@ class Translator : TSqlFragmentVisitor
         }
     }
 
+    // IF UPDATE(col) in a trigger: the statement-level trigger cannot tell which columns changed, so it is taken as true
+    public override void ExplicitVisit(UpdateCall node) => Replace(node, () => "true");
+
     public override void ExplicitVisit(IIfCall node)
     {
         base.ExplicitVisit(node);
@@ -809,5 +812,6 @@ class Names
     readonly System.Collections.Concurrent.ConcurrentDictionary<string, bool> persisted = new();
     public void Load(string n) { if (!string.IsNullOrEmpty(n)) { map.TryAdd(n.ToLowerInvariant(), n); persisted.TryAdd(n, true); } }
     public void Weak(string n) { if (!string.IsNullOrEmpty(n)) map.TryAdd(n.ToLowerInvariant(), n); }
+    public string[] Known() => persisted.Keys.ToArray();
     public string Get(string pgName) => map.TryGetValue(pgName, out var v) ? v : pgName;
 }
