@@ -447,7 +447,7 @@ static class Errors
                         return new SqlError(2627, 1, 14, $"Violation of {(kind == "p" ? "PRIMARY KEY" : "UNIQUE KEY")} constraint '{DisplayName(e.ConstraintName)}'. Cannot insert duplicate key in object '{Obj()}'. The duplicate key value is {key}.");
                     string idx = e.ConstraintName ?? "";
                     if (table != null && idx.StartsWith(table + "_", StringComparison.OrdinalIgnoreCase)) idx = idx.Substring(table.Length + 1);
-                    return new SqlError(2601, 1, 14, $"Cannot insert duplicate key row in object '{Obj()}' with unique index '{idx}'. The duplicate key value is {key}.");
+                    return new SqlError(2601, 1, 14, $"Cannot insert duplicate key row in object '{Obj()}' with unique index '{DisplayName(idx)}'. The duplicate key value is {key}.");
                 }
             case "23503":
                 {
