@@ -82,7 +82,7 @@ class Session
         finally
         {
             try { if (tranId != 0) Exec("ROLLBACK"); foreach (var g in globalTemps) Exec("DROP TABLE IF EXISTS " + g); } catch { }
-            try { pg?.Dispose(); } catch { } try { client.Close(); } catch { }
+            try { pg?.Dispose(); meta?.Dispose(); } catch { } try { client.Close(); } catch { }
         }
     }
 
@@ -1100,6 +1100,7 @@ class Session
             finally { current = null; }
         }
         if (tr.Post.Count > 0) RunGuarded(() => Exec(string.Join(";\n", tr.Post)));
+        if (curCmd == 0) ForgetDeclared();
         if (st is DropSchemaStatement ds)
             RunGuarded(() =>
             {
@@ -1166,7 +1167,7 @@ class Session
         {
             string pgName = rd.GetName(i);
             string name = outNames != null && outNames.Count == n ? outNames[i] : pgName == "?column?" ? "" : Translator.Names.Get(pgName);
-            cols.Add((name, ColType(rd, schema[i], i, rows)));
+            cols.Add((name, Declared(ColType(rd, schema[i], i, rows), schema[i], i, rows)));
         }
         o.ColMetadata(cols);
         foreach (var row in rows)
@@ -1175,6 +1176,43 @@ class Session
             for (int i = 0; i < n; i++) o.WriteValue(cols[i].Item2, row[i] is DBNull ? null : row[i]);
         }
         return rows.Count;
+    }
+
+    // ---- declared T-SQL types of table columns (kept as column comments): tinyint comes back as tinyint, strings with their length
+    static readonly ConcurrentDictionary<(string, uint), Dictionary<int, string>> declared = new();
+    NpgsqlConnection meta;
+    internal static void ForgetDeclared() => declared.Clear();
+
+    TypeInfo Declared(TypeInfo t, NpgsqlDbColumn col, int i, List<object[]> rows)
+    {
+        if (col.TableOID == 0 || col.ColumnAttributeNumber is not short att || att <= 0) return t;
+        try
+        {
+            var key = (pg.Database, col.TableOID);
+            if (!declared.TryGetValue(key, out var map))
+            {
+                if (meta == null || meta.Database != pg.Database || meta.State != System.Data.ConnectionState.Open)
+                {
+                    meta?.Dispose();
+                    meta = new NpgsqlConnection(pg.ConnectionString); meta.Open();
+                }
+                map = new Dictionary<int, string>();
+                using var cmd = new NpgsqlCommand("SELECT attnum::int, col_description(attrelid, attnum) FROM pg_attribute WHERE attrelid = $1 AND attnum > 0", meta);
+                cmd.Parameters.Add(new NpgsqlParameter { Value = col.TableOID, NpgsqlDbType = NpgsqlDbType.Oid });
+                using (var r = cmd.ExecuteReader()) while (r.Read()) if (!r.IsDBNull(1)) map[r.GetInt32(0)] = r.GetString(1).ToLowerInvariant();
+                declared[key] = map;
+            }
+            if (!map.TryGetValue(att, out var decl)) return t;
+            if (decl == "tinyint" && t.Kind == Kind.Int2) return new TypeInfo { Kind = Kind.Int1 };
+            var m = System.Text.RegularExpressions.Regex.Match(decl, @"^n?(var)?char\s*\(\s*(\d+)\s*\)");
+            if (m.Success && t.Kind == Kind.NVarChar)
+            {
+                int n = int.Parse(m.Groups[2].Value);
+                if (n <= 4000 && !rows.Any(r => r[i] is string sv && sv.Length > n)) return new TypeInfo { Kind = Kind.NVarChar, MaxLen = n };
+            }
+        }
+        catch (Exception e) { Log("declared type: " + e.Message); }
+        return t;
     }
 
     static TypeInfo ColType(NpgsqlDataReader rd, NpgsqlDbColumn col, int i, List<object[]> rows)

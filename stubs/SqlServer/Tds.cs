@@ -12,6 +12,7 @@ class TypeInfo
 {
     public Kind Kind;
     public byte Prec = 38, Scale;
+    public int MaxLen;          // declared length of a string column (characters), 0 = 4000
     public bool Plp;
     public override string ToString() => Kind.ToString();
 
@@ -109,7 +110,7 @@ class TdsBuf
             case Kind.VarBin: B(0xA5); U16(8000); break;
             case Kind.VarBinMax: B(0xA5); U16(0xFFFF); break;
             case Kind.NVarMax: B(0xE7); U16(0xFFFF); Bytes(Collation); break;
-            default: B(0xE7); U16(8000); Bytes(Collation); break;
+            default: B(0xE7); U16(t.MaxLen > 0 ? t.MaxLen * 2 : 8000); Bytes(Collation); break;
         }
     }
 
