@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "16";
+    const string Version = "17";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -137,6 +137,11 @@ BEGIN
   IF col IS NULL THEN RETURN NULL; END IF;
   RETURN currval(pg_get_serial_sequence(tbl, col));
 EXCEPTION WHEN others THEN RETURN NULL; END $f$;
+CREATE OR REPLACE FUNCTION tds_meta.trunc0(numeric) RETURNS numeric LANGUAGE sql IMMUTABLE AS 'SELECT trunc($1)';
+CREATE OR REPLACE FUNCTION tds_meta.trunc0(double precision) RETURNS double precision LANGUAGE sql IMMUTABLE AS 'SELECT trunc($1)';
+CREATE OR REPLACE FUNCTION tds_meta.trunc0(text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1';
+CREATE OR REPLACE FUNCTION tds_meta.trunc0(bigint) RETURNS bigint LANGUAGE sql IMMUTABLE AS 'SELECT $1';
+CREATE OR REPLACE FUNCTION tds_meta.trunc0(boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1';
 -- SUM over int/smallint gives int in SQL Server (bigint in PostgreSQL)
 CREATE OR REPLACE FUNCTION tds_meta.sumtype(bigint) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT $1::int';
 CREATE OR REPLACE FUNCTION tds_meta.sumtype(numeric) RETURNS numeric LANGUAGE sql IMMUTABLE AS 'SELECT $1';

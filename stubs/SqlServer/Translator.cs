@@ -278,7 +278,18 @@ class Translator : TSqlFragmentVisitor
             int len = dt2(node.DataType);
             Replace(node, () => len > 0 ? $"left(to_char({R(node.Parameter)}, '{fmt}'), {len})" : $"to_char({R(node.Parameter)}, '{fmt}')");
         }
-        else Replace(node, () => $"CAST({R(node.Parameter)} AS {R(node.DataType)})");
+        else Replace(node, () => $"CAST({IntOperand(node.DataType, R(node.Parameter))} AS {R(node.DataType)})");
+    }
+
+    // SQL Server truncates (PostgreSQL rounds) when a decimal goes to an integer type
+    static string IntOperand(DataTypeReference dt, string operand) =>
+        dt is SqlDataTypeReference s && s.SqlDataTypeOption is SqlDataTypeOption.Int or SqlDataTypeOption.BigInt or SqlDataTypeOption.SmallInt or SqlDataTypeOption.TinyInt
+            ? "tds_meta.trunc0(" + operand + ")" : operand;
+
+    public override void ExplicitVisit(CastCall node)
+    {
+        base.ExplicitVisit(node);
+        Replace(node, () => $"CAST({IntOperand(node.DataType, R(node.Parameter))} AS {R(node.DataType)})");
     }
     static int dt2(DataTypeReference d) => d is SqlDataTypeReference s && s.Parameters.Count > 0 && int.TryParse(s.Parameters[0].Value, out var n) ? n : 0;
     public override void ExplicitVisit(TryConvertCall node)
