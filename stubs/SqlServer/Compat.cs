@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "12";
+    const string Version = "17";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -28,6 +28,10 @@ static class Compat
                 using var cmd = new NpgsqlCommand(Script.Replace("@VERSION@", Version), c);
                 cmd.ExecuteNonQuery();
                 c.ReloadTypes();
+                // a database made anew (same name) gets the spellings this process already knows
+                using var ins = new NpgsqlCommand("INSERT INTO tds_meta.names(n) SELECT unnest($1) ON CONFLICT DO NOTHING", c);
+                ins.Parameters.Add(new NpgsqlParameter { Value = Translator.Names.Known() });
+                ins.ExecuteNonQuery();
             }
             using (var cmd = new NpgsqlCommand("SELECT n FROM tds_meta.names", c))
             using (var rd = cmd.ExecuteReader())
@@ -39,6 +43,8 @@ static class Compat
             ready[db] = true;
         }
     }
+
+    public static void Forget(string pgDb) => ready.TryRemove(pgDb, out _);
 
     public static void RememberDbName(NpgsqlConnection master, string name)
     {
@@ -93,6 +99,7 @@ static class Compat
     // Installed once per database. Functions live in public (on every search_path), the rest in tds_meta/sys/tds_is.
     const string Script = """
 CREATE EXTENSION IF NOT EXISTS citext;
+CREATE EXTENSION IF NOT EXISTS unaccent;
 CREATE SCHEMA IF NOT EXISTS tds_meta;
 CREATE SCHEMA IF NOT EXISTS tds_global;
 CREATE SCHEMA IF NOT EXISTS sys;
@@ -130,6 +137,11 @@ BEGIN
   IF col IS NULL THEN RETURN NULL; END IF;
   RETURN currval(pg_get_serial_sequence(tbl, col));
 EXCEPTION WHEN others THEN RETURN NULL; END $f$;
+CREATE OR REPLACE FUNCTION tds_meta.trunc0(numeric) RETURNS numeric LANGUAGE sql IMMUTABLE AS 'SELECT trunc($1)';
+CREATE OR REPLACE FUNCTION tds_meta.trunc0(double precision) RETURNS double precision LANGUAGE sql IMMUTABLE AS 'SELECT trunc($1)';
+CREATE OR REPLACE FUNCTION tds_meta.trunc0(text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1';
+CREATE OR REPLACE FUNCTION tds_meta.trunc0(bigint) RETURNS bigint LANGUAGE sql IMMUTABLE AS 'SELECT $1';
+CREATE OR REPLACE FUNCTION tds_meta.trunc0(boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1';
 -- SUM over int/smallint gives int in SQL Server (bigint in PostgreSQL)
 CREATE OR REPLACE FUNCTION tds_meta.sumtype(bigint) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT $1::int';
 CREATE OR REPLACE FUNCTION tds_meta.sumtype(numeric) RETURNS numeric LANGUAGE sql IMMUTABLE AS 'SELECT $1';
@@ -166,6 +178,17 @@ DO $d$ BEGIN
   CREATE OPERATOR public.<> (LEFTARG = text, RIGHTARG = citext, FUNCTION = public.tds_textcne);
 EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $d$;
 
+-- numbers compared with string parameters: SQL Server converts the string
+DO $d$ DECLARE t text; BEGIN
+  FOREACH t IN ARRAY ARRAY['integer','smallint','bigint','numeric'] LOOP
+    EXECUTE format('CREATE OR REPLACE FUNCTION public.tds_eq_%1$s_text(%1$s, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS ''SELECT $1 = $2::%1$s''', t);
+    EXECUTE format('CREATE OR REPLACE FUNCTION public.tds_ne_%1$s_text(%1$s, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS ''SELECT $1 <> $2::%1$s''', t);
+    BEGIN
+      EXECUTE format('CREATE OPERATOR public.= (LEFTARG = %1$s, RIGHTARG = text, FUNCTION = public.tds_eq_%1$s_text)', t);
+      EXECUTE format('CREATE OPERATOR public.<> (LEFTARG = %1$s, RIGHTARG = text, FUNCTION = public.tds_ne_%1$s_text)', t);
+    EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END;
+  END LOOP;
+END $d$;
 -- functions
 CREATE OR REPLACE FUNCTION public.isnull(anycompatible, anycompatible) RETURNS anycompatible LANGUAGE sql IMMUTABLE AS 'SELECT coalesce($1, $2)';
 CREATE OR REPLACE FUNCTION public.isnull(boolean, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT coalesce($1, $2 <> 0)';
@@ -302,6 +325,7 @@ CREATE OR REPLACE FUNCTION public.db_id(text DEFAULT NULL) RETURNS integer LANGU
   $f$SELECT oid::int FROM pg_database WHERE datname = coalesce(CASE WHEN lower($1) IN ('master','tempdb') THEN 'postgres' ELSE lower($1) END, current_database())$f$;
 CREATE OR REPLACE FUNCTION public.quotename(text, text DEFAULT '[') RETURNS text LANGUAGE sql IMMUTABLE AS
   $f$SELECT CASE WHEN $2 = '''' THEN '''' || replace($1, '''', '''''') || '''' WHEN $2 = '"' THEN '"' || replace($1, '"', '""') || '"' ELSE '[' || replace($1, ']', ']]') || ']' END$f$;
+CREATE OR REPLACE FUNCTION public.fulltextserviceproperty(text) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT 0';
 CREATE OR REPLACE FUNCTION public.error_message() RETURNS text LANGUAGE sql AS $f$SELECT NULL::text$f$;
 CREATE OR REPLACE FUNCTION public.error_number() RETURNS integer LANGUAGE sql AS $f$SELECT NULL::int$f$;
 
@@ -314,20 +338,20 @@ CREATE OR REPLACE VIEW sys.databases AS
 CREATE OR REPLACE VIEW sys.schemas AS SELECT CASE WHEN nspname = 'public' THEN 'dbo'::citext ELSE tds_meta.disp(nspname) END AS name, oid::int AS schema_id, 1 AS principal_id FROM pg_namespace;
 CREATE OR REPLACE VIEW sys.objects AS
   SELECT tds_meta.disp(c.relname) AS name, c.oid::int AS object_id, c.relnamespace::int AS schema_id, 0 AS parent_object_id,
-         (CASE c.relkind WHEN 'v' THEN 'V ' ELSE 'U ' END)::citext AS type, (CASE c.relkind WHEN 'v' THEN 'VIEW' ELSE 'USER_TABLE' END)::citext AS type_desc, false AS is_ms_shipped
+         (CASE c.relkind WHEN 'v' THEN 'V' ELSE 'U' END)::citext AS type, (CASE c.relkind WHEN 'v' THEN 'VIEW' ELSE 'USER_TABLE' END)::citext AS type_desc, false AS is_ms_shipped
   FROM pg_class c JOIN pg_namespace n ON n.oid = c.relnamespace WHERE c.relkind IN ('r','v','p') AND n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is')
   UNION ALL
-  SELECT tds_meta.disp(c.conname), c.oid::int, c.connamespace::int, c.conrelid::int, (CASE c.contype WHEN 'f' THEN 'F ' WHEN 'p' THEN 'PK' WHEN 'u' THEN 'UQ' ELSE 'C ' END)::citext,
+  SELECT tds_meta.disp(c.conname), c.oid::int, c.connamespace::int, c.conrelid::int, (CASE c.contype WHEN 'f' THEN 'F' WHEN 'p' THEN 'PK' WHEN 'u' THEN 'UQ' ELSE 'C' END)::citext,
          (CASE c.contype WHEN 'f' THEN 'FOREIGN_KEY_CONSTRAINT' WHEN 'p' THEN 'PRIMARY_KEY_CONSTRAINT' WHEN 'u' THEN 'UNIQUE_CONSTRAINT' ELSE 'CHECK_CONSTRAINT' END)::citext, false
   FROM pg_constraint c JOIN pg_namespace n ON n.oid = c.connamespace WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is')
   UNION ALL
-  SELECT p.name::citext, public.object_id(p.schema_name || '.' || p.name), (SELECT oid::int FROM pg_namespace WHERE nspname = p.schema_name), 0, 'P '::citext, 'SQL_STORED_PROCEDURE'::citext, false FROM tds_meta.procs p
+  SELECT p.name::citext, public.object_id(p.schema_name || '.' || p.name), (SELECT oid::int FROM pg_namespace WHERE nspname = p.schema_name), 0, 'P'::citext, 'SQL_STORED_PROCEDURE'::citext, false FROM tds_meta.procs p
   UNION ALL
   SELECT p.proname::citext, p.oid::int, p.pronamespace::int, 0, 'FN'::citext, 'SQL_SCALAR_FUNCTION'::citext, false
   FROM pg_proc p JOIN pg_namespace n ON n.oid = p.pronamespace WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is','public');
-CREATE OR REPLACE VIEW sys.tables AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'U ';
-CREATE OR REPLACE VIEW sys.views AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'V ';
-CREATE OR REPLACE VIEW sys.procedures AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'P ';
+CREATE OR REPLACE VIEW sys.tables AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'U';
+CREATE OR REPLACE VIEW sys.views AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'V';
+CREATE OR REPLACE VIEW sys.procedures AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'P';
 CREATE OR REPLACE VIEW sys.columns AS
   SELECT a.attrelid::int AS object_id, coalesce((SELECT n FROM tds_meta.names WHERE lower(n) = a.attname::text LIMIT 1), a.attname::text)::citext AS name, a.attnum::int AS column_id,
          NOT a.attnotnull AS is_nullable, (a.attidentity <> '') AS is_identity, (a.attgenerated <> '') AS is_computed
@@ -362,8 +386,17 @@ CREATE OR REPLACE VIEW sys.syslanguages AS
   SELECT * FROM (VALUES (0::smallint, 1033, 'us_english'::citext, 'English'::citext, 7::smallint, 'mdy'::citext), (5::smallint, 3082, 'Español'::citext, 'Spanish'::citext, 1::smallint, 'dmy'::citext))
   AS l(langid, lcid, name, alias, datefirst, dateformat);
 CREATE OR REPLACE VIEW sys.configurations AS SELECT * FROM (VALUES (1562, 'clr enabled'::citext, 0, 0)) AS c(configuration_id, name, value, value_in_use);
-CREATE OR REPLACE VIEW sys.master_files AS SELECT 0 AS database_id, 0 AS file_id, ''::citext AS name, ''::citext AS physical_name WHERE false;
+CREATE OR REPLACE VIEW sys.master_files AS SELECT 1 AS database_id, 1 AS file_id, 'master'::citext AS name, (current_setting('data_directory') || '/master.mdf')::citext AS physical_name;
 
+CREATE OR REPLACE FUNCTION public.objectproperty(integer, text) RETURNS integer LANGUAGE sql STABLE AS $f$
+SELECT CASE lower($2)
+  WHEN 'isusertable' THEN (SELECT (relkind IN ('r','p'))::int FROM pg_class WHERE oid = $1::oid)
+  WHEN 'isview' THEN (SELECT (relkind = 'v')::int FROM pg_class WHERE oid = $1::oid)
+  WHEN 'istable' THEN (SELECT (relkind IN ('r','p'))::int FROM pg_class WHERE oid = $1::oid)
+  WHEN 'isprocedure' THEN (SELECT count(*)::int FROM sys.objects WHERE object_id = $1 AND type = 'P')
+  WHEN 'isscalarfunction' THEN (SELECT count(*)::int FROM pg_proc WHERE oid = $1::oid)
+  WHEN 'istrigger' THEN (SELECT count(*)::int FROM pg_trigger WHERE oid = $1::oid)
+  ELSE NULL END $f$;
 -- INFORMATION_SCHEMA with SQL Server type names (the T-SQL type is kept as the column comment)
 CREATE OR REPLACE VIEW tds_is.columns AS
   SELECT public.db_name() AS table_catalog,
@@ -419,7 +452,7 @@ static class Errors
                         return new SqlError(2627, 1, 14, $"Violation of {(kind == "p" ? "PRIMARY KEY" : "UNIQUE KEY")} constraint '{DisplayName(e.ConstraintName)}'. Cannot insert duplicate key in object '{Obj()}'. The duplicate key value is {key}.");
                     string idx = e.ConstraintName ?? "";
                     if (table != null && idx.StartsWith(table + "_", StringComparison.OrdinalIgnoreCase)) idx = idx.Substring(table.Length + 1);
-                    return new SqlError(2601, 1, 14, $"Cannot insert duplicate key row in object '{Obj()}' with unique index '{idx}'. The duplicate key value is {key}.");
+                    return new SqlError(2601, 1, 14, $"Cannot insert duplicate key row in object '{Obj()}' with unique index '{DisplayName(idx)}'. The duplicate key value is {key}.");
                 }
             case "23503":
                 {
@@ -441,6 +474,10 @@ static class Errors
                 return new SqlError(547, 0, 16, $"The {StatementKind(e)} statement conflicted with the CHECK constraint \"{DisplayName(e.ConstraintName)}\". The conflict occurred in database \"{db}\", table \"{Obj()}\".");
             case "23502":
                 return new SqlError(515, 2, 16, $"Cannot insert the value NULL into column '{DisplayName(e.ColumnName)}', table '{db}.{Obj()}'; column does not allow nulls. {StatementKind(e)} fails.");
+            case "3B001":
+                return new SqlError(6401, 1, 16, "Cannot roll back the savepoint. No transaction or savepoint of that name was found.");
+            case "3F000":
+                return new SqlError(208, 1, 16, "Invalid object name: " + e.MessageText);
             case "42P01":
                 {
                     var m = System.Text.RegularExpressions.Regex.Match(e.MessageText, "relation \"(.*)\" does not exist");

@@ -82,7 +82,7 @@ class Session
         finally
         {
             try { if (tranId != 0) Exec("ROLLBACK"); foreach (var g in globalTemps) Exec("DROP TABLE IF EXISTS " + g); } catch { }
-            try { pg?.Dispose(); } catch { } try { client.Close(); } catch { }
+            try { pg?.Dispose(); meta?.Dispose(); } catch { } try { client.Close(); } catch { }
         }
     }
 
@@ -247,7 +247,7 @@ class Session
     static TSqlScript Parse(string sql)
     {
         if (parseCache.TryGetValue(sql, out var s)) return s;
-        var parser = new TSql160Parser(false);
+        var parser = new TSql160Parser(true);
         var script = (TSqlScript)parser.Parse(new StringReader(sql), out var errors);
         if (errors.Count > 0)
         {
@@ -513,7 +513,24 @@ class Session
 
     Func<string, string> TableVars(Ctx c) => name => c.Vars.TryGetValue(name, out var v) && v.Table != null ? v.Table : null;
 
+    int lastError, prevError, tryDepth;
+    static bool StatementLevel(int n) => n is 547 or 2627 or 2601 or 515 or 8152 or 8134 or 6401 or 3902 or 3903 or 8115 or 245;
+
+    /// <summary>Runs one statement. As in SQL Server, a constraint violation ends only that statement: the error is sent and
+    /// the batch or procedure goes on (@@ERROR tells), unless a TRY block catches it.</summary>
     void Interpret(TSqlStatement st, Ctx c)
+    {
+        if (st is not BeginEndBlockStatement && st is not TryCatchStatement) { prevError = lastError; lastError = 0; }
+        try { InterpretCore(st, c); }
+        catch (SqlError e) when (tryDepth == 0 && StatementLevel(e.Number))
+        {
+            o.Message(true, e.Number, e.State, e.Class, e.Message, c.Proc);
+            o.Done(c.DoneTok, 0x02, 0, 0);
+            lastError = e.Number;
+        }
+    }
+
+    void InterpretCore(TSqlStatement st, Ctx c)
     {
         if (cancel) return;
         switch (st)
@@ -522,14 +539,24 @@ class Session
                 foreach (var s in b.StatementList.Statements) { if (c.Returned || c.Break || c.Continue || cancel) break; Interpret(s, c); }
                 return;
             case TryCatchStatement tc:
-                try { foreach (var s in tc.TryStatements.Statements) { if (c.Returned || c.Break || cancel) break; Interpret(s, c); } }
-                catch (SqlError e)
                 {
-                    c.Vars["@@error_message"] = new Var { Value = e.Message };
-                    c.Vars["@@error_number"] = new Var { Value = e.Number };
-                    foreach (var s in tc.CatchStatements.Statements) { if (c.Returned || c.Break || cancel) break; Interpret(s, c); }
+                    SqlError err = null;
+                    tryDepth++;
+                    try { foreach (var s in tc.TryStatements.Statements) { if (c.Returned || c.Break || cancel) break; Interpret(s, c); } }
+                    catch (SqlError e) { err = e; }
+                    finally { tryDepth--; }
+                    if (err != null)
+                    {
+                        c.Vars["@@error_message"] = new Var { Value = err.Message };
+                        c.Vars["@@error_number"] = new Var { Value = err.Number };
+                        c.Vars["@@error_severity"] = new Var { Value = err.Class };
+                        c.Vars["@@error_state"] = new Var { Value = err.State };
+                        c.Vars["@@error_line"] = new Var { Value = 1 };
+                        c.Vars["@@error_procedure"] = new Var { Value = c.Proc };
+                        foreach (var s in tc.CatchStatements.Statements) { if (c.Returned || c.Break || cancel) break; Interpret(s, c); }
+                    }
+                    return;
                 }
-                return;
             case DeclareVariableStatement dv:
                 foreach (var d in dv.Declarations)
                 {
@@ -648,6 +675,7 @@ class Session
             case EnableDisableTriggerStatement: case DropTriggerStatement:
                 Triggers.Handle(this, st, c); Done(c, 0, 0, false); return;
             case ExecuteStatement ex: Execute(ex, c); return;
+            case InsertStatement ie when ie.InsertSpecification.InsertSource is ExecuteInsertSource eis: InsertExec(ie.InsertSpecification, eis, c); return;
             case SelectStatement sel when sel.QueryExpression is QuerySpecification qs && qs.SelectElements.Any(e => e is SelectSetVariable):
                 SelectAssign(sel, qs, c); return;
             case GoToStatement: case LabelStatement: return;
@@ -795,7 +823,8 @@ class Session
                 case "@@ROWCOUNT": return new Var { Value = (int)rowcount };
                 case "@@TRANCOUNT": return new Var { Value = tranId != 0 ? Math.Max(1, tranCount) : 0 };
                 case "@@IDENTITY": return new Var { Value = identity, Type = new TypeInfo { Kind = Kind.Decimal } };
-                case "@@ERROR": return new Var { Value = 0 };
+                case "@@ERROR": return new Var { Value = prevError };
+                case "@@XACT_STATE": return new Var { Value = tranId != 0 ? 1 : 0 };
                 case "@@SPID": return new Var { Value = spid };
                 case "@@LANGID": return new Var { Value = 0 };
                 case "@@FETCH_STATUS": return new Var { Value = fetchStatus };
@@ -949,7 +978,7 @@ class Session
             var m = System.Text.RegularExpressions.Regex.Match(etext, @"^\s*" + System.Text.RegularExpressions.Regex.Escape(v) + @"\s*\+(.*)$", System.Text.RegularExpressions.RegexOptions.Singleline | System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             if (m.Success)
             {
-                var parsed = new TSql160Parser(false).ParseExpression(new StringReader(m.Groups[1].Value), out var errs);
+                var parsed = new TSql160Parser(true).ParseExpression(new StringReader(m.Groups[1].Value), out var errs);
                 if (errs.Count == 0) rest = parsed;
             }
         }
@@ -996,6 +1025,14 @@ class Session
         });
         if (sev > 10) { o.Message(true, number, state, sev, msg, c.Proc); Done(c, 0, 0, false); if (sev >= 20) throw new SqlError(number, state, sev, msg); }
         else o.Message(false, number, state, sev, msg, c.Proc);
+        if ((re.RaiseErrorOptions & RaiseErrorOptions.NoWait) != 0) Flush();
+    }
+
+    /// <summary>Sends what the response holds so far (progress messages reach the client while the request runs).</summary>
+    void Flush()
+    {
+        io.SendPartial(4, o.Ms.ToArray());
+        o = new TdsBuf();
     }
 
     // ------------------------------------------------------------------ plain statements
@@ -1062,7 +1099,8 @@ class Session
             }
             finally { current = null; }
         }
-        foreach (var post in tr.Post) RunGuarded(() => Exec(post));
+        if (tr.Post.Count > 0) RunGuarded(() => Exec(string.Join(";\n", tr.Post)));
+        if (curCmd == 0) ForgetDeclared();
         if (st is DropSchemaStatement ds)
             RunGuarded(() =>
             {
@@ -1114,7 +1152,8 @@ class Session
     {
         var schema = rd.GetColumnSchema();
         int n = rd.FieldCount;
-        var rows = new List<object[]>();
+        var rows = capture ?? new List<object[]>();
+        int before = rows.Count;
         while (rd.Read())
         {
             if (cancel) break;
@@ -1122,12 +1161,13 @@ class Session
             for (int i = 0; i < n; i++) row[i] = SafeValue(rd, i);
             rows.Add(row);
         }
+        if (capture != null) return rows.Count - before;
         var cols = new List<(string, TypeInfo)>();
         for (int i = 0; i < n; i++)
         {
             string pgName = rd.GetName(i);
             string name = outNames != null && outNames.Count == n ? outNames[i] : pgName == "?column?" ? "" : Translator.Names.Get(pgName);
-            cols.Add((name, ColType(rd, schema[i], i, rows)));
+            cols.Add((name, Declared(ColType(rd, schema[i], i, rows), schema[i], i, rows)));
         }
         o.ColMetadata(cols);
         foreach (var row in rows)
@@ -1136,6 +1176,43 @@ class Session
             for (int i = 0; i < n; i++) o.WriteValue(cols[i].Item2, row[i] is DBNull ? null : row[i]);
         }
         return rows.Count;
+    }
+
+    // ---- declared T-SQL types of table columns (kept as column comments): tinyint comes back as tinyint, strings with their length
+    static readonly ConcurrentDictionary<(string, uint), Dictionary<int, string>> declared = new();
+    NpgsqlConnection meta;
+    internal static void ForgetDeclared() => declared.Clear();
+
+    TypeInfo Declared(TypeInfo t, NpgsqlDbColumn col, int i, List<object[]> rows)
+    {
+        if (col.TableOID == 0 || col.ColumnAttributeNumber is not short att || att <= 0) return t;
+        try
+        {
+            var key = (pg.Database, col.TableOID);
+            if (!declared.TryGetValue(key, out var map))
+            {
+                if (meta == null || meta.Database != pg.Database || meta.State != System.Data.ConnectionState.Open)
+                {
+                    meta?.Dispose();
+                    meta = new NpgsqlConnection(pg.ConnectionString); meta.Open();
+                }
+                map = new Dictionary<int, string>();
+                using var cmd = new NpgsqlCommand("SELECT attnum::int, col_description(attrelid, attnum) FROM pg_attribute WHERE attrelid = $1 AND attnum > 0", meta);
+                cmd.Parameters.Add(new NpgsqlParameter { Value = col.TableOID, NpgsqlDbType = NpgsqlDbType.Oid });
+                using (var r = cmd.ExecuteReader()) while (r.Read()) if (!r.IsDBNull(1)) map[r.GetInt32(0)] = r.GetString(1).ToLowerInvariant();
+                declared[key] = map;
+            }
+            if (!map.TryGetValue(att, out var decl)) return t;
+            if (decl == "tinyint" && t.Kind == Kind.Int2) return new TypeInfo { Kind = Kind.Int1 };
+            var m = System.Text.RegularExpressions.Regex.Match(decl, @"^n?(var)?char\s*\(\s*(\d+)\s*\)");
+            if (m.Success && t.Kind == Kind.NVarChar)
+            {
+                int n = int.Parse(m.Groups[2].Value);
+                if (n <= 4000 && !rows.Any(r => r[i] is string sv && sv.Length > n)) return new TypeInfo { Kind = Kind.NVarChar, MaxLen = n };
+            }
+        }
+        catch (Exception e) { Log("declared type: " + e.Message); }
+        return t;
     }
 
     static TypeInfo ColType(NpgsqlDataReader rd, NpgsqlDbColumn col, int i, List<object[]> rows)
@@ -1180,6 +1257,7 @@ class Session
             using (var cmd = new NpgsqlCommand($"CREATE DATABASE {Translator.Id(name)} TEMPLATE template0 ENCODING 'UTF8'", c)) cmd.ExecuteNonQuery();
         }
         catch (PostgresException e) when (e.SqlState == "42P04") { throw new SqlError(1801, 3, 16, $"Database '{name}' already exists. Choose a different database name."); }
+        Compat.Forget(PgDbName(name));
         Compat.RememberDbName(c, name);
     }
 
@@ -1190,6 +1268,7 @@ class Session
         try
         {
             using var cmd = new NpgsqlCommand($"DROP DATABASE {(ifExists ? "IF EXISTS " : "")}{Translator.Id(name)} WITH (FORCE)", c); cmd.ExecuteNonQuery();
+            Compat.Forget(PgDbName(name));
         }
         catch (PostgresException e) when (e.SqlState == "3D000") { throw new SqlError(3701, 11, 16, $"Cannot drop the database '{name}', because it does not exist or you do not have permission."); }
     }
@@ -1228,9 +1307,45 @@ class Session
         Compat.StoreProc(pg, name.SchemaIdentifier?.Value ?? "dbo", name.BaseIdentifier.Value, text, replace);
     }
 
-    void Execute(ExecuteStatement ex, Ctx c)
+    void Execute(ExecuteStatement ex, Ctx c) => Execute(ex.ExecuteSpecification, c);
+
+    /// <summary>INSERT [INTO] t [(cols)] EXEC …: the rows the procedure or batch returns go into t.</summary>
+    void InsertExec(InsertSpecification spec, ExecuteInsertSource src, Ctx c)
     {
-        var spec = ex.ExecuteSpecification;
+        var saved = capture; capture = new List<object[]>();
+        List<object[]> rows;
+        var savedOut = o; o = new TdsBuf();   // the inner results are not sent; messages are kept
+        try { Execute(src.Execute, c); rows = capture; }
+        finally
+        {
+            capture = saved;
+            var inner = o; o = savedOut;
+            // keep INFO/ERROR tokens of the inner call, drop its DONE tokens and results
+        }
+        var target = Translator.Translate(spec.Target, TableVars(c)).Sql;
+        string cols = spec.Columns.Count > 0 ? " (" + string.Join(", ", spec.Columns.Select(col => Translator.Id(col.MultiPartIdentifier.Identifiers[^1].Value))) + ")" : "";
+        long n = 0;
+        foreach (var row in rows)
+        {
+            var sb = new StringBuilder($"INSERT INTO {target}{cols} VALUES (");
+            using var cmd = new NpgsqlCommand("", pg);
+            for (int i = 0; i < row.Length; i++)
+            {
+                if (i > 0) sb.Append(", ");
+                sb.Append('$').Append(i + 1);
+                cmd.Parameters.Add(ToPg(new Var { Value = row[i], Type = row[i] is DBNull ? new TypeInfo { Kind = Kind.Null } : TypeInfo.For(row[i]) }));
+            }
+            cmd.CommandText = sb.Append(')').ToString();
+            RunGuarded(() => cmd.ExecuteNonQuery());
+            n++;
+        }
+        rowcount = n;
+        Done(c, 0xC3, n, true);
+    }
+    List<object[]> capture;
+
+    void Execute(ExecuteSpecification spec, Ctx c)
+    {
         if (spec.ExecutableEntity is ExecutableStringList sl)
         {
             string sql = string.Concat(sl.Strings.Select(s => Conv.ToStr(Eval(s, c))));

@@ -12,6 +12,7 @@ class TypeInfo
 {
     public Kind Kind;
     public byte Prec = 38, Scale;
+    public int MaxLen;          // declared length of a string column (characters), 0 = 4000
     public bool Plp;
     public override string ToString() => Kind.ToString();
 
@@ -109,7 +110,7 @@ class TdsBuf
             case Kind.VarBin: B(0xA5); U16(8000); break;
             case Kind.VarBinMax: B(0xA5); U16(0xFFFF); break;
             case Kind.NVarMax: B(0xE7); U16(0xFFFF); Bytes(Collation); break;
-            default: B(0xE7); U16(8000); Bytes(Collation); break;
+            default: B(0xE7); U16(t.MaxLen > 0 ? t.MaxLen * 2 : 8000); Bytes(Collation); break;
         }
     }
 
@@ -350,7 +351,7 @@ class TdsReader
             if (t.Plp) bytes = ReadPlp();
             else { int l = U16(); bytes = l == 0xFFFF ? null : Bytes(l); }
             if (bytes == null) return DBNull.Value;
-            return t.Kind == Kind.NVarChar ? Encoding.Unicode.GetString(bytes) : t.Kind == Kind.VarChar ? Encoding.Latin1.GetString(bytes) : bytes;
+            return t.Kind == Kind.NVarChar ? Encoding.Unicode.GetString(bytes).TrimStart('\uFEFF') : t.Kind == Kind.VarChar ? Encoding.Latin1.GetString(bytes) : bytes;
         }
         else if (t.Kind == Kind.Null) return DBNull.Value;
         else n = B();
@@ -360,10 +361,10 @@ class TdsReader
         {
             case Kind.Bit: return D[start] != 0;
             case Kind.Int1: return (int)D[start];
-            case Kind.Int2: return (int)BitConverter.ToInt16(D, start);
+            case Kind.Int2: return BitConverter.ToInt16(D, start);
             case Kind.Int4: return BitConverter.ToInt32(D, start);
             case Kind.Int8: return BitConverter.ToInt64(D, start);
-            case Kind.Float4: return (double)BitConverter.ToSingle(D, start);
+            case Kind.Float4: return BitConverter.ToSingle(D, start);
             case Kind.Float8: return BitConverter.ToDouble(D, start);
             case Kind.Money:
                 if (n == 4) return BitConverter.ToInt32(D, start) / 10000m;
@@ -431,11 +432,30 @@ class TdsStream
         return (type, firstStatus, ms.ToArray());
     }
 
+    byte nextId = 1;
+
+    /// <summary>Sends part of a response now (packets without end-of-message), e.g. for RAISERROR … WITH NOWAIT.</summary>
+    public void SendPartial(byte type, byte[] payload)
+    {
+        if (payload.Length == 0) return;
+        lock (wlock)
+        {
+            int max = Math.Max(512, PacketSize) - 8; int off = 0;
+            while (off < payload.Length)
+            {
+                int n = Math.Min(max, payload.Length - off);
+                var h = new byte[8] { type, 0, (byte)((n + 8) >> 8), (byte)(n + 8), 0, 0, nextId++, 0 };
+                s.Write(h); s.Write(payload, off, n); off += n;
+            }
+            s.Flush();
+        }
+    }
+
     public void Send(byte type, byte[] payload)
     {
         lock (wlock)
         {
-            int max = Math.Max(512, PacketSize) - 8; int off = 0; byte id = 1;
+            int max = Math.Max(512, PacketSize) - 8; int off = 0; byte id = nextId; nextId = 1;
             do
             {
                 int n = Math.Min(max, payload.Length - off);

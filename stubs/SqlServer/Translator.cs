@@ -226,6 +226,7 @@ class Translator : TSqlFragmentVisitor
             if (name == "count" && node.OverClause == null) After(node.LastTokenIndex, "::int");
             if (name == "sum") { Before(node.FirstTokenIndex, "tds_meta.sumtype("); After(node.LastTokenIndex, ")"); }
             if (name is "scope_identity" or "ident_current") Replace(node, () => VarRef("@@IDENTITY"));
+            if (name == "xact_state") Replace(node, () => VarRef("@@XACT_STATE"));
             if (name is "error_message" or "error_number" or "error_severity" or "error_state" or "error_line" or "error_procedure") Replace(node, () => VarRef("@@" + name));
             if (name is "datediff" or "dateadd" or "datepart" or "datename" && node.Parameters.Count > 0)
             {
@@ -239,6 +240,20 @@ class Translator : TSqlFragmentVisitor
             Replace(ft, ft, () => Id(node.FunctionName.Value));
         }
     }
+
+    // x COLLATE …_AI (accent-insensitive) → unaccent(x), still case-insensitive
+    public override void Visit(PrimaryExpression node)
+    {
+        base.Visit(node);
+        if (node.Collation != null && node.Collation.Value.ToUpperInvariant().Contains("_AI") && !selectOutputs.Contains(node))
+        {
+            Before(node.FirstTokenIndex, "(public.unaccent((");
+            After(node.LastTokenIndex, ")::text)::citext)");
+        }
+    }
+
+    // IF UPDATE(col) in a trigger: the statement-level trigger cannot tell which columns changed, so it is taken as true
+    public override void ExplicitVisit(UpdateCall node) => Replace(node, () => "true");
 
     public override void ExplicitVisit(IIfCall node)
     {
@@ -263,7 +278,18 @@ class Translator : TSqlFragmentVisitor
             int len = dt2(node.DataType);
             Replace(node, () => len > 0 ? $"left(to_char({R(node.Parameter)}, '{fmt}'), {len})" : $"to_char({R(node.Parameter)}, '{fmt}')");
         }
-        else Replace(node, () => $"CAST({R(node.Parameter)} AS {R(node.DataType)})");
+        else Replace(node, () => $"CAST({IntOperand(node.DataType, R(node.Parameter))} AS {R(node.DataType)})");
+    }
+
+    // SQL Server truncates (PostgreSQL rounds) when a decimal goes to an integer type
+    static string IntOperand(DataTypeReference dt, string operand) =>
+        dt is SqlDataTypeReference s && s.SqlDataTypeOption is SqlDataTypeOption.Int or SqlDataTypeOption.BigInt or SqlDataTypeOption.SmallInt or SqlDataTypeOption.TinyInt
+            ? "tds_meta.trunc0(" + operand + ")" : operand;
+
+    public override void ExplicitVisit(CastCall node)
+    {
+        base.ExplicitVisit(node);
+        Replace(node, () => $"CAST({IntOperand(node.DataType, R(node.Parameter))} AS {R(node.DataType)})");
     }
     static int dt2(DataTypeReference d) => d is SqlDataTypeReference s && s.Parameters.Count > 0 && int.TryParse(s.Parameters[0].Value, out var n) ? n : 0;
     public override void ExplicitVisit(TryConvertCall node)
@@ -442,6 +468,58 @@ class Translator : TSqlFragmentVisitor
         }
     }
 
+    public override void ExplicitVisit(DeleteSpecification node)
+    {
+        base.ExplicitVisit(node);
+        // DELETE a FROM t a JOIN b ON c … → DELETE FROM t AS a USING b WHERE c AND …
+        if (node.Target is not NamedTableReference nt || node.FromClause == null || node.FromClause.TableReferences.Count != 1) return;
+        string alias = nt.SchemaObject.BaseIdentifier.Value;
+        var tref = node.FromClause.TableReferences[0];
+        NamedTableReference lm = null; QualifiedJoin top = tref as QualifiedJoin, leftmostJoin = top;
+        while (leftmostJoin?.FirstTableReference is QualifiedJoin inner) leftmostJoin = inner;
+        if (leftmostJoin != null) lm = leftmostJoin.FirstTableReference as NamedTableReference;
+        else lm = tref as NamedTableReference;
+        if (lm == null || !(lm.Alias?.Value ?? lm.SchemaObject.BaseIdentifier.Value).Equals(alias, StringComparison.OrdinalIgnoreCase)) return;
+        Replace(node.FirstTokenIndex + 1, nt.LastTokenIndex, () => " FROM " + ObjName(lm.SchemaObject) + " AS " + Id(alias));
+        if (leftmostJoin == null)
+        {
+            Remove(node.FromClause.FirstTokenIndex, node.FromClause.LastTokenIndex);
+            return;
+        }
+        string Strip(QualifiedJoin q) => q == leftmostJoin ? R(q.SecondTableReference)
+            : Strip((QualifiedJoin)q.FirstTableReference) + JoinWord(q.QualifiedJoinType) + R(q.SecondTableReference) + " ON " + R(q.SearchCondition);
+        Replace(node.FromClause, () => "USING " + Strip(top) + (node.WhereClause == null ? " WHERE (" + R(leftmostJoin.SearchCondition) + ")" : ""));
+        if (node.WhereClause != null) Replace(node.WhereClause, () => "WHERE (" + R(leftmostJoin.SearchCondition) + ") AND (" + R(node.WhereClause.SearchCondition) + ")");
+    }
+
+    // OUTPUT inserted.x / deleted.x → RETURNING x (appended at the end of the statement)
+    public override void ExplicitVisit(OutputClause node)
+    {
+        base.ExplicitVisit(node);
+        foreach (var cr in CollectColumns(node))
+        {
+            var ids = cr.MultiPartIdentifier?.Identifiers;
+            if (ids != null && ids.Count == 2 && ids[0].Value is string q && (q.Equals("inserted", StringComparison.OrdinalIgnoreCase) || q.Equals("deleted", StringComparison.OrdinalIgnoreCase)))
+            {
+                var last = ids[1];
+                Replace(cr, () => Id(last.Value));
+            }
+        }
+        Remove(node.FirstTokenIndex, node.LastTokenIndex);
+        pendingReturning = () => " RETURNING " + string.Join(", ", node.SelectColumns.Select(R));
+    }
+    Func<string> pendingReturning;
+
+    static List<ColumnReferenceExpression> CollectColumns(TSqlFragment f)
+    {
+        var v = new ColCollector(); f.Accept(v); return v.Cols;
+    }
+    class ColCollector : TSqlFragmentVisitor
+    {
+        public List<ColumnReferenceExpression> Cols = new();
+        public override void Visit(ColumnReferenceExpression node) => Cols.Add(node);
+    }
+
     static string JoinWord(QualifiedJoinType t) => t switch
     {
         QualifiedJoinType.LeftOuter => " LEFT JOIN ", QualifiedJoinType.RightOuter => " RIGHT JOIN ", QualifiedJoinType.FullOuter => " FULL JOIN ", _ => " INNER JOIN "
@@ -489,8 +567,10 @@ class Translator : TSqlFragmentVisitor
         }
     }
 
+    readonly HashSet<TSqlFragment> selectOutputs = new();
     public override void ExplicitVisit(SelectScalarExpression node)
     {
+        if (node.Expression != null) selectOutputs.Add(node.Expression);
         if (node.ColumnName != null && node.ColumnName.Value != null) Names.Weak(node.ColumnName.Value);
         base.ExplicitVisit(node);
     }
@@ -720,6 +800,7 @@ class Translator : TSqlFragmentVisitor
             if (k >= 0 && t.toks[k].TokenType == TSqlTokenType.Exists) first = k;
         }
         string s = t.Render(first, f.LastTokenIndex).Trim().TrimEnd(';');
+        if (t.pendingReturning != null) s += t.pendingReturning();
         s = t.Lz(s);
         t.tr.Sql = s;
         for (int i = 0; i < t.tr.Pre.Count; i++) t.tr.Pre[i] = t.Lz(t.tr.Pre[i]);
@@ -742,5 +823,6 @@ class Names
     readonly System.Collections.Concurrent.ConcurrentDictionary<string, bool> persisted = new();
     public void Load(string n) { if (!string.IsNullOrEmpty(n)) { map.TryAdd(n.ToLowerInvariant(), n); persisted.TryAdd(n, true); } }
     public void Weak(string n) { if (!string.IsNullOrEmpty(n)) map.TryAdd(n.ToLowerInvariant(), n); }
+    public string[] Known() => persisted.Keys.ToArray();
     public string Get(string pgName) => map.TryGetValue(pgName, out var v) ? v : pgName;
 }
