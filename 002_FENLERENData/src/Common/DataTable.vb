@@ -123,9 +123,9 @@ Namespace Common
                              SortCommand)
 
 
-            ' SqlClient on .NET Framework requires Asynchronous Processing in the connection
-            ' string for BeginExecuteReader.
-            Using Connection As New SqlConnection(ICONN.ConnectionString + ";Asynchronous Processing=true")
+            ' BeginExecuteReader needs no Asynchronous Processing keyword since .NET Framework 4.5, and
+            ' Mono's SqlClient rejects it.
+            Using Connection As New SqlConnection(ICONN.ConnectionString)
 
                 Try
                     Connection.Open()
