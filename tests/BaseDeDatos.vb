@@ -20,16 +20,16 @@ Friend Module BaseDeDatos
         Return CnnSQLServer.CreateDataBase(False, Instancia, False, Prefijo & Guid.NewGuid.ToString("N").Substring(0, 8), Usuario, "")
     End Function
 
+    Private Conectada As Boolean
     Private Empresa As String
 
     ''' <summary>
-    ''' One database for the data tests, made as the program makes it: ConfigWizard's page 3 (CreateDataBase and
-    ''' CreateDataBaseMainTables), the login's connection (DataTools.ConnectDb), the Admin user (Preferences.SetUser)
-    ''' and a company made as EmpresaWizard makes it (Empresas.Update in a transaction), then selected (SetCompany).
-    ''' Returns the company's ID.
+    ''' One database for the data tests, made as ConfigWizard's page 3 makes it (CreateDataBase and
+    ''' CreateDataBaseMainTables), connected as the login connects (DataTools.ConnectDb) with the Admin user
+    ''' (Preferences.SetUser).
     ''' </summary>
-    Friend Function EmpresaDePrueba() As String
-        If Empresa IsNot Nothing Then Return Empresa
+    Friend Sub BaseConectada()
+        If Conectada Then Return
         Licencia.Activar()
         Dim Cfg As New Common.DbConfig With {.InstanceName = Instancia, .AuthSQL = True, .DbUserName = Usuario, .DbPassword = ""}
         Using Cnn As CnnSQLServer = NuevaBase("Fen")
@@ -38,7 +38,16 @@ Friend Module BaseDeDatos
         End Using
         Assert.Equal(Common.DbConnectResult.OK, DataTools.DataTools.ConnectDb(Cfg, False))
         Assert.True(GlobalCompoments.Preferences.SetUser("Admin", False))
+        Conectada = True
+    End Sub
 
+    ''' <summary>
+    ''' The connected database with a company made as EmpresaWizard makes it (Empresas.Update in a transaction),
+    ''' then selected (SetCompany). Returns the company's ID.
+    ''' </summary>
+    Friend Function EmpresaDePrueba() As String
+        If Empresa IsNot Nothing Then Return Empresa
+        BaseConectada()
         Using TEmpresas As New MainTables.Empresas
             Dim Tr = IConn.DefaultConnection.NewTransaction
             TEmpresas.NIF = "B12345678"

@@ -54,3 +54,51 @@ Public Class DbConfigTests
     End Sub
 
 End Class
+
+''' <summary>
+''' A data class (Main.Usuarios) written and read back through Pribeza's DataTable: each field kind converts to
+''' and from the database, a stale row version is refused, and a delete removes the row.
+''' </summary>
+Public Class DataTableTests
+
+    <Fact>
+    Public Sub EscribeLeeActualizaYBorraUnRegistro()
+        BaseDeDatos.BaseConectada()
+        Dim Fecha As New Date(2026, 12, 14, 10, 30, 0)
+        Using Nuevo As New MainTables.Usuarios
+            ' A new record starts from the field defaults, as the forms' "new" does.
+            Nuevo.Clear()
+            Nuevo.ID = "PRUEBA"
+            Nuevo.Item("Nombre") = "Usuario de prueba"
+            Nuevo.Item("Bloqueado") = True
+            Nuevo.Item("LastConnectionDate") = Fecha
+            Nuevo.Item("ChartYears") = 3
+            Nuevo.Item("CustomColors") = New Byte() {1, 2, 3}
+            Assert.True(Nuevo.Update(), Nuevo.ICONN.LastErrorMsg?.Message)
+        End Using
+
+        Using Leido As New MainTables.Usuarios, Otro As New MainTables.Usuarios
+            Assert.True(Leido.Read("PRUEBA"))
+            Assert.True(Leido.Found)
+            Assert.Equal("Usuario de prueba", Leido.Item("Nombre"))
+            Assert.Equal(True, Leido.Item("Bloqueado"))
+            Assert.Equal(Fecha, CDate(Leido.Item("LastConnectionDate")))
+            Assert.Equal(3, CInt(Leido.Item("ChartYears")))
+            Assert.Equal(New Byte() {1, 2, 3}, CType(Leido.Item("CustomColors"), Byte()))
+            Assert.Equal(True, Leido.Item("SelectEmpresa"))
+
+            ' Another copy saves first; the one still holding the old version is refused.
+            Assert.True(Otro.Read("PRUEBA"))
+            Otro.Item("Nombre") = "Cambiado"
+            Assert.True(Otro.Update())
+            Leido.Item("Nombre") = "Tarde"
+            Assert.False(Leido.Update())
+            Assert.IsType(Of Pribeza.Data.Exceptions.RowVersionException)(Leido.ICONN.LastErrorMsg)
+
+            Assert.True(Otro.Delete())
+            Assert.True(Leido.Read("PRUEBA"))
+            Assert.False(Leido.Found)
+        End Using
+    End Sub
+
+End Class
