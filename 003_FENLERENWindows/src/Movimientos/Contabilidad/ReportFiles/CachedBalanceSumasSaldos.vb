@@ -4,7 +4,7 @@ Namespace Movimientos.Contabilidad.ReportFiles
  ''' Report source for BalanceSumasSaldos. Every property returns a fixed value and ignores anything
  ''' assigned to it.
  ''' </summary>
- <System.Drawing.ToolboxBitmap([GetType](CrystalDecisions.Shared.ExportOptions), "report.bmp"), _
+ <System.Drawing.ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp"), _
  System.ComponentModel.ToolboxItem(False)> _
 Public Class CachedBalanceSumasSaldos
     Inherits System.ComponentModel.Component
