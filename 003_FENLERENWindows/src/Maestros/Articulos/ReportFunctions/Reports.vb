@@ -18,6 +18,19 @@ Namespace Maestros.Articulos.ReportFunctions
 #Region "Helpers"
 
         ''' <summary>
+        ''' Adds a join. A left field written with its alias ("A.Familia") is taken as it stands, so
+        ''' the join can hang from a joined table; an empty schema means Table is a sub-query.
+        ''' </summary>
+        Private Function Relacion(ByVal R As ReportDefinition, ByVal Schema As String, ByVal Table As String, ByVal LeftFields As String(), ByVal RightFields As String(), ByVal Type As RelationType, ByVal [Alias] As String) As SearchRelation
+            Dim Rel As SearchRelation = R.AddRelation(Schema, Table, LeftFields, RightFields, Type, [Alias])
+            For i As Integer = 0 To LeftFields.Length - 1
+                If LeftFields(i).Contains(".") Then Rel.LeftFields(i) = New SearchRelationField(LeftFields(i), True)
+            Next
+            Rel.IsSubQuery = String.IsNullOrEmpty(Schema)
+            Return Rel
+        End Function
+
+        ''' <summary>
         ''' Opens the report window with the definition and report class. The window's title and the
         ''' report's title are the definition's, so one report class can serve several listings.
         ''' </summary>
@@ -84,8 +97,8 @@ Namespace Maestros.Articulos.ReportFunctions
         Private Function DefinicionVentas(ByVal Title As String) As ReportDefinition
             Dim R As New ReportDefinition(Preferences.CurrentConection, "LineasAlbaranesVenta", Preferences.CurrentSchema, "L")
             R.Title = Title
-            R.AddRelation(Preferences.CurrentSchema, "AlbaranesVenta", "Albaran", "ID", RelationType.InnerJoin, "AV")
-            R.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.LeftJoin, "A")
+            Relacion(R, Preferences.CurrentSchema, "AlbaranesVenta", {"Albaran"}, {"ID"}, RelationType.InnerJoin, "AV")
+            Relacion(R, Preferences.CurrentSchema, "Articulos", {"Articulo"}, {"ID"}, RelationType.LeftJoin, "A")
             FiltrosFecha(R, "AV.Fecha")
             R.AddTextFilter("Desde Cliente", SearchCondition.GreatherEqual, True, 6, "AV.Cliente").RelatedTable = New DC.Clientes
             R.AddTextFilter("Hasta Cliente", SearchCondition.LessEqual, True, 6, "AV.Cliente").RelatedTable = New DC.Clientes
@@ -98,8 +111,8 @@ Namespace Maestros.Articulos.ReportFunctions
         Private Function DefinicionCompras(ByVal Title As String) As ReportDefinition
             Dim R As New ReportDefinition(Preferences.CurrentConection, "LineasAlbaranesCompra", Preferences.CurrentSchema, "L")
             R.Title = Title
-            R.AddRelation(Preferences.CurrentSchema, "AlbaranesCompra", "Albaran", "ID", RelationType.InnerJoin, "AC")
-            R.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.LeftJoin, "A")
+            Relacion(R, Preferences.CurrentSchema, "AlbaranesCompra", {"Albaran"}, {"ID"}, RelationType.InnerJoin, "AC")
+            Relacion(R, Preferences.CurrentSchema, "Articulos", {"Articulo"}, {"ID"}, RelationType.LeftJoin, "A")
             FiltrosFecha(R, "AC.Fecha")
             R.AddTextFilter("Desde Proveedor", SearchCondition.GreatherEqual, True, 6, "AC.Proveedor").RelatedTable = New DC.Proveedores
             R.AddTextFilter("Hasta Proveedor", SearchCondition.LessEqual, True, 6, "AC.Proveedor").RelatedTable = New DC.Proveedores
@@ -114,7 +127,7 @@ Namespace Maestros.Articulos.ReportFunctions
         ''' </summary>
         Private Sub ABC(ByVal R As ReportDefinition, ByVal Rotura As Boolean)
             If Rotura Then
-                R.AddRelation(Preferences.CurrentSchema, "Familias", "A.Familia", "ID", RelationType.LeftJoin, "F")
+                Relacion(R, Preferences.CurrentSchema, "Familias", {"A.Familia"}, {"ID"}, RelationType.LeftJoin, "F")
                 OrdenFijo(R, "Familia", "A.Familia")
                 R.AddColumn("A.Familia", "Familia")
                 R.AddColumn("F.Nombre", "NombreFamilia")
@@ -141,8 +154,8 @@ Namespace Maestros.Articulos.ReportFunctions
         Private Function DefinicionExistencias(ByVal Title As String, ByVal ParamArray Claves As String()) As ReportDefinition
             Dim R As New ReportDefinition(Preferences.CurrentConection, "Existencias", Preferences.CurrentSchema, "E")
             R.Title = Title
-            R.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.InnerJoin, "A")
-            R.AddRelation(Preferences.CurrentSchema, "Almacenes", "Almacen", "ID", RelationType.LeftJoin, "AL")
+            Relacion(R, Preferences.CurrentSchema, "Articulos", {"Articulo"}, {"ID"}, RelationType.InnerJoin, "A")
+            Relacion(R, Preferences.CurrentSchema, "Almacenes", {"Almacen"}, {"ID"}, RelationType.LeftJoin, "AL")
             FiltrosAlmacen(R, "E.Almacen")
             FiltrosArticulo(R, "A")
             With R.AddComboBoxFilter("Existencias", SearchCondition.NotEqual, {"Solo con existencias", "Solo sin existencias"}, "CASE WHEN E.Stock <> 0 THEN 0 ELSE 1 END")
@@ -184,9 +197,9 @@ Namespace Maestros.Articulos.ReportFunctions
         Private Function DefinicionExistenciasFecha(ByVal Title As String, ByVal ParamArray Claves As String()) As ReportDefinition
             Dim R As New ReportDefinition(Preferences.CurrentConection, "DetalleStockToDate", Preferences.CurrentSchema, "D")
             R.Title = Title
-            R.AddRelation(Preferences.CurrentSchema, "StockToDate", "Parent", "ID", RelationType.InnerJoin, "S")
-            R.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.InnerJoin, "A")
-            R.AddRelation(Preferences.CurrentSchema, "Almacenes", "Almacen", "ID", RelationType.LeftJoin, "AL")
+            Relacion(R, Preferences.CurrentSchema, "StockToDate", {"Parent"}, {"ID"}, RelationType.InnerJoin, "S")
+            Relacion(R, Preferences.CurrentSchema, "Articulos", {"Articulo"}, {"ID"}, RelationType.InnerJoin, "A")
+            Relacion(R, Preferences.CurrentSchema, "Almacenes", {"Almacen"}, {"ID"}, RelationType.LeftJoin, "AL")
             R.AddTextFilter("Cálculo de stock", SearchCondition.Equals, "S.ID").RelatedTable = New FENLEREN.Data.MainTables.StockToDate
             R.AddDatePickerFilter("Fecha", SearchCondition.Equals, "S.Fecha")
             FiltrosAlmacen(R, "D.Almacen")
@@ -231,7 +244,7 @@ Namespace Maestros.Articulos.ReportFunctions
                 Preferences.CurrentSchema)
             Dim R As New ReportDefinition(Preferences.CurrentConection, "Articulos", Preferences.CurrentSchema, "A")
             R.Title = Title
-            R.AddRelation(String.Empty, Movimientos, "ID", "Articulo", RelationType.InnerJoin, "M")
+            Relacion(R, String.Empty, Movimientos, {"ID"}, {"Articulo"}, RelationType.InnerJoin, "M")
             FiltrosFecha(R, "M.Fecha")
             FiltrosAlmacen(R, "M.Almacen")
             FiltrosArticulo(R, "A")
@@ -259,9 +272,9 @@ Namespace Maestros.Articulos.ReportFunctions
         Private Function DefinicionPrecios(ByVal Title As String, ByVal Escalonado As Boolean, ByVal Variantes As Boolean) As ReportDefinition
             Dim R As New ReportDefinition(Preferences.CurrentConection, "TarifasArt", Preferences.CurrentSchema, "T")
             R.Title = Title
-            R.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.InnerJoin, "A")
-            R.AddRelation(Preferences.CurrentSchema, "Familias", "A.Familia", "ID", RelationType.LeftJoin, "F")
-            R.AddRelation(Preferences.CurrentSchema, "Tarifas", "Tarifa", "ID", RelationType.LeftJoin, "TR")
+            Relacion(R, Preferences.CurrentSchema, "Articulos", {"Articulo"}, {"ID"}, RelationType.InnerJoin, "A")
+            Relacion(R, Preferences.CurrentSchema, "Familias", {"A.Familia"}, {"ID"}, RelationType.LeftJoin, "F")
+            Relacion(R, Preferences.CurrentSchema, "Tarifas", {"Tarifa"}, {"ID"}, RelationType.LeftJoin, "TR")
             R.AddTextFilter("Desde Tarifa", SearchCondition.GreatherEqual, True, 2, "T.Tarifa").RelatedTable = New DA.Tarifas
             R.AddTextFilter("Hasta Tarifa", SearchCondition.LessEqual, True, 2, "T.Tarifa").RelatedTable = New DA.Tarifas
             FiltrosArticulo(R, "A")
@@ -360,7 +373,7 @@ Namespace Maestros.Articulos.ReportFunctions
         Public Sub ArticulosPorFamilia(ByVal MdiParent As Form)
             Dim R As New ReportDefinition(Preferences.CurrentConection, "Articulos", Preferences.CurrentSchema, "A")
             R.Title = "Artículos por familia"
-            R.AddRelation(Preferences.CurrentSchema, "Familias", "Familia", "ID", RelationType.LeftJoin, "F")
+            Relacion(R, Preferences.CurrentSchema, "Familias", {"Familia"}, {"ID"}, RelationType.LeftJoin, "F")
             FiltrosArticulo(R, "A")
             OrdenFijo(R, "Familia", "A.Familia")
             OrdenarArticulo(R, "A")
@@ -382,8 +395,8 @@ Namespace Maestros.Articulos.ReportFunctions
         Public Sub ArticulosPorSubFamilia(ByVal MdiParent As Form)
             Dim R As New ReportDefinition(Preferences.CurrentConection, "Articulos", Preferences.CurrentSchema, "A")
             R.Title = "Artículos por familia y sub-familia"
-            R.AddRelation(Preferences.CurrentSchema, "Familias", "Familia", "ID", RelationType.LeftJoin, "F")
-            R.AddRelation(Preferences.CurrentSchema, "SubFamilias", "SubFamilia", "ID", RelationType.LeftJoin, "S")
+            Relacion(R, Preferences.CurrentSchema, "Familias", {"Familia"}, {"ID"}, RelationType.LeftJoin, "F")
+            Relacion(R, Preferences.CurrentSchema, "SubFamilias", {"SubFamilia"}, {"ID"}, RelationType.LeftJoin, "S")
             FiltrosArticulo(R, "A")
             OrdenFijo(R, "Familia", "A.Familia")
             OrdenFijo(R, "Sub-Familia", "A.SubFamilia")
@@ -407,7 +420,7 @@ Namespace Maestros.Articulos.ReportFunctions
         Public Sub ArticulosPorMarca(ByVal MdiParent As Form)
             Dim R As New ReportDefinition(Preferences.CurrentConection, "Articulos", Preferences.CurrentSchema, "A")
             R.Title = "Artículos por marca comercial"
-            R.AddRelation(Preferences.CurrentSchema, "Marcas", "Marca", "ID", RelationType.LeftJoin, "M")
+            Relacion(R, Preferences.CurrentSchema, "Marcas", {"Marca"}, {"ID"}, RelationType.LeftJoin, "M")
             FiltrosArticulo(R, "A")
             OrdenFijo(R, "Marca", "A.Marca")
             OrdenarArticulo(R, "A")
@@ -482,8 +495,8 @@ Namespace Maestros.Articulos.ReportFunctions
         Public Sub ComparativaComprasVentas(ByVal MdiParent As Form)
             Dim R As New ReportDefinition(Preferences.CurrentConection, "Articulos", Preferences.CurrentSchema, "A")
             R.Title = "Comparativa de Compras / Ventas por Artículo"
-            R.AddRelation(String.Empty, String.Format("(SELECT L.Articulo, SUM(L.Unidades) AS Unidades, SUM(L.Neto) AS Importe FROM {0}.LineasAlbaranesCompra L GROUP BY L.Articulo)", Preferences.CurrentSchema), "ID", "Articulo", RelationType.LeftJoin, "C")
-            R.AddRelation(String.Empty, String.Format("(SELECT L.Articulo, SUM(L.Unidades) AS Unidades, SUM(L.Neto) AS Importe FROM {0}.LineasAlbaranesVenta L GROUP BY L.Articulo)", Preferences.CurrentSchema), "ID", "Articulo", RelationType.LeftJoin, "V")
+            Relacion(R, String.Empty, String.Format("(SELECT L.Articulo, SUM(L.Unidades) AS Unidades, SUM(L.Neto) AS Importe FROM {0}.LineasAlbaranesCompra L GROUP BY L.Articulo)", Preferences.CurrentSchema), {"ID"}, {"Articulo"}, RelationType.LeftJoin, "C")
+            Relacion(R, String.Empty, String.Format("(SELECT L.Articulo, SUM(L.Unidades) AS Unidades, SUM(L.Neto) AS Importe FROM {0}.LineasAlbaranesVenta L GROUP BY L.Articulo)", Preferences.CurrentSchema), {"ID"}, {"Articulo"}, RelationType.LeftJoin, "V")
             FiltrosArticulo(R, "A")
             FiltroFijo(R, "Con movimientos", "COALESCE(C.Articulo, V.Articulo)")
             OrdenarArticulo(R, "A")
@@ -509,7 +522,7 @@ Namespace Maestros.Articulos.ReportFunctions
         Public Sub ExistenciasACaducar(ByVal MdiParent As Form)
             Dim R As New ReportDefinition(Preferences.CurrentConection, "Existencias", Preferences.CurrentSchema, "E")
             R.Title = "Existencias cercanas a Caducar"
-            R.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.InnerJoin, "A")
+            Relacion(R, Preferences.CurrentSchema, "Articulos", {"Articulo"}, {"ID"}, RelationType.InnerJoin, "A")
             R.AddDatePickerFilter("Caducan hasta", SearchCondition.LessEqual, "E.FechaCaducidad")
             FiltroFijo(R, "Con caducidad", "E.FechaCaducidad")
             FiltroFijo(R, "Con existencias", "CASE WHEN E.Stock > 0 THEN 1 END")
