@@ -81,7 +81,7 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             rDef.GroupBy.AddRange(New String() {"A.FacturaEmitida", "B.Fecha", "B.NFra", "B.CLNif", "D.Nombrefiscal", "C.NumDocumento", "B.Cliente", "N.IVA"})
 
 
-            Dim Report As New CommonDialogs.FrmReportWindow()
+            Dim Report As New Windows.CommonDialogs.FrmReportWindow()
             Report.ReportDefinition = rDef
             Report.LocalReport = New FENLEREN.Windows.Movimientos.Contabilidad.ReportFiles.FacturasEmitidasAgrupadoCliente
             Report.ShowReport(MdiParent)
@@ -144,7 +144,7 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             ' without aggregation.
             rDef.GroupBy.AddRange(New String() {"B.Cliente", "C.Nombrefiscal", "C.Poblacion", "C.Provincia"})
 
-            Dim Report As New CommonDialogs.FrmReportWindow()
+            Dim Report As New Windows.CommonDialogs.FrmReportWindow()
             Report.ReportDefinition = rDef
             Report.LocalReport = New FENLEREN.Windows.Movimientos.Contabilidad.ReportFiles.ClientesTotFacturasEmitidas
             Report.ShowReport(MdiParent)
@@ -240,7 +240,7 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             ' which is in the key.
             rDef.GroupBy.AddRange(New String() {"LN.IDIVA", "LN.Ejercicio", "LN.FacturaEmitida", "FE.Fecha", "FE.NFra", "FE.Cliente", "FE.ClNif", "FE.ClNombreFiscal", "IVA.IVA", "IVA.Req", "I.Nombre", "FE.TipoIva"})
 
-            Dim Report As New CommonDialogs.FrmReportWindow()
+            Dim Report As New Windows.CommonDialogs.FrmReportWindow()
             Report.ReportDefinition = rDef
             Report.LocalReport = New FENLEREN.Windows.Movimientos.Contabilidad.ReportFiles.FacturasEmitidasAgrupadoIva
             Report.ShowReport(MdiParent)
@@ -322,7 +322,7 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             ' country for grouping in the report.
             rDef.GroupBy.AddRange(New String() {"A.FacturaEmitida", "B.Fecha", "B.NFra", "B.Cliente", "E.Nif", "E.NombreFiscal", "C.NumDocumento", "N.IVA", "B.Pais", "D.Nombre"})
 
-            Dim Report As New CommonDialogs.FrmReportWindow()
+            Dim Report As New Windows.CommonDialogs.FrmReportWindow()
             Report.ReportDefinition = rDef
             Report.LocalReport = New FENLEREN.Windows.Movimientos.Contabilidad.ReportFiles.FacturasEmitidasAgrupadoPais
             Report.ShowReport(MdiParent)

@@ -99,7 +99,7 @@ Partial Public Module Reports
         RepDef.GroupBy.Add("U.Nombre")
         RepDef.GroupBy.Add("V.Nombre")
 
-        Dim frmR As CommonDialogs.FrmReportWindow = New CommonDialogs.FrmReportWindow
+        Dim frmR As Windows.CommonDialogs.FrmReportWindow = New Windows.CommonDialogs.FrmReportWindow
         frmR.ReportDefinition = RepDef
         frmR.LocalReport = New ReportFiles.AlbaranesVentaResumenPorArticuloVariante
         frmR.ShowReport(MdiParent)
@@ -198,7 +198,7 @@ Partial Public Module Reports
         RepDef.GroupBy.Add("F.nombre")
         RepDef.GroupBy.Add("A.Descripcion")
 
-        Dim frmR As CommonDialogs.FrmReportWindow = New CommonDialogs.FrmReportWindow
+        Dim frmR As Windows.CommonDialogs.FrmReportWindow = New Windows.CommonDialogs.FrmReportWindow
         frmR.ReportDefinition = RepDef
         frmR.LocalReport = New ReportFiles.AlbaranesVentaResumenBenefPorArticulo
 
@@ -318,7 +318,7 @@ Partial Public Module Reports
         RepDef.AddColumn(Preferences.CurrentEmpresa.DecimalesUnidades.ToString, "DecUds")
         RepDef.AddColumn(Preferences.CurrentEmpresa.DecimalesVenta.ToString, "DecVenta")
 
-        Dim frmR As CommonDialogs.FrmReportWindow = New CommonDialogs.FrmReportWindow
+        Dim frmR As Windows.CommonDialogs.FrmReportWindow = New Windows.CommonDialogs.FrmReportWindow
         frmR.ReportDefinition = RepDef
         frmR.LocalReport = New ReportFiles.AlbaranesVentaDetallado
         frmR.ShowReport(MdiParent)

@@ -56,7 +56,7 @@ Partial Public Module Reports
         rd.AddColumn("impuestos")
         rd.AddColumn("liquido")
 
-        Dim rw As New CommonDialogs.FrmReportWindow()
+        Dim rw As New Windows.CommonDialogs.FrmReportWindow()
         rw.ReportDefinition = rd
         rw.LocalReport = New ReportFiles.PedidosVenta()
         ' These names must match the fields and totals in the PedidosVenta layout. Lines and
@@ -84,7 +84,7 @@ Partial Public Module Reports
     Public Sub ListadoPedidosVentaxCliente(ByVal MdiParent As Form)
         Dim rd As New Pribeza.Data.ReportDefinition(Pribeza.Data.IConn.DefaultConnection, "PedidosCliente", FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "PV")
 
-        Dim rw As CommonDialogs.FrmReportWindow
+        Dim rw As Windows.CommonDialogs.FrmReportWindow
 
         rd.DataSetName = "comando"
         rd.Title = "Listado Pedidos Venta por cliente"
@@ -145,7 +145,7 @@ Partial Public Module Reports
         rd.AddColumn("D.nombre", "NombDelg")
         rd.AddColumn("PV.Delegacion")
 
-        rw = New CommonDialogs.FrmReportWindow()
+        rw = New Windows.CommonDialogs.FrmReportWindow()
         rw.ReportDefinition = rd
         rw.LocalReport = New ReportFiles.PedidoVentaxCliente()
 
@@ -279,7 +279,7 @@ Partial Public Module Reports
         r.AddColumn("PV.Vendedor")
         r.AddColumn("V.Nombre", "NombreVendedor")
 
-        Dim rw As New CommonDialogs.FrmReportWindow()
+        Dim rw As New Windows.CommonDialogs.FrmReportWindow()
         rw.ReportDefinition = r
         rw.LocalReport = New ReportFiles.PreparaPedidosxUbicacion()
 
