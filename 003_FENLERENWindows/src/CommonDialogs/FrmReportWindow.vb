@@ -82,7 +82,7 @@ Public Class FrmReportWindow
 			Me.ReportOptions.Enabled = value
 		End Set
 	End Property
-	Public ReadOnly Property FieldFormat(ByVal Key As String) As FieldFormat
+	Default Public ReadOnly Property Item(ByVal Key As String) As FieldFormat
 		Get
 			Dim FO As FieldObject = LocalReport.ReportDefinition.ReportObjects(Key)
 			Return FO.FieldFormat

@@ -127,7 +127,7 @@ Partial Public Module Reports
 		Dim AlmacenesTable As New Almacenes
 		Dim AlbaranesVentaTable As New AlbaranesVenta
 		Dim ClientesTable As New Clientes
-		Dim FacturasTable As New FacturasVenta
+		Dim FacturasTable As New FENLEREN.Data.Movimientos.Almacen.FacturasVenta
 		Dim ZonasTable As New Zonas
 
 
