@@ -302,6 +302,37 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             MostrarInforme(R, New ReportFiles.ExtractoCompleto, MdiParent)
         End Sub
 
+        ''' <summary>
+        ''' ResultPreview handler of the account ledger that FrmExtracto builds for printing and
+        ''' export. Its from-date filters are marked Skip, so they stay out of the WHERE clause; when
+        ''' one holds a date, the lines before it are summed into a first "Suma Anterior...." row and
+        ''' the lines from that date follow, in ledger order, as the form shows them on screen.
+        ''' </summary>
+        Public Sub FormatExtracto(ByVal sender As Object, ByVal e As ReportDefinition.ResultPreviewEventArgs)
+            Dim R As ReportDefinition = TryCast(sender, ReportDefinition)
+            If R Is Nothing OrElse e.SQL Is Nothing OrElse e.SQL.LastIndexOf("ORDER BY") < 0 Then Exit Sub
+            Dim Campo As String = Nothing
+            Dim Desde As Date? = Nothing
+            For Each F As SearchField In R.Fields
+                Dim D As SearchDateField = TryCast(F, SearchDateField)
+                If D Is Nothing OrElse Not D.Skip OrElse D.Result Is Nothing Then Continue For
+                Desde = D.Result
+                Campo = If(D.Fields(0).EndsWith("FechaValor", StringComparison.OrdinalIgnoreCase), "FechaValor", "Fecha")
+                Exit For
+            Next
+            If Desde Is Nothing Then Exit Sub
+            e.Params.Add(New System.Data.SqlClient.SqlParameter("@Fecha", Desde.Value))
+            ' SQL Server allows no ORDER BY inside a CTE without TOP; the outer query orders.
+            e.SQL = e.SQL.Substring(0, e.SQL.LastIndexOf("ORDER BY")).Trim
+            e.SQL = String.Format("WITH cte AS ({0})
+                        SELECT MIN(Cuenta) AS Cuenta, MIN(NombreCuenta) AS NombreCuenta, '' AS ID, MIN(Ejercicio) AS Ejercicio, '' AS Asiento, NULL AS Fecha, NULL AS FechaValor, '' AS NumDocumento,
+                                'Suma Anterior....' AS Comentario, '' AS CCoste, SUM(Debe) AS Debe, SUM(Haber) AS Haber, SUM(Debe) - SUM(Haber) AS Saldo, MIN(Punteado + 0) AS Punteado
+                                FROM cte WHERE {1} < @Fecha
+                        UNION ALL
+                        SELECT Cuenta, NombreCuenta, ID, Ejercicio, Asiento, Fecha, FechaValor, NumDocumento, Comentario, CCoste, Debe, Haber, Saldo, Punteado FROM cte WHERE {1} >= @Fecha
+                        ORDER BY Ejercicio ASC, {1} ASC, Asiento ASC, ID ASC", e.SQL, Campo)
+        End Sub
+
 #End Region
 
 #Region "Balances"
