@@ -134,10 +134,9 @@ Namespace Maestros.Articulos.ReportFunctions
                 R.GroupBy.Add("A.Familia")
                 R.GroupBy.Add("F.Nombre")
             End If
-            Dim S As New SortField("Ordenar por....", True)
-            S.Items.Add(New ExtendedComboItem("Importe", "SUM(L.Neto) DESC"))
-            S.Items.Add(New ExtendedComboItem("Unidades", "SUM(L.Unidades) DESC"))
-            S.Items.Add(New ExtendedComboItem("Código", "L.Articulo"))
+            Dim S As New SortField("Ordenar por....", True, SortField.SortType.Descending)
+            S.Items.Add(New ExtendedComboItem("Importe", "SUM(L.Neto)"))
+            S.Items.Add(New ExtendedComboItem("Unidades", "SUM(L.Unidades)"))
             R.SortBy.Add(S)
             R.AddColumn("L.Articulo", "Articulo")
             R.AddColumn("A.Nombre", "Nombre")
@@ -172,6 +171,7 @@ Namespace Maestros.Articulos.ReportFunctions
             R.GroupBy.Add("AL.Nombre")
             R.GroupBy.Add("E.Articulo")
             R.GroupBy.Add("A.Nombre")
+            R.GroupBy.Add("A.ID")
             R.GroupBy.Add("A.Referencia")
             For Each Clave As String In Claves
                 If Clave = "UndMedida" Then
@@ -216,6 +216,7 @@ Namespace Maestros.Articulos.ReportFunctions
             R.GroupBy.Add("AL.Nombre")
             R.GroupBy.Add("D.Articulo")
             R.GroupBy.Add("A.Nombre")
+            R.GroupBy.Add("A.ID")
             R.GroupBy.Add("A.Referencia")
             For Each Clave As String In Claves
                 R.AddColumn("D." & Clave, Clave)
