@@ -387,7 +387,7 @@ Namespace Movimientos.Contabilidad.ReportFunctions
 
         ''' <summary>
         ''' A balance laid out by a balance guide: the lines of the guide chosen (DetalleGuiaBalances
-        ''' G) in their order, each with the balance of the entry lines of the year whose account
+        ''' G) in their order, each with the sums of the entry lines of the year whose account
         ''' starts with the line's account (B).
         ''' </summary>
         <BlockableReport("Contabilidad", "Balance según guía de balances")>
@@ -398,7 +398,9 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             Dim Ejercicio As SearchNumericField = R.AddNumericFilter("Ejercicio", SearchCondition.Igual, New String() {"B.Ejercicio"})
             Ejercicio.Result = Preferences.CurrentEjercicio
             Ejercicio.IsRequired = True
-            R.AddOuterApply(String.Format("SELECT D.Ejercicio, SUM(D.Debe) AS Debe, SUM(D.Haber) AS Haber FROM {0}.DetalleAsientos D WHERE G.Cuenta IS NOT NULL AND G.Cuenta <> '' AND D.Cuenta LIKE RTRIM(G.Cuenta) + '%' GROUP BY D.Ejercicio", Preferences.CurrentSchema), "B")
+            ' One row per year of the ledger for every line of the guide, so that the title lines
+            ' (no account, NULL sums) stay in the year chosen.
+            R.AddOuterApply(String.Format("SELECT E.Ejercicio, SUM(D.Debe) AS Debe, SUM(D.Haber) AS Haber FROM (SELECT DISTINCT Ejercicio FROM {0}.DetalleAsientos) E LEFT JOIN {0}.DetalleAsientos D ON D.Ejercicio = E.Ejercicio AND G.Cuenta <> '' AND D.Cuenta LIKE RTRIM(G.Cuenta) + '%' GROUP BY E.Ejercicio", Preferences.CurrentSchema), "B")
             R.AddTextFilter("Guía de balances", SearchCondition.Equals, New String() {"G.Guia"}).RelatedTable = New FENLEREN.Data.Maestros.Contabilidad.GuiaBalances
             Ordenar(R, "G.Guia", "G.SortIndex")
             R.AddColumn("G.Guia", "Guia")
