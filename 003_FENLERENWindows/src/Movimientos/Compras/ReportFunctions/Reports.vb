@@ -16,6 +16,16 @@ Namespace Movimientos.Compras.ReportFunctions
     ''' </summary>
     Public Module Reports
 
+        ''' <summary>
+        ''' The purchase-need rules the order form's wizard fills an order from: the stock minimum,
+        ''' the stock maximum or the sales estimate (as the Necesidad de compra listings).
+        ''' </summary>
+        Public Enum WizardKind
+            Minimo
+            Maximo
+            Estimacion
+        End Enum
+
 #Region "Helpers"
 
         ''' <summary>
@@ -528,6 +538,23 @@ Namespace Movimientos.Compras.ReportFunctions
         <BlockableReport("Movimientos de Compra", "Servir pedidos de cliente según compras")>
         Public Sub ServicioPedidos(ByVal MdiParent As Form)
             Mostrar(DefinicionServicio("Servir pedidos de cliente según compras", False), New ReportFiles.ServirPedidos, MdiParent)
+        End Sub
+
+        ''' <summary>
+        ''' From a purchase delivery note (FrmAlbaranesCompra): the customer orders that the articles
+        ''' of the note can serve, per variant when the company keeps variants.
+        ''' </summary>
+        Public Sub ServicioPedidos(ByVal MdiParent As Form, ByVal PorVariante As Boolean, ByVal Albaran As String)
+            Dim R As ReportDefinition = DefinicionServicio(If(PorVariante, "Servir pedidos de cliente según compras (Con variante)", "Servir pedidos de cliente según compras"), PorVariante)
+            If Not String.IsNullOrEmpty(Albaran) Then
+                FiltroFijo(R, "Artículos del albarán", String.Format("CASE WHEN L.Articulo IN (SELECT Articulo FROM {0}.LineasAlbaranesCompra WHERE Albaran = @AlbaranCompra) THEN 1 END", Preferences.CurrentSchema))
+                R.CustomParams.Add(New System.Data.SqlClient.SqlParameter("@AlbaranCompra", Albaran))
+            End If
+            If PorVariante Then
+                Mostrar(R, New ReportFiles.ServirPedidosVariante, MdiParent)
+            Else
+                Mostrar(R, New ReportFiles.ServirPedidos, MdiParent)
+            End If
         End Sub
 
         Public Sub ServicioPedidosVariante()
