@@ -12,7 +12,7 @@ Namespace Movimientos.Contabilidad.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Clientes totalizando facturas emitidas"
+            Me.SummaryInfo.ReportTitle = "Facturas emitidas totalizadas por clientes"
         End Sub
 
         Public Overrides Property ResourceName() As String

@@ -12,7 +12,7 @@ Namespace Movimientos.Contabilidad.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Facturas emitidas"
+            Me.SummaryInfo.ReportTitle = "Listado de facturas emitidas"
         End Sub
 
         Public Overrides Property ResourceName() As String

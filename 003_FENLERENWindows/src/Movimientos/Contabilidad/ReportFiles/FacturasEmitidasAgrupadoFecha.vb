@@ -12,7 +12,7 @@ Namespace Movimientos.Contabilidad.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Facturas emitidas totalizadas por fecha"
+            Me.SummaryInfo.ReportTitle = "Facturas emitidas totalizado por fecha"
         End Sub
 
         Public Overrides Property ResourceName() As String

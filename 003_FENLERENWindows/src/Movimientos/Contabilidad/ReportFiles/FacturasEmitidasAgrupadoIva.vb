@@ -12,7 +12,7 @@ Namespace Movimientos.Contabilidad.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Facturas emitidas totalizadas por IVA"
+            Me.SummaryInfo.ReportTitle = "Facturas emitidas agrupadas por tipo de IVA"
         End Sub
 
         Public Overrides Property ResourceName() As String

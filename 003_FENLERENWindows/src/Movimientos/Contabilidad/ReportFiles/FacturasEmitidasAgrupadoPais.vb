@@ -12,7 +12,7 @@ Namespace Movimientos.Contabilidad.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Facturas emitidas totalizadas por país"
+            Me.SummaryInfo.ReportTitle = "Facturas emitidas agrupado por país y cliente"
         End Sub
 
         Public Overrides Property ResourceName() As String

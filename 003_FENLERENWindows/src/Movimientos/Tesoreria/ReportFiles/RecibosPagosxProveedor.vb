@@ -12,7 +12,7 @@ Namespace Movimientos.Tesoreria.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Recibos de pago por proveedor"
+            Me.SummaryInfo.ReportTitle = "Listado de Previsión de Pagos por Proveedores"
         End Sub
 
         Public Overrides Property ResourceName() As String

@@ -12,7 +12,7 @@ Namespace Movimientos.Ventas.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Detalle de líneas de albarán"
+            Me.SummaryInfo.ReportTitle = "Listado de albaranes de venta detallado"
         End Sub
 
         Public Overrides Property ResourceName() As String

@@ -12,7 +12,7 @@ Namespace Movimientos.Ventas.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Artículos pendientes de servir por cliente y variante"
+            Me.SummaryInfo.ReportTitle = "Listado de Artículos pendientes de servir por Cliente y Variante"
         End Sub
 
         Public Overrides Property ResourceName() As String

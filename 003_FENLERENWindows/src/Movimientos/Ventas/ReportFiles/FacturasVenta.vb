@@ -12,7 +12,7 @@ Namespace Movimientos.Ventas.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Facturas de venta"
+            Me.SummaryInfo.ReportTitle = "Facturas de Venta"
         End Sub
 
         Public Overrides Property ResourceName() As String

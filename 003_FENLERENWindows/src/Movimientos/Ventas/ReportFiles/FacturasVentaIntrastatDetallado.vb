@@ -12,7 +12,7 @@ Namespace Movimientos.Ventas.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Informe Intrastat (por artículo)"
+            Me.SummaryInfo.ReportTitle = "Facturas de venta Intrastat Detallado"
         End Sub
 
         Public Overrides Property ResourceName() As String

@@ -12,7 +12,7 @@ Namespace Movimientos.Ventas.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Facturas de venta pendientes de cobro"
+            Me.SummaryInfo.ReportTitle = "Facturas de Venta pendientes de cobro"
         End Sub
 
         Public Overrides Property ResourceName() As String

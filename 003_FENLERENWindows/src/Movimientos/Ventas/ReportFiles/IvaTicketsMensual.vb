@@ -12,7 +12,7 @@ Namespace Movimientos.Ventas.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Resumen de IVA mensual"
+            Me.SummaryInfo.ReportTitle = "Resumen de IVA Mensual"
         End Sub
 
         Public Overrides Property ResourceName() As String

@@ -12,7 +12,7 @@ Namespace Movimientos.Ventas.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Pedidos de venta por cliente"
+            Me.SummaryInfo.ReportTitle = "Listado Pedidos Venta por cliente"
         End Sub
 
         Public Overrides Property ResourceName() As String

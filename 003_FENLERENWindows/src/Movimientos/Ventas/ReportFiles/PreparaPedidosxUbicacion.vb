@@ -12,7 +12,7 @@ Namespace Movimientos.Ventas.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Preparación de pedidos por ubicación"
+            Me.SummaryInfo.ReportTitle = "Preparación de pedidos"
         End Sub
 
         Public Overrides Property ResourceName() As String

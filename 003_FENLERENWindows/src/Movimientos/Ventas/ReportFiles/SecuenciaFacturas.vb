@@ -12,7 +12,7 @@ Namespace Movimientos.Ventas.ReportFiles
         Inherits ReportClass
 
         Public Sub New()
-            Me.SummaryInfo.ReportTitle = "Comprobar secuencia de facturas"
+            Me.SummaryInfo.ReportTitle = "Revisar secuencia de facturas"
         End Sub
 
         Public Overrides Property ResourceName() As String
