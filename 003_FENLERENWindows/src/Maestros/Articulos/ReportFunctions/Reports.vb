@@ -57,20 +57,25 @@ Namespace Maestros.Articulos.ReportFunctions
         ''' table under alias A (Desde/Hasta pairs bound one column on both sides).
         ''' </summary>
         Private Sub FiltrosArticulo(ByVal R As ReportDefinition, ByVal A As String)
-            R.AddTextFilter("Desde Artículo", SearchCondition.GreatherEqual, A & ".ID").RelatedTable = New DA.Articulos
-            R.AddTextFilter("Hasta Artículo", SearchCondition.LessEqual, A & ".ID").RelatedTable = New DA.Articulos
+            Dim TArticulos As New DA.Articulos
+            R.AddTextFilter("Desde Artículo", SearchCondition.GreatherEqual, A & ".ID").RelatedTable = TArticulos
+            R.AddTextFilter("Hasta Artículo", SearchCondition.LessEqual, A & ".ID").RelatedTable = TArticulos
             R.AddTextFilter("Descripción", SearchCondition.Likely, A & ".Nombre")
-            R.AddTextFilter("Desde Familia", SearchCondition.GreatherEqual, True, 6, A & ".Familia").RelatedTable = New DA.Familias
-            R.AddTextFilter("Hasta Familia", SearchCondition.LessEqual, True, 6, A & ".Familia").RelatedTable = New DA.Familias
-            R.AddTextFilter("Desde Sub-Familia", SearchCondition.GreatherEqual, True, 6, A & ".SubFamilia").RelatedTable = New DA.SubFamilias
-            R.AddTextFilter("Hasta Sub-Familia", SearchCondition.LessEqual, True, 6, A & ".SubFamilia").RelatedTable = New DA.SubFamilias
-            R.AddTextFilter("Desde Marca", SearchCondition.GreatherEqual, True, 6, A & ".Marca").RelatedTable = New DA.Marcas
-            R.AddTextFilter("Hasta Marca", SearchCondition.LessEqual, True, 6, A & ".Marca").RelatedTable = New DA.Marcas
+            Dim TFamilias As New DA.Familias
+            R.AddTextFilter("Desde Familia", SearchCondition.GreatherEqual, True, 6, A & ".Familia").RelatedTable = TFamilias
+            R.AddTextFilter("Hasta Familia", SearchCondition.LessEqual, True, 6, A & ".Familia").RelatedTable = TFamilias
+            Dim TSubFamilias As New DA.SubFamilias
+            R.AddTextFilter("Desde Sub-Familia", SearchCondition.GreatherEqual, True, 6, A & ".SubFamilia").RelatedTable = TSubFamilias
+            R.AddTextFilter("Hasta Sub-Familia", SearchCondition.LessEqual, True, 6, A & ".SubFamilia").RelatedTable = TSubFamilias
+            Dim TMarcas As New DA.Marcas
+            R.AddTextFilter("Desde Marca", SearchCondition.GreatherEqual, True, 6, A & ".Marca").RelatedTable = TMarcas
+            R.AddTextFilter("Hasta Marca", SearchCondition.LessEqual, True, 6, A & ".Marca").RelatedTable = TMarcas
         End Sub
 
         Private Sub FiltrosAlmacen(ByVal R As ReportDefinition, ByVal Field As String)
-            R.AddTextFilter("Desde Almacén", SearchCondition.GreatherEqual, True, 2, Field).RelatedTable = New DA.Almacenes
-            R.AddTextFilter("Hasta Almacén", SearchCondition.LessEqual, True, 2, Field).RelatedTable = New DA.Almacenes
+            Dim TAlmacenes As New DA.Almacenes
+            R.AddTextFilter("Desde Almacén", SearchCondition.GreatherEqual, True, 2, Field).RelatedTable = TAlmacenes
+            R.AddTextFilter("Hasta Almacén", SearchCondition.LessEqual, True, 2, Field).RelatedTable = TAlmacenes
         End Sub
 
         Private Sub FiltrosFecha(ByVal R As ReportDefinition, ByVal Field As String)
@@ -100,8 +105,9 @@ Namespace Maestros.Articulos.ReportFunctions
             Relacion(R, Preferences.CurrentSchema, "AlbaranesVenta", {"Albaran"}, {"ID"}, RelationType.InnerJoin, "AV")
             Relacion(R, Preferences.CurrentSchema, "Articulos", {"Articulo"}, {"ID"}, RelationType.LeftJoin, "A")
             FiltrosFecha(R, "AV.Fecha")
-            R.AddTextFilter("Desde Cliente", SearchCondition.GreatherEqual, True, 6, "AV.Cliente").RelatedTable = New DC.Clientes
-            R.AddTextFilter("Hasta Cliente", SearchCondition.LessEqual, True, 6, "AV.Cliente").RelatedTable = New DC.Clientes
+            Dim TClientes As New DC.Clientes
+            R.AddTextFilter("Desde Cliente", SearchCondition.GreatherEqual, True, 6, "AV.Cliente").RelatedTable = TClientes
+            R.AddTextFilter("Hasta Cliente", SearchCondition.LessEqual, True, 6, "AV.Cliente").RelatedTable = TClientes
             FiltrosAlmacen(R, "L.Almacen")
             FiltrosArticulo(R, "A")
             Return R
@@ -114,8 +120,9 @@ Namespace Maestros.Articulos.ReportFunctions
             Relacion(R, Preferences.CurrentSchema, "AlbaranesCompra", {"Albaran"}, {"ID"}, RelationType.InnerJoin, "AC")
             Relacion(R, Preferences.CurrentSchema, "Articulos", {"Articulo"}, {"ID"}, RelationType.LeftJoin, "A")
             FiltrosFecha(R, "AC.Fecha")
-            R.AddTextFilter("Desde Proveedor", SearchCondition.GreatherEqual, True, 6, "AC.Proveedor").RelatedTable = New DC.Proveedores
-            R.AddTextFilter("Hasta Proveedor", SearchCondition.LessEqual, True, 6, "AC.Proveedor").RelatedTable = New DC.Proveedores
+            Dim TProveedores As New DC.Proveedores
+            R.AddTextFilter("Desde Proveedor", SearchCondition.GreatherEqual, True, 6, "AC.Proveedor").RelatedTable = TProveedores
+            R.AddTextFilter("Hasta Proveedor", SearchCondition.LessEqual, True, 6, "AC.Proveedor").RelatedTable = TProveedores
             FiltrosAlmacen(R, "L.Almacen")
             FiltrosArticulo(R, "A")
             Return R
@@ -276,8 +283,9 @@ Namespace Maestros.Articulos.ReportFunctions
             Relacion(R, Preferences.CurrentSchema, "Articulos", {"Articulo"}, {"ID"}, RelationType.InnerJoin, "A")
             Relacion(R, Preferences.CurrentSchema, "Familias", {"A.Familia"}, {"ID"}, RelationType.LeftJoin, "F")
             Relacion(R, Preferences.CurrentSchema, "Tarifas", {"Tarifa"}, {"ID"}, RelationType.LeftJoin, "TR")
-            R.AddTextFilter("Desde Tarifa", SearchCondition.GreatherEqual, True, 2, "T.Tarifa").RelatedTable = New DA.Tarifas
-            R.AddTextFilter("Hasta Tarifa", SearchCondition.LessEqual, True, 2, "T.Tarifa").RelatedTable = New DA.Tarifas
+            Dim TTarifas As New DA.Tarifas
+            R.AddTextFilter("Desde Tarifa", SearchCondition.GreatherEqual, True, 2, "T.Tarifa").RelatedTable = TTarifas
+            R.AddTextFilter("Hasta Tarifa", SearchCondition.LessEqual, True, 2, "T.Tarifa").RelatedTable = TTarifas
             FiltrosArticulo(R, "A")
             If Not Escalonado Then FiltroFijo(R, "Sin escalonado", "CASE WHEN ISNULL(T.UdsMin, 0) <= 1 THEN 1 END")
             If Not Variantes Then FiltroFijo(R, "Sin variante", "CASE WHEN T.Variante IS NULL THEN 1 END")
@@ -310,8 +318,9 @@ Namespace Maestros.Articulos.ReportFunctions
         Public Sub ListadoDeFamilias(ByVal MdiParent As Form)
             Dim R As New ReportDefinition(Preferences.CurrentConection, "Familias", Preferences.CurrentSchema)
             R.Title = "Listado de Familias"
-            R.AddTextFilter("Desde Código", SearchCondition.GreatherEqual, True, 6, "ID").RelatedTable = New DA.Familias
-            R.AddTextFilter("Hasta Código", SearchCondition.LessEqual, True, 6, "ID").RelatedTable = New DA.Familias
+            Dim TFamilias As New DA.Familias
+            R.AddTextFilter("Desde Código", SearchCondition.GreatherEqual, True, 6, "ID").RelatedTable = TFamilias
+            R.AddTextFilter("Hasta Código", SearchCondition.LessEqual, True, 6, "ID").RelatedTable = TFamilias
             R.AddTextFilter("Nombre", SearchCondition.Likely, "Nombre")
             R.SortBy.Add(New SortField("Ordenar por....", True))
             R.SortBy(0).Items.Add(New ExtendedComboItem("Código", "ID"))
@@ -331,8 +340,9 @@ Namespace Maestros.Articulos.ReportFunctions
         Public Sub ListadoDeSubFamilias(ByVal MdiParent As Form)
             Dim R As New ReportDefinition(Preferences.CurrentConection, "SubFamilias", Preferences.CurrentSchema)
             R.Title = "Listado de Sub-Familias"
-            R.AddTextFilter("Desde Código", SearchCondition.GreatherEqual, True, 6, "ID").RelatedTable = New DA.SubFamilias
-            R.AddTextFilter("Hasta Código", SearchCondition.LessEqual, True, 6, "ID").RelatedTable = New DA.SubFamilias
+            Dim TSubFamilias As New DA.SubFamilias
+            R.AddTextFilter("Desde Código", SearchCondition.GreatherEqual, True, 6, "ID").RelatedTable = TSubFamilias
+            R.AddTextFilter("Hasta Código", SearchCondition.LessEqual, True, 6, "ID").RelatedTable = TSubFamilias
             R.AddTextFilter("Nombre", SearchCondition.Likely, "Nombre")
             R.SortBy.Add(New SortField("Ordenar por....", True))
             R.SortBy(0).Items.Add(New ExtendedComboItem("Código", "ID"))

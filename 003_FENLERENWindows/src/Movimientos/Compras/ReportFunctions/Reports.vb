@@ -66,20 +66,24 @@ Namespace Movimientos.Compras.ReportFunctions
         End Sub
 
         Private Sub FiltrosProveedor(ByVal R As ReportDefinition, ByVal Field As String)
-            R.AddTextFilter("Desde Proveedor", SearchCondition.GreatherEqual, True, 6, Field).RelatedTable = New DC.Proveedores
-            R.AddTextFilter("Hasta Proveedor", SearchCondition.LessEqual, True, 6, Field).RelatedTable = New DC.Proveedores
+            Dim TProveedores As New DC.Proveedores
+            R.AddTextFilter("Desde Proveedor", SearchCondition.GreatherEqual, True, 6, Field).RelatedTable = TProveedores
+            R.AddTextFilter("Hasta Proveedor", SearchCondition.LessEqual, True, 6, Field).RelatedTable = TProveedores
         End Sub
 
         Private Sub FiltrosAlmacen(ByVal R As ReportDefinition, ByVal Field As String)
-            R.AddTextFilter("Desde Almacén", SearchCondition.GreatherEqual, True, 2, Field).RelatedTable = New DA.Almacenes
-            R.AddTextFilter("Hasta Almacén", SearchCondition.LessEqual, True, 2, Field).RelatedTable = New DA.Almacenes
+            Dim TAlmacenes As New DA.Almacenes
+            R.AddTextFilter("Desde Almacén", SearchCondition.GreatherEqual, True, 2, Field).RelatedTable = TAlmacenes
+            R.AddTextFilter("Hasta Almacén", SearchCondition.LessEqual, True, 2, Field).RelatedTable = TAlmacenes
         End Sub
 
         Private Sub FiltrosArticulo(ByVal R As ReportDefinition, ByVal A As String)
-            R.AddTextFilter("Desde Artículo", SearchCondition.GreatherEqual, A & ".ID").RelatedTable = New DA.Articulos
-            R.AddTextFilter("Hasta Artículo", SearchCondition.LessEqual, A & ".ID").RelatedTable = New DA.Articulos
-            R.AddTextFilter("Desde Familia", SearchCondition.GreatherEqual, True, 6, A & ".Familia").RelatedTable = New DA.Familias
-            R.AddTextFilter("Hasta Familia", SearchCondition.LessEqual, True, 6, A & ".Familia").RelatedTable = New DA.Familias
+            Dim TArticulos As New DA.Articulos
+            R.AddTextFilter("Desde Artículo", SearchCondition.GreatherEqual, A & ".ID").RelatedTable = TArticulos
+            R.AddTextFilter("Hasta Artículo", SearchCondition.LessEqual, A & ".ID").RelatedTable = TArticulos
+            Dim TFamilias As New DA.Familias
+            R.AddTextFilter("Desde Familia", SearchCondition.GreatherEqual, True, 6, A & ".Familia").RelatedTable = TFamilias
+            R.AddTextFilter("Hasta Familia", SearchCondition.LessEqual, True, 6, A & ".Familia").RelatedTable = TFamilias
         End Sub
 
         ''' <summary>A first sort level the user cannot change (the listing's grouping).</summary>
@@ -94,8 +98,9 @@ Namespace Movimientos.Compras.ReportFunctions
             Dim R As New ReportDefinition(Preferences.CurrentConection, "AlbaranesCompra", Preferences.CurrentSchema, "AC")
             R.Title = Title
             FiltrosFecha(R, "AC.Fecha")
-            R.AddTextFilter("Desde Nº Albarán", SearchCondition.GreatherEqual, True, 10, "AC.ID").RelatedTable = New DM.AlbaranesCompra
-            R.AddTextFilter("Hasta Nº Albarán", SearchCondition.LessEqual, True, 10, "AC.ID").RelatedTable = New DM.AlbaranesCompra
+            Dim TAlbaranesCompra As New DM.AlbaranesCompra
+            R.AddTextFilter("Desde Nº Albarán", SearchCondition.GreatherEqual, True, 10, "AC.ID").RelatedTable = TAlbaranesCompra
+            R.AddTextFilter("Hasta Nº Albarán", SearchCondition.LessEqual, True, 10, "AC.ID").RelatedTable = TAlbaranesCompra
             R.AddTextFilter("Su albarán", SearchCondition.Likely, "AC.SuAlbaran")
             FiltrosProveedor(R, "AC.Proveedor")
             FiltrosAlmacen(R, "AC.Almacen")
@@ -125,8 +130,9 @@ Namespace Movimientos.Compras.ReportFunctions
             FiltrosFecha(R, "P.Fecha")
             R.AddDatePickerFilter("Desde Fecha Entrega", SearchCondition.GreatherEqual, "P.FechaEntrega")
             R.AddDatePickerFilter("Hasta Fecha Entrega", SearchCondition.LessEqual, "P.FechaEntrega")
-            R.AddTextFilter("Desde Nº Pedido", SearchCondition.GreatherEqual, True, 10, "P.ID").RelatedTable = New DM.PedidosAProveedor
-            R.AddTextFilter("Hasta Nº Pedido", SearchCondition.LessEqual, True, 10, "P.ID").RelatedTable = New DM.PedidosAProveedor
+            Dim TPedidosAProveedor As New DM.PedidosAProveedor
+            R.AddTextFilter("Desde Nº Pedido", SearchCondition.GreatherEqual, True, 10, "P.ID").RelatedTable = TPedidosAProveedor
+            R.AddTextFilter("Hasta Nº Pedido", SearchCondition.LessEqual, True, 10, "P.ID").RelatedTable = TPedidosAProveedor
             FiltrosProveedor(R, "P.Proveedor")
             FiltrosAlmacen(R, "P.Almacen")
             R.AddColumn("P.ID", "ID")
@@ -260,8 +266,9 @@ Namespace Movimientos.Compras.ReportFunctions
             FiltroFijo(R, "Pendiente de servir", "CASE WHEN L.Pendientes > 0 AND L.Cancelado = 0 THEN 1 END")
             FiltroFijo(R, "Con stock disponible", "CASE WHEN E.Stock - E.Reservado > 0 THEN 1 END")
             FiltrosFecha(R, "P.Fecha")
-            R.AddTextFilter("Desde Cliente", SearchCondition.GreatherEqual, True, 6, "P.Cliente").RelatedTable = New DC.Clientes
-            R.AddTextFilter("Hasta Cliente", SearchCondition.LessEqual, True, 6, "P.Cliente").RelatedTable = New DC.Clientes
+            Dim TClientes As New DC.Clientes
+            R.AddTextFilter("Desde Cliente", SearchCondition.GreatherEqual, True, 6, "P.Cliente").RelatedTable = TClientes
+            R.AddTextFilter("Hasta Cliente", SearchCondition.LessEqual, True, 6, "P.Cliente").RelatedTable = TClientes
             FiltrosAlmacen(R, "L.Almacen")
             FiltrosArticulo(R, "A")
             OrdenFijo(R, "Artículo", "L.Articulo")

@@ -49,8 +49,9 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             R.AddDatePickerFilter("Hasta Fecha", SearchCondition.LessEqual, "D.Fecha")
             R.AddTextFilter("Desde Asiento", SearchCondition.GreatherEqual, True, 6, New String() {"D.Asiento"})
             R.AddTextFilter("Hasta Asiento", SearchCondition.LessEqual, True, 6, New String() {"D.Asiento"})
-            R.AddTextFilter("Desde Cuenta", SearchCondition.GreatherEqual, New String() {"D.Cuenta"}).RelatedTable = New FENLEREN.Data.Maestros.Contabilidad.PGC
-            R.AddTextFilter("Hasta Cuenta", SearchCondition.LessEqual, New String() {"D.Cuenta"}).RelatedTable = New FENLEREN.Data.Maestros.Contabilidad.PGC
+            Dim TPGC As New FENLEREN.Data.Maestros.Contabilidad.PGC
+            R.AddTextFilter("Desde Cuenta", SearchCondition.GreatherEqual, New String() {"D.Cuenta"}).RelatedTable = TPGC
+            R.AddTextFilter("Hasta Cuenta", SearchCondition.LessEqual, New String() {"D.Cuenta"}).RelatedTable = TPGC
             Return R
         End Function
 
@@ -118,10 +119,12 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             R.AddDatePickerFilter("Hasta Fecha Factura", SearchCondition.LessEqual, "F.FechaFactura")
             R.AddTextFilter("Desde Nº Factura", SearchCondition.GreatherEqual, True, 10, New String() {"F.NFra"})
             R.AddTextFilter("Hasta Nº Factura", SearchCondition.LessEqual, True, 10, New String() {"F.NFra"})
-            R.AddTextFilter("Desde Proveedor", SearchCondition.GreatherEqual, True, 6, New String() {"F.Proveedor"}).RelatedTable = New FENLEREN.Data.Maestros.Clientes.Proveedores
-            R.AddTextFilter("Hasta Proveedor", SearchCondition.LessEqual, True, 6, New String() {"F.Proveedor"}).RelatedTable = New FENLEREN.Data.Maestros.Clientes.Proveedores
-            R.AddTextFilter("Desde Centro Coste", SearchCondition.GreatherEqual, New String() {"DF.CCoste"}).RelatedTable = New FENLEREN.Data.Maestros.Contabilidad.CCoste
-            R.AddTextFilter("Hasta Centro Coste", SearchCondition.LessEqual, New String() {"DF.CCoste"}).RelatedTable = New FENLEREN.Data.Maestros.Contabilidad.CCoste
+            Dim TProveedores As New FENLEREN.Data.Maestros.Clientes.Proveedores
+            R.AddTextFilter("Desde Proveedor", SearchCondition.GreatherEqual, True, 6, New String() {"F.Proveedor"}).RelatedTable = TProveedores
+            R.AddTextFilter("Hasta Proveedor", SearchCondition.LessEqual, True, 6, New String() {"F.Proveedor"}).RelatedTable = TProveedores
+            Dim TCCoste As New FENLEREN.Data.Maestros.Contabilidad.CCoste
+            R.AddTextFilter("Desde Centro Coste", SearchCondition.GreatherEqual, New String() {"DF.CCoste"}).RelatedTable = TCCoste
+            R.AddTextFilter("Hasta Centro Coste", SearchCondition.LessEqual, New String() {"DF.CCoste"}).RelatedTable = TCCoste
             R.AddColumn("F.ID", "ID")
             R.AddColumn("F.NFra", "NFra")
             R.AddColumn("F.FechaFactura", "Fecha")
@@ -212,8 +215,9 @@ Namespace Movimientos.Contabilidad.ReportFunctions
         Public Sub ListadoDeDiarioPosicionalCentroCoste(ByVal MdiParent As Form)
             Dim R As ReportDefinition = DefinicionDiario("Diario posicional por centro de coste")
             R.AddRelation(Preferences.CurrentSchema, "CCoste", "Ccoste", "ID", RelationType.LeftJoin, "CC")
-            R.AddTextFilter("Desde Centro Coste", SearchCondition.GreatherEqual, New String() {"D.Ccoste"}).RelatedTable = New FENLEREN.Data.Maestros.Contabilidad.CCoste
-            R.AddTextFilter("Hasta Centro Coste", SearchCondition.LessEqual, New String() {"D.Ccoste"}).RelatedTable = New FENLEREN.Data.Maestros.Contabilidad.CCoste
+            Dim TCCoste As New FENLEREN.Data.Maestros.Contabilidad.CCoste
+            R.AddTextFilter("Desde Centro Coste", SearchCondition.GreatherEqual, New String() {"D.Ccoste"}).RelatedTable = TCCoste
+            R.AddTextFilter("Hasta Centro Coste", SearchCondition.LessEqual, New String() {"D.Ccoste"}).RelatedTable = TCCoste
             Ordenar(R, "D.Ccoste", "D.Asiento", "D.SortIndex")
             ColumnasDiario(R)
             R.AddColumn("CC.Nombre", "NombreCCoste")
@@ -454,8 +458,9 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             R.AddDatePickerFilter("Hasta Fecha", SearchCondition.LessEqual, "F.Fecha")
             R.AddTextFilter("Desde Nº Factura", SearchCondition.GreatherEqual, True, 10, New String() {"F.NFra"})
             R.AddTextFilter("Hasta Nº Factura", SearchCondition.LessEqual, True, 10, New String() {"F.NFra"})
-            R.AddTextFilter("Desde Cliente", SearchCondition.GreatherEqual, True, 6, New String() {"F.Cliente"}).RelatedTable = New FENLEREN.Data.Maestros.Clientes.Clientes
-            R.AddTextFilter("Hasta Cliente", SearchCondition.LessEqual, True, 6, New String() {"F.Cliente"}).RelatedTable = New FENLEREN.Data.Maestros.Clientes.Clientes
+            Dim TClientes As New FENLEREN.Data.Maestros.Clientes.Clientes
+            R.AddTextFilter("Desde Cliente", SearchCondition.GreatherEqual, True, 6, New String() {"F.Cliente"}).RelatedTable = TClientes
+            R.AddTextFilter("Hasta Cliente", SearchCondition.LessEqual, True, 6, New String() {"F.Cliente"}).RelatedTable = TClientes
             R.SortBy.Add(New SortField("Ordenar por....", True))
             R.SortBy(0).Items.Add(New ExtendedComboItem("Nº Emisión", "F.ID"))
             R.SortBy(0).Items.Add(New ExtendedComboItem("Fecha", "F.Fecha"))

@@ -53,15 +53,19 @@ Namespace Movimientos.Ventas.ReportFunctions
             R.Title = Title
             R.AddDatePickerFilter("Desde Fecha", SearchCondition.GreatherEqual, "AV.Fecha")
             R.AddDatePickerFilter("Hasta Fecha", SearchCondition.LessEqual, "AV.Fecha")
-            R.AddTextFilter("Desde Cliente", SearchCondition.GreatherEqual, True, 6, "AV.Cliente").RelatedTable = New FENLEREN.Data.Maestros.Clientes.Clientes
-            R.AddTextFilter("Hasta Cliente", SearchCondition.LessEqual, True, 6, "AV.Cliente").RelatedTable = New FENLEREN.Data.Maestros.Clientes.Clientes
-            R.AddTextFilter("Desde Vendedor", SearchCondition.GreatherEqual, True, 3, "AV.Vendedor").RelatedTable = New FENLEREN.Data.Maestros.Otros.Vendedores
-            R.AddTextFilter("Hasta Vendedor", SearchCondition.LessEqual, True, 3, "AV.Vendedor").RelatedTable = New FENLEREN.Data.Maestros.Otros.Vendedores
-            R.AddTextFilter("Desde Almacen", SearchCondition.GreatherEqual, True, 2, "AV.Almacen").RelatedTable = New FENLEREN.Data.Maestros.Articulos.Almacenes
-            R.AddTextFilter("Hasta Almacen", SearchCondition.LessEqual, True, 2, "AV.Almacen").RelatedTable = New FENLEREN.Data.Maestros.Articulos.Almacenes
+            Dim TClientes As New FENLEREN.Data.Maestros.Clientes.Clientes
+            R.AddTextFilter("Desde Cliente", SearchCondition.GreatherEqual, True, 6, "AV.Cliente").RelatedTable = TClientes
+            R.AddTextFilter("Hasta Cliente", SearchCondition.LessEqual, True, 6, "AV.Cliente").RelatedTable = TClientes
+            Dim TVendedores As New FENLEREN.Data.Maestros.Otros.Vendedores
+            R.AddTextFilter("Desde Vendedor", SearchCondition.GreatherEqual, True, 3, "AV.Vendedor").RelatedTable = TVendedores
+            R.AddTextFilter("Hasta Vendedor", SearchCondition.LessEqual, True, 3, "AV.Vendedor").RelatedTable = TVendedores
+            Dim TAlmacenes As New FENLEREN.Data.Maestros.Articulos.Almacenes
+            R.AddTextFilter("Desde Almacen", SearchCondition.GreatherEqual, True, 2, "AV.Almacen").RelatedTable = TAlmacenes
+            R.AddTextFilter("Hasta Almacen", SearchCondition.LessEqual, True, 2, "AV.Almacen").RelatedTable = TAlmacenes
             If Lineas Then
-                R.AddTextFilter("Desde Familia", SearchCondition.GreatherEqual, True, 6, "A.Familia").RelatedTable = New FENLEREN.Data.Maestros.Articulos.Familias
-                R.AddTextFilter("Hasta Familia", SearchCondition.LessEqual, True, 6, "A.Familia").RelatedTable = New FENLEREN.Data.Maestros.Articulos.Familias
+                Dim TFamilias As New FENLEREN.Data.Maestros.Articulos.Familias
+                R.AddTextFilter("Desde Familia", SearchCondition.GreatherEqual, True, 6, "A.Familia").RelatedTable = TFamilias
+                R.AddTextFilter("Hasta Familia", SearchCondition.LessEqual, True, 6, "A.Familia").RelatedTable = TFamilias
             End If
             Return R
         End Function
@@ -185,8 +189,9 @@ Namespace Movimientos.Ventas.ReportFunctions
         ''' <summary>Units and amount of the lines per year, month, customer and article (and variant).</summary>
         Private Function DefinicionAnoMes(ByVal Title As String, ByVal Variante As Boolean) As ReportDefinition
             Dim R As ReportDefinition = DefinicionResumen(Title, True)
-            R.AddTextFilter("Desde Articulo", SearchCondition.GreatherEqual, "L.Articulo").RelatedTable = New FENLEREN.Data.Maestros.Articulos.Articulos
-            R.AddTextFilter("Hasta Articulo", SearchCondition.LessEqual, "L.Articulo").RelatedTable = New FENLEREN.Data.Maestros.Articulos.Articulos
+            Dim TArticulos As New FENLEREN.Data.Maestros.Articulos.Articulos
+            R.AddTextFilter("Desde Articulo", SearchCondition.GreatherEqual, "L.Articulo").RelatedTable = TArticulos
+            R.AddTextFilter("Hasta Articulo", SearchCondition.LessEqual, "L.Articulo").RelatedTable = TArticulos
             Dim Grupos As New List(Of String)({"YEAR(AV.Fecha)", "MONTH(AV.Fecha)", "AV.Cliente", "AV.ClNombreFiscal", "L.Articulo", "A.Nombre"})
             If Variante Then Grupos.Add("L.Variante")
             OrdenResumen(R, "YEAR(AV.Fecha)", "MONTH(AV.Fecha)", "AV.Cliente", "L.Articulo")
