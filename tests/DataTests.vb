@@ -101,4 +101,21 @@ Public Class DataTableTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UnaTransaccionDeshechaNoDejaNada()
+        BaseDeDatos.BaseConectada()
+        Using Nuevo As New MainTables.Usuarios
+            Nuevo.Clear()
+            Nuevo.ID = "DESHECHO"
+            Nuevo.Item("Nombre") = "No queda"
+            Dim Tr = Nuevo.ICONN.NewTransaction
+            Assert.True(Nuevo.Update(Tr), Nuevo.ICONN.LastErrorMsg?.ToString)
+            Tr.Rollback()
+        End Using
+        Using Leido As New MainTables.Usuarios
+            Assert.True(Leido.Read("DESHECHO"))
+            Assert.False(Leido.Found)
+        End Using
+    End Sub
+
 End Class

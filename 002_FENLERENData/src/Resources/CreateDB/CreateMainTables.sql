@@ -317,7 +317,7 @@ CREATE TABLE Main.[Usuarios] (
 	[email] nvarchar(200) NOT NULL DEFAULT (N''),
 	[Empresa] nvarchar(3) NULL,
 	[SelectEmpresa] bit NOT NULL DEFAULT (0),
-	[LastConnectionDate] datetime NOT NULL DEFAULT (GETDATE()),
+	[LastConnectionDate] datetime NULL,
 	[CustomColors] varbinary(max) NULL,
 	[OpenDataFormOnList] bit NOT NULL DEFAULT (0),
 	[TabNavigation] bit NOT NULL DEFAULT (0),
