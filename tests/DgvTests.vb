@@ -39,4 +39,55 @@ Public Class DgvTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CadaColumnaSeEditaConSuEditorYUnValorInvalidoNoEntra()
+        Licencia.Activar()
+        ' The program runs in Spanish: the date editor reads back the short dates it writes in that culture.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        Using W As New Form With {.Width = 600, .Height = 300}
+            Dim G As New DGV With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False}
+            G.Columns.Add(New DGVTextBoxColumn With {.ColumnTitle = "Código"})
+            G.Columns.Add(New DGVNumericColumn With {.ColumnTitle = "Cantidad", .Decimals = 2, .MinValue = 0, .MaxValue = 1000})
+            G.Columns.Add(New DGVDatePickerColumn With {.ColumnTitle = "Fecha"})
+            W.Controls.Add(G)
+            G.Rows.Add("A", 1D, New Date(2026, 1, 1))
+            G.Rows.Add("B", 2D, New Date(2026, 1, 2))
+            Dim Fallos As New List(Of ValidationFailsReason), Cambios As Integer = 0, Quitadas As Integer = 0
+            AddHandler G.CellValidationFails, Sub(s, e) Fallos.Add(e.FailReason)
+            AddHandler G.CellValueChanged, Sub(s, e) Cambios += 1
+            AddHandler G.RowRemoved, Sub(s, e) Quitadas += 1
+            W.Show()
+            Application.DoEvents()
+
+            Dim Editar = Function(Fila As Integer, Col As Integer, Valor As Object) As Boolean
+                             G.CurrentCell = G.Rows(Fila).Cells(Col)
+                             G.BeginEdit()
+                             G.EditorValue = Valor
+                             Return W.ValidateChildren()
+                         End Function
+
+            Assert.True(Editar(0, 0, "Z"))
+            Assert.Equal("Z", G.Rows(0).Cells(0).Value)
+            Assert.True(Editar(0, 1, 12.5D))
+            Assert.Equal(12.5D, CDec(G.Rows(0).Cells(1).Value))
+            Assert.True(Editar(0, 2, New Date(2026, 2, 15)))
+            Assert.Equal(New Date(2026, 2, 15), CDate(G.Rows(0).Cells(2).Value))
+            Assert.True(Cambios >= 3)
+
+            ' A required cell left empty: the grid reports it and the cell keeps its value.
+            G.Rows(1).Cells(0).IsRequired = True
+            Assert.False(Editar(1, 0, ""))
+            Assert.Contains(ValidationFailsReason.IsRequired, Fallos)
+            Assert.Equal("B", G.Rows(1).Cells(0).Value)
+            G.CancelEdit()
+
+            ' Ctrl+Del (the grid's key handling) removes the current row.
+            G.CurrentCell = G.Rows(1).Cells(1)
+            G.GetType().GetMethod("ProcesarTecla", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, New Object() {Keys.Control Or Keys.Delete})
+            Assert.Equal(1, G.Rows.Count)
+            Assert.Equal("Z", G.Rows(0).Cells(0).Value)
+            Assert.Equal(1, Quitadas)
+        End Using
+    End Sub
+
 End Class
