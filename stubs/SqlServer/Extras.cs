@@ -25,6 +25,7 @@ static class Functions
         string rtype = Type(sr.DataType);
         var sb = new StringBuilder();
         var decls = new List<string>();
+        Begin(fname);
         foreach (var st in body.Statements) Stmt(st, sb, decls, 1);
         return $"CREATE OR REPLACE FUNCTION {fname}({ps}) RETURNS {rtype} LANGUAGE plpgsql AS $tdsfn$\n"
             + (decls.Count > 0 ? "DECLARE\n" + string.Concat(decls.Select(d => "  " + d + ";\n")) : "")
@@ -48,7 +49,19 @@ static class Functions
         return "text";
     }
 
-    static string Tr(TSqlFragment f) => Translator.Do(f, null, V).Sql;
+    static string Tr(TSqlFragment f) => Translator.Do(f, TableVar, V).Sql;
+
+    // DECLARE @t TABLE (…) in a function or trigger: a temp table named after the function and the variable
+    [ThreadStatic] static Dictionary<string, string> tableVars;
+    [ThreadStatic] static string current;
+    static string TableVar(string name) => tableVars != null && tableVars.TryGetValue(name, out var t) ? t : null;
+    static string TableVarName(string fn, string v)
+    {
+        uint h = 2166136261;
+        foreach (char ch in fn.ToLowerInvariant()) h = (h ^ ch) * 16777619;
+        return Translator.Id("tv_" + v.TrimStart('@').ToLowerInvariant() + "_" + h.ToString("x8"));
+    }
+    static void Begin(string fname) { tableVars = new(StringComparer.OrdinalIgnoreCase); current = fname; }
 
     [ThreadStatic] static bool inTrigger;
 
@@ -56,7 +69,7 @@ static class Functions
     public static string TriggerFunction(string fname, StatementList body, string prefix)
     {
         var sb = new StringBuilder(); var decls = new List<string>();
-        inTrigger = true;
+        inTrigger = true; Begin(fname);
         try { foreach (var st in body.Statements) Stmt(st, sb, decls, 1); }
         finally { inTrigger = false; }
         return $"CREATE OR REPLACE FUNCTION {fname}() RETURNS trigger LANGUAGE plpgsql AS $tdsfn$\n"
@@ -92,6 +105,16 @@ static class Functions
                     if (d.Value != null) sb.Append(pad).Append(V(d.VariableName.Value)).Append(" := ").Append(Tr(d.Value)).Append(";\n");
                 }
                 break;
+            case DeclareTableVariableStatement dt:
+                {
+                    string t = TableVarName(current, dt.Body.VariableName.Value);
+                    tableVars[dt.Body.VariableName.Value] = t;
+                    string cols = Tr(dt.Body.Definition).Trim();
+                    if (!cols.StartsWith("(")) cols = "(" + cols + ")";
+                    sb.Append(pad).Append("DROP TABLE IF EXISTS pg_temp.").Append(t).Append(";\n");
+                    sb.Append(pad).Append("CREATE TEMP TABLE ").Append(t).Append(' ').Append(cols).Append(" ON COMMIT DROP;\n");
+                    break;
+                }
             case SetVariableStatement sv:
                 {
                     string v = V(sv.Variable.Name), e = Tr(sv.Expression);
@@ -121,7 +144,7 @@ static class Functions
             case SelectStatement sel when sel.QueryExpression is QuerySpecification qs && qs.SelectElements.All(e => e is SelectSetVariable):
                 {
                     // SELECT @a = x, @b = y FROM … → SELECT x, y INTO v_a, v_b FROM …
-                    var full = Translator.Do(sel, null, V).Sql;
+                    var full = Translator.Do(sel, TableVar, V).Sql;
                     var elems = qs.SelectElements.Cast<SelectSetVariable>().ToList();
                     var sel2 = new StringBuilder("SELECT ");
                     sel2.Append(string.Join(", ", elems.Select(e => Tr(e.Expression))));
@@ -135,7 +158,7 @@ static class Functions
                         var probe = (TSqlScript)parser.Parse(new StringReader("SELECT 1 AS x " + restT), out var errs);
                         if (errs.Count == 0)
                         {
-                            var t = Translator.Do(probe.Batches[0].Statements[0], null, V).Sql;
+                            var t = Translator.Do(probe.Batches[0].Statements[0], TableVar, V).Sql;
                             sel2.Append(t.Substring(t.IndexOf("1 AS \"x\"", StringComparison.Ordinal) + 8));
                         }
                     }
@@ -143,7 +166,7 @@ static class Functions
                     break;
                 }
             default:
-                sb.Append(pad).Append(Translator.Do(st, null, V).Sql).Append(";\n");
+                sb.Append(pad).Append(Translator.Do(st, TableVar, V).Sql).Append(";\n");
                 break;
         }
     }

@@ -1047,6 +1047,13 @@ class Session
             RunGuarded(() => { using var rd = cmd.ExecuteReader(); for (int i = 0; i < rd.FieldCount; i++) res.Add(rd.GetName(i)); });
             return res;
         };
+        Translator.ScalarProbe = sql =>
+        {
+            object v = null;
+            using var cmd = new NpgsqlCommand(sql, pg);
+            RunGuarded(() => v = cmd.ExecuteScalar());
+            return v;
+        };
         var tr = Translator.Translate(st, TableVars(c));
         FlushNames();
         int curCmd = st switch { SelectStatement => 0xC1, InsertStatement => 0xC3, DeleteStatement => 0xC4, UpdateStatement => 0xC5, _ => 0 };

@@ -544,6 +544,9 @@ class Translator : TSqlFragmentVisitor
                 || c.DataType is UserDataTypeReference ut && ut.Name.BaseIdentifier.Value.Equals("rowversion", StringComparison.OrdinalIgnoreCase))
                 tr.Post.Add($"SELECT tds_meta.add_rowversion('{ObjName(node.SchemaObjectName).Replace("'", "''")}', '{c.ColumnIdentifier.Value.ToLowerInvariant()}')");
         }
+        var plain = node.Definition.ColumnDefinitions.Where(c => c.ComputedColumnExpression == null && c.DataType != null).ToList();
+        foreach (var c in node.Definition.ColumnDefinitions.Where(c => c.ComputedColumnExpression != null))
+            computedScope[c] = () => "(SELECT " + (plain.Count == 0 ? "1" : string.Join(", ", plain.Select(p => "NULL::" + R(p.DataType) + " AS " + Id(p.ColumnIdentifier.Value)))) + ") AS tds_cols";
         if (node.OnFileGroupOrPartitionScheme != null) Remove(node.OnFileGroupOrPartitionScheme.FirstTokenIndex - 0, node.OnFileGroupOrPartitionScheme.LastTokenIndex);
         if (node.TextImageOn != null) Remove(PrevNonWs(node.TextImageOn.FirstTokenIndex), node.TextImageOn.LastTokenIndex);
         RemoveKeywordsIn(node.FirstTokenIndex, node.LastTokenIndex);
@@ -586,12 +589,28 @@ class Translator : TSqlFragmentVisitor
         }
         if (node.ComputedColumnExpression != null)
         {
-            string text = node.ComputedColumnExpression.ScriptTokenStream.Skip(node.ComputedColumnExpression.FirstTokenIndex)
-                .Take(node.ComputedColumnExpression.LastTokenIndex - node.ComputedColumnExpression.FirstTokenIndex + 1).Aggregate("", (s, t) => s + t.Text);
-            bool str = Regex.IsMatch(text, "'") && !Regex.IsMatch(text, @"^\s*\(?\s*CASE", RegexOptions.IgnoreCase) || Regex.IsMatch(text, @"THEN\s+N?'", RegexOptions.IgnoreCase);
+            // the column takes the expression's type: the target of an outer CAST/CONVERT, else the type PostgreSQL gives the expression
+            var e = node.ComputedColumnExpression;
+            while (e is ParenthesisExpression pe) e = pe.Expression;
+            var castType = e switch { CastCall cc => cc.DataType, ConvertCall cv => cv.DataType, _ => null };
             Replace(node.ColumnIdentifier.LastTokenIndex + 1, node.LastTokenIndex, () =>
-                $" {(str ? "citext" : "numeric")} GENERATED ALWAYS AS (({R(node.ComputedColumnExpression)})::{(str ? "citext" : "numeric")}) STORED");
+            {
+                string t = castType != null ? R(castType) : ExpressionType(node);
+                return $" {t} GENERATED ALWAYS AS (({R(node.ComputedColumnExpression)})::{t}) STORED";
+            });
         }
+    }
+
+    /// <summary>Sources of the columns a computed column may name: set by the table statement (typed NULLs or the table itself).</summary>
+    readonly Dictionary<ColumnDefinition, Func<string>> computedScope = new();
+    [ThreadStatic] public static Func<string, object> ScalarProbe;
+
+    string ExpressionType(ColumnDefinition c)
+    {
+        string t = null;
+        if (ScalarProbe != null && computedScope.TryGetValue(c, out var scope))
+            try { t = ScalarProbe($"SELECT pg_typeof(({R(c.ComputedColumnExpression)}))::text FROM {scope()}") as string; } catch (Exception) { }
+        return t switch { null => "numeric", "text" or "character varying" or "unknown" => "citext", _ => t };
     }
 
     public override void Visit(ConstraintDefinition node)
@@ -669,6 +688,8 @@ class Translator : TSqlFragmentVisitor
             if (c.DataType is SqlDataTypeReference st && st.SqlDataTypeOption is SqlDataTypeOption.Rowversion or SqlDataTypeOption.Timestamp)
                 tr.Post.Add($"SELECT tds_meta.add_rowversion('{ObjName(node.SchemaObjectName).Replace("'", "''")}', '{c.ColumnIdentifier.Value.ToLowerInvariant()}')");
         }
+        foreach (var c in node.Definition.ColumnDefinitions.Where(c => c.ComputedColumnExpression != null))
+            computedScope[c] = () => "(SELECT 1) AS tds_one LEFT JOIN " + ObjName(node.SchemaObjectName) + " ON false";
         // ALTER TABLE t ADD CONSTRAINT DF DEFAULT x FOR col
         foreach (var dc in node.Definition.TableConstraints.OfType<DefaultConstraintDefinition>())
         {
