@@ -14,7 +14,8 @@ static class Functions
     {
         string schema = name.SchemaIdentifier?.Value;
         string fname = (schema == null || schema.Equals("dbo", StringComparison.OrdinalIgnoreCase) ? "public" : Translator.Id(schema)) + "." + Translator.Id(name.BaseIdentifier.Value);
-        var ps = string.Join(", ", pars.Select(p => V(p.VariableName.Value) + " " + ParamType(p.DataType)
+        // string parameters are text (text arguments do not turn into citext on their own) and copied into citext variables
+        var ps = string.Join(", ", pars.Select(p => (ParamType(p.DataType) == "citext" ? "p_" + V(p.VariableName.Value).Substring(2) + " text" : V(p.VariableName.Value) + " " + ParamType(p.DataType))
             + (p.Value != null ? " DEFAULT " + Tr(p.Value) : "")));
         if (ret is SelectFunctionReturnType sel)
         {
@@ -24,7 +25,7 @@ static class Functions
         if (ret is not ScalarFunctionReturnType sr) throw new SqlError(50001, 1, 16, "Only scalar functions are supported by the stand-in.");
         string rtype = Type(sr.DataType);
         var sb = new StringBuilder();
-        var decls = new List<string>();
+        var decls = pars.Where(p => ParamType(p.DataType) == "citext").Select(p => V(p.VariableName.Value) + " citext := p_" + V(p.VariableName.Value).Substring(2)).ToList();
         Begin(fname);
         foreach (var st in body.Statements) Stmt(st, sb, decls, 1);
         return $"CREATE OR REPLACE FUNCTION {fname}({ps}) RETURNS {rtype} LANGUAGE plpgsql AS $tdsfn$\n"

@@ -567,7 +567,7 @@ class Session
                         Exec($"CREATE TEMP TABLE {v.Table} ({tdef})"); c.TempTables.Add(v.Table);
                     }
                     c.Vars[d.VariableName.Value] = v;
-                    if (d.Value != null) v.Value = Eval(d.Value, c);
+                    if (d.Value != null) v.Value = ToDeclared(Eval(d.Value, c), v.Type);
                 }
                 return;
             case DeclareTableVariableStatement dt:
@@ -586,7 +586,7 @@ class Session
                 {
                     if (!c.Vars.TryGetValue(sv.Variable.Name, out var v)) throw new SqlError(137, 2, 15, $"Must declare the scalar variable \"{sv.Variable.Name}\".");
                     object val = Eval(sv.Expression, c);
-                    v.Value = Assign(v.Value, val, sv.AssignmentKind);
+                    v.Value = ToDeclared(Assign(v.Value, val, sv.AssignmentKind), v.Type);
                     return;
                 }
             case IfStatement ifs:
@@ -838,10 +838,57 @@ class Session
         throw new SqlError(137, 2, 15, $"Must declare the scalar variable \"{name}\".");
     }
 
+    /// <summary>A value given to a variable or parameter of a declared type, converted as SQL Server converts it implicitly
+    /// (a date parameter given '20240131', a bit given '1', an int given 2.7).</summary>
+    internal static object ToDeclared(object val, TypeInfo t)
+    {
+        if (t == null || val == null || val is DBNull) return val;
+        var inv = System.Globalization.CultureInfo.InvariantCulture;
+        try
+        {
+            switch (t.Kind)
+            {
+                case Kind.Bit:
+                    return val is bool ? val : Conv.ToBool(val is string s0 ? s0.Trim() : val);
+                case Kind.Int1: case Kind.Int2: case Kind.Int4:
+                    return val switch { int => val, string s => int.Parse(s.Trim(), inv), bool b => b ? 1 : 0, decimal d => (int)Math.Truncate(d), double d => (int)Math.Truncate(d), _ => Convert.ToInt32(val) };
+                case Kind.Int8:
+                    return val switch { long => val, string s => long.Parse(s.Trim(), inv), bool b => b ? 1L : 0L, decimal d => (long)Math.Truncate(d), double d => (long)Math.Truncate(d), _ => Convert.ToInt64(val) };
+                case Kind.Decimal: case Kind.Money:
+                    return val switch { decimal => val, string s => decimal.Parse(s.Trim(), System.Globalization.NumberStyles.Float, inv), bool b => b ? 1m : 0m, _ => Convert.ToDecimal(val) };
+                case Kind.Float4: case Kind.Float8:
+                    return val switch { double => val, string s => double.Parse(s.Trim(), inv), bool b => b ? 1d : 0d, _ => Convert.ToDouble(val) };
+                case Kind.Date:
+                    return val is string ds ? ParseDate(ds).Date : val is DateTime dd ? dd.Date : val;
+                case Kind.DateTime: case Kind.SmallDateTime: case Kind.DateTime2:
+                    return val is string dts ? ParseDate(dts) : val;
+                case Kind.Guid:
+                    return val is string g ? Guid.Parse(g) : val;
+                case Kind.NVarChar: case Kind.NVarMax: case Kind.VarChar:
+                    return val is int or long or short or decimal ? Conv.ToStr(val) : val;
+            }
+        }
+        catch (Exception e) when (e is FormatException or OverflowException or InvalidCastException)
+        {
+            throw new SqlError(245, 1, 16, $"Conversion failed when converting the value '{Conv.ToStr(val)}' to data type {t.Kind.ToString().ToLowerInvariant()}.");
+        }
+        return val;
+    }
+
+    static DateTime ParseDate(string s)
+    {
+        s = s.Trim();
+        var inv = System.Globalization.CultureInfo.InvariantCulture;
+        string[] fmts = { "yyyyMMdd", "yyyyMMdd HH:mm:ss", "yyyyMMdd HH:mm:ss.fff", "yyyyMMdd HH:mm", "yyyy-MM-dd", "yyyy-MM-ddTHH:mm:ss", "yyyy-MM-ddTHH:mm:ss.FFFFFFF",
+                          "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-dd HH:mm", "dd/MM/yyyy", "dd/MM/yyyy HH:mm:ss" };
+        if (DateTime.TryParseExact(s, fmts, inv, System.Globalization.DateTimeStyles.None, out var d)) return d;
+        return DateTime.Parse(s, inv);
+    }
+
     static NpgsqlParameter ToPg(Var v)
     {
         var p = new NpgsqlParameter();
-        object val = v.Value ?? DBNull.Value;
+        object val = ToDeclared(v.Value ?? DBNull.Value, v.Type);
         if (val is DBNull)
         {
             p.Value = DBNull.Value;
@@ -954,7 +1001,7 @@ class Session
             for (int i = 0; i < elemTr.Count; i++)
             {
                 if (!c.Vars.TryGetValue(elemTr[i].Name, out var v)) throw new SqlError(137, 2, 15, $"Must declare the scalar variable \"{elemTr[i].Name}\".");
-                v.Value = Assign(v.Value, row[i], elemTr[i].Kind);
+                v.Value = ToDeclared(Assign(v.Value, row[i], elemTr[i].Kind), v.Type);
             }
         rowcount = rows.Count;
         Done(c, 0xC1, rows.Count, true);
@@ -1023,6 +1070,7 @@ class Session
             if (ai >= args.Count) return "(null)";
             var a = args[ai++]; return a is DBNull ? "(null)" : Conv.ToStr(a);
         });
+        if (sev > 10 && tryDepth > 0) throw new SqlError(number, state, sev, msg);
         if (sev > 10) { o.Message(true, number, state, sev, msg, c.Proc); Done(c, 0, 0, false); if (sev >= 20) throw new SqlError(number, state, sev, msg); }
         else o.Message(false, number, state, sev, msg, c.Proc);
         if ((re.RaiseErrorOptions & RaiseErrorOptions.NoWait) != 0) Flush();
@@ -1421,8 +1469,8 @@ class Session
             if (named.v != null) given = named.v;
             else if (i < args.Count && args[i].name == null) given = args[i].v;
             var v = new Var { Type = TypeOf(d.DataType) };
-            if (given != null) { v.Value = given.Value; v.Table = given.Table; if (given.Type != null && v.Type == null) v.Type = given.Type; }
-            else if (d.Value != null) v.Value = Eval(d.Value, ctx);
+            if (given != null) { v.Value = ToDeclared(given.Value, v.Type); v.Table = given.Table; if (given.Type != null && v.Type == null) v.Type = given.Type; }
+            else if (d.Value != null) v.Value = ToDeclared(Eval(d.Value, ctx), v.Type);
             ctx.Vars[d.VariableName.Value] = v;
         }
         var prevNoCount = nocount;

@@ -779,6 +779,39 @@ class Translator : TSqlFragmentVisitor
         base.ExplicitVisit(node);
     }
 
+    // LIKE with T-SQL character sets ([0-9], [^a-z]) in a literal pattern → case-insensitive regular expression
+    public override void ExplicitVisit(LikePredicate node)
+    {
+        base.ExplicitVisit(node);
+        if (node.SecondExpression is StringLiteral sl && sl.Value.Contains('[') && node.EscapeExpression == null)
+            Replace(node, () => $"(({R(node.FirstExpression)})::text {(node.NotDefined ? "!~*" : "~*")} '{LikeToRegex(sl.Value).Replace("'", "''")}')");
+    }
+
+    public static string LikeToRegex(string p)
+    {
+        var sb = new StringBuilder("^");
+        for (int i = 0; i < p.Length; i++)
+        {
+            char ch = p[i];
+            if (ch == '%') sb.Append(".*");
+            else if (ch == '_') sb.Append('.');
+            else if (ch == '[')
+            {
+                int close = p.IndexOf(']', i + 2 <= p.Length ? i + 2 : i + 1);
+                if (close < 0) { sb.Append("\\["); continue; }
+                string set = p.Substring(i + 1, close - i - 1);
+                sb.Append('[');
+                if (set.StartsWith("^")) { sb.Append('^'); set = set.Substring(1); }
+                foreach (char sc in set) { if (sc is '\\' or '[' or ']') sb.Append('\\'); sb.Append(sc); }
+                sb.Append(']');
+                i = close;
+            }
+            else if ("\\.^$|()*+?{}]".IndexOf(ch) >= 0) sb.Append('\\').Append(ch);
+            else sb.Append(ch);
+        }
+        return sb.Append('$').ToString();
+    }
+
     // ---------- output column names
     public static List<string> OutputNames(QueryExpression q)
     {
