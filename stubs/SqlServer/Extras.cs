@@ -14,7 +14,8 @@ static class Functions
     {
         string schema = name.SchemaIdentifier?.Value;
         string fname = (schema == null || schema.Equals("dbo", StringComparison.OrdinalIgnoreCase) ? "public" : Translator.Id(schema)) + "." + Translator.Id(name.BaseIdentifier.Value);
-        var ps = string.Join(", ", pars.Select(p => V(p.VariableName.Value) + " " + ParamType(p.DataType)
+        // string parameters are text (text arguments do not turn into citext on their own) and copied into citext variables
+        var ps = string.Join(", ", pars.Select(p => (ParamType(p.DataType) == "citext" ? "p_" + V(p.VariableName.Value).Substring(2) + " text" : V(p.VariableName.Value) + " " + ParamType(p.DataType))
             + (p.Value != null ? " DEFAULT " + Tr(p.Value) : "")));
         if (ret is SelectFunctionReturnType sel)
         {
@@ -24,7 +25,8 @@ static class Functions
         if (ret is not ScalarFunctionReturnType sr) throw new SqlError(50001, 1, 16, "Only scalar functions are supported by the stand-in.");
         string rtype = Type(sr.DataType);
         var sb = new StringBuilder();
-        var decls = new List<string>();
+        var decls = pars.Where(p => ParamType(p.DataType) == "citext").Select(p => V(p.VariableName.Value) + " citext := p_" + V(p.VariableName.Value).Substring(2)).ToList();
+        Begin(fname);
         foreach (var st in body.Statements) Stmt(st, sb, decls, 1);
         return $"CREATE OR REPLACE FUNCTION {fname}({ps}) RETURNS {rtype} LANGUAGE plpgsql AS $tdsfn$\n"
             + (decls.Count > 0 ? "DECLARE\n" + string.Concat(decls.Select(d => "  " + d + ";\n")) : "")
@@ -48,7 +50,19 @@ static class Functions
         return "text";
     }
 
-    static string Tr(TSqlFragment f) => Translator.Do(f, null, V).Sql;
+    static string Tr(TSqlFragment f) => Translator.Do(f, TableVar, V).Sql;
+
+    // DECLARE @t TABLE (…) in a function or trigger: a temp table named after the function and the variable
+    [ThreadStatic] static Dictionary<string, string> tableVars;
+    [ThreadStatic] static string current;
+    static string TableVar(string name) => tableVars != null && tableVars.TryGetValue(name, out var t) ? t : null;
+    static string TableVarName(string fn, string v)
+    {
+        uint h = 2166136261;
+        foreach (char ch in fn.ToLowerInvariant()) h = (h ^ ch) * 16777619;
+        return Translator.Id("tv_" + v.TrimStart('@').ToLowerInvariant() + "_" + h.ToString("x8"));
+    }
+    static void Begin(string fname) { tableVars = new(StringComparer.OrdinalIgnoreCase); current = fname; }
 
     [ThreadStatic] static bool inTrigger;
 
@@ -56,7 +70,7 @@ static class Functions
     public static string TriggerFunction(string fname, StatementList body, string prefix)
     {
         var sb = new StringBuilder(); var decls = new List<string>();
-        inTrigger = true;
+        inTrigger = true; Begin(fname);
         try { foreach (var st in body.Statements) Stmt(st, sb, decls, 1); }
         finally { inTrigger = false; }
         return $"CREATE OR REPLACE FUNCTION {fname}() RETURNS trigger LANGUAGE plpgsql AS $tdsfn$\n"
@@ -92,6 +106,16 @@ static class Functions
                     if (d.Value != null) sb.Append(pad).Append(V(d.VariableName.Value)).Append(" := ").Append(Tr(d.Value)).Append(";\n");
                 }
                 break;
+            case DeclareTableVariableStatement dt:
+                {
+                    string t = TableVarName(current, dt.Body.VariableName.Value);
+                    tableVars[dt.Body.VariableName.Value] = t;
+                    string cols = Tr(dt.Body.Definition).Trim();
+                    if (!cols.StartsWith("(")) cols = "(" + cols + ")";
+                    sb.Append(pad).Append("DROP TABLE IF EXISTS pg_temp.").Append(t).Append(";\n");
+                    sb.Append(pad).Append("CREATE TEMP TABLE ").Append(t).Append(' ').Append(cols).Append(" ON COMMIT DROP;\n");
+                    break;
+                }
             case SetVariableStatement sv:
                 {
                     string v = V(sv.Variable.Name), e = Tr(sv.Expression);
@@ -121,7 +145,7 @@ static class Functions
             case SelectStatement sel when sel.QueryExpression is QuerySpecification qs && qs.SelectElements.All(e => e is SelectSetVariable):
                 {
                     // SELECT @a = x, @b = y FROM … → SELECT x, y INTO v_a, v_b FROM …
-                    var full = Translator.Do(sel, null, V).Sql;
+                    var full = Translator.Do(sel, TableVar, V).Sql;
                     var elems = qs.SelectElements.Cast<SelectSetVariable>().ToList();
                     var sel2 = new StringBuilder("SELECT ");
                     sel2.Append(string.Join(", ", elems.Select(e => Tr(e.Expression))));
@@ -135,7 +159,7 @@ static class Functions
                         var probe = (TSqlScript)parser.Parse(new StringReader("SELECT 1 AS x " + restT), out var errs);
                         if (errs.Count == 0)
                         {
-                            var t = Translator.Do(probe.Batches[0].Statements[0], null, V).Sql;
+                            var t = Translator.Do(probe.Batches[0].Statements[0], TableVar, V).Sql;
                             sel2.Append(t.Substring(t.IndexOf("1 AS \"x\"", StringComparison.Ordinal) + 8));
                         }
                     }
@@ -143,7 +167,7 @@ static class Functions
                     break;
                 }
             default:
-                sb.Append(pad).Append(Translator.Do(st, null, V).Sql).Append(";\n");
+                sb.Append(pad).Append(Translator.Do(st, TableVar, V).Sql).Append(";\n");
                 break;
         }
     }
