@@ -119,3 +119,24 @@ Public Class DataTableTests
     End Sub
 
 End Class
+
+Public Class EmpresaTests
+
+    <Fact>
+    Public Sub UnaLineaSinCabeceraLlegaComoError547YSeInterpreta()
+        BaseDeDatos.EmpresaDePrueba()
+        Using Linea As New Movimientos.Almacen.LineasAlbaranesVenta
+            Linea.Clear()
+            Linea.ID = "0000000001"
+            Linea.Item("Albaran") = "NOEXISTE"
+            Linea.Item("Articulo") = "ART"
+            Assert.False(Linea.Update())
+            Dim Ex = Assert.IsType(Of System.Data.SqlClient.SqlException)(Linea.ICONN.LastErrorMsg)
+            Assert.Equal(547, Ex.Number)
+            Assert.True(FKErrorParser.FKErrorParser.ParseMessage(Ex))
+            Assert.Equal("FK_LineasAlbaranesVenta_AlbaranesVenta", FKErrorParser.FKErrorParser.NombreRestriccion)
+            Assert.Equal("AlbaranesVenta", FKErrorParser.FKErrorParser.DataTable)
+        End Using
+    End Sub
+
+End Class
