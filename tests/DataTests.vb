@@ -140,3 +140,48 @@ Public Class EmpresaTests
     End Sub
 
 End Class
+
+Public Class FacturacionTests
+
+    ''' <summary>
+    ''' A delivery note invoiced through AlbaranesVenta.Facturar: the company's Facturacion procedure, called with an
+    ''' input-output invoice number and the table-valued list of notes, creates the invoice with the note's lines and
+    ''' marks the note; a second try is refused by the procedure's own RAISERROR.
+    ''' </summary>
+    <Fact>
+    Public Sub FacturaUnAlbaranYNoLoFacturaDosVeces()
+        BaseDeDatos.EmpresaDePrueba()
+        Using Alb As New Movimientos.Almacen.AlbaranesVenta, Lin As New Movimientos.Almacen.LineasAlbaranesVenta
+            Alb.Clear()
+            Alb.ID = "ALB0000001"
+            Alb.Item("Fecha") = New Date(2026, 12, 1)
+            Alb.Item("Almacen") = "01"
+            Alb.Item("Cliente") = "000001"
+            Alb.Item("ClNombre") = "CLIENTE DE PRUEBA"
+            Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
+            Lin.Clear()
+            Lin.ID = "0000000001"
+            Lin.Item("Albaran") = "ALB0000001"
+            Lin.Item("Articulo") = "ART1"
+            Lin.Item("Descripcion") = "Artículo de prueba"
+            Lin.Item("Unidades") = 2
+            Lin.Item("Precio") = 10
+            Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+
+            Assert.True(Alb.Read("ALB0000001"))
+            Dim Factura As String = ""
+            Assert.True(Alb.Facturar(Factura, New Date(2026, 12, 2), "", False), Alb.ICONN.LastErrorMsg?.Message)
+            Assert.False(String.IsNullOrWhiteSpace(Factura))
+            Dim Cnn = GlobalCompoments.Preferences.CurrentConection
+            Dim Esquema = GlobalCompoments.Preferences.CurrentSchema
+            Assert.Equal(Factura.Trim, CStr(Cnn.ExecuteScalar("SELECT Factura FROM " & Esquema & ".AlbaranesVenta WHERE ID = 'ALB0000001'")).Trim)
+            Assert.Equal(1, CInt(Cnn.ExecuteScalar("SELECT COUNT(*) FROM " & Esquema & ".FacturasVenta WHERE ID = @F", New System.Data.SqlClient.SqlParameter("@F", Factura))))
+
+            Assert.True(Alb.Read("ALB0000001"))
+            Dim Otra As String = ""
+            Assert.False(Alb.Facturar(Otra, New Date(2026, 12, 2), "", False))
+            Assert.Contains("ya está facturado", Alb.ICONN.LastErrorMsg.Message)
+        End Using
+    End Sub
+
+End Class

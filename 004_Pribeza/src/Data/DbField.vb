@@ -182,7 +182,7 @@ Namespace Data
             Dim Default_Value As Object = DefaultValue
             Try
                 If Not DefaultFunction Is Nothing Then
-                    Default_Value = DefaultFunction()
+                    Default_Value = DefaultFunction.Invoke()
                 End If
             Catch ex As Exception
                 Throw New InvalidProgramException("Se ha producido un error en la invocación de default value para el campo " & FieldName & vbCrLf & _
