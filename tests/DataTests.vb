@@ -127,7 +127,7 @@ Public Class EmpresaTests
         BaseDeDatos.EmpresaDePrueba()
         Using Linea As New Movimientos.Almacen.LineasAlbaranesVenta
             Linea.Clear()
-            Linea.ID = "0000000001"
+            Linea.ID = "0000000547"
             Linea.Item("Albaran") = "NOEXISTE"
             Linea.Item("Articulo") = "ART"
             Assert.False(Linea.Update())
