@@ -182,7 +182,16 @@ namespace CrystalDecisions.CrystalReports.Engine
         private readonly List<ReportObject> items;
         internal ReportObjects(IEnumerable<ReportObject> objects) { items = new List<ReportObject>(objects); }
 
-        public ReportObject this[string name] => items.Find(o => string.Equals(o.Name, name, StringComparison.OrdinalIgnoreCase));
+        /// <summary>No .rpt layout is read, so a field the program names is made when it is first asked for.</summary>
+        public ReportObject this[string name]
+        {
+            get
+            {
+                var found = items.Find(o => string.Equals(o.Name, name, StringComparison.OrdinalIgnoreCase));
+                if (found == null) { found = new FieldObject(name); items.Add(found); }
+                return found;
+            }
+        }
         public ReportObject this[int index] => items[index];
         public int Count => items.Count;
         public IEnumerator GetEnumerator() => items.GetEnumerator();
@@ -210,6 +219,12 @@ namespace CrystalDecisions.CrystalReports.Engine
     /// <summary>Display format of a field object.</summary>
     public class FieldFormat
     {
+        public NumericFieldFormat NumericFormat { get; } = new NumericFieldFormat();
+    }
+
+    public class NumericFieldFormat
+    {
+        public int DecimalPlaces { get; set; } = 2;
     }
 
     /// <summary>The data side of the layout: its formulas.</summary>
