@@ -29,6 +29,10 @@ Public Class DataTests
         ' A company that does not exist is refused with the program's own message.
         Assert.False(P.SetCompany("999"))
         Assert.Contains("999", P.CurrentConection.LastErrorMsg.Message)
+        ' An unknown user is refused; the Admin user takes its company back.
+        Assert.False(P.SetUser("NADIE", False))
+        Assert.True(P.SetUser("Admin", False))
+        Assert.Equal(Id, P.CurrentEmpresa.ID)
     End Sub
 
 End Class
