@@ -13,7 +13,6 @@ Imports FENLEREN.Data.Movimientos.Almacen
 Imports FENLEREN.SII.Extras
 
 Namespace Movimientos.Compras
-<BlockableForm("Movimientos de Compra", "Devoluciones de Compra")>
 Partial Public Class FrmDevolucionesCompra
     Inherits FENLEREN.Windows.Components.BaseWindow
 

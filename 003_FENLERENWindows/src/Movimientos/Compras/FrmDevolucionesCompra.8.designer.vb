@@ -14,7 +14,7 @@ Namespace Movimientos.Compras
 
         Protected Friend WithEvents TxtAlmacen As BaseControls.TextBox
         Protected Friend WithEvents TAlmacenes As Data.Maestros.Articulos.Almacenes
-        Protected Friend WithEvents TxtFecha As DatePicker
+        Protected Friend WithEvents TxtFecha As Pribeza.WinForms.DatePicker
         Protected Friend WithEvents CmdBuscaAlmacen As SearchButton
         Protected Friend WithEvents TProveedores As Data.Maestros.Clientes.Proveedores
         Protected Friend WithEvents TVendedores As Data.Maestros.Otros.Vendedores

@@ -37,8 +37,8 @@ Partial Public Class FrmPasaPedidoCompra
 #End Region
 
 #Region "Variables estáticas"
-    Private Cabeceras As DataTable
-    Private Lineas As DataTable
+    Private Cabeceras As System.Data.DataTable
+    Private Lineas As System.Data.DataTable
 #End Region
 
     ''' <summary>

@@ -1,7 +1,7 @@
 Namespace Movimientos.Contabilidad
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated(), _
 Components.BlockableForm("Contabilidad", "Asientos Contables")> _
-Public Class FrmAsientos
+Partial Public Class FrmAsientos
     Inherits Components.BaseWindow
 
     'Form overrides dispose to clean up the component list.

@@ -1,7 +1,7 @@
 Imports FENLEREN.Data.Extensions
 
 Namespace Movimientos.Contabilidad
-Public Class FrmAsientos
+Partial Public Class FrmAsientos
 
 #Region "Constructor"
     Public Sub New()

@@ -18,7 +18,6 @@ Partial Public Class FrmMod347
     ''' Protected rather than Friend, so forms that inherit from this one can use the print helper
     ''' too.
     ''' </summary>
-    Protected WithEvents PrintHelper As FENLEREN.Windows.Components.PrintHelper
 
 End Class
 End Namespace

@@ -21,7 +21,7 @@ Partial Public Class FrmMod347
 
 #Region " Lista útil para la Generación de un Fichero "
 
-    Friend DC As New Dictionary(Of FrmMod347.KeyDC, Operacion)
+    Private DC As New Dictionary(Of FrmMod347.KeyDC, Operacion)
 
 #End Region
 

@@ -15,7 +15,6 @@ Partial Class FrmOrdenesProduccion
     Protected Friend WithEvents CmdPrint As ToolStripDropDownButton
     Protected Friend WithEvents CmdExportPDF As ToolStripDropDownButton
     Protected Friend WithEvents CmdSendMail As ToolStripDropDownButton
-    Protected WithEvents PrintHelper As Components.PrintHelper
 
 End Class
 End Namespace

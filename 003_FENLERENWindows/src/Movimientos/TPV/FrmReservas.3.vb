@@ -235,7 +235,7 @@ Partial Public Class FrmReservas
             ARequest.ClAlmacen = ClAlmacen
             ARequest.ClPrecio = ClPrecio
             ARequest.ClDto1 = ClDto
-            Bases = New Almacen.BasesGenerator(Almacen.BasesGenerator.TipoDocumento.ReservaTPV, ARequest)
+            Bases = New Data.Movimientos.Almacen.BasesGenerator(Data.Movimientos.Almacen.BasesGenerator.TipoDocumento.ReservaTPV, ARequest)
         End If
         MyBase.OnLoad(e)
     End Sub

@@ -63,10 +63,9 @@ Partial Public Class FrmTickets
 
 
     Private Property AutoImprimir As Boolean
-    Private Property ForzarDialogo As Boolean
     Protected Property DisableAutoRecal() As Boolean
 
-    Protected WithEvents Bases As Almacen.BasesGenerator
+    Protected WithEvents Bases As Data.Movimientos.Almacen.BasesGenerator
 
     ''' <summary>
     ''' Only the location and batch columns react; buttons in other columns are ignored. Bases must

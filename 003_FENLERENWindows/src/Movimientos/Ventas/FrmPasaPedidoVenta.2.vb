@@ -43,7 +43,6 @@ Partial Public Class FrmPasaPedidoVenta
 
     Public WithEvents CmdFilter As System.Windows.Forms.ToolStripDropDownButton
 
-    Public Property AvoidCallStack As Boolean = False
     Dim Pedidos As New Dictionary(Of String, Data.Common.Tuple(Of Byte(), Decimal, String))
     Dim HeadKeys As New Dictionary(Of Integer, DataRow)
     Dim Audio As New Devices.Audio
