@@ -215,7 +215,7 @@ Public Class SpinButton
 
 #Region " Control Properties "
     <DefaultValue(0), Description("Indica el valor mínimo que admite el control"), Category("Comportamiento")> _
-    Public Property MinValue As Decimal Implements Pribeza.WinForms.IDbControl.MinValue
+    Public Property MinValue As Decimal
         Get
             Return _MinValue
         End Get
@@ -229,7 +229,7 @@ Public Class SpinButton
     Private _MinValue As Decimal = 0
 
     <DefaultValue(100), Description("Indica el valor máximo que admite el control"), Category("Comportamiento")> _
-    Public Property MaxValue As Decimal Implements Pribeza.WinForms.IDbControl.MaxValue
+    Public Property MaxValue As Decimal
         Get
             Return _MaxValue
         End Get

@@ -563,11 +563,11 @@ Public Class FindWindow
             If Sort.DefaultItem IsNot Nothing Then newCell.Value = Sort.DefaultItem
             Row.Cells(2) = newCell
 
-            Window.SortBy.Add(New Tuple(Of SortField, DGVRow)(Sort, Row))
+            Window.SortBy.Add(New System.Tuple(Of SortField, DGVRow)(Sort, Row))
         Else
             ' Hidden sorts are still listed, with no row, so UpdateSortFields keeps their
             ' defaults.
-            Window.SortBy.Add(New Tuple(Of SortField, DGVRow)(Sort, Nothing))
+            Window.SortBy.Add(New System.Tuple(Of SortField, DGVRow)(Sort, Nothing))
         End If
     End Sub
 
@@ -578,7 +578,7 @@ Public Class FindWindow
     ''' <summary>
     ''' Contiene los filtros usados para la ordenación de los informes
     ''' </summary>
-    Protected Overridable Property SortBy As New List(Of Tuple(Of SortField, DGVRow)) Implements IFindWindow.SortBy
+    Protected Overridable Property SortBy As New List(Of System.Tuple(Of SortField, DGVRow)) Implements IFindWindow.SortBy
 
     ''' <summary>
     ''' Tabla de Filtros del informe actual
