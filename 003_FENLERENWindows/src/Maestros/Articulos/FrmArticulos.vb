@@ -1,6 +1,5 @@
 Imports System.ComponentModel
 Imports Crystal = CrystalDecisions.CrystalReports.Engine
-Imports Pribeza.Tools
 Imports Pribeza.Database
 Imports FENLEREN.Windows.Components
 

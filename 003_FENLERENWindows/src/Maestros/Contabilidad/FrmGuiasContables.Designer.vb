@@ -83,7 +83,6 @@ Partial Public Class FrmGuiasContables
     Friend WithEvents ChkDetallaSubCuentas As Pribeza.WinForms.CheckBox
 
 #Region "Variables y propiedades"
-    Private CachedDGV As Dictionary(Of TreeNode, List(Of Dictionary(Of String, Tuple(Of Object, Object))))
 #End Region
 
 End Class

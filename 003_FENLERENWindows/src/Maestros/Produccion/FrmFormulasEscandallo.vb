@@ -40,8 +40,8 @@ Namespace Maestros.Produccion
         ''' columns in the same order.
         ''' </summary>
         Friend WithEvents ClSPReciclaje As Pribeza.WinForms.DGVCheckBoxColumn
-        Friend WithEvents TArticulosMatPrima As Articulos
-        Friend WithEvents TArticulosSubProducto As Articulos
+        Friend WithEvents TArticulosMatPrima As Data.Maestros.Articulos.Articulos
+        Friend WithEvents TArticulosSubProducto As Data.Maestros.Articulos.Articulos
         Friend WithEvents TVariantesMatPrima As Variantes
         Friend WithEvents TVariantesSubProducto As Variantes
         Friend WithEvents TbObservaciones As TabPage
