@@ -299,7 +299,7 @@ Partial Public Class FrmMovimientosAlmacen
                         .Cancel = True
                         Exit Sub
                     End If
-                    With CType(.Control, Pribeza.WinForms.DGVTextBox).DgvRow
+                    With DgvArticulos.Rows(e.RowIndex)
                         ' Lot and expiry are replaced when the article changes or the code carried
                         ' a lot, so entering the same article again without a lot keeps the
                         ' current ones.

@@ -94,9 +94,9 @@ DoNothing:
         If e.ColumnIndex = ClBase.ColumnIndex Then
             ' Amounts round to 2 decimals with midpoints away from zero rather than to even. For
             ' example, 150.55 at 21% is 31.6155 and becomes 31.62; an exact 0.125 becomes 0.13.
-            cells(ClImpIVA).Value = Math.Round((cells(ClBase).Value * cells(ClPrcIVA).Value) / 100, 2, MidpointRounding.AwayFromZero)
-            cells(ClImpReq).Value = Math.Round((cells(ClBase).Value * cells(ClPrcReq).Value) / 100, 2, MidpointRounding.AwayFromZero)
-            cells(ClImpIRPF).Value = Math.Round((cells(ClBase).Value * cells(ClPrcIRPF).Value) / 100, 2, MidpointRounding.AwayFromZero)
+            cells(ClImpIVA).Value = System.Math.Round((cells(ClBase).Value * cells(ClPrcIVA).Value) / 100, 2, MidpointRounding.AwayFromZero)
+            cells(ClImpReq).Value = System.Math.Round((cells(ClBase).Value * cells(ClPrcReq).Value) / 100, 2, MidpointRounding.AwayFromZero)
+            cells(ClImpIRPF).Value = System.Math.Round((cells(ClBase).Value * cells(ClPrcIRPF).Value) / 100, 2, MidpointRounding.AwayFromZero)
         End If
         ' When VAT is not deductible, the non-deductible amount follows VAT plus surcharge
         ' whatever the regime.

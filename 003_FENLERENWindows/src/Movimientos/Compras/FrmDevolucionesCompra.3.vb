@@ -470,7 +470,7 @@ Partial Public Class FrmDevolucionesCompra
             Dim Articulo As String = CStr(Me.DgvArticulos.Rows(e.RowIndex).Cells(Me.ClArticulo).Value)
             ' The check uses the absolute value, so serial-number items allow 1 or -1 units and
             ' reject 2 or -2.
-            If Math.Abs(e.NewValue) > 1 AndAlso Cache.Cache.Articulos.TipoLote(Articulo) = TiposPartida.NumeroSerie Then
+            If System.Math.Abs(e.NewValue) > 1 AndAlso Cache.Cache.Articulos.TipoLote(Articulo) = TiposPartida.NumeroSerie Then
                 Me.DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El número de unidades para un artículo marcado como ""Número de serie"" no puede exceder de 1"
                 e.Cancel = True
                 Exit Sub

@@ -232,7 +232,7 @@ Partial Public Class FrmDevolucionesCompra
 
     Private Sub CmdSendMail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdSendMail.ButtonClick
         If AskForSave(SaveReasons.SendEmail) Then
-            Using D As New CommonDialogs.DlgSelectEMail
+            Using D As New FENLEREN.Windows.CommonDialogs.DlgSelectEMail
                 Dim Recipient = D.ShowProveedores(TProveedores.ID)
                 If Recipient IsNot Nothing Then PrintHelper.SendByEmail(TDevolucionesCompra.ID, ExportFormatType.PortableDocFormat, Recipient)
             End Using
@@ -243,7 +243,7 @@ Partial Public Class FrmDevolucionesCompra
         Me.CmdSendMail.DropDown.Close()
 
         If AskForSave(SaveReasons.SendEmail) Then
-            Using D As New CommonDialogs.DlgSelectEMail
+            Using D As New FENLEREN.Windows.CommonDialogs.DlgSelectEMail
                 Dim Recipient = D.ShowProveedores(TProveedores.ID)
                 If Recipient IsNot Nothing Then PrintHelper.SendByEmail(TDevolucionesCompra.ID, ExportFormatType.PortableDocFormat, CachePlantillas.GetPlantilla(e.ClickedItem.Tag), Recipient)
             End Using

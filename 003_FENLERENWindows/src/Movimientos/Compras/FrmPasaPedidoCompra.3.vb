@@ -83,7 +83,7 @@ Namespace Movimientos.Compras
                     Dim Articulo As String = DgvArticulos.Rows(e.RowIndex).Cells(CldArticulo).Value
                     ' Math.Abs caps serial-numbered articles at one unit in either sign. For
                     ' example, -1 passes and -2 is rejected.
-                    If Math.Abs(e.NewValue) > 1 AndAlso
+                    If System.Math.Abs(e.NewValue) > 1 AndAlso
                        Cache.Cache.Articulos.TipoLote(Articulo) = TiposPartida.ConNumDeSerie Then
                         DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El número de unidades para un artículo marcado como ""Número de serie"" no puede exceder de 1"
                         e.Cancel = True

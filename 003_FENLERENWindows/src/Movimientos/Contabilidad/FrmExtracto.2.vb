@@ -336,7 +336,7 @@ Namespace Movimientos.Contabilidad
 
             ' The preview window receives its own report instance plus the form's query
             ' definition, and loads the data itself.
-            Dim Window As New CommonDialogs.FrmReportWindow() With {
+            Dim Window As New FENLEREN.Windows.CommonDialogs.FrmReportWindow() With {
                 .WindowState = FormWindowState.Maximized,
                 .StartPosition = FormStartPosition.CenterParent,
                 .LocalReport = New ExtractoCompleto(),

@@ -232,10 +232,10 @@ Partial Public Class FrmFacturasRecibidas
     ''' year.
     ''' </summary>
     Private Sub Date_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles TxtFechaValor.Validating, TxtFechaContable.Validating
-        If CType(sender, DatePicker).DateValue IsNot Nothing Then
+        If CType(sender, Pribeza.WinForms.DatePicker).DateValue IsNot Nothing Then
             ' TxtEjercicio.Value is nullable. If it is empty, the comparison is Nothing,
             ' GetValueOrDefault gives False, and the date is rejected.
-            If Not (CDec(CType(sender, DatePicker).DateValue.Value.Year) = TxtEjercicio.Value).GetValueOrDefault() Then
+            If Not (CDec(CType(sender, Pribeza.WinForms.DatePicker).DateValue.Value.Year) = TxtEjercicio.Value).GetValueOrDefault() Then
                 ErrorProvider.SetIconPadding(CType(sender, Control), -40)
                 e.Cancel = True
                 ErrorProvider.SetError(CType(sender, Control), "La fecha que ha indicado no pertenece al ejercicio actual.")

@@ -968,7 +968,7 @@ Public Class FrmSII
                                 ' GYSS lines go as exempt base under the autonomous key. Other
                                 ' lines go as a not-subject amount under the MOSS key, replacing
                                 ' the key set before the query.
-                                If Factura.TipoDesglose = TiposDesglose.GYSS Then
+                                If Factura.TipoDesglose = SII.Common.TiposDesglose.GYSS Then
                                     Factura.Clave = SII.Emitidas.ClaveRegimenEspecial.RegimenAutonomos
                                     Factura.CausaBaseExenta = CausasExención.ArticulosDeterminadosTiposExentos
                                     Factura.BaseImponibleExenta += Row("BaseImponible")

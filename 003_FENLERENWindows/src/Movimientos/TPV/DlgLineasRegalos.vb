@@ -8,7 +8,7 @@ Public Class DlgLineasRegalos
                                           Preferences.CurrentSchema, _
                                           Pribeza.Data.DbFieldText.ToSqlString(ID))
 
-        Using rdLineas As Common.DbDataReader = Preferences.CurrentConection.ExecuteRead(SQL)
+        Using rdLineas As System.Data.Common.DbDataReader = Preferences.CurrentConection.ExecuteRead(SQL)
             While Not rdLineas Is Nothing AndAlso rdLineas.Read()
                 Dim Item As New ListViewItem(rdLineas.Item("Articulo").ToString)
                 Item.SubItems.Add(rdLineas.Item("Descripcion").ToString)

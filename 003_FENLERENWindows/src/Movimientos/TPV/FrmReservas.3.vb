@@ -223,7 +223,7 @@ Partial Public Class FrmReservas
             CmbPais.LoadTable("Main", "Paises", "Nombre")
             CachePlantillas.TemplateToToolStrip(Maestros.Otros.TipoPlantillas.Reservas, TsPrintNormal, TsPreviewA4, CmdExportPDF, CmdSendMail)
             '######################
-            Dim ARequest As New Almacen.BasesRequiredValues
+            Dim ARequest As New Data.Movimientos.Almacen.BasesRequiredValues
             ARequest.DGV = DgvArticulos
             ARequest.ClArticulo = ClArticulo
             ARequest.ClImporte = ClImporte

@@ -80,10 +80,10 @@ Namespace Movimientos.Tesoreria
             ' The remainder is the selected total that is smaller in magnitude, keeping its sign.
             ' For example, collections 300 and payments 200 give 200, and -300 and -200 give -200.
             ' If either total is zero, the remainder is 0.
-            Dim remanente As Decimal = If(TxtTPendCobroSelec.Value >= 0, Math.Min(TxtTPendCobroSelec.Value, TxtTPendPagoSelec.Value), Math.Max(TxtTPendCobroSelec.Value, TxtTPendPagoSelec.Value))
+            Dim remanente As Decimal = If(TxtTPendCobroSelec.Value >= 0, System.Math.Min(TxtTPendCobroSelec.Value, TxtTPendPagoSelec.Value), System.Math.Max(TxtTPendCobroSelec.Value, TxtTPendPagoSelec.Value))
 
             'Primero balanceamos los recibos que tenga el mismo signo que el remanente
-            Dim listaOrigen As BaseControls.ListView = If(Math.Abs(TxtTPendCobroSelec.Value.Value) < Math.Abs(TxtTPendPagoSelec.Value.Value), LvRCobro, LvRPago)
+            Dim listaOrigen As BaseControls.ListView = If(System.Math.Abs(TxtTPendCobroSelec.Value.Value) < System.Math.Abs(TxtTPendPagoSelec.Value.Value), LvRCobro, LvRPago)
 
             ' The list with the smaller absolute total is offset in full, with each receipt's
             ' whole pending amount keyed by receipt ID. On a tie, the payment list is used.
@@ -122,7 +122,7 @@ Namespace Movimientos.Tesoreria
                     Dim valor As Decimal = listaDestino.GetVirtualValue(indice, "Pendiente")
                     ' Each amount is clipped to what is left. For example, with a remainder of 250
                     ' and two receipts of 150, the first takes 150 and the second takes 100.
-                    valor = If(remanente >= 0, Math.Min(valor, remanente), Math.Max(valor, remanente))
+                    valor = If(remanente >= 0, System.Math.Min(valor, remanente), System.Math.Max(valor, remanente))
                     If listaDestino Is LvRCobro Then
                         recibosCobroAfectados(listaDestino.GetVirtualValue(indice, "ID")) = valor
                     End If

@@ -208,7 +208,7 @@ Public Class FrmGestionTransferencias
 
             ' The dialog starts from the cell's current IBAN; on cancel the cell is left as it
             ' was.
-            Using dlg As CommonDialogs.DlgCuentaBanco = New CommonDialogs.DlgCuentaBanco(CStr(DGVBenef.Rows(e.RowIndex).Cells(ClIban).Value))
+            Using dlg As FENLEREN.Windows.CommonDialogs.DlgCuentaBanco = New FENLEREN.Windows.CommonDialogs.DlgCuentaBanco(CStr(DGVBenef.Rows(e.RowIndex).Cells(ClIban).Value))
                 If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
 
                 DGVBenef.Rows(e.RowIndex).Cells(ClIban).Value = dlg.IbanResultado

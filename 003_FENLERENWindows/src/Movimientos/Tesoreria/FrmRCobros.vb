@@ -369,7 +369,7 @@ Public Class FrmRCobros
 
     Private Sub CmdCalcIBAN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdCalcIBAN.Click
         ' The dialog starts from the current IBAN text; cancelling leaves the combo unchanged.
-        Using Dlg As New CommonDialogs.DlgCuentaBanco(CmbIBAN.Text)
+        Using Dlg As New FENLEREN.Windows.CommonDialogs.DlgCuentaBanco(CmbIBAN.Text)
             If Dlg.ShowDialog(Me) <> System.Windows.Forms.DialogResult.OK Then Return
             CmbIBAN.Text = Dlg.IbanResultado
         End Using
@@ -418,7 +418,7 @@ Public Class FrmRCobros
 
         CmdSendMail.DropDown.Close()
         If AskForSave(FENLEREN.Windows.Components.BaseWindow.SaveReasons.SendEmail) Then
-            Using Dlg As New CommonDialogs.DlgSelectEMail
+            Using Dlg As New FENLEREN.Windows.CommonDialogs.DlgSelectEMail
                 ' The dialog is offered the customer's e-mail; Nothing means the user cancelled,
                 ' and no mail is sent.
                 Dim Recips As Pribeza.IO.MAPI.Recipient() = Dlg.ShowClientes(TClientes.ID, String.Empty, New String() {TClientes.Email})

@@ -254,7 +254,7 @@ Namespace Movimientos.Tesoreria
 
     Private Sub CmdCalcIBAN_Click(sender As Object, e As EventArgs) Handles CmdCalcIBAN.Click
         ' Muestra el diálogo para definir una cuenta bancaria nacional
-        Using newForm As New CommonDialogs.DlgCuentaBanco(Me.TxtIBAN.Text)
+        Using newForm As New FENLEREN.Windows.CommonDialogs.DlgCuentaBanco(Me.TxtIBAN.Text)
             If newForm.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
                 Me.TxtIBAN.Text = newForm.IbanResultado
             End If

@@ -156,7 +156,7 @@ Partial Public Class FrmFacturasVinculadas
     Private Sub CmdEditaIBAN_Click(sender As Object, e As EventArgs) _
         Handles CmdEditaIBAN.Click
 
-        Using dlg As New CommonDialogs.DlgCuentaBanco(CmbIBAN.Text)
+        Using dlg As New FENLEREN.Windows.CommonDialogs.DlgCuentaBanco(CmbIBAN.Text)
             If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
             CmbIBAN.Text = dlg.IbanResultado
         End Using

@@ -191,7 +191,7 @@ Partial Public Class FrmPasaPedidoVenta
                 Dim Articulo As String = DgvArticulos.Rows(e.RowIndex).Cells(CldArticulo.ColumnIndex).Value
 
                 'If the Lote is S/N, then 1 is the max value for UdsServir
-                If Math.Abs(e.NewValue) > 1 AndAlso Data.Cache.Cache.Articulos.TipoLote(Articulo) = serie Then
+                If System.Math.Abs(e.NewValue) > 1 AndAlso Data.Cache.Cache.Articulos.TipoLote(Articulo) = serie Then
 
                     DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText =
                         "El número de unidades para un artículo marcado como ""Número de serie"" no puede exceder de 1"

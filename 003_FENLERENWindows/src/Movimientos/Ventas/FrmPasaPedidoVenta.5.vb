@@ -106,7 +106,7 @@ Partial Public Class FrmPasaPedidoVenta
                             ' Each line's amount includes VAT at the note date and is rounded to
                             ' the company's sales decimals. For example, an Importe of 100 with
                             ' 21% VAT gives 121.
-                            TotalMaximo += Math.Round(
+                            TotalMaximo += System.Math.Round(
                                FilaUI.Cells(CldImporte).Value *
                                (100 + IVA.GetIva(FilaUI.Cells(CldIVA).Value, FechaAlbaran)) / 100, Preferences.CurrentEmpresa.DecimalesVenta, MidpointRounding.AwayFromZero)
                         Next
@@ -325,7 +325,7 @@ Partial Public Class FrmPasaPedidoVenta
                             BatchActionParameters.Clear()
                             InsertStatement.Clear()
                         End If
-                        If Not DataTable.BuscaProx(lID) Then
+                        If Not Pribeza.Data.DataTable.BuscaProx(lID) Then
                             Tools.ShowDbErrorMessage() : Exit Sub
                         End If
                     Next
@@ -380,7 +380,7 @@ Partial Public Class FrmPasaPedidoVenta
                     For Each Abono In PedidosAbonoKeys
                         For Each Cargo In PedidosACargoKeys
                             Dim Movimiento =
-                                Math.Min(PedidosACargo(Cargo), Math.Abs(PedidosAbono(Abono)))
+                                System.Math.Min(PedidosACargo(Cargo), System.Math.Abs(PedidosAbono(Abono)))
                             If Movimiento = 0 Then Continue For
                             PedidosAbono(Abono) += Movimiento
                             PedidosACargo(Cargo) -= Movimiento

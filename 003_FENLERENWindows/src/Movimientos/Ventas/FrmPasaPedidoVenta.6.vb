@@ -280,7 +280,7 @@ Partial Public Class FrmPasaPedidoVenta
     Private Sub TxtMultiplicador_ValueChanged(sender As Object, e As EventArgs) Handles TxtMultiplicador.ValueChanged
         Dim Lenght = TextRenderer.MeasureText(TxtMultiplicador.Text, TxtMultiplicador.Font)
         ' Grows with the text and never gets narrower than 50 pixels.
-        TxtMultiplicador.Width = Math.Max(Lenght.Width + 10, 50)
+        TxtMultiplicador.Width = System.Math.Max(Lenght.Width + 10, 50)
     End Sub
 #End Region
 

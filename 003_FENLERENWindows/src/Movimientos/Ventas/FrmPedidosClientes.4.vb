@@ -175,8 +175,8 @@ Partial Public Class FrmPedidosClientes
                     ' units. For example, neto 120 over 10 units gives 12. With a cost of 9,
                     ' MrgNeto = 3*100/12 = 25.00 and MrgPmp = 3*100/9 = 33.33.
                     Dim cantidad = If(.Item(clUds).Value = 0, 0, .Item(clNeto).Value / .Item(clUds).Value)
-                    .Item(clMrgNeto).Value = If(cantidad = 0, 0, Math.Round((cantidad - .Item(clCoste).Value) * 100 / cantidad, 2, MidpointRounding.AwayFromZero))
-                    .Item(clMrgPmp).Value = If(.Item(clCoste).Value = 0, 0, Math.Round((cantidad - .Item(clCoste).Value) * 100 / .Item(clCoste).Value, 2, MidpointRounding.AwayFromZero))
+                    .Item(clMrgNeto).Value = If(cantidad = 0, 0, System.Math.Round((cantidad - .Item(clCoste).Value) * 100 / cantidad, 2, MidpointRounding.AwayFromZero))
+                    .Item(clMrgPmp).Value = If(.Item(clCoste).Value = 0, 0, System.Math.Round((cantidad - .Item(clCoste).Value) * 100 / .Item(clCoste).Value, 2, MidpointRounding.AwayFromZero))
                 End If
             End If
             If e.ColumnIndex.IsOneOf({clArticulo.ColumnIndex, clAlmacen.ColumnIndex, clVariante.ColumnIndex}) Then
@@ -191,9 +191,9 @@ Partial Public Class FrmPedidosClientes
                     ' gives 6 pending. -5 ordered with -2 served gives -3. Over-serving clamps
                     ' pending to 0 instead of flipping the sign.
                     If .Item(clUds).Value >= 0 Then
-                        .Item(clUdsPdtes).Value = Math.Max(0, .Item(clUds).Value - .Item(clUdsServidas).Value)
+                        .Item(clUdsPdtes).Value = System.Math.Max(0, .Item(clUds).Value - .Item(clUdsServidas).Value)
                     Else
-                        .Item(clUdsPdtes).Value = Math.Min(0, .Item(clUds).Value - .Item(clUdsServidas).Value)
+                        .Item(clUdsPdtes).Value = System.Math.Min(0, .Item(clUds).Value - .Item(clUdsServidas).Value)
                     End If
                 End If
                 ' The status is built across all rows, not just the edited one. If every row has

@@ -71,7 +71,7 @@ Partial Public Class FrmPedidosClientes
 
                 ' All payment lines of this collection are written in one transaction, so they are
                 ' committed together or not at all.
-                Using tranBE As Common.DbTransaction = GlobalCompoments.Preferences.CurrentConection.NewTransaction
+                Using tranBE As System.Data.Common.DbTransaction = GlobalCompoments.Preferences.CurrentConection.NewTransaction
                     Using TAL As New Data.Movimientos.Almacen.PedidosCliente
                         If Not TAL.Read(TPedCli.ID, tranBE) Then Throw TAL.ICONN.LastErrorMsg
                         If Not TAL.Found Then

@@ -20,11 +20,6 @@ Partial Public Class FrmPresupuestos
 
 #Region "Properties"
 
-    ''' <summary>
-    ''' Must be assigned before CalculaTotales or CalculaPeso run; both read from it
-    ''' unconditionally.
-    ''' </summary>
-    Protected Overridable Property Bases As BasesGenerator
 
 #End Region
 
