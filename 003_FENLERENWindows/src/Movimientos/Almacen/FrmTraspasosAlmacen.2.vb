@@ -30,7 +30,7 @@ Partial Public Class FrmTraspasosAlmacen
                 For Each fila In DgvArticulos.Rows
                     ' Each row adds unit weight for its article and unit × units. Example: 4 units
                     ' at 0.25 each add 1.00 to the total.
-                    _totalPeso += (Cache.Articulos.PesoUnidad(fila.Cells(ClArticulo).Value, fila.Cells(ClUndMedida).DataValue) * fila.Cells(ClUds).DataValue)
+                    _totalPeso += (FENLEREN.Data.Cache.Cache.Articulos.PesoUnidad(fila.Cells(ClArticulo).Value, fila.Cells(ClUndMedida).DataValue) * fila.Cells(ClUds).DataValue)
                 Next
                 TxtPeso.Value = _totalPeso
             End If

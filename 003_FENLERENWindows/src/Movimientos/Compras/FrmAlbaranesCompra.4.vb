@@ -168,7 +168,7 @@ Partial Public Class FrmAlbaranesCompra
     If TxtTransportista.Text <> String.Empty Then
       ' The current freight amount is passed in together with the weight; without a carrier the
       ' amount is left as entered.
-      TxtPortes.Value = Cache.Portes.GetImporte(TxtTransportista.Text, TxtPeso.Value, TxtPortes.Value)
+      TxtPortes.Value = FENLEREN.Data.Cache.Cache.Portes.GetImporte(TxtTransportista.Text, TxtPeso.Value, TxtPortes.Value)
     End If
 
   End Sub
@@ -295,7 +295,7 @@ Partial Public Class FrmAlbaranesCompra
             End If
 
             If ClUbicacion.Visible Then
-              .Cells(ClUbicacion).Value = Cache.Articulos.Ubicacion(e.NewValue, CStr(.Cells(ClAlmacen).DataValue))
+              .Cells(ClUbicacion).Value = FENLEREN.Data.Cache.Cache.Articulos.Ubicacion(e.NewValue, CStr(.Cells(ClAlmacen).DataValue))
             End If
 
             ' A unit from the barcode wins over the article's purchase unit.

@@ -420,7 +420,7 @@ Partial Public Class FrmDevolucionesCompra
             ' Nunca. Serial-number items always need a value. Other item types accept an empty
             ' lot.
             If e.NewValue = String.Empty Then
-                Select Case Cache.Cache.Articulos.TipoLote(Articulo)
+                Select Case FENLEREN.Data.Cache.Cache.Articulos.TipoLote(Articulo)
                     Case TiposPartida.Lote, TiposPartida.Caducidad
                         If Preferences.CurrentEmpresa.LoteAutomatico = TipoLoteAutomatico.Nunca Then
                             Me.DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Debe proporcionar un número de Lote para el artículo"
@@ -444,7 +444,7 @@ Partial Public Class FrmDevolucionesCompra
 
                 'comprobamos si el artículo requiere fecha de caducidad
                 If e.NewValue Is Nothing Then
-                    Select Case Cache.Cache.Articulos.TipoLote(CStr(.Item(Me.ClArticulo).Value))
+                    Select Case FENLEREN.Data.Cache.Cache.Articulos.TipoLote(CStr(.Item(Me.ClArticulo).Value))
                         Case TiposPartida.Caducidad
                             Me.DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Debe proporcionar una fecha de caducidad para el artículo"
                             e.Cancel = True
@@ -453,7 +453,7 @@ Partial Public Class FrmDevolucionesCompra
                 End If
 
                 'comprobamos si la caducidad coincide con la almacenada para el lote
-                Dim Caducidad As Date? = Cache.Cache.Articulos.GetCaducidad(CStr(.Item(Me.ClArticulo).Value), CStr(.Item(Me.ClLote).Value), True)
+                Dim Caducidad As Date? = FENLEREN.Data.Cache.Cache.Articulos.GetCaducidad(CStr(.Item(Me.ClArticulo).Value), CStr(.Item(Me.ClLote).Value), True)
                 ' A date that differs from the expiry stored for the lot needs confirmation. No is
                 ' the default and cancels the edit. Yes accepts the new date.
                 If Caducidad.HasValue AndAlso Not Caducidad.Equals(e.NewValue) Then
@@ -470,7 +470,7 @@ Partial Public Class FrmDevolucionesCompra
             Dim Articulo As String = CStr(Me.DgvArticulos.Rows(e.RowIndex).Cells(Me.ClArticulo).Value)
             ' The check uses the absolute value, so serial-number items allow 1 or -1 units and
             ' reject 2 or -2.
-            If System.Math.Abs(e.NewValue) > 1 AndAlso Cache.Cache.Articulos.TipoLote(Articulo) = TiposPartida.NumeroSerie Then
+            If System.Math.Abs(e.NewValue) > 1 AndAlso FENLEREN.Data.Cache.Cache.Articulos.TipoLote(Articulo) = TiposPartida.NumeroSerie Then
                 Me.DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El número de unidades para un artículo marcado como ""Número de serie"" no puede exceder de 1"
                 e.Cancel = True
                 Exit Sub

@@ -65,13 +65,13 @@ Partial Public Class FrmDevolucionesCompra
             ' Location and stock depend on article, warehouse and variant, so they are refreshed
             ' only for those columns.
             If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, ClAlmacen.ColumnIndex, ClVariante.ColumnIndex) Then
-                If ClUbicacion.Visible Then .Item(ClUbicacion).Value = Cache.Articulos.Ubicacion(.Item(ClArticulo).DataValue, .Item(ClAlmacen).DataValue)
+                If ClUbicacion.Visible Then .Item(ClUbicacion).Value = FENLEREN.Data.Cache.Cache.Articulos.Ubicacion(.Item(ClArticulo).DataValue, .Item(ClAlmacen).DataValue)
                 UdpateStockInfo(e.RowIndex)
             End If
 
             ' The expiry date follows the lot, so it is refreshed whenever the lot changes.
             If e.ColumnIndex = ClLote.ColumnIndex Then
-                .Item(ClCaducidad).Value = Cache.Articulos.GetCaducidad(.Item(ClArticulo).Value, .Item(ClLote).Value, True)
+                .Item(ClCaducidad).Value = FENLEREN.Data.Cache.Cache.Articulos.GetCaducidad(.Item(ClArticulo).Value, .Item(ClLote).Value, True)
             End If
 
         End With
@@ -101,7 +101,7 @@ Partial Public Class FrmDevolucionesCompra
             ' The placeholder row and lines with zero or negative units skip the margin check.
             If Not .IsNewRow AndAlso .Cells(ClUds).Value > 0 Then
 
-                Dim Margen = Cache.Articulos.MargenMinimo(.Cells(ClArticulo).Value)
+                Dim Margen = FENLEREN.Data.Cache.Cache.Articulos.MargenMinimo(.Cells(ClArticulo).Value)
                 ' Articles without a minimum margin are never checked.
                 If Margen.HasValue Then
 
@@ -392,7 +392,7 @@ Partial Public Class FrmDevolucionesCompra
         ' Shipping is recalculated only when a carrier is set. The current amount is passed in
         ' together with the weight.
         If TxtTransportista.Text <> String.Empty Then _
-            TxtPortes.Value = Cache.Portes.GetImporte(TxtTransportista.Text, TxtPeso.Value, TxtPortes.Value)
+            TxtPortes.Value = FENLEREN.Data.Cache.Cache.Portes.GetImporte(TxtTransportista.Text, TxtPeso.Value, TxtPortes.Value)
     End Sub
 
 #End Region

@@ -38,7 +38,7 @@ Namespace Movimientos.Compras
                     ' Any non-empty lot is accepted here. Only an empty lot on a lot-tracked or
                     ' serial-tracked article is rejected.
                     If e.NewValue <> String.Empty Then Exit Select
-                    Select Case Cache.Cache.Articulos.TipoLote(Articulo)
+                    Select Case FENLEREN.Data.Cache.Cache.Articulos.TipoLote(Articulo)
                         Case TiposPartida.ConLote,
                              TiposPartida.ConLoteYCaducidad
                             DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Debe proporcionar un número de Lote para el artículo"
@@ -58,13 +58,13 @@ Namespace Movimientos.Compras
                         End If
 
                         ' An expiry date is mandatory only for articles tracked by lot and expiry.
-                        If e.NewValue Is Nothing AndAlso (Cache.Cache.Articulos.TipoLote(.Item(CldArticulo).Value) = TiposPartida.ConLoteYCaducidad) Then
+                        If e.NewValue Is Nothing AndAlso (FENLEREN.Data.Cache.Cache.Articulos.TipoLote(.Item(CldArticulo).Value) = TiposPartida.ConLoteYCaducidad) Then
                             DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Debe proporcionar una fecha de caducidad para el artículo"
                             e.Cancel = True
                             Exit Select
                         End If
 
-                        Dim Cad As Date? = Cache.Cache.Articulos.GetCaducidad(.Item(CldArticulo).Value, .Item(ClLote).Value, True)
+                        Dim Cad As Date? = FENLEREN.Data.Cache.Cache.Articulos.GetCaducidad(.Item(CldArticulo).Value, .Item(ClLote).Value, True)
                         ' The user is asked only when a date is already stored for this article
                         ' and lot and the new one differs. No is the default and cancels the edit.
                         ' Yes keeps the new date.
@@ -84,7 +84,7 @@ Namespace Movimientos.Compras
                     ' Math.Abs caps serial-numbered articles at one unit in either sign. For
                     ' example, -1 passes and -2 is rejected.
                     If System.Math.Abs(e.NewValue) > 1 AndAlso
-                       Cache.Cache.Articulos.TipoLote(Articulo) = TiposPartida.ConNumDeSerie Then
+                       FENLEREN.Data.Cache.Cache.Articulos.TipoLote(Articulo) = TiposPartida.ConNumDeSerie Then
                         DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El número de unidades para un artículo marcado como ""Número de serie"" no puede exceder de 1"
                         e.Cancel = True
                     End If
@@ -111,7 +111,7 @@ Namespace Movimientos.Compras
                     With DgvArticulos.Rows(e.RowIndex).Cells
                         ' Picking a lot reloads the expiry stored for that article and lot,
                         ' replacing any date typed before.
-                        .Item(ClFechaCad).Value = Cache.Cache.Articulos.GetCaducidad(.Item(CldArticulo).Value, .Item(ClLote).Value, True)
+                        .Item(ClFechaCad).Value = FENLEREN.Data.Cache.Cache.Articulos.GetCaducidad(.Item(CldArticulo).Value, .Item(ClLote).Value, True)
                     End With
 
                 Case ClAlmacen.ColumnIndex
@@ -224,7 +224,7 @@ Namespace Movimientos.Compras
                     .Cells(ColAlmacen).Value = TAlmacenes.ID
                     .Cells(ColNombreAlmacen).Value = TAlmacenes.Nombre
                     ' The location is replaced with the article's location for the new warehouse.
-                    .Cells(ColUbicacion).Value = Cache.Cache.Articulos.Ubicacion(.Cells(ColArticulo).Value, TAlmacenes.ID)
+                    .Cells(ColUbicacion).Value = FENLEREN.Data.Cache.Cache.Articulos.Ubicacion(.Cells(ColArticulo).Value, TAlmacenes.ID)
                 End With
 
             Next

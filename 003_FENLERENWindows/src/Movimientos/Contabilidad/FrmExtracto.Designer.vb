@@ -258,7 +258,7 @@ Partial Class FrmExtracto
         Me.ShpHorizontalLine.BorderStyle = System.Windows.Forms.Border3DStyle.RaisedOuter
         Me.ShpHorizontalLine.Location = New System.Drawing.Point(-1, 139)
         Me.ShpHorizontalLine.Name = "ShpHorizontalLine"
-        Me.ShpHorizontalLine.Shape = Pribeza.WinForms.Shapes.Shapes.HorizontalLine
+        Me.ShpHorizontalLine.Shape = Pribeza.WinForms.Shapes.ShapesEnum.HorizontalLine
         Me.ShpHorizontalLine.Size = New System.Drawing.Size(1106, 13)
         Me.ShpHorizontalLine.TabIndex = 26
         '

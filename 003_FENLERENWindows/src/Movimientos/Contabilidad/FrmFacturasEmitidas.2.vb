@@ -232,7 +232,7 @@ Namespace Movimientos.Contabilidad
                 ' charge. Otherwise the IVA cell keeps its value, and validation only allows zero
                 ' there.
                 If CmbRegimenIva.SelectedIndex <= 1 AndAlso TipoFact <> TiposFacturasEmitidas.InversiónSP Then
-                    Dim Iva As Decimal = Cache.IVA.GetIva(CStr(FilaActual.Cells(ClIVA).Value), TxtFecha.DateValue.Value)
+                    Dim Iva As Decimal = FENLEREN.Data.Cache.Cache.IVA.GetIva(CStr(FilaActual.Cells(ClIVA).Value), TxtFecha.DateValue.Value)
                     ' The rate is looked up by IVA code at the invoice date and rounded half away
                     ' from zero. For example, a base of 0.50 at 5% gives 0.025, which becomes
                     ' 0.03, not the banker's 0.02.
@@ -242,7 +242,7 @@ Namespace Movimientos.Contabilidad
                 ' The surcharge is filled in only under regime index 1. Otherwise ClImpReq is left
                 ' as it is.
                 If CmbRegimenIva.SelectedIndex = 1 AndAlso TipoFact <> TiposFacturasEmitidas.InversiónSP Then
-                    Dim Req As Decimal = Cache.IVA.GetRecargo(CStr(FilaActual.Cells(ClIVA).Value), TxtFecha.DateValue.Value)
+                    Dim Req As Decimal = FENLEREN.Data.Cache.Cache.IVA.GetRecargo(CStr(FilaActual.Cells(ClIVA).Value), TxtFecha.DateValue.Value)
                     FilaActual.Cells(ClImpReq).Value = Math.Round((FilaActual.Cells(e.ColumnIndex).Value * Req) / 100, 2, MidpointRounding.AwayFromZero)
                 End If
 

@@ -128,7 +128,7 @@ Partial Public Class FrmReservas
                 ' and -2 is not. Cancelling keeps the focus in the cell until the value is
                 ' corrected.
                 If System.Math.Abs(e.NewValue) > 1 AndAlso
-                    TArticulos.TipoLote(cod) = FENLEREN.Data.Maestros.Articulos.TiposPartida.PartidaUnitaria Then
+                    FENLEREN.Data.Cache.Cache.Articulos.TipoLote(cod) = FENLEREN.Data.Maestros.Articulos.TiposPartida.PartidaUnitaria Then
                     DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText =
                         "El número de unidades para un artículo marcado como ""Número de serie"" no puede exceder de 1"
                     e.Cancel = True

@@ -221,7 +221,7 @@ Partial Public Class FrmReservas
             TxtCodigo.Select()
             ClUndMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
             CmbPais.LoadTable("Main", "Paises", "Nombre")
-            CachePlantillas.TemplateToToolStrip(Maestros.Otros.TipoPlantillas.Reservas, TsPrintNormal, TsPreviewA4, CmdExportPDF, CmdSendMail)
+            CachePlantillas.TemplateToToolStrip(Data.Maestros.Otros.TipoPlantillas.Reservas, TsPrintNormal, TsPreviewA4, CmdExportPDF, CmdSendMail)
             '######################
             Dim ARequest As New Data.Movimientos.Almacen.BasesRequiredValues
             ARequest.DGV = DgvArticulos
@@ -271,8 +271,8 @@ Partial Public Class FrmReservas
             Dim iArticulo As Integer = ClArticulo.ColumnIndex
             For Each DRow As DGVRow In DgvArticulos.Rows
                 If DRow.IsNewRow = False Then
-                    If ControlaStock Is Nothing Then ControlaStock = Articulos.ControlaStock(DRow.Cells(iArticulo).Value)
-                    If ControlaStock <> Articulos.ControlaStock(DRow.Cells(iArticulo).Value) Then
+                    If ControlaStock Is Nothing Then ControlaStock = FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(DRow.Cells(iArticulo).Value)
+                    If ControlaStock <> FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(DRow.Cells(iArticulo).Value) Then
                         MessageBox.Show("Está mezclando bienes y servicios en una venta a las islas canarias desde la península. Esto no está permitido con la legislación fiscal actual. Por favor revise y corrija el documento de venta.", "Datos no válidos", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         e.Cancel = True
                         Exit Sub

@@ -172,7 +172,7 @@ Partial Public Class FrmTickets : Inherits BaseWindow
                     Dim TotalSiva = If(row.Cells(ClUnidades).Value = 0, 0, row.Cells(ClImporte).Value / row.Cells(ClUnidades).Value)
                     ' VAT is taken out of the unit price. For example, 12.10 for one unit at 21 %
                     ' gives 10.00.
-                    TotalSiva = (TotalSiva * 100 / (100 + Cache.Cache.IVA.GetIva(row.Cells(ClIVA).DataValue, TxtFecha.DateValue.Value)))
+                    TotalSiva = (TotalSiva * 100 / (100 + FENLEREN.Data.Cache.Cache.IVA.GetIva(row.Cells(ClIVA).DataValue, TxtFecha.DateValue.Value)))
 
                     ' The net margin is measured on the sale price and the PMP margin on cost. For
                     ' example, a price of 10.00 with a cost of 8.00 gives 20.00 and 25.00. Zero

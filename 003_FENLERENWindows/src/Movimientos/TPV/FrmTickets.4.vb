@@ -86,16 +86,16 @@ Partial Public Class FrmTickets : Inherits BaseWindow
         Dim Articulo As String
         Articulo = CType(DgvArticulos.Rows(e.RowIndex).Cells(ClArticulo).Value, String)
         If e.NewValue = String.Empty Then
-          Select Case Cache.Cache.Articulos.TipoLote(Articulo)
+          Select Case FENLEREN.Data.Cache.Cache.Articulos.TipoLote(Articulo)
             ' An empty batch is accepted when the company generates batches automatically.
-            Case Maestros.Articulos.TiposPartida.Lote, Maestros.Articulos.TiposPartida.ObligatorioLote
+            Case Data.Maestros.Articulos.TiposPartida.Lote, Data.Maestros.Articulos.TiposPartida.ObligatorioLote
               'Solo falla si no se tienen los lotes automáticos activados
               If GlobalCompoments.Preferences.CurrentEmpresa.LoteAutomatico = MainTables.TipoLoteAutomatico.Deshabilitado Then
                 DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Debe proporcionar un número de Lote para el artículo"
                 e.Cancel = True
               End If
             ' A serial number is always required, whatever the automatic-batch setting.
-            Case Maestros.Articulos.TiposPartida.ObligatorioSerie
+            Case Data.Maestros.Articulos.TiposPartida.ObligatorioSerie
               DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Debe proporcionar un número de Serie para el artículo"
               e.Cancel = True
           End Select
@@ -107,11 +107,11 @@ Partial Public Class FrmTickets : Inherits BaseWindow
         If DgvArticulos.Rows(e.RowIndex).Cells(ClLote).Value = String.Empty Then
           e.NewValue = Nothing
         Else
-          If e.NewValue Is Nothing AndAlso Cache.Cache.Articulos.TipoLote(CType(r(ClArticulo).Value, String)) = Maestros.Articulos.TiposPartida.ObligatorioLote Then
+          If e.NewValue Is Nothing AndAlso FENLEREN.Data.Cache.Cache.Articulos.TipoLote(CType(r(ClArticulo).Value, String)) = Data.Maestros.Articulos.TiposPartida.ObligatorioLote Then
             DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Debe proporcionar una fecha de caducidad para el artículo"
             e.Cancel = True
           Else
-            Dim Caducidad = Cache.Cache.Articulos.GetCaducidad(CType(r(ClArticulo).Value, String), CType(r(ClLote).Value, String), True)
+            Dim Caducidad = FENLEREN.Data.Cache.Cache.Articulos.GetCaducidad(CType(r(ClArticulo).Value, String), CType(r(ClLote).Value, String), True)
             ' Asks only when the system already stores an expiry for this article and batch and
             ' the new one differs. Answering No keeps the user in the cell.
             If Caducidad.HasValue AndAlso Not Caducidad.Equals(e.NewValue) Then
@@ -127,7 +127,7 @@ Partial Public Class FrmTickets : Inherits BaseWindow
         Articulo = CType(DgvArticulos.Rows(e.RowIndex).Cells(ClArticulo).Value, String)
         ' The absolute value lets a serial-number article be sold or returned one unit at a time;
         ' -1 and 1 pass, 2 and -2 fail.
-        If System.Math.Abs(e.NewValue) > 1 AndAlso Cache.Cache.Articulos.TipoLote(Articulo) = Maestros.Articulos.TiposPartida.ObligatorioSerie Then
+        If System.Math.Abs(e.NewValue) > 1 AndAlso FENLEREN.Data.Cache.Cache.Articulos.TipoLote(Articulo) = Data.Maestros.Articulos.TiposPartida.ObligatorioSerie Then
           DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El número de unidades para un artículo marcado como ""Número de serie"" no puede exceder de 1"
           e.Cancel = True
         End If
@@ -222,7 +222,7 @@ Partial Public Class FrmTickets : Inherits BaseWindow
         Dim PVPMedioUnitario = If(r(ClUnidades.ColumnIndex).Value = 0, 0, r(ClImporte.ColumnIndex).Value / r(ClUnidades.ColumnIndex).Value)
         ' Removes VAT from the unit price, using the rate valid at the ticket date; for example,
         ' 121 at 21% gives 100. This needs TxtFecha to hold a date.
-        Dim BaseImponible = PVPMedioUnitario * 100 / (100D + Cache.Cache.IVA.GetIva(CType(r(ClIVA.ColumnIndex).DataValue, String), TxtFecha.DateValue.Value))
+        Dim BaseImponible = PVPMedioUnitario * 100 / (100D + FENLEREN.Data.Cache.Cache.IVA.GetIva(CType(r(ClIVA.ColumnIndex).DataValue, String), TxtFecha.DateValue.Value))
 
         ' Net margin over the sale base. With base 100 and cost 60 it is 40.
         r(ClMrgNeto.ColumnIndex).Value = If(BaseImponible = 0, 0, System.Math.Round((BaseImponible - r(ClCoste.ColumnIndex).Value) * 100 / BaseImponible, 2, MidpointRounding.AwayFromZero))
@@ -233,19 +233,19 @@ Partial Public Class FrmTickets : Inherits BaseWindow
 
     If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex) Then
       ' The location is filled only when its column is shown.
-      If ClUbicacion.Visible Then r(ClUbicacion.ColumnIndex).Value = Cache.Cache.Articulos.Ubicacion(CType(r(ClArticulo.ColumnIndex).DataValue, String), CType(r(ClAlmacen.ColumnIndex).DataValue, String))
+      If ClUbicacion.Visible Then r(ClUbicacion.ColumnIndex).Value = FENLEREN.Data.Cache.Cache.Articulos.Ubicacion(CType(r(ClArticulo.ColumnIndex).DataValue, String), CType(r(ClAlmacen.ColumnIndex).DataValue, String))
 
       Dim StockArticulo As String
       StockArticulo = CType(r(ClArticulo.ColumnIndex).Value, String)
       ' Unlike RowEnter, this stock figure takes variant, location and batch into account.
-      DgvArticulos.Columns(ClDescripcion.ColumnIndex).SummaryCell.Value = FormatNumber(TArticulos.GetStock(StockArticulo, CType(r(ClAlmacen.ColumnIndex).DataValue, String), CType(r(ClVariante.ColumnIndex).DataValue, String), CType(r(ClUbicacion.ColumnIndex).DataValue, String), CType(r(ClLote.ColumnIndex).DataValue, String), Nothing, Maestros.Articulos.StockKind.Disponible), GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True) & " Unidades en Stock"
+      DgvArticulos.Columns(ClDescripcion.ColumnIndex).SummaryCell.Value = FormatNumber(TArticulos.GetStock(StockArticulo, CType(r(ClAlmacen.ColumnIndex).DataValue, String), CType(r(ClVariante.ColumnIndex).DataValue, String), CType(r(ClUbicacion.ColumnIndex).DataValue, String), CType(r(ClLote.ColumnIndex).DataValue, String), Nothing, Data.Maestros.Articulos.StockKind.Disponible), GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True) & " Unidades en Stock"
     End If
 
     'Solo deberíamos recalcular la caducidad si el usuario ha cambiado la última entrada
     'La idea es ir sugiriendo la última caducidad de forma automática para el lote, por
     'si ha habido un error de tipografía al informarla (por ejemplo, quita la 'e' final)
     If e.ColumnIndex = ClLote.ColumnIndex Then
-      r(ClCaducidad.ColumnIndex).Value = Cache.Cache.Articulos.GetCaducidad(CType(r(ClArticulo.ColumnIndex).Value, String), CType(r(ClLote.ColumnIndex).Value, String), True)
+      r(ClCaducidad.ColumnIndex).Value = FENLEREN.Data.Cache.Cache.Articulos.GetCaducidad(CType(r(ClArticulo.ColumnIndex).Value, String), CType(r(ClLote.ColumnIndex).Value, String), True)
     End If
 
     DisableAutoRecal = False
@@ -258,7 +258,7 @@ Partial Public Class FrmTickets : Inherits BaseWindow
     StockArticulo = CType(DgvArticulos.Rows(e.RowIndex).Cells(ClArticulo.ColumnIndex).Value, String)
     AlmacenArticulo = CType(DgvArticulos.Rows(e.RowIndex).Cells(ClAlmacen.ColumnIndex).Value, String)
     'No añadimos el lote, porque, al cargar el documento, el evento ya está conectado, y lote no tiene valor, lo referenciamos
-    Dim StockProducto = FormatNumber(TArticulos.GetStock(StockArticulo, AlmacenArticulo, Maestros.Articulos.StockKind.Disponible), GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True)
+    Dim StockProducto = FormatNumber(TArticulos.GetStock(StockArticulo, AlmacenArticulo, Data.Maestros.Articulos.StockKind.Disponible), GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True)
     DgvArticulos.Columns(ClDescripcion.ColumnIndex).SummaryCell.Value = StockProducto & " Unidades en Stock"
 
     TVariantes.Articulo = CType(DgvArticulos.Rows(e.RowIndex).Cells(ClArticulo.ColumnIndex).Value, String)
@@ -269,9 +269,9 @@ Partial Public Class FrmTickets : Inherits BaseWindow
     If CurrentRow.IsNewRow Then Exit Sub
     ' Rows with zero or negative units, such as returns, skip the minimum-margin check.
     If CurrentRow.Cells(ClUnidades.ColumnIndex).Value <= 0 Then Exit Sub
-    Dim MargenMinimo = Cache.Cache.Articulos.MargenMinimo(CType(CurrentRow.Cells(ClArticulo.ColumnIndex).Value, String))
+    Dim MargenMinimo = FENLEREN.Data.Cache.Cache.Articulos.MargenMinimo(CType(CurrentRow.Cells(ClArticulo.ColumnIndex).Value, String))
     If Not MargenMinimo.HasValue Then Exit Sub
-    Dim ConversionFactor = Cache.Cache.Articulos.FactorConversion(CType(CurrentRow.Cells(ClArticulo.ColumnIndex).Value, String), CType(CurrentRow.Cells(ClUndMedida.ColumnIndex).DataValue, String))
+    Dim ConversionFactor = FENLEREN.Data.Cache.Cache.Articulos.FactorConversion(CType(CurrentRow.Cells(ClArticulo.ColumnIndex).Value, String), CType(CurrentRow.Cells(ClUndMedida.ColumnIndex).DataValue, String))
     Dim ImporteLinea = CType(CurrentRow.Cells(ClImporte.ColumnIndex).Value, Decimal)
     ' The cost is per stock unit, so it is multiplied by the units and by the conversion factor of
     ' the line's unit of measure.
@@ -293,7 +293,7 @@ Partial Public Class FrmTickets : Inherits BaseWindow
     StockArticulo = DgvArticulos.CurrentRow.Cells(ClArticulo.ColumnIndex).Value
     AlmacenArticulo = DgvArticulos.CurrentRow.Cells(ClAlmacen.ColumnIndex).Value
     'No añadimos el lote, porque, al cargar el documento, el evento ya está conectado, y lote no tiene valor, lo referenciamos
-    Dim StockProducto = FormatNumber(TArticulos.GetStock(StockArticulo, AlmacenArticulo, Maestros.Articulos.StockKind.Disponible), GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True)
+    Dim StockProducto = FormatNumber(TArticulos.GetStock(StockArticulo, AlmacenArticulo, Data.Maestros.Articulos.StockKind.Disponible), GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True)
     DgvArticulos.Columns(ClDescripcion.ColumnIndex).SummaryCell.Value = StockProducto & " Unidades en Stock"
 
     TVariantes.Articulo = CType(DgvArticulos.Rows(DgvArticulos.Row).Cells(ClArticulo.ColumnIndex).Value, String)

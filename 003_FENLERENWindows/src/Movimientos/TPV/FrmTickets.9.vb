@@ -118,7 +118,7 @@ Partial Public Class FrmTickets
                                 End If
 
                                 'El almacén no puede ejecutarse automáticamente porque no se ha establecido nunca un valor...
-                                If ClUbicacion.Visible Then dgvr.Cells(ClUbicacion).Value = Cache.Cache.Articulos.Ubicacion(CStr(e.NewValue), CStr(dgvr.Cells(ClAlmacen).DataValue))
+                                If ClUbicacion.Visible Then dgvr.Cells(ClUbicacion).Value = FENLEREN.Data.Cache.Cache.Articulos.Ubicacion(CStr(e.NewValue), CStr(dgvr.Cells(ClAlmacen).DataValue))
 
                                 ' The average cost depends on the warehouse, variant, location and
                                 ' lot, so it must run after those cells are filled.
@@ -178,7 +178,7 @@ Partial Public Class FrmTickets
                                             ' Net unit price without VAT. For example, an amount
                                             ' of 24.20 for 2 units at 21% gives 12.10 × 100 / 121
                                             ' = 10.00. Zero units gives 0.
-                                            Dim dPrecioFinal As Object = If(dgvr.Cells(ClUnidades).Value = 0, 0, dgvr.Cells(ClImporte).Value / dgvr.Cells(ClUnidades).Value) * 100 / (100 + Cache.Cache.IVA.GetIva(CStr(dgvr.Cells(ClIVA).DataValue), TxtFecha.DateValue))
+                                            Dim dPrecioFinal As Object = If(dgvr.Cells(ClUnidades).Value = 0, 0, dgvr.Cells(ClImporte).Value / dgvr.Cells(ClUnidades).Value) * 100 / (100 + FENLEREN.Data.Cache.Cache.IVA.GetIva(CStr(dgvr.Cells(ClIVA).DataValue), TxtFecha.DateValue))
                                             ' Margin over the sale price. With a cost of 8, (10 −
                                             ' 8) × 100 / 10 = 20.00.
                                             dgvr.Cells(ClMrgNeto).Value = If(dPrecioFinal = 0, 0, System.Math.Round((dPrecioFinal - dgvr.Cells(ClCoste).Value) * 100 / dPrecioFinal, 2, MidpointRounding.AwayFromZero))

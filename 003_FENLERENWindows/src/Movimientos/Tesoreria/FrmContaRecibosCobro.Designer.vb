@@ -413,7 +413,7 @@ Partial Class FrmContaRecibosCobro
         Me.DgvDetalle.RowsDefaultCellStyle.ForeColor = System.Drawing.Color.Empty
         Me.DgvDetalle.RowsDefaultCellStyle.ReadonlyBackColor = System.Drawing.Color.Empty
         Me.DgvDetalle.RowsEditingCellStyle.BackColor = System.Drawing.SystemColors.Window
-        Me.DgvDetalle.RowsEditingCellStyle.BorderStyle = Pribeza.WinForms.DGVCellStyle.BorderStyles.Fixed3D
+        Me.DgvDetalle.RowsEditingCellStyle.BorderStyle = Pribeza.WinForms.DGVCellStyle.BorderStyles.Solid
         Me.DgvDetalle.RowsEditingCellStyle.Font = Nothing
         Me.DgvDetalle.RowsEditingCellStyle.ForeColor = System.Drawing.SystemColors.ControlText
         Me.DgvDetalle.RowsEditingCellStyle.ReadonlyBackColor = System.Drawing.Color.Khaki

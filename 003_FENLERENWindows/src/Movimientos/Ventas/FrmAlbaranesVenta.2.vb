@@ -51,7 +51,7 @@ Partial Public Class FrmAlbaranesVenta
         TArticulos.FixedLenght = GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed
         TArticulos.MaxIdLenght = GlobalCompoments.Preferences.CurrentEmpresa.CdArChars
         ClUds.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades
-        ClUds.SummaryCell.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades
+        CType(ClUds.SummaryCell, Pribeza.WinForms.DgvNumericCell).Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades
         ClPrecio.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta
         ClPrecioConIVA.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta
 

@@ -73,7 +73,7 @@ Partial Public Class FrmAlbaranesVenta
                                     .Cells(ClNombreAlmacen).DataValue = TxtAlmacenNombre.Text
                                 End If
                                 If ClUbicacion.Visible Then
-                                    .Cells(ClUbicacion).Value = Cache.Articulos.Ubicacion(CStr(e.NewValue), CStr(.Cells(ClAlmacen).DataValue))
+                                    .Cells(ClUbicacion).Value = FENLEREN.Data.Cache.Cache.Articulos.Ubicacion(CStr(e.NewValue), CStr(.Cells(ClAlmacen).DataValue))
                                 End If
 
                                 ' A unit returned by the barcode takes priority over the article's
@@ -202,12 +202,12 @@ Partial Public Class FrmAlbaranesVenta
                     ' Net price from the VAT-inclusive price at the line's rate on the note date.
                     ' Example: 12.10 at 21 gives 1210 / 121 = 10.00, rounded to the sales decimals
                     ' with halves away from zero.
-                    dr.Cells(ClPrecio).Value = Math.Round((dr.Cells(ClPrecioConIVA).Value * 100) / (100 + Cache.IVA.GetIva(CStr(dr.Cells(ClIVA).Value), TxtFecha.DateValue.Value)), CurrentEmpresa.DecimalesVenta, MidpointRounding.AwayFromZero)
+                    dr.Cells(ClPrecio).Value = Math.Round((dr.Cells(ClPrecioConIVA).Value * 100) / (100 + FENLEREN.Data.Cache.Cache.IVA.GetIva(CStr(dr.Cells(ClIVA).Value), TxtFecha.DateValue.Value)), CurrentEmpresa.DecimalesVenta, MidpointRounding.AwayFromZero)
                 Else
                     FENLEREN.Data.Math.Math.GetPrecioCli(TxtFecha.DateValue.Value, TArticulos, TTarifas, TxtCliente.Text, TxtDelegacion.Text, False, CStr(dr.Cells(ClUndMedida).DataValue), CStr(dr.Cells(ClVariante).DataValue), CDec(dr.Cells(ClUds).Value), dr.Cells(ClPrecio).Value, dr.Cells(ClDto1).Value, dr.Cells(ClDto2).Value, Nothing)
                     ' The reverse of the included case. Example: 10.00 at 21 gives 10.00 * 121 /
                     ' 100 = 12.10.
-                    dr.Cells(ClPrecioConIVA).Value = Math.Round((dr.Cells(ClPrecio).Value * (100 + Cache.IVA.GetIva(CStr(dr.Cells(ClIVA).Value), TxtFecha.DateValue.Value))) / 100, CurrentEmpresa.DecimalesVenta, MidpointRounding.AwayFromZero)
+                    dr.Cells(ClPrecioConIVA).Value = Math.Round((dr.Cells(ClPrecio).Value * (100 + FENLEREN.Data.Cache.Cache.IVA.GetIva(CStr(dr.Cells(ClIVA).Value), TxtFecha.DateValue.Value))) / 100, CurrentEmpresa.DecimalesVenta, MidpointRounding.AwayFromZero)
                 End If
             End If
         Next

@@ -372,7 +372,7 @@ Partial Public Class FrmFacturasVinculadas
             If .IsNewRow Then Exit Sub
             ' Lines with zero or negative units are not checked against the minimum margin.
             If .Cells(ClUds).Value <= 0 Then Exit Sub
-            Dim margenMinimo As Decimal? = Cache.Articulos.MargenMinimo(CStr(.Cells(ClArticulo).Value))
+            Dim margenMinimo As Decimal? = FENLEREN.Data.Cache.Cache.Articulos.MargenMinimo(CStr(.Cells(ClArticulo).Value))
             ' Articles with no minimum margin are not checked.
             If margenMinimo Is Nothing Then Exit Sub
 

@@ -65,7 +65,7 @@ Partial Public Class FrmPasaPedidoVenta
 
 
                 PA.UpdateInfo("Validando los números de lote introducidos")
-                If Not Bases.ValidaLoteYCaducidad(Transaction, , , Maestros.Otros.TipoMovimientos.FaltasAlmacen) Then
+                If Not Bases.ValidaLoteYCaducidad(Transaction, , , Data.Maestros.Otros.TipoMovimientos.FaltasAlmacen) Then
                     If Not Transaction.Connection Is Nothing Then
                         Transaction.Rollback()
                     End If

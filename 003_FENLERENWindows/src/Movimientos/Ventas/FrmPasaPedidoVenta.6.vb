@@ -86,11 +86,11 @@ Partial Public Class FrmPasaPedidoVenta
             End While
             If Lineas IsNot Nothing Then Me.Lineas.Dispose()
             DtR.NextResult()
-            Me.Lineas = New DataTable
+            Me.Lineas = New System.Data.DataTable
             Me.Lineas.Load(DtR)
 
             If Me.Cabeceras IsNot Nothing Then Me.Cabeceras.Dispose()
-            Me.Cabeceras = New DataTable
+            Me.Cabeceras = New System.Data.DataTable
             ' DataTable.Load leaves the reader on the next result set, so this reads the fourth
             ' set (order headers) with no NextResult call; adding one here would skip it.
             Me.Cabeceras.Load(DtR)
@@ -117,7 +117,7 @@ Partial Public Class FrmPasaPedidoVenta
         Next
 
         ' Caches every line's article in one call before the grid is filled.
-        Call Cache.Cache.Articulos.FillCache(Me.TClientes.ICONN, FillArticulos, Nothing)
+        Call FENLEREN.Data.Cache.Cache.Articulos.FillCache(Me.TClientes.ICONN, FillArticulos, Nothing)
 
         LoadLineasPedidos()
         PnCreaAlbaran.Show()

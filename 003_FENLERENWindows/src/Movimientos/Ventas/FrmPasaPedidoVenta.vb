@@ -40,8 +40,8 @@ Partial Class FrmPasaPedidoVenta
     ''' <summary>
     ''' Private, unlike Lineas, so derived dialogs can reach the lines table but not this one.
     ''' </summary>
-    Private Cabeceras As DataTable
-    Protected Lineas As DataTable
+    Private Cabeceras As System.Data.DataTable
+    Protected Lineas As System.Data.DataTable
     ''' <summary>
     ''' Starts as False, like AvoidCallStack.
     ''' </summary>

@@ -106,7 +106,7 @@ Partial Public Class FrmPedidosClientes
         End If
 
         ' Comprobar que no quedan mercancías y servicios mezclados en pedidos emitidos para ventas canarias
-        If CType(Me.CmbRegimenIva.SelectedIndex, Caption.ValoresSRI) = Caption.ValoresSRI.CanariasPeninsular Then
+        If CType(Me.CmbRegimenIva.SelectedIndex, Data.Maestros.Clientes.RegimenesDeIva) = Data.Maestros.Clientes.RegimenesDeIva.Canarias Then
             ' El pedido es para canarias emitido desde la peninsula.
 
             'Comprobar que no queden servicios (no tienen control de stock) mezclados con bienes (tienen control de stock)

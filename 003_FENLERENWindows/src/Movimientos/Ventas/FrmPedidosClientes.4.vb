@@ -269,9 +269,9 @@ Partial Public Class FrmPedidosClientes
         ' The minimum margin is not checked on the new-entry row, on lines with zero or negative
         ' units, or on articles with no minimum margin set.
         If row.IsNewRow OrElse row.Cells(clUds.ColumnIndex).Value <= 0 Then Exit Sub
-        Dim margen = Cache.Cache.Articulos.MargenMinimo(row.Cells(clArticulo.ColumnIndex).Value)
+        Dim margen = FENLEREN.Data.Cache.Cache.Articulos.MargenMinimo(row.Cells(clArticulo.ColumnIndex).Value)
         If Not margen.HasValue Then Exit Sub
-        Dim factorConversion = Cache.Cache.Articulos.FactorConversion(row.Cells(clArticulo.ColumnIndex).Value, row.Cells(clUndMedida.ColumnIndex).DataValue)
+        Dim factorConversion = FENLEREN.Data.Cache.Cache.Articulos.FactorConversion(row.Cells(clArticulo.ColumnIndex).Value, row.Cells(clUndMedida.ColumnIndex).DataValue)
         Dim importe = row.Cells(clImporte.ColumnIndex).Value
         ' Line cost is unit cost times units times the unit-of-measure factor. For example, cost
         ' 2, 5 units and factor 12 give 120.

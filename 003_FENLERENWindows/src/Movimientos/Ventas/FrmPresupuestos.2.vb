@@ -66,7 +66,7 @@ Partial Public Class FrmPresupuestos
 
     Public Sub New()
         ' Set before InitializeComponent so it applies while the controls are being built.
-        MyBase.AvoidCallStack = False
+        Me.AvoidCallStack = False
 
         InitializeComponent()
         ' The designer also runs this constructor. Preferences, table loads and merging must not

@@ -18,7 +18,7 @@ Namespace Movimientos.Ventas
             Else
                 ' SelectedIndex is compared with a TiposIva value, so the combo items must stay in
                 ' the same order as that enumeration.
-                If CmbRegimenIva.SelectedIndex = Data.Maestros.Clientes.ClsClientes.TiposIva.Exento Then ' Régimen especial canario
+                If CmbRegimenIva.SelectedIndex = Data.Maestros.Clientes.RegimenesDeIva.Canarias Then ' Régimen especial canario
                     ' Bienes y servicios no pueden mezclarse en un mismo documento
                     Dim CanariasServicio As Boolean?
 
@@ -27,11 +27,11 @@ Namespace Movimientos.Ventas
                             If CanariasServicio Is Nothing Then
                                 ' The first real line sets the kind for the whole document. An
                                 ' article that does not control stock counts as a service.
-                                CanariasServicio = Not Articulos.ControlaStock(row.Cells(ClArticulo.ColumnIndex).Value) ' Fijamos 
+                                CanariasServicio = Not FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(row.Cells(ClArticulo.ColumnIndex).Value) ' Fijamos 
                             End If
 
                             ' Comprobamos: Si estamos comprando bienes todas las lineas serán bienes, en caso de servicio todas seran servicios
-                            If CanariasServicio.Value <> Not Articulos.ControlaStock(row.Cells(ClArticulo.ColumnIndex).Value) Then
+                            If CanariasServicio.Value <> Not FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(row.Cells(ClArticulo.ColumnIndex).Value) Then
                                 MessageBox.Show("Está mezclando bienes y servicios en una venta a las islas canarias desde la península. Esto no está permitido con la legislación fiscal actual. Por favor revise y corrija el documento de venta.", "Datos no válidos", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                 e.Cancel = True
                                 Exit Sub
