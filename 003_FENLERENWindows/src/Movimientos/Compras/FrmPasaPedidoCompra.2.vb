@@ -21,8 +21,8 @@ Partial Public Class FrmPasaPedidoCompra
 
     ReadOnly Pedidos As New Dictionary(Of String, Common.Tuple(Of Byte(), String))
     ReadOnly HeadKeys As New Dictionary(Of Integer, DataRow)
-    Dim RD As ReportDocument
-    ReadOnly AvoidCallStack As Boolean = False
+    Dim RD As Pribeza.Data.ReportDefinition
+    Dim AvoidCallStack As Boolean = False
     ReadOnly Audio As New Microsoft.VisualBasic.Devices.Audio()
 
     Public WithEvents CmdVolver As System.Windows.Forms.ToolStripButton

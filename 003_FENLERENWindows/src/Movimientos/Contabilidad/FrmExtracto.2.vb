@@ -302,7 +302,7 @@ Namespace Movimientos.Contabilidad
                 Exit Sub
             End If
 
-            Dim PrinterSettings As PrinterSettings = SelectPrinter()
+            Dim PrinterSettings As PrinterSettings = Cache.Plantillas.CachePlantillas.SelectPrinter()
             If PrinterSettings Is Nothing Then Exit Sub
 
             ' Inside this block RP is the Crystal report. It hides the form's query definition of

@@ -373,7 +373,7 @@ Partial Public Class FrmExtracto
 				PartHaber.Result = Nothing
 		End Select
 
-		Using DR As SqlDataReader = CType(RP.CreateReader(False), SqlDataReader)
+		Using DR As SqlDataReader = CType(RP.CreateReader(False, Me), SqlDataReader)
 			If DR Is Nothing Then Return
 
 			DgvApuntes.LoadData(DR)

@@ -113,14 +113,14 @@ Partial Public Class FrmMod349
                 ' Both branches must produce the same width: the blanks stand in for the fields
                 ' the other branch writes.
                 If TDetalleOperadores349.TipoRec = TipoRecMod349.Normal Then
-                    sExportacion.Append(TDetalleOperadores349.BaseImponible.AdjustAeat(11, 2))
+                    sExportacion.Append(TDetalleOperadores349.BaseImponible.GetValueOrDefault().AdjustAeat(11, 2))
                     sExportacion.Append(Space(32))
                 Else
                     ' Thirteen blanks take the place of the normal amount field.
                     sExportacion.Append(Space(13))
                     sExportacion.Append(TDetalleOperadores349.EjercicioRec.ToString.PadLeft(4, "0"c))
                     sExportacion.Append(TDetalleOperadores349.PeriodoRecMod349)
-                    sExportacion.Append(TDetalleOperadores349.BaseImponible.AdjustAeat(11, 2))
+                    sExportacion.Append(TDetalleOperadores349.BaseImponible.GetValueOrDefault().AdjustAeat(11, 2))
                     ' A missing previous amount is written as zero.
                     sExportacion.Append(CDec(IIf(TDetalleOperadores349.BaseImponibleAnt Is Nothing, 0, TDetalleOperadores349.BaseImponibleAnt)).AdjustAeat(11, 2))
                 End If

@@ -628,7 +628,7 @@ Public Class FrmSII
                             ' RecargoEquivalencia.
                             Iva = Factura.AddIva(Row("BaseImponible"), Row("IVA"), Row("ImpIVA"), Row("Req"), Row("ImpReq"))
                         Else
-                            Iva = Factura.AddIva(Row("BaseImponible"), Row("IVA"), Row("ImpIVA"))
+                            Iva = Factura.AddIva(Row("BaseImponible"), Row("IVA"), Row("ImpIVA"), 0D, 0D)
                         End If
                         If TipoFactura = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.BienesDeInversion Then Iva.BienDeInversion = True
                         Factura.CuotaDeducible += Row("Deducible")

@@ -280,7 +280,7 @@ Partial Public Class FrmTickets
 								tl_Entregas.Importe = TTickets.Efectivo
 								tl_Entregas.TipoPago = EnumTiposPago.Efectivo
 								tl_Entregas.Vendedor = TTickets.Vendedor
-								If Not tl_Entregas.UpdateWithAlbaran(tl_Albaran.ID, , Trans) Then
+								If Not tl_Entregas.UpdateWithAlbaran(tl_Albaran.ID, Nothing, Trans) Then
 									Exit Sub
 								End If
 							End If
@@ -295,7 +295,7 @@ Partial Public Class FrmTickets
 								tl_Entregas.Importe = TTickets.Tarjeta
 								tl_Entregas.TipoPago = EnumTiposPago.Tarjeta
 								tl_Entregas.Vendedor = TTickets.Vendedor
-								If Not tl_Entregas.UpdateWithAlbaran(tl_Albaran.ID, , Trans) Then
+								If Not tl_Entregas.UpdateWithAlbaran(tl_Albaran.ID, Nothing, Trans) Then
 									Exit Sub
 								End If
 							End If
@@ -310,7 +310,7 @@ Partial Public Class FrmTickets
 								tl_Entregas.Importe = TTickets.Talon
 								tl_Entregas.TipoPago = EnumTiposPago.Talon
 								tl_Entregas.Vendedor = TTickets.Vendedor
-								If Not tl_Entregas.UpdateWithAlbaran(tl_Albaran.ID, , Trans) Then
+								If Not tl_Entregas.UpdateWithAlbaran(tl_Albaran.ID, Nothing, Trans) Then
 									Exit Sub
 								End If
 							End If
@@ -325,7 +325,7 @@ Partial Public Class FrmTickets
 								tl_Entregas.Importe = TTickets.Otros
 								tl_Entregas.TipoPago = EnumTiposPago.Otros
 								tl_Entregas.Vendedor = TTickets.Vendedor
-								If Not tl_Entregas.UpdateWithAlbaran(tl_Albaran.ID, , Trans) Then
+								If Not tl_Entregas.UpdateWithAlbaran(tl_Albaran.ID, Nothing, Trans) Then
 									Exit Sub
 								End If
 							End If

@@ -112,12 +112,12 @@ Public Class FrmTraspasaTickets
       ' and the worker assume date-then-number order.
       LstTickets.Sort(ClNumero.Index, SortOrder.Ascending)
       LstTickets.Sort(ClFecha.Index, SortOrder.Ascending)
-      Dim ListaTickets As List(Of Tuple(Of String, Byte())) = New List(Of Tuple(Of String, Byte()))
+      Dim ListaTickets As List(Of System.Tuple(Of String, Byte())) = New List(Of System.Tuple(Of String, Byte()))
       Dim NumeroSaltado As Boolean = False
       Dim UltimoNumero As String = Nothing
       For Each Indice As Integer In LstTickets.VirtualCheckedIndices
          ' The row version is kept so the worker can detect tickets changed after the search.
-         ListaTickets.Add(New Tuple(Of String, Byte())(CStr(LstTickets.GetVirtualValue(Indice, "ID")), LstTickets.GetVirtualValue(Indice, "Version")))
+         ListaTickets.Add(New System.Tuple(Of String, Byte())(CStr(LstTickets.GetVirtualValue(Indice, "ID")), LstTickets.GetVirtualValue(Indice, "Version")))
          If UltimoNumero Is Nothing = False Then
             ' This is the same numbering test the worker uses to split groups. It only warns here;
             ' posting still proceeds if the user accepts.
@@ -165,7 +165,7 @@ Public Class FrmTraspasaTickets
             Dim UltimoNumero As String = String.Empty
             PA.UpdateTitle("Contabilizando Tickets...")
             PA.UpdateProgress(0, ListaTickets.Count)
-            For Each Ticket As Tuple(Of String, Byte()) In ListaTickets
+            For Each Ticket As System.Tuple(Of String, Byte()) In ListaTickets
                Cont += 1
                If PA.CancelPending Then Exit Sub
                ' Progress is refreshed every 5 tickets.

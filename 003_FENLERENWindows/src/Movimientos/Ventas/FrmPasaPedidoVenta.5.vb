@@ -46,7 +46,7 @@ Partial Public Class FrmPasaPedidoVenta
                 ' order added so far, not only the orders of this item.
                 Dim ls As New SqlDataTypes.ListaDocumentos
                 For Each it In ListItemsToBuild
-                    For Each item In it.Pedidos
+                    For Each item As String In it.Pedidos
                         ls.AddRow(item, pedidos(item).Value1)
                     Next
                     If Not TPedidosCliente.CheckVersions(ls, Transaction) Then
