@@ -23,8 +23,14 @@ Partial Public Class FrmTraspasosAlmacen
     ''' Recalculates only after the form has loaded and a date is set. Otherwise the weight field
     ''' keeps its previous value.
     ''' </summary>
+    ''' <summary>
+    ''' Raised while the shipping address is filled from a branch; CalculaTotales waits as it
+    ''' does while the form loads.
+    ''' </summary>
+    Private _loading As Boolean
+
     Private Sub CalculaTotales()
-        If Not IsLoading Then
+        If Not (IsLoading OrElse _loading) Then
             If TxtFecha.DateValue.HasValue Then
                 Dim _totalPeso As Decimal
                 For Each fila In DgvArticulos.Rows

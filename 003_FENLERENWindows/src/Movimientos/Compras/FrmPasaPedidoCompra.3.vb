@@ -124,9 +124,9 @@ Namespace Movimientos.Compras
                                               Handles DgvArticulos.CellButtonClick
             Select Case e.ColumnIndex
                 Case ClUbicacion.ColumnIndex
-                    ShowUbicaciones(Me, String.Empty, e.RowIndex, 0, Nothing)
+                    Bases.ShowUbicaciones(Me, String.Empty, e.RowIndex, 0, Nothing)
                 Case ClLote.ColumnIndex
-                    ShowLotes(Me, String.Empty, e.RowIndex, 0, Nothing)
+                    Bases.ShowLotes(Me, String.Empty, e.RowIndex, 0, Nothing)
             End Select
         End Sub
         ' ----------------------------------------------------------------------------------------------
