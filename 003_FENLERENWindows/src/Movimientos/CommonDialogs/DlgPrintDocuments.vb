@@ -125,7 +125,7 @@ Public Class DlgPrintDocuments
         ' Only templates whose Tipo matches the document type are offered.
         Me.CmbPlantilla.LoadTable(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, _
                                   "Plantillas", "Nombre", _
-                                  New Pribeza.Data.SearchNumericField("", 1, "Tipo", Me.PrintHelper.Type))
+                                  New Pribeza.Data.SearchNumericField("", Pribeza.Data.SearchCondition.Equal, "Tipo", CDec(Me.PrintHelper.Type)))
         Me.PrintHelper.OnConfigureSearchCallback(Me, RD)
         If IdList IsNot Nothing AndAlso IdList.Length > 0 Then
             ' IDs are joined with "?" for the filter, so {"12", "15"} becomes "12?15".

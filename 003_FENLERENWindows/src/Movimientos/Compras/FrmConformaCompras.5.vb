@@ -65,7 +65,7 @@ Partial Public Class FrmConformaCompras
             Dim Ti As TiposFacturasRecibidas = CmbTipoFactura.SelectedIndex
 
             ' Under the IVA_DEL_DUA regime only invoice types with index 0 or 1 are accepted.
-            If Re = FENLEREN.Data.Maestros.Clientes.RegimenesDeIva.IVA_DEL_DUA AndAlso Ti > 1 Then
+            If Re = FENLEREN.Data.Maestros.Clientes.RegimenesDeIva.DUA AndAlso Ti > 1 Then
                 MessageBox.Show("No es posible combinar el tipo de Factura seleccionado con una auto-factura del DUA",
                                 "Datos erróneos",
                                 MessageBoxButtons.OK,

@@ -422,7 +422,7 @@ Namespace Movimientos.Compras
             RD.AddColumn("P.PrNombreFiscal")
             RD.AddColumn("P.PrNombreComercial")
             RD.AddColumn("P.PrTelfs")
-            RD.SortBy.Add(New SortField("Orden", False, , New ExtendedComboItem("Default", "P.PrNombreFiscal")))
+            RD.SortBy.Add(New SortField("Orden", False, SortField.SortType.NotSpecified, New ExtendedComboItem("Default", "P.PrNombreFiscal")))
         End Sub
         Private Sub Busca(ShowDialog As Boolean)
             ' A Nothing result leaves the current order list unchanged.

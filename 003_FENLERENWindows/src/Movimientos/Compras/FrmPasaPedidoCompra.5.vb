@@ -85,7 +85,7 @@ Namespace Movimientos.Compras
 
                         PA.UpdateInfo("Validando los números de lote introducidos")
 
-                        If Not Bases.ValidaLoteYCaducidad(TRS, False) Then
+                        If Not Bases.ValidaLoteYCaducidad(TRS, False, False, FENLEREN.Data.Maestros.Otros.TipoMovimientos.Entrada) Then
                             If TRS.Connection IsNot Nothing Then TRS.Rollback()
                             MessageBox.Show("No se cumplen algunas de las condiciones requeridas para los números de lote / serie. Por favor, revise los errores.",
                                             "Datos insuficientes",

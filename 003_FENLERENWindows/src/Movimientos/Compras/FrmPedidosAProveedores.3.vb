@@ -97,8 +97,8 @@ Partial Public Class FrmPedidosAProveedores
         Dim Tarifa As String = Preferences.CurrentEmpresa.Tarifa
         ' Variable 0 is the company's default tariff, not the one typed in TxtTarifa. Variable 1
         ' is the header warehouse. Both must be set before the SQL is regenerated.
-        e.Variables(0) = Tarifa.ToSqlString
-        e.Variables(1) = TxtAlmacen.Text.ToSqlString
+        e.Variables(0) = Pribeza.Data.DbFieldText.ToSqlString(Tarifa)
+        e.Variables(1) = Pribeza.Data.DbFieldText.ToSqlString(TxtAlmacen.Text)
         e.RegenerateSQL()
     End Sub
 

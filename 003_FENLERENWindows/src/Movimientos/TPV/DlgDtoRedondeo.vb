@@ -30,7 +30,7 @@ Public Class DlgDtoRedondeo
     Private Sub TxtDto_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDto.ValueChanged
         ' The percentage becomes a money amount in the rounding field, e.g. 10% of 37.50 gives
         ' 3.75 and a total of 33.75.
-        TxtRedondeo.Value = System.Math.Round(TxtBase.Value * TxtDto.Value / 100, 2)
+        TxtRedondeo.Value = System.Math.Round(CDec(TxtBase.Value * TxtDto.Value / 100), 2)
         TxtResultadoDtos.Value = TxtBase.Value - TxtRedondeo.Value
     End Sub
     Private Sub TxtRedondeo_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtRedondeo.ValueChanged
@@ -46,7 +46,7 @@ Public Class DlgDtoRedondeo
             If GbPuntos.Enabled Then
                 If TxtBase.Value < 0 Then
                     TxtEurosAConsumir.Maxvalue = 0
-                    TxtEurosAConsumir.MinValue = System.Math.Max(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos, TxtResultadoDtos.Value)
+                    TxtEurosAConsumir.MinValue = System.Math.Max(CDec(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos), CDec(TxtResultadoDtos.Value))
                     TxtPuntosAConsumir.Maxvalue = 0
                     TxtPuntosAConsumir.MinValue = CInt(TxtEurosAConsumir.Maxvalue * CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos))
                 Else
@@ -55,7 +55,7 @@ Public Class DlgDtoRedondeo
                         ' The euros that can be redeemed are capped by the smaller of the points'
                         ' value and the ticket total. At 100 points per euro, 500 points are worth
                         ' 5.00, so a 3.20 ticket caps them at 3.20 and 320 points.
-                        TxtEurosAConsumir.Maxvalue = System.Math.Min(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos, TxtResultadoDtos.Value)
+                        TxtEurosAConsumir.Maxvalue = System.Math.Min(CDec(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos), CDec(TxtResultadoDtos.Value))
                         TxtPuntosAConsumir.MinValue = 0
                         TxtPuntosAConsumir.Maxvalue = CInt(TxtEurosAConsumir.Maxvalue * CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos))
                     End If
@@ -76,13 +76,13 @@ Public Class DlgDtoRedondeo
             If GbPuntos.Enabled Then
                 If TxtBase.Value < 0 Then
                     TxtEurosAConsumir.Maxvalue = 0
-                    TxtEurosAConsumir.MinValue = System.Math.Max(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos, TxtResultadoDtos.Value)
+                    TxtEurosAConsumir.MinValue = System.Math.Max(CDec(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos), CDec(TxtResultadoDtos.Value))
                     TxtPuntosAConsumir.Maxvalue = 0
                     TxtPuntosAConsumir.MinValue = CInt(TxtEurosAConsumir.Maxvalue * CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos))
                 Else
                     If GbPuntos.Enabled Then
                         TxtEurosAConsumir.MinValue = 0
-                        TxtEurosAConsumir.Maxvalue = System.Math.Min(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos, TxtResultadoDtos.Value)
+                        TxtEurosAConsumir.Maxvalue = System.Math.Min(CDec(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos), CDec(TxtResultadoDtos.Value))
                         TxtPuntosAConsumir.MinValue = 0
                         TxtPuntosAConsumir.Maxvalue = CInt(TxtEurosAConsumir.Maxvalue * CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos))
                     End If

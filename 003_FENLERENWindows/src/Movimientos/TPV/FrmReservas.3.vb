@@ -125,8 +125,8 @@ Partial Public Class FrmReservas
         ' and (1) must keep this order because the search SQL is regenerated from them.
         Dim ComputedTarifa As String = IIf(TClientes.Tarifa = String.Empty, Preferences.CurrentEmpresa.Tarifa, TClientes.Tarifa)
         Dim ComputedAlmacen As String = IIf(TxtAlmacen.Text = String.Empty, "01", TxtAlmacen.Text)
-        e.Variables(0) = ComputedTarifa.ToSqlString
-        e.Variables(1) = ComputedAlmacen.ToSqlString
+        e.Variables(0) = Pribeza.Data.DbFieldText.ToSqlString(ComputedTarifa)
+        e.Variables(1) = Pribeza.Data.DbFieldText.ToSqlString(ComputedAlmacen)
         e.RegenerateSQL()
     End Sub
 #End Region

@@ -146,7 +146,7 @@ Public Class FrmTraspasaTickets
 	''' </summary>
 	Private Shared Sub Contabilizar(ByVal Parametros As Object, ByVal PA As ProgressArguments)
       Dim Resumido As Boolean = Parametros(0)
-      Dim ListaTickets As List(Of Tuple(Of String, Byte()))  = Parametros(1)
+      Dim ListaTickets As List(Of System.Tuple(Of String, Byte()))  = Parametros(1)
       Dim UltNif As String = Nothing
       Dim UltTicket As String = Nothing
 
@@ -267,7 +267,7 @@ Public Class FrmTraspasaTickets
                ' Any equivalence surcharge in the range switches the invoice to the Recargo de
                ' Equivalencia regime.
                If DR("ImpReq") <> 0 Then
-                  TFacturas.TipoIva = Data.Maestros.Clientes.RegimenesDeIva.Recargo_de_Equivalencia
+                  TFacturas.TipoIva = Data.Maestros.Clientes.RegimenesDeIva.Recargo
                End If
                TFacturas.ImporteBase = DR("Neto")
                TFacturas.ImporteIVA = DR("ImpIva")

@@ -80,7 +80,7 @@ Namespace Movimientos.Tesoreria
             ' The remainder is the selected total that is smaller in magnitude, keeping its sign.
             ' For example, collections 300 and payments 200 give 200, and -300 and -200 give -200.
             ' If either total is zero, the remainder is 0.
-            Dim remanente As Decimal = If(TxtTPendCobroSelec.Value >= 0, System.Math.Min(TxtTPendCobroSelec.Value, TxtTPendPagoSelec.Value), System.Math.Max(TxtTPendCobroSelec.Value, TxtTPendPagoSelec.Value))
+            Dim remanente As Decimal = If(TxtTPendCobroSelec.Value >= 0, System.Math.Min(CDec(TxtTPendCobroSelec.Value), CDec(TxtTPendPagoSelec.Value)), System.Math.Max(CDec(TxtTPendCobroSelec.Value), CDec(TxtTPendPagoSelec.Value)))
 
             'Primero balanceamos los recibos que tenga el mismo signo que el remanente
             Dim listaOrigen As BaseControls.ListView = If(System.Math.Abs(TxtTPendCobroSelec.Value.Value) < System.Math.Abs(TxtTPendPagoSelec.Value.Value), LvRCobro, LvRPago)

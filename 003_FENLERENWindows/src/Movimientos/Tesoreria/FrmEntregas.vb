@@ -66,7 +66,7 @@ Public Class FrmEntregas
                 )
         ' The arguments are read back in Contabilizar as Parameters(0) to (4), so their order here
         ' must match that method.
-        Select Case CType(PD.Start("Contabilizando Entregas a cuenta", True, SQL, Params, Asiento.Result, SCcc.Result, SC.SelectedIndex), ResultadoContabilizacion)
+        Select Case CType(PD.Start("Contabilizando Entregas a cuenta", True, New Object() {SQL, Params, Asiento.Result, SCcc.Result, SC.SelectedIndex}), ResultadoContabilizacion)
             Case ResultadoContabilizacion.Errores
                 MessageBox.Show( _
                     "Se ha producido un error en la contabilización de las Entregas a cuenta:" & ControlChars.CrLf & _

@@ -387,22 +387,22 @@ Public Class FrmRemesas
 
         '   Recopilar los recibos que hayan sido asignados
         '   export > keyObject:= Cliente + Cuenta + FechaVcto;  exportCount > Lista de recibos que coinciden en estos tres aspectos
-        Dim exportedCliente As Dictionary(Of Tuple(Of String, String, Date), List(Of Tuple(Of String, Decimal)))
+        Dim exportedCliente As Dictionary(Of Tuple(Of String, String, Date), List(Of System.Tuple(Of String, Decimal)))
         ' Receipts are bucketed by customer, account and due date. Tuple equality compares by
         ' value, so two rows with the same three values share one list. Example: two receipts of
         ' one customer and account due on the same day form one group.
-        exportedCliente = New Dictionary(Of Tuple(Of String, String, Date), List(Of Tuple(Of String, Decimal)))
+        exportedCliente = New Dictionary(Of Tuple(Of String, String, Date), List(Of System.Tuple(Of String, Decimal)))
         For Each Row As Pribeza.WinForms.DGVRow In DgvLineasRemesa.Rows
             If Not Row.IsNewRow Then
                 Dim objectKey As New Tuple(Of String, String, Date)(Row.Cells(ClCliente).Value, Row.Cells(ClCuenta).Value, Row.Cells(ClFechaVcto).Value)
-                If Not exportedCliente.ContainsKey(objectKey) Then exportedCliente(objectKey) = New List(Of Tuple(Of String, Decimal))
-                exportedCliente(objectKey).Add(New Tuple(Of String, Decimal)(Row.Cells(ClRecibo).Value, Row.Cells(ClImporte).Value))
+                If Not exportedCliente.ContainsKey(objectKey) Then exportedCliente(objectKey) = New List(Of System.Tuple(Of String, Decimal))
+                exportedCliente(objectKey).Add(New System.Tuple(Of String, Decimal)(Row.Cells(ClRecibo).Value, Row.Cells(ClImporte).Value))
             End If
         Next
 
         '   recipients > Cada una de las listas de recibos a agrupar
         '   export ahora contendrá aquellas cuentas que tienen más de 1 recibo asociado
-        Dim recipients As New List(Of List(Of Tuple(Of String, Decimal)))
+        Dim recipients As New List(Of List(Of System.Tuple(Of String, Decimal)))
         For Each objKey As Tuple(Of String, String, Date) In exportedCliente.Keys
             ' Buckets holding a single receipt have nothing to merge and are left out.
             If exportedCliente(objKey).Count > 1 Then
@@ -421,7 +421,7 @@ Public Class FrmRemesas
             ' All groups share one transaction. Leaving the Using block through Exit Sub without
             ' Commit disposes the transaction, which rolls back every group already done, so the
             ' remittance is grouped entirely or not at all.
-            For Each grouprecipient As List(Of Tuple(Of String, Decimal)) In recipients
+            For Each grouprecipient As List(Of System.Tuple(Of String, Decimal)) In recipients
                 Try
                     RecibosCobro.Agrupar(t, grouprecipient, TipoAgrupacionVcto.Ultimo, TRemesas.ID)
 
@@ -537,20 +537,20 @@ Public Class FrmRemesas
 
         '   Recopilar los recibos que hayan sido asignados
         '   export > keyObject:= Cliente + Cuenta; 	exportCount > Lista de recibos que coinciden en estos tres aspectos
-        Dim exportedCliente As Dictionary(Of Tuple(Of String, String), List(Of Tuple(Of String, Decimal)))
-        exportedCliente = New Dictionary(Of Tuple(Of String, String), List(Of Tuple(Of String, Decimal)))
+        Dim exportedCliente As Dictionary(Of Tuple(Of String, String), List(Of System.Tuple(Of String, Decimal)))
+        exportedCliente = New Dictionary(Of Tuple(Of String, String), List(Of System.Tuple(Of String, Decimal)))
         For Each Row As Pribeza.WinForms.DGVRow In DgvLineasRemesa.Rows
             If Not Row.IsNewRow Then
                 ' The due date is not part of the key here. Receipts of the same customer and
                 ' account are merged, and the resulting due date is chosen by tipoAgrupacion.
                 Dim objectKey As New Tuple(Of String, String)(Row.Cells(ClCliente).Value, Row.Cells(ClCuenta).Value)
-                If Not exportedCliente.ContainsKey(objectKey) Then exportedCliente(objectKey) = New List(Of Tuple(Of String, Decimal))
-                exportedCliente(objectKey).Add(New Tuple(Of String, Decimal)(Row.Cells(ClRecibo).Value, Row.Cells(ClImporte).Value))
+                If Not exportedCliente.ContainsKey(objectKey) Then exportedCliente(objectKey) = New List(Of System.Tuple(Of String, Decimal))
+                exportedCliente(objectKey).Add(New System.Tuple(Of String, Decimal)(Row.Cells(ClRecibo).Value, Row.Cells(ClImporte).Value))
             End If
         Next
 
         '   recipients > Cada una de las listas de recibos a agrupar
-        Dim recipients As New List(Of List(Of Tuple(Of String, Decimal)))
+        Dim recipients As New List(Of List(Of System.Tuple(Of String, Decimal)))
         For Each objKey As Tuple(Of String, String) In exportedCliente.Keys
             If exportedCliente(objKey).Count > 1 Then
                 recipients.Add(exportedCliente(objKey))
@@ -565,7 +565,7 @@ Public Class FrmRemesas
 
         '   Realizar la agrupación de recibos
         Using t As System.Data.SqlClient.SqlTransaction = Preferences.CurrentConection.NewTransaction
-            For Each recipient As List(Of Tuple(Of String, Decimal)) In recipients
+            For Each recipient As List(Of System.Tuple(Of String, Decimal)) In recipients
                 Try
                     RecibosCobro.Agrupar(t, recipient, tipoAgrupacion, TRemesas.ID)
 

@@ -161,7 +161,7 @@ Namespace Movimientos.Ventas
             End If
 
             'Check the combination of IVA Régime and articles to export to an historical correct way
-            If CmbRegimenIva.SelectedIndex = Data.Movimientos.Almacen.RegimenesIVA.RegimenFueraPais Then
+            If CmbRegimenIva.SelectedIndex = Data.Maestros.Clientes.RegimenesDeIva.Canarias Then
 
                 ' Holds the ControlaStock flag of the first real line, and every later line must
                 ' match it. For example, a stock line (True) followed by a non-stock line (False)

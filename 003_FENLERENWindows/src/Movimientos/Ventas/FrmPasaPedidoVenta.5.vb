@@ -23,7 +23,7 @@ Partial Public Class FrmPasaPedidoVenta
         Dim ListItemsToBuild As List(Of ListItem) = Parameters(0)
         Dim FechaAlbaran As Date = Parameters(1)
         Dim CodigoAlmacenAlbaran As String = Parameters(2)
-        Dim RegimenIVADelAlbaran As Maestros.Clientes.RegimenesDeIva = Parameters(3)
+        Dim RegimenIVADelAlbaran As Data.Maestros.Clientes.RegimenesDeIva = Parameters(3)
         Dim NumAlbaranSugerido = TxtAlbaran.Text
         Dim IDAlbaranes As New List(Of String)
         PA.Result = Nothing
@@ -31,7 +31,7 @@ Partial Public Class FrmPasaPedidoVenta
         ' All notes, lines, advances and risk changes share this transaction. Any Exit Sub before
         ' Commit leaves it uncommitted, and disposing it rolls everything back.
         Using Transaction As SqlClient.SqlTransaction = Preferences.CurrentConection.NewTransaction
-            Using NewAlbaran As New AlbaranesVenta, NewLineaAlbaran As New LineasAlbaranesVenta, Cliente As New Maestros.Clientes.Clientes
+            Using NewAlbaran As New AlbaranesVenta, NewLineaAlbaran As New LineasAlbaranesVenta, Cliente As New Data.Maestros.Clientes.Clientes
 
                 If Not AuditTrail.AuditTrail.EnsureAuditID(
                     Transaction, "Servicio de Pedidos de Cliente en Albaranes de Venta") Then
@@ -65,7 +65,7 @@ Partial Public Class FrmPasaPedidoVenta
 
 
                 PA.UpdateInfo("Validando los números de lote introducidos")
-                If Not Bases.ValidaLoteYCaducidad(Transaction, , , Data.Maestros.Otros.TipoMovimientos.FaltasAlmacen) Then
+                If Not Bases.ValidaLoteYCaducidad(Transaction, False, False, Data.Maestros.Otros.TipoMovimientos.FaltasAlmacen) Then
                     If Not Transaction.Connection Is Nothing Then
                         Transaction.Rollback()
                     End If
