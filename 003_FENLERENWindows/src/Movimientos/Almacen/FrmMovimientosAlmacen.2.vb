@@ -13,7 +13,7 @@ Partial Public Class FrmMovimientosAlmacen
     Protected Friend WithEvents TsPrintLabels As ToolStripButton
 
     Public Sub New()
-        Me.PrintHelper = New Components.PrintHelper(Data.Maestros.Otros.TipoPlantillas.ALMACEN)
+        Me.PrintHelper = New Components.PrintHelper(Data.Maestros.Otros.TipoPlantillas.MovimientoDeAlmacen)
 
         AvoidCallStack = False
 
@@ -58,7 +58,7 @@ Partial Public Class FrmMovimientosAlmacen
 
         ' The warehouse templates fill the print, preview, PDF and mail buttons, so all four offer
         ' the same template choice.
-        FENLEREN.Windows.Cache.Plantillas.CachePlantillas.TemplateToToolStrip(FENLEREN.Data.Maestros.Otros.TipoPlantillas.ALMACEN, New ToolStripSplitButton() {Me.CmdPrint, Me.CmdPrintPreview, Me.CmdExportPDF, Me.CmdSendMail})
+        FENLEREN.Windows.Cache.Plantillas.CachePlantillas.TemplateToToolStrip(FENLEREN.Data.Maestros.Otros.TipoPlantillas.MovimientoDeAlmacen, New ToolStripSplitButton() {Me.CmdPrint, Me.CmdPrintPreview, Me.CmdExportPDF, Me.CmdSendMail})
 
         ' The ID box gets the focus when the window opens.
         Me.IDTextBox.Select()

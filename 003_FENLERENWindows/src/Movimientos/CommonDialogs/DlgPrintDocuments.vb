@@ -140,7 +140,7 @@ Public Class DlgPrintDocuments
         End If
         ' The export format choice is only used for sales invoices, so the combo is hidden for
         ' every other type.
-        If Me.PrintHelper.Type <> TipoPlantillas.Facturas_Venta Then
+        If Me.PrintHelper.Type <> TipoPlantillas.FacturaDeVenta Then
             CmbTipoEnvio.Visible = False
             TsEnvioSeparator.Visible = False
         End If
@@ -246,31 +246,31 @@ Public Class DlgPrintDocuments
         Dim Form As Components.BaseWindow = Nothing
 
         Select Case PrintHelper.Type
-            Case TipoPlantillas.Presupuestos_Venta
+            Case TipoPlantillas.PresupuestoDeVenta
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.Ventas.FrmPresupuestos))
-            Case TipoPlantillas.Pedidos_Venta
+            Case TipoPlantillas.PedidoDeCliente
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.Ventas.FrmPedidosClientes))
-            Case TipoPlantillas.Albaranes_Venta
+            Case TipoPlantillas.AlbaranDeVenta
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.Ventas.FrmAlbaranesVenta))
-            Case TipoPlantillas.Facturas_Venta
+            Case TipoPlantillas.FacturaDeVenta
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.Ventas.FrmFacturasVenta))
-            Case TipoPlantillas.Albaranes_Compra
+            Case TipoPlantillas.AlbaranDeCompra
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.Compras.FrmAlbaranesCompra))
-            Case TipoPlantillas.Pedidos_Compra
+            Case TipoPlantillas.PedidoAProveedor
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.Compras.FrmPedidosAProveedores))
-            Case TipoPlantillas.Devoluciones_Compra
+            Case TipoPlantillas.DevolucionDeCompra
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.Compras.FrmDevolucionesCompra))
-            Case TipoPlantillas.Tickets_TPV
+            Case TipoPlantillas.Ticket
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.TPV.FrmTickets))
-            Case TipoPlantillas.Reservas_TPV
+            Case TipoPlantillas.Reserva
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.TPV.FrmReservas))
-            Case TipoPlantillas.Recibos
+            Case TipoPlantillas.ReciboCobro
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.Tesoreria.FrmRCobros))
-            Case TipoPlantillas.Modelos_Inventarios
+            Case TipoPlantillas.MovimientoDeAlmacen
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.Almacen.FrmMovimientosAlmacen))
-            Case TipoPlantillas.Modelos_Traspasos
+            Case TipoPlantillas.TraspasoDeAlmacen
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.Almacen.FrmTraspasosAlmacen))
-            Case TipoPlantillas.Modelos_Regularizaciones
+            Case TipoPlantillas.RegularizacionAlmacen
                 Form = Tools.Tools.ShowForm(GetType(Movimientos.Almacen.FrmRegularizacionesAlmacen))
         End Select
 
@@ -458,7 +458,7 @@ Public Class DlgPrintDocuments
         'Los documentos de facturación dependiendo de la opción de exportación
         Dim FileToExport As ExportFormatType = ExportFormatType.PortableDocFormat
         Dim ExportExt As String = ".pdf"
-        If Me.PrintHelper.Type = TipoPlantillas.Facturas_Venta Then
+        If Me.PrintHelper.Type = TipoPlantillas.FacturaDeVenta Then
             FileToExport = Config.Config.ExportFraFormatType
             If FileToExport = ExportFormatType.Excel Then ExportExt = ".xls"
             If FileToExport = ExportFormatType.WordForWindows Then ExportExt = ".doc"
@@ -497,7 +497,7 @@ Public Class DlgPrintDocuments
         'Los documentos de facturación dependiendo de la opción de exportación
         Dim FileToExport As ExportFormatType = ExportFormatType.PortableDocFormat
         Dim ExportExt As String = ".pdf"
-        If Me.PrintHelper.Type = TipoPlantillas.Facturas_Venta Then
+        If Me.PrintHelper.Type = TipoPlantillas.FacturaDeVenta Then
             FileToExport = Config.Config.ExportFraFormatType
             If FileToExport = ExportFormatType.Excel Then ExportExt = ".xls"
             If FileToExport = ExportFormatType.WordForWindows Then ExportExt = ".doc"
@@ -527,7 +527,7 @@ Public Class DlgPrintDocuments
         Dim FileToExport As ExportFormatType = ExportFormatType.PortableDocFormat
         Dim LibTitle As String = "PDF"
         Dim ExportExt As String = ".pdf"
-        If Me.PrintHelper.Type = TipoPlantillas.Facturas_Venta Then
+        If Me.PrintHelper.Type = TipoPlantillas.FacturaDeVenta Then
             FileToExport = Config.Config.ExportFraFormatType
             If FileToExport = ExportFormatType.Excel Then
                 LibTitle = "EXCEL"
@@ -580,7 +580,7 @@ Public Class DlgPrintDocuments
         Dim FileToExport As ExportFormatType = ExportFormatType.PortableDocFormat
         Dim LibTitle As String = "PDF"
         Dim ExportExt As String = ".pdf"
-        If Me.PrintHelper.Type = TipoPlantillas.Facturas_Venta Then
+        If Me.PrintHelper.Type = TipoPlantillas.FacturaDeVenta Then
             FileToExport = Config.Config.ExportFraFormatType
             If FileToExport = ExportFormatType.Excel Then
                 LibTitle = "EXCEL"

@@ -24,7 +24,7 @@ Partial Public Class FrmAlbaranesCompra
     ''' </summary>
     Private AvoidCallStack As Boolean = False
 
-    Protected WithEvents PrintHelper As New FENLEREN.Windows.Components.PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.FacturaRecibida)
+    Protected WithEvents PrintHelper As New FENLEREN.Windows.Components.PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.AlbaranDeCompra)
 
     Public Sub New()
         MyBase.New()
@@ -87,7 +87,7 @@ Partial Public Class FrmAlbaranesCompra
 
         ClUndMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
 
-        CachePlantillas.TemplateToToolStrip(FENLEREN.Data.Maestros.Otros.TipoPlantillas.FacturaRecibida,
+        CachePlantillas.TemplateToToolStrip(FENLEREN.Data.Maestros.Otros.TipoPlantillas.AlbaranDeCompra,
                                             {CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail})
 
         IDTextBox.Select()

@@ -49,7 +49,7 @@ Partial Public Class FrmDevolucionesCompra
     Protected Friend WithEvents LblTotalPortes As FENLEREN.Windows.BaseControls.TotalsTitle
 
     Protected WithEvents Bases As BasesGenerator
-    Protected WithEvents PrintHelper As PrintHelper = New PrintHelper(TipoPlantillas.DevolucionesCompra)
+    Protected WithEvents PrintHelper As PrintHelper = New PrintHelper(TipoPlantillas.DevolucionDeCompra)
 
     Public Sub New()
         AvoidCallStack = False
@@ -113,7 +113,7 @@ Partial Public Class FrmDevolucionesCompra
         CmbIvaPortes.LoadTable(Preferences.CurrentSchema, "Impuestos", "Nombre")
         ClUndMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
         ' The print, preview, PDF and mail buttons are filled from this document type's templates.
-        CachePlantillas.TemplateToToolStrip(TipoPlantillas.DevolucionesCompra, _
+        CachePlantillas.TemplateToToolStrip(TipoPlantillas.DevolucionDeCompra, _
                                             CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
 
         IDTextBox.Select()

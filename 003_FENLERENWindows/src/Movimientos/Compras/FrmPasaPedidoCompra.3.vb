@@ -332,7 +332,7 @@ Namespace Movimientos.Compras
                 Form.LoadDBRow()
                 Form.Show()
             Else
-                Dim Print As New PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.Albaranes_Compras)
+                Dim Print As New PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.AlbaranDeCompra)
                 Tools.Tools.ShowForm(New DlgPrintDocuments(Print, NewIDs.ToArray()))
             End If
 

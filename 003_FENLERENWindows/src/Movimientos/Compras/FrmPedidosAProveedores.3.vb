@@ -62,13 +62,13 @@ Partial Public Class FrmPedidosAProveedores
         ClUndMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
 
         'Cargamos las Plantillas
-        Cache.Plantillas.CachePlantillas.TemplateToToolStrip(TipoPlantillas.PedidoCompra, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
+        Cache.Plantillas.CachePlantillas.TemplateToToolStrip(TipoPlantillas.PedidoAProveedor, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
 
         ' The ID box gets focus first when the form opens.
         IDTextBox.Select()
     End Sub
 
-    Protected WithEvents PrintHelper As New PrintHelper(TipoPlantillas.PedidoCompra)
+    Protected WithEvents PrintHelper As New PrintHelper(TipoPlantillas.PedidoAProveedor)
 
     Protected Overrides Sub OnDBBeforeSave(e As Pribeza.Data.DBSaveEventArgs)
         'Evitamos que graben pedidos de compra sin líneas.

@@ -70,7 +70,7 @@ Namespace Movimientos.Produccion
                 TxtCodigo.Select()
                 ' Each dropdown item gets a template key in its Tag, which the print, preview, PDF
                 ' and mail handlers pass to GetPlantilla.
-                Cache.Plantillas.CachePlantillas.TemplateToToolStrip(TipoPlantillas.OrdenesProduccion, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
+                Cache.Plantillas.CachePlantillas.TemplateToToolStrip(TipoPlantillas.OrdenProduccion, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
             End If
             ' Focus and template menus are set up before the base load runs.
             MyBase.OnLoad(e)
@@ -432,7 +432,7 @@ Namespace Movimientos.Produccion
             End If
         End Sub
 
-        Private PrintHelper As New PrintHelper(TipoPlantillas.OrdenesProduccion)
+        Private PrintHelper As New PrintHelper(TipoPlantillas.OrdenProduccion)
 
         Private Sub CmdPrint_DropDownItemClicked(sender As Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles CmdPrint.DropDownItemClicked
             CmdPrint.DropDown.Close()

@@ -221,7 +221,7 @@ Partial Public Class FrmReservas
             TxtCodigo.Select()
             ClUndMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
             CmbPais.LoadTable("Main", "Paises", "Nombre")
-            CachePlantillas.TemplateToToolStrip(Data.Maestros.Otros.TipoPlantillas.Reservas, TsPrintNormal, TsPreviewA4, CmdExportPDF, CmdSendMail)
+            CachePlantillas.TemplateToToolStrip(Data.Maestros.Otros.TipoPlantillas.Reserva, TsPrintNormal, TsPreviewA4, CmdExportPDF, CmdSendMail)
             '######################
             Dim ARequest As New Data.Movimientos.Almacen.BasesRequiredValues
             ARequest.DGV = DgvArticulos

@@ -49,7 +49,7 @@ Partial Public Class FrmReservas
     ''' The field initializer runs before the constructor body, so each form instance gets its own
     ''' helper, bound to the Facturas template type, before any other setup.
     ''' </summary>
-    Dim PrintHelper As New FENLEREN.Windows.Components.PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.Facturas)
+    Dim PrintHelper As New FENLEREN.Windows.Components.PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.Reserva)
 
 #End Region
 

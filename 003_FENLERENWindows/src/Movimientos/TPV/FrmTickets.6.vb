@@ -57,9 +57,9 @@ Partial Public Class FrmTickets
             ClUndMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
             CmbPais.LoadTable("Main", "Paises", "Nombre")
             'Cargamos las Plantillas Disponibles
-            CachePlantillas.TemplateToToolStrip(TipoPlantillas.TPV, TsPrintNormal, TsPreview, CmdExportPDF, CmdSendMail)
-            CachePlantillas.TemplateToToolStrip(TipoPlantillas.FacturasMP, TsPrintA4, TsPreview, CmdExportPDF, CmdSendMail)
-            CachePlantillas.TemplateToToolStrip(TipoPlantillas.FacturasContado, TsPrintRegalo, TsPreview, CmdExportPDF, CmdSendMail)
+            CachePlantillas.TemplateToToolStrip(TipoPlantillas.Ticket, TsPrintNormal, TsPreview, CmdExportPDF, CmdSendMail)
+            CachePlantillas.TemplateToToolStrip(TipoPlantillas.TicketA4, TsPrintA4, TsPreview, CmdExportPDF, CmdSendMail)
+            CachePlantillas.TemplateToToolStrip(TipoPlantillas.TicketRegalo, TsPrintRegalo, TsPreview, CmdExportPDF, CmdSendMail)
             'Creamos la Clase Coordinadora
             Bases = New BasesGenerator(BasesGenerator.TipoDocumento.Tickets, New BasesRequiredValues With {
                                        .DGV = DgvArticulos,

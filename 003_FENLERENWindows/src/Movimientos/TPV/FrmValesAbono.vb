@@ -21,7 +21,7 @@ Public Class FrmValesAbono
     End Sub
 
 #Region "Variables Privadas"
-    Private PrintHelper As New FENLEREN.Windows.Components.PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.ValeAbono)
+    Private PrintHelper As New FENLEREN.Windows.Components.PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.Vale)
 #End Region
 
 #Region "Custom Events"
@@ -54,7 +54,7 @@ Public Class FrmValesAbono
     ''' Prints a voucher without opening this form.
     ''' </summary>
     Public Shared Sub PrintVale(ByVal TVales As FENLEREN.Data.Movimientos.Tesoreria.Vales)
-        Dim PrintHelper As New FENLEREN.Windows.Components.PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.ValeAbono)
+        Dim PrintHelper As New FENLEREN.Windows.Components.PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.Vale)
         PrintHelper.Print(TVales.ID)
     End Sub
     Private Sub FrmValesAbono_DBLoadFields(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DBLoadFields

@@ -18,7 +18,7 @@ Public Class FrmGestionCobros
 
 #Region " Declaraciones "
     Protected RP As Pribeza.Data.ReportDefinition
-    Protected PrintHelper As Components.PrintHelper = New Components.PrintHelper(Data.Maestros.Otros.TipoPlantillas.RecibosCobro)
+    Protected PrintHelper As Components.PrintHelper = New Components.PrintHelper(Data.Maestros.Otros.TipoPlantillas.ReciboCobro)
 #End Region
 
 #Region " Acciones con el formulario "
@@ -514,7 +514,7 @@ Public Class FrmGestionCobros
     Protected Overridable Sub CreateReportDefinition(ByVal DesdeFecha As Date?, ByVal HastaFecha As Date?, ByVal CodCli As String)
         ' This fills the print, preview, PDF and e-mail drop-downs with receipt templates. The
         ' first item of each drop-down is the one the main button and its shortcut run.
-        Cache.Plantillas.CachePlantillas.TemplateToToolStrip(Data.Maestros.Otros.TipoPlantillas.RecibosCobro, TsImprimir, TsVistaPrevia, TsPDF, TsEmail)
+        Cache.Plantillas.CachePlantillas.TemplateToToolStrip(Data.Maestros.Otros.TipoPlantillas.ReciboCobro, TsImprimir, TsVistaPrevia, TsPDF, TsEmail)
         '
         RP = New Pribeza.Data.ReportDefinition(Data.GlobalCompoments.Preferences.CurrentConection, "RecibosCobro", Data.GlobalCompoments.Preferences.CurrentSchema, "R")
         RP.Title = "Buscar recibos de cobro"

@@ -19,7 +19,7 @@ Namespace Movimientos.Tesoreria
 <BlockableForm("Tesorería de Cobros", "Gestión de Transferencias")>
 Public Class FrmGestionTransferencias
     Inherits BaseWindow
-    Dim PrintHelper As PrintHelper = New PrintHelper(TipoPlantillas.Transferencias)
+    Dim PrintHelper As PrintHelper = New PrintHelper(TipoPlantillas.Transferencia)
 
     ''' <summary>
     ''' SecondaryStrip is hidden in the designer; its buttons reach the user only through the merge
@@ -38,7 +38,7 @@ Public Class FrmGestionTransferencias
         ClCuentaContable.MaxLenght = Preferences.CurrentEmpresa.PgcChars
 
         '*** Establece las plantillas
-        FENLEREN.Windows.Cache.Plantillas.CachePlantillas.TemplateToToolStrip(TipoPlantillas.Transferencias, _
+        FENLEREN.Windows.Cache.Plantillas.CachePlantillas.TemplateToToolStrip(TipoPlantillas.Transferencia, _
                                                                          CmdPrint, _
                                                                          CmdPrintPreview, _
                                                                          CmdExportPDF, _

@@ -20,7 +20,7 @@ Partial Public Class FrmAlbaranesVenta
     Protected Friend WithEvents LblTotalPortes As BaseControls.TotalsTitle
 
     Protected WithEvents Bases As BasesGenerator
-    Protected WithEvents PrintHelper As New PrintHelper(TipoPlantillas.Albaranes)
+    Protected WithEvents PrintHelper As New PrintHelper(TipoPlantillas.AlbaranDeVenta)
 
     ''' <summary>
     ''' True only when all five shipping fields still equal the main address values kept in the
@@ -116,7 +116,7 @@ Partial Public Class FrmAlbaranesVenta
             CmbPaisEnvio.LoadTable("Main", "Paises", "Nombre")
             CmbIvaPortes.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "Impuestos", "Nombre")
             ClUndMedida.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "UnidMedidas", "Nombre")
-            CachePlantillas.TemplateToToolStrip(TipoPlantillas.Albaranes, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
+            CachePlantillas.TemplateToToolStrip(TipoPlantillas.AlbaranDeVenta, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
             IDTextBox.Select()
         End If
         ' Base load runs after the column map, combos and print templates are in place.

@@ -141,7 +141,7 @@ Public Class FrmFacturacionMultiple
                     frm.IDTextBox.Validar()
                     ShowForm(frm)
                 Else
-                    Dim PH As New PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.FacturaVenta)
+                    Dim PH As New PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.FacturaDeVenta)
                     ShowForm(New DlgPrintDocuments(PH, Ids.ToArray))
                 End If
                 ' Re-busca

@@ -27,7 +27,7 @@ Partial Public Class FrmFacturasVenta
     Protected Friend WithEvents TxtTotalPortes As FENLEREN.Windows.BaseControls.NumericTextBox
     Protected Friend WithEvents LblTotalPortes As FENLEREN.Windows.BaseControls.TotalsTitle
 
-    Protected WithEvents PrintHelper As New FENLEREN.Windows.Components.PrintHelper(TipoPlantillas.Facturas)
+    Protected WithEvents PrintHelper As New FENLEREN.Windows.Components.PrintHelper(TipoPlantillas.FacturaDeVenta)
 
     Public Sub New()
         InitializeComponent()
@@ -67,7 +67,7 @@ Partial Public Class FrmFacturasVenta
 
             Me.ClUndMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
 
-            CachePlantillas.TemplateToToolStrip(TipoPlantillas.Facturas, Me.CmdPrint, Me.CmdPrintPreview, Me.CmdExportPDF, Me.CmdSendMail)
+            CachePlantillas.TemplateToToolStrip(TipoPlantillas.FacturaDeVenta, Me.CmdPrint, Me.CmdPrintPreview, Me.CmdExportPDF, Me.CmdSendMail)
 
             Me.IDTextBox.Select()
         End If

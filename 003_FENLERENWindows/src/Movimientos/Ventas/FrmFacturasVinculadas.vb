@@ -34,7 +34,7 @@ Namespace Movimientos.Ventas
 
         Protected WithEvents Bases As Data.Movimientos.Almacen.BasesGenerator
 
-        Protected WithEvents PrintHelper As New Components.PrintHelper(TipoPlantillas.FacturaVinculada)
+        Protected WithEvents PrintHelper As New Components.PrintHelper(TipoPlantillas.FacturaDeVenta)
 
 #End Region
 
@@ -113,7 +113,7 @@ Namespace Movimientos.Ventas
                 ClUndMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
 
                 'Fill in the PrintMenu
-                CachePlantillas.TemplateToToolStrip(TipoPlantillas.FacturaVinculada, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
+                CachePlantillas.TemplateToToolStrip(TipoPlantillas.FacturaDeVenta, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
 
                 ' Tipo is a filter field, so lookups on this table only find sales invoices, and
                 ' new records start as Venta.

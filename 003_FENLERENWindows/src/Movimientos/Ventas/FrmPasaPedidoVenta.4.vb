@@ -92,7 +92,7 @@ Namespace Movimientos.Ventas
                         FrmAlb.LoadDBRow()
                         FrmAlb.Show()
                     Else
-                        Dim PH = New PrintHelper(TipoPlantillas.AlbaranVenta)
+                        Dim PH = New PrintHelper(TipoPlantillas.AlbaranDeVenta)
                         Dim PDD As New DlgPrintDocuments(PH, IDs.ToArray)
                         Tools.Tools.ShowForm(PDD)
                     End If

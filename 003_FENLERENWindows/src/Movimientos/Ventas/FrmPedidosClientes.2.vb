@@ -14,7 +14,7 @@ Partial Public Class FrmPedidosClientes
     Protected Friend WithEvents LblTotalPortes As Windows.BaseControls.TotalsTitle
 
     Protected WithEvents Bases As BasesGenerator
-    Protected WithEvents PrintHelper As New Components.PrintHelper(Data.Maestros.Otros.TipoPlantillas.TipoDocPedidoVenta)
+    Protected WithEvents PrintHelper As New Components.PrintHelper(Data.Maestros.Otros.TipoPlantillas.PedidoDeCliente)
 
     Protected Overridable ReadOnly Property CopiarDireccion() As Boolean
         Get
@@ -80,7 +80,7 @@ Partial Public Class FrmPedidosClientes
         Me.CmbIvaPortes.LoadTable(Preferences.CurrentSchema, "Impuestos", "Nombre")
         Me.ClUndMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
 
-        Cache.Plantillas.CachePlantillas.TemplateToToolStrip(Data.Maestros.Otros.TipoPlantillas.TipoDocPedidoVenta, Me.CmdPrint, Me.CmdPrintPreview, Me.CmdExportPDF, Me.CmdSendMail)
+        Cache.Plantillas.CachePlantillas.TemplateToToolStrip(Data.Maestros.Otros.TipoPlantillas.PedidoDeCliente, Me.CmdPrint, Me.CmdPrintPreview, Me.CmdExportPDF, Me.CmdSendMail)
 
         Me.IDTextBox.Select()
     End Sub

@@ -58,7 +58,7 @@ Partial Public Class FrmPresupuestos
     End Property
 
     Protected WithEvents Bases As BasesGenerator
-    Protected WithEvents PrintHelper As New Components.PrintHelper(Data.Maestros.Otros.TipoPlantillas.PresupuestoVenta)
+    Protected WithEvents PrintHelper As New Components.PrintHelper(Data.Maestros.Otros.TipoPlantillas.PresupuestoDeVenta)
 
 #End Region
 
@@ -135,7 +135,7 @@ Partial Public Class FrmPresupuestos
             Me.ClUndMedida.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "UnidMedidas", "Nombre")
 
             ' Adds the quote templates as options on the print, preview, PDF and mail buttons.
-            Plantillas.CachePlantillas.TemplateToToolStrip(Data.Maestros.Otros.TipoPlantillas.PresupuestoVenta, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
+            Plantillas.CachePlantillas.TemplateToToolStrip(Data.Maestros.Otros.TipoPlantillas.PresupuestoDeVenta, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
 
             Me.IDTextBox.Select()
         End If
