@@ -26,7 +26,7 @@ Public Class DlgDatosConforma
         ' The combo index is set from TiposFacturasRecibidas values, so the combo item order must
         ' match the enum values.
         If TypeOf TDocumento Is FENLEREN.Data.Movimientos.Almacen.AlbaranesCompra Then
-            Me.CmbTipoFactura.SelectedIndex = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.Ordinaria
+            Me.CmbTipoFactura.SelectedIndex = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.Normal
         Else
             Me.CmbTipoFactura.SelectedIndex = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.Rectificativa
         End If
@@ -132,7 +132,7 @@ Public Class DlgDatosConforma
         ' before any amount is copied below. Bases stays changed even if this method then returns
         ' False.
         If TDocumento("RegimenIVA") = Data.Maestros.Clientes.RegimenesDeIva.IntraComunitario _
-            OrElse Me.CmbTipoFactura.SelectedIndex = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.InversionDeSujetoPasivo Then
+            OrElse Me.CmbTipoFactura.SelectedIndex = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.ISP Then
             Me.Bases.RequiredValues.Regimen = 0
             Me.Bases.ComputeTotals()
         End If
@@ -142,7 +142,7 @@ Public Class DlgDatosConforma
         Dim TipoFra = CType(CByte(Me.CmbTipoFactura.SelectedIndex), FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas)
 
         ' With the import regime, only types up to BienesDeInversion in enum order are accepted.
-        If Regimen = Data.Maestros.Clientes.RegimenesDeIva.Importacion AndAlso TipoFra > FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.BienesDeInversion Then
+        If Regimen = Data.Maestros.Clientes.RegimenesDeIva.Importacion AndAlso TipoFra > FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.BienesInversion Then
 
             ShowDbErrorMessage(New Exception("No es posible combinar el tipo de Factura seleccionado con una auto-factura del DUA"))
             Return False
@@ -186,7 +186,7 @@ Public Class DlgDatosConforma
             ' Under the same condition as above, the total is the net amount rather than
             ' TotalLiquido.
             If TDocumento("RegimenIVA") = Data.Maestros.Clientes.RegimenesDeIva.IntraComunitario _
-                OrElse Me.CmbTipoFactura.SelectedIndex = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.InversionDeSujetoPasivo Then
+                OrElse Me.CmbTipoFactura.SelectedIndex = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.ISP Then
 
                 Me.TFacturasRecibidas.ImporteTotal = Me.Bases.TotalNeto
             Else
@@ -247,7 +247,7 @@ Public Class DlgDatosConforma
                 Me.TDetalleFactRecb.IRPF = Me.Bases.InternalDict(Iva).ImpIRPF
 
                 If TDocumento("RegimenIVA") = Data.Maestros.Clientes.RegimenesDeIva.IntraComunitario _
-                OrElse Me.CmbTipoFactura.SelectedIndex = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.InversionDeSujetoPasivo Then
+                OrElse Me.CmbTipoFactura.SelectedIndex = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.ISP Then
 
                     Me.TDetalleFactRecb.Total = Me.Bases.InternalDict(Iva).Neto
                 Else

@@ -363,9 +363,9 @@ Partial Public Class FrmPedidosAProveedores
     Private Sub PonePortes(sender As Object, e As EventArgs) Handles TxtPortes.ValueChanged, CmbTipoPortes.SelectedIndexChanged
         If CmbTipoPortes.SelectedIndex >= 0 Then
             Select Case CType(CmbTipoPortes.SelectedIndex, TiposDePortes)
-                Case TiposDePortes.Portespagados
+                Case TiposDePortes.Pagados
                     TxtTotalPortes.Value = -TxtPortes.Value
-                Case TiposDePortes.Portesdebidos
+                Case TiposDePortes.Debidos
                     TxtTotalPortes.Value = TxtPortes.Value
                 Case Else
                     TxtTotalPortes.Value = 0.0

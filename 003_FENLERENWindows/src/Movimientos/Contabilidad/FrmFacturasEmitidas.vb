@@ -334,7 +334,7 @@ Partial Public Class FrmFacturasEmitidas
         ' Having no tipo selected is treated as index 0. Inversión del sujeto pasivo is accepted
         ' only together with régimen index 0.
         Dim TipoFactura As TiposFacturasEmitidas = CByte(If(CmbTipoFactura.SelectedIndex < 0, 0, CmbTipoFactura.SelectedIndex))
-        If Not CmbRegimenIva.SelectedIndex = 0 AndAlso TipoFactura = TiposFacturasEmitidas.InversionSP Then
+        If Not CmbRegimenIva.SelectedIndex = 0 AndAlso TipoFactura = TiposFacturasEmitidas.SujetoPasivo Then
 
             ErrorProvider.SetIconPadding(CType(sender, Control), -40)
             e.Cancel = True
@@ -402,7 +402,7 @@ Partial Public Class FrmFacturasEmitidas
             ' Summary invoices require the invoice range and a count of at least 1. Every other
             ' type hides these fields and clears them, so values from an earlier summary type are
             ' not kept.
-            Case TiposFacturasEmitidas.ResumenCliente, TiposFacturasEmitidas.ResumenTicket
+            Case TiposFacturasEmitidas.ResumenCliente, TiposFacturasEmitidas.ResumenTickets
                 LblDesdeFra.Visible = True
                 TxtDesdeFra.Visible = True
                 TxtDesdeFra.IsRequired = True
@@ -437,7 +437,7 @@ Partial Public Class FrmFacturasEmitidas
         ' Inversión del sujeto pasivo forces régimen index 0. That index leaves the lines
         ' untouched in CmbRegimenIva_SelectedIndexChanged, so this loop clears IVA and recargo on
         ' every line itself.
-        If TipoFactura = TiposFacturasEmitidas.InversionSP Then
+        If TipoFactura = TiposFacturasEmitidas.SujetoPasivo Then
             CmbRegimenIva.SelectedIndex = 0
             For Each DGVRow As DGVRow In DgvDetalle.Rows
                 If DGVRow.IsNewRow Then Continue For

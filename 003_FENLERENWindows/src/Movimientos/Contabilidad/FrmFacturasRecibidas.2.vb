@@ -495,7 +495,7 @@ Partial Public Class FrmFacturasRecibidas
         Dim CTipoFactura As TiposFacturasRecibidas = CType(CmbTipoFactura.SelectedIndex, TiposFacturasRecibidas)
         ' This rejects any invoice type beyond FraOrdinaria for an import regime, and keeps the
         ' focus in the combo.
-        If CRegimen = RegimenesDeIva.RegimenComunitarioImportacion AndAlso CTipoFactura > TiposFacturasRecibidas.FraOrdinaria Then
+        If CRegimen = RegimenesDeIva.RegimenComunitarioImportacion AndAlso CTipoFactura > TiposFacturasRecibidas.Normal Then
             ErrorProvider.SetIconPadding(CType(sender, Control), -40)
             e.Cancel = True
             ErrorProvider.SetError(CType(sender, Control), "No es posible combinar el tipo de Factura seleccionado con una auto-factura del DUA")

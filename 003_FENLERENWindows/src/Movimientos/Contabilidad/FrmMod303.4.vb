@@ -225,7 +225,7 @@ Partial Public Class FrmMod303
         StrFichero.Append(If(TipoDeclaracion = TiposDeclaracionMod303.Domiciliación_en_cuenta, TSwifts.Swift.PadRight(11), Space(11)))
         'IBAN de la cuenta que designe, de conformidad con el artículo 115.f) del Reglamento general
         If TipoDeclaracion = TiposDeclaracionMod303.Domiciliación_en_cuenta OrElse
-           TipoDeclaracion = TiposDeclaracionMod303.Solicita_la_devolución Then
+           TipoDeclaracion = TiposDeclaracionMod303.Devolucion Then
             StrFichero.Append(TBancos.IBAN.PadRight(34))
         Else
             StrFichero.Append(Space(34))
@@ -335,13 +335,13 @@ Partial Public Class FrmMod303
         ElseIf TxtCasilla71.Value < 0 AndAlso
            (Periodo = Periodos303.ReturFinAno OrElse Periodo = Periodos303.TrimestralTresMeses) Then
 
-            CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.Solicita_la_devolución
+            CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.Devolucion
 
         ElseIf TxtCasilla71.Value < 0 Then
             'solicita devolucion,a compensar o a devolver
             CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.A_devolver_ingresar_cuenta
         Else
-            CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.A_ingresar
+            CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.Ingreso
         End If
 
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class FrmMod303_Junio2021
 
         If TxtCasilla71.Value = 0 Then
             CmbTipoDeclaracion.SelectedIndex = 4
-        ElseIf TxtCasilla71.Value < 0 AndAlso (Periodo = Periodos303.Anual OrElse Periodo = Periodos303.T4) Then
+        ElseIf TxtCasilla71.Value < 0 AndAlso (Periodo = Periodos303.Anual OrElse Periodo = Periodos303.CuartoTrimestre) Then
             CmbTipoDeclaracion.SelectedIndex = 6
         ElseIf TxtCasilla71.Value < 0 Then
             CmbTipoDeclaracion.SelectedIndex = 0

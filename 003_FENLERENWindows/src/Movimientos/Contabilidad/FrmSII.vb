@@ -630,7 +630,7 @@ Public Class FrmSII
                         Else
                             Iva = Factura.AddIva(Row("BaseImponible"), Row("IVA"), Row("ImpIVA"), 0D, 0D)
                         End If
-                        If TipoFactura = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.BienesDeInversion Then Iva.BienDeInversion = True
+                        If TipoFactura = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.BienesInversion Then Iva.BienDeInversion = True
                         Factura.CuotaDeducible += Row("Deducible")
                     End If
                 Next

@@ -473,7 +473,7 @@ Namespace Movimientos.Ventas
                     ' service freight as entered, and every other type as 0. With no selection the
                     ' total is left as it was.
                     Select Case CType(.SelectedIndex, Data.Movimientos.Almacen.TiposDePortes)
-                        Case Data.Movimientos.Almacen.TiposDePortes.PortesDebidos
+                        Case Data.Movimientos.Almacen.TiposDePortes.Debidos
                             TxtTotalPortes.Value = TxtPortes.Value * -1
                         Case Data.Movimientos.Almacen.TiposDePortes.Porte_Servicio
                             TxtTotalPortes.Value = TxtPortes.Value
