@@ -18,7 +18,7 @@ Namespace BaseControls
 
         Private _DgvTitleBackColor As Color = Color.LightGreen
         Private _DgvTitleForeColor As Color = Color.Navy
-        Private _DgvTitleBorderStyle As BorderStyle = BorderStyle.FixedSingle
+        Private _DgvTitleBorderStyle As BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Private _DgvTitleTextAlign As ContentAlignment = ContentAlignment.MiddleCenter
         ''' <summary>
         ''' A bold copy of the default control font. TotalsTitle also starts from this font.
@@ -27,7 +27,7 @@ Namespace BaseControls
 
         Private _LabelBackColor As Color = Control.DefaultBackColor
         Private _LabelForeColor As Color = Control.DefaultForeColor
-        Private _LabelBorderStyle As BorderStyle = BorderStyle.None
+        Private _LabelBorderStyle As BorderStyle = System.Windows.Forms.BorderStyle.None
         Private _LabelTextAlign As ContentAlignment = ContentAlignment.MiddleLeft
         Private _LabelFont As Font = Control.DefaultFont
 

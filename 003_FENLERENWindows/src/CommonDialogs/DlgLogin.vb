@@ -41,7 +41,7 @@ Namespace CommonDialogs
             Call LoadConfiguration()
             ' Returns True only when a connection succeeded, because only that path sets
             ' DialogResult to OK.
-            Return Me.ShowDialog() = Windows.Forms.DialogResult.OK
+            Return Me.ShowDialog() = System.Windows.Forms.DialogResult.OK
 
         End Function
 #End Region
@@ -74,7 +74,7 @@ Namespace CommonDialogs
 
         Private Sub BtnSalir_Click(sender As System.Object, e As System.EventArgs) Handles BtnCancelar.Click
 
-            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+            Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
             Me.Close()
 
         End Sub
@@ -110,7 +110,7 @@ Namespace CommonDialogs
 
                 Config.Save()
 
-                Me.DialogResult = Windows.Forms.DialogResult.OK
+                Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
                 Me.Close()
 
@@ -123,7 +123,7 @@ Namespace CommonDialogs
             Dim newCFG As DbConfig = New DbConfig
             Dim cfgWizard As ConfigWizard = New ConfigWizard(newCFG)
 
-            If cfgWizard.ShowDialog = Windows.Forms.DialogResult.OK Then
+            If cfgWizard.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
                 Config.DbConfigList.Add(newCFG.ID, newCFG)
                 ' LoadConfiguration reselects the last used profile, so the new one is selected
@@ -140,7 +140,7 @@ Namespace CommonDialogs
 
 
             ' No is the default button, so pressing Enter does not delete the profile.
-            If MessageBox.Show("¿Está seguro de que desea borrar el servidor seleccionado?", "¿Borrar servidor?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> Windows.Forms.DialogResult.No Then
+            If MessageBox.Show("¿Está seguro de que desea borrar el servidor seleccionado?", "¿Borrar servidor?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> System.Windows.Forms.DialogResult.No Then
 
                 ' The selected profile is removed, saved, and then the combo is rebuilt.
                 Config.DbConfigList.Remove(CmbConfig.IdValue)
@@ -172,7 +172,7 @@ Namespace CommonDialogs
 
                 Dim cfgWizard As ConfigWizard = New ConfigWizard(editCFG)
 
-                If cfgWizard.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                If cfgWizard.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Call LoadConfiguration()
                     ' The reload resets the selection, so the edited profile is selected again
                     ' afterwards.
@@ -223,7 +223,7 @@ Namespace CommonDialogs
                 sr = .FileName
                 .Dispose()
 
-                If dlgRes <> Windows.Forms.DialogResult.OK Then Exit Sub
+                If dlgRes <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
             End With
 
@@ -300,7 +300,7 @@ Namespace CommonDialogs
         End Sub
 
         Private Sub DlgLogin_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
-            If e.Button = Windows.Forms.MouseButtons.Left Then
+            If e.Button = System.Windows.Forms.MouseButtons.Left Then
                 ' The form holds mouse capture from the press. It is released first so that the
                 ' system can take over the drag.
                 ReleaseCapture()
@@ -385,7 +385,7 @@ Namespace CommonDialogs
             Dim pwd As String = String.Empty
             While True
                 pwd = String.Empty
-                If Not New Pribeza.WinForms.InputBox("Constraseña", "Indique la contraseña para editar la configuración", "*") With {.MaxLenght = 40, .IsRequired = True, .FailText = "Debe indicar alguna contraseña o cancelar el diálogo"}.ShowDialog(pwd) = Windows.Forms.DialogResult.OK Then
+                If Not New Pribeza.WinForms.InputBox("Constraseña", "Indique la contraseña para editar la configuración", "*") With {.MaxLenght = 40, .IsRequired = True, .FailText = "Debe indicar alguna contraseña o cancelar el diálogo"}.ShowDialog(pwd) = System.Windows.Forms.DialogResult.OK Then
                     Return False
                 End If
 

@@ -98,7 +98,7 @@ Public Class DlgUnhandledException
 
         Dim CI As New Microsoft.VisualBasic.Devices.ComputerInfo()
         ' Bytes to MB, rounded: 17000000000 bytes gives 16212.46 plus 0.5, then 16213.
-        Dim calc As Double = (CI.TotalPhysicalMemory / (Math.Pow(1024, 2))) + 0.5
+        Dim calc As Double = (CI.TotalPhysicalMemory / (System.Math.Pow(1024, 2))) + 0.5
         Dim TamMemoria As Integer = Convert.ToInt32(calc)
 
         Dim MI As MachineInfo = Licensing.GetMachineInfo

@@ -105,6 +105,20 @@ Public Class BaseWindow
   ''' visible, then hides the panel itself if it has nothing left to show. Anything that is not a
   ''' Control placed directly in a TableLayoutPanel is left untouched.
   ''' </summary>
+  ''' <summary>
+  ''' The control's own Visible setting. Control.Visible reads False while the form is not shown
+  ''' yet (as in OnLoad), so the flag the control keeps for itself is read instead: the state bit
+  ''' in .NET's Control, the is_visible field in Mono's.
+  ''' </summary>
+  Private Shared Function WouldBeVisible(ByVal Ctrl As Control) As Boolean
+    Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+    Dim GetState As Reflection.MethodInfo = GetType(Control).GetMethod("GetState", Flags, Nothing, New Type() {GetType(Integer)}, Nothing)
+    If GetState IsNot Nothing Then Return CBool(GetState.Invoke(Ctrl, New Object() {2}))
+    Dim IsVisible As Reflection.FieldInfo = GetType(Control).GetField("is_visible", Flags)
+    If IsVisible IsNot Nothing Then Return CBool(IsVisible.GetValue(Ctrl))
+    Return Ctrl.Visible
+  End Function
+
   Private Sub CheckVisibility(ByVal CTR As Object)
     Dim Tbl As TableLayoutPanel
     Dim Pos As TableLayoutPanelCellPosition

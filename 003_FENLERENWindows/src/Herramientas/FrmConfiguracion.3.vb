@@ -160,7 +160,7 @@ Partial Public Class FrmConfiguracion
                     ' ratio. For 800x300 the scale is Min(0.5, 0.667) = 0.5, giving 400x150.
                     Using Img As Image = Image.FromFile(Dlg.FileName)
                         If Img.Width > 400 OrElse Img.Height > 200 Then
-                            Dim scale As Single = CType(Math.Min(400 / Img.Width, 200 / Img.Height), Single)
+                            Dim scale As Single = CType(System.Math.Min(400 / Img.Width, 200 / Img.Height), Single)
                             ImgLogotipo.Image = Pribeza.Drawing.Drawing.GetThumbnail(CType(Img, System.Drawing.Bitmap), CInt(Img.Width * scale), CInt(Img.Height * scale))
                         Else
                             ' The file is loaded a second time rather than assigning Img, because

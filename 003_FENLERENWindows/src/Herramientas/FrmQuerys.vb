@@ -143,8 +143,8 @@ Public Class FrmQuerys
 
         Try
             For Each Valor As Object In [Enum].GetValues(GetType(TipoPlantillas))
-                ' NoEspeciificado is never listed, so no queries can be browsed under it.
-                If Valor = TipoPlantillas.NoEspeciificado Then Continue For
+                ' None is never listed, so no queries can be browsed under it.
+                If Valor = TipoPlantillas.None Then Continue For
 
                 Dim Texto As String = CType([Enum].ToObject(GetType(TipoPlantillas), CByte(Valor)), TipoPlantillas).Wordify
                 ' CByte requires every TipoPlantillas value to fit in 0 to 255.

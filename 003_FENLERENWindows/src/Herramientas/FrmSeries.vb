@@ -96,41 +96,41 @@ Partial Public Class FrmSeries
                     ' template.
                     Select Case CType(dr("Tipo"), TipoPlantillas)
 
-                        Case TipoPlantillas.AlbaranCompra
+                        Case TipoPlantillas.AlbaranDeCompra
 
                             ' Each item shows the template name and carries its ID, so a selection
                             ' can be mapped back to the stored template.
                             CmbTemplateAlbCompra.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 
-                        Case TipoPlantillas.AlbaranVenta
+                        Case TipoPlantillas.AlbaranDeVenta
 
                             CmbTemplateAlbVenta.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 
-                        Case TipoPlantillas.DevolucionCompra
+                        Case TipoPlantillas.DevolucionDeCompra
 
                             CmbTemplateDevCompra.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 
-                        Case TipoPlantillas.FacturaVenta
+                        Case TipoPlantillas.FacturaDeVenta
 
                             CmbTemplateFactVenta.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 
-                        Case TipoPlantillas.MovimientoAlmacen
+                        Case TipoPlantillas.MovimientoDeAlmacen
 
                             CmbTemplateMovAlmacen.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 
-                        Case TipoPlantillas.PedidoCliente
+                        Case TipoPlantillas.PedidoDeCliente
 
                             CmbTemplatePedCli.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 
-                        Case TipoPlantillas.PedidoProveedor
+                        Case TipoPlantillas.PedidoAProveedor
 
                             CmbTemplatePedProv.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 
-                        Case TipoPlantillas.PresupuestoVenta
+                        Case TipoPlantillas.PresupuestoDeVenta
 
                             CmbTemplatePresupVenta.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 
-                        Case TipoPlantillas.Reservas
+                        Case TipoPlantillas.Reserva
 
                             CmbTemplateReservas.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 
@@ -142,15 +142,15 @@ Partial Public Class FrmSeries
 
                             CmbTemplateRegalo.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 
-                        Case TipoPlantillas.TicketTamañoA4
+                        Case TipoPlantillas.TicketA4
 
                             CmbTemplateTicketA4.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 
-                        Case TipoPlantillas.TraspasoAlmacen
+                        Case TipoPlantillas.TraspasoDeAlmacen
 
                             CmbTemplateTraspasoAlm.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 
-                        Case TipoPlantillas.Vales
+                        Case TipoPlantillas.Vale
 
                             CmbTemplateVales.Items.Add(New ExtendedComboItem(dr("Nombre"), dr("ID")))
 

@@ -39,8 +39,8 @@ Public Class FrmStockToDate
 	                                LEFT JOIN {2}.Articulos C ON C.ID = A.Articulo
 	                                LEFT JOIN {3}.Variantes D ON D.ID = A.Variante AND D.Articulo = A.Articulo
 	                                LEFT JOIN {4}.UnidMedidas E ON E.ID = C.UndMedida
-	                                WHERE Parent = @ID", CurrentSchema, CurrentSchema, CurrentSchema, CurrentSchema, CurrentSchema)
-        Dim dt As System.Data.DataTable = CurrentConection.ExecuteReadToTable(sql, New SqlParameter("@ID", TStockToDate.ID))
+	                                WHERE Parent = @ID", Preferences.CurrentSchema, Preferences.CurrentSchema, Preferences.CurrentSchema, Preferences.CurrentSchema, Preferences.CurrentSchema)
+        Dim dt As System.Data.DataTable = Preferences.CurrentConection.ExecuteReadToTable(sql, New SqlParameter("@ID", TStockToDate.ID))
         LstExistencias.BeginUpdate()
         ' Groups are turned off before the data is swapped and rebuilt on the new table
         ' afterwards.
@@ -76,7 +76,7 @@ Public Class FrmStockToDate
         Dim tabla As String = String.Empty
         ' The stock recalculation runs before the transaction and returns in tabla the table that
         ' the INSERT reads; on failure nothing has been written yet.
-        If Not Articulos.RecalStock(CurrentConection, CurrentSchema, TxtFechaValor.DateValue.Value, tabla) Then
+        If Not Articulos.RecalStock(Preferences.CurrentConection, Preferences.CurrentSchema, TxtFechaValor.DateValue.Value, tabla) Then
             ShowDbErrorMessage() : Return
         End If
 
@@ -84,7 +84,7 @@ Public Class FrmStockToDate
         Dim resultado As String
         ' Header and detail are written in one transaction; any early Return leaves the Using
         ' without Commit, so neither is kept.
-        Using tn As SqlTransaction = CurrentConection.NewTransaction
+        Using tn As SqlTransaction = Preferences.CurrentConection.NewTransaction
             TStockToDate.Clear()
             TStockToDate.Fecha = TxtFecha.DateValue.Value
             TStockToDate.FechaValor = TxtFechaValor.DateValue.Value
@@ -96,9 +96,9 @@ Public Class FrmStockToDate
             'Copiar el stock de stocktodate
             Dim csql As String = String.Format("INSERT INTO {0}.DetalleStockToDate(Parent, Articulo, Variante, Almacen, Ubicacion, Lote, Stock, PMP)
                                             SELECT @Parent, Articulo, Variante, Almacen, Ubicacion, Lote, Stock, PMP FROM {1}
-                                            WHERE Stock <> 0", CurrentSchema, tabla)
+                                            WHERE Stock <> 0", Preferences.CurrentSchema, tabla)
             ' Only rows with nonzero stock are copied into the checkpoint.
-            If Not CurrentConection.ExecuteNonQuery(csql, tn, New SqlParameter("@Parent", TStockToDate.ID)) Then ShowDbErrorMessage() : Return
+            If Not Preferences.CurrentConection.ExecuteNonQuery(csql, tn, New SqlParameter("@Parent", TStockToDate.ID)) Then ShowDbErrorMessage() : Return
             tn.Commit()
         End Using
 

@@ -123,7 +123,7 @@ Public Class CW_Page3
 
         Dim s As String = String.Empty
 
-        s = InputBox("Escriba ""BORRAR"" para confirmar que desea eliminar la base de datos.", _
+        s = Microsoft.VisualBasic.Interaction.InputBox("Escriba ""BORRAR"" para confirmar que desea eliminar la base de datos.", _
                  "Borrar base de datos", s)
 
         ' The comparison is case-sensitive, so "borrar" does not confirm. Cancelling the InputBox

@@ -112,7 +112,7 @@ Namespace Cache.Querys
 
         Private Sub LoadDataQuery(ByVal Preferences As AppPreferences, ByVal ID As String)
             If ID Is Nothing OrElse DATA.ContainsKey(ID) Then Exit Sub
-            Using qr As New Querys(Preferences)
+            Using qr As New FENLEREN.Data.Maestros.Otros.Querys(Preferences)
                 If Not qr.Read(ID) OrElse Not qr.Found Then
                     Exit Sub
                 End If

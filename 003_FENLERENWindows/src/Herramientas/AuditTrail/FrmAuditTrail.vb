@@ -81,7 +81,7 @@ Namespace Herramientas.AuditTrail
         End Sub
 
         Private Sub TsBuscar_Click(sender As Object, e As EventArgs) Handles TsBuscar.Click
-            Dim DT As DataTable = RD.CreateDataTable(True, Me)
+            Dim DT As System.Data.DataTable = RD.CreateDataTable(True, Me)
             If DT Is Nothing Then
                 FENLEREN.Windows.Tools.Tools.ShowDbErrorMessage()
                 Exit Sub
@@ -96,15 +96,15 @@ Namespace Herramientas.AuditTrail
 
         Private Sub LstBusqueda_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LstBusqueda.SelectedIndexChanged
             If LstBusqueda.SelectedIndices.Count = 0 Then
-                LstDetalle.SetVirtualData(CType(Nothing, DataTable))
+                LstDetalle.SetVirtualData(CType(Nothing, System.Data.DataTable))
                 Exit Sub
             End If
             Dim ID As Integer = CInt(LstBusqueda.GetVirtualItem(LstBusqueda.SelectedIndices(0)).SubItems(ClIDTabla.Index).Text)
             Dim CMD As String = "SELECT FieldName, OldValue, NewValue FROM Main.AuditTrail_Columns WHERE Parent = " & ID.ToString
-            Dim DT As DataTable = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(CMD)
+            Dim DT As System.Data.DataTable = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(CMD)
             If DT Is Nothing Then
                 FENLEREN.Windows.Tools.Tools.ShowDbErrorMessage()
-                LstDetalle.SetVirtualData(CType(Nothing, DataTable))
+                LstDetalle.SetVirtualData(CType(Nothing, System.Data.DataTable))
                 Exit Sub
             End If
             LstDetalle.BeginUpdate()
@@ -145,7 +145,7 @@ Namespace Herramientas.AuditTrail
                 Exit Sub
             End If
             ' The listed rows are cleared because they no longer exist.
-            LstBusqueda.SetVirtualData(CType(Nothing, DataTable))
+            LstBusqueda.SetVirtualData(CType(Nothing, System.Data.DataTable))
 
         End Sub
 

@@ -10,15 +10,15 @@ Public Class DlgDatosA3
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        CurrentEmpresa.Read(CurrentEmpresa.ID)
+        Preferences.CurrentEmpresa.Read(Preferences.CurrentEmpresa.ID)
 
         ' A saved account shorter than 8 characters still starts at length 8.
-        TxtLongitud.Value = Math.Max(8, CurrentEmpresa.Exporta_Ventas.Length)
+        TxtLongitud.Value = Math.Max(8, Preferences.CurrentEmpresa.Exporta_Ventas.Length)
 
         TxtCtaVentas.MaxLength = Convert.ToInt32(TxtLongitud.Value.Value)
 
-        TxtEmpresa.Text = CurrentEmpresa.Exporta_Empresa
-        TxtCtaVentas.Text = CurrentEmpresa.Exporta_Ventas
+        TxtEmpresa.Text = Preferences.CurrentEmpresa.Exporta_Empresa
+        TxtCtaVentas.Text = Preferences.CurrentEmpresa.Exporta_Ventas
 
     End Sub
 
@@ -41,11 +41,11 @@ Public Class DlgDatosA3
             Exit Sub
         End If
 
-        CurrentEmpresa.Exporta_Empresa = TxtEmpresa.Text.Trim
-        CurrentEmpresa.Exporta_Ventas = TxtCtaVentas.Text.Trim
+        Preferences.CurrentEmpresa.Exporta_Empresa = TxtEmpresa.Text.Trim
+        Preferences.CurrentEmpresa.Exporta_Ventas = TxtCtaVentas.Text.Trim
 
-        ' On failure the dialog stays open, but CurrentEmpresa already holds the new values.
-        If Not CurrentEmpresa.Update Then
+        ' On failure the dialog stays open, but Preferences.CurrentEmpresa already holds the new values.
+        If Not Preferences.CurrentEmpresa.Update Then
             Tools.ShowDbErrorMessage()
             Exit Sub
         End If
@@ -61,7 +61,7 @@ Public Class DlgDatosA3
 
         ' Changing the length discards typed edits: the saved account is reloaded, then cut to the
         ' new length. A saved 10-digit account with length 8 keeps its first 8 digits.
-        TxtCtaVentas.Text = CurrentEmpresa.Exporta_Ventas
+        TxtCtaVentas.Text = Preferences.CurrentEmpresa.Exporta_Ventas
 
         If New Decimal(TxtCtaVentas.Text.Length) > TxtLongitud.Value Then
             TxtCtaVentas.Text = TxtCtaVentas.Text.Substring(0, Convert.ToInt32(TxtLongitud.Value.Value))
