@@ -115,19 +115,19 @@ Namespace Components
                     ' application, so each COM reference is released before Excel quits.
                     If Not Libro Is Nothing Then
                         Libro.Close()
-                        System.Runtime.InteropServices.Marshal.ReleaseComObject(Libro)
+                        If System.Runtime.InteropServices.Marshal.IsComObject(Libro) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(Libro)
                         Libro = Nothing
                     End If
 
                     If Not Libros Is Nothing Then
                         Libros.Close()
-                        System.Runtime.InteropServices.Marshal.ReleaseComObject(Libros)
+                        If System.Runtime.InteropServices.Marshal.IsComObject(Libros) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(Libros)
                         Libros = Nothing
                     End If
 
                     If Not ExcelApp Is Nothing Then
                         ExcelApp.Quit()
-                        System.Runtime.InteropServices.Marshal.ReleaseComObject(ExcelApp)
+                        If System.Runtime.InteropServices.Marshal.IsComObject(ExcelApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(ExcelApp)
                         ExcelApp = Nothing
                     End If
                 End If

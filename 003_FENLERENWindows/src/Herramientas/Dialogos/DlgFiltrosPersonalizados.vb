@@ -434,7 +434,8 @@ Public Class DlgFiltrosPersonalizados
         CmbCondicion.BeginUpdate()
         CmbCondicion.Items.Clear()
         Try
-            For Each elm In CType([Enum].GetValues(GetType(SearchCondition)), IEnumerable)
+            ' Alias names share a value with another condition, so each value is listed once.
+            For Each elm In [Enum].GetValues(GetType(SearchCondition)).Cast(Of SearchCondition)().Distinct()
                 If ConditionIsPosible(elm, tipofiltro) Then
                     Dim txt As String = ConditionString(elm)
                     Dim txt1 As String = ConditionText(elm)
