@@ -5,6 +5,7 @@ Imports Pribeza.Data
 Imports Pribeza.WinForms
 Imports FENLEREN.Data.MainTables
 
+Namespace Wizards
 ''' <summary>
 ''' Two-page wizard that saves a company, and optionally a new business group, under one
 ''' transaction.
@@ -120,3 +121,4 @@ Friend Class EmpresaWizard
         MyBase.Dispose(disposing)
     End Sub
 End Class
+End Namespace

@@ -141,7 +141,7 @@ Partial Public Class FrmInicio
     End Sub
 
     Private Sub ImportarArtículosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportarArtículosToolStripMenuItem.Click
-        ImportarArticulos.af()
+        ImportarArticulos.ImportarExcel()
     End Sub
 
 #Region "Window Menu"
