@@ -23,6 +23,12 @@ Namespace Common
         Permitido = 1
         Denegado = 2
         Password = 3
+        SinAsignar = Heredado
+        Permitir = Permitido
+        Denegar = Denegado
+        Negado = Denegado
+        PedirClave = Password
+        RequiereContraseña = Password
     End Enum
 
     Public Enum TiposDePermiso As Byte
@@ -30,6 +36,11 @@ Namespace Common
         AccesoInformes = 1
         AccesoCampos = 2
         AccesoEmpresas = 3
+        Forms = AccesoVentanas
+        Informes = AccesoInformes
+        Control = AccesoCampos
+        Objetos = AccesoCampos
+        Empresas = AccesoEmpresas
     End Enum
 
 End Namespace
@@ -43,6 +54,7 @@ Namespace Maestros.Articulos
         Unknown = 0
         Png = 1
         Jpeg = 2
+        Jpg = Jpeg
         Gif = 3
         Tiff = 4
     End Enum
@@ -65,6 +77,20 @@ Namespace Maestros.Articulos
         Lote = 1
         Fcad = 2
         Serie = 3
+        PorLote = Lote
+        ConLote = Lote
+        ObligatorioLote = Lote
+        Partida = Lote
+        LoteSerieObligatorio = Lote
+        Caducidad = Fcad
+        ConLoteYCaducidad = Fcad
+        LoteCalidad = Fcad
+        SoloSerie = Fcad
+        NumeroSerie = Serie
+        NumSerie = Serie
+        ConNumDeSerie = Serie
+        ObligatorioSerie = Serie
+        PartidaUnitaria = Serie
     End Enum
 
     Public Enum TiposSincronismoWeb As Byte
@@ -81,6 +107,16 @@ Namespace Maestros.Clientes
         None = 0
         Warning = 1
         Locked = 2
+        Aviso = Warning
+        Advertencia = Warning
+        SoftLock = Warning
+        Bloqueado = Locked
+        Bloqueo = Locked
+        Block = Locked
+        HardLock = Locked
+        CompleteLock = Locked
+        Disable = Locked
+        Disabled = Locked
     End Enum
 
     Public Enum RegimenesDeIva As Byte

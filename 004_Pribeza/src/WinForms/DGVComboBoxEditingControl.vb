@@ -114,12 +114,12 @@ Public Class DGVComboBoxEditingControl
     End Property
 
     ''' <summary>
-    ''' Cell must be a DGVComboBoxCell in a DGVComboBoxColumn, and DataGrid must already be set, or
-    ''' the casts fail.
+    ''' Cell must be a DGVComboBoxCell and DataGrid must already be set, or the cast fails. A
+    ''' combo cell with its own items can sit in another kind of column (the search windows).
     ''' </summary>
     Public Sub PrepareEditingControlForEdit(Cell As DGVCell) Implements IDGVEditingControl.PrepareEditingControlForEdit
         Dim CellCb As DGVComboBoxCell = CType(Cell, DGVComboBoxCell)
-        Dim Column As DGVComboBoxColumn = CType(Me.DataGrid.Columns(Cell.ColumnIndex), DGVComboBoxColumn)
+        Dim Column As DGVComboBoxColumn = TryCast(Me.DataGrid.Columns(Cell.ColumnIndex), DGVComboBoxColumn)
 
         ' Carga las propiedades específicas del tipo de columna
         With DataGrid
@@ -150,12 +150,15 @@ Public Class DGVComboBoxEditingControl
     ''' DataForm.
     ''' </summary>
     Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
-        DataGrid.CurrentCell.Value = EditingControlFormattedValue
-        If DataGrid.MarkFormAsModified Then
-            Dim Frm As Form = DataGrid.FindForm
-            If Tools.FindType(Frm, GetType(DataForm)) Then CType(Frm, DataForm).Modified = True
+        ' Showing the cell's own value when the editor opens is no change.
+        If Not Object.Equals(DataGrid.CurrentCell.Value, EditingControlFormattedValue) Then
+            DataGrid.CurrentCell.Value = EditingControlFormattedValue
+            If DataGrid.MarkFormAsModified Then
+                Dim Frm As Form = DataGrid.FindForm
+                If Tools.FindType(Frm, GetType(DataForm)) Then CType(Frm, DataForm).Modified = True
+            End If
+            EditingControlValueChanged = True
         End If
-        EditingControlValueChanged = True
         MyBase.OnSelectedIndexChanged(e)
     End Sub
 

@@ -15,7 +15,7 @@ Namespace Maestros.CRM
             MyBase.TableName = "CrmTareas"
             ' The schema is read once, when the object is built. An instance keeps the schema that
             ' was current then, even if the preference changes later.
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
 
             ' The cast is needed to reach IsForeignKey on the field returned by AddText.
@@ -161,9 +161,9 @@ Namespace Maestros.CRM
 
             ' The alias "L" set here is the one the "L.Nombre" column below reads, so the two must
             ' change together. A left join keeps tasks that have no activity type.
-            e.AddRelation(MyBase.Schema, "TipoActividad", "ID", "CrmTipoActividad", RelationType.LeftJoin, "L")
+            e.AddRelation(MyBase.Schema, "CrmTipoActividad", "CrmTipoActividad", "ID", RelationType.LeftJoin, "L")
 
-            With e.AddTextFilter("Oportunidad", SearchCondition.Igual, "Oportunidad")
+            With e.AddTextFilter("Oportunidad", SearchCondition.Igual, "CrmOportunidad")
                 .RelatedTable = oOportunidad
             End With
             ' The date filters use Igual, so each one matches a single day, not a range.
@@ -171,12 +171,12 @@ Namespace Maestros.CRM
             e.AddDatePickerFilter("Fecha Vto", SearchCondition.Igual, "FechaVencimiento")
             e.AddDatePickerFilter("Fecha Realización", SearchCondition.Igual, "FechaRealizacion")
             e.AddNumericFilter("Prioridad", SearchCondition.Igual, "Prioridad")
-            With e.AddTextFilter("Tipo Actividad", SearchCondition.Igual, "Tipo Actividad")
+            With e.AddTextFilter("Tipo Actividad", SearchCondition.Igual, "CrmTipoActividad")
                 .RelatedTable = oTipoActividad
             End With
 
             With e
-                .AddColumn("Oportunidad")
+                .AddColumn("Oportunidad", "CrmOportunidad")
                 .AddColumn("F.Creacion", "FechaCreacion")
                 .AddColumn("F.Vto", "FechaVencimiento")
                 .AddColumn("F. Realización", "FechaRealizacion")
@@ -203,7 +203,7 @@ Namespace Maestros.CRM
         Public Sub New()
             MyBase.MaxIdLenght = 4
             MyBase.TableName = "CrmResultados"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
             MyBase.FieldCollection.AddText("Nombre", 50)
         End Sub
@@ -242,7 +242,7 @@ Namespace Maestros.CRM
         Public Sub New()
             MyBase.MaxIdLenght = 3
             MyBase.TableName = "CrmCategorias"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
             MyBase.FieldCollection.AddText("Nombre", 50)
         End Sub
@@ -280,7 +280,7 @@ Namespace Maestros.CRM
         Public Sub New()
             MyBase.MaxIdLenght = 10
             MyBase.TableName = "CrmCliPotContacto"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
             ' The length of 6 matches MaxIdLenght of ClientesPotenciales, so any prospect ID fits
             ' here.
@@ -391,7 +391,7 @@ Namespace Maestros.CRM
         Public Sub New()
             MyBase.MaxIdLenght = 6
             MyBase.TableName = "ClientesPotenciales"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
 
             MyBase.FieldCollection.AddText("Nombre", 50)
@@ -710,7 +710,7 @@ Namespace Maestros.CRM
         Public Sub New()
             MyBase.MaxIdLenght = 3
             MyBase.TableName = "CrmCanalEntrada"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
             MyBase.FieldCollection.AddText("Nombre", 50)
         End Sub
@@ -745,7 +745,7 @@ Namespace Maestros.CRM
         Public Sub New()
             MyBase.MaxIdLenght = 3
             MyBase.TableName = "CrmEstado"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
 
             MyBase.FieldCollection.AddText("Nombre", 50)
@@ -786,7 +786,7 @@ Namespace Maestros.CRM
             ' 3-character MaxIdLenght.
             MyBase.FixedLenght = True
             MyBase.TableName = "CrmMotivoCierre"
-            MyBase.Schema = Global.GlobalCompoments.Preferences.CurrentSchema
+            MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
 
             MyBase.FieldCollection.AddText("Nombre", 50)
