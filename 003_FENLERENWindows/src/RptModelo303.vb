@@ -1,25 +1,24 @@
 Imports System.ComponentModel
 Imports CrystalDecisions.CrystalReports.Engine
 
+
 ''' <summary>
-''' The report class of the form 303 layout (RptModelo303.rpt), which CachedRptModelo303 builds.
+''' Report class of RptModelo303.rpt. The .rpt layout is not shipped: the report shows the data set that
+''' the caller's ReportDefinition computes, under the title the layout carried.
 ''' </summary>
-<ToolboxItem(False)>
+<ToolboxItem(False)> _
 Public Class RptModelo303
     Inherits ReportClass
 
     Public Sub New()
+        Me.SummaryInfo.ReportTitle = "Modelo 303"
     End Sub
 
-    ''' <summary>
-    ''' The setter discards its value; this property always returns the same file name.
-    ''' </summary>
     Public Overrides Property ResourceName() As String
         Get
             Return "RptModelo303.rpt"
         End Get
         Set(ByVal value As String)
-            'Do nothing
         End Set
     End Property
 
@@ -36,7 +35,6 @@ Public Class RptModelo303
             Return "FENLEREN.Windows.RptModelo303.rpt"
         End Get
         Set(ByVal value As String)
-            'Do nothing
         End Set
     End Property
 
