@@ -182,7 +182,7 @@ Public Class DlgVariantes
             ' and margins. These formulas must stay equal to those in LoadMargenes.
             Dim R As DGVRow = DgvTarifas.Rows(e.RowIndex)
             ' IVA is looked up for today's date, not for the date of the tariff change.
-            Dim IVA As Decimal = Cache.Cache.IVA.GetIva(TArticulos.IVA, Today)
+            Dim IVA As Decimal = Data.Cache.Cache.IVA.GetIva(TArticulos.IVA, Today)
 
             ' Pvp Neto y Dto
             Dim Pvp As Decimal = R.Cells(ClPrecio).DataValue
@@ -190,10 +190,10 @@ Public Class DlgVariantes
             ' The discount is rounded to 2 decimals before it is subtracted. For example, 19.99 at
             ' 15% gives 2.9985, rounded to 3.00, so the net is 16.99. LoadMargenes uses the same
             ' formula, so both places must change together.
-            Dim Neto As Decimal = (Pvp - (Math.Round(Pvp * Dto / 100, 2, MidpointRounding.AwayFromZero)))
+            Dim Neto As Decimal = (Pvp - (System.Math.Round(Pvp * Dto / 100, 2, MidpointRounding.AwayFromZero)))
 
             'IVA Incluido
-            Dim IvaIncluido As Boolean = Cache.Cache.Tarifas.GetIvaIncluido(CStr(R.Cells(ClTarifa).Value))
+            Dim IvaIncluido As Boolean = Data.Cache.Cache.Tarifas.GetIvaIncluido(CStr(R.Cells(ClTarifa).Value))
 
             ' Pvp para Margen.
             ' Si el precio es con iva incluido se calcula el margen sobre PVP base por lo que
@@ -202,11 +202,11 @@ Public Class DlgVariantes
             If IvaIncluido Then
                 ' The tariff's price includes IVA, so margins are taken on the base price. For
                 ' example, 121 at 21% IVA gives 100.
-                PvpMargen = Math.Round(Neto / (1 + (IVA / 100)), CInt(GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta), MidpointRounding.AwayFromZero)
+                PvpMargen = System.Math.Round(Neto / (1 + (IVA / 100)), CInt(GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta), MidpointRounding.AwayFromZero)
             End If
 
             'conversor unidades
-            Dim Conversor As Decimal = Cache.Cache.Articulos.FactorConversion(TArticulos.ID, CStr(R.Cells(ClUdMedida).DataValue))
+            Dim Conversor As Decimal = Data.Cache.Cache.Articulos.FactorConversion(TArticulos.ID, CStr(R.Cells(ClUdMedida).DataValue))
 
             'Pmp Variante
             Dim PmpVar As Decimal = PMP * Conversor
@@ -216,8 +216,8 @@ Public Class DlgVariantes
             ' PmpVar is the average cost (PMP) scaled to the row's unit. For example, PMP 2 with a
             ' factor of 12 gives 24. With a base price of 100 and a cost of 80, the PV margin is
             ' 20.00 and the PM margin is 25.00. A zero divisor shows 0 instead of dividing.
-            R.Cells(ClMargenPV).DataValue = If(PvpMargen = 0, 0D, Math.Round(((PvpMargen - PmpVar) * 100) / PvpMargen, 2, MidpointRounding.AwayFromZero))
-            R.Cells(ClMargenPM).DataValue = If(PmpVar = 0, 0D, Math.Round(((PvpMargen - PmpVar) * 100) / PmpVar, 2, MidpointRounding.AwayFromZero))
+            R.Cells(ClMargenPV).DataValue = If(PvpMargen = 0, 0D, System.Math.Round(((PvpMargen - PmpVar) * 100) / PvpMargen, 2, MidpointRounding.AwayFromZero))
+            R.Cells(ClMargenPM).DataValue = If(PmpVar = 0, 0D, System.Math.Round(((PvpMargen - PmpVar) * 100) / PmpVar, 2, MidpointRounding.AwayFromZero))
         End If
     End Sub
 
@@ -261,35 +261,35 @@ Public Class DlgVariantes
     Private Sub LoadMargenes()
         ' The cost is read per variant, not per article.
         PMP = TArticulos.GetPMP(TVariantes.ID)
-        Dim Iva As Decimal = Cache.Cache.IVA.GetIva(TArticulos.IVA, Today)
+        Dim Iva As Decimal = Data.Cache.Cache.IVA.GetIva(TArticulos.IVA, Today)
         For Each R As DGVRow In DgvTarifas.Rows
             If R.IsNewRow = False Then
                 ' Pvp Neto y Dto
                 Dim Pvp As Decimal = R.Cells(ClPrecio).DataValue
                 Dim Dto As Decimal = R.Cells(ClDto).DataValue
-                Dim Neto As Decimal = Pvp - Math.Round(Pvp * Dto / 100, 2, MidpointRounding.AwayFromZero)
+                Dim Neto As Decimal = Pvp - System.Math.Round(Pvp * Dto / 100, 2, MidpointRounding.AwayFromZero)
 
                 'IVA Incluido
-                Dim IvaIncluido As Boolean = Cache.Cache.Tarifas.GetIvaIncluido(CStr(R.Cells(ClTarifa).Value))
+                Dim IvaIncluido As Boolean = Data.Cache.Cache.Tarifas.GetIvaIncluido(CStr(R.Cells(ClTarifa).Value))
 
                 ' Pvp para Margen.
                 ' Si el precio es con iva incluido se calcula el margen sobre PVP base por lo que
                 ' se calcula el PVPbase para los cálculos de márgenes.
                 Dim PvpMargen As Decimal = Neto
                 If IvaIncluido Then
-                    PvpMargen = Math.Round(Neto / (1 + (Iva / 100)), CInt(GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta), MidpointRounding.AwayFromZero)
+                    PvpMargen = System.Math.Round(Neto / (1 + (Iva / 100)), CInt(GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta), MidpointRounding.AwayFromZero)
                 End If
 
                 'factor de conversión de las unidades indicadas en la fila en relación con la unidad principal del artículo
-                Dim Conversor As Decimal = Cache.Cache.Articulos.FactorConversion(TArticulos.ID, CStr(R.Cells(ClUdMedida).DataValue))
+                Dim Conversor As Decimal = Data.Cache.Cache.Articulos.FactorConversion(TArticulos.ID, CStr(R.Cells(ClUdMedida).DataValue))
 
                 'Pmp Niveles
                 Dim PmpNiveles As Decimal = PMP * Conversor
 
                 'Margen.
                 R.Cells(ClNeto).DataValue = Neto
-                R.Cells(ClMargenPV).DataValue = If(PvpMargen = 0, 0D, Math.Round(((PvpMargen - PmpNiveles) * 100) / PvpMargen, 2, MidpointRounding.AwayFromZero))
-                R.Cells(ClMargenPM).DataValue = If(PmpNiveles = 0, 0D, Math.Round(((PvpMargen - PmpNiveles) * 100) / PmpNiveles, 2, MidpointRounding.AwayFromZero))
+                R.Cells(ClMargenPV).DataValue = If(PvpMargen = 0, 0D, System.Math.Round(((PvpMargen - PmpNiveles) * 100) / PvpMargen, 2, MidpointRounding.AwayFromZero))
+                R.Cells(ClMargenPM).DataValue = If(PmpNiveles = 0, 0D, System.Math.Round(((PvpMargen - PmpNiveles) * 100) / PmpNiveles, 2, MidpointRounding.AwayFromZero))
             End If
         Next
     End Sub

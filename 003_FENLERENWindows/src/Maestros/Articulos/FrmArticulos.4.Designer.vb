@@ -131,7 +131,7 @@ Partial Class FrmArticulos
     FieldRelation19.FieldName = "Nombre"
     FieldRelation19.RelatedControl = Me.TxtNombreLineaNegocio
     Me.TxtLineaNegocio.RelatedFields.Add(FieldRelation19)
-    Me.TxtLineaNegocio.RelatedForm = GetType(FENLEREN.Windows.Maestros.FrmLineasNegocio)
+    Me.TxtLineaNegocio.RelatedForm = GetType(FENLEREN.Windows.Maestros.Articulos.FrmLineasNegocio)
     Me.TxtLineaNegocio.RelatedTable = Me.TLineasNegocio
     Me.TxtLineaNegocio.Size = New System.Drawing.Size(79, 20)
     Me.TxtLineaNegocio.TabIndex = 1
@@ -794,7 +794,7 @@ Partial Class FrmArticulos
     FieldRelation20.FieldName = "Nombre"
     FieldRelation20.RelatedColumn = Me.ClNombreAlmacen
     Me.ClAlmacenArticulo.RelatedFields.Add(FieldRelation20)
-    Me.ClAlmacenArticulo.RelatedForm = GetType(FENLEREN.Windows.Maestros.FrmAlmacenes)
+    Me.ClAlmacenArticulo.RelatedForm = GetType(FENLEREN.Windows.Maestros.Articulos.FrmAlmacenes)
     Me.ClAlmacenArticulo.ShowButton = True
     Dim DGVCell33 As Pribeza.WinForms.DGVTextBoxCell = New Pribeza.WinForms.DGVTextBoxCell
     DGVCell33.DataTable = Nothing

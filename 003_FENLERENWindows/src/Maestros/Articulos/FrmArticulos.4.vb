@@ -47,7 +47,7 @@ Partial Public Class FrmArticulos
     Protected Friend WithEvents ClEtqNombre As DGVTextBoxColumn
     Protected Friend WithEvents TsSubirImagenesCarpeta As ToolStripMenuItem
     Protected Friend WithEvents ClVarianteReferencia As ColumnHeader
-    Protected WithEvents PrintHelper As New PrintHelper(TipoPlantillas.Etiquetas)
+    Protected WithEvents PrintHelper As New PrintHelper(TipoPlantillas.EtiquetaArticulo)
 #End Region
 
 #End Region
@@ -159,7 +159,7 @@ Partial Public Class FrmArticulos
     Protected Overrides Sub OnDBLoadFields(e As EventArgs)
         LblTitulo.Text = String.Format("{0}: {1}", TArticulos.ID, TArticulos.Nombre)
         LoadDocuments()
-        TxtStockDisponible.Value = TArticulos.GetStock(StockKind.Stock)
+        TxtStockDisponible.Value = TArticulos.GetStock(StockKind.Disponible)
         LoadMargenes()
         ' The base handler runs after documents, stock and margins have been loaded.
         MyBase.OnDBLoadFields(e)

@@ -328,7 +328,7 @@ Partial Public Class FrmArticulos
         End If
 
         'Creamos una tabla de artículos para comprobar si ya existe un código
-        Using TmpArticulos As New Articulos
+        Using TmpArticulos As New Data.Maestros.Articulos.Articulos
 
             'Colocamos en la tabla el Código introducido por el usuario
             If Not TmpArticulos.Read(strCodArt) Then
@@ -435,7 +435,7 @@ Partial Public Class FrmArticulos
         ' Returning without Commit leaves nothing committed, because disposing the transaction at
         ' End Using rolls it back.
         Using Transaction As SqlClient.SqlTransaction = CurrentConection.NewTransaction
-            Using Articulo As New Articulos
+            Using Articulo As New Data.Maestros.Articulos.Articulos
                 ' The audit ID is set before the first read, so everything done in this
                 ' transaction is recorded under this description.
                 AuditTrail.EnsureAuditID(Transaction, $"Cambiar el código de artículo ""{TArticulos.ID}"" por ""{strCodArt}""")
@@ -500,7 +500,7 @@ Partial Public Class FrmArticulos
             Dim codArtDestino As String = dialogoCambioMov.txtCodArticulo.Text
 
             Using Transaction As SqlClient.SqlTransaction = CurrentConection.NewTransaction
-                Using TmpArticulos As New Articulos
+                Using TmpArticulos As New Data.Maestros.Articulos.Articulos
                     Using TmpAlmacenes As New Almacenes
                         'Colocamos en la tabla el Código introducido por el usuario
                         If Not TmpArticulos.Read(codArtDestino, Transaction) Then

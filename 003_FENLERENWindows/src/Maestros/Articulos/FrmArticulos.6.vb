@@ -469,18 +469,18 @@ Namespace Maestros.Articulos
             If Me.ChartMouseLocation IsNot Nothing Then
                 ' Degrees per pixel: a chart 800 wide gives a factor of floor(800/360) = 2, so a
                 ' 10-pixel move rotates 5 degrees. The factor is never below 1.
-                Dim FactorX As Decimal = Math.Max(Math.Floor(MainChart.Size.Width / 360), 1)
-                Dim FactorY As Decimal = Math.Max(Math.Floor(MainChart.Size.Height / 180), 1)
+                Dim FactorX As Decimal = System.Math.Max(System.Math.Floor(MainChart.Size.Width / 360), 1)
+                Dim FactorY As Decimal = System.Math.Max(System.Math.Floor(MainChart.Size.Height / 180), 1)
 
                 Dim newRotation As Decimal = _
-                    CDec(MainChart.ChartAreas(0).Area3DStyle.Rotation) + Math.Truncate(CDec(e.Location.X - ChartMouseLocation.Value.X) / FactorX)
+                    CDec(MainChart.ChartAreas(0).Area3DStyle.Rotation) + System.Math.Truncate(CDec(e.Location.X - ChartMouseLocation.Value.X) / FactorX)
 
                 Dim newInclination As Decimal = _
-                    CDec(MainChart.ChartAreas(0).Area3DStyle.Inclination) + Math.Truncate(CDec(e.Location.Y - ChartMouseLocation.Value.Y) / FactorY)
+                    CDec(MainChart.ChartAreas(0).Area3DStyle.Inclination) + System.Math.Truncate(CDec(e.Location.Y - ChartMouseLocation.Value.Y) / FactorY)
 
                 ' Rotation stays within 0–180 and inclination within 0–90.
-                MainChart.ChartAreas(0).Area3DStyle.Rotation = Math.Max(Math.Min(newRotation, 180D), 0D)
-                MainChart.ChartAreas(0).Area3DStyle.Inclination = Math.Max(Math.Min(newInclination, 90D), 0D)
+                MainChart.ChartAreas(0).Area3DStyle.Rotation = System.Math.Max(System.Math.Min(newRotation, 180D), 0D)
+                MainChart.ChartAreas(0).Area3DStyle.Inclination = System.Math.Max(System.Math.Min(newInclination, 90D), 0D)
 
                 Me.ChartMouseLocation = e.Location
 

@@ -403,14 +403,14 @@ Partial Public Class FrmArticulos
     Private Sub LoadMargenes()
         Dim PMP = TArticulos.GetPMP()
         TxtPMP.Value = PMP
-        Dim PerIVA = Cache.IVA.GetIva(CmbIVA.IdValue, Today())
+        Dim PerIVA = Data.Cache.IVA.GetIva(CmbIVA.IdValue, Today())
 
         For Each Row In DGVTarifas.Rows
             ' The grid's placeholder row for new entries has no values to compute from.
             If Row.IsNewRow Then Continue For
             ' Each tariff row has its own unit of measure, so the conversion factor is looked up
             ' per row for this item.
-            Dim Factor As Decimal = Cache.Articulos.FactorConversion(TArticulos.ID, CStr(Row.Cells(ClTarifaUdMedida).DataValue))
+            Dim Factor As Decimal = Data.Cache.Articulos.FactorConversion(TArticulos.ID, CStr(Row.Cells(ClTarifaUdMedida).DataValue))
             TArticulos.CalculaMargenes(TArticulos.IVA, PMP, CDec(Row.Cells(ClTarifaPrecio).DataValue), CDec(Row.Cells(ClTarifaDto).DataValue), CStr(Row.Cells(CLTarifa).DataValue), Factor,
                                        Row.Cells(ClTarifaNeto).DataValue,
                                        Row.Cells(ClMargenPV).DataValue,
@@ -513,7 +513,7 @@ Partial Public Class FrmArticulos
         Dim Dlg = Pribeza.Injection.Injection.Resolve(Of DlgVariantes)(DB.ID)
         ' The variant list reloads whenever the dialog closes, whether or not anything was saved.
         AddHandler Dlg.FormClosed, AddressOf OnDlgClose
-        Dim txtCodigo As TextBox = Dlg.IDTextBox
+        Dim txtCodigo As Pribeza.WinForms.TextBox = Dlg.IDTextBox
         txtCodigo.Select()
         ' "." is put in the code box and validated at once. When validation fails, the dialog is
         ' never shown.
@@ -535,7 +535,7 @@ Partial Public Class FrmArticulos
         If LstVariantes.SelectedItems.Count = 0 Then Return
         Dim Dlg = Pribeza.Injection.Injection.Resolve(Of DlgVariantes)(DB.ID)
         AddHandler Dlg.FormClosed, AddressOf OnDlgClose
-        Dim txtCodigo As TextBox = Dlg.IDTextBox
+        Dim txtCodigo As Pribeza.WinForms.TextBox = Dlg.IDTextBox
         txtCodigo.Select()
         txtCodigo.Text = LstVariantes.SelectedItems(0).Text
         Dlg.Modified = False

@@ -57,14 +57,14 @@ Partial Public Class FrmClientesPot
                     TClientes.FechaCrea = Me.TClientesPotenciales.FechaCrea
                     TClientes.Observaciones = Me.TClientesPotenciales.Observaciones
                     ' An empty country or ES gives the general regime, a country flagged Europa
-                    ' gives the regional one, and any other country gives export.
+                    ' gives the intra-community one, and any other country the extra-community one.
                     If String.IsNullOrEmpty(Me.TClientesPotenciales.Pais) OrElse _
                     Me.TClientesPotenciales.Pais = "ES" Then
-                        TClientes.RegimenIVA = RegimenesDeIva.Regimen_General
+                        TClientes.RegimenIVA = RegimenesDeIva.RegimenGeneral
                     ElseIf TPaises.Europa Then
-                        TClientes.RegimenIVA = RegimenesDeIva.Regional
+                        TClientes.RegimenIVA = RegimenesDeIva.Intracomunitario
                     Else
-                        TClientes.RegimenIVA = RegimenesDeIva.Exportación
+                        TClientes.RegimenIVA = RegimenesDeIva.ExtraComunitario
                     End If
                     If Not TClientes.Update(TRS) Then
                         Tools.ShowDbErrorMessage()

@@ -118,7 +118,7 @@ Namespace Maestros.Clientes
             Me.CmbPaisFact.Location = New System.Drawing.Point(969, 26)
             Me.CmbPaisFact.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
             Me.CmbPaisFact.Name = "CmbPaisFact"
-            Me.CmbPaisFact.RelatedForm = GetType(Maestros.Otros.FrmPaises)
+            Me.CmbPaisFact.RelatedForm = GetType(Maestros.Clientes.FrmPaises)
             Me.CmbPaisFact.Size = New System.Drawing.Size(178, 23)
             Me.CmbPaisFact.TabIndex = 10
             Me.MainToolTip.SetToolTip(Me.CmbPaisFact, "País de Facturación")

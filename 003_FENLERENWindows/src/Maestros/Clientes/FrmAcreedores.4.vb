@@ -12,7 +12,7 @@ Namespace Maestros.Clientes
     Private Sub TsbExtracto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TsbExtracto.Click
       ' Without an ID there is no account to show, so the statement window is not opened.
       If TProveedores.ID <> String.Empty Then
-        Dim m As BaseWindow
+        Dim m As Form
         Dim extracto As Movimientos.Contabilidad.FrmExtracto
         m = Tools.Tools.ShowForm(GetType(Movimientos.Contabilidad.FrmExtracto))
         extracto = CType(m, Movimientos.Contabilidad.FrmExtracto)

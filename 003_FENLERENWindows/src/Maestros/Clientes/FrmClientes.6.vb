@@ -250,7 +250,7 @@ Partial Public Class FrmClientes
             End If
         End If
 
-        TClientes.FillDiagVentas(Me.LstVentasAnuales, CInt(Me.TxtEjercicioInicial.Value), CByte(Me.TxtEjerciciosAComparar.Value), StrFiltro, DirectCast(Me.CmbAgrupar.SelectedIndex, TipoDiagramaHistorico))
+        TClientes.FillDiagVentas(Me.LstVentasAnuales, CInt(Me.TxtEjercicioInicial.Value), CByte(Me.TxtEjerciciosAComparar.Value), StrFiltro, CType(Me.CmbAgrupar.SelectedIndex, TipoDiagramaHistorico))
         DibujaDiagrama()
     End Sub
 
@@ -320,13 +320,13 @@ Partial Public Class FrmClientes
 
     Private Sub MainChart_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MainChart.MouseMove
         If ChartMouseLocation IsNot Nothing Then
-            Dim ReferenceUnitH As Decimal = CDec(Math.Max(1, Math.Floor(MainChart.Size.Width / 360L)))
-            Dim ReferenceUnitV As Decimal = CDec(Math.Max(1, Math.Floor(MainChart.Size.Height / 180L)))
+            Dim ReferenceUnitH As Decimal = CDec(System.Math.Max(1, System.Math.Floor(MainChart.Size.Width / 360L)))
+            Dim ReferenceUnitV As Decimal = CDec(System.Math.Max(1, System.Math.Floor(MainChart.Size.Height / 180L)))
 
-            Dim TmpRotation As Decimal = CDec(Me.MainChart.ChartAreas(0).Area3DStyle.Rotation) + Math.Truncate((e.Location.X - ChartMouseLocation.Value.X) / ReferenceUnitH)
-            Dim TmpInclination As Decimal = CDec(Me.MainChart.ChartAreas(0).Area3DStyle.Inclination) + Math.Truncate((e.Location.Y - ChartMouseLocation.Value.Y) / ReferenceUnitV)
-            Me.MainChart.ChartAreas(0).Area3DStyle.Rotation = CInt(Math.Max(Math.Min(TmpRotation, 180), 0))
-            Me.MainChart.ChartAreas(0).Area3DStyle.Inclination = CInt(Math.Max(Math.Min(TmpInclination, 90), 0))
+            Dim TmpRotation As Decimal = CDec(Me.MainChart.ChartAreas(0).Area3DStyle.Rotation) + System.Math.Truncate((e.Location.X - ChartMouseLocation.Value.X) / ReferenceUnitH)
+            Dim TmpInclination As Decimal = CDec(Me.MainChart.ChartAreas(0).Area3DStyle.Inclination) + System.Math.Truncate((e.Location.Y - ChartMouseLocation.Value.Y) / ReferenceUnitV)
+            Me.MainChart.ChartAreas(0).Area3DStyle.Rotation = CInt(System.Math.Max(System.Math.Min(TmpRotation, 180), 0))
+            Me.MainChart.ChartAreas(0).Area3DStyle.Inclination = CInt(System.Math.Max(System.Math.Min(TmpInclination, 90), 0))
 
             ChartMouseLocation = e.Location
         End If

@@ -174,7 +174,7 @@ Partial Public Class FrmClientes
 		LstObras.SelectedIndices.Clear()
 		LstObras.Items.Clear()
 		' The client key is taken from IDTextBox.Text, not TClientes.ID as in the other queries.
-		Using R As Common.DbDataReader = IConn.DefaultConnection.ExecuteRead("Select ID, Nombre, Encargado, Tlf FROM " &
+		Using R As System.Data.Common.DbDataReader = IConn.DefaultConnection.ExecuteRead("Select ID, Nombre, Encargado, Tlf FROM " &
 																		Preferences.CurrentSchema & ".Delegaciones WHERE Cliente=@Cliente", {New SqlClient.SqlParameter("@Cliente", IDTextBox.Text)})
 			' A null reader means the read failed. The list stays empty because it was cleared
 			' above.

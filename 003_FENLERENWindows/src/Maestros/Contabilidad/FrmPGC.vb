@@ -102,7 +102,7 @@ Namespace Maestros.Contabilidad
             ' Splits the width evenly and shrinks it until the columns fit. With a 408-pixel list
             ' and 5 columns, Ceiling(81.6) = 82, but 82 × 5 = 410 is too wide, so each column gets
             ' 81.
-            Dim Ancho As Integer = CInt(Math.Ceiling(sender.ClientSize.Width / sender.Columns.Count)) ' Calculamos un primer ancho para las columnas
+            Dim Ancho As Integer = CInt(System.Math.Ceiling(sender.ClientSize.Width / sender.Columns.Count)) ' Calculamos un primer ancho para las columnas
             Do While Ancho * sender.Columns.Count > sender.ClientSize.Width
                 ' Si el tamaño total de las columnas es mayor que el de la lista, iremos reduciendo de 1 en 1 su ancho.
                 Ancho -= 1

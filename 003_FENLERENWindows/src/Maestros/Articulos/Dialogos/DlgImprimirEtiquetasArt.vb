@@ -376,7 +376,7 @@ Public Class DlgImprimirEtiquetasArt
                 Dim Articulo As String = CStr(Me.DgvArticulos.Rows(e.RowIndex).Cells(Me.ClArticulo).Value)
                 ' Copies above 1 for a serial-number article only raise a warning. The value is
                 ' still accepted.
-                If Math.Abs(e.NewValue) > 1 AndAlso (Data.Cache.Cache.Articulos.TipoLote(Articulo) = Data.Maestros.Articulos.TiposPartida.NumSerie) Then
+                If System.Math.Abs(e.NewValue) > 1 AndAlso (Data.Cache.Cache.Articulos.TipoLote(Articulo) = Data.Maestros.Articulos.TiposPartida.NumSerie) Then
                     Me.DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El número de copias para un artículo marcado como ""Número de serie"" no debería exceder de 1"
                     Me.DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorKind = Pribeza.WinForms.MessageKind.Warning
                 Else
