@@ -26,3 +26,46 @@ Public Class PribezaTests
     End Sub
 
 End Class
+
+Public Class CnnSQLServerTests
+
+    <Fact>
+    Public Sub AbreConLoginSqlYLaCadenaNoLlevaContraseñaVacia()
+        Using Cnn As CnnSQLServer = BaseDeDatos.NuevaBase("Cnn")
+            Assert.Contains("Data Source=" & BaseDeDatos.Instancia & ";", Cnn.ConnectionString)
+            Assert.Contains("User ID=sa;", Cnn.ConnectionString)
+            Assert.DoesNotContain("PassWord", Cnn.ConnectionString)
+            Assert.Equal(1, CInt(Cnn.ExecuteScalar("SELECT 1")))
+        End Using
+    End Sub
+
+End Class
+
+Public Class SearchConditionTests
+
+    <Fact>
+    Public Sub CadaCondicionDaSuOperadorYSuValorSql()
+        Dim Cnn As New CnnSQLServer(BaseDeDatos.Instancia, False)
+        ' "&" joins terms that must all hold and "?" joins alternatives; each term is tried on every field.
+        Dim Campo As New SearchTextField("Nombre", SearchCondition.Equal, New String() {"F1", "F2"}) With {.Result = "ab & cd ? ef"}
+        Assert.Equal("(((F1 = 'ab' OR F2 = 'ab') AND (F1 = 'cd' OR F2 = 'cd')) OR ((F1 = 'ef' OR F2 = 'ef')))", Campo.ToSQLClausule(Cnn, Nothing))
+
+        Campo = New SearchTextField("Nombre", SearchCondition.Contains, New String() {"Nombre"}) With {.Result = "O'Hara"}
+        Assert.Equal("(((Nombre LIKE '%O''Hara%')))", Campo.ToSQLClausule(Cnn, Nothing))
+        Campo = New SearchTextField("Nombre", SearchCondition.StartsWith, New String() {"Nombre"}) With {.Result = "Ma"}
+        Assert.Equal("(((Nombre LIKE 'Ma%')))", Campo.ToSQLClausule(Cnn, Nothing))
+        Campo = New SearchTextField("Baja", SearchCondition.IS, New String() {"FechaBaja"}) With {.Result = "NULL"}
+        Assert.Equal("(((FechaBaja  IS  NULL)))", Campo.ToSQLClausule(Cnn, Nothing))
+
+        ' With a parameter list the value travels as a parameter, not as SQL text.
+        Dim Params As New List(Of System.Data.Common.DbParameter)
+        Campo = New SearchTextField("Nombre", SearchCondition.Contains, New String() {"Nombre"}) With {.Result = "O'Hara"}
+        Assert.Equal("(((Nombre LIKE @Param000000)))", Campo.ToSQLClausule(Cnn, Nothing, Params))
+        Assert.Equal("%O'Hara%", Params(0).Value)
+
+        ' An empty value, or only separators, adds no condition.
+        Campo = New SearchTextField("Nombre", SearchCondition.Equal, New String() {"Nombre"}) With {.Result = " ? & "}
+        Assert.Equal("", Campo.ToSQLClausule(Cnn, Nothing))
+    End Sub
+
+End Class
