@@ -317,14 +317,14 @@ Partial Public Class FrmArticulos
 
         dlgIb = New InputBox("Código de artículo", "Introduzca el código del nuevo artículo")
         ' The dialog limits the length to the company's configured item code length.
-        dlgIb.MaxLenght = CurrentEmpresa.CdArChars
+        dlgIb.MaxLenght = Preferences.CurrentEmpresa.CdArChars
         dlgIb.IsRequired = True
         dlgIb.FailText = "Debe indicar explícitamente el código del nuevo artículo para copiar el actual!"
 
         If dlgIb.ShowDialog(strCodArt) = DialogResult.Cancel Then
             Exit Sub
-        ElseIf CurrentEmpresa.CdArFixed And strCodArt.IndexOf(".") = -1 Then
-            strCodArt = strCodArt.PadLeft(CurrentEmpresa.CdArChars, "0"c)
+        ElseIf Preferences.CurrentEmpresa.CdArFixed And strCodArt.IndexOf(".") = -1 Then
+            strCodArt = strCodArt.PadLeft(Preferences.CurrentEmpresa.CdArChars, "0"c)
         End If
 
         'Creamos una tabla de artículos para comprobar si ya existe un código
@@ -411,8 +411,8 @@ Partial Public Class FrmArticulos
 
         While True
             Dim dlgIb As New InputBox("Código de artículo", "Introduzca el nuevo código de artículo")
-            dlgIb.MaxLenght = CurrentEmpresa.CdArChars
-            dlgIb.AutoFill = CurrentEmpresa.CdArFixed
+            dlgIb.MaxLenght = Preferences.CurrentEmpresa.CdArChars
+            dlgIb.AutoFill = Preferences.CurrentEmpresa.CdArFixed
             dlgIb.IsRequired = True
             dlgIb.FailText = "Debe indicar explícitamente el nuevo código de artículo para cambiar el actual!"
 
@@ -434,7 +434,7 @@ Partial Public Class FrmArticulos
         ' The existence and version checks therefore see the same state the rename acts on.
         ' Returning without Commit leaves nothing committed, because disposing the transaction at
         ' End Using rolls it back.
-        Using Transaction As SqlClient.SqlTransaction = CurrentConection.NewTransaction
+        Using Transaction As SqlClient.SqlTransaction = Preferences.CurrentConection.NewTransaction
             Using Articulo As New Data.Maestros.Articulos.Articulos
                 ' The audit ID is set before the first read, so everything done in this
                 ' transaction is recorded under this description.
@@ -476,7 +476,7 @@ Partial Public Class FrmArticulos
                 Dim paramB As New SqlClient.SqlParameter("@ViejoId", TArticulos.ID)
 
                 'Terminada la copia, queda cargar el nuevo registro
-                If Not CurrentConection.ExecuteNonQuery("EXEC " & CurrentSchema & ".CambioIDArticulo @NuevoID, @ViejoID", Transaction, paramA, paramB) Then
+                If Not Preferences.CurrentConection.ExecuteNonQuery("EXEC " & Preferences.CurrentSchema & ".CambioIDArticulo @NuevoID, @ViejoID", Transaction, paramA, paramB) Then
                     Tools.ShowDbErrorMessage()
                     Exit Sub
                 Else
@@ -499,7 +499,7 @@ Partial Public Class FrmArticulos
 
             Dim codArtDestino As String = dialogoCambioMov.txtCodArticulo.Text
 
-            Using Transaction As SqlClient.SqlTransaction = CurrentConection.NewTransaction
+            Using Transaction As SqlClient.SqlTransaction = Preferences.CurrentConection.NewTransaction
                 Using TmpArticulos As New Data.Maestros.Articulos.Articulos
                     Using TmpAlmacenes As New Almacenes
                         'Colocamos en la tabla el Código introducido por el usuario
@@ -540,7 +540,7 @@ Partial Public Class FrmArticulos
                         Dim paramB As New SqlClient.SqlParameter("@NuevoID", codArtDestino)
 
                         'Terminada la copia, queda cargar el nuevo registro
-                        If Not CurrentConection.ExecuteNonQuery("EXEC " & CurrentSchema & ".CambioMovArticulo @ViejoID,@NuevoID", Transaction, paramA, paramB) Then
+                        If Not Preferences.CurrentConection.ExecuteNonQuery("EXEC " & Preferences.CurrentSchema & ".CambioMovArticulo @ViejoID,@NuevoID", Transaction, paramA, paramB) Then
                             Tools.ShowDbErrorMessage()
                             Exit Sub
                         Else

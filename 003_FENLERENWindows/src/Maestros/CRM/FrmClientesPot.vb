@@ -34,7 +34,7 @@ Partial Public Class FrmClientesPot
 
             ' Countries come from the "Main" schema on the default connection. The contact combo
             ' lists below come from the current schema.
-            CmbPais.LoadTable(DefaultConnection, "Main", "Paises", "Nombre")
+            CmbPais.LoadTable(IConn.DefaultConnection, "Main", "Paises", "Nombre")
 
 
             ClCategoria.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "CrmCategorias", "Nombre")

@@ -24,12 +24,12 @@ Partial Public Class FrmOportunidades
         ' need a running schema.
         If ComponentModel.LicenseManager.UsageMode <> ComponentModel.LicenseUsageMode.Designtime Then
             ToolStripManager.Merge(SecondaryStrip, MainStrip)
-            CBOAgente.LoadTable(CurrentSchema, "Vendedores", "Nombre")
-            CboCanal.LoadTable(CurrentSchema, "CrmCanalEntrada", "Nombre")
-            CboEstado.LoadTable(CurrentSchema, "CrmEstado", "Nombre")
-            CboUnidadNeg.LoadTable(CurrentSchema, "CrmUndNegocio", "Nombre")
-            CboMotivo.LoadTable(CurrentSchema, "CrmMotivoCierre", "Nombre")
-            ClTipoActividad.LoadTable(CurrentSchema, "CrmTipoActividad", "Nombre")
+            CBOAgente.LoadTable(Preferences.CurrentSchema, "Vendedores", "Nombre")
+            CboCanal.LoadTable(Preferences.CurrentSchema, "CrmCanalEntrada", "Nombre")
+            CboEstado.LoadTable(Preferences.CurrentSchema, "CrmEstado", "Nombre")
+            CboUnidadNeg.LoadTable(Preferences.CurrentSchema, "CrmUndNegocio", "Nombre")
+            CboMotivo.LoadTable(Preferences.CurrentSchema, "CrmMotivoCierre", "Nombre")
+            ClTipoActividad.LoadTable(Preferences.CurrentSchema, "CrmTipoActividad", "Nombre")
         End If
     End Sub
 
@@ -171,23 +171,23 @@ Partial Public Class FrmOportunidades
     ''' Reloads the list after its values are edited, so new or renamed entries appear in the combo.
     ''' </summary>
     Private Sub CBOAgente_AfterEditValue(sender As Object, e As EventArgs) Handles CBOAgente.AfterEditValue
-        CBOAgente.LoadTable(CurrentSchema, "Vendedores", "Nombre")
+        CBOAgente.LoadTable(Preferences.CurrentSchema, "Vendedores", "Nombre")
     End Sub
 
     Private Sub CboCanal_AfterEditValue(sender As Object, e As EventArgs) Handles CboCanal.AfterEditValue
-        CboCanal.LoadTable(CurrentSchema, "CrmCanalEntrada", "Nombre")
+        CboCanal.LoadTable(Preferences.CurrentSchema, "CrmCanalEntrada", "Nombre")
     End Sub
 
     Private Sub CboEstado_AfterEditValue(sender As Object, e As EventArgs) Handles CboEstado.AfterEditValue
-        CboEstado.LoadTable(CurrentSchema, "CrmEstado", "Nombre")
+        CboEstado.LoadTable(Preferences.CurrentSchema, "CrmEstado", "Nombre")
     End Sub
 
     Private Sub CboUnidadNeg_AfterEditValue(sender As Object, e As EventArgs) Handles CboUnidadNeg.AfterEditValue
-        CboUnidadNeg.LoadTable(CurrentSchema, "CrmUndNegocio", "Nombre")
+        CboUnidadNeg.LoadTable(Preferences.CurrentSchema, "CrmUndNegocio", "Nombre")
     End Sub
 
     Private Sub CboMotivo_AfterEditValue(sender As Object, e As EventArgs) Handles CboMotivo.AfterEditValue
-        CboMotivo.LoadTable(CurrentSchema, "CrmMotivoCierre", "Nombre")
+        CboMotivo.LoadTable(Preferences.CurrentSchema, "CrmMotivoCierre", "Nombre")
     End Sub
 
     Private Sub CboMotivo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboMotivo.SelectedIndexChanged
@@ -283,11 +283,11 @@ Partial Public Class FrmOportunidades
         ' a branch lists only that branch's contacts. A prospect lists contacts by
         ' ClientePotencial.
         If CBOTipoCliente.SelectedIndex = 0 AndAlso String.IsNullOrEmpty(TxtDelegacion.Text) Then
-            CBOContacto.LoadTable(CurrentSchema, "Contactos", "Nombre", New SearchField() {New SearchTextField("Cliente", SearchCondition.EquealTo, "Cliente", TClientes.ID), New SearchTextField("Delegacion", SearchCondition.IsNull, "Delegacion", "NULL")})
+            CBOContacto.LoadTable(Preferences.CurrentSchema, "Contactos", "Nombre", New SearchField() {New SearchTextField("Cliente", SearchCondition.EquealTo, "Cliente", TClientes.ID), New SearchTextField("Delegacion", SearchCondition.IsNull, "Delegacion", "NULL")})
         ElseIf CBOTipoCliente.SelectedIndex = 0 Then
-            CBOContacto.LoadTable(CurrentSchema, "Contactos", "Nombre", New SearchField() {New SearchTextField("Cliente", SearchCondition.EquealTo, "Cliente", TClientes.ID), New SearchTextField("Delegacion", SearchCondition.EquealTo, "Delegacion", TDelegaciones.ID)})
+            CBOContacto.LoadTable(Preferences.CurrentSchema, "Contactos", "Nombre", New SearchField() {New SearchTextField("Cliente", SearchCondition.EquealTo, "Cliente", TClientes.ID), New SearchTextField("Delegacion", SearchCondition.EquealTo, "Delegacion", TDelegaciones.ID)})
         Else
-            CBOContacto.LoadTable(CurrentSchema, "Contactos", "Nombre", New SearchField() {New SearchTextField("ID", SearchCondition.EquealTo, "ClientePotencial", TClientesPotenciales.ID)})
+            CBOContacto.LoadTable(Preferences.CurrentSchema, "Contactos", "Nombre", New SearchField() {New SearchTextField("ID", SearchCondition.EquealTo, "ClientePotencial", TClientesPotenciales.ID)})
         End If
         CBOContacto.IdValue = ActualValue
         If CBOContacto.SelectedIndex < 0 Then

@@ -116,25 +116,25 @@ Partial Public Class FrmClientes
 
     Private Sub CmbPlantillaPresupuesto_AfterEditValue(ByVal sender As Object, ByVal e As EventArgs) Handles CmbPlantillaPresupuesto.AfterEditValue
         Dim TmpTP As New SearchNumericField("Tipo", SearchCondition.Equal, "Tipo")
-        TmpTP.Result = TipoPlantilla.Presupuesto
+        TmpTP.Result = Data.Maestros.Otros.TipoPlantillas.PresupuestoDeVenta
         CmbPlantillaPresupuesto.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "Plantillas", "Nombre", TmpTP)
     End Sub
 
     Private Sub CmbPlantillaPedido_AfterEditValue(ByVal sender As Object, ByVal e As EventArgs) Handles CmbPlantillaPedido.AfterEditValue
         Dim TmpTP As New SearchNumericField("Tipo", SearchCondition.Equal, "Tipo")
-        TmpTP.Result = TipoPlantilla.Pedido
+        TmpTP.Result = Data.Maestros.Otros.TipoPlantillas.PedidoDeCliente
         CmbPlantillaPedido.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "Plantillas", "Nombre", TmpTP)
     End Sub
 
     Private Sub CmbPlantillaAlbaran_AfterEditValue(ByVal sender As Object, ByVal e As EventArgs) Handles CmbPlantillaAlbaran.AfterEditValue
         Dim TmpTP As New SearchNumericField("Tipo", SearchCondition.Equal, "Tipo")
-        TmpTP.Result = TipoPlantilla.Albarán
+        TmpTP.Result = Data.Maestros.Otros.TipoPlantillas.AlbaranDeVenta
         CmbPlantillaAlbaran.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "Plantillas", "Nombre", TmpTP)
     End Sub
 
     Private Sub CmbPlantillaFactura_AfterEditValue(ByVal sender As Object, ByVal e As EventArgs) Handles CmbPlantillaFactura.AfterEditValue
         Dim TmpTP As New SearchNumericField("Tipo", SearchCondition.Equal, "Tipo")
-        TmpTP.Result = TipoPlantilla.Factura
+        TmpTP.Result = Data.Maestros.Otros.TipoPlantillas.FacturaDeVenta
         CmbPlantillaFactura.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "Plantillas", "Nombre", TmpTP)
     End Sub
 
