@@ -27,12 +27,10 @@ Public Class DlgTiempoBloqueo
     End Sub
 
     Private Sub CmdAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAccept.Click
-        With Config.Config
-            .IdleTime = Convert.ToUInt16(TxtSeconds.Value)
-            .LockOnIdle = ChkLock.Checked
+        Config.Config.IdleTime = Convert.ToUInt16(TxtSeconds.Value)
+        Config.Config.LockOnIdle = ChkLock.Checked
 
-            .Save()
-        End With
+        Config.Config.Save()
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()

@@ -82,7 +82,10 @@ Public Class FrmReportWindow
 			Me.ReportOptions.Enabled = value
 		End Set
 	End Property
-	Public ReadOnly Property FieldFormat(ByVal Key As String) As FieldFormat
+	''' <summary>
+	''' The format of the field object named Key in the report; callers index the window with it.
+	''' </summary>
+	Default Public ReadOnly Property Item(ByVal Key As String) As FieldFormat
 		Get
 			Dim FO As FieldObject = LocalReport.ReportDefinition.ReportObjects(Key)
 			Return FO.FieldFormat

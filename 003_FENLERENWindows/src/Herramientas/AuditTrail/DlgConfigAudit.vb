@@ -52,7 +52,7 @@ Namespace Herramientas.AuditTrail
             Me.AcceptButton = CmdAceptar
             Me.CancelButton = CmdCancelar
 
-            If LicenseManager.UsageMode = LicenseUsageMode.Runtime Then
+            If System.ComponentModel.LicenseManager.UsageMode = System.ComponentModel.LicenseUsageMode.Runtime Then
                 LoadTables()
                 LoadConfig()
                 Grupos.SetNodes(TvTablas)
