@@ -3,24 +3,24 @@ Imports System.Xml
 Imports Pribeza.Licensing
 Imports FENLEREN.Data.Common
 
-Namespace Config
 ''' <summary>
 ''' Local settings of this machine and Windows user: the connection profiles, the last login, the
 ''' licence held locally, folders and options the forms remember. They live in an XML file under
 ''' the user's local application data (Landeto\FENLEREN\config.xml). Setters change only the
-''' document in memory; nothing reaches the disk until Save.
+''' document in memory; nothing reaches the disk until Save. Every member is Shared; Config.Config
+''' is the one instance, for code that writes the settings inside a With block.
 ''' </summary>
-<HideModuleName()>
-Public Module Config
-    Private DOC As New XmlDocument
-    Private ROOT As XmlElement
-    Private _DbConfigList As New Dictionary(Of String, DbConfig)
-    Private ReadOnly _ColorTheme As New BaseControls.BaseColorTheme
+Public NotInheritable Class Config
+    Private Shared DOC As New XmlDocument
+    Private Shared ROOT As XmlElement
+    Private Shared _DbConfigList As New Dictionary(Of String, DbConfig)
+    Private Shared ReadOnly _ColorTheme As New BaseControls.BaseColorTheme
+    Private Shared ReadOnly _Config As New Config
 
     ''' <summary>
     ''' A missing or unreadable file leaves an empty document, and the next Save overwrites it.
     ''' </summary>
-    Sub New()
+    Shared Sub New()
         Try
             If File.Exists(ConfigFilePath) Then DOC.Load(ConfigFilePath)
         Catch ex As Exception
@@ -42,8 +42,17 @@ Public Module Config
         End If
     End Sub
 
+    Private Sub New()
+    End Sub
+
+    Public Shared ReadOnly Property Config As Config
+        Get
+            Return _Config
+        End Get
+    End Property
+
 #Region " Fichero "
-    Private ReadOnly Property ConfigFolder As String
+    Private Shared ReadOnly Property ConfigFolder As String
         Get
             Dim F As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
             F = Path.Combine(F, "Landeto")
@@ -53,25 +62,25 @@ Public Module Config
         End Get
     End Property
 
-    Private ReadOnly Property ConfigFilePath As String
+    Private Shared ReadOnly Property ConfigFilePath As String
         Get
             Return Path.Combine(ConfigFolder, "config.xml")
         End Get
     End Property
 
-    Private Function GetValue(Key As String, [Default] As String) As String
+    Private Shared Function GetValue(Key As String, [Default] As String) As String
         Dim Node As XmlNode = ROOT(Key)
         If Node Is Nothing Then Return [Default]
         Return Node.InnerText
     End Function
 
-    Private Sub SetValue(Key As String, Value As String)
+    Private Shared Sub SetValue(Key As String, Value As String)
         Dim Node As XmlNode = ROOT(Key)
         If Node Is Nothing Then Node = ROOT.AppendChild(DOC.CreateElement(Key))
         Node.InnerText = Value
     End Sub
 
-    Private Sub RemoveValue(Key As String)
+    Private Shared Sub RemoveValue(Key As String)
         Dim Node As XmlNode = ROOT(Key)
         If Node IsNot Nothing Then ROOT.RemoveChild(Node)
     End Sub
@@ -79,7 +88,7 @@ Public Module Config
     ''' <summary>
     ''' Writes the profiles back into the document and the document to disk.
     ''' </summary>
-    Public Sub Save()
+    Public Shared Sub Save()
         RemoveValue("DbConfigList")
         Dim List As XmlElement = ROOT.AppendChild(DOC.CreateElement("DbConfigList"))
         For Each Cfg As DbConfig In _DbConfigList.Values
@@ -93,7 +102,7 @@ Public Module Config
     ''' <summary>
     ''' The program's assembly, whose product name the login and the error report show.
     ''' </summary>
-    Public ReadOnly Property Assembly As Reflection.Assembly
+    Public Shared ReadOnly Property Assembly As Reflection.Assembly
         Get
             Dim A As Reflection.Assembly = Reflection.Assembly.GetEntryAssembly()
             If A Is Nothing Then A = GetType(Config).Assembly
@@ -105,7 +114,7 @@ Public Module Config
     ''' The version of Assembly as the login writes versions: minor to 2 digits, build to 4
     ''' ("3.05.0042").
     ''' </summary>
-    Public ReadOnly Property AppVersion As String
+    Public Shared ReadOnly Property AppVersion As String
         Get
             Dim V As Version = Assembly.GetName.Version
             Return String.Format("{0}.{1}.{2}", V.Major, V.Minor.ToString.PadLeft(2, "0"c), V.Build.ToString.PadLeft(4, "0"c))
@@ -115,7 +124,7 @@ Public Module Config
     ''' <summary>
     ''' The application's ID, the one the database stamps in Main.DBV.
     ''' </summary>
-    Public ReadOnly Property AppId As String
+    Public Shared ReadOnly Property AppId As String
         Get
             Return FENLEREN.Data.DataTools.DataTools.AikoID
         End Get
@@ -124,7 +133,7 @@ Public Module Config
     ''' <summary>
     ''' The licence activated on this machine (DlgLicencia), or Nothing when there is none.
     ''' </summary>
-    Public Property LocalLicense As LicenseInfo?
+    Public Shared Property LocalLicense As LicenseInfo?
         Get
             Dim S As String = GetValue("LocalLicense", String.Empty)
             If S = String.Empty Then Return Nothing
@@ -139,7 +148,7 @@ Public Module Config
         End Set
     End Property
 
-    Public ReadOnly Property ColorTheme As BaseControls.BaseColorTheme
+    Public Shared ReadOnly Property ColorTheme As BaseControls.BaseColorTheme
         Get
             Return _ColorTheme
         End Get
@@ -150,13 +159,13 @@ Public Module Config
     ''' <summary>
     ''' Connection profiles keyed by their ID.
     ''' </summary>
-    Public ReadOnly Property DbConfigList As Dictionary(Of String, DbConfig)
+    Public Shared ReadOnly Property DbConfigList As Dictionary(Of String, DbConfig)
         Get
             Return _DbConfigList
         End Get
     End Property
 
-    Public Property LastConfigID As String
+    Public Shared Property LastConfigID As String
         Get
             Return GetValue("LastConfigID", String.Empty)
         End Get
@@ -165,7 +174,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property LastUserName As String
+    Public Shared Property LastUserName As String
         Get
             Return GetValue("LastUserName", String.Empty)
         End Get
@@ -174,7 +183,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property LastPassword As String
+    Public Shared Property LastPassword As String
         Get
             Return GetValue("LastPassword", String.Empty)
         End Get
@@ -183,7 +192,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property RememberPassWord As Boolean
+    Public Shared Property RememberPassWord As Boolean
         Get
             Return CBool(GetValue("RememberPassWord", "False"))
         End Get
@@ -192,7 +201,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property AutoConectar As Boolean
+    Public Shared Property AutoConectar As Boolean
         Get
             Return CBool(GetValue("AutoConectar", "False"))
         End Get
@@ -204,7 +213,7 @@ Public Module Config
     ''' <summary>
     ''' Whether the program locks itself after IdleTime seconds without keyboard or mouse input.
     ''' </summary>
-    Public Property LockOnIdle As Boolean
+    Public Shared Property LockOnIdle As Boolean
         Get
             Return CBool(GetValue("LockOnIdle", "False"))
         End Get
@@ -213,7 +222,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property IdleTime As UShort
+    Public Shared Property IdleTime As UShort
         Get
             Return CUShort(GetValue("IdleTime", "30"))
         End Get
@@ -224,7 +233,7 @@ Public Module Config
 #End Region
 
 #Region " Ventana principal "
-    Public Property VisibleBandsCount As Integer
+    Public Shared Property VisibleBandsCount As Integer
         Get
             Return CInt(GetValue("VisibleBandsCount", "7"))
         End Get
@@ -233,7 +242,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property NavBarCollapsed As Boolean
+    Public Shared Property NavBarCollapsed As Boolean
         Get
             Return CBool(GetValue("NavBarCollapsed", "False"))
         End Get
@@ -244,7 +253,7 @@ Public Module Config
 #End Region
 
 #Region " Carpetas "
-    Public Property LastImagesFolder As String
+    Public Shared Property LastImagesFolder As String
         Get
             Return GetValue("LastImagesFolder", String.Empty)
         End Get
@@ -253,7 +262,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property LastReportFolder As String
+    Public Shared Property LastReportFolder As String
         Get
             Return GetValue("LastReportFolder", String.Empty)
         End Get
@@ -262,7 +271,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property LastFavouritesFolder As String
+    Public Shared Property LastFavouritesFolder As String
         Get
             Return GetValue("LastFavouritesFolder", String.Empty)
         End Get
@@ -271,7 +280,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property LastXmlFacturasVenta As String
+    Public Shared Property LastXmlFacturasVenta As String
         Get
             Return GetValue("LastXmlFacturasVenta", String.Empty)
         End Get
@@ -280,7 +289,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property PathExportacionModelosFiscales As String
+    Public Shared Property PathExportacionModelosFiscales As String
         Get
             Return GetValue("PathExportacionModelosFiscales", String.Empty)
         End Get
@@ -289,7 +298,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property PathExportacionRemesas As String
+    Public Shared Property PathExportacionRemesas As String
         Get
             Return GetValue("PathExportacionRemesas", String.Empty)
         End Get
@@ -298,7 +307,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property PathExportacionListViews As String
+    Public Shared Property PathExportacionListViews As String
         Get
             Return GetValue("PathExportacionListViews", String.Empty)
         End Get
@@ -309,7 +318,7 @@ Public Module Config
 #End Region
 
 #Region " Informes y documentos "
-    Public Property ShowAlternateRowColorOnReport As Boolean
+    Public Shared Property ShowAlternateRowColorOnReport As Boolean
         Get
             Return CBool(GetValue("ShowAlternateRowColorOnReport", "False"))
         End Get
@@ -321,7 +330,7 @@ Public Module Config
     ''' <summary>
     ''' Format of invoices sent by e-mail or exported; stored as the enum's number.
     ''' </summary>
-    Public Property ExportFraFormatType As CrystalDecisions.Shared.ExportFormatType
+    Public Shared Property ExportFraFormatType As CrystalDecisions.Shared.ExportFormatType
         Get
             Return CType(CInt(GetValue("ExportFraFormatType", CInt(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat).ToString)), CrystalDecisions.Shared.ExportFormatType)
         End Get
@@ -330,7 +339,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property FiltroFechaExtracto As Integer
+    Public Shared Property FiltroFechaExtracto As Integer
         Get
             Return CInt(GetValue("FiltroFechaExtracto", "0"))
         End Get
@@ -339,7 +348,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property UltimoPerfilExcelTarifas As String
+    Public Shared Property UltimoPerfilExcelTarifas As String
         Get
             Return GetValue("UltimoPerfilExcelTarifas", String.Empty)
         End Get
@@ -350,7 +359,7 @@ Public Module Config
 #End Region
 
 #Region " Etiquetas "
-    Public Property PlantillaEtiquetaArticulos As String
+    Public Shared Property PlantillaEtiquetaArticulos As String
         Get
             Return GetValue("PlantillaEtiquetaArticulos", String.Empty)
         End Get
@@ -359,7 +368,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property TarifaEtiquetaArticulos As String
+    Public Shared Property TarifaEtiquetaArticulos As String
         Get
             Return GetValue("TarifaEtiquetaArticulos", String.Empty)
         End Get
@@ -368,7 +377,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property ImpresoraEtiquetaArticulos As String
+    Public Shared Property ImpresoraEtiquetaArticulos As String
         Get
             Return GetValue("ImpresoraEtiquetaArticulos", String.Empty)
         End Get
@@ -377,7 +386,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property PaperSizeEtiquetaArticulos As String
+    Public Shared Property PaperSizeEtiquetaArticulos As String
         Get
             Return GetValue("PaperSizeEtiquetaArticulos", String.Empty)
         End Get
@@ -386,7 +395,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property PlantillaEtiquetaEnvios As String
+    Public Shared Property PlantillaEtiquetaEnvios As String
         Get
             Return GetValue("PlantillaEtiquetaEnvios", String.Empty)
         End Get
@@ -395,7 +404,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property ImpresoraEtiquetaEnvio As String
+    Public Shared Property ImpresoraEtiquetaEnvio As String
         Get
             Return GetValue("ImpresoraEtiquetaEnvio", String.Empty)
         End Get
@@ -404,7 +413,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property PaperSizeEtiquetaEnvio As String
+    Public Shared Property PaperSizeEtiquetaEnvio As String
         Get
             Return GetValue("PaperSizeEtiquetaEnvio", String.Empty)
         End Get
@@ -415,7 +424,7 @@ Public Module Config
 #End Region
 
 #Region " Copia de listas "
-    Public Property LV_AllRows As Boolean
+    Public Shared Property LV_AllRows As Boolean
         Get
             Return CBool(GetValue("LV_AllRows", "True"))
         End Get
@@ -424,7 +433,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property LV_IncludeHeaders As Boolean
+    Public Shared Property LV_IncludeHeaders As Boolean
         Get
             Return CBool(GetValue("LV_IncludeHeaders", "True"))
         End Get
@@ -433,7 +442,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property LV_TargetClipBoard As Boolean
+    Public Shared Property LV_TargetClipBoard As Boolean
         Get
             Return CBool(GetValue("LV_TargetClipBoard", "True"))
         End Get
@@ -442,7 +451,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property LV_TargetExcel As Boolean
+    Public Shared Property LV_TargetExcel As Boolean
         Get
             Return CBool(GetValue("LV_TargetExcel", "False"))
         End Get
@@ -451,7 +460,7 @@ Public Module Config
         End Set
     End Property
 
-    Public Property LV_RememberOptions As Boolean
+    Public Shared Property LV_RememberOptions As Boolean
         Get
             Return CBool(GetValue("LV_RememberOptions", "False"))
         End Get
@@ -461,5 +470,4 @@ Public Module Config
     End Property
 #End Region
 
-End Module
-End Namespace
+End Class
