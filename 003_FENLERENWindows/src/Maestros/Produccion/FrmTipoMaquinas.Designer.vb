@@ -1,6 +1,6 @@
 Namespace Maestros.Produccion
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-<FENLEREN.Windows.Components.BlockableForm("Maestros de Producción", "Tipos de Máquina")> _
+<FENLEREN.Windows.Components.BlockableForm("Producción", "Tipos de Máquina")> _
 Partial Class FrmTipoMaquinas
     Inherits FENLEREN.Windows.Components.BaseWindow
 
