@@ -80,8 +80,11 @@ Namespace Herramientas.AuditTrail
         End Sub
 
         Private Function FindTable(ByVal Esquema As String, ByVal Tabla As String) As AuditTable
-            If Not Esquemas.ContainsKey(Tabla) OrElse Not String.Equals(Esquemas(Tabla), Esquema, StringComparison.OrdinalIgnoreCase) Then Return Nothing
-            Return Grupos(Tabla)
+            ' The server may give the names in another case than the table classes.
+            For Each Item As AuditTable In Grupos.TableList
+                If String.Equals(Item.Name, Tabla, StringComparison.OrdinalIgnoreCase) AndAlso String.Equals(Esquemas(Item.Name), Esquema, StringComparison.OrdinalIgnoreCase) Then Return Item
+            Next
+            Return Nothing
         End Function
 
         ''' <summary>
