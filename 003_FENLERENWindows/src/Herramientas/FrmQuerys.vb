@@ -142,7 +142,8 @@ Public Class FrmQuerys
         Dim Totales As Generic.Dictionary(Of Integer, Integer) = Me.TQuerys.LoadTotalQuerys
 
         Try
-            For Each Valor As Object In [Enum].GetValues(GetType(TipoPlantillas))
+            ' An alias name shares its value with another member, so each value is listed once.
+            For Each Valor As Object In [Enum].GetValues(GetType(TipoPlantillas)).Cast(Of Object)().Distinct()
                 ' None is never listed, so no queries can be browsed under it.
                 If Valor = TipoPlantillas.None Then Continue For
 

@@ -10,7 +10,8 @@ Public Class DlgQuerys
         CmbTipoDocumento.Items.Clear()
 
         Dim cIndex As Integer = 0
-        For Each item In [Enum].GetValues(GetType(TipoPlantillas))
+        ' An alias name shares its value with another member, so each value is listed once.
+        For Each item In [Enum].GetValues(GetType(TipoPlantillas)).Cast(Of Object)().Distinct()
             Dim Texto As String = Wordify(CType(item, TipoPlantillas))
             CmbTipoDocumento.Items.Add(New Pribeza.WinForms.ExtendedComboItem(Texto, CStr(item)))
             ' Maps each enum value to its position in the combo, because enum values need not run
