@@ -45,13 +45,22 @@ Friend Class DlgQuickSearch
         lngColumnWidth = Math.Min(lngColumnWidth, lngMaxWidth)
         ' Shown and made topmost without activation, so the text box keeps focus and typing goes
         ' on.
-        ShowWindow(Me.Handle, SW_SHOWNOACTIVATE)
-        SetWindowPos(Me.Handle.ToInt32, HWND_TOPMOST, X, Y, lngColumnWidth, Me.Height, SWP_NOACTIVATE)
+        ' Done through the form itself rather than user32's ShowWindow/SetWindowPos, which Mono
+        ' doesn't have; ShowWithoutActivation gives the SW_SHOWNOACTIVATE of the call.
+        Me.TopMost = True
+        Me.SetBounds(X, Y, lngColumnWidth, Me.Height)
+        Me.Show()
         Me.IdTextBox.Select()
     End Sub
 #End Region
 
 #Region " Private Routines "
+    Protected Overrides ReadOnly Property ShowWithoutActivation As Boolean
+        Get
+            Return True
+        End Get
+    End Property
+
     ''' <summary>
     ''' Hidden rather than closed, so the same instance can be shown again.
     ''' </summary>
