@@ -27,10 +27,12 @@ Public Class DlgTiempoBloqueo
     End Sub
 
     Private Sub CmdAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAccept.Click
-        Config.Config.IdleTime = Convert.ToUInt16(TxtSeconds.Value)
-        Config.Config.LockOnIdle = ChkLock.Checked
+        With Config.Config
+            .IdleTime = Convert.ToUInt16(TxtSeconds.Value)
+            .LockOnIdle = ChkLock.Checked
 
-        Config.Config.Save()
+            .Save()
+        End With
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
