@@ -11,21 +11,6 @@ Namespace CommonDialogs
     Public Class DlgLogin
         Inherits Pribeza.Language.LanguageForm
 
-#Region "Declarations"
-        ''' <summary>
-        ''' These message and hit-test values are used only by the drag-to-move handler below.
-        ''' </summary>
-        Public Const WM_NCLBUTTONDOWN As Int32 = &HA1
-        Public Const HT_CAPTION As Int32 = &H2
-
-        <System.Runtime.InteropServices.DllImport("user32.dll")>
-        Private Shared Function SendMessage(ByVal hWnd As IntPtr, ByVal Msg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
-        End Function
-
-        <System.Runtime.InteropServices.DllImport("user32.dll")>
-        Private Shared Function ReleaseCapture() As Boolean
-        End Function
-#End Region
 #Region "Constructors and destructors"
 
         Public Function Login() As Boolean
@@ -299,16 +284,27 @@ Namespace CommonDialogs
 
         End Sub
 
+        ''' <summary>
+        ''' Where the left button went down on the form background; the window has no border, so
+        ''' dragging from there moves it. Done by the form itself rather than through user32's
+        ''' title-bar message, which Mono doesn't have.
+        ''' </summary>
+        Private DragStart As Point?
+
         Private Sub DlgLogin_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
             If e.Button = System.Windows.Forms.MouseButtons.Left Then
-                ' The form holds mouse capture from the press. It is released first so that the
-                ' system can take over the drag.
-                ReleaseCapture()
-                ' The window has no border, so a left-button press on the form background is
-                ' passed to the system as a press on the title bar, which starts the normal
-                ' window-move loop.
-                SendMessage(Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
+                DragStart = e.Location
             End If
+        End Sub
+
+        Private Sub DlgLogin_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
+            If DragStart.HasValue AndAlso e.Button = System.Windows.Forms.MouseButtons.Left Then
+                Me.Location = New Point(Me.Left + e.X - DragStart.Value.X, Me.Top + e.Y - DragStart.Value.Y)
+            End If
+        End Sub
+
+        Private Sub DlgLogin_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
+            DragStart = Nothing
         End Sub
 
         Private Sub ChkAdvanced_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAdvanced.CheckedChanged

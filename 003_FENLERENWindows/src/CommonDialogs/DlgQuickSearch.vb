@@ -1,15 +1,6 @@
 Namespace CommonDialogs
 Friend Class DlgQuickSearch
 
-#Region "Imports Friend Native Methods"
-    Private Declare Function SetWindowPos Lib "user32.dll" (ByVal hWnd As Integer, ByVal hWndInsertAfter As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As UInt32) As Boolean
-    Private Declare Function ShowWindow Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal nCmdShow As Integer) As Boolean
-
-    Private Const SW_SHOWNOACTIVATE As Integer = 4
-    Private Const HWND_TOPMOST As Integer = -1
-    Private Const SWP_NOACTIVATE As UInt32 = 16
-#End Region
-
 #Region " Compatibility Calls "
     Private IdTextBox As BaseControls.IDTextBox
 #End Region
@@ -46,7 +37,7 @@ Friend Class DlgQuickSearch
         ' Shown and made topmost without activation, so the text box keeps focus and typing goes
         ' on.
         ' Done through the form itself rather than user32's ShowWindow/SetWindowPos, which Mono
-        ' doesn't have; ShowWithoutActivation gives the SW_SHOWNOACTIVATE of the call.
+        ' doesn't have; ShowWithoutActivation keeps the text box active.
         Me.TopMost = True
         Me.SetBounds(X, Y, lngColumnWidth, Me.Height)
         Me.Show()
