@@ -765,7 +765,7 @@ Partial Class FrmAlmacenes
         'CmbPoblacion
         '
         Me.CmbPoblacion.BackColor = System.Drawing.Color.Empty
-        Me.CmbPoblacion.ContentType = Pribeza.WinForms.DbContentType.Integer
+        Me.CmbPoblacion.ContentType = Pribeza.WinForms.DbContentType.String
         Me.CmbPoblacion.DataBaseField = "Poblacion"
         Me.CmbPoblacion.DataBaseValue = ""
         Me.CmbPoblacion.Dock = System.Windows.Forms.DockStyle.Fill
@@ -783,7 +783,7 @@ Partial Class FrmAlmacenes
         'CmbProvincia
         '
         Me.CmbProvincia.BackColor = System.Drawing.Color.Empty
-        Me.CmbProvincia.ContentType = Pribeza.WinForms.DbContentType.Integer
+        Me.CmbProvincia.ContentType = Pribeza.WinForms.DbContentType.String
         Me.CmbProvincia.DataBaseField = "Provincia"
         Me.CmbProvincia.DataBaseValue = ""
         Me.CmbProvincia.Dock = System.Windows.Forms.DockStyle.Fill
