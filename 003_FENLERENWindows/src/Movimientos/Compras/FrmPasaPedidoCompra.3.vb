@@ -124,9 +124,9 @@ Namespace Movimientos.Compras
                                               Handles DgvArticulos.CellButtonClick
             Select Case e.ColumnIndex
                 Case ClUbicacion.ColumnIndex
-                    ShowUbicaciones(Me, String.Empty, e.RowIndex, 0, Nothing)
+                    Bases.ShowUbicaciones(Me, String.Empty, e.RowIndex, 0, Nothing)
                 Case ClLote.ColumnIndex
-                    ShowLotes(Me, String.Empty, e.RowIndex, 0, Nothing)
+                    Bases.ShowLotes(Me, String.Empty, e.RowIndex, 0, Nothing)
             End Select
         End Sub
         ' ----------------------------------------------------------------------------------------------
@@ -422,7 +422,7 @@ Namespace Movimientos.Compras
             RD.AddColumn("P.PrNombreFiscal")
             RD.AddColumn("P.PrNombreComercial")
             RD.AddColumn("P.PrTelfs")
-            RD.SortBy.Add(New SortField("Orden", False, , New ExtendedComboItem("Default", "P.PrNombreFiscal")))
+            RD.SortBy.Add(New SortField("Orden", False, SortField.SortType.NotSpecified, New ExtendedComboItem("Default", "P.PrNombreFiscal")))
         End Sub
         Private Sub Busca(ShowDialog As Boolean)
             ' A Nothing result leaves the current order list unchanged.
