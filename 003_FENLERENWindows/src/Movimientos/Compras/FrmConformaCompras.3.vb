@@ -44,9 +44,9 @@ Namespace Movimientos.Compras
 					                                LEFT JOIN {3}.DetalleFacturasRecibidas M ON M.ID = N.DetalleFactura
 					                                WHERE N.{4} = C.Albaran AND M.IDIVA = C.IDIVA ) A
 	                                WHERE C.Albaran = @Albaran",
-                                              CurrentSchema, Tabla, CurrentSchema, CurrentSchema, Doc)
+                                              FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, Tabla, FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, Doc)
                 Dim Alb As New SqlClient.SqlParameter("@Albaran", LstAlbaranes.GetVirtualValue(Index, "ID"))
-                Using Rs As SqlClient.SqlDataReader = CType(CurrentConection.ExecuteRead(SQL, Alb), SqlClient.SqlDataReader)
+                Using Rs As SqlClient.SqlDataReader = CType(FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteRead(SQL, Alb), SqlClient.SqlDataReader)
                     If Rs Is Nothing Then
                         Tools.ShowDbErrorMessage()
                         Return False
@@ -188,7 +188,7 @@ Namespace Movimientos.Compras
                 For I As Integer = 0 To TFPagos.Recibos - 1
                     DPs(1).Value = Fec
                     Fec += TFPagos.Cadencia
-                    Fecha = CDate(CurrentConection.ExecuteScalar("SELECT Main.GetVcto(@Fecha, @Periodo, @DiaPago1, @DiaPago2, @DiaPago3, @MesNoPago)", DPs.ToArray))
+                    Fecha = CDate(FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteScalar("SELECT Main.GetVcto(@Fecha, @Periodo, @DiaPago1, @DiaPago2, @DiaPago3, @MesNoPago)", DPs.ToArray))
 
                     ' The last instalment takes whatever remains, so the instalments always add up
                     ' to the invoice amount despite rounding.
@@ -270,7 +270,7 @@ Namespace Movimientos.Compras
             ' With this company setting, the invoice date is copied to the operation date. That
             ' change copies on to the accounting date through its own handler, which then rechecks
             ' the invoice number.
-            If CurrentEmpresa.CopiaFechasFactRecb Then
+            If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CopiaFechasFactRecb Then
                 If TxtFechaFra.DateValue IsNot Nothing Then
                     TxtFechaOperacion.DateValue = TxtFechaFra.DateValue
                 End If
@@ -280,7 +280,7 @@ Namespace Movimientos.Compras
         End Sub
 
         Private Sub TxtFechaOperacion_DateValueChanged(sender As Object, e As EventArgs) Handles TxtFechaOperacion.DateValueChanged
-            If CurrentEmpresa.CopiaFechasFactRecb Then
+            If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CopiaFechasFactRecb Then
                 If TxtFechaOperacion.DateValue IsNot Nothing Then
                     TxtFechaContable.DateValue = TxtFechaOperacion.DateValue
                 End If

@@ -291,7 +291,7 @@ Namespace Movimientos.Compras
                     ' A Nothing reader means the check itself failed. The reason is read from the
                     ' connection's last error.
                     If Max Is Nothing Then
-                        MessageBox.Show("Error de comprobación en la base de datos:" & vbNewLine & CurrentConection.LastErrorMsg.Message,
+                        MessageBox.Show("Error de comprobación en la base de datos:" & vbNewLine & FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg.Message,
                                         "Error de lectura en BBDD", MessageBoxButtons.OK, MessageBoxIcon.Stop)
                         Exit Sub
                     End If
@@ -301,7 +301,7 @@ Namespace Movimientos.Compras
                     Do While Max.Read
                         If MessageBox.Show(String.Format("Si continua, el artículo {0} (""{1}"") se quedará por encima de su mñaximo ({2}) para el almacén {3} ({4})" &
                                                          vbNewLine & "¿Desea continuar de todos modos?", Max("Articulo"), Max("NombreArticulo"),
-                                                         FormatNumber(Max("Minimo"), CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True),
+                                                         FormatNumber(Max("Minimo"), FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True),
                                                          Max("Almacen"), Max("NombreAlmacen")), "Infracción del máximo de almacén",
                                            MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
 
@@ -343,27 +343,27 @@ Namespace Movimientos.Compras
         ' ----------------------------------------------------------------------------------------------
 
         Private Sub CmdFilter_DropDownOpening(sender As Object, e As EventArgs) Handles CmdFilter.DropDownOpening
-            TsLineasPendientes.Checked = Not UserPreferences.ServirPedidosCompraViewAll
-            TsLineasTodas.Checked = UserPreferences.ServirPedidosCompraViewAll
+            TsLineasPendientes.Checked = Not FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.ServirPedidosCompraViewAll
+            TsLineasTodas.Checked = FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.ServirPedidosCompraViewAll
         End Sub
         Private Sub TsLineasTodas_Click(sender As Object, e As EventArgs) Handles TsLineasTodas.Click
             ' The preferences record is reloaded before this one flag is changed and saved.
-            UserPreferences.Read(UserPreferences.ID)
-            UserPreferences.ServirPedidosCompraViewAll = True
-            UserPreferences.Update()
+            FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.Read(FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.ID)
+            FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.ServirPedidosCompraViewAll = True
+            FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.Update()
             ' Reloads the lines under the new view setting and clears the preview.
             CmdNone.PerformClick()
         End Sub
 
         Private Sub TsLineasPendientes_Click(sender As Object, e As EventArgs) Handles TsLineasPendientes.Click
-            UserPreferences.Read(UserPreferences.ID)
-            UserPreferences.ServirPedidosCompraViewAll = False
-            UserPreferences.Update()
+            FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.Read(FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.ID)
+            FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.ServirPedidosCompraViewAll = False
+            FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.Update()
             CmdNone.PerformClick()
         End Sub
 
         Private Sub ConfigureReportDefinition()
-            RD = New ReportDefinition(IConn.DefaultConnection, "PedidosAProveedor", CurrentSchema, "P")
+            RD = New ReportDefinition(IConn.DefaultConnection, "PedidosAProveedor", FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "P")
             RD.Title = "Búsqueda de Pedidos de Compra"
 
             Dim Proveedores As New FENLEREN.Data.Maestros.Clientes.Proveedores
@@ -371,10 +371,10 @@ Namespace Movimientos.Compras
             Dim MVendedores As New FENLEREN.Data.Maestros.Otros.Vendedores
             Dim Articulos As New FENLEREN.Data.Maestros.Articulos.Articulos
 
-            RD.AddRelation(CurrentSchema, "Almacenes", "Almacen", "ID", RelationType.LeftJoin, "A")
-            RD.AddRelation(CurrentSchema, "Vendedores", "Vendedor", "ID", RelationType.LeftJoin, "V")
-            RD.AddRelation(CurrentSchema, "FPagos", "FPago", "ID", RelationType.LeftJoin, "F")
-            RD.AddRelation(CurrentSchema, "LineasPedidosAProveedor", "ID", "Pedido", RelationType.LeftJoin, "L")
+            RD.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "Almacenes", "Almacen", "ID", RelationType.LeftJoin, "A")
+            RD.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "Vendedores", "Vendedor", "ID", RelationType.LeftJoin, "V")
+            RD.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "FPagos", "FPago", "ID", RelationType.LeftJoin, "F")
+            RD.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "LineasPedidosAProveedor", "ID", "Pedido", RelationType.LeftJoin, "L")
 
             RD.AddTextFilter("Nombre Proveedor", SearchCondition.Contains, "P.PrNombreFiscal", "P.PrNombreComercial")
             RD.AddTextFilter("Desde Proveedor", SearchCondition.GreatherThanOrEqual, True,

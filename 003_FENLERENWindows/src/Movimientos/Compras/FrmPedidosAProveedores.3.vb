@@ -37,25 +37,25 @@ Partial Public Class FrmPedidosAProveedores
 
         Bases = New BasesGenerator(BasesGenerator.TipoDocumento.PedidoCompra, BasesReq)
 
-        TArticulos.FixedLenght = CurrentEmpresa.CdArFixed
-        TArticulos.MaxIdLenght = CurrentEmpresa.CdArChars
-        ClUds.Decimals = CurrentEmpresa.DecimalesUnidades
+        TArticulos.FixedLenght = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed
+        TArticulos.MaxIdLenght = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArChars
+        ClUds.Decimals = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades
         ' The summary cell gets the same decimals as the units column, so the footer total is
         ' rounded the same way as the lines.
-        CType(ClUds.SummaryCell, Pribeza.WinForms.DgvNumericCell).Decimals = CurrentEmpresa.DecimalesUnidades
-        ClPrecio.Decimals = CInt(CurrentEmpresa.DecimalesCompra)
+        CType(ClUds.SummaryCell, Pribeza.WinForms.DgvNumericCell).Decimals = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades
+        ClPrecio.Decimals = CInt(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesCompra)
 
         ' DescuentosCompra sets how many discount columns are shown. For example, 2 shows Dto1 and
         ' Dto2 and hides Dto3.
-        ClDto3.Visible = CInt(CurrentEmpresa.DescuentosCompra) >= 3
-        ClDto2.Visible = CInt(CurrentEmpresa.DescuentosCompra) >= 2
-        ClDto1.Visible = CInt(CurrentEmpresa.DescuentosCompra) >= 1
+        ClDto3.Visible = CInt(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DescuentosCompra) >= 3
+        ClDto2.Visible = CInt(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DescuentosCompra) >= 2
+        ClDto1.Visible = CInt(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DescuentosCompra) >= 1
 
-        ClUndMedida.Visible = CurrentEmpresa.GestionaUdMedida
-        ClVariante.Visible = CurrentEmpresa.GestionaVariantes
-        ClNombreVariante.Visible = CurrentEmpresa.GestionaVariantes
-        ClAlmacen.Visible = CurrentEmpresa.AlmacenPorLinea
-        ClNombreAlmacen.Visible = CurrentEmpresa.AlmacenPorLinea
+        ClUndMedida.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaUdMedida
+        ClVariante.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaVariantes
+        ClNombreVariante.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaVariantes
+        ClAlmacen.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.AlmacenPorLinea
+        ClNombreAlmacen.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.AlmacenPorLinea
 
         CmbPais.LoadTable("Main", "Paises", "Nombre")
         CmbIvaPortes.LoadTable(Preferences.CurrentSchema, "Impuestos", "Nombre")
@@ -275,7 +275,7 @@ Partial Public Class FrmPedidosAProveedores
         ' Defaults are applied only when the code really changes. The payment method falls back to
         ' the company default when the supplier has none.
         If TxtProveedor.LastValue <> TxtProveedor.Text Then
-            TxtFPago.Text = If(String.IsNullOrEmpty(TProveedores.FPago), CurrentEmpresa.FPago, TProveedores.FPago)
+            TxtFPago.Text = If(String.IsNullOrEmpty(TProveedores.FPago), FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.FPago, TProveedores.FPago)
             'Avisamos del cambio de proveedor y recalculamos precios si es necesario
             If DgvArticulos.Rows.Count > 1 AndAlso TxtProveedor.Focused Then
                 Call RecalculaPrecios("Ha cambiado el Código de Proveedor. ¿Desea recalcular los precios y descuentos del pedido?", 0)
@@ -299,7 +299,7 @@ Partial Public Class FrmPedidosAProveedores
             ' If lines do not carry their own warehouse, every line follows the header warehouse
             ' without asking. Otherwise the user is asked, with No as the default button, and any
             ' answer other than No updates the lines.
-            If Not CurrentEmpresa.AlmacenPorLinea OrElse MessageBox.Show("¿Desea actualizar el nuevo almacén en todas las lineas del documento?", "¿Actualizar almacén?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.No Then
+            If Not FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.AlmacenPorLinea OrElse MessageBox.Show("¿Desea actualizar el nuevo almacén en todas las lineas del documento?", "¿Actualizar almacén?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.No Then
                 Dim IdxCl As Integer = ClAlmacen.ColumnIndex
                 Dim IdxClN As Integer = ClNombreAlmacen.ColumnIndex
                 ' The flag stays set for the whole loop and is cleared before CalculaTotales, so

@@ -50,9 +50,9 @@ Partial Public Class FrmExtracto
 			End If
 		Next
 
-		SQLs = String.Format("UPDATE {0}.DetalleAsientos SET Punteado = {1}" + " WHERE ID IN ({2})", CurrentSchema, If(Tipo, 1, 0).ToString, String.Join(",", ParamName.ToArray))
+		SQLs = String.Format("UPDATE {0}.DetalleAsientos SET Punteado = {1}" + " WHERE ID IN ({2})", FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, If(Tipo, 1, 0).ToString, String.Join(",", ParamName.ToArray))
 
-		If Not CurrentConection.ExecuteNonQuery(SQLs, Params.ToArray) Then
+		If Not FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(SQLs, Params.ToArray) Then
 			FENLEREN.Windows.Tools.Tools.ShowDbErrorMessage()
 			Return
 		End If
@@ -78,15 +78,15 @@ Partial Public Class FrmExtracto
 			Dim PgcBD As New PGC
 			Dim CC As New FENLEREN.Data.Maestros.Contabilidad.CCoste
 
-			PunteoRango = New ReportDefinition(CurrentConection, "DetalleAsientos", CurrentSchema, "A")
-			PunteoRango.AddRelation(CurrentSchema, "Asientos", _
+			PunteoRango = New ReportDefinition(FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection, "DetalleAsientos", FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "A")
+			PunteoRango.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "Asientos", _
 			 {"Ejercicio", "Asiento"}, {"Ejercicio", "ID"}, Pribeza.Data.RelationType.RightJoin, "B")
 			PunteoRango.AddColumn("A.ID")
 			PunteoRango.Title = "Rango de asientos a puntear"
 
 			' Both fiscal-year bounds start at the current year.
-			PunteoRango.AddNumericFilter("Desde Ejercicio", SearchCondition.GreaterThanOrEqual, 0, {"A.Ejercicio"}).Result = CDec(CurrentEjercicio)
-			PunteoRango.AddNumericFilter("Hasta Ejercicio", SearchCondition.LessThanOrEqual, 0, {"A.Ejercicio"}).Result = CDec(CurrentEjercicio)
+			PunteoRango.AddNumericFilter("Desde Ejercicio", SearchCondition.GreaterThanOrEqual, 0, {"A.Ejercicio"}).Result = CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEjercicio)
+			PunteoRango.AddNumericFilter("Hasta Ejercicio", SearchCondition.LessThanOrEqual, 0, {"A.Ejercicio"}).Result = CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEjercicio)
 
 			PunteoRango.AddDatePickerFilter("Desde Fecha Asiento", SearchCondition.GreaterThanOrEqual, "B.Fecha")
 			PunteoRango.AddDatePickerFilter("Hasta Fecha Asiento", SearchCondition.LessThanOrEqual, "B.Fecha")
@@ -94,8 +94,8 @@ Partial Public Class FrmExtracto
 			PunteoRango.AddDatePickerFilter("Desde Fecha Valor", SearchCondition.GreaterThanOrEqual, "B.FechaValor")
 			PunteoRango.AddDatePickerFilter("Hasta Fecha Valor", SearchCondition.LessThanOrEqual, "B.FechaValor")
 
-			PunteoRango.AddTextFilter("Desde Nº Cuenta", SearchCondition.GreaterThanOrEqual, True, CurrentEmpresa.PgcChars, "A.Cuenta").RelatedTable = PgcBD
-			PunteoRango.AddTextFilter("Hasta Nº Cuenta", SearchCondition.LessThanOrEqual, True, CurrentEmpresa.PgcChars, "A.Cuenta").RelatedTable = PgcBD
+			PunteoRango.AddTextFilter("Desde Nº Cuenta", SearchCondition.GreaterThanOrEqual, True, FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.PgcChars, "A.Cuenta").RelatedTable = PgcBD
+			PunteoRango.AddTextFilter("Hasta Nº Cuenta", SearchCondition.LessThanOrEqual, True, FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.PgcChars, "A.Cuenta").RelatedTable = PgcBD
 
 			PunteoRango.AddTextFilter("Desde Centro Coste", SearchCondition.GreaterThanOrEqual, True, 4, "A.CCoste").RelatedTable = CC
 			PunteoRango.AddTextFilter("Hasta Centro Coste", SearchCondition.LessThanOrEqual, True, 4, "A.CCoste").RelatedTable = CC
@@ -124,7 +124,7 @@ Partial Public Class FrmExtracto
 		If Sql Is Nothing Then Exit Sub
 
 		' Nothing means a database error, while an empty array means no line matched the filters.
-		Dim IDs() As String = CurrentConection.ExecuteReadToArray(Sql, Params.ToArray)
+		Dim IDs() As String = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteReadToArray(Sql, Params.ToArray)
 		If IDs Is Nothing Then
 			FENLEREN.Windows.Tools.Tools.ShowDbErrorMessage()
 			Exit Sub
@@ -149,9 +149,9 @@ Partial Public Class FrmExtracto
 		Next
 
 		Sql = String.Format("UPDATE {0}.DetalleAsientos SET Punteado = {1}" + _
-							" WHERE ID IN ({2})", CurrentSchema, If(CmbTipoPunteo.SelectedIndex = 0, 1, 0).ToString, String.Join(", ", IDs))
+							" WHERE ID IN ({2})", FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, If(CmbTipoPunteo.SelectedIndex = 0, 1, 0).ToString, String.Join(", ", IDs))
 
-		If Not CurrentConection.ExecuteNonQuery(Sql, Params.ToArray) Then
+		If Not FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(Sql, Params.ToArray) Then
 			FENLEREN.Windows.Tools.Tools.ShowDbErrorMessage()
 			Exit Sub
 		End If

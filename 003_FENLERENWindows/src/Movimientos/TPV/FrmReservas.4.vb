@@ -72,7 +72,7 @@ Partial Public Class FrmReservas
                 ' The row's Tag is the key passed to TEntregas.Delete.
                 If Not TEntregas.Delete(lstPagos.SelectedItems(0).Tag) Then
                     MessageBox.Show("ERROR: No se ha podido borrar la entrega a cuenta." + vbCrLf +
-                        CurrentConection.LastErrorMsg.Message, "ERROR Borrando el pago", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg.Message, "ERROR Borrando el pago", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Return
                 End If
                 ' The record is reloaded so that Pagado and the list drop the deleted payment.
@@ -181,7 +181,7 @@ Partial Public Class FrmReservas
                 Dim varianteNueva As String = Nothing
                 ' With fixed-length codes the entry is left-padded with zeros. For example, "42"
                 ' with CdArChars 6 becomes "000042".
-                If CurrentEmpresa.CdArFixed Then art = art.PadLeft(CurrentEmpresa.CdArChars, "0")
+                If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed Then art = art.PadLeft(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArChars, "0")
                 Validations.UnPackEan128(e.NewValue, String.Empty, Nothing)
                 ' A barcode lookup on the raw entry is tried first. The padded article code is
                 ' only read if that fails.
@@ -224,7 +224,7 @@ Partial Public Class FrmReservas
                                                                   TArticulos.UndMedida, old_var)
                             row.Cells(ClDescripcion).Value = TArticulos.ComputedName
 
-                            If CurrentEmpresa.GestionaVariantes Then
+                            If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaVariantes Then
                                 TVariantes.Articulo = e.NewValue
                                 TVariantes.Read(varianteNueva)
                                 row.Cells(ClVariante).DataValue = varianteNueva
@@ -274,7 +274,7 @@ Partial Public Class FrmReservas
                             ' committed at once. The edit is cancelled, the article is written to
                             ' the first cell, the cursor moves to the last row, and the line
                             ' amount and totals are computed.
-                            If CurrentEmpresa.LineaRapida Then
+                            If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.LineaRapida Then
                                 If row.Cells(ClPrecio.ColumnIndex).Value <> 0 AndAlso
                                         row.Cells(ClUnidades.ColumnIndex).Value <> 0 AndAlso isNewRow Then
 
@@ -376,7 +376,7 @@ Partial Public Class FrmReservas
 #End Region
 
     Private Sub LoadDocuments()
-        If CurrentConection Is Nothing Then Return
+        If FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection Is Nothing Then Return
 
         ' Payments are loaded only when the payments tab is the one selected.
         If TabTickets.SelectedTab.Equals(TbpCobros) Then LoadCobros()

@@ -51,7 +51,7 @@ Partial Public Class FrmTickets
             ' parentheses, and digit grouping: 1234.5 with two decimals shows "x 1,234.50" in an
             ' English culture.
             Me.LblUds.Text = "x " & FormatNumber(value,
-                                                  CurrentEmpresa.DecimalesUnidades,
+                                                  FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades,
                                                   TriState.True,
                                                   TriState.False,
                                                   TriState.True)

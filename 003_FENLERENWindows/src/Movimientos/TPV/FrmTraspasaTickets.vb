@@ -151,7 +151,7 @@ Public Class FrmTraspasaTickets
       Dim UltTicket As String = Nothing
 
       PA.UpdateInfo("Inicializando las variables del proceso")
-      Using DbOperation As SqlClient.SqlTransaction = CurrentConection.NewTransaction
+      Using DbOperation As SqlClient.SqlTransaction = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.NewTransaction
       ' Starts as Date.MinValue; the first ticket always opens a group through UltTicket Is
       ' Nothing.
       Dim Fecha As Date
@@ -239,18 +239,18 @@ Public Class FrmTraspasaTickets
       ' The first result set gives the invoice totals, and the second gives one row per VAT rate.
       ' Both cover every BasesTickets row whose Albaran lies between the first and last number.
       Dim SQL As String = $"SELECT SUM(Neto) AS Neto, SUM(ImpIva) AS ImpIva, SUM(ImpReq) as ImpReq
-	                                 FROM {CurrentSchema}.BasesTickets 
+	                                 FROM {FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema}.BasesTickets 
 	                                 WHERE Albaran BETWEEN @First AND @Last
 
                                  SELECT IDIVA, SUM(Neto) AS Neto, SUM(ImpIva) AS ImpIva, SUM(ImpReq) as ImpReq
-	                                 FROM {CurrentSchema}.BasesTickets 
+	                                 FROM {FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema}.BasesTickets 
 	                                 WHERE Albaran BETWEEN @First AND @Last
 	                                 GROUP BY IDIVA"
 		Dim PrimeroPar As New SqlClient.SqlParameter("@First", Primera)
 		Dim UltimoPar As New SqlClient.SqlParameter("@Last", Ultima)
       Using DtBases As New System.Data.DataTable
          Using Detalle As New Data.Movimientos.Contabilidad.DetalleFactEmi
-            Using DR As SqlClient.SqlDataReader = CurrentConection.ExecuteRead(SQL, TRS, PrimeroPar, UltimoPar)
+            Using DR As SqlClient.SqlDataReader = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteRead(SQL, TRS, PrimeroPar, UltimoPar)
 					If DR Is Nothing Then
 						Tools.Tools.ShowDbErrorMessage
                   Return False
@@ -299,9 +299,9 @@ Public Class FrmTraspasaTickets
 
             ' Setting FacturaEmitida removes these tickets from the hidden "Sin traspasar" filter,
             ' so they are not offered again.
-            SQL = $"UPDATE {CurrentSchema}.Tickets SET Ejercicio = {TFacturas.Ejercicio}, FacturaEmitida = @Factura WHERE ID BETWEEN @First AND @Last"
+            SQL = $"UPDATE {FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema}.Tickets SET Ejercicio = {TFacturas.Ejercicio}, FacturaEmitida = @Factura WHERE ID BETWEEN @First AND @Last"
             Dim Par As New SqlClient.SqlParameter("@Factura", TFacturas.ID)
-            If CurrentConection.ExecuteNonQuery(SQL, TRS, Par, PrimeroPar, UltimoPar) = False Then
+            If FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(SQL, TRS, Par, PrimeroPar, UltimoPar) = False Then
 					Tools.Tools.ShowDbErrorMessage
                Return False
             End If

@@ -70,7 +70,7 @@ Public Class FrmEntregas
             Case ResultadoContabilizacion.Errores
                 MessageBox.Show( _
                     "Se ha producido un error en la contabilización de las Entregas a cuenta:" & ControlChars.CrLf & _
-                    CurrentConection.LastErrorMsg.Message, _
+                    FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg.Message, _
                     "Error de contabilización", _
                     MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
@@ -149,15 +149,15 @@ Public Class FrmEntregas
         ' Every group is posted in this one transaction. Each Exit Sub below leaves the Using
         ' block without Commit, so an error or a cancel posts none of the groups, even ones
         ' already processed.
-        Using CN As System.Data.SqlClient.SqlTransaction = CurrentConection.NewTransaction
-            Using TEntregas As System.Data.DataTable = CurrentConection.ExecuteReadToTable(SQL, CN, Params.ToArray)
+        Using CN As System.Data.SqlClient.SqlTransaction = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.NewTransaction
+            Using TEntregas As System.Data.DataTable = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(SQL, CN, Params.ToArray)
 
                 'Salimos si se han producido errores
                 If TEntregas Is Nothing Then
                     PA.Result = ResultadoContabilizacion.Errores : Exit Sub
                 ElseIf TEntregas.Rows.Count = 0 Then
                     'En realidad no se han contabilizado entregas
-                    CurrentConection.LastErrorMsg = New InvalidOperationException("No existen Entregas pendientes de contabilizar para el rango seleccionado")
+                    FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg = New InvalidOperationException("No existen Entregas pendientes de contabilizar para el rango seleccionado")
                     ' An empty selection is reported as an error so the caller's message shows
                     ' this text through LastErrorMsg.
                     PA.Result = ResultadoContabilizacion.Errores : Exit Sub
@@ -228,9 +228,9 @@ Public Class FrmEntregas
     Protected Overridable Sub CreateReportDefinition()
         ' This uses TEntregas, TCajas and TVendedores, so it must run after InitializeComponent
         ' has created them.
-        RP = New ReportDefinition(CurrentConection, TEntregas.TableName, TEntregas.Schema)
+        RP = New ReportDefinition(FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection, TEntregas.TableName, TEntregas.Schema)
         RP.Title = "Selección de entregas a contabilizar"
-        RP.AddRelation(CurrentSchema, "Cajas", "Caja", "ID", RelationType.SearchLeft, "CJ")
+        RP.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "Cajas", "Caja", "ID", RelationType.SearchLeft, "CJ")
         'Añadimos los filtros
         RP.AddDatePickerFilter("Desde Fecha Entrega", SearchCondition.MajorEqual, "Fecha")
         RP.AddDatePickerFilter("Hasta Fecha Entrega", SearchCondition.MinorEqual, "Fecha")
@@ -263,45 +263,45 @@ Public Class FrmEntregas
         Dim LstDocs As ListaDocumentos = New ListaDocumentos
         LstDocs.AddRange(IDs)
         Dim PDocs As System.Data.SqlClient.SqlParameter = LstDocs.ToSqlParameter("@IDS")
-        Dim RP As ReportDefinition = New ReportDefinition(CurrentConection, Nothing)
-        Dim SQL As String = "SELECT * FROM Main.Empresas WHERE ID = " & Pribeza.Data.DbFieldText.ToSqlString(CurrentEmpresa.ID)
+        Dim RP As ReportDefinition = New ReportDefinition(FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection, Nothing)
+        Dim SQL As String = "SELECT * FROM Main.Empresas WHERE ID = " & Pribeza.Data.DbFieldText.ToSqlString(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.ID)
         RP.ReportTables.Add(New ReportDataSource(SQL, "Empresas"))
         SQL = String.Format( _
             "SELECT * FROM {0}.Entregas WHERE ID IN (SELECT ID FROM @IDS)", _
-            CurrentSchema _
+            FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema _
             )
         RP.ReportTables.Add(New ReportDataSource(SQL, "Entregas", PDocs))
         SQL = String.Format( _
             "SELECT * FROM {0}.DetalleEntregas WHERE Entrega IN (SELECT ID FROM @IDS) ORDER BY ID ASC", _
-            CurrentSchema _
+            FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema _
             )
         RP.ReportTables.Add(New ReportDataSource(SQL, "DetalleEntregas", PDocs))
         'Añadimos la carga de terceros
         SQL = String.Format( _
             "SELECT * FROM {0}.Clientes WHERE ID IN (SELECT DISTINCT Cliente FROM {1}.Entregas WHERE ID IN (SELECT ID FROM @IDS))", _
-            CurrentSchema, CurrentSchema _
+            FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema _
             )
         RP.ReportTables.Add(New ReportDataSource(SQL, "Clientes", PDocs))
 
         'Añadimos la carga de pedidos, albaranes, facturas etnc...
         SQL = String.Format( _
             "SELECT ID, Fecha FROM {0}.PedidosCliente WHERE ID IN (SELECT DISTINCT Pedido FROM {1}.DetalleEntregas WHERE Entrega IN (SELECT ID FROM @IDS))", _
-            CurrentSchema, CurrentSchema _
+            FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema _
             )
         RP.ReportTables.Add(New ReportDataSource(SQL, "PedidosCliente", PDocs))
         SQL = String.Format( _
             "SELECT ID, Fecha FROM {0}.AlbaranesVenta WHERE ID IN (SELECT DISTINCT Albaran FROM {1}.DetalleEntregas WHERE Entrega IN (SELECT ID FROM @IDS))", _
-            CurrentSchema, CurrentSchema _
+            FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema _
             )
         RP.ReportTables.Add(New ReportDataSource(SQL, "AlbaranesVenta", PDocs))
         SQL = String.Format( _
             "SELECT ID, Fecha FROM {0}.FacturasVenta WHERE ID IN (SELECT DISTINCT Factura FROM {1}.DetalleEntregas WHERE Entrega IN (SELECT ID FROM @IDS))", _
-            CurrentSchema, CurrentSchema _
+            FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema _
             )
         RP.ReportTables.Add(New ReportDataSource(SQL, "FacturasVenta", PDocs))
         SQL = String.Format( _
             "SELECT ID, Fecha FROM {0}.Tickets WHERE ID IN (SELECT DISTINCT Ticket FROM {1}.DetalleEntregas WHERE Entrega IN (SELECT ID FROM @IDS))", _
-            CurrentSchema, CurrentSchema _
+            FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema _
             )
         RP.ReportTables.Add(New ReportDataSource(SQL, "Tickets", PDocs))
 
@@ -310,7 +310,7 @@ Public Class FrmEntregas
         If DS Is Nothing Then
             MessageBox.Show( _
                 "Se ha producido un error al leer la base de datos:" & ControlChars.CrLf & _
-                CurrentConection.LastErrorMsg.Message, _
+                FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg.Message, _
                 "Error!", _
                 MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub

@@ -18,8 +18,8 @@ Partial Public Class FrmAlbaranesVenta
 			Dim icd As String = CStr(e.NewValue)
 			' Codes of fixed length are padded with zeros. Example: "12" with 5 characters becomes
 			' "00012".
-			If CurrentEmpresa.CdArFixed Then
-                icd = icd.PadLeft(CInt(CurrentEmpresa.CdArChars), "0"c)
+			If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed Then
+                icd = icd.PadLeft(CInt(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArChars), "0"c)
 			End If
 			Dim Unds As Decimal = 0
 			Dim Und As String = String.Empty
@@ -59,7 +59,7 @@ Partial Public Class FrmAlbaranesVenta
                             ' unit already typed.
                             If .Cells(ClArticulo).Value <> e.NewValue OrElse (vrt IsNot Nothing AndAlso .Cells(ClVariante).DataValue <> vrt) Then
                                 .Cells(ClNombreArticulo).Value = TArticulos.ComputedName
-                                If CurrentEmpresa.GestionaVariantes Then
+                                If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaVariantes Then
                                     TVariantes.Articulo = CStr(e.NewValue)
                                     TVariantes.Read(vrt)
                                     .Cells(ClVariante).DataValue = vrt
@@ -202,12 +202,12 @@ Partial Public Class FrmAlbaranesVenta
                     ' Net price from the VAT-inclusive price at the line's rate on the note date.
                     ' Example: 12.10 at 21 gives 1210 / 121 = 10.00, rounded to the sales decimals
                     ' with halves away from zero.
-                    dr.Cells(ClPrecio).Value = Math.Round((dr.Cells(ClPrecioConIVA).Value * 100) / (100 + FENLEREN.Data.Cache.Cache.IVA.GetIva(CStr(dr.Cells(ClIVA).Value), TxtFecha.DateValue.Value)), CurrentEmpresa.DecimalesVenta, MidpointRounding.AwayFromZero)
+                    dr.Cells(ClPrecio).Value = Math.Round((dr.Cells(ClPrecioConIVA).Value * 100) / (100 + FENLEREN.Data.Cache.Cache.IVA.GetIva(CStr(dr.Cells(ClIVA).Value), TxtFecha.DateValue.Value)), FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta, MidpointRounding.AwayFromZero)
                 Else
                     FENLEREN.Data.Math.Math.GetPrecioCli(TxtFecha.DateValue.Value, TArticulos, TTarifas, TxtCliente.Text, TxtDelegacion.Text, False, CStr(dr.Cells(ClUndMedida).DataValue), CStr(dr.Cells(ClVariante).DataValue), CDec(dr.Cells(ClUds).Value), dr.Cells(ClPrecio).Value, dr.Cells(ClDto1).Value, dr.Cells(ClDto2).Value, Nothing)
                     ' The reverse of the included case. Example: 10.00 at 21 gives 10.00 * 121 /
                     ' 100 = 12.10.
-                    dr.Cells(ClPrecioConIVA).Value = Math.Round((dr.Cells(ClPrecio).Value * (100 + FENLEREN.Data.Cache.Cache.IVA.GetIva(CStr(dr.Cells(ClIVA).Value), TxtFecha.DateValue.Value))) / 100, CurrentEmpresa.DecimalesVenta, MidpointRounding.AwayFromZero)
+                    dr.Cells(ClPrecioConIVA).Value = Math.Round((dr.Cells(ClPrecio).Value * (100 + FENLEREN.Data.Cache.Cache.IVA.GetIva(CStr(dr.Cells(ClIVA).Value), TxtFecha.DateValue.Value))) / 100, FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta, MidpointRounding.AwayFromZero)
                 End If
             End If
         Next

@@ -32,10 +32,10 @@ Partial Public Class FrmPresupuestos
         If e.NewValue = String.Empty Then Exit Sub
 
         Dim Articulo As String = CType(e.NewValue, String)
-        If CurrentEmpresa.CdArFixed = True Then
+        If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed = True Then
             ' With fixed-length codes the input is zero-padded on the left. For example, with
             ' CdArChars = 6, "42" becomes "000042".
-            Articulo = Articulo.PadLeft(CurrentEmpresa.CdArChars, "0"c)
+            Articulo = Articulo.PadLeft(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArChars, "0"c)
         End If
 
         Dim Udsenvase As Decimal = 0.0
@@ -71,7 +71,7 @@ Partial Public Class FrmPresupuestos
                         ' leaves name, quantity, unit and IVA untouched.
                         If .Cells(ClArticulo).Value <> e.NewValue OrElse (Variante IsNot Nothing AndAlso .Cells(ClVariante).DataValue <> Variante) Then
                             .Cells(ClNombreArticulo).Value = TArticulos.ComputedName
-                            If CurrentEmpresa.GestionaVariantes = True Then
+                            If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaVariantes = True Then
                                 TVariantes.Articulo = CType(e.NewValue, String)
                                 TVariantes.Read(Variante)
                                 .Cells(ClVariante).DataValue = Variante
