@@ -16,6 +16,7 @@ Imports FENLEREN.Windows.Tools
 Imports FENLEREN.Windows.BaseControls
 Imports FENLEREN.Windows.Components
 Imports FENLEREN.Windows.Movimientos.CommonDialogs
+Imports FENLEREN.Windows.Movimientos.Compras.ReportFunctions
 
 Namespace Movimientos.Compras
 Partial Public Class FrmPedidosAProveedores
@@ -330,6 +331,84 @@ Partial Public Class FrmPedidosAProveedores
   End Sub
 
 #End Region
+
+  ''' <summary>
+  ''' Fills the order with the supplier's articles (their usual supplier) that the warehouse needs,
+  ''' as the Necesidad de compra listings compute it: up to the stock minimum or maximum of each
+  ''' article in the warehouse, less what is available (stock - reserved + pending), or what was
+  ''' sold from the start of the order's year to its date beyond what is available (estimate).
+  ''' Prices are then taken from the supplier as for any new line.
+  ''' </summary>
+  Private Sub LoadFromWizard(ByVal Kind As Reports.WizardKind)
+    If Not Me.TxtFecha.DateValue.HasValue Then
+      MessageBox.Show("Por favor, inicie un nuevo registro de pedido antes de usar " & _
+                      "esta herramienta.", "Imposible continuar", _
+                      MessageBoxButtons.OK, MessageBoxIcon.Information)
+      Return
+    End If
+    If Me.TxtProveedor.Text = String.Empty OrElse Me.TxtAlmacen.Text = String.Empty Then
+      MessageBox.Show("Debe indicar el proveedor y el almacén antes de continuar", _
+                      "Imposible continuar", MessageBoxButtons.OK, MessageBoxIcon.Information)
+      Return
+    End If
+
+    Dim Schema As String = Preferences.CurrentSchema
+    Dim Existencias As String = String.Format("(SELECT Articulo, Almacen, SUM(Stock - Reservado + Pendiente) AS Disponible FROM {0}.Existencias GROUP BY Articulo, Almacen)", Schema)
+    Dim SQL As String
+    If Kind = Reports.WizardKind.Estimacion Then
+      SQL = String.Format("SELECT L.Articulo, A.Nombre AS Descripcion, A.UndMedidaCompra AS UndMedida, A.IVA, " & _
+                          "SUM(L.Unidades) - ISNULL(MAX(E.Disponible), 0) AS Unidades " & _
+                          "FROM {0}.LineasAlbaranesVenta L " & _
+                          "INNER JOIN {0}.AlbaranesVenta AV ON AV.ID = L.Albaran " & _
+                          "INNER JOIN {0}.Articulos A ON A.ID = L.Articulo " & _
+                          "LEFT JOIN {1} E ON E.Articulo = L.Articulo AND E.Almacen = L.Almacen " & _
+                          "WHERE A.Proveedor = @Proveedor AND L.Almacen = @Almacen AND AV.Fecha >= @Desde AND AV.Fecha <= @Hasta " & _
+                          "GROUP BY L.Articulo, A.Nombre, A.UndMedidaCompra, A.IVA " & _
+                          "HAVING SUM(L.Unidades) > ISNULL(MAX(E.Disponible), 0) ORDER BY L.Articulo", Schema, Existencias)
+    Else
+      Dim Nivel As String = If(Kind = Reports.WizardKind.Minimo, "Minimo", "Maximo")
+      SQL = String.Format("SELECT AA.Articulo, A.Nombre AS Descripcion, A.UndMedidaCompra AS UndMedida, A.IVA, " & _
+                          "AA.{2} - ISNULL(E.Disponible, 0) AS Unidades " & _
+                          "FROM {0}.ArticulosAlmacen AA " & _
+                          "INNER JOIN {0}.Articulos A ON A.ID = AA.Articulo " & _
+                          "LEFT JOIN {1} E ON E.Articulo = AA.Articulo AND E.Almacen = AA.Almacen " & _
+                          "WHERE A.Proveedor = @Proveedor AND AA.Almacen = @Almacen AND A.NoControlStock = 0 " & _
+                          "AND ISNULL(E.Disponible, 0) < AA.{2} ORDER BY AA.Articulo", Schema, Existencias, Nivel)
+    End If
+
+    Dim Fecha As Date = Me.TxtFecha.DateValue.Value
+    ' The new-row placeholder takes the first loaded line; prices are taken from there on.
+    Dim LastRow As Integer = Me.DgvArticulos.Rows.Count - 1
+    Using reader As SqlClient.SqlDataReader = CType(Preferences.CurrentConection.ExecuteRead(SQL, _
+              New SqlClient.SqlParameter("@Proveedor", Me.TxtProveedor.Text), _
+              New SqlClient.SqlParameter("@Almacen", Me.TxtAlmacen.Text), _
+              New SqlClient.SqlParameter("@Desde", New Date(Fecha.Year, 1, 1)), _
+              New SqlClient.SqlParameter("@Hasta", Fecha)), SqlClient.SqlDataReader)
+      If reader Is Nothing Then
+        Tools.Tools.ShowDbErrorMessage()
+        Return
+      End If
+
+      Me.DgvArticulos.BeginUpdate()
+      While reader.Read
+        With Me.DgvArticulos.Rows.Add()
+          .Cells(ClArticulo).DataValue = reader("Articulo")
+          .Cells(ClNombreArticulo).DataValue = reader("Descripcion")
+          .Cells(ClAlmacen).DataValue = Me.TxtAlmacen.Text
+          .Cells(ClNombreAlmacen).DataValue = Me.TxtAlmacenNombre.Text
+          .Cells(ClUndMedida).DataValue = reader("UndMedida")
+          .Cells(ClUds).DataValue = reader("Unidades")
+          .Cells(ClUdsPdtes).DataValue = reader("Unidades")
+          .Cells(ClIVA).DataValue = reader("IVA")
+        End With
+      End While
+    End Using
+    Me.DgvArticulos.EndUpdate()
+    Me.RecalculaPrecios(Nothing, LastRow)
+
+    MessageBox.Show("Proceso de carga finalizado.", "Proceso finalizado", _
+                    MessageBoxButtons.OK, MessageBoxIcon.Information)
+  End Sub
 
   ''' <summary>
   ''' When the delivery form that served this order closes, the order is read again so its

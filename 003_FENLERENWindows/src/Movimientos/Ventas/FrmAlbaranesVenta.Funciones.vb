@@ -98,7 +98,7 @@ Partial Public Class FrmAlbaranesVenta
             Next
             Dim lPreciosBase As Dictionary(Of String, Decimal) = TArticulos.GetPreciosBase(lLines)
             If lPreciosBase Is Nothing Then
-                ShowDbErrorMessage()
+                Tools.Tools.ShowDbErrorMessage()
             Else
                 For Each lRow As Pribeza.WinForms.DGVRow In DgvArticulos.Rows
                     If Not lRow.IsNewRow Then
