@@ -95,9 +95,16 @@ Namespace Components
             Dim Bytes As Byte() = ReadAll(Descriptor)
             If Bytes Is Nothing OrElse Bytes.Length < 4 Then Return New String() {}
 
+            Dim Count As Integer = BitConverter.ToInt32(Bytes, 0)
+            ' The size of the block tells the names' width where it fits one of the two exactly
+            ' (a descriptor written ANSI under the Unicode format's name is read right too).
+            If Bytes.Length = 4 + Count * (DescriptorHeaderSize + MaxPath * 2) Then
+                Unicode = True
+            ElseIf Bytes.Length = 4 + Count * (DescriptorHeaderSize + MaxPath) Then
+                Unicode = False
+            End If
             Dim CharSize As Integer = If(Unicode, 2, 1)
             Dim EntrySize As Integer = DescriptorHeaderSize + MaxPath * CharSize
-            Dim Count As Integer = BitConverter.ToInt32(Bytes, 0)
             Dim Names As New List(Of String)
 
             For Index As Integer = 0 To Count - 1
