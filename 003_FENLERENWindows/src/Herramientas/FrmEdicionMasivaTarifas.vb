@@ -13,14 +13,14 @@ Namespace Herramientas
 Public Class FrmEdicionMasivaTarifas
     Inherits BaseDialog
 
-    Private ReadOnly CmbTarifa As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 220}
-    Private ReadOnly CmbFamilia As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 220}
-    Private WithEvents TxtPorcentaje As New NumericUpDown With {.DecimalPlaces = 2, .Minimum = -100D, .Maximum = 1000D, .Width = 80}
-    Private ReadOnly TxtRedondeo As New NumericUpDown With {.DecimalPlaces = 0, .Minimum = 0D, .Maximum = 6D, .Width = 50}
-    Private WithEvents CmdCargar As New Button With {.Text = "&Cargar", .AutoSize = True}
-    Private WithEvents CmdAplicar As New Button With {.Text = "&Aplicar", .AutoSize = True, .Enabled = False}
-    Private ReadOnly LstPrecios As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .GridLines = True}
-    Private ReadOnly LblTotal As New Label With {.Dock = DockStyle.Bottom, .Height = 20, .TextAlign = ContentAlignment.MiddleLeft}
+    Friend WithEvents CmbTarifa As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 220}
+    Friend WithEvents CmbFamilia As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 220}
+    Friend WithEvents TxtPorcentaje As New NumericUpDown With {.DecimalPlaces = 2, .Minimum = -100D, .Maximum = 1000D, .Width = 80}
+    Friend WithEvents TxtRedondeo As New NumericUpDown With {.DecimalPlaces = 0, .Minimum = 0D, .Maximum = 6D, .Width = 50}
+    Friend WithEvents CmdCargar As New Button With {.Text = "&Cargar", .AutoSize = True}
+    Friend WithEvents CmdAplicar As New Button With {.Text = "&Aplicar", .AutoSize = True, .Enabled = False}
+    Friend WithEvents LstPrecios As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .GridLines = True}
+    Friend WithEvents LblTotal As New Label With {.Dock = DockStyle.Bottom, .Height = 20, .TextAlign = ContentAlignment.MiddleLeft}
 
     ''' <summary>
     ''' The prices listed: TarifasArt ID, its current PVP and the new one.

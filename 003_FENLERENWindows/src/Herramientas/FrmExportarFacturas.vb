@@ -12,14 +12,14 @@ Namespace Herramientas
 Public Class FrmExportarFacturas
     Inherits BaseDialog
 
-    Private ReadOnly TxtDesde As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Width = 100}
-    Private ReadOnly TxtHasta As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Width = 100}
-    Private ReadOnly TxtCarpeta As New TextBox With {.Width = 300}
-    Private WithEvents CmdCarpeta As New Button With {.Text = "...", .Width = 30}
-    Private WithEvents CmdBuscar As New Button With {.Text = "&Buscar", .AutoSize = True}
-    Private WithEvents CmdExportar As New Button With {.Text = "&Exportar", .AutoSize = True, .Enabled = False}
-    Private ReadOnly LstFacturas As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .GridLines = True}
-    Private ReadOnly LblTotal As New Label With {.Dock = DockStyle.Bottom, .Height = 20, .TextAlign = ContentAlignment.MiddleLeft}
+    Friend WithEvents TxtDesde As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Width = 100}
+    Friend WithEvents TxtHasta As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Width = 100}
+    Friend WithEvents TxtCarpeta As New TextBox With {.Width = 300}
+    Friend WithEvents CmdCarpeta As New Button With {.Text = "...", .Width = 30}
+    Friend WithEvents CmdBuscar As New Button With {.Text = "&Buscar", .AutoSize = True}
+    Friend WithEvents CmdExportar As New Button With {.Text = "&Exportar", .AutoSize = True, .Enabled = False}
+    Friend WithEvents LstFacturas As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .GridLines = True}
+    Friend WithEvents LblTotal As New Label With {.Dock = DockStyle.Bottom, .Height = 20, .TextAlign = ContentAlignment.MiddleLeft}
 
     Public Sub New()
         MyBase.New()

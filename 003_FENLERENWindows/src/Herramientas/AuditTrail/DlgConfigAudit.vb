@@ -20,10 +20,10 @@ Namespace Herramientas.AuditTrail
         ''' <summary>Schema of each listed table, by table name.</summary>
         Private ReadOnly Esquemas As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
-        Private WithEvents TvTablas As New TreeView
-        Private WithEvents CmdAceptar As New Button
-        Private WithEvents CmdCancelar As New Button
-        Private ReadOnly PnlBotones As New FlowLayoutPanel
+        Friend WithEvents TvTablas As New TreeView
+        Friend WithEvents CmdAceptar As New Button
+        Friend WithEvents CmdCancelar As New Button
+        Friend WithEvents PnlBotones As New FlowLayoutPanel
 
         Public Sub New()
             MyBase.New()
