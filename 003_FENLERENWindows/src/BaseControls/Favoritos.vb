@@ -22,5 +22,13 @@ Public Class Favoritos
         MyBase.ListViewItemSorter = New ItemSorter
     End Sub
 
+    ''' <summary>
+    ''' Sorts the items with ListViewItemSorter, as ListView.Sort does; the base control's by-column
+    ''' Sort overloads hide that one.
+    ''' </summary>
+    Public Overloads Sub Sort()
+        DirectCast(Me, System.Windows.Forms.ListView).Sort()
+    End Sub
+
 End Class
 End Namespace
