@@ -122,7 +122,7 @@ Public Class DlgRelacionesAsiento
             dr.NextResult()
 
             While dr.Read()
-                LstDocumentos.Items.Add(New ListViewItem({"Inmovilizado", dr("ID")}) With {.Tag = GetType(FrmFichaInmovilizado)})
+                LstDocumentos.Items.Add(New ListViewItem({"Inmovilizado", dr("ID")}) With {.Tag = GetType(FENLEREN.Windows.Maestros.Contabilidad.Inmovilizado.FrmFichaInmovilizado)})
             End While
 
             dr.NextResult()
