@@ -38,7 +38,7 @@ Namespace Movimientos.Compras
                     ' Any non-empty lot is accepted here. Only an empty lot on a lot-tracked or
                     ' serial-tracked article is rejected.
                     If e.NewValue <> String.Empty Then Exit Select
-                    Select Case Cache.Cache.Articulos.TipoLote(Articulo)
+                    Select Case FENLEREN.Data.Cache.Cache.Articulos.TipoLote(Articulo)
                         Case TiposPartida.ConLote,
                              TiposPartida.ConLoteYCaducidad
                             DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Debe proporcionar un número de Lote para el artículo"
@@ -58,13 +58,13 @@ Namespace Movimientos.Compras
                         End If
 
                         ' An expiry date is mandatory only for articles tracked by lot and expiry.
-                        If e.NewValue Is Nothing AndAlso (Cache.Cache.Articulos.TipoLote(.Item(CldArticulo).Value) = TiposPartida.ConLoteYCaducidad) Then
+                        If e.NewValue Is Nothing AndAlso (FENLEREN.Data.Cache.Cache.Articulos.TipoLote(.Item(CldArticulo).Value) = TiposPartida.ConLoteYCaducidad) Then
                             DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Debe proporcionar una fecha de caducidad para el artículo"
                             e.Cancel = True
                             Exit Select
                         End If
 
-                        Dim Cad As Date? = Cache.Cache.Articulos.GetCaducidad(.Item(CldArticulo).Value, .Item(ClLote).Value, True)
+                        Dim Cad As Date? = FENLEREN.Data.Cache.Cache.Articulos.GetCaducidad(.Item(CldArticulo).Value, .Item(ClLote).Value, True)
                         ' The user is asked only when a date is already stored for this article
                         ' and lot and the new one differs. No is the default and cancels the edit.
                         ' Yes keeps the new date.
@@ -83,8 +83,8 @@ Namespace Movimientos.Compras
                     Dim Articulo As String = DgvArticulos.Rows(e.RowIndex).Cells(CldArticulo).Value
                     ' Math.Abs caps serial-numbered articles at one unit in either sign. For
                     ' example, -1 passes and -2 is rejected.
-                    If Math.Abs(e.NewValue) > 1 AndAlso
-                       Cache.Cache.Articulos.TipoLote(Articulo) = TiposPartida.ConNumDeSerie Then
+                    If System.Math.Abs(e.NewValue) > 1 AndAlso
+                       FENLEREN.Data.Cache.Cache.Articulos.TipoLote(Articulo) = TiposPartida.ConNumDeSerie Then
                         DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El número de unidades para un artículo marcado como ""Número de serie"" no puede exceder de 1"
                         e.Cancel = True
                     End If
@@ -111,7 +111,7 @@ Namespace Movimientos.Compras
                     With DgvArticulos.Rows(e.RowIndex).Cells
                         ' Picking a lot reloads the expiry stored for that article and lot,
                         ' replacing any date typed before.
-                        .Item(ClFechaCad).Value = Cache.Cache.Articulos.GetCaducidad(.Item(CldArticulo).Value, .Item(ClLote).Value, True)
+                        .Item(ClFechaCad).Value = FENLEREN.Data.Cache.Cache.Articulos.GetCaducidad(.Item(CldArticulo).Value, .Item(ClLote).Value, True)
                     End With
 
                 Case ClAlmacen.ColumnIndex
@@ -124,9 +124,9 @@ Namespace Movimientos.Compras
                                               Handles DgvArticulos.CellButtonClick
             Select Case e.ColumnIndex
                 Case ClUbicacion.ColumnIndex
-                    ShowUbicaciones(Me, String.Empty, e.RowIndex, 0, Nothing)
+                    Bases.ShowUbicaciones(Me, String.Empty, e.RowIndex, 0, Nothing)
                 Case ClLote.ColumnIndex
-                    ShowLotes(Me, String.Empty, e.RowIndex, 0, Nothing)
+                    Bases.ShowLotes(Me, String.Empty, e.RowIndex, 0, Nothing)
             End Select
         End Sub
         ' ----------------------------------------------------------------------------------------------
@@ -224,7 +224,7 @@ Namespace Movimientos.Compras
                     .Cells(ColAlmacen).Value = TAlmacenes.ID
                     .Cells(ColNombreAlmacen).Value = TAlmacenes.Nombre
                     ' The location is replaced with the article's location for the new warehouse.
-                    .Cells(ColUbicacion).Value = Cache.Cache.Articulos.Ubicacion(.Cells(ColArticulo).Value, TAlmacenes.ID)
+                    .Cells(ColUbicacion).Value = FENLEREN.Data.Cache.Cache.Articulos.Ubicacion(.Cells(ColArticulo).Value, TAlmacenes.ID)
                 End With
 
             Next
@@ -291,7 +291,7 @@ Namespace Movimientos.Compras
                     ' A Nothing reader means the check itself failed. The reason is read from the
                     ' connection's last error.
                     If Max Is Nothing Then
-                        MessageBox.Show("Error de comprobación en la base de datos:" & vbNewLine & CurrentConection.LastErrorMsg.Message,
+                        MessageBox.Show("Error de comprobación en la base de datos:" & vbNewLine & FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg.Message,
                                         "Error de lectura en BBDD", MessageBoxButtons.OK, MessageBoxIcon.Stop)
                         Exit Sub
                     End If
@@ -301,7 +301,7 @@ Namespace Movimientos.Compras
                     Do While Max.Read
                         If MessageBox.Show(String.Format("Si continua, el artículo {0} (""{1}"") se quedará por encima de su mñaximo ({2}) para el almacén {3} ({4})" &
                                                          vbNewLine & "¿Desea continuar de todos modos?", Max("Articulo"), Max("NombreArticulo"),
-                                                         FormatNumber(Max("Minimo"), CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True),
+                                                         FormatNumber(Max("Minimo"), FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True),
                                                          Max("Almacen"), Max("NombreAlmacen")), "Infracción del máximo de almacén",
                                            MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
 
@@ -332,7 +332,7 @@ Namespace Movimientos.Compras
                 Form.LoadDBRow()
                 Form.Show()
             Else
-                Dim Print As New PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.Albaranes_Compras)
+                Dim Print As New PrintHelper(FENLEREN.Data.Maestros.Otros.TipoPlantillas.AlbaranDeCompra)
                 Tools.Tools.ShowForm(New DlgPrintDocuments(Print, NewIDs.ToArray()))
             End If
 
@@ -343,27 +343,27 @@ Namespace Movimientos.Compras
         ' ----------------------------------------------------------------------------------------------
 
         Private Sub CmdFilter_DropDownOpening(sender As Object, e As EventArgs) Handles CmdFilter.DropDownOpening
-            TsLineasPendientes.Checked = Not UserPreferences.ServirPedidosCompraViewAll
-            TsLineasTodas.Checked = UserPreferences.ServirPedidosCompraViewAll
+            TsLineasPendientes.Checked = Not FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.ServirPedidosCompraViewAll
+            TsLineasTodas.Checked = FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.ServirPedidosCompraViewAll
         End Sub
         Private Sub TsLineasTodas_Click(sender As Object, e As EventArgs) Handles TsLineasTodas.Click
             ' The preferences record is reloaded before this one flag is changed and saved.
-            UserPreferences.Read(UserPreferences.ID)
-            UserPreferences.ServirPedidosCompraViewAll = True
-            UserPreferences.Update()
+            FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.Read(FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.ID)
+            FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.ServirPedidosCompraViewAll = True
+            FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.Update()
             ' Reloads the lines under the new view setting and clears the preview.
             CmdNone.PerformClick()
         End Sub
 
         Private Sub TsLineasPendientes_Click(sender As Object, e As EventArgs) Handles TsLineasPendientes.Click
-            UserPreferences.Read(UserPreferences.ID)
-            UserPreferences.ServirPedidosCompraViewAll = False
-            UserPreferences.Update()
+            FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.Read(FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.ID)
+            FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.ServirPedidosCompraViewAll = False
+            FENLEREN.Data.GlobalCompoments.Preferences.UserPreferences.Update()
             CmdNone.PerformClick()
         End Sub
 
         Private Sub ConfigureReportDefinition()
-            RD = New ReportDefinition(IConn.DefaultConnection, "PedidosAProveedor", CurrentSchema, "P")
+            RD = New ReportDefinition(IConn.DefaultConnection, "PedidosAProveedor", FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "P")
             RD.Title = "Búsqueda de Pedidos de Compra"
 
             Dim Proveedores As New FENLEREN.Data.Maestros.Clientes.Proveedores
@@ -371,10 +371,10 @@ Namespace Movimientos.Compras
             Dim MVendedores As New FENLEREN.Data.Maestros.Otros.Vendedores
             Dim Articulos As New FENLEREN.Data.Maestros.Articulos.Articulos
 
-            RD.AddRelation(CurrentSchema, "Almacenes", "Almacen", "ID", RelationType.LeftJoin, "A")
-            RD.AddRelation(CurrentSchema, "Vendedores", "Vendedor", "ID", RelationType.LeftJoin, "V")
-            RD.AddRelation(CurrentSchema, "FPagos", "FPago", "ID", RelationType.LeftJoin, "F")
-            RD.AddRelation(CurrentSchema, "LineasPedidosAProveedor", "ID", "Pedido", RelationType.LeftJoin, "L")
+            RD.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "Almacenes", "Almacen", "ID", RelationType.LeftJoin, "A")
+            RD.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "Vendedores", "Vendedor", "ID", RelationType.LeftJoin, "V")
+            RD.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "FPagos", "FPago", "ID", RelationType.LeftJoin, "F")
+            RD.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "LineasPedidosAProveedor", "ID", "Pedido", RelationType.LeftJoin, "L")
 
             RD.AddTextFilter("Nombre Proveedor", SearchCondition.Contains, "P.PrNombreFiscal", "P.PrNombreComercial")
             RD.AddTextFilter("Desde Proveedor", SearchCondition.GreatherThanOrEqual, True,
@@ -422,7 +422,7 @@ Namespace Movimientos.Compras
             RD.AddColumn("P.PrNombreFiscal")
             RD.AddColumn("P.PrNombreComercial")
             RD.AddColumn("P.PrTelfs")
-            RD.SortBy.Add(New SortField("Orden", False, , New ExtendedComboItem("Default", "P.PrNombreFiscal")))
+            RD.SortBy.Add(New SortField("Orden", False, SortField.SortType.NotSpecified, New ExtendedComboItem("Default", "P.PrNombreFiscal")))
         End Sub
         Private Sub Busca(ShowDialog As Boolean)
             ' A Nothing result leaves the current order list unchanged.

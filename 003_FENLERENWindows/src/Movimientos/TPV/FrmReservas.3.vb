@@ -125,8 +125,8 @@ Partial Public Class FrmReservas
         ' and (1) must keep this order because the search SQL is regenerated from them.
         Dim ComputedTarifa As String = IIf(TClientes.Tarifa = String.Empty, Preferences.CurrentEmpresa.Tarifa, TClientes.Tarifa)
         Dim ComputedAlmacen As String = IIf(TxtAlmacen.Text = String.Empty, "01", TxtAlmacen.Text)
-        e.Variables(0) = ComputedTarifa.ToSqlString
-        e.Variables(1) = ComputedAlmacen.ToSqlString
+        e.Variables(0) = Pribeza.Data.DbFieldText.ToSqlString(ComputedTarifa)
+        e.Variables(1) = Pribeza.Data.DbFieldText.ToSqlString(ComputedAlmacen)
         e.RegenerateSQL()
     End Sub
 #End Region
@@ -221,9 +221,9 @@ Partial Public Class FrmReservas
             TxtCodigo.Select()
             ClUndMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
             CmbPais.LoadTable("Main", "Paises", "Nombre")
-            CachePlantillas.TemplateToToolStrip(Maestros.Otros.TipoPlantillas.Reservas, TsPrintNormal, TsPreviewA4, CmdExportPDF, CmdSendMail)
+            CachePlantillas.TemplateToToolStrip(Data.Maestros.Otros.TipoPlantillas.Reserva, TsPrintNormal, TsPreviewA4, CmdExportPDF, CmdSendMail)
             '######################
-            Dim ARequest As New Almacen.BasesRequiredValues
+            Dim ARequest As New Data.Movimientos.Almacen.BasesRequiredValues
             ARequest.DGV = DgvArticulos
             ARequest.ClArticulo = ClArticulo
             ARequest.ClImporte = ClImporte
@@ -235,7 +235,7 @@ Partial Public Class FrmReservas
             ARequest.ClAlmacen = ClAlmacen
             ARequest.ClPrecio = ClPrecio
             ARequest.ClDto1 = ClDto
-            Bases = New Almacen.BasesGenerator(Almacen.BasesGenerator.TipoDocumento.ReservaTPV, ARequest)
+            Bases = New Data.Movimientos.Almacen.BasesGenerator(Data.Movimientos.Almacen.BasesGenerator.TipoDocumento.ReservaTPV, ARequest)
         End If
         MyBase.OnLoad(e)
     End Sub
@@ -271,8 +271,8 @@ Partial Public Class FrmReservas
             Dim iArticulo As Integer = ClArticulo.ColumnIndex
             For Each DRow As DGVRow In DgvArticulos.Rows
                 If DRow.IsNewRow = False Then
-                    If ControlaStock Is Nothing Then ControlaStock = Articulos.ControlaStock(DRow.Cells(iArticulo).Value)
-                    If ControlaStock <> Articulos.ControlaStock(DRow.Cells(iArticulo).Value) Then
+                    If ControlaStock Is Nothing Then ControlaStock = FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(DRow.Cells(iArticulo).Value)
+                    If ControlaStock <> FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(DRow.Cells(iArticulo).Value) Then
                         MessageBox.Show("Está mezclando bienes y servicios en una venta a las islas canarias desde la península. Esto no está permitido con la legislación fiscal actual. Por favor revise y corrija el documento de venta.", "Datos no válidos", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         e.Cancel = True
                         Exit Sub

@@ -51,7 +51,7 @@ Partial Public Class FrmTickets
             ' parentheses, and digit grouping: 1234.5 with two decimals shows "x 1,234.50" in an
             ' English culture.
             Me.LblUds.Text = "x " & FormatNumber(value,
-                                                  CurrentEmpresa.DecimalesUnidades,
+                                                  FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades,
                                                   TriState.True,
                                                   TriState.False,
                                                   TriState.True)
@@ -63,10 +63,9 @@ Partial Public Class FrmTickets
 
 
     Private Property AutoImprimir As Boolean
-    Private Property ForzarDialogo As Boolean
     Protected Property DisableAutoRecal() As Boolean
 
-    Protected WithEvents Bases As Almacen.BasesGenerator
+    Protected WithEvents Bases As Data.Movimientos.Almacen.BasesGenerator
 
     ''' <summary>
     ''' Only the location and batch columns react; buttons in other columns are ignored. Bases must

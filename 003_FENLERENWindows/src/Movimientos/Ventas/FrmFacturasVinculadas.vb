@@ -34,7 +34,7 @@ Namespace Movimientos.Ventas
 
         Protected WithEvents Bases As Data.Movimientos.Almacen.BasesGenerator
 
-        Protected WithEvents PrintHelper As New Components.PrintHelper(TipoPlantillas.FacturaVinculada)
+        Protected WithEvents PrintHelper As New Components.PrintHelper(TipoPlantillas.FacturaDeVenta)
 
 #End Region
 
@@ -113,7 +113,7 @@ Namespace Movimientos.Ventas
                 ClUndMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
 
                 'Fill in the PrintMenu
-                CachePlantillas.TemplateToToolStrip(TipoPlantillas.FacturaVinculada, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
+                CachePlantillas.TemplateToToolStrip(TipoPlantillas.FacturaDeVenta, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
 
                 ' Tipo is a filter field, so lookups on this table only find sales invoices, and
                 ' new records start as Venta.
@@ -161,7 +161,7 @@ Namespace Movimientos.Ventas
             End If
 
             'Check the combination of IVA Régime and articles to export to an historical correct way
-            If CmbRegimenIva.SelectedIndex = Data.Movimientos.Almacen.RegimenesIVA.RegimenFueraPais Then
+            If CmbRegimenIva.SelectedIndex = Data.Maestros.Clientes.RegimenesDeIva.Canarias Then
 
                 ' Holds the ControlaStock flag of the first real line, and every later line must
                 ' match it. For example, a stock line (True) followed by a non-stock line (False)

@@ -23,7 +23,7 @@ Partial Public Class FrmPasaPedidoVenta
         Dim ListItemsToBuild As List(Of ListItem) = Parameters(0)
         Dim FechaAlbaran As Date = Parameters(1)
         Dim CodigoAlmacenAlbaran As String = Parameters(2)
-        Dim RegimenIVADelAlbaran As Maestros.Clientes.RegimenesDeIva = Parameters(3)
+        Dim RegimenIVADelAlbaran As Data.Maestros.Clientes.RegimenesDeIva = Parameters(3)
         Dim NumAlbaranSugerido = TxtAlbaran.Text
         Dim IDAlbaranes As New List(Of String)
         PA.Result = Nothing
@@ -31,7 +31,7 @@ Partial Public Class FrmPasaPedidoVenta
         ' All notes, lines, advances and risk changes share this transaction. Any Exit Sub before
         ' Commit leaves it uncommitted, and disposing it rolls everything back.
         Using Transaction As SqlClient.SqlTransaction = Preferences.CurrentConection.NewTransaction
-            Using NewAlbaran As New AlbaranesVenta, NewLineaAlbaran As New LineasAlbaranesVenta, Cliente As New Maestros.Clientes.Clientes
+            Using NewAlbaran As New AlbaranesVenta, NewLineaAlbaran As New LineasAlbaranesVenta, Cliente As New Data.Maestros.Clientes.Clientes
 
                 If Not AuditTrail.AuditTrail.EnsureAuditID(
                     Transaction, "Servicio de Pedidos de Cliente en Albaranes de Venta") Then
@@ -46,7 +46,7 @@ Partial Public Class FrmPasaPedidoVenta
                 ' order added so far, not only the orders of this item.
                 Dim ls As New SqlDataTypes.ListaDocumentos
                 For Each it In ListItemsToBuild
-                    For Each item In it.Pedidos
+                    For Each item As String In it.Pedidos
                         ls.AddRow(item, pedidos(item).Value1)
                     Next
                     If Not TPedidosCliente.CheckVersions(ls, Transaction) Then
@@ -65,7 +65,7 @@ Partial Public Class FrmPasaPedidoVenta
 
 
                 PA.UpdateInfo("Validando los números de lote introducidos")
-                If Not Bases.ValidaLoteYCaducidad(Transaction, , , Maestros.Otros.TipoMovimientos.FaltasAlmacen) Then
+                If Not Bases.ValidaLoteYCaducidad(Transaction, False, False, Data.Maestros.Otros.TipoMovimientos.FaltasAlmacen) Then
                     If Not Transaction.Connection Is Nothing Then
                         Transaction.Rollback()
                     End If
@@ -106,7 +106,7 @@ Partial Public Class FrmPasaPedidoVenta
                             ' Each line's amount includes VAT at the note date and is rounded to
                             ' the company's sales decimals. For example, an Importe of 100 with
                             ' 21% VAT gives 121.
-                            TotalMaximo += Math.Round(
+                            TotalMaximo += System.Math.Round(
                                FilaUI.Cells(CldImporte).Value *
                                (100 + IVA.GetIva(FilaUI.Cells(CldIVA).Value, FechaAlbaran)) / 100, Preferences.CurrentEmpresa.DecimalesVenta, MidpointRounding.AwayFromZero)
                         Next
@@ -325,7 +325,7 @@ Partial Public Class FrmPasaPedidoVenta
                             BatchActionParameters.Clear()
                             InsertStatement.Clear()
                         End If
-                        If Not DataTable.BuscaProx(lID) Then
+                        If Not Pribeza.Data.DataTable.BuscaProx(lID) Then
                             Tools.ShowDbErrorMessage() : Exit Sub
                         End If
                     Next
@@ -380,7 +380,7 @@ Partial Public Class FrmPasaPedidoVenta
                     For Each Abono In PedidosAbonoKeys
                         For Each Cargo In PedidosACargoKeys
                             Dim Movimiento =
-                                Math.Min(PedidosACargo(Cargo), Math.Abs(PedidosAbono(Abono)))
+                                System.Math.Min(PedidosACargo(Cargo), System.Math.Abs(PedidosAbono(Abono)))
                             If Movimiento = 0 Then Continue For
                             PedidosAbono(Abono) += Movimiento
                             PedidosACargo(Cargo) -= Movimiento

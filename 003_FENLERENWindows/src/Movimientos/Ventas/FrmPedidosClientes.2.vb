@@ -14,7 +14,7 @@ Partial Public Class FrmPedidosClientes
     Protected Friend WithEvents LblTotalPortes As Windows.BaseControls.TotalsTitle
 
     Protected WithEvents Bases As BasesGenerator
-    Protected WithEvents PrintHelper As New Components.PrintHelper(Data.Maestros.Otros.TipoPlantillas.TipoDocPedidoVenta)
+    Protected WithEvents PrintHelper As New Components.PrintHelper(Data.Maestros.Otros.TipoPlantillas.PedidoDeCliente)
 
     Protected Overridable ReadOnly Property CopiarDireccion() As Boolean
         Get
@@ -80,7 +80,7 @@ Partial Public Class FrmPedidosClientes
         Me.CmbIvaPortes.LoadTable(Preferences.CurrentSchema, "Impuestos", "Nombre")
         Me.ClUndMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
 
-        Cache.Plantillas.CachePlantillas.TemplateToToolStrip(Data.Maestros.Otros.TipoPlantillas.TipoDocPedidoVenta, Me.CmdPrint, Me.CmdPrintPreview, Me.CmdExportPDF, Me.CmdSendMail)
+        Cache.Plantillas.CachePlantillas.TemplateToToolStrip(Data.Maestros.Otros.TipoPlantillas.PedidoDeCliente, Me.CmdPrint, Me.CmdPrintPreview, Me.CmdExportPDF, Me.CmdSendMail)
 
         Me.IDTextBox.Select()
     End Sub
@@ -106,7 +106,7 @@ Partial Public Class FrmPedidosClientes
         End If
 
         ' Comprobar que no quedan mercancías y servicios mezclados en pedidos emitidos para ventas canarias
-        If CType(Me.CmbRegimenIva.SelectedIndex, Caption.ValoresSRI) = Caption.ValoresSRI.CanariasPeninsular Then
+        If CType(Me.CmbRegimenIva.SelectedIndex, Data.Maestros.Clientes.RegimenesDeIva) = Data.Maestros.Clientes.RegimenesDeIva.Canarias Then
             ' El pedido es para canarias emitido desde la peninsula.
 
             'Comprobar que no queden servicios (no tienen control de stock) mezclados con bienes (tienen control de stock)
