@@ -21,3 +21,22 @@ namespace wgssSTU
         public IUsbDevice this[int index] => devices[index];
     }
 }
+
+namespace wgssSTU
+{
+    /// <summary>
+    /// The signature-capture window that draws the pen on a tablet. It opens only for a tablet that
+    /// UsbDevices found, which never happens here, so it refuses at once.
+    /// </summary>
+    public class SignForm : System.Windows.Forms.Form
+    {
+        public SignForm(IUsbDevice usbDevice, bool encrypted)
+        {
+            throw new System.InvalidOperationException("No hay ninguna tableta de firma conectada.");
+        }
+
+        public byte[] getPenData => new byte[0];
+
+        public byte[] GetImageData() => new byte[0];
+    }
+}
