@@ -11,21 +11,6 @@ Namespace CommonDialogs
     Public Class DlgLogin
         Inherits Pribeza.Language.LanguageForm
 
-#Region "Declarations"
-        ''' <summary>
-        ''' These message and hit-test values are used only by the drag-to-move handler below.
-        ''' </summary>
-        Public Const WM_NCLBUTTONDOWN As Int32 = &HA1
-        Public Const HT_CAPTION As Int32 = &H2
-
-        <System.Runtime.InteropServices.DllImport("user32.dll")>
-        Private Shared Function SendMessage(ByVal hWnd As IntPtr, ByVal Msg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
-        End Function
-
-        <System.Runtime.InteropServices.DllImport("user32.dll")>
-        Private Shared Function ReleaseCapture() As Boolean
-        End Function
-#End Region
 #Region "Constructors and destructors"
 
         Public Function Login() As Boolean
@@ -41,7 +26,7 @@ Namespace CommonDialogs
             Call LoadConfiguration()
             ' Returns True only when a connection succeeded, because only that path sets
             ' DialogResult to OK.
-            Return Me.ShowDialog() = Windows.Forms.DialogResult.OK
+            Return Me.ShowDialog() = System.Windows.Forms.DialogResult.OK
 
         End Function
 #End Region
@@ -74,7 +59,7 @@ Namespace CommonDialogs
 
         Private Sub BtnSalir_Click(sender As System.Object, e As System.EventArgs) Handles BtnCancelar.Click
 
-            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+            Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
             Me.Close()
 
         End Sub
@@ -110,7 +95,7 @@ Namespace CommonDialogs
 
                 Config.Save()
 
-                Me.DialogResult = Windows.Forms.DialogResult.OK
+                Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
                 Me.Close()
 
@@ -123,7 +108,7 @@ Namespace CommonDialogs
             Dim newCFG As DbConfig = New DbConfig
             Dim cfgWizard As ConfigWizard = New ConfigWizard(newCFG)
 
-            If cfgWizard.ShowDialog = Windows.Forms.DialogResult.OK Then
+            If cfgWizard.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
                 Config.DbConfigList.Add(newCFG.ID, newCFG)
                 ' LoadConfiguration reselects the last used profile, so the new one is selected
@@ -140,7 +125,7 @@ Namespace CommonDialogs
 
 
             ' No is the default button, so pressing Enter does not delete the profile.
-            If MessageBox.Show("¿Está seguro de que desea borrar el servidor seleccionado?", "¿Borrar servidor?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> Windows.Forms.DialogResult.No Then
+            If MessageBox.Show("¿Está seguro de que desea borrar el servidor seleccionado?", "¿Borrar servidor?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> System.Windows.Forms.DialogResult.No Then
 
                 ' The selected profile is removed, saved, and then the combo is rebuilt.
                 Config.DbConfigList.Remove(CmbConfig.IdValue)
@@ -172,7 +157,7 @@ Namespace CommonDialogs
 
                 Dim cfgWizard As ConfigWizard = New ConfigWizard(editCFG)
 
-                If cfgWizard.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                If cfgWizard.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Call LoadConfiguration()
                     ' The reload resets the selection, so the edited profile is selected again
                     ' afterwards.
@@ -223,7 +208,7 @@ Namespace CommonDialogs
                 sr = .FileName
                 .Dispose()
 
-                If dlgRes <> Windows.Forms.DialogResult.OK Then Exit Sub
+                If dlgRes <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
             End With
 
@@ -299,16 +284,27 @@ Namespace CommonDialogs
 
         End Sub
 
+        ''' <summary>
+        ''' Where the left button went down on the form background; the window has no border, so
+        ''' dragging from there moves it. Done by the form itself rather than through user32's
+        ''' title-bar message, which Mono doesn't have.
+        ''' </summary>
+        Private DragStart As Point?
+
         Private Sub DlgLogin_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
-            If e.Button = Windows.Forms.MouseButtons.Left Then
-                ' The form holds mouse capture from the press. It is released first so that the
-                ' system can take over the drag.
-                ReleaseCapture()
-                ' The window has no border, so a left-button press on the form background is
-                ' passed to the system as a press on the title bar, which starts the normal
-                ' window-move loop.
-                SendMessage(Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
+            If e.Button = System.Windows.Forms.MouseButtons.Left Then
+                DragStart = e.Location
             End If
+        End Sub
+
+        Private Sub DlgLogin_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
+            If DragStart.HasValue AndAlso e.Button = System.Windows.Forms.MouseButtons.Left Then
+                Me.Location = New Point(Me.Left + e.X - DragStart.Value.X, Me.Top + e.Y - DragStart.Value.Y)
+            End If
+        End Sub
+
+        Private Sub DlgLogin_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
+            DragStart = Nothing
         End Sub
 
         Private Sub ChkAdvanced_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAdvanced.CheckedChanged
@@ -385,7 +381,7 @@ Namespace CommonDialogs
             Dim pwd As String = String.Empty
             While True
                 pwd = String.Empty
-                If Not New Pribeza.WinForms.InputBox("Constraseña", "Indique la contraseña para editar la configuración", "*") With {.MaxLenght = 40, .IsRequired = True, .FailText = "Debe indicar alguna contraseña o cancelar el diálogo"}.ShowDialog(pwd) = Windows.Forms.DialogResult.OK Then
+                If Not New Pribeza.WinForms.InputBox("Constraseña", "Indique la contraseña para editar la configuración", "*") With {.MaxLenght = 40, .IsRequired = True, .FailText = "Debe indicar alguna contraseña o cancelar el diálogo"}.ShowDialog(pwd) = System.Windows.Forms.DialogResult.OK Then
                     Return False
                 End If
 

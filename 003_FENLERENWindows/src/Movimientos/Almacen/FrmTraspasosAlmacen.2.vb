@@ -23,14 +23,20 @@ Partial Public Class FrmTraspasosAlmacen
     ''' Recalculates only after the form has loaded and a date is set. Otherwise the weight field
     ''' keeps its previous value.
     ''' </summary>
+    ''' <summary>
+    ''' Raised while the shipping address is filled from a branch; CalculaTotales waits as it
+    ''' does while the form loads.
+    ''' </summary>
+    Private _loading As Boolean
+
     Private Sub CalculaTotales()
-        If Not IsLoading Then
+        If Not (IsLoading OrElse _loading) Then
             If TxtFecha.DateValue.HasValue Then
                 Dim _totalPeso As Decimal
                 For Each fila In DgvArticulos.Rows
                     ' Each row adds unit weight for its article and unit × units. Example: 4 units
                     ' at 0.25 each add 1.00 to the total.
-                    _totalPeso += (Cache.Articulos.PesoUnidad(fila.Cells(ClArticulo).Value, fila.Cells(ClUndMedida).DataValue) * fila.Cells(ClUds).DataValue)
+                    _totalPeso += (FENLEREN.Data.Cache.Cache.Articulos.PesoUnidad(fila.Cells(ClArticulo).Value, fila.Cells(ClUndMedida).DataValue) * fila.Cells(ClUds).DataValue)
                 Next
                 TxtPeso.Value = _totalPeso
             End If

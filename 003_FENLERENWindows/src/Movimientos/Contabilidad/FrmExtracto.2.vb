@@ -302,7 +302,7 @@ Namespace Movimientos.Contabilidad
                 Exit Sub
             End If
 
-            Dim PrinterSettings As PrinterSettings = SelectPrinter()
+            Dim PrinterSettings As PrinterSettings = Cache.Plantillas.CachePlantillas.SelectPrinter()
             If PrinterSettings Is Nothing Then Exit Sub
 
             ' Inside this block RP is the Crystal report. It hides the form's query definition of
@@ -336,7 +336,7 @@ Namespace Movimientos.Contabilidad
 
             ' The preview window receives its own report instance plus the form's query
             ' definition, and loads the data itself.
-            Dim Window As New Windows.CommonDialogs.FrmReportWindow() With {
+            Dim Window As New FENLEREN.Windows.CommonDialogs.FrmReportWindow() With {
                 .WindowState = FormWindowState.Maximized,
                 .StartPosition = FormStartPosition.CenterParent,
                 .LocalReport = New ExtractoCompleto(),

@@ -628,9 +628,9 @@ Public Class FrmSII
                             ' RecargoEquivalencia.
                             Iva = Factura.AddIva(Row("BaseImponible"), Row("IVA"), Row("ImpIVA"), Row("Req"), Row("ImpReq"))
                         Else
-                            Iva = Factura.AddIva(Row("BaseImponible"), Row("IVA"), Row("ImpIVA"))
+                            Iva = Factura.AddIva(Row("BaseImponible"), Row("IVA"), Row("ImpIVA"), 0D, 0D)
                         End If
-                        If TipoFactura = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.BienesDeInversion Then Iva.BienDeInversion = True
+                        If TipoFactura = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.BienesInversion Then Iva.BienDeInversion = True
                         Factura.CuotaDeducible += Row("Deducible")
                     End If
                 Next
@@ -968,7 +968,7 @@ Public Class FrmSII
                                 ' GYSS lines go as exempt base under the autonomous key. Other
                                 ' lines go as a not-subject amount under the MOSS key, replacing
                                 ' the key set before the query.
-                                If Factura.TipoDesglose = TiposDesglose.GYSS Then
+                                If Factura.TipoDesglose = SII.Common.TiposDesglose.GYSS Then
                                     Factura.Clave = SII.Emitidas.ClaveRegimenEspecial.RegimenAutonomos
                                     Factura.CausaBaseExenta = CausasExención.ArticulosDeterminadosTiposExentos
                                     Factura.BaseImponibleExenta += Row("BaseImponible")

@@ -112,12 +112,12 @@ Public Class FrmTraspasaTickets
       ' and the worker assume date-then-number order.
       LstTickets.Sort(ClNumero.Index, SortOrder.Ascending)
       LstTickets.Sort(ClFecha.Index, SortOrder.Ascending)
-      Dim ListaTickets As List(Of Tuple(Of String, Byte())) = New List(Of Tuple(Of String, Byte()))
+      Dim ListaTickets As List(Of System.Tuple(Of String, Byte())) = New List(Of System.Tuple(Of String, Byte()))
       Dim NumeroSaltado As Boolean = False
       Dim UltimoNumero As String = Nothing
       For Each Indice As Integer In LstTickets.VirtualCheckedIndices
          ' The row version is kept so the worker can detect tickets changed after the search.
-         ListaTickets.Add(New Tuple(Of String, Byte())(CStr(LstTickets.GetVirtualValue(Indice, "ID")), LstTickets.GetVirtualValue(Indice, "Version")))
+         ListaTickets.Add(New System.Tuple(Of String, Byte())(CStr(LstTickets.GetVirtualValue(Indice, "ID")), LstTickets.GetVirtualValue(Indice, "Version")))
          If UltimoNumero Is Nothing = False Then
             ' This is the same numbering test the worker uses to split groups. It only warns here;
             ' posting still proceeds if the user accepts.
@@ -146,12 +146,12 @@ Public Class FrmTraspasaTickets
 	''' </summary>
 	Private Shared Sub Contabilizar(ByVal Parametros As Object, ByVal PA As ProgressArguments)
       Dim Resumido As Boolean = Parametros(0)
-      Dim ListaTickets As List(Of Tuple(Of String, Byte()))  = Parametros(1)
+      Dim ListaTickets As List(Of System.Tuple(Of String, Byte()))  = Parametros(1)
       Dim UltNif As String = Nothing
       Dim UltTicket As String = Nothing
 
       PA.UpdateInfo("Inicializando las variables del proceso")
-      Using DbOperation As SqlClient.SqlTransaction = CurrentConection.NewTransaction
+      Using DbOperation As SqlClient.SqlTransaction = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.NewTransaction
       ' Starts as Date.MinValue; the first ticket always opens a group through UltTicket Is
       ' Nothing.
       Dim Fecha As Date
@@ -165,7 +165,7 @@ Public Class FrmTraspasaTickets
             Dim UltimoNumero As String = String.Empty
             PA.UpdateTitle("Contabilizando Tickets...")
             PA.UpdateProgress(0, ListaTickets.Count)
-            For Each Ticket As Tuple(Of String, Byte()) In ListaTickets
+            For Each Ticket As System.Tuple(Of String, Byte()) In ListaTickets
                Cont += 1
                If PA.CancelPending Then Exit Sub
                ' Progress is refreshed every 5 tickets.
@@ -239,18 +239,18 @@ Public Class FrmTraspasaTickets
       ' The first result set gives the invoice totals, and the second gives one row per VAT rate.
       ' Both cover every BasesTickets row whose Albaran lies between the first and last number.
       Dim SQL As String = $"SELECT SUM(Neto) AS Neto, SUM(ImpIva) AS ImpIva, SUM(ImpReq) as ImpReq
-	                                 FROM {CurrentSchema}.BasesTickets 
+	                                 FROM {FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema}.BasesTickets 
 	                                 WHERE Albaran BETWEEN @First AND @Last
 
                                  SELECT IDIVA, SUM(Neto) AS Neto, SUM(ImpIva) AS ImpIva, SUM(ImpReq) as ImpReq
-	                                 FROM {CurrentSchema}.BasesTickets 
+	                                 FROM {FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema}.BasesTickets 
 	                                 WHERE Albaran BETWEEN @First AND @Last
 	                                 GROUP BY IDIVA"
 		Dim PrimeroPar As New SqlClient.SqlParameter("@First", Primera)
 		Dim UltimoPar As New SqlClient.SqlParameter("@Last", Ultima)
       Using DtBases As New System.Data.DataTable
          Using Detalle As New Data.Movimientos.Contabilidad.DetalleFactEmi
-            Using DR As SqlClient.SqlDataReader = CurrentConection.ExecuteRead(SQL, TRS, PrimeroPar, UltimoPar)
+            Using DR As SqlClient.SqlDataReader = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteRead(SQL, TRS, PrimeroPar, UltimoPar)
 					If DR Is Nothing Then
 						Tools.Tools.ShowDbErrorMessage
                   Return False
@@ -267,7 +267,7 @@ Public Class FrmTraspasaTickets
                ' Any equivalence surcharge in the range switches the invoice to the Recargo de
                ' Equivalencia regime.
                If DR("ImpReq") <> 0 Then
-                  TFacturas.TipoIva = Data.Maestros.Clientes.RegimenesDeIva.Recargo_de_Equivalencia
+                  TFacturas.TipoIva = Data.Maestros.Clientes.RegimenesDeIva.Recargo
                End If
                TFacturas.ImporteBase = DR("Neto")
                TFacturas.ImporteIVA = DR("ImpIva")
@@ -299,9 +299,9 @@ Public Class FrmTraspasaTickets
 
             ' Setting FacturaEmitida removes these tickets from the hidden "Sin traspasar" filter,
             ' so they are not offered again.
-            SQL = $"UPDATE {CurrentSchema}.Tickets SET Ejercicio = {TFacturas.Ejercicio}, FacturaEmitida = @Factura WHERE ID BETWEEN @First AND @Last"
+            SQL = $"UPDATE {FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema}.Tickets SET Ejercicio = {TFacturas.Ejercicio}, FacturaEmitida = @Factura WHERE ID BETWEEN @First AND @Last"
             Dim Par As New SqlClient.SqlParameter("@Factura", TFacturas.ID)
-            If CurrentConection.ExecuteNonQuery(SQL, TRS, Par, PrimeroPar, UltimoPar) = False Then
+            If FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(SQL, TRS, Par, PrimeroPar, UltimoPar) = False Then
 					Tools.Tools.ShowDbErrorMessage
                Return False
             End If

@@ -20,7 +20,7 @@ Partial Public Class FrmAlbaranesVenta
     Protected Friend WithEvents LblTotalPortes As BaseControls.TotalsTitle
 
     Protected WithEvents Bases As BasesGenerator
-    Protected WithEvents PrintHelper As New PrintHelper(TipoPlantillas.Albaranes)
+    Protected WithEvents PrintHelper As New PrintHelper(TipoPlantillas.AlbaranDeVenta)
 
     ''' <summary>
     ''' True only when all five shipping fields still equal the main address values kept in the
@@ -51,7 +51,7 @@ Partial Public Class FrmAlbaranesVenta
         TArticulos.FixedLenght = GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed
         TArticulos.MaxIdLenght = GlobalCompoments.Preferences.CurrentEmpresa.CdArChars
         ClUds.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades
-        ClUds.SummaryCell.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades
+        CType(ClUds.SummaryCell, Pribeza.WinForms.DgvNumericCell).Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades
         ClPrecio.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta
         ClPrecioConIVA.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta
 
@@ -116,7 +116,7 @@ Partial Public Class FrmAlbaranesVenta
             CmbPaisEnvio.LoadTable("Main", "Paises", "Nombre")
             CmbIvaPortes.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "Impuestos", "Nombre")
             ClUndMedida.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "UnidMedidas", "Nombre")
-            CachePlantillas.TemplateToToolStrip(TipoPlantillas.Albaranes, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
+            CachePlantillas.TemplateToToolStrip(TipoPlantillas.AlbaranDeVenta, CmdPrint, CmdPrintPreview, CmdExportPDF, CmdSendMail)
             IDTextBox.Select()
         End If
         ' Base load runs after the column map, combos and print templates are in place.

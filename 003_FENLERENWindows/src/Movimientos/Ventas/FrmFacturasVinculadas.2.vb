@@ -156,7 +156,7 @@ Partial Public Class FrmFacturasVinculadas
     Private Sub CmdEditaIBAN_Click(sender As Object, e As EventArgs) _
         Handles CmdEditaIBAN.Click
 
-        Using dlg As New CommonDialogs.DlgCuentaBanco(CmbIBAN.Text)
+        Using dlg As New FENLEREN.Windows.CommonDialogs.DlgCuentaBanco(CmbIBAN.Text)
             If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
             CmbIBAN.Text = dlg.IbanResultado
         End Using
@@ -372,7 +372,7 @@ Partial Public Class FrmFacturasVinculadas
             If .IsNewRow Then Exit Sub
             ' Lines with zero or negative units are not checked against the minimum margin.
             If .Cells(ClUds).Value <= 0 Then Exit Sub
-            Dim margenMinimo As Decimal? = Cache.Articulos.MargenMinimo(CStr(.Cells(ClArticulo).Value))
+            Dim margenMinimo As Decimal? = FENLEREN.Data.Cache.Cache.Articulos.MargenMinimo(CStr(.Cells(ClArticulo).Value))
             ' Articles with no minimum margin are not checked.
             If margenMinimo Is Nothing Then Exit Sub
 
