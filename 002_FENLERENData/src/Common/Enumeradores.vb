@@ -63,6 +63,11 @@ Namespace Maestros.Articulos
         None = 0
         Compras = 1
         Ventas = 2
+        ' Names the program's forms use for the value 2 ("Obsoleto" in the article's Bloqueo box), which blocks the article.
+        Obsoleto = Ventas
+        Si = Ventas
+        Bloqueado = Ventas
+        SiArticuloEstaObsoleto = Ventas
     End Enum
 
     Public Enum StockKind As Byte
@@ -70,6 +75,10 @@ Namespace Maestros.Articulos
         Disponible = 1
         Reservado = 2
         Pendiente = 3
+        ' Names the program's forms use for the stock they show under the lines: on hand, and on hand less reserved.
+        TotalStock = Físico
+        Virtual = Disponible
+        StockVirtual = Disponible
     End Enum
 
     Public Enum TiposPartida As Byte
@@ -127,6 +136,20 @@ Namespace Maestros.Clientes
         ExtraComunitario = 4
         Exento_Otros = 5
         DUA = 6
+        ' Names the program's forms use for the same regimes (the combo items in this order).
+        General = RegimenGeneral
+        RecargoEquivalencia = Recargo
+        EspanaPeninsular = Recargo
+        EquivalenciaAutonomos = Canarias
+        IVA10 = Canarias
+        ExportacionConFactura = Canarias
+        Inversion_Sujeto_Pasivo = Intracomunitario
+        Exportador = ExtraComunitario
+        ExportacionSinFactura = ExtraComunitario
+        Exento = Exento_Otros
+        NoSujeto = Exento_Otros
+        RegimenComunitarioImportacion = DUA
+        Importacion = DUA
     End Enum
 
     Public Enum TipoDiagramaHistorico As Byte

@@ -31,6 +31,10 @@ Namespace Maestros.Otros
         RegularizacionAlmacen
         CierreCaja
         CierreCajaA4
+        ''' <summary>
+        ''' Supplier payment receipts (the RecibosPago table), printed from Gestión de Pagos.
+        ''' </summary>
+        RecibosPago
 
         EtiquetaArticulo = 100
         EtiquetaEnvio

@@ -4,12 +4,25 @@ Public Enum TiposFactura As Byte
     Vinculada
     Servicios
     FacturaVinculada = Vinculada
+    ' Name the linked-invoices form uses for the invoices it saves.
+    Venta = Vinculada
 End Enum
 Public Enum TiposDePortes As Byte
     Debidos
     Descontados
     Cargados
     Pagados
+    ' Names the program's forms use for the freight that goes on the invoice: charged (Cargados) or deducted (Descontados).
+    Servicio = Cargados
+    Porte_Servicio = Cargados
+    APagar = Cargados
+    IncluidosVenta = Cargados
+    VentasPortesIncluidos = Cargados
+    Devengados = Descontados
+    Porte_SujetoIVA = Descontados
+    PortesACuenta = Descontados
+    PorCuentaDelClienteConPago = Descontados
+    VentasPortesPagadosYBonificados = Descontados
 End Enum
 Public Enum EstadoPresupuestos As Byte
     Creado

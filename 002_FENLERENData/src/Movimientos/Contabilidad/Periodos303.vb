@@ -19,5 +19,11 @@ Public Enum Periodos303 As Byte
     Octubre
     Noviembre
     Diciembre
+    ' Names the program's forms use for the last period of the year (the fourth quarter or December).
+    Trimestre = CuartoTrimestre
+    TrimestralTresMeses = CuartoTrimestre
+    TrimestreSimplificado = Diciembre
+    ReturFinAno = Diciembre
+    Anual = Diciembre
 End Enum
 End Namespace

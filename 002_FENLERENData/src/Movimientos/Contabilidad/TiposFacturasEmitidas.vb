@@ -8,5 +8,11 @@ Public Enum TiposFacturasEmitidas As Byte
     ResumenTickets
     SujetoPasivo
     Rectificativa
+    ' Names the program's forms use for the same types: the two summaries (with an invoice range) and the reverse-charge invoice.
+    ResumenCliente = ResumenFacturas
+    Agrupadas = ResumenFacturas
+    Tickets = ResumenTickets
+    AgrupadasRectificativa = ResumenTickets
+    NoImponible = SujetoPasivo
 End Enum
 End Namespace
