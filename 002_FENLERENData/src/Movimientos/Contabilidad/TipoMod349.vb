@@ -9,7 +9,5 @@ Public Enum TipoMod349 As Short
     cliente
     A = Acreedor
     B = cliente
-    ' Name the 349 form gives the supplier of a rectifying purchase invoice.
-    Posclave = Proveedor
 End Enum
 End Namespace
