@@ -136,7 +136,7 @@ Namespace Maestros.Clientes
         ExtraComunitario = 4
         Exento_Otros = 5
         DUA = 6
-        ' Names the program's forms use for the same regimes (the combo items in this order).
+        ' Names the program's forms use for the same regimes.
         General = RegimenGeneral
         RecargoEquivalencia = Recargo
         EspanaPeninsular = Recargo
