@@ -209,11 +209,11 @@ Partial Public Class FrmMod303
         S.Append(" ")
         ' SWIFT is written only for Io. IBAN is written for Io and PnIo. Blanks of 11 and 34
         ' characters keep the width for the other types.
-        S.Append(If(TipoIngreso = TiposDeclaracionMod303.Io,
+        S.Append(If(TipoIngreso = TiposDeclaracionMod303.U,
             TSwifts.Swift.PadRight(11),
             Strings.Space(11)))
 
-        If TipoIngreso = TiposDeclaracionMod303.Io OrElse TipoIngreso = TiposDeclaracionMod303.PnIo Then
+        If TipoIngreso = TiposDeclaracionMod303.U OrElse TipoIngreso = TiposDeclaracionMod303.Devolucion Then
             S.Append(TBancos.IBAN.PadRight(34))
         Else
             S.Append(Strings.Space(34))
@@ -221,7 +221,7 @@ Partial Public Class FrmMod303
         S.Append(Strings.Space(17))
         ' The blank branch writes 70 + 35 + 30 + 2 + 1 characters, the same as the Io branch. That
         ' holds only while Pais is two characters.
-        If TipoIngreso = TiposDeclaracionMod303.Io Then
+        If TipoIngreso = TiposDeclaracionMod303.U Then
             S.Append(TBancos.Nombre.AdjustAeat(70))
             S.Append(TBancos.Domicilio.AdjustAeat(35))
             S.Append(TBancos.Poblacion.AdjustAeat(30))

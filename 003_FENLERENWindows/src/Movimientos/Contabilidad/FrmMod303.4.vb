@@ -222,9 +222,9 @@ Partial Public Class FrmMod303
         StrFichero.Append(" ") 'Campo -> J5020
         ' SWIFT goes out only for direct debit. The IBAN goes out for direct debit or a refund
         ' request. Other types keep the positions blank.
-        StrFichero.Append(If(TipoDeclaracion = TiposDeclaracionMod303.Domiciliación_en_cuenta, TSwifts.Swift.PadRight(11), Space(11)))
+        StrFichero.Append(If(TipoDeclaracion = TiposDeclaracionMod303.U, TSwifts.Swift.PadRight(11), Space(11)))
         'IBAN de la cuenta que designe, de conformidad con el artículo 115.f) del Reglamento general
-        If TipoDeclaracion = TiposDeclaracionMod303.Domiciliación_en_cuenta OrElse
+        If TipoDeclaracion = TiposDeclaracionMod303.U OrElse
            TipoDeclaracion = TiposDeclaracionMod303.Devolucion Then
             StrFichero.Append(TBancos.IBAN.PadRight(34))
         Else
@@ -234,7 +234,7 @@ Partial Public Class FrmMod303
 
         ' Bank name, address and town are sent only for direct debit. An empty country is written
         ' as "ES". Currency is "2" with bank data and "0" without.
-        If TipoDeclaracion = TiposDeclaracionMod303.Domiciliación_en_cuenta Then
+        If TipoDeclaracion = TiposDeclaracionMod303.U Then
             StrFichero.Append(TBancos.Nombre.AdjustAeat(70))
             StrFichero.Append(TBancos.Domicilio.AdjustAeat(35))
             StrFichero.Append(TBancos.Poblacion.AdjustAeat(30))
@@ -330,7 +330,7 @@ Partial Public Class FrmMod303
         ' ends up as A_ingresar.
         If TxtCasilla71.Value = 0 Then
             'Todo a cero
-            CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.ResultadoSinActividad
+            CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.N
 
         ElseIf TxtCasilla71.Value < 0 AndAlso
            (Periodo = Periodos303.ReturFinAno OrElse Periodo = Periodos303.TrimestralTresMeses) Then
@@ -339,7 +339,7 @@ Partial Public Class FrmMod303
 
         ElseIf TxtCasilla71.Value < 0 Then
             'solicita devolucion,a compensar o a devolver
-            CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.A_devolver_ingresar_cuenta
+            CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.Compensacion
         Else
             CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.Ingreso
         End If

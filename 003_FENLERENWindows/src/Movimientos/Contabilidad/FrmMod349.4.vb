@@ -292,7 +292,7 @@ Partial Public Class FrmMod349
                     Return True
                 End If
                 Return False
-            Case TipoMod349.Posclave
+            Case TipoMod349.Proveedor
                 If Clave = ClaveOperacionMod349.I Or Clave = ClaveOperacionMod349.A Then
                     Return True
                 End If
@@ -399,7 +399,7 @@ Partial Public Class FrmMod349
                     Clave = ClaveOperacionMod349.A
                     TipoTerc = TipoMod349.Proveedor
                     If Rectificativa Then _
-                        TipoTerc = TipoMod349.Posclave
+                        TipoTerc = TipoMod349.Proveedor
                 End If
                 'Load pre procecesado.
                 AddData(DIC, Clave, TipoRec, TipoTerc, NumeroOperador, CdPais, 0, -1, NombreTercero, Tercero, 0, Importe, Ejercicio, CdFactura)

@@ -155,7 +155,7 @@ Partial Public Class FrmReservas
 
                                 If AskForPrint Then
                                     If System.Windows.Forms.MessageBox.Show("¿Desea imprimir un resguardo?", "¿Imprimir Resguardo?", System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question, System.Windows.Forms.MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.Yes Then
-                                        Dim Printer As Drawing.Printing.PrinterSettings = Cache.Plantillas.CachePlantillas.GetPrinter(Reserva.ID, FENLEREN.Data.Maestros.Otros.TipoPlantillas.ResguardoVenta)
+                                        Dim Printer As Drawing.Printing.PrinterSettings = Cache.Plantillas.CachePlantillas.GetPrinter(Reserva.ID, FENLEREN.Data.Maestros.Otros.TipoPlantillas.Reserva)
                                         ' With no printer template configured, nothing is printed
                                         ' and nothing is shown.
                                         If Not Printer Is Nothing Then

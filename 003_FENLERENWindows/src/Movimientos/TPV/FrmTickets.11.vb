@@ -341,7 +341,7 @@ Partial Public Class FrmTickets
 
                                             If AskForPrint Then
                                                 If MessageBox.Show("¿Desea imprimir un resguardo?", "¿Imprimir Resguardo?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
-                                                    Dim Pr As System.Drawing.Printing.PrinterSettings = CachePlantillas.GetPrinter(Tickets.ID, TipoPlantillas.Resguardo_Pago)
+                                                    Dim Pr As System.Drawing.Printing.PrinterSettings = CachePlantillas.GetPrinter(Tickets.ID, TipoPlantillas.Ticket)
                                                     If Pr IsNot Nothing Then
                                                         ' Entregas holds the last entry written in the loop,
                                                         ' so the receipt is printed for that entry's ID.

@@ -21,7 +21,7 @@ Partial Public Class FrmDevCobros
 
     Public Sub New()
         ''' Llamada necesaria para el diseñador.
-        Me.PrintHelper = New PrintHelper(TipoPlantillas.FacturasVentas)
+        Me.PrintHelper = New PrintHelper(TipoPlantillas.FacturaDeVenta)
         InitializeComponent()
         ' Merges the secondary toolbar into the main one so both sets of buttons appear together.
         ToolStripManager.Merge(Me.SecondaryStrip, Me.MainStrip)

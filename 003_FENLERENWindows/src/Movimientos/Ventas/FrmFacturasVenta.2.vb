@@ -290,7 +290,7 @@ Partial Public Class FrmFacturasVenta
                         ' stored.
                         RawPrinter.OpenCashDrawer()
                         If AskForPrint AndAlso MessageBox.Show("¿Desea imprimir un resguardo?", "¿Imprimir Resguardo?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
-                            Dim Prt As System.Drawing.Printing.PrinterSettings = Windows.Cache.Plantillas.CachePlantillas.GetPrinter(TFactVenta.ID, Data.Maestros.Otros.TipoPlantillas.Efectos)
+                            Dim Prt As System.Drawing.Printing.PrinterSettings = Windows.Cache.Plantillas.CachePlantillas.GetPrinter(TFactVenta.ID, Data.Maestros.Otros.TipoPlantillas.FacturaDeVenta)
                             If Prt IsNot Nothing Then
                                 ' TEntregas.ID here belongs to the last payment written in the
                                 ' loop.

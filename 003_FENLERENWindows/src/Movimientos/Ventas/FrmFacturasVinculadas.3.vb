@@ -353,7 +353,7 @@ Partial Public Class FrmFacturasVinculadas
                         If AskForPrint AndAlso MessageBox.Show("¿Desea imprimir un resguardo?", "¿Imprimir Resguardo?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                             ' With no printer configured for payment templates, no receipt is
                             ' printed and no message is shown.
-                            Dim DefPrinter As PrinterSettings = CachePlantillas.GetPrinter(TFactVenta.ID, FENLEREN.Data.Maestros.Otros.TipoPlantillas.PagosFacturas)
+                            Dim DefPrinter As PrinterSettings = CachePlantillas.GetPrinter(TFactVenta.ID, FENLEREN.Data.Maestros.Otros.TipoPlantillas.FacturaDeVenta)
                             ' TEntregas now holds the last inserted payment, so the receipt covers
                             ' only that payment's ID even when several lines were entered.
                             If DefPrinter IsNot Nothing Then FrmEntregas.PrintPayReceipt(DefPrinter, New String() {TEntregas.ID})

@@ -122,7 +122,7 @@ Partial Public Class FrmPedidosClientes
                                             "¿Imprimir Resguardo?", MessageBoxButtons.YesNo, _
                                             MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
 
-                            Dim imp As Printing.PrinterSettings = CachePlantillas.GetPrinter(TPedCli.ID, Data.Maestros.Otros.TipoPlantillas.ReciboDeTesoreria)
+                            Dim imp As Printing.PrinterSettings = CachePlantillas.GetPrinter(TPedCli.ID, Data.Maestros.Otros.TipoPlantillas.PedidoDeCliente)
                             ' With no printer set for the treasury receipt template, the receipt
                             ' is skipped without any message.
                             If imp IsNot Nothing Then _
