@@ -207,7 +207,7 @@ Partial Public Class FrmMod303
         S.Append(If(TModelo303.Complementaria, "X", " "))
         S.Append(TModelo303.Justificante.PadRight(13))
         S.Append(" ")
-        ' SWIFT is written only for Io. IBAN is written for Io and PnIo. Blanks of 11 and 34
+        ' SWIFT is written only for U (direct debit). IBAN is written for U and Devolucion. Blanks of 11 and 34
         ' characters keep the width for the other types.
         S.Append(If(TipoIngreso = TiposDeclaracionMod303.U,
             TSwifts.Swift.PadRight(11),
@@ -219,7 +219,7 @@ Partial Public Class FrmMod303
             S.Append(Strings.Space(34))
         End If
         S.Append(Strings.Space(17))
-        ' The blank branch writes 70 + 35 + 30 + 2 + 1 characters, the same as the Io branch. That
+        ' The blank branch writes 70 + 35 + 30 + 2 + 1 characters, the same as the U branch. That
         ' holds only while Pais is two characters.
         If TipoIngreso = TiposDeclaracionMod303.U Then
             S.Append(TBancos.Nombre.AdjustAeat(70))
