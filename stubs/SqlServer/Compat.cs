@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "17";
+    const string Version = "20";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -161,6 +161,10 @@ CREATE OR REPLACE FUNCTION public.tds_inteqb(integer, boolean) RETURNS boolean L
 CREATE OR REPLACE FUNCTION public.tds_intneb(integer, boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $2 <> ($1 <> 0)';
 CREATE OR REPLACE FUNCTION public.tds_boolplus(boolean, integer) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT $1::int + $2';
 CREATE OR REPLACE FUNCTION public.tds_intplusb(integer, boolean) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT $1 + $2::int';
+CREATE OR REPLACE FUNCTION public.tds_booleqt(boolean, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 = $2::boolean';
+CREATE OR REPLACE FUNCTION public.tds_boolnet(boolean, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 <> $2::boolean';
+CREATE OR REPLACE FUNCTION public.tds_texteqb(text, boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::boolean = $2';
+CREATE OR REPLACE FUNCTION public.tds_textneb(text, boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::boolean <> $2';
 CREATE OR REPLACE FUNCTION public.tds_citexteq(citext, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 = $2::citext';
 CREATE OR REPLACE FUNCTION public.tds_citextne(citext, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 <> $2::citext';
 CREATE OR REPLACE FUNCTION public.tds_textceq(text, citext) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::citext = $2';
@@ -178,6 +182,13 @@ DO $d$ BEGIN
   CREATE OPERATOR public.<> (LEFTARG = text, RIGHTARG = citext, FUNCTION = public.tds_textcne);
 EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $d$;
 
+-- bit compared with a string parameter ('1'/'0')
+DO $d$ BEGIN
+  CREATE OPERATOR public.= (LEFTARG = boolean, RIGHTARG = text, FUNCTION = public.tds_booleqt);
+  CREATE OPERATOR public.<> (LEFTARG = boolean, RIGHTARG = text, FUNCTION = public.tds_boolnet);
+  CREATE OPERATOR public.= (LEFTARG = text, RIGHTARG = boolean, FUNCTION = public.tds_texteqb);
+  CREATE OPERATOR public.<> (LEFTARG = text, RIGHTARG = boolean, FUNCTION = public.tds_textneb);
+EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $d$;
 -- numbers compared with string parameters: SQL Server converts the string
 DO $d$ DECLARE t text; BEGIN
   FOREACH t IN ARRAY ARRAY['integer','smallint','bigint','numeric'] LOOP
@@ -348,7 +359,8 @@ CREATE OR REPLACE VIEW sys.objects AS
   SELECT p.name::citext, public.object_id(p.schema_name || '.' || p.name), (SELECT oid::int FROM pg_namespace WHERE nspname = p.schema_name), 0, 'P'::citext, 'SQL_STORED_PROCEDURE'::citext, false FROM tds_meta.procs p
   UNION ALL
   SELECT p.proname::citext, p.oid::int, p.pronamespace::int, 0, 'FN'::citext, 'SQL_SCALAR_FUNCTION'::citext, false
-  FROM pg_proc p JOIN pg_namespace n ON n.oid = p.pronamespace WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is','public');
+  FROM pg_proc p JOIN pg_namespace n ON n.oid = p.pronamespace WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is','public')
+    AND p.prorettype <> 'trigger'::regtype;
 CREATE OR REPLACE VIEW sys.tables AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'U';
 CREATE OR REPLACE VIEW sys.views AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'V';
 CREATE OR REPLACE VIEW sys.procedures AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'P';
@@ -423,7 +435,7 @@ CREATE OR REPLACE VIEW tds_is.schemata AS SELECT public.db_name() AS catalog_nam
 CREATE OR REPLACE VIEW tds_is.routines AS
   SELECT public.db_name() AS routine_catalog, schema_name::citext AS routine_schema, name::citext AS routine_name, 'PROCEDURE'::citext AS routine_type FROM tds_meta.procs
   UNION ALL SELECT public.db_name(), n.nspname::citext, p.proname::citext, 'FUNCTION'::citext FROM pg_proc p JOIN pg_namespace n ON n.oid = p.pronamespace
-  WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is','public');
+  WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is','public') AND p.prorettype <> 'trigger'::regtype;
 CREATE OR REPLACE VIEW tds_is.table_constraints AS
   SELECT public.db_name() AS constraint_catalog, n.nspname::citext AS constraint_schema, c.conname::citext AS constraint_name, cl.relname::citext AS table_name,
          (CASE c.contype WHEN 'f' THEN 'FOREIGN KEY' WHEN 'p' THEN 'PRIMARY KEY' WHEN 'u' THEN 'UNIQUE' ELSE 'CHECK' END)::citext AS constraint_type
