@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "20";
+    const string Version = "21";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -142,6 +142,10 @@ CREATE OR REPLACE FUNCTION tds_meta.trunc0(double precision) RETURNS double prec
 CREATE OR REPLACE FUNCTION tds_meta.trunc0(text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1';
 CREATE OR REPLACE FUNCTION tds_meta.trunc0(bigint) RETURNS bigint LANGUAGE sql IMMUTABLE AS 'SELECT $1';
 CREATE OR REPLACE FUNCTION tds_meta.trunc0(boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1';
+-- a value converted to a string type: bit gives '1'/'0'
+CREATE OR REPLACE FUNCTION tds_meta.tostr(boolean) RETURNS text LANGUAGE sql IMMUTABLE AS $f$SELECT CASE WHEN $1 THEN '1' WHEN NOT $1 THEN '0' END$f$;
+CREATE OR REPLACE FUNCTION tds_meta.tostr(anyelement) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1::text';
+CREATE OR REPLACE FUNCTION tds_meta.tostr(text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1';
 -- SUM over int/smallint gives int in SQL Server (bigint in PostgreSQL)
 CREATE OR REPLACE FUNCTION tds_meta.sumtype(bigint) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT $1::int';
 CREATE OR REPLACE FUNCTION tds_meta.sumtype(numeric) RETURNS numeric LANGUAGE sql IMMUTABLE AS 'SELECT $1';

@@ -7,7 +7,17 @@ namespace SqlServerStandIn;
 
 static class Functions
 {
-    static string V(string name) => "v_" + name.TrimStart('@').ToLowerInvariant();
+    static string V(string name) => name.StartsWith("@@") ? Global(name) : "v_" + name.TrimStart('@').ToLowerInvariant();
+
+    // SCOPE_IDENTITY()/@@IDENTITY: the identity value of the table the last INSERT before it wrote to
+    [ThreadStatic] static string lastInsert;
+    static string Global(string name) => name.ToUpperInvariant() switch
+    {
+        "@@IDENTITY" => lastInsert == null ? "NULL::numeric" : "tds_meta.last_identity('" + lastInsert.Replace("'", "''") + "')::numeric",
+        "@@TRANCOUNT" => "1",
+        "@@ERROR" => "0",
+        _ => "NULL"
+    };
 
     /// <summary>CREATE FUNCTION schema.f(@p type…) RETURNS type AS BEGIN … END → CREATE OR REPLACE FUNCTION … LANGUAGE plpgsql.</summary>
     public static string Translate(SchemaObjectName name, IList<ProcedureParameter> pars, FunctionReturnType ret, StatementList body, bool replace)
@@ -62,7 +72,7 @@ static class Functions
         foreach (char ch in fn.ToLowerInvariant()) h = (h ^ ch) * 16777619;
         return Translator.Id("tv_" + v.TrimStart('@').ToLowerInvariant() + "_" + h.ToString("x8"));
     }
-    static void Begin(string fname) { tableVars = new(StringComparer.OrdinalIgnoreCase); current = fname; }
+    static void Begin(string fname) { tableVars = new(StringComparer.OrdinalIgnoreCase); current = fname; lastInsert = null; }
 
     [ThreadStatic] static bool inTrigger;
 
@@ -168,6 +178,8 @@ static class Functions
                 }
             default:
                 sb.Append(pad).Append(Translator.Do(st, TableVar, V).Sql).Append(";\n");
+                if (st is InsertStatement ins && ins.InsertSpecification.Target is NamedTableReference nt && nt.SchemaObject.BaseIdentifier.Value is string tn && !tn.StartsWith("@"))
+                    lastInsert = Translator.Id(nt.SchemaObject.SchemaIdentifier == null || nt.SchemaObject.SchemaIdentifier.Value.Equals("dbo", StringComparison.OrdinalIgnoreCase) ? "public" : nt.SchemaObject.SchemaIdentifier.Value) + "." + Translator.Id(tn);
                 break;
         }
     }

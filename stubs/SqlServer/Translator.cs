@@ -278,18 +278,29 @@ class Translator : TSqlFragmentVisitor
             int len = dt2(node.DataType);
             Replace(node, () => len > 0 ? $"left(to_char({R(node.Parameter)}, '{fmt}'), {len})" : $"to_char({R(node.Parameter)}, '{fmt}')");
         }
-        else Replace(node, () => $"CAST({IntOperand(node.DataType, R(node.Parameter))} AS {R(node.DataType)})");
+        else Replace(node, () => $"CAST({Operand(node.DataType, node.Parameter, R(node.Parameter))} AS {R(node.DataType)})");
     }
 
-    // SQL Server truncates (PostgreSQL rounds) when a decimal goes to an integer type
+    // SQL Server truncates (PostgreSQL rounds) when a decimal goes to an integer type; a bit becomes '1'/'0' as a string,
+    // and a string type with a length cuts the text to it
     static string IntOperand(DataTypeReference dt, string operand) =>
         dt is SqlDataTypeReference s && s.SqlDataTypeOption is SqlDataTypeOption.Int or SqlDataTypeOption.BigInt or SqlDataTypeOption.SmallInt or SqlDataTypeOption.TinyInt
             ? "tds_meta.trunc0(" + operand + ")" : operand;
 
+    static string Operand(DataTypeReference dt, ScalarExpression p, string operand)
+    {
+        if (dt is not SqlDataTypeReference s || s.SqlDataTypeOption is not (SqlDataTypeOption.VarChar or SqlDataTypeOption.NVarChar or SqlDataTypeOption.Char or SqlDataTypeOption.NChar))
+            return IntOperand(dt, operand);
+        if (p is Literal || p is UnaryExpression { Expression: Literal }) return operand;
+        string t = "tds_meta.tostr(" + operand + ")";
+        int n = dt2(dt);
+        return n > 0 ? "left(" + t + ", " + n + ")" : t;
+    }
+
     public override void ExplicitVisit(CastCall node)
     {
         base.ExplicitVisit(node);
-        Replace(node, () => $"CAST({IntOperand(node.DataType, R(node.Parameter))} AS {R(node.DataType)})");
+        Replace(node, () => $"CAST({Operand(node.DataType, node.Parameter, R(node.Parameter))} AS {R(node.DataType)})");
     }
     static int dt2(DataTypeReference d) => d is SqlDataTypeReference s && s.Parameters.Count > 0 && int.TryParse(s.Parameters[0].Value, out var n) ? n : 0;
     public override void ExplicitVisit(TryConvertCall node)
