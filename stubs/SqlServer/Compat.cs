@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "21";
+    const string Version = "22";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -334,6 +334,21 @@ CREATE OR REPLACE FUNCTION public.col_name(integer, integer) RETURNS citext LANG
 CREATE OR REPLACE FUNCTION public.columnproperty(integer, text, text) RETURNS integer LANGUAGE sql STABLE AS $f$
 SELECT CASE lower($3) WHEN 'columnid' THEN attnum::int WHEN 'allowsnull' THEN (NOT attnotnull)::int WHEN 'isidentity' THEN (attidentity <> '')::int WHEN 'iscomputed' THEN (attgenerated <> '')::int ELSE NULL END
 FROM pg_attribute WHERE attrelid = $1::oid AND attname = lower($2) AND NOT attisdropped $f$;
+-- COL_LENGTH: bytes of the declared T-SQL type (kept as the column comment), NULL when there is no such column
+CREATE OR REPLACE FUNCTION public.col_length(text, text) RETURNS integer LANGUAGE sql STABLE AS $f$
+SELECT CASE
+  WHEN d ~* 'max' THEN -1
+  WHEN d ~* '^n(var)?char\s*\(' THEN 2 * substring(d FROM '\((\d+)')::int
+  WHEN d ~* '^(var)?(char|binary)\s*\(' THEN substring(d FROM '\((\d+)')::int
+  WHEN d ~* '^tinyint' THEN 1
+  WHEN d ~* '^(numeric|decimal)' THEN CASE WHEN coalesce(substring(d FROM '\((\d+)')::int, 18) <= 9 THEN 5 WHEN coalesce(substring(d FROM '\((\d+)')::int, 18) <= 19 THEN 9
+    WHEN substring(d FROM '\((\d+)')::int <= 28 THEN 13 ELSE 17 END
+  WHEN d ~* '^(rowversion|timestamp|datetime|money|bigint|float)$' THEN 8
+  WHEN d ~* '^date$' THEN 3
+  WHEN a.attlen > 0 THEN a.attlen::int
+  ELSE -1 END
+FROM (SELECT a.*, coalesce(col_description(a.attrelid, a.attnum), '') AS d FROM pg_attribute a
+      WHERE a.attrelid = public.object_id($1)::oid AND a.attname = lower($2) AND a.attnum > 0 AND NOT a.attisdropped) a $f$;
 CREATE OR REPLACE FUNCTION public.schema_id(text DEFAULT 'dbo') RETURNS integer LANGUAGE sql STABLE AS
   $f$SELECT oid::int FROM pg_namespace WHERE nspname = CASE WHEN lower($1) = 'dbo' THEN 'public' ELSE lower($1) END$f$;
 CREATE OR REPLACE FUNCTION public.db_id(text DEFAULT NULL) RETURNS integer LANGUAGE sql STABLE AS
