@@ -453,7 +453,8 @@ class Translator : TSqlFragmentVisitor
             var refs = node.FromClause.TableReferences;
             QualifiedJoin qj0 = refs.Count == 1 ? refs[0] as QualifiedJoin : null;
             var leftmostJoin = qj0; while (leftmostJoin?.FirstTableReference is QualifiedJoin inner) leftmostJoin = inner;
-            if (leftmostJoin != null && leftmostJoin != qj0 && leftmostJoin.FirstTableReference is NamedTableReference lm
+            if (leftmostJoin != null && leftmostJoin.QualifiedJoinType == QualifiedJoinType.LeftOuter || node.TopRowFilter != null || node.OutputClause != null) { }
+            else if (leftmostJoin != null && leftmostJoin != qj0 && leftmostJoin.FirstTableReference is NamedTableReference lm
                 && (lm.Alias?.Value ?? lm.SchemaObject.BaseIdentifier.Value).Equals(alias, StringComparison.OrdinalIgnoreCase))
             {
                 // UPDATE a … FROM ((t a JOIN b ON c1) JOIN c ON c2) → UPDATE t AS a … FROM b JOIN c ON c2 WHERE c1
@@ -462,21 +463,62 @@ class Translator : TSqlFragmentVisitor
                     : Strip((QualifiedJoin)q.FirstTableReference) + JoinWord(q.QualifiedJoinType) + R(q.SecondTableReference) + " ON " + R(q.SearchCondition);
                 Replace(node.FromClause, () => "FROM " + Strip(qj0) + (node.WhereClause == null ? " WHERE (" + R(leftmostJoin.SearchCondition) + ")" : ""));
                 if (node.WhereClause != null) Replace(node.WhereClause, () => "WHERE (" + R(leftmostJoin.SearchCondition) + ") AND (" + R(node.WhereClause.SearchCondition) + ")");
+                return;
             }
             else if (refs.Count == 1 && refs[0] is QualifiedJoin qj && qj.FirstTableReference is NamedTableReference first
                 && (first.Alias?.Value ?? first.SchemaObject.BaseIdentifier.Value).Equals(alias, StringComparison.OrdinalIgnoreCase))
             {
-                // UPDATE t AS a SET … FROM <second> WHERE <join cond> AND <where>  (LEFT JOIN treated as inner join)
+                // UPDATE t AS a SET … FROM <second> WHERE <join cond> AND <where>
                 Replace(nt, () => ObjName(first.SchemaObject) + " AS " + Id(alias));
                 Replace(node.FromClause, () => "FROM " + R(qj.SecondTableReference) + (node.WhereClause == null ? " WHERE (" + R(qj.SearchCondition) + ")" : ""));
                 if (node.WhereClause != null) Replace(node.WhereClause, () => "WHERE (" + R(qj.SearchCondition) + ") AND (" + R(node.WhereClause.SearchCondition) + ")");
+                return;
             }
             else if (refs.Count == 1 && refs[0] is NamedTableReference only && only.Alias != null && only.Alias.Value.Equals(alias, StringComparison.OrdinalIgnoreCase))
             {
                 Replace(nt, () => ObjName(only.SchemaObject) + " AS " + Id(alias));
                 Remove(node.FromClause.FirstTokenIndex, node.FromClause.LastTokenIndex);
+                return;
             }
+            // Any other shape (the target after an outer join, or not first): the new values are worked out by the T-SQL
+            // FROM/WHERE as written, with the row's ctid, and the target rows are updated from that by ctid.
+            var target = FindNamed(refs, alias);
+            if (target == null || node.TopRowFilter != null || node.OutputClause != null || !node.SetClauses.All(c => c is AssignmentSetClause a && a.Column != null)) return;
+            var sets = node.SetClauses.Cast<AssignmentSetClause>().ToList();
+            Replace(node, () =>
+            {
+                string Val(AssignmentSetClause a)
+                {
+                    string v = "(" + R(a.NewValue) + ")", col = Id(alias) + "." + Id(a.Column.MultiPartIdentifier.Identifiers[^1].Value);
+                    return a.AssignmentKind switch
+                    {
+                        AssignmentKind.AddEquals => col + " + " + v, AssignmentKind.SubtractEquals => col + " - " + v,
+                        AssignmentKind.MultiplyEquals => col + " * " + v, AssignmentKind.DivideEquals => col + " / " + v, _ => v
+                    };
+                }
+                return "UPDATE " + ObjName(target.SchemaObject) + " AS " + Id(alias) + " SET "
+                    + string.Join(", ", sets.Select((a, i) => Id(a.Column.MultiPartIdentifier.Identifiers[^1].Value) + " = tds_sub.tds_v" + i))
+                    + " FROM (SELECT " + Id(alias) + ".ctid AS tds_ctid, " + string.Join(", ", sets.Select((a, i) => Val(a) + " AS tds_v" + i))
+                    + " " + R(node.FromClause) + (node.WhereClause != null ? " " + R(node.WhereClause) : "") + ") AS tds_sub WHERE "
+                    + Id(alias) + ".ctid = tds_sub.tds_ctid";
+            });
         }
+    }
+
+    static NamedTableReference FindNamed(IEnumerable<TableReference> refs, string alias)
+    {
+        foreach (var r in refs)
+        {
+            var found = r switch
+            {
+                NamedTableReference n when (n.Alias?.Value ?? n.SchemaObject.BaseIdentifier.Value).Equals(alias, StringComparison.OrdinalIgnoreCase) => n,
+                JoinTableReference j => FindNamed(new[] { j.FirstTableReference, j.SecondTableReference }, alias),
+                JoinParenthesisTableReference p => FindNamed(new[] { p.Join }, alias),
+                _ => null
+            };
+            if (found != null) return found;
+        }
+        return null;
     }
 
     public override void ExplicitVisit(DeleteSpecification node)
