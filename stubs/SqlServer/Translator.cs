@@ -532,7 +532,16 @@ class Translator : TSqlFragmentVisitor
         while (leftmostJoin?.FirstTableReference is QualifiedJoin inner) leftmostJoin = inner;
         if (leftmostJoin != null) lm = leftmostJoin.FirstTableReference as NamedTableReference;
         else lm = tref as NamedTableReference;
-        if (lm == null || !(lm.Alias?.Value ?? lm.SchemaObject.BaseIdentifier.Value).Equals(alias, StringComparison.OrdinalIgnoreCase)) return;
+        if (lm == null || !(lm.Alias?.Value ?? lm.SchemaObject.BaseIdentifier.Value).Equals(alias, StringComparison.OrdinalIgnoreCase)
+            || leftmostJoin?.QualifiedJoinType == QualifiedJoinType.LeftOuter)
+        {
+            // the target after an outer join or not first: the rows are chosen by the T-SQL FROM/WHERE as written, by ctid
+            var target = FindNamed(node.FromClause.TableReferences, alias);
+            if (target == null || node.TopRowFilter != null || node.OutputClause != null) return;
+            Replace(node, () => "DELETE FROM " + ObjName(target.SchemaObject) + " AS " + Id(alias) + " WHERE " + Id(alias) + ".ctid IN (SELECT "
+                + Id(alias) + ".ctid " + R(node.FromClause) + (node.WhereClause != null ? " " + R(node.WhereClause) : "") + ")");
+            return;
+        }
         Replace(node.FirstTokenIndex + 1, nt.LastTokenIndex, () => " FROM " + ObjName(lm.SchemaObject) + " AS " + Id(alias));
         if (leftmostJoin == null)
         {
