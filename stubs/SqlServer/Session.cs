@@ -851,13 +851,13 @@ class Session
                 case Kind.Bit:
                     return val is bool ? val : Conv.ToBool(val is string s0 ? s0.Trim() : val);
                 case Kind.Int1: case Kind.Int2: case Kind.Int4:
-                    return val switch { int => val, string s => int.Parse(s.Trim(), inv), bool b => b ? 1 : 0, decimal d => (int)Math.Truncate(d), double d => (int)Math.Truncate(d), _ => Convert.ToInt32(val) };
+                    return val switch { int or short or byte => val, string s => int.Parse(s.Trim(), inv), bool b => b ? 1 : 0, decimal d => (int)Math.Truncate(d), double d => (int)Math.Truncate(d), _ => Convert.ToInt32(val) };
                 case Kind.Int8:
-                    return val switch { long => val, string s => long.Parse(s.Trim(), inv), bool b => b ? 1L : 0L, decimal d => (long)Math.Truncate(d), double d => (long)Math.Truncate(d), _ => Convert.ToInt64(val) };
+                    return val switch { long or int or short or byte => val, string s => long.Parse(s.Trim(), inv), bool b => b ? 1L : 0L, decimal d => (long)Math.Truncate(d), double d => (long)Math.Truncate(d), _ => Convert.ToInt64(val) };
                 case Kind.Decimal: case Kind.Money:
                     return val switch { decimal => val, string s => decimal.Parse(s.Trim(), System.Globalization.NumberStyles.Float, inv), bool b => b ? 1m : 0m, _ => Convert.ToDecimal(val) };
                 case Kind.Float4: case Kind.Float8:
-                    return val switch { double => val, string s => double.Parse(s.Trim(), inv), bool b => b ? 1d : 0d, _ => Convert.ToDouble(val) };
+                    return val switch { double or float => val, string s => double.Parse(s.Trim(), inv), bool b => b ? 1d : 0d, _ => Convert.ToDouble(val) };
                 case Kind.Date:
                     return val is string ds ? ParseDate(ds).Date : val is DateTime dd ? dd.Date : val;
                 case Kind.DateTime: case Kind.SmallDateTime: case Kind.DateTime2:
