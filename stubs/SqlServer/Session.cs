@@ -959,8 +959,57 @@ class Session
         }
     }
 
+    class VarRefs : TSqlFragmentVisitor
+    {
+        public readonly HashSet<string> Names = new(StringComparer.OrdinalIgnoreCase);
+        public override void Visit(VariableReference node) => Names.Add(node.Name);
+    }
+
+    /// <summary>SELECT @a = f(@a, col) … FROM …: each row sees the values the rows before it left, as in SQL Server. The rows are
+    /// taken one at a time (OFFSET k) with the variables' current values.</summary>
+    bool SelectAssignRows(SelectStatement sel, QuerySpecification qs, Ctx c)
+    {
+        var elems = qs.SelectElements.OfType<SelectSetVariable>().ToList();
+        if (qs.FromClause == null || qs.TopRowFilter != null || elems.Count != qs.SelectElements.Count) return false;
+        var targets = new HashSet<string>(elems.Select(e => e.Variable.Name), StringComparer.OrdinalIgnoreCase);
+        var refs = new VarRefs(); foreach (var e in elems) e.Expression.Accept(refs);
+        if (!refs.Names.Overlaps(targets) && elems.All(e => e.AssignmentKind == AssignmentKind.Equals)) return false;
+        // @v = @v + x / @v += x on every element (x naming none of the variables): done in one query with string_agg/sum
+        bool Others(ScalarExpression x) { var r = new VarRefs(); x.Accept(r); return r.Names.Overlaps(targets); }
+        bool Simple(SelectSetVariable e)
+        {
+            if (e.AssignmentKind == AssignmentKind.AddEquals) return !Others(e.Expression);
+            if (e.AssignmentKind != AssignmentKind.Equals) return false;
+            var x = e.Expression; var parts = new List<ScalarExpression>();
+            while (x is BinaryExpression b && b.BinaryExpressionType == BinaryExpressionType.Add) { parts.Add(b.SecondExpression); x = b.FirstExpression; }
+            return x is VariableReference vr && vr.Name.Equals(e.Variable.Name, StringComparison.OrdinalIgnoreCase) && parts.Count > 0 && !parts.Any(Others);
+        }
+        if (elems.All(Simple)) return false;
+        var toks = sel.ScriptTokenStream;
+        string Text(TSqlFragment f) => string.Concat(toks.Skip(f.FirstTokenIndex).Take(f.LastTokenIndex - f.FirstTokenIndex + 1).Select(t => t.Text));
+        int lastElem = elems[^1].LastTokenIndex;
+        string rest = string.Concat(toks.Skip(lastElem + 1).Take(sel.LastTokenIndex - lastElem).Select(t => t.Text)).TrimEnd().TrimEnd(';');
+        var tr = Translator.Translate(Parse("SELECT " + string.Join(", ", elems.Select(e => "(" + Text(e.Expression) + ")")) + " " + rest).Batches[0].Statements[0], TableVars(c));
+        long n = 0;
+        while (!cancel)
+        {
+            var rows = Query(tr.Sql + " OFFSET " + n + " LIMIT 1", tr, c, out _);
+            if (rows.Count == 0) break;
+            for (int i = 0; i < elems.Count; i++)
+            {
+                var v = GetVar(elems[i].Variable.Name, c);
+                v.Value = ToDeclared(Assign(v.Value, rows[0][i], elems[i].AssignmentKind), v.Type);
+            }
+            n++;
+        }
+        rowcount = n;
+        Done(c, 0xC1, n, true);
+        return true;
+    }
+
     void SelectAssign(SelectStatement sel, QuerySpecification qs, Ctx c)
     {
+        if (SelectAssignRows(sel, qs, c)) return;
         var tr = Translator.Translate(sel, TableVars(c));
         // replace "@v = expr" elements: translate each element on its own
         var exprs = new List<string>(); var targets = new List<string>();
