@@ -154,12 +154,14 @@ static class Functions
                 break;
             case SelectStatement sel when sel.QueryExpression is QuerySpecification qs && qs.SelectElements.All(e => e is SelectSetVariable):
                 {
-                    // SELECT @a = x, @b = y FROM … → SELECT x, y INTO v_a, v_b FROM …
-                    var full = Translator.Do(sel, TableVar, V).Sql;
+                    // SELECT @a = x, @b = y → SELECT x, y INTO v_a, v_b; with a FROM clause every row is assigned in turn, so the
+                    // variables keep the last row's values and stay as they were when there is none:
+                    // FOR v_a, v_b IN SELECT x, y FROM … LOOP END LOOP
                     var elems = qs.SelectElements.Cast<SelectSetVariable>().ToList();
                     var sel2 = new StringBuilder("SELECT ");
                     sel2.Append(string.Join(", ", elems.Select(e => Tr(e.Expression))));
-                    sel2.Append(" INTO ").Append(string.Join(", ", elems.Select(e => V(e.Variable.Name))));
+                    bool rows = qs.FromClause != null;
+                    if (!rows) sel2.Append(" INTO ").Append(string.Join(", ", elems.Select(e => V(e.Variable.Name))));
                     var toks = sel.ScriptTokenStream;
                     int last = elems[^1].LastTokenIndex;
                     string restT = string.Concat(toks.Skip(last + 1).Take(sel.LastTokenIndex - last).Select(t => t.Text));
@@ -173,7 +175,8 @@ static class Functions
                             sel2.Append(t.Substring(t.IndexOf("1 AS \"x\"", StringComparison.Ordinal) + 8));
                         }
                     }
-                    sb.Append(pad).Append(sel2).Append(";\n");
+                    if (rows) sb.Append(pad).Append("FOR ").Append(string.Join(", ", elems.Select(e => V(e.Variable.Name)))).Append(" IN ").Append(sel2).Append(" LOOP NULL; END LOOP;\n");
+                    else sb.Append(pad).Append(sel2).Append(";\n");
                     break;
                 }
             default:

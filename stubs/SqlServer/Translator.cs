@@ -236,8 +236,11 @@ class Translator : TSqlFragmentVisitor
         }
         else
         {
-            // schema.function(...)
+            // schema.function(...); dbo is PostgreSQL's public
             Replace(ft, ft, () => Id(node.FunctionName.Value));
+            if (node.CallTarget is MultiPartIdentifierCallTarget mp && mp.MultiPartIdentifier.Identifiers[^1] is Identifier sch
+                && sch.Value.Equals("dbo", StringComparison.OrdinalIgnoreCase))
+                Replace(sch, () => "public");
         }
     }
 
