@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "17";
+    const string Version = "22";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -142,6 +142,10 @@ CREATE OR REPLACE FUNCTION tds_meta.trunc0(double precision) RETURNS double prec
 CREATE OR REPLACE FUNCTION tds_meta.trunc0(text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1';
 CREATE OR REPLACE FUNCTION tds_meta.trunc0(bigint) RETURNS bigint LANGUAGE sql IMMUTABLE AS 'SELECT $1';
 CREATE OR REPLACE FUNCTION tds_meta.trunc0(boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1';
+-- a value converted to a string type: bit gives '1'/'0'
+CREATE OR REPLACE FUNCTION tds_meta.tostr(boolean) RETURNS text LANGUAGE sql IMMUTABLE AS $f$SELECT CASE WHEN $1 THEN '1' WHEN NOT $1 THEN '0' END$f$;
+CREATE OR REPLACE FUNCTION tds_meta.tostr(anyelement) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1::text';
+CREATE OR REPLACE FUNCTION tds_meta.tostr(text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1';
 -- SUM over int/smallint gives int in SQL Server (bigint in PostgreSQL)
 CREATE OR REPLACE FUNCTION tds_meta.sumtype(bigint) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT $1::int';
 CREATE OR REPLACE FUNCTION tds_meta.sumtype(numeric) RETURNS numeric LANGUAGE sql IMMUTABLE AS 'SELECT $1';
@@ -161,6 +165,10 @@ CREATE OR REPLACE FUNCTION public.tds_inteqb(integer, boolean) RETURNS boolean L
 CREATE OR REPLACE FUNCTION public.tds_intneb(integer, boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $2 <> ($1 <> 0)';
 CREATE OR REPLACE FUNCTION public.tds_boolplus(boolean, integer) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT $1::int + $2';
 CREATE OR REPLACE FUNCTION public.tds_intplusb(integer, boolean) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT $1 + $2::int';
+CREATE OR REPLACE FUNCTION public.tds_booleqt(boolean, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 = $2::boolean';
+CREATE OR REPLACE FUNCTION public.tds_boolnet(boolean, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 <> $2::boolean';
+CREATE OR REPLACE FUNCTION public.tds_texteqb(text, boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::boolean = $2';
+CREATE OR REPLACE FUNCTION public.tds_textneb(text, boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::boolean <> $2';
 CREATE OR REPLACE FUNCTION public.tds_citexteq(citext, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 = $2::citext';
 CREATE OR REPLACE FUNCTION public.tds_citextne(citext, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 <> $2::citext';
 CREATE OR REPLACE FUNCTION public.tds_textceq(text, citext) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::citext = $2';
@@ -178,6 +186,13 @@ DO $d$ BEGIN
   CREATE OPERATOR public.<> (LEFTARG = text, RIGHTARG = citext, FUNCTION = public.tds_textcne);
 EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $d$;
 
+-- bit compared with a string parameter ('1'/'0')
+DO $d$ BEGIN
+  CREATE OPERATOR public.= (LEFTARG = boolean, RIGHTARG = text, FUNCTION = public.tds_booleqt);
+  CREATE OPERATOR public.<> (LEFTARG = boolean, RIGHTARG = text, FUNCTION = public.tds_boolnet);
+  CREATE OPERATOR public.= (LEFTARG = text, RIGHTARG = boolean, FUNCTION = public.tds_texteqb);
+  CREATE OPERATOR public.<> (LEFTARG = text, RIGHTARG = boolean, FUNCTION = public.tds_textneb);
+EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $d$;
 -- numbers compared with string parameters: SQL Server converts the string
 DO $d$ DECLARE t text; BEGIN
   FOREACH t IN ARRAY ARRAY['integer','smallint','bigint','numeric'] LOOP
@@ -319,6 +334,21 @@ CREATE OR REPLACE FUNCTION public.col_name(integer, integer) RETURNS citext LANG
 CREATE OR REPLACE FUNCTION public.columnproperty(integer, text, text) RETURNS integer LANGUAGE sql STABLE AS $f$
 SELECT CASE lower($3) WHEN 'columnid' THEN attnum::int WHEN 'allowsnull' THEN (NOT attnotnull)::int WHEN 'isidentity' THEN (attidentity <> '')::int WHEN 'iscomputed' THEN (attgenerated <> '')::int ELSE NULL END
 FROM pg_attribute WHERE attrelid = $1::oid AND attname = lower($2) AND NOT attisdropped $f$;
+-- COL_LENGTH: bytes of the declared T-SQL type (kept as the column comment), NULL when there is no such column
+CREATE OR REPLACE FUNCTION public.col_length(text, text) RETURNS integer LANGUAGE sql STABLE AS $f$
+SELECT CASE
+  WHEN d ~* 'max' THEN -1
+  WHEN d ~* '^n(var)?char\s*\(' THEN 2 * substring(d FROM '\((\d+)')::int
+  WHEN d ~* '^(var)?(char|binary)\s*\(' THEN substring(d FROM '\((\d+)')::int
+  WHEN d ~* '^tinyint' THEN 1
+  WHEN d ~* '^(numeric|decimal)' THEN CASE WHEN coalesce(substring(d FROM '\((\d+)')::int, 18) <= 9 THEN 5 WHEN coalesce(substring(d FROM '\((\d+)')::int, 18) <= 19 THEN 9
+    WHEN substring(d FROM '\((\d+)')::int <= 28 THEN 13 ELSE 17 END
+  WHEN d ~* '^(rowversion|timestamp|datetime|money|bigint|float)$' THEN 8
+  WHEN d ~* '^date$' THEN 3
+  WHEN a.attlen > 0 THEN a.attlen::int
+  ELSE -1 END
+FROM (SELECT a.*, coalesce(col_description(a.attrelid, a.attnum), '') AS d FROM pg_attribute a
+      WHERE a.attrelid = public.object_id($1)::oid AND a.attname = lower($2) AND a.attnum > 0 AND NOT a.attisdropped) a $f$;
 CREATE OR REPLACE FUNCTION public.schema_id(text DEFAULT 'dbo') RETURNS integer LANGUAGE sql STABLE AS
   $f$SELECT oid::int FROM pg_namespace WHERE nspname = CASE WHEN lower($1) = 'dbo' THEN 'public' ELSE lower($1) END$f$;
 CREATE OR REPLACE FUNCTION public.db_id(text DEFAULT NULL) RETURNS integer LANGUAGE sql STABLE AS
@@ -348,7 +378,8 @@ CREATE OR REPLACE VIEW sys.objects AS
   SELECT p.name::citext, public.object_id(p.schema_name || '.' || p.name), (SELECT oid::int FROM pg_namespace WHERE nspname = p.schema_name), 0, 'P'::citext, 'SQL_STORED_PROCEDURE'::citext, false FROM tds_meta.procs p
   UNION ALL
   SELECT p.proname::citext, p.oid::int, p.pronamespace::int, 0, 'FN'::citext, 'SQL_SCALAR_FUNCTION'::citext, false
-  FROM pg_proc p JOIN pg_namespace n ON n.oid = p.pronamespace WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is','public');
+  FROM pg_proc p JOIN pg_namespace n ON n.oid = p.pronamespace WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is','public')
+    AND p.prorettype <> 'trigger'::regtype;
 CREATE OR REPLACE VIEW sys.tables AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'U';
 CREATE OR REPLACE VIEW sys.views AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'V';
 CREATE OR REPLACE VIEW sys.procedures AS SELECT name, object_id, schema_id, parent_object_id, type, type_desc, is_ms_shipped FROM sys.objects WHERE type = 'P';
@@ -423,7 +454,7 @@ CREATE OR REPLACE VIEW tds_is.schemata AS SELECT public.db_name() AS catalog_nam
 CREATE OR REPLACE VIEW tds_is.routines AS
   SELECT public.db_name() AS routine_catalog, schema_name::citext AS routine_schema, name::citext AS routine_name, 'PROCEDURE'::citext AS routine_type FROM tds_meta.procs
   UNION ALL SELECT public.db_name(), n.nspname::citext, p.proname::citext, 'FUNCTION'::citext FROM pg_proc p JOIN pg_namespace n ON n.oid = p.pronamespace
-  WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is','public');
+  WHERE n.nspname NOT IN ('pg_catalog','information_schema','tds_meta','sys','tds_is','public') AND p.prorettype <> 'trigger'::regtype;
 CREATE OR REPLACE VIEW tds_is.table_constraints AS
   SELECT public.db_name() AS constraint_catalog, n.nspname::citext AS constraint_schema, c.conname::citext AS constraint_name, cl.relname::citext AS table_name,
          (CASE c.contype WHEN 'f' THEN 'FOREIGN KEY' WHEN 'p' THEN 'PRIMARY KEY' WHEN 'u' THEN 'UNIQUE' ELSE 'CHECK' END)::citext AS constraint_type

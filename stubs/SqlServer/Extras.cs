@@ -7,7 +7,17 @@ namespace SqlServerStandIn;
 
 static class Functions
 {
-    static string V(string name) => "v_" + name.TrimStart('@').ToLowerInvariant();
+    static string V(string name) => name.StartsWith("@@") ? Global(name) : "v_" + name.TrimStart('@').ToLowerInvariant();
+
+    // SCOPE_IDENTITY()/@@IDENTITY: the identity value of the table the last INSERT before it wrote to
+    [ThreadStatic] static string lastInsert;
+    static string Global(string name) => name.ToUpperInvariant() switch
+    {
+        "@@IDENTITY" => lastInsert == null ? "NULL::numeric" : "tds_meta.last_identity('" + lastInsert.Replace("'", "''") + "')::numeric",
+        "@@TRANCOUNT" => "1",
+        "@@ERROR" => "0",
+        _ => "NULL"
+    };
 
     /// <summary>CREATE FUNCTION schema.f(@p type…) RETURNS type AS BEGIN … END → CREATE OR REPLACE FUNCTION … LANGUAGE plpgsql.</summary>
     public static string Translate(SchemaObjectName name, IList<ProcedureParameter> pars, FunctionReturnType ret, StatementList body, bool replace)
@@ -62,7 +72,7 @@ static class Functions
         foreach (char ch in fn.ToLowerInvariant()) h = (h ^ ch) * 16777619;
         return Translator.Id("tv_" + v.TrimStart('@').ToLowerInvariant() + "_" + h.ToString("x8"));
     }
-    static void Begin(string fname) { tableVars = new(StringComparer.OrdinalIgnoreCase); current = fname; }
+    static void Begin(string fname) { tableVars = new(StringComparer.OrdinalIgnoreCase); current = fname; lastInsert = null; }
 
     [ThreadStatic] static bool inTrigger;
 
@@ -144,12 +154,14 @@ static class Functions
                 break;
             case SelectStatement sel when sel.QueryExpression is QuerySpecification qs && qs.SelectElements.All(e => e is SelectSetVariable):
                 {
-                    // SELECT @a = x, @b = y FROM … → SELECT x, y INTO v_a, v_b FROM …
-                    var full = Translator.Do(sel, TableVar, V).Sql;
+                    // SELECT @a = x, @b = y → SELECT x, y INTO v_a, v_b; with a FROM clause every row is assigned in turn, so the
+                    // variables keep the last row's values and stay as they were when there is none:
+                    // FOR v_a, v_b IN SELECT x, y FROM … LOOP END LOOP
                     var elems = qs.SelectElements.Cast<SelectSetVariable>().ToList();
                     var sel2 = new StringBuilder("SELECT ");
                     sel2.Append(string.Join(", ", elems.Select(e => Tr(e.Expression))));
-                    sel2.Append(" INTO ").Append(string.Join(", ", elems.Select(e => V(e.Variable.Name))));
+                    bool rows = qs.FromClause != null;
+                    if (!rows) sel2.Append(" INTO ").Append(string.Join(", ", elems.Select(e => V(e.Variable.Name))));
                     var toks = sel.ScriptTokenStream;
                     int last = elems[^1].LastTokenIndex;
                     string restT = string.Concat(toks.Skip(last + 1).Take(sel.LastTokenIndex - last).Select(t => t.Text));
@@ -163,11 +175,14 @@ static class Functions
                             sel2.Append(t.Substring(t.IndexOf("1 AS \"x\"", StringComparison.Ordinal) + 8));
                         }
                     }
-                    sb.Append(pad).Append(sel2).Append(";\n");
+                    if (rows) sb.Append(pad).Append("FOR ").Append(string.Join(", ", elems.Select(e => V(e.Variable.Name)))).Append(" IN ").Append(sel2).Append(" LOOP NULL; END LOOP;\n");
+                    else sb.Append(pad).Append(sel2).Append(";\n");
                     break;
                 }
             default:
                 sb.Append(pad).Append(Translator.Do(st, TableVar, V).Sql).Append(";\n");
+                if (st is InsertStatement ins && ins.InsertSpecification.Target is NamedTableReference nt && nt.SchemaObject.BaseIdentifier.Value is string tn && !tn.StartsWith("@"))
+                    lastInsert = Translator.Id(nt.SchemaObject.SchemaIdentifier == null || nt.SchemaObject.SchemaIdentifier.Value.Equals("dbo", StringComparison.OrdinalIgnoreCase) ? "public" : nt.SchemaObject.SchemaIdentifier.Value) + "." + Translator.Id(tn);
                 break;
         }
     }

@@ -851,13 +851,13 @@ class Session
                 case Kind.Bit:
                     return val is bool ? val : Conv.ToBool(val is string s0 ? s0.Trim() : val);
                 case Kind.Int1: case Kind.Int2: case Kind.Int4:
-                    return val switch { int => val, string s => int.Parse(s.Trim(), inv), bool b => b ? 1 : 0, decimal d => (int)Math.Truncate(d), double d => (int)Math.Truncate(d), _ => Convert.ToInt32(val) };
+                    return val switch { int or short or byte => val, string s => int.Parse(s.Trim(), inv), bool b => b ? 1 : 0, decimal d => (int)Math.Truncate(d), double d => (int)Math.Truncate(d), _ => Convert.ToInt32(val) };
                 case Kind.Int8:
-                    return val switch { long => val, string s => long.Parse(s.Trim(), inv), bool b => b ? 1L : 0L, decimal d => (long)Math.Truncate(d), double d => (long)Math.Truncate(d), _ => Convert.ToInt64(val) };
+                    return val switch { long or int or short or byte => val, string s => long.Parse(s.Trim(), inv), bool b => b ? 1L : 0L, decimal d => (long)Math.Truncate(d), double d => (long)Math.Truncate(d), _ => Convert.ToInt64(val) };
                 case Kind.Decimal: case Kind.Money:
                     return val switch { decimal => val, string s => decimal.Parse(s.Trim(), System.Globalization.NumberStyles.Float, inv), bool b => b ? 1m : 0m, _ => Convert.ToDecimal(val) };
                 case Kind.Float4: case Kind.Float8:
-                    return val switch { double => val, string s => double.Parse(s.Trim(), inv), bool b => b ? 1d : 0d, _ => Convert.ToDouble(val) };
+                    return val switch { double or float => val, string s => double.Parse(s.Trim(), inv), bool b => b ? 1d : 0d, _ => Convert.ToDouble(val) };
                 case Kind.Date:
                     return val is string ds ? ParseDate(ds).Date : val is DateTime dd ? dd.Date : val;
                 case Kind.DateTime: case Kind.SmallDateTime: case Kind.DateTime2:
@@ -959,8 +959,57 @@ class Session
         }
     }
 
+    class VarRefs : TSqlFragmentVisitor
+    {
+        public readonly HashSet<string> Names = new(StringComparer.OrdinalIgnoreCase);
+        public override void Visit(VariableReference node) => Names.Add(node.Name);
+    }
+
+    /// <summary>SELECT @a = f(@a, col) … FROM …: each row sees the values the rows before it left, as in SQL Server. The rows are
+    /// taken one at a time (OFFSET k) with the variables' current values.</summary>
+    bool SelectAssignRows(SelectStatement sel, QuerySpecification qs, Ctx c)
+    {
+        var elems = qs.SelectElements.OfType<SelectSetVariable>().ToList();
+        if (qs.FromClause == null || qs.TopRowFilter != null || elems.Count != qs.SelectElements.Count) return false;
+        var targets = new HashSet<string>(elems.Select(e => e.Variable.Name), StringComparer.OrdinalIgnoreCase);
+        var refs = new VarRefs(); foreach (var e in elems) e.Expression.Accept(refs);
+        if (!refs.Names.Overlaps(targets) && elems.All(e => e.AssignmentKind == AssignmentKind.Equals)) return false;
+        // @v = @v + x / @v += x on every element (x naming none of the variables): done in one query with string_agg/sum
+        bool Others(ScalarExpression x) { var r = new VarRefs(); x.Accept(r); return r.Names.Overlaps(targets); }
+        bool Simple(SelectSetVariable e)
+        {
+            if (e.AssignmentKind == AssignmentKind.AddEquals) return !Others(e.Expression);
+            if (e.AssignmentKind != AssignmentKind.Equals) return false;
+            var x = e.Expression; var parts = new List<ScalarExpression>();
+            while (x is BinaryExpression b && b.BinaryExpressionType == BinaryExpressionType.Add) { parts.Add(b.SecondExpression); x = b.FirstExpression; }
+            return x is VariableReference vr && vr.Name.Equals(e.Variable.Name, StringComparison.OrdinalIgnoreCase) && parts.Count > 0 && !parts.Any(Others);
+        }
+        if (elems.All(Simple)) return false;
+        var toks = sel.ScriptTokenStream;
+        string Text(TSqlFragment f) => string.Concat(toks.Skip(f.FirstTokenIndex).Take(f.LastTokenIndex - f.FirstTokenIndex + 1).Select(t => t.Text));
+        int lastElem = elems[^1].LastTokenIndex;
+        string rest = string.Concat(toks.Skip(lastElem + 1).Take(sel.LastTokenIndex - lastElem).Select(t => t.Text)).TrimEnd().TrimEnd(';');
+        var tr = Translator.Translate(Parse("SELECT " + string.Join(", ", elems.Select(e => "(" + Text(e.Expression) + ")")) + " " + rest).Batches[0].Statements[0], TableVars(c));
+        long n = 0;
+        while (!cancel)
+        {
+            var rows = Query(tr.Sql + " OFFSET " + n + " LIMIT 1", tr, c, out _);
+            if (rows.Count == 0) break;
+            for (int i = 0; i < elems.Count; i++)
+            {
+                var v = GetVar(elems[i].Variable.Name, c);
+                v.Value = ToDeclared(Assign(v.Value, rows[0][i], elems[i].AssignmentKind), v.Type);
+            }
+            n++;
+        }
+        rowcount = n;
+        Done(c, 0xC1, n, true);
+        return true;
+    }
+
     void SelectAssign(SelectStatement sel, QuerySpecification qs, Ctx c)
     {
+        if (SelectAssignRows(sel, qs, c)) return;
         var tr = Translator.Translate(sel, TableVars(c));
         // replace "@v = expr" elements: translate each element on its own
         var exprs = new List<string>(); var targets = new List<string>();
