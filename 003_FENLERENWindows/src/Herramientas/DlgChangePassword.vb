@@ -40,7 +40,12 @@ Public Class DlgChangePassword
             Exit Sub
         End If
 
-        Usuario.PassWord = TxtNueva.Text
+        Try
+            Usuario.PassWord = TxtNueva.Text
+        Catch ex As Exception
+            MessageBox.Show("No se ha podido cifrar la nueva contraseña:" & vbNewLine & ex.Message, "Cambiar contraseña", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
         If Not Usuario.Update() Then
             Tools.Tools.ShowDbErrorMessage(Usuario.ICONN.LastErrorMsg)
             Exit Sub
