@@ -614,7 +614,7 @@ Namespace WinForms
         ''' For example, clicking column 2 three times gives ascending, then descending, then
         ''' ascending.
         ''' </summary>
-        Public Overridable Sub Sort(ByVal ColumnIndex As Integer)
+        Public Overridable Overloads Sub Sort(ByVal ColumnIndex As Integer)
             If ColumnIndex = SortColumn Then
                 If (If(VirtualMode, VirtualSortDirection, Sorting) = Windows.Forms.SortOrder.Ascending) Then
                     Sort(ColumnIndex, Windows.Forms.SortOrder.Descending)
@@ -629,7 +629,7 @@ Namespace WinForms
         Private VirtualGroupBy, VirtualHeaderFormat, VirtualSortBy As String
         Private ownerDataCallbackImpl As DataCallBackImplementation
 
-        Public Overridable Sub Sort(ByVal ColumnIndex As Integer, ByVal SortOrder As Windows.Forms.SortOrder)
+        Public Overridable Overloads Sub Sort(ByVal ColumnIndex As Integer, ByVal SortOrder As Windows.Forms.SortOrder)
             If VirtualMode AndAlso VirtualData IsNot Nothing Then
                 Dim DataView As DataView = VirtualData.DefaultView
                 Dim SavedGroupBy As String = VirtualGroupBy
