@@ -215,9 +215,9 @@ Partial Public Class FrmMod347
                     ' Cliente. An explicit tipo is never overwritten.
                     If DgvOperadores.Rows(e.RowIndex).Cells(ClEsAcreedor.ColumnIndex).DataValue = -1 Then
                         Select Case Clave
-                            Case ClaveOperacionMod347.CompraVentaBienes, _
-                                 ClaveOperacionMod347.PagoRecibo, _
-                                 ClaveOperacionMod347.EntregaPerdidas
+                            Case ClaveOperacionMod347.A, _
+                                 ClaveOperacionMod347.D, _
+                                 ClaveOperacionMod347.G
                                 DgvOperadores.Rows(e.RowIndex).Cells(ClEsAcreedor.ColumnIndex).DataValue = TipoTerceroMod347.Proveedor
                             Case Else
                                 DgvOperadores.Rows(e.RowIndex).Cells(ClEsAcreedor.ColumnIndex).DataValue = TipoTerceroMod347.Cliente
@@ -235,9 +235,9 @@ Partial Public Class FrmMod347
                     ' set. This clave list must stay the same as the one used for the default tipo
                     ' above.
                     Select Case Clave
-                        Case ClaveOperacionMod347.CompraVentaBienes, _
-                                ClaveOperacionMod347.PagoRecibo, _
-                                ClaveOperacionMod347.EntregaPerdidas
+                        Case ClaveOperacionMod347.A, _
+                                ClaveOperacionMod347.D, _
+                                ClaveOperacionMod347.G
                             DgvOperadores.Rows(e.RowIndex).Cells(ClCliente.ColumnIndex).DataValue = Nothing
                             DgvOperadores.Rows(e.RowIndex).Cells(ClProveedor.ColumnIndex).DataValue = DgvOperadores.Rows(e.RowIndex).Cells(ClTercero.ColumnIndex).DataValue
                             CType(DgvOperadores.Rows(e.RowIndex).Cells(ClProveedor.ColumnIndex), DGVTextBoxCell).UpdateRelationData(True)

@@ -356,10 +356,10 @@ Partial Public Class FrmMod347
 
          Case TipoTerceroMod347.Cliente    ' = TipoMod349.Cliente
 
-            If Clave = ClaveOperacionMod347.ImporteAnualOperacionesConUnaMisaTributaciónForal Or
-               Clave = ClaveOperacionMod347.ImporteAnualOperacionesConLaRIGICanarias Or
-               Clave = ClaveOperacionMod347.OperacionesSujetasARequerimiento Or
-               Clave = ClaveOperacionMod347.ArrendamientosLocal Then
+            If Clave = ClaveOperacionMod347.B Or
+               Clave = ClaveOperacionMod347.C Or
+               Clave = ClaveOperacionMod347.E Or
+               Clave = ClaveOperacionMod347.F Then
 
                Return True
 
@@ -372,9 +372,9 @@ Partial Public Class FrmMod347
          ' Every non-client type, supplier or creditor, falls here.
          Case Else    ' = TipoMod349.Proveedor Or Clientes_Proveedores347.Acreedor
 
-            If Clave = ClaveOperacionMod347.ImporteAnualOperacionesConIRPFCdoArrendamiento Or
-               Clave = ClaveOperacionMod347.ImporteAnualOperacionesConIVACdoLiquidadoPorDestinatario Or
-               Clave = ClaveOperacionMod347.AnualidadDeCantidadesSatisfechasAPortesPorAgencia Then
+            If Clave = ClaveOperacionMod347.A Or
+               Clave = ClaveOperacionMod347.G Or
+               Clave = ClaveOperacionMod347.D Then
 
                Return True
 
