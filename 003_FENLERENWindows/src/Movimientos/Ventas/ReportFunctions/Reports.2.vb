@@ -18,13 +18,13 @@ Namespace Movimientos.Ventas.ReportFunctions
             Dim cl As New Data.Maestros.Clientes.Clientes
             Dim s As New Data.Maestros.Clientes.Sectores
             Dim Zona As New Data.Maestros.Clientes.Zonas
-            rpt.AddRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", , "C")
+            rpt.AddRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.LeftJoin, "C")
             ' Here V is the payment method. In the per-customer report V is the seller, so the
             ' column "V.Nombre" means different things in each report.
-            rpt.AddRelation(Preferences.CurrentSchema, "FPagos", "FPago", "ID", , "V")
+            rpt.AddRelation(Preferences.CurrentSchema, "FPagos", "FPago", "ID", RelationType.LeftJoin, "V")
             ' The delegation is joined on both Cliente and Delegacion=ID, so D only matches a
             ' delegation that belongs to the invoice's own customer.
-            With rpt.AddRelation(Preferences.CurrentSchema, "Delegaciones", "Cliente", "Cliente", , "D")
+            With rpt.AddRelation(Preferences.CurrentSchema, "Delegaciones", "Cliente", "Cliente", RelationType.LeftJoin, "D")
                 .LeftFields.Add(New SearchRelationField("Delegacion"))
                 .RightFields.Add(New SearchRelationField("ID"))
             End With
@@ -37,8 +37,8 @@ Namespace Movimientos.Ventas.ReportFunctions
             rpt.AddTextFilter("Hasta Nº Factura", SearchCondition.Menor, True, 10, "F.ID")
             rpt.AddTextFilter("Desde Cliente", SearchCondition.MayorIgual, True, 6, "F.Cliente").RelatedTable = cl
             rpt.AddTextFilter("Hasta Cliente", SearchCondition.Menor, True, 6, "F.Cliente").RelatedTable = cl
-            rpt.AddTextFilter("Delegación", , "D.Nombre")
-            rpt.AddTextFilter("Referencia", , "F.Referencia")
+            rpt.AddTextFilter("Delegación", SearchCondition.Like, "D.Nombre")
+            rpt.AddTextFilter("Referencia", SearchCondition.Like, "F.Referencia")
             rpt.AddTextFilter("Desde Sector Act. Cliente", SearchCondition.MayorIgual, True, 6, "C.Sector").RelatedTable = s
             rpt.AddTextFilter("Hasta Sector Act. Cliente", SearchCondition.Menor, True, 6, "C.Sector").RelatedTable = s
             rpt.AddTextFilter("Desde Vendedor", SearchCondition.MayorIgual, True, 3, "F.Vendedor").RelatedTable = v
@@ -121,8 +121,8 @@ Namespace Movimientos.Ventas.ReportFunctions
             Dim cl As New Data.Maestros.Clientes.Clientes
             Dim s As New Data.Maestros.Clientes.Sectores
             Dim Zona As New Data.Maestros.Clientes.Zonas
-            rpt.AddRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", , "C")
-            With rpt.AddRelation(Preferences.CurrentSchema, "Delegaciones", "Cliente", "Cliente", , "D")
+            rpt.AddRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.LeftJoin, "C")
+            With rpt.AddRelation(Preferences.CurrentSchema, "Delegaciones", "Cliente", "Cliente", RelationType.LeftJoin, "D")
                 .LeftFields.Add(New SearchRelationField("Delegacion"))
                 .RightFields.Add(New SearchRelationField("ID"))
             End With
@@ -132,8 +132,8 @@ Namespace Movimientos.Ventas.ReportFunctions
             rpt.AddTextFilter("Hasta Nº Factura", SearchCondition.Menor, True, 10, "F.ID")
             rpt.AddTextFilter("Desde Cliente", SearchCondition.MayorIgual, True, 6, "F.Cliente").RelatedTable = cl
             rpt.AddTextFilter("Hasta Cliente", SearchCondition.Menor, True, 6, "F.Cliente").RelatedTable = cl
-            rpt.AddTextFilter("Delegación", , "D.Nombre")
-            rpt.AddTextFilter("Referencia", , "F.Referencia")
+            rpt.AddTextFilter("Delegación", SearchCondition.Like, "D.Nombre")
+            rpt.AddTextFilter("Referencia", SearchCondition.Like, "F.Referencia")
             rpt.AddTextFilter("Desde Sector Act. Cliente", SearchCondition.MayorIgual, True, 6, "C.Sector").RelatedTable = s
             rpt.AddTextFilter("Hasta Sector Act. Cliente", SearchCondition.Menor, True, 6, "C.Sector").RelatedTable = s
             rpt.AddTextFilter("Desde Vendedor", SearchCondition.MayorIgual, True, 3, "F.Vendedor").RelatedTable = v
@@ -184,13 +184,13 @@ Namespace Movimientos.Ventas.ReportFunctions
             Dim cl As New Data.Maestros.Clientes.Clientes
             Dim s As New Data.Maestros.Clientes.Sectores
             Dim Zona As New Data.Maestros.Clientes.Zonas
-            rpt.AddRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", , "C")
-            With rpt.AddRelation(Preferences.CurrentSchema, "Delegaciones", "Cliente", "Cliente", , "D")
+            rpt.AddRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.LeftJoin, "C")
+            With rpt.AddRelation(Preferences.CurrentSchema, "Delegaciones", "Cliente", "Cliente", RelationType.LeftJoin, "D")
                 .LeftFields.Add(New SearchRelationField("Delegacion"))
                 .RightFields.Add(New SearchRelationField("ID"))
             End With
             ' Lets the per-customer report show the seller's name (V.Nombre) for F.Vendedor.
-            rpt.AddRelation(Preferences.CurrentSchema, "Vendedores", "vendedor", "ID", , "V")
+            rpt.AddRelation(Preferences.CurrentSchema, "Vendedores", "vendedor", "ID", RelationType.LeftJoin, "V")
 
             rpt.AddDatePickerFilter("Desde Fecha", SearchCondition.MayorIgual, "F.Fecha")
             rpt.AddDatePickerFilter("Hasta Fecha", SearchCondition.Menor, "F.Fecha")
@@ -198,8 +198,8 @@ Namespace Movimientos.Ventas.ReportFunctions
             rpt.AddTextFilter("Hasta Nº Factura", SearchCondition.Menor, True, 10, "F.ID")
             rpt.AddTextFilter("Desde Cliente", SearchCondition.MayorIgual, True, 6, "F.Cliente").RelatedTable = cl
             rpt.AddTextFilter("Hasta Cliente", SearchCondition.Menor, True, 6, "F.Cliente").RelatedTable = cl
-            rpt.AddTextFilter("Delegación", , "D.Nombre")
-            rpt.AddTextFilter("Referencia", , "F.Referencia")
+            rpt.AddTextFilter("Delegación", SearchCondition.Like, "D.Nombre")
+            rpt.AddTextFilter("Referencia", SearchCondition.Like, "F.Referencia")
             rpt.AddTextFilter("Desde Sector Act. Cliente", SearchCondition.MayorIgual, True, 6, "C.Sector").RelatedTable = s
             rpt.AddTextFilter("Hasta Sector Act. Cliente", SearchCondition.Menor, True, 6, "C.Sector").RelatedTable = s
             rpt.AddTextFilter("Desde Vendedor", SearchCondition.MayorIgual, True, 3, "F.Vendedor").RelatedTable = v

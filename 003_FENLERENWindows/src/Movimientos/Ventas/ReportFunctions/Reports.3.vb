@@ -20,13 +20,13 @@ Partial Public Module Reports
         ' means editing each of those strings.
         Dim RepDef As Pribeza.Data.ReportDefinition = New Pribeza.Data.ReportDefinition(Pribeza.Data.IConn.DefaultConnection, "LineasAlbaranesVenta", Preferences.CurrentSchema, "L")
         RepDef.DataSetName = "comando"
-        RepDef.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", lAli:="A")
-        RepDef.AddRelation(Preferences.CurrentSchema, "AlbaranesVenta", "Albaran", "ID", lAli:="AV")
-        RepDef.AddRelation(Preferences.CurrentSchema, "UnidMedidas", "UndMedida", "ID", lAli:="U")
+        RepDef.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", Pribeza.Data.RelationType.LeftJoin, "A")
+        RepDef.AddRelation(Preferences.CurrentSchema, "AlbaranesVenta", "Albaran", "ID", Pribeza.Data.RelationType.LeftJoin, "AV")
+        RepDef.AddRelation(Preferences.CurrentSchema, "UnidMedidas", "UndMedida", "ID", Pribeza.Data.RelationType.LeftJoin, "U")
         ' Variantes is joined on two columns, L.Articulo = V.Articulo and L.Variante = V.ID. A
         ' variant ID only finds its row together with the article, so joining on the variant alone
         ' could match variants of other articles.
-        RepDef.AddRelation(Preferences.CurrentSchema, "Variantes", New String() {"Articulo", "Variante"}, New String() {"Articulo", "ID"}, lAli:="V")
+        RepDef.AddRelation(Preferences.CurrentSchema, "Variantes", New String() {"Articulo", "Variante"}, New String() {"Articulo", "ID"}, Pribeza.Data.RelationType.LeftJoin, "V")
 
         ' These instances are used only as the RelatedTable of the filters below.
         Dim Vendedor As FENLEREN.Data.Maestros.Otros.Vendedores = New FENLEREN.Data.Maestros.Otros.Vendedores
@@ -120,10 +120,10 @@ Partial Public Module Reports
         RepDef.DataSetName = "comando"
         ' Familias is joined through Articulos as a nested relation on A.familia. The alias F is
         ' needed by the f.nombre column and the F.nombre grouping below.
-        Dim FamiliaRel As Pribeza.Data.SearchRelation = New Pribeza.Data.SearchRelation(Preferences.CurrentSchema, "Familias", "familia", "ID", lAli:="F")
-        RepDef.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", , "A", New Pribeza.Data.SearchRelation() {FamiliaRel})
-        RepDef.AddRelation(Preferences.CurrentSchema, "AlbaranesVenta", "Albaran", "ID", lAli:="AV")
-        RepDef.AddRelation(Preferences.CurrentSchema, "UnidMedidas", "UndMedida", "ID", lAli:="U")
+        Dim FamiliaRel As Pribeza.Data.SearchRelation = New Pribeza.Data.SearchRelation(Preferences.CurrentSchema, "Familias", "familia", "ID", Pribeza.Data.RelationType.LeftJoin, "F")
+        RepDef.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", Pribeza.Data.RelationType.LeftJoin, "A", New Pribeza.Data.SearchRelation() {FamiliaRel})
+        RepDef.AddRelation(Preferences.CurrentSchema, "AlbaranesVenta", "Albaran", "ID", Pribeza.Data.RelationType.LeftJoin, "AV")
+        RepDef.AddRelation(Preferences.CurrentSchema, "UnidMedidas", "UndMedida", "ID", Pribeza.Data.RelationType.LeftJoin, "U")
 
         Dim Vendedor As FENLEREN.Data.Maestros.Otros.Vendedores = New FENLEREN.Data.Maestros.Otros.Vendedores
         Dim Cliente As FENLEREN.Data.Maestros.Clientes.Clientes = New FENLEREN.Data.Maestros.Clientes.Clientes
@@ -240,9 +240,9 @@ Partial Public Module Reports
 
         RepDef.DataSetName = "Comando"
         RepDef.Title = "Listado de albaranes de venta detallado"
-        RepDef.AddRelation(Preferences.CurrentSchema, "AlbaranesVenta", "Albaran", "ID", lAli:="AV")
-        RepDef.AddRelation(Preferences.CurrentSchema, "UnidMedidas", "UndMedida", "ID", lAli:="UM")
-        RepDef.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", lAli:="A")
+        RepDef.AddRelation(Preferences.CurrentSchema, "AlbaranesVenta", "Albaran", "ID", Pribeza.Data.RelationType.LeftJoin, "AV")
+        RepDef.AddRelation(Preferences.CurrentSchema, "UnidMedidas", "UndMedida", "ID", Pribeza.Data.RelationType.LeftJoin, "UM")
+        RepDef.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", Pribeza.Data.RelationType.LeftJoin, "A")
 
         Dim Vendedor As FENLEREN.Data.Maestros.Otros.Vendedores = New FENLEREN.Data.Maestros.Otros.Vendedores
         Dim Cliente As FENLEREN.Data.Maestros.Clientes.Clientes = New FENLEREN.Data.Maestros.Clientes.Clientes

@@ -130,8 +130,8 @@ Namespace Movimientos.Ventas.ReportFunctions
 
             ' The decimal settings are sent as constant columns so every row carries the company's
             ' unit and price precision.
-            rd.AddColumn(CurrentEmpresa.DecimalesUnidades.ToString(), "DecUds")
-            rd.AddColumn(CurrentEmpresa.DecimalesVenta.ToString(), "DecVenta")
+            rd.AddColumn(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades.ToString(), "DecUds")
+            rd.AddColumn(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta.ToString(), "DecVenta")
 
             'Creación y apertura de la ventana
             Dim window As New FrmReportWindow
@@ -247,8 +247,8 @@ Namespace Movimientos.Ventas.ReportFunctions
             rd.AddColumn("AV.Cliente")
             rd.AddColumn("UM.nombre", "UndNombre")
 
-            rd.AddColumn(CurrentEmpresa.DecimalesUnidades.ToString(), "DecUds")
-            rd.AddColumn(CurrentEmpresa.DecimalesVenta.ToString(), "DecVenta")
+            rd.AddColumn(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades.ToString(), "DecUds")
+            rd.AddColumn(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta.ToString(), "DecVenta")
 
             ' Lines without a barcode show an empty string rather than NULL.
             rd.AddColumn("ISNULL(CB.CodBarras, '')", "CodBarras")

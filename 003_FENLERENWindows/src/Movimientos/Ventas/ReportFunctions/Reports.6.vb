@@ -22,7 +22,7 @@ Namespace Movimientos.Ventas.ReportFunctions
             PedidosClienteDef.DataSetName = "comando"
             PedidosClienteDef.Title = "Listado de Artículos pendientes de servir por Cliente"
 
-            PedidosClienteDef.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", , "A")
+            PedidosClienteDef.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.Left, "A")
             ' Left join on the two-field key Cliente and Delegacion to ID. Orders without a
             ' matching delegation still appear, with DLG.Nombre empty.
             Dim rdel As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Delegaciones", RelationType.Left, "DLG")
@@ -30,10 +30,10 @@ Namespace Movimientos.Ventas.ReportFunctions
             rdel.RightFields.Add(New SearchRelationField("Cliente"))
             rdel.LeftFields.Add(New SearchRelationField("Delegacion"))
             rdel.RightFields.Add(New SearchRelationField("ID"))
-            Dim rcli As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", , "CLI")
+            Dim rcli As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.Left, "CLI")
             ' rdel and rcli must be built before this call, since they are passed in with the
             ' PedidosCliente relation aliased PV.
-            PedidosClienteDef.AddRelation(Preferences.CurrentSchema, "PedidosCliente", "Pedido", "ID", , "PV", rdel, rcli)
+            PedidosClienteDef.AddRelation(Preferences.CurrentSchema, "PedidosCliente", "Pedido", "ID", RelationType.Left, "PV", rdel, rcli)
 
             ' Sums stock over every warehouse and yields one row per article, so joining it cannot
             ' repeat order lines. E.Stock therefore ignores the line's warehouse and the Almacen
@@ -41,7 +41,7 @@ Namespace Movimientos.Ventas.ReportFunctions
             Dim sqQueryExistencias As String = String.Format("(SELECT Articulo, SUM(Stock) AS Stock FROM {0}.Existencias GROUP BY Articulo)", Preferences.CurrentSchema)
             ' The schema argument is empty because the subquery text already names the schema. The
             ' alias E is what the E.Stock column refers to.
-            Dim Existencias As SearchRelation = PedidosClienteDef.AddRelation(String.Empty, sqQueryExistencias, "Articulo", "Articulo", , "E")
+            Dim Existencias As SearchRelation = PedidosClienteDef.AddRelation(String.Empty, sqQueryExistencias, "Articulo", "Articulo", RelationType.Left, "E")
             Existencias.IsSubQuery = True
 
 
@@ -143,17 +143,17 @@ Namespace Movimientos.Ventas.ReportFunctions
             DefIF.DataSetName = "comando"
             DefIF.Title = "Listado de Artículos pendientes de servir por Cliente y Variante"
 
-            DefIF.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", , "A")
+            DefIF.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.Left, "A")
             ' Variants are joined on both Articulo and Variante. The variant ID alone does not
             ' identify the row here.
-            DefIF.AddRelation(Preferences.CurrentSchema, "Variantes", New String() {"Articulo", "Variante"}, New String() {"Articulo", "ID"}, , "VA")
+            DefIF.AddRelation(Preferences.CurrentSchema, "Variantes", New String() {"Articulo", "Variante"}, New String() {"Articulo", "ID"}, RelationType.Left, "VA")
             Dim rdel As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Delegaciones", RelationType.Left, "DLG")
             rdel.LeftFields.Add(New SearchRelationField("Cliente"))
             rdel.RightFields.Add(New SearchRelationField("Cliente"))
             rdel.LeftFields.Add(New SearchRelationField("Delegacion"))
             rdel.RightFields.Add(New SearchRelationField("ID"))
-            Dim rcli As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", , "CLI")
-            DefIF.AddRelation(Preferences.CurrentSchema, "PedidosCliente", "Pedido", "ID", , "PV", rdel, rcli)
+            Dim rcli As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.Left, "CLI")
+            DefIF.AddRelation(Preferences.CurrentSchema, "PedidosCliente", "Pedido", "ID", RelationType.Left, "PV", rdel, rcli)
 
             ' Grouped by article and variant, so E.Stock is the total for the line's own variant,
             ' summed over all warehouses.
@@ -162,7 +162,7 @@ Namespace Movimientos.Ventas.ReportFunctions
                                                              "GROUP BY Articulo, Variante)", Preferences.CurrentSchema)
             ' Joins only on Articulo. The variant half of the match is done by ManualFilter below,
             ' so this relation and that filter must be changed together.
-            Dim E As SearchRelation = DefIF.AddRelation(String.Empty, sqQueryExistencias, "Articulo", "Articulo", , "E")
+            Dim E As SearchRelation = DefIF.AddRelation(String.Empty, sqQueryExistencias, "Articulo", "Articulo", RelationType.Left, "E")
             E.IsSubQuery = True
             ' The variant is matched here rather than in the join keys so that a null variant on
             ' either side still pairs up. Plain SQL equality never matches NULL to NULL. Without
@@ -257,23 +257,23 @@ Namespace Movimientos.Ventas.ReportFunctions
             DefIF.DataSetName = "comando"
             DefIF.Title = "Listado de Artículos pendientes de servir por Variante"
 
-            DefIF.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", , "A")
+            DefIF.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.Left, "A")
             ' Same two-field variant join as in the report by customer and variant.
-            DefIF.AddRelation(Preferences.CurrentSchema, "Variantes", New String() {"Articulo", "Variante"}, New String() {"Articulo", "ID"}, , "VA")
+            DefIF.AddRelation(Preferences.CurrentSchema, "Variantes", New String() {"Articulo", "Variante"}, New String() {"Articulo", "ID"}, RelationType.Left, "VA")
             Dim rdel As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Delegaciones", RelationType.Left, "DLG")
             rdel.LeftFields.Add(New SearchRelationField("Cliente"))
             rdel.RightFields.Add(New SearchRelationField("Cliente"))
             rdel.LeftFields.Add(New SearchRelationField("Delegacion"))
             rdel.RightFields.Add(New SearchRelationField("ID"))
-            Dim rcli As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", , "CLI")
-            DefIF.AddRelation(Preferences.CurrentSchema, "PedidosCliente", "Pedido", "ID", , "PV", rdel, rcli)
+            Dim rcli As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.Left, "CLI")
+            DefIF.AddRelation(Preferences.CurrentSchema, "PedidosCliente", "Pedido", "ID", RelationType.Left, "PV", rdel, rcli)
 
             ' Same per-article and per-variant stock total as the report by customer and variant.
             Dim sqQueryExistencias As String = String.Format("(SELECT Articulo, Variante, SUM(Stock) AS Stock " &
                                                              "FROM {0}.Existencias " &
                                                              "GROUP BY Articulo, Variante)", Preferences.CurrentSchema)
             ' Joined on Articulo only. The variant is matched by ManualFilter below.
-            Dim E As SearchRelation = DefIF.AddRelation(String.Empty, sqQueryExistencias, "Articulo", "Articulo", , "E")
+            Dim E As SearchRelation = DefIF.AddRelation(String.Empty, sqQueryExistencias, "Articulo", "Articulo", RelationType.Left, "E")
             E.IsSubQuery = True
             ' Same null-tolerant variant match as in the report by customer and variant.
             E.ManualFilter = "ISNULL(E.Variante, '') = ISNULL(L.Variante, '')"

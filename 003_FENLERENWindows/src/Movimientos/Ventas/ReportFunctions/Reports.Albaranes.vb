@@ -27,7 +27,7 @@ Partial Public Module Reports
 	Public Sub ListadoAlbaranesVentaGeneral(MdiParent As Form)
 		' Every filter, sort and column below refers to the main table through the alias AV, so
 		' renaming the alias means updating each of those strings.
-		Dim R As New ReportDefinition(IConn.DefaultConnection, "AlbaranesVenta", CurrentSchema, "AV")
+		Dim R As New ReportDefinition(IConn.DefaultConnection, "AlbaranesVenta", FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "AV")
 		Dim VendedoresTable As New Vendedores
 		Dim AlmacenesTable As New Almacenes
 		Dim AlbaranesVentaTable As New AlbaranesVenta
@@ -36,10 +36,10 @@ Partial Public Module Reports
 
 
 		Dim Rel As SearchRelation
-		R.AddRelation(CurrentSchema, "Clientes", "Cliente", "ID", RelationType.Inner, "C")
+		R.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.Inner, "C")
 		' Delegations are matched on two key pairs: AV.Cliente = D.Cliente from this call, plus
 		' AV.Delegacion = D.ID added just below.
-		Rel = R.AddRelation(CurrentSchema, "Delegaciones", "Cliente", "Cliente", RelationType.Inner, "D")
+		Rel = R.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "Delegaciones", "Cliente", "Cliente", RelationType.Inner, "D")
 		Rel.LeftFields.Add(New SearchRelationField("Delegacion"))
 		Rel.RightFields.Add(New SearchRelationField("ID"))
 
@@ -122,7 +122,7 @@ Partial Public Module Reports
 	<BlockableReport("Movimientos de Venta", "Listado Por Cliente")>
 	Public Sub ListadoAlbaranesVentaPorCliente(MdiParent As Form)
 
-		Dim R As New ReportDefinition(IConn.DefaultConnection, "AlbaranesVenta", CurrentSchema, "AV")
+		Dim R As New ReportDefinition(IConn.DefaultConnection, "AlbaranesVenta", FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "AV")
 		Dim VendedoresTable As New Vendedores
 		Dim AlmacenesTable As New Almacenes
 		Dim AlbaranesVentaTable As New AlbaranesVenta
@@ -132,10 +132,10 @@ Partial Public Module Reports
 
 
 		Dim Rel As SearchRelation
-		R.AddRelation(CurrentSchema, "Clientes", "Cliente", "ID", RelationType.Inner, "C")
+		R.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.Inner, "C")
 		' This overload adds no key pair, so both pairs (Cliente to Cliente, Delegacion to ID) are
 		' added explicitly.
-		Rel = R.AddRelation(CurrentSchema, "Delegaciones", RelationType.Inner, "DL")
+		Rel = R.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "Delegaciones", RelationType.Inner, "DL")
 		Rel.LeftFields.Add(New SearchRelationField("Cliente"))
 		Rel.RightFields.Add(New SearchRelationField("Cliente"))
 		Rel.LeftFields.Add(New SearchRelationField("Delegacion"))
@@ -209,7 +209,7 @@ Partial Public Module Reports
 
 		' This holds every customer in the schema, not only those passing the filters above.
 		Dim SQL As String = String.Format("SELECT ID, Nombre, Apellido1, Apellido2, NombreFiscal, NombreComercial, Domicilio, Poblacion, Provincia, CP, 
-                                               Telfs, Movil, NIF, email FROM {0}.clientes", CurrentSchema)
+                                               Telfs, Movil, NIF, email FROM {0}.clientes", FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema)
 
 		R.ReportTables.Add(New ReportDataSource(SQL, "Clientes"))
 
@@ -229,10 +229,10 @@ Partial Public Module Reports
 	Public Sub ListadoAlbaranesVentaResumenPorArticulo(MdiParent As Form)
 
 		' Rows are invoice-note lines, and the header fields come through the AV relation.
-		Dim R As New ReportDefinition(IConn.DefaultConnection, "LineasAlbaranesVenta", CurrentSchema, "L") With {.DataSetName = "comando"}
-		R.AddRelation(CurrentSchema, "Articulos", "Articulo", "ID", RelationType.Inner, "A")
-		R.AddRelation(CurrentSchema, "AlbaranesVenta", "Albaran", "ID", RelationType.Inner, "AV")
-		R.AddRelation(CurrentSchema, "UnidMedidas", "UndMedida", "ID", RelationType.Inner, "U")
+		Dim R As New ReportDefinition(IConn.DefaultConnection, "LineasAlbaranesVenta", FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "L") With {.DataSetName = "comando"}
+		R.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.Inner, "A")
+		R.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "AlbaranesVenta", "Albaran", "ID", RelationType.Inner, "AV")
+		R.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "UnidMedidas", "UndMedida", "ID", RelationType.Inner, "U")
 
 		Dim VendedoresTable As New Vendedores
 		Dim AlmacenesTable As New Almacenes
@@ -257,8 +257,8 @@ Partial Public Module Reports
 		R.AddTextFilter("Hasta Almacen", SearchCondition.IsLessTDC, True, 2, "L.Almacen").RelatedTable = AlmacenesTable
 		' The code width and fixed-length setting come from the current company, because article
 		' codes are not a fixed size like the other codes.
-		R.AddTextFilter("Desde Articulo", SearchCondition.FromDC, CurrentEmpresa.CdArFixed, CurrentEmpresa.CdArChars, "Articulo").RelatedTable = ArticulosTable
-		R.AddTextFilter("Hasta Articulo", SearchCondition.IsLessTDC, CurrentEmpresa.CdArFixed, CurrentEmpresa.CdArChars, "Articulo").RelatedTable = ArticulosTable
+		R.AddTextFilter("Desde Articulo", SearchCondition.FromDC, FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed, FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArChars, "Articulo").RelatedTable = ArticulosTable
+		R.AddTextFilter("Hasta Articulo", SearchCondition.IsLessTDC, FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed, FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArChars, "Articulo").RelatedTable = ArticulosTable
 		R.AddTextFilter("Desde Familia", SearchCondition.FromDC, True, 6, "A.Familia").RelatedTable = FamiliasTable
 		R.AddTextFilter("Hasta Familia", SearchCondition.IsLessTDC, True, 6, "A.Familia").RelatedTable = FamiliasTable
 		R.AddTextFilter("Desde Marca", SearchCondition.FromDC, True, 6, "A.Marca").RelatedTable = MarcasTable
