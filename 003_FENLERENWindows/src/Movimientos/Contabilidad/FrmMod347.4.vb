@@ -268,5 +268,219 @@ Partial Public Class FrmMod347
         Me.IDTextBox.Validar()
     End Sub
 
+    ''' <summary>
+    ''' Yearly amount above which an operator is declared (Clave A and B: over 3.005,06 euros), and
+    ''' cash received from one customer above which it is declared whatever its amount.
+    ''' </summary>
+    Private Const Umbral347 As Decimal = 3005.06D
+    Private Const UmbralMetalico347 As Decimal = 6000D
+
+    ''' <summary>
+    ''' Groups the rows of the search (Parameters: the SQL of RP and the transaction) into DC: one
+    ''' operation per operator key, with its yearly and quarterly amounts and its invoices. FE rows
+    ''' are customers (clave B), FR rows suppliers or creditors (clave A), CM rows cash received
+    ''' from a customer, counted by quarter apart from the invoiced amounts.
+    ''' </summary>
+    Private Sub CargaDc(ByVal Parameters As Object, ByVal PA As Pribeza.Threading.ProgressArguments)
+        Dim Sql As String = CStr(Parameters(0))
+        Dim Trans As SqlClient.SqlTransaction = CType(Parameters(1), SqlClient.SqlTransaction)
+        PA.UpdateInfo("Leyendo facturas....")
+        Using Dt As DataTable = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(Sql, Trans)
+            If Dt Is Nothing Then Throw New ApplicationException("No se han podido leer las facturas del Modelo 347.", FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg)
+            For Cont As Integer = 0 To Dt.Rows.Count - 1
+                PA.UpdateProgress(CUInt(Cont), CUInt(Dt.Rows.Count))
+                Dim Row As DataRow = Dt.Rows(Cont)
+                Dim TipoDoc As String = CStr(Row("Tipo"))
+                Dim Fecha As Date = CDate(Row("Fecha"))
+                Dim Trimestre As Short = CShort((Fecha.Month - 1) \ 3 + 1)
+                Dim Importe As Decimal = If(IsDBNull(Row("ImporteTotal")), 0D, CDec(Row("ImporteTotal")))
+                Dim Pais As String = If(IsDBNull(Row("Pais")), "", CStr(Row("Pais")).Trim)
+                If Pais = "" Then Pais = "ES"
+                Dim Nif As String = If(IsDBNull(Row("Nif")), "", CStr(Row("Nif")).Trim)
+                Dim Inmueble As String = If(IsDBNull(Row("Inmueble")), "", CStr(Row("Inmueble")).Trim)
+                Dim Clave As FENLEREN.Data.Movimientos.Contabilidad.ClaveOperacionMod347
+                Dim TipoTercero As FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347
+                If TipoDoc = "FR" Then
+                    Clave = FENLEREN.Data.Movimientos.Contabilidad.ClaveOperacionMod347.A
+                    TipoTercero = If(CBool(Row("EsAcreedor")), FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.Acreedor, FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.Proveedor)
+                Else
+                    Clave = FENLEREN.Data.Movimientos.Contabilidad.ClaveOperacionMod347.B
+                    TipoTercero = FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.cliente
+                End If
+                ' Operators outside Spain are declared by their community tax id.
+                Dim NifComunitario As String = If(Pais = "ES", "", Nif)
+                Dim Key As New KeyDC(Clave, TipoTercero, Pais, Nif, NifComunitario, 0, CShort(If(Inmueble = "", 0, 1)), 0, 0, 0)
+                If Not DC.ContainsKey(Key) Then
+                    Dim Op As New Operacion
+                    Op.Documentos = New List(Of CdFactura)
+                    Op.DCMetalico = New Dictionary(Of Short, Decimal)
+                    Op.DCFrasInmuebles = New Dictionary(Of String, List(Of CdFactura))
+                    DC(Key) = Op
+                End If
+                Dim Ope As Operacion = DC(Key)
+                Ope.Apellido = If(IsDBNull(Row("NombreFiscal")), "", CStr(Row("NombreFiscal")))
+                Ope.Tercero = If(IsDBNull(Row("CdTercero")), "", CStr(Row("CdTercero")))
+                Ope.CP = If(IsDBNull(Row("CP")), "", CStr(Row("CP")))
+                If TipoDoc = "CM" Then
+                    If Not Ope.DCMetalico.ContainsKey(Trimestre) Then Ope.DCMetalico(Trimestre) = 0D
+                    Ope.DCMetalico(Trimestre) += Importe
+                    Continue For
+                End If
+                Dim Doc As New CdFactura With {.Ejercicio = CInt(Row("Ejercicio")), .Numero = CStr(Row("ID")), .Importe = Importe}
+                If Ope.ContainsDocument(Doc) Then Continue For
+                Ope.Documentos.Add(Doc)
+                Ope.ImporteOperaciones += Importe
+                Select Case Trimestre
+                    Case 1 : Ope.ImporteOperaciones1T += Importe
+                    Case 2 : Ope.ImporteOperaciones2T += Importe
+                    Case 3 : Ope.ImporteOperaciones3T += Importe
+                    Case Else : Ope.ImporteOperaciones4T += Importe
+                End Select
+                ' Rents of a business premises: the invoice is kept under its property for the
+                ' properties list.
+                If Inmueble <> "" AndAlso Not Ope.InmueblesContainsFra(Inmueble, Doc) Then
+                    If Not Ope.DCFrasInmuebles.ContainsKey(Inmueble) Then Ope.DCFrasInmuebles(Inmueble) = New List(Of CdFactura)
+                    Ope.DCFrasInmuebles(Inmueble).Add(Doc)
+                End If
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Writes the declaration loaded in DC (Parameters: the ID of the exercise's earlier declaration,
+    ''' or "", and the transaction): the Modelo347 header, one DetalleOperadores347 line per operator
+    ''' over the threshold with its invoices in DetalleFacturas347, and one DetalleInmuebles347 line
+    ''' per rented property with its invoices in DetalleFacturasInmuebles347. A failed write throws,
+    ''' so the caller's transaction is not committed.
+    ''' </summary>
+    Private Sub GuardaDC(ByVal Parameters As Object, ByVal PA As Pribeza.Threading.ProgressArguments)
+        Dim IDModelo As String = CStr(Parameters(0))
+        Dim Trans As SqlClient.SqlTransaction = CType(Parameters(1), SqlClient.SqlTransaction)
+        Dim Conn As Pribeza.Data.CnnSQLServer = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection
+        Dim Empresa = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa
+        Dim Esquema As String = FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema
+        PA.UpdateInfo("Guardando Modelo 347....")
+
+        TModelo347.Clear()
+        TModelo347.Ejercicio = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEjercicio
+        TModelo347.ID = "."
+        TModelo347.TipoDeclaracion = CType(Me.RPTipo, FENLEREN.Data.Movimientos.Contabilidad.TiposDeclaracionMod347)
+        TModelo347.NIF = Empresa.NIF
+        TModelo347.Apellidos = Empresa.NombreFiscal
+        TModelo347.NombreContacto = Empresa.NombreContacto
+        TModelo347.TelefonoContacto = Empresa.TelfContacto
+        If (Me.RPTipo = 1 OrElse Me.RPTipo = 2) AndAlso IDModelo <> "" Then
+            TModelo347.EjercicioAnt = TModelo347.Ejercicio
+            TModelo347.IDAnt = IDModelo
+        End If
+        If Not TModelo347.Update(Trans) Then Throw New ApplicationException("No se ha podido guardar el Modelo 347.", Conn.LastErrorMsg)
+
+        ' The link tables take a ten-digit ID, the next after the highest numeric one.
+        Dim SqlLink As String = "INSERT INTO {0}.{1} (ID, {2}, Ejercicio{3}, ID{3})
+                SELECT RIGHT(N'0000000000' + CAST(ISNULL(MAX(CAST(ID AS bigint)), 0) + 1 AS nvarchar(20)), 10), @Det, @EjFact, @IdFact
+                FROM {0}.{1} WHERE ID NOT LIKE N'%[^0-9]%'"
+        Dim Inmuebles As New Dictionary(Of String, List(Of CdFactura))
+        Dim Orden As Integer = 0
+        For Each Key As KeyDC In DC.Keys
+            PA.UpdateProgress(CUInt(Orden), CUInt(DC.Count))
+            Dim Ope As Operacion = DC(Key)
+            Dim Metalico As Decimal = Ope.TotalMetalico()
+            If Math.Abs(Ope.ImporteOperaciones) <= Umbral347 AndAlso Metalico <= UmbralMetalico347 Then Continue For
+            Orden += 1
+            TDetalleOperadores347.Clear()
+            TDetalleOperadores347.Ejercicio = TModelo347.Ejercicio
+            TDetalleOperadores347.ID = "."
+            TDetalleOperadores347("Mod347") = TModelo347.ID
+            TDetalleOperadores347("SortIndex") = Orden
+            TDetalleOperadores347.TipoTercero = Key.TipoTercero
+            TDetalleOperadores347("Tercero") = Ope.Tercero
+            If Key.TipoTercero = FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.cliente Then
+                TDetalleOperadores347("Cliente") = Ope.Tercero
+            Else
+                TDetalleOperadores347("Proveedor") = Ope.Tercero
+                TDetalleOperadores347("EsAcreedor") = Key.TipoTercero = FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.Acreedor
+            End If
+            TDetalleOperadores347.Clave = Key.Clave
+            TDetalleOperadores347.Numero = Key.NifOperador
+            TDetalleOperadores347.NIFComunitario = Key.NifOperadorComunitario
+            TDetalleOperadores347.CodigoPais = Key.CodPais
+            TDetalleOperadores347.CodigoProvincia = If(Ope.CP, "").PadRight(2).Substring(0, 2).Trim
+            TDetalleOperadores347.Apellidos = Ope.Apellido
+            TDetalleOperadores347.Nombre = If(Ope.Nombre, "")
+            TDetalleOperadores347.ImporteOperaciones = Ope.ImporteOperaciones
+            TDetalleOperadores347.ImporteOperaciones1T = Ope.ImporteOperaciones1T
+            TDetalleOperadores347.ImporteOperaciones2T = Ope.ImporteOperaciones2T
+            TDetalleOperadores347.ImporteOperaciones3T = Ope.ImporteOperaciones3T
+            TDetalleOperadores347.ImporteOperaciones4T = Ope.ImporteOperaciones4T
+            TDetalleOperadores347.ImporteInmueble = Ope.ImporteInmueble
+            TDetalleOperadores347.ImporteInmueble1T = Ope.ImporteInmueble1T
+            TDetalleOperadores347.ImporteInmueble2T = Ope.ImporteInmueble2T
+            TDetalleOperadores347.ImporteInmueble3T = Ope.ImporteInmueble3T
+            TDetalleOperadores347.ImporteInmueble4T = Ope.ImporteInmueble4T
+            TDetalleOperadores347.ImporteMetalico = Metalico
+            If Metalico <> 0 Then TDetalleOperadores347.EjercicioMetalico = TModelo347.Ejercicio
+            TDetalleOperadores347.OperacionSeguro = Key.OperacionSeguro <> 0
+            TDetalleOperadores347.ArrendamientoLocalNegocio = Key.ArrendamientoLocalNegocio <> 0
+            TDetalleOperadores347.OpCriterioCaja = Key.OpCriterioCaja <> 0
+            TDetalleOperadores347.ImporteCriterioCaja = Ope.ImporteCriterioCaja
+            TDetalleOperadores347.OpInvSujPas = Key.OpInvSujPas <> 0
+            TDetalleOperadores347.OpRegDepositoAduanero = Key.OpRegDepositoAduanero <> 0
+            If Not TDetalleOperadores347.Update(Trans) Then Throw New ApplicationException("No se ha podido guardar el operador " & Key.NifOperador & " del Modelo 347.", Conn.LastErrorMsg)
+
+            Dim Sufijo As String = If(Key.TipoTercero = FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.cliente, "FE", "FR")
+            For Each Doc As CdFactura In Ope.Documentos
+                Dim Params As SqlClient.SqlParameter() = {New SqlClient.SqlParameter("@Det", TDetalleOperadores347.ID),
+                                                         New SqlClient.SqlParameter("@EjFact", Doc.Ejercicio),
+                                                         New SqlClient.SqlParameter("@IdFact", Doc.Numero)}
+                If Not Conn.ExecuteNonQuery(String.Format(SqlLink, Esquema, "DetalleFacturas347", "DetMod347", Sufijo), Trans, Params) Then Throw New ApplicationException("No se han podido guardar las facturas del Modelo 347.", Conn.LastErrorMsg)
+            Next
+            For Each Inm As String In Ope.DCFrasInmuebles.Keys
+                If Not Inmuebles.ContainsKey(Inm) Then Inmuebles(Inm) = New List(Of CdFactura)
+                Inmuebles(Inm).AddRange(Ope.DCFrasInmuebles(Inm))
+            Next
+        Next
+
+        ' One line per rented property, its amount the sum of its rent invoices. The lessee is
+        ' the company itself, as the grid fills it.
+        Orden = 0
+        For Each Inm As String In Inmuebles.Keys
+            Orden += 1
+            TInmuebles.Read(Inm, Trans)
+            TDetalleInmuebles347.Clear()
+            TDetalleInmuebles347.Ejercicio = TModelo347.Ejercicio
+            TDetalleInmuebles347.ID = "."
+            TDetalleInmuebles347("Mod347") = TModelo347.ID
+            TDetalleInmuebles347("SortIndex") = Orden
+            TDetalleInmuebles347("Inmueble") = Inm
+            TDetalleInmuebles347.NIFArrendatario = Empresa.NIF
+            TDetalleInmuebles347.Apellidos = Empresa.NombreFiscal
+            TDetalleInmuebles347.Importe = Inmuebles(Inm).Sum(Function(F) F.Importe)
+            If TInmuebles.Found Then
+                TDetalleInmuebles347.Situacion = If(String.IsNullOrEmpty(TInmuebles.Referencia), FENLEREN.Data.Movimientos.Contabilidad.SituacionInmuebleMod347.SinReferenciaCatastral, FENLEREN.Data.Movimientos.Contabilidad.SituacionInmuebleMod347.TerritorioEspañol)
+                TDetalleInmuebles347.RefCatastral = TInmuebles.Referencia
+                TDetalleInmuebles347.TipoVia = TInmuebles.TipoVia
+                TDetalleInmuebles347.NombreVia = TInmuebles.NombreVia
+                TDetalleInmuebles347.TipoNum = TInmuebles.TipoNum
+                TDetalleInmuebles347.Numero = TInmuebles.Numero
+                TDetalleInmuebles347.Complemento = TInmuebles.Complemento
+                TDetalleInmuebles347.Bloque = TInmuebles.Bloque
+                TDetalleInmuebles347.Portal = TInmuebles.Portal
+                TDetalleInmuebles347.Escalera = TInmuebles.Escalera
+                TDetalleInmuebles347.Planta = TInmuebles.Planta
+                TDetalleInmuebles347.Puerta = TInmuebles.Puerta
+                TDetalleInmuebles347.Poblacion = TInmuebles.Poblacion
+                TDetalleInmuebles347.CodPostal = TInmuebles.CP
+                TDetalleInmuebles347.CodProvincia = If(TInmuebles.CP, "").PadRight(2).Substring(0, 2).Trim
+            End If
+            If Not TDetalleInmuebles347.Update(Trans) Then Throw New ApplicationException("No se ha podido guardar el inmueble " & Inm & " del Modelo 347.", Conn.LastErrorMsg)
+            For Each Doc As CdFactura In Inmuebles(Inm)
+                Dim Params As SqlClient.SqlParameter() = {New SqlClient.SqlParameter("@Det", TDetalleInmuebles347.ID),
+                                                         New SqlClient.SqlParameter("@EjFact", Doc.Ejercicio),
+                                                         New SqlClient.SqlParameter("@IdFact", Doc.Numero)}
+                If Not Conn.ExecuteNonQuery(String.Format(SqlLink, Esquema, "DetalleFacturasInmuebles347", "DetInmMod347", "FR"), Trans, Params) Then Throw New ApplicationException("No se han podido guardar las facturas de los inmuebles del Modelo 347.", Conn.LastErrorMsg)
+            Next
+        Next
+    End Sub
+
 End Class
 End Namespace

@@ -5,6 +5,11 @@ Partial Public Class FrmMod347
 
     Partial Private Class Operacion
 
+        ''' <summary>
+        ''' Code of the customer, supplier or creditor the operation is with.
+        ''' </summary>
+        Public Property Tercero As String
+
         Private _Nombre As String
         Public Property Nombre() As String
             Get
@@ -246,6 +251,11 @@ Partial Public Class FrmMod347
                 Me._Numero = Value
             End Set
         End Property
+
+        ''' <summary>
+        ''' Total of the invoice, which a rented property's line adds up.
+        ''' </summary>
+        Public Property Importe As Decimal
     End Class
 
     ''' <summary>

@@ -965,10 +965,10 @@ Public Class FrmSII
                                 Factura.CausaBaseExenta = CausasExención.Exportaciones
                                 Factura.BaseImponibleExenta += Row("BaseImponible")
                             Case FENLEREN.Data.Maestros.Clientes.RegimenesDeIva.Exportador
-                                ' GYSS lines go as exempt base under the autonomous key. Other
+                                ' Goods lines (TipoDesglose 1, Bienes) go as exempt base under the autonomous key. Other
                                 ' lines go as a not-subject amount under the MOSS key, replacing
                                 ' the key set before the query.
-                                If Factura.TipoDesglose = SII.Common.TiposDesglose.GYSS Then
+                                If Factura.TipoDesglose = SII.Common.TiposDesglose.Exportacion_Bienes Then
                                     Factura.Clave = SII.Emitidas.ClaveRegimenEspecial.RegimenAutonomos
                                     Factura.CausaBaseExenta = CausasExención.ArticulosDeterminadosTiposExentos
                                     Factura.BaseImponibleExenta += Row("BaseImponible")
