@@ -285,24 +285,26 @@ Partial Public Class FrmMod347
         Dim Sql As String = CStr(Parameters(0))
         Dim Trans As SqlClient.SqlTransaction = CType(Parameters(1), SqlClient.SqlTransaction)
         PA.UpdateInfo("Leyendo facturas....")
+        ' The columns come in the order RP.AddColumn gives them: 0 Tipo, 1 Ejercicio, 2 ID, 3 Fecha,
+        ' 5 ImporteTotal, 7 CdTercero, 8 Nif, 9 NombreFiscal, 10 Pais, 11 EsAcreedor, 12 Inmueble, 15 CP.
         Using Dt As DataTable = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(Sql, Trans)
             If Dt Is Nothing Then Throw New ApplicationException("No se han podido leer las facturas del Modelo 347.", FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg)
             For Cont As Integer = 0 To Dt.Rows.Count - 1
                 PA.UpdateProgress(CUInt(Cont), CUInt(Dt.Rows.Count))
                 Dim Row As DataRow = Dt.Rows(Cont)
-                Dim TipoDoc As String = CStr(Row("Tipo"))
-                Dim Fecha As Date = CDate(Row("Fecha"))
+                Dim TipoDoc As String = CStr(Row(0))
+                Dim Fecha As Date = CDate(Row(3))
                 Dim Trimestre As Short = CShort((Fecha.Month - 1) \ 3 + 1)
-                Dim Importe As Decimal = If(IsDBNull(Row("ImporteTotal")), 0D, CDec(Row("ImporteTotal")))
-                Dim Pais As String = If(IsDBNull(Row("Pais")), "", CStr(Row("Pais")).Trim)
+                Dim Importe As Decimal = If(IsDBNull(Row(5)), 0D, CDec(Row(5)))
+                Dim Pais As String = If(IsDBNull(Row(10)), "", CStr(Row(10)).Trim)
                 If Pais = "" Then Pais = "ES"
-                Dim Nif As String = If(IsDBNull(Row("Nif")), "", CStr(Row("Nif")).Trim)
-                Dim Inmueble As String = If(IsDBNull(Row("Inmueble")), "", CStr(Row("Inmueble")).Trim)
+                Dim Nif As String = If(IsDBNull(Row(8)), "", CStr(Row(8)).Trim)
+                Dim Inmueble As String = If(IsDBNull(Row(12)), "", CStr(Row(12)).Trim)
                 Dim Clave As FENLEREN.Data.Movimientos.Contabilidad.ClaveOperacionMod347
                 Dim TipoTercero As FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347
                 If TipoDoc = "FR" Then
                     Clave = FENLEREN.Data.Movimientos.Contabilidad.ClaveOperacionMod347.A
-                    TipoTercero = If(CBool(Row("EsAcreedor")), FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.Acreedor, FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.Proveedor)
+                    TipoTercero = If(CBool(Row(11)), FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.Acreedor, FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.Proveedor)
                 Else
                     Clave = FENLEREN.Data.Movimientos.Contabilidad.ClaveOperacionMod347.B
                     TipoTercero = FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.cliente
@@ -318,15 +320,15 @@ Partial Public Class FrmMod347
                     DC(Key) = Op
                 End If
                 Dim Ope As Operacion = DC(Key)
-                Ope.Apellido = If(IsDBNull(Row("NombreFiscal")), "", CStr(Row("NombreFiscal")))
-                Ope.Tercero = If(IsDBNull(Row("CdTercero")), "", CStr(Row("CdTercero")))
-                Ope.CP = If(IsDBNull(Row("CP")), "", CStr(Row("CP")))
+                Ope.Apellido = If(IsDBNull(Row(9)), "", CStr(Row(9)))
+                Ope.Tercero = If(IsDBNull(Row(7)), "", CStr(Row(7)))
+                Ope.CP = If(IsDBNull(Row(15)), "", CStr(Row(15)))
                 If TipoDoc = "CM" Then
                     If Not Ope.DCMetalico.ContainsKey(Trimestre) Then Ope.DCMetalico(Trimestre) = 0D
                     Ope.DCMetalico(Trimestre) += Importe
                     Continue For
                 End If
-                Dim Doc As New CdFactura With {.Ejercicio = CInt(Row("Ejercicio")), .Numero = CStr(Row("ID")), .Importe = Importe}
+                Dim Doc As New CdFactura With {.Ejercicio = CInt(Row(1)), .Numero = CStr(Row(2)), .Importe = Importe}
                 If Ope.ContainsDocument(Doc) Then Continue For
                 Ope.Documentos.Add(Doc)
                 Ope.ImporteOperaciones += Importe
