@@ -362,6 +362,11 @@ Partial Public Class FrmMod347
         Dim Empresa = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa
         Dim Esquema As String = FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema
         PA.UpdateInfo("Guardando Modelo 347....")
+        ' The lines are written through tables of their own, not the ones the grids show, as this
+        ' runs off the window's thread; the header goes to TModelo347, whose ID the caller loads.
+        Dim Operador As New FENLEREN.Data.Movimientos.Contabilidad.DetalleOperadores347()
+        Dim DetInmueble As New FENLEREN.Data.Movimientos.Contabilidad.DetalleInmuebles347()
+        Dim Inmueble347 As New FENLEREN.Data.Maestros.Contabilidad.Inmuebles()
 
         TModelo347.Clear()
         TModelo347.Ejercicio = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEjercicio
@@ -389,49 +394,49 @@ Partial Public Class FrmMod347
             Dim Metalico As Decimal = Ope.TotalMetalico()
             If Math.Abs(Ope.ImporteOperaciones) <= Umbral347 AndAlso Metalico <= UmbralMetalico347 Then Continue For
             Orden += 1
-            TDetalleOperadores347.Clear()
-            TDetalleOperadores347.Ejercicio = TModelo347.Ejercicio
-            TDetalleOperadores347.ID = "."
-            TDetalleOperadores347("Mod347") = TModelo347.ID
-            TDetalleOperadores347("SortIndex") = Orden
-            TDetalleOperadores347.TipoTercero = Key.TipoTercero
-            TDetalleOperadores347("Tercero") = Ope.Tercero
+            Operador.Clear()
+            Operador.Ejercicio = TModelo347.Ejercicio
+            Operador.ID = "."
+            Operador("Mod347") = TModelo347.ID
+            Operador("SortIndex") = Orden
+            Operador.TipoTercero = Key.TipoTercero
+            Operador("Tercero") = Ope.Tercero
             If Key.TipoTercero = FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.cliente Then
-                TDetalleOperadores347("Cliente") = Ope.Tercero
+                Operador("Cliente") = Ope.Tercero
             Else
-                TDetalleOperadores347("Proveedor") = Ope.Tercero
-                TDetalleOperadores347("EsAcreedor") = Key.TipoTercero = FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.Acreedor
+                Operador("Proveedor") = Ope.Tercero
+                Operador("EsAcreedor") = Key.TipoTercero = FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.Acreedor
             End If
-            TDetalleOperadores347.Clave = Key.Clave
-            TDetalleOperadores347.Numero = Key.NifOperador
-            TDetalleOperadores347.NIFComunitario = Key.NifOperadorComunitario
-            TDetalleOperadores347.CodigoPais = Key.CodPais
-            TDetalleOperadores347.CodigoProvincia = If(Ope.CP, "").PadRight(2).Substring(0, 2).Trim
-            TDetalleOperadores347.Apellidos = Ope.Apellido
-            TDetalleOperadores347.Nombre = If(Ope.Nombre, "")
-            TDetalleOperadores347.ImporteOperaciones = Ope.ImporteOperaciones
-            TDetalleOperadores347.ImporteOperaciones1T = Ope.ImporteOperaciones1T
-            TDetalleOperadores347.ImporteOperaciones2T = Ope.ImporteOperaciones2T
-            TDetalleOperadores347.ImporteOperaciones3T = Ope.ImporteOperaciones3T
-            TDetalleOperadores347.ImporteOperaciones4T = Ope.ImporteOperaciones4T
-            TDetalleOperadores347.ImporteInmueble = Ope.ImporteInmueble
-            TDetalleOperadores347.ImporteInmueble1T = Ope.ImporteInmueble1T
-            TDetalleOperadores347.ImporteInmueble2T = Ope.ImporteInmueble2T
-            TDetalleOperadores347.ImporteInmueble3T = Ope.ImporteInmueble3T
-            TDetalleOperadores347.ImporteInmueble4T = Ope.ImporteInmueble4T
-            TDetalleOperadores347.ImporteMetalico = Metalico
-            If Metalico <> 0 Then TDetalleOperadores347.EjercicioMetalico = TModelo347.Ejercicio
-            TDetalleOperadores347.OperacionSeguro = Key.OperacionSeguro <> 0
-            TDetalleOperadores347.ArrendamientoLocalNegocio = Key.ArrendamientoLocalNegocio <> 0
-            TDetalleOperadores347.OpCriterioCaja = Key.OpCriterioCaja <> 0
-            TDetalleOperadores347.ImporteCriterioCaja = Ope.ImporteCriterioCaja
-            TDetalleOperadores347.OpInvSujPas = Key.OpInvSujPas <> 0
-            TDetalleOperadores347.OpRegDepositoAduanero = Key.OpRegDepositoAduanero <> 0
-            If Not TDetalleOperadores347.Update(Trans) Then Throw New ApplicationException("No se ha podido guardar el operador " & Key.NifOperador & " del Modelo 347.", Conn.LastErrorMsg)
+            Operador.Clave = Key.Clave
+            Operador.Numero = Key.NifOperador
+            Operador.NIFComunitario = Key.NifOperadorComunitario
+            Operador.CodigoPais = Key.CodPais
+            Operador.CodigoProvincia = If(Ope.CP, "").PadRight(2).Substring(0, 2).Trim
+            Operador.Apellidos = Ope.Apellido
+            Operador.Nombre = If(Ope.Nombre, "")
+            Operador.ImporteOperaciones = Ope.ImporteOperaciones
+            Operador.ImporteOperaciones1T = Ope.ImporteOperaciones1T
+            Operador.ImporteOperaciones2T = Ope.ImporteOperaciones2T
+            Operador.ImporteOperaciones3T = Ope.ImporteOperaciones3T
+            Operador.ImporteOperaciones4T = Ope.ImporteOperaciones4T
+            Operador.ImporteInmueble = Ope.ImporteInmueble
+            Operador.ImporteInmueble1T = Ope.ImporteInmueble1T
+            Operador.ImporteInmueble2T = Ope.ImporteInmueble2T
+            Operador.ImporteInmueble3T = Ope.ImporteInmueble3T
+            Operador.ImporteInmueble4T = Ope.ImporteInmueble4T
+            Operador.ImporteMetalico = Metalico
+            If Metalico <> 0 Then Operador.EjercicioMetalico = TModelo347.Ejercicio
+            Operador.OperacionSeguro = Key.OperacionSeguro <> 0
+            Operador.ArrendamientoLocalNegocio = Key.ArrendamientoLocalNegocio <> 0
+            Operador.OpCriterioCaja = Key.OpCriterioCaja <> 0
+            Operador.ImporteCriterioCaja = Ope.ImporteCriterioCaja
+            Operador.OpInvSujPas = Key.OpInvSujPas <> 0
+            Operador.OpRegDepositoAduanero = Key.OpRegDepositoAduanero <> 0
+            If Not Operador.Update(Trans) Then Throw New ApplicationException("No se ha podido guardar el operador " & Key.NifOperador & " del Modelo 347.", Conn.LastErrorMsg)
 
             Dim Sufijo As String = If(Key.TipoTercero = FENLEREN.Data.Movimientos.Contabilidad.TipoTerceroMod347.cliente, "FE", "FR")
             For Each Doc As CdFactura In Ope.Documentos
-                Dim Params As SqlClient.SqlParameter() = {New SqlClient.SqlParameter("@Det", TDetalleOperadores347.ID),
+                Dim Params As SqlClient.SqlParameter() = {New SqlClient.SqlParameter("@Det", Operador.ID),
                                                          New SqlClient.SqlParameter("@EjFact", Doc.Ejercicio),
                                                          New SqlClient.SqlParameter("@IdFact", Doc.Numero)}
                 If Not Conn.ExecuteNonQuery(String.Format(SqlLink, Esquema, "DetalleFacturas347", "DetMod347", Sufijo), Trans, Params) Then Throw New ApplicationException("No se han podido guardar las facturas del Modelo 347.", Conn.LastErrorMsg)
@@ -447,36 +452,36 @@ Partial Public Class FrmMod347
         Orden = 0
         For Each Inm As String In Inmuebles.Keys
             Orden += 1
-            TInmuebles.Read(Inm, Trans)
-            TDetalleInmuebles347.Clear()
-            TDetalleInmuebles347.Ejercicio = TModelo347.Ejercicio
-            TDetalleInmuebles347.ID = "."
-            TDetalleInmuebles347("Mod347") = TModelo347.ID
-            TDetalleInmuebles347("SortIndex") = Orden
-            TDetalleInmuebles347("Inmueble") = Inm
-            TDetalleInmuebles347.NIFArrendatario = Empresa.NIF
-            TDetalleInmuebles347.Apellidos = Empresa.NombreFiscal
-            TDetalleInmuebles347.Importe = Inmuebles(Inm).Sum(Function(F) F.Importe)
-            If TInmuebles.Found Then
-                TDetalleInmuebles347.Situacion = If(String.IsNullOrEmpty(TInmuebles.Referencia), FENLEREN.Data.Movimientos.Contabilidad.SituacionInmuebleMod347.SinReferenciaCatastral, FENLEREN.Data.Movimientos.Contabilidad.SituacionInmuebleMod347.TerritorioEspañol)
-                TDetalleInmuebles347.RefCatastral = TInmuebles.Referencia
-                TDetalleInmuebles347.TipoVia = TInmuebles.TipoVia
-                TDetalleInmuebles347.NombreVia = TInmuebles.NombreVia
-                TDetalleInmuebles347.TipoNum = TInmuebles.TipoNum
-                TDetalleInmuebles347.Numero = TInmuebles.Numero
-                TDetalleInmuebles347.Complemento = TInmuebles.Complemento
-                TDetalleInmuebles347.Bloque = TInmuebles.Bloque
-                TDetalleInmuebles347.Portal = TInmuebles.Portal
-                TDetalleInmuebles347.Escalera = TInmuebles.Escalera
-                TDetalleInmuebles347.Planta = TInmuebles.Planta
-                TDetalleInmuebles347.Puerta = TInmuebles.Puerta
-                TDetalleInmuebles347.Poblacion = TInmuebles.Poblacion
-                TDetalleInmuebles347.CodPostal = TInmuebles.CP
-                TDetalleInmuebles347.CodProvincia = If(TInmuebles.CP, "").PadRight(2).Substring(0, 2).Trim
+            Inmueble347.Read(Inm, Trans)
+            DetInmueble.Clear()
+            DetInmueble.Ejercicio = TModelo347.Ejercicio
+            DetInmueble.ID = "."
+            DetInmueble("Mod347") = TModelo347.ID
+            DetInmueble("SortIndex") = Orden
+            DetInmueble("Inmueble") = Inm
+            DetInmueble.NIFArrendatario = Empresa.NIF
+            DetInmueble.Apellidos = Empresa.NombreFiscal
+            DetInmueble.Importe = Inmuebles(Inm).Sum(Function(F) F.Importe)
+            If Inmueble347.Found Then
+                DetInmueble.Situacion = If(String.IsNullOrEmpty(Inmueble347.Referencia), FENLEREN.Data.Movimientos.Contabilidad.SituacionInmuebleMod347.SinReferenciaCatastral, FENLEREN.Data.Movimientos.Contabilidad.SituacionInmuebleMod347.TerritorioEspañol)
+                DetInmueble.RefCatastral = Inmueble347.Referencia
+                DetInmueble.TipoVia = Inmueble347.TipoVia
+                DetInmueble.NombreVia = Inmueble347.NombreVia
+                DetInmueble.TipoNum = Inmueble347.TipoNum
+                DetInmueble.Numero = Inmueble347.Numero
+                DetInmueble.Complemento = Inmueble347.Complemento
+                DetInmueble.Bloque = Inmueble347.Bloque
+                DetInmueble.Portal = Inmueble347.Portal
+                DetInmueble.Escalera = Inmueble347.Escalera
+                DetInmueble.Planta = Inmueble347.Planta
+                DetInmueble.Puerta = Inmueble347.Puerta
+                DetInmueble.Poblacion = Inmueble347.Poblacion
+                DetInmueble.CodPostal = Inmueble347.CP
+                DetInmueble.CodProvincia = If(Inmueble347.CP, "").PadRight(2).Substring(0, 2).Trim
             End If
-            If Not TDetalleInmuebles347.Update(Trans) Then Throw New ApplicationException("No se ha podido guardar el inmueble " & Inm & " del Modelo 347.", Conn.LastErrorMsg)
+            If Not DetInmueble.Update(Trans) Then Throw New ApplicationException("No se ha podido guardar el inmueble " & Inm & " del Modelo 347.", Conn.LastErrorMsg)
             For Each Doc As CdFactura In Inmuebles(Inm)
-                Dim Params As SqlClient.SqlParameter() = {New SqlClient.SqlParameter("@Det", TDetalleInmuebles347.ID),
+                Dim Params As SqlClient.SqlParameter() = {New SqlClient.SqlParameter("@Det", DetInmueble.ID),
                                                          New SqlClient.SqlParameter("@EjFact", Doc.Ejercicio),
                                                          New SqlClient.SqlParameter("@IdFact", Doc.Numero)}
                 If Not Conn.ExecuteNonQuery(String.Format(SqlLink, Esquema, "DetalleFacturasInmuebles347", "DetInmMod347", "FR"), Trans, Params) Then Throw New ApplicationException("No se han podido guardar las facturas de los inmuebles del Modelo 347.", Conn.LastErrorMsg)
