@@ -292,7 +292,7 @@ Partial Public Class FrmMod349
                     Return True
                 End If
                 Return False
-            Case TipoMod349.Posclave
+            Case TipoMod349.Proveedor
                 If Clave = ClaveOperacionMod349.I Or Clave = ClaveOperacionMod349.A Then
                     Return True
                 End If
@@ -390,8 +390,8 @@ Partial Public Class FrmMod349
                 Dim Clave As ClaveOperacionMod349
                 Dim TipoRec As TipoRecMod349 = TipoRecMod349.Normal
                 Dim TipoTerc As TipoMod349
-                ' FE rows are sales with key E. All other rows are key A purchases, or Posclave
-                ' when rectifying.
+                ' FE rows are sales with key E. All other rows are key A purchases from a supplier,
+                ' rectifying ones too (TipoMod349 has no Posclave of its own).
                 If TipoDoc = "FE" Then
                     Clave = ClaveOperacionMod349.E
                     TipoTerc = TipoMod349.Cliente
@@ -399,7 +399,7 @@ Partial Public Class FrmMod349
                     Clave = ClaveOperacionMod349.A
                     TipoTerc = TipoMod349.Proveedor
                     If Rectificativa Then _
-                        TipoTerc = TipoMod349.Posclave
+                        TipoTerc = TipoMod349.Proveedor
                 End If
                 'Load pre procecesado.
                 AddData(DIC, Clave, TipoRec, TipoTerc, NumeroOperador, CdPais, 0, -1, NombreTercero, Tercero, 0, Importe, Ejercicio, CdFactura)
