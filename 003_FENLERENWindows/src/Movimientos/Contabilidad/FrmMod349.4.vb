@@ -390,8 +390,8 @@ Partial Public Class FrmMod349
                 Dim Clave As ClaveOperacionMod349
                 Dim TipoRec As TipoRecMod349 = TipoRecMod349.Normal
                 Dim TipoTerc As TipoMod349
-                ' FE rows are sales with key E. All other rows are key A purchases, or Posclave
-                ' when rectifying.
+                ' FE rows are sales with key E. All other rows are key A purchases from a supplier,
+                ' rectifying ones too (TipoMod349 has no Posclave of its own).
                 If TipoDoc = "FE" Then
                     Clave = ClaveOperacionMod349.E
                     TipoTerc = TipoMod349.Cliente
