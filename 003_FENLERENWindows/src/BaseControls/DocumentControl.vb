@@ -341,14 +341,14 @@ Public Class DocumentControl
                                 MessageBoxDefaultButton.Button1) <> DialogResult.No AndAlso Me.DataForm.Save) Then
 
                 Using OFD As New OpenFileDialog
-                    OFD.InitialDirectory = LastOpenDocumentPath
+                    OFD.InitialDirectory = Config.Config.LastOpenDocumentPath
                     OFD.Filter = "Todos los archivos|*.*"
                     OFD.Title = "Importar archivo"
                     OFD.ValidateNames = False
                     OFD.Multiselect = False
 
                     If OFD.ShowDialog <> DialogResult.OK Then Exit Sub
-                    LastOpenDocumentPath = IO.Path.GetDirectoryName(OFD.FileName)
+                    Config.Config.LastOpenDocumentPath = IO.Path.GetDirectoryName(OFD.FileName)
                     Config.Config.Save()
 
                     TDocumentos.Clear()

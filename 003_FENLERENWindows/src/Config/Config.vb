@@ -271,6 +271,15 @@ Public NotInheritable Class Config
         End Set
     End Property
 
+    Public Shared Property LastOpenDocumentPath As String
+        Get
+            Return GetValue("LastOpenDocumentPath", String.Empty)
+        End Get
+        Set(value As String)
+            SetValue("LastOpenDocumentPath", value)
+        End Set
+    End Property
+
     Public Shared Property LastFavouritesFolder As String
         Get
             Return GetValue("LastFavouritesFolder", String.Empty)
