@@ -400,3 +400,27 @@ CREATE TABLE Main.AuditTrail_Config (
 	CONSTRAINT PK_AuditTrail_Config PRIMARY KEY (Esquema, Tabla, Columna)
 )
 GO
+CREATE TABLE Main.[ImpuestosEspeciales] (
+	ID nchar(2) NOT NULL,
+	[Nombre] nvarchar(50) NOT NULL DEFAULT (N''),
+	[TextoLegal] nvarchar(200) NOT NULL DEFAULT (N''),
+	[Version] rowversion NOT NULL,
+	CONSTRAINT PK_ImpuestosEspeciales PRIMARY KEY (ID)
+)
+GO
+CREATE TABLE Main.[CentrosAdmin] (
+	ID nvarchar(9) NOT NULL,
+	[Nombre] nvarchar(50) NOT NULL DEFAULT (N''),
+	[Domicilio] nvarchar(50) NOT NULL DEFAULT (N''),
+	[Poblacion] nvarchar(50) NOT NULL DEFAULT (N''),
+	[Provincia] nvarchar(40) NOT NULL DEFAULT (N''),
+	[CodPostal] nvarchar(10) NOT NULL DEFAULT (N''),
+	[Telefono] nvarchar(25) NOT NULL DEFAULT (N''),
+	[Responsable] nvarchar(50) NOT NULL DEFAULT (N''),
+	[Apellido1] nvarchar(50) NOT NULL DEFAULT (N''),
+	[Apellido2] nvarchar(50) NOT NULL DEFAULT (N''),
+	[email] nvarchar(200) NOT NULL DEFAULT (N''),
+	[Version] rowversion NOT NULL,
+	CONSTRAINT PK_CentrosAdmin PRIMARY KEY (ID)
+)
+GO

@@ -293,14 +293,6 @@ CREATE TABLE CODEMP.[Tarifas] (
 	CONSTRAINT PK_Tarifas PRIMARY KEY (ID)
 )
 GO
-CREATE TABLE CODEMP.[ImpuestosEspeciales] (
-	ID nchar(2) NOT NULL,
-	[Nombre] nvarchar(50) NOT NULL DEFAULT (N''),
-	[TextoLegal] nvarchar(200) NOT NULL DEFAULT (N''),
-	[Version] rowversion NOT NULL,
-	CONSTRAINT PK_ImpuestosEspeciales PRIMARY KEY (ID)
-)
-GO
 CREATE TABLE CODEMP.[Impuestos] (
 	ID nchar(2) NOT NULL,
 	[CtaCompras] nvarchar(12) NULL,
@@ -487,22 +479,6 @@ CREATE TABLE CODEMP.[GruposCompra] (
 	[Proveedor] nvarchar(6) NOT NULL DEFAULT (N''),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_GruposCompra PRIMARY KEY (ID)
-)
-GO
-CREATE TABLE CODEMP.[CentrosAdmin] (
-	ID nvarchar(9) NOT NULL,
-	[Nombre] nvarchar(50) NOT NULL DEFAULT (N''),
-	[Domicilio] nvarchar(50) NOT NULL DEFAULT (N''),
-	[Poblacion] nvarchar(50) NOT NULL DEFAULT (N''),
-	[Provincia] nvarchar(40) NOT NULL DEFAULT (N''),
-	[CodPostal] nvarchar(10) NOT NULL DEFAULT (N''),
-	[Telefono] nvarchar(25) NOT NULL DEFAULT (N''),
-	[Responsable] nvarchar(50) NOT NULL DEFAULT (N''),
-	[Apellido1] nvarchar(50) NOT NULL DEFAULT (N''),
-	[Apellido2] nvarchar(50) NOT NULL DEFAULT (N''),
-	[email] nvarchar(200) NOT NULL DEFAULT (N''),
-	[Version] rowversion NOT NULL,
-	CONSTRAINT PK_CentrosAdmin PRIMARY KEY (ID)
 )
 GO
 CREATE TABLE CODEMP.[TarjetasDescuento] (
