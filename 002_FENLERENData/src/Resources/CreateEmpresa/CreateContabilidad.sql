@@ -124,6 +124,8 @@ CREATE TABLE CODEMP.[Inmovilizado] (
 	[CuentaGasto] nvarchar(12) NULL,
 	[Proveedor] nvarchar(6) NULL,
 	[Observaciones] nvarchar(max) NOT NULL DEFAULT (N''),
+	[Ejercicio] int NULL,
+	[Asiento] nvarchar(6) NULL,
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_Inmovilizado PRIMARY KEY (ID)
 )
