@@ -188,4 +188,38 @@ Public Class FacturacionTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A quote turned into a customer order through Presupuestos.CreatePedido (the PresupuestoToPedido procedure): the
+    ''' order gets the quote's lines and the quote records the order; a second try is refused.
+    ''' </summary>
+    <Fact>
+    Public Sub PasaUnPresupuestoAPedido()
+        BaseDeDatos.EmpresaDePrueba()
+        Using Pre As New Movimientos.Almacen.Presupuestos, Lin As New Movimientos.Almacen.LPresupuestos
+            Pre.Clear()
+            Pre.ID = "PRE0000001"
+            Pre.Item("Fecha") = New Date(2026, 12, 1)
+            Pre.Item("Almacen") = "01"
+            Pre.Item("Cliente") = "000001"
+            Assert.True(Pre.Update(), Pre.ICONN.LastErrorMsg?.Message)
+            Lin.Clear()
+            Lin.ID = "0000000001"
+            Lin.Item("Presupuesto") = "PRE0000001"
+            Lin.Item("Articulo") = "ART1"
+            Lin.Item("Unidades") = 3
+            Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+
+            Assert.True(Pre.Read("PRE0000001"))
+            Dim Pedido As String = "PED0000001"
+            Assert.True(Pre.CreatePedido(Pedido, New Date(2026, 12, 3), Nothing), Pre.ICONN.LastErrorMsg?.Message)
+            Dim Cnn = GlobalCompoments.Preferences.CurrentConection
+            Dim Esquema = GlobalCompoments.Preferences.CurrentSchema
+            Assert.Equal("PED0000001", CStr(Cnn.ExecuteScalar("SELECT Pedido FROM " & Esquema & ".Presupuestos WHERE ID = 'PRE0000001'")).Trim)
+            Assert.Equal(3D, CDec(Cnn.ExecuteScalar("SELECT SUM(Unidades) FROM " & Esquema & ".LineasPedCli WHERE Pedido = 'PED0000001'")))
+
+            Assert.False(Pre.CreatePedido("PED0000002", New Date(2026, 12, 3), Nothing))
+            Assert.Contains("ya ha sido pasado a pedido", Pre.ICONN.LastErrorMsg.Message)
+        End Using
+    End Sub
+
 End Class
