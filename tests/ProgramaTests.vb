@@ -1,0 +1,31 @@
+Imports Xunit
+Imports FENLEREN.Data
+
+''' <summary>
+''' The program's own start (003 Tools.ConnectDb, as DlgLogin's Aceptar calls it) behind the licence, against the
+''' SQL Server stand-in.
+''' </summary>
+Public Class ProgramaTests
+
+    <Fact>
+    Public Sub UnUsuarioEntraConSuPerfilYQuedaEnSuEmpresa()
+        Dim Empresa As String = BaseDeDatos.EmpresaDePrueba()
+        Dim Cfg As New Common.DbConfig With {.InstanceName = BaseDeDatos.Instancia, .AuthSQL = True, .DbUserName = BaseDeDatos.Usuario, .DbPassword = "",
+                                             .DbName = GlobalCompoments.Preferences.CurrentConection.DataBase}
+        ' The seeded Admin's password can't be read with this copy's placeholder key: it is cleared through the
+        ' program's own Usuarios class, as FrmUsuarios does, and the company is kept without asking.
+        Using Admin As New MainTables.Usuarios
+            Assert.True(Admin.Read("Admin"))
+            Admin.PassWord = ""
+            Admin.SelectEmpresa = False
+            Assert.True(Admin.Update(), Admin.ICONN.LastErrorMsg?.Message)
+        End Using
+
+        Assert.True(FENLEREN.Windows.Tools.Tools.ConnectDb(Cfg, "Admin", ""))
+        Dim P = GlobalCompoments.Preferences
+        Assert.Equal("Admin", P.CurrentUser.ID, ignoreCase:=True)
+        Assert.Equal(Empresa, P.CurrentEmpresa.ID)
+        Assert.Equal(BaseDeDatos.Instancia, P.CurrentServer)
+    End Sub
+
+End Class
