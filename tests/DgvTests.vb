@@ -90,4 +90,49 @@ Public Class DgvTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A document's lines kept by the grid (IDbGrid, as DataForm drives it): loaded by the parent's key, new rows
+    ''' inserted and a removed row deleted in the parent's transaction.
+    ''' </summary>
+    <Fact>
+    Public Sub LasLineasDelGridSeGuardanConSuDocumento()
+        BaseDeDatos.EmpresaDePrueba()
+        Using Pre As New FENLEREN.Data.Movimientos.Almacen.Presupuestos, W As New Form
+            Pre.Clear()
+            Pre.ID = "PRE0000009"
+            Pre.Item("Cliente") = "000001"
+            Pre.Item("Almacen") = "01"
+            Assert.True(Pre.Update(), Pre.ICONN.LastErrorMsg?.Message)
+
+            Dim G As New DGV With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False, .DataTable = New FENLEREN.Data.Movimientos.Almacen.LPresupuestos}
+            G.Columns.Add(New DGVTextBoxColumn With {.ColumnTitle = "Artículo", .DataBaseField = "Articulo"})
+            G.Columns.Add(New DGVNumericColumn With {.ColumnTitle = "Unidades", .DataBaseField = "Unidades", .Decimals = 2})
+            W.Controls.Add(G)
+            W.Show()
+            G.LoadData(Pre)
+            Assert.Equal(0, G.Rows.Count)
+            G.Rows.Add("ART1", 2D)
+            G.Rows.Add("ART2", 5D)
+
+            Dim Lineas = Function() CInt(Pre.ICONN.ExecuteScalar("SELECT COUNT(*) FROM " & Pre.Schema & ".LineasPresupuestos WHERE Presupuesto = 'PRE0000009'"))
+            Using Tr = Pre.ICONN.NewTransaction
+                Assert.True(G.SaveData(Pre, Tr), G.DataTable.ICONN.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+            G.FinalizeData()
+            Assert.Equal(2, Lineas())
+
+            G.LoadData(Pre)
+            Assert.Equal(2, G.Rows.Count)
+            G.CurrentCell = G.Rows(1).Cells(0)
+            G.GetType().GetMethod("ProcesarTecla", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, New Object() {Keys.Control Or Keys.Delete})
+            Using Tr = Pre.ICONN.NewTransaction
+                Assert.True(G.SaveData(Pre, Tr), G.DataTable.ICONN.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+            G.FinalizeData()
+            Assert.Equal(1, Lineas())
+        End Using
+    End Sub
+
 End Class
