@@ -49,9 +49,14 @@ Public Class DgvTests
             G.Columns.Add(New DGVTextBoxColumn With {.ColumnTitle = "Código"})
             G.Columns.Add(New DGVNumericColumn With {.ColumnTitle = "Cantidad", .Decimals = 2, .MinValue = 0, .MaxValue = 1000})
             G.Columns.Add(New DGVDatePickerColumn With {.ColumnTitle = "Fecha"})
+            G.Columns.Add(New DGVHourBoxColumn With {.ColumnTitle = "Hora"})
+            Dim Tipo As New DGVComboBoxColumn With {.ColumnTitle = "Tipo"}
+            Tipo.Items.AddRange(New Object() {"Normal", "Urgente"})
+            G.Columns.Add(Tipo)
+            G.Columns.Add(New DGVCheckBoxColumn With {.ColumnTitle = "Marca"})
             W.Controls.Add(G)
-            G.Rows.Add("A", 1D, New Date(2026, 1, 1))
-            G.Rows.Add("B", 2D, New Date(2026, 1, 2))
+            G.Rows.Add("A", 1D, New Date(2026, 1, 1), New TimeSpan(9, 0, 0), "Normal", False)
+            G.Rows.Add("B", 2D, New Date(2026, 1, 2), New TimeSpan(10, 0, 0), "Normal", False)
             Dim Fallos As New List(Of ValidationFailsReason), Cambios As Integer = 0, Quitadas As Integer = 0
             AddHandler G.CellValidationFails, Sub(s, e) Fallos.Add(e.FailReason)
             AddHandler G.CellValueChanged, Sub(s, e) Cambios += 1
@@ -72,7 +77,26 @@ Public Class DgvTests
             Assert.Equal(12.5D, CDec(G.Rows(0).Cells(1).Value))
             Assert.True(Editar(0, 2, New Date(2026, 2, 15)))
             Assert.Equal(New Date(2026, 2, 15), CDate(G.Rows(0).Cells(2).Value))
-            Assert.True(Cambios >= 3)
+            Assert.True(Editar(0, 3, New TimeSpan(17, 30, 0)))
+            Assert.Equal(New TimeSpan(17, 30, 0), G.Rows(0).Cells(3).Value)
+            Assert.True(Editar(0, 4, "Urgente"))
+            Assert.Equal("Urgente", G.Rows(0).Cells(4).Value)
+            Assert.True(Cambios >= 5)
+            ' The check box toggles with the space bar, and a cell's button raises CellButtonClick.
+            Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            G.CurrentCell = G.Rows(0).Cells(5)
+            G.BeginEdit()
+            G.EditorControl.GetType().GetMethod("OnKeyDown", Privado).Invoke(G.EditorControl, New Object() {New KeyEventArgs(Keys.Space)})
+            Assert.Equal(True, CBool(G.Rows(0).Cells(5).Value))
+            Dim Botones As Integer = 0
+            AddHandler G.CellButtonClick, Sub(s, e)
+                                              Botones += 1
+                                              e.Handled = True
+                                          End Sub
+            G.CurrentCell = G.Rows(0).Cells(0)
+            G.BeginEdit()
+            G.GetType().GetMethod("ButtonClicked", Privado).Invoke(G, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+            Assert.Equal(1, Botones)
 
             ' A required cell left empty: the grid reports it and the cell keeps its value.
             G.Rows(1).Cells(0).IsRequired = True
