@@ -203,7 +203,7 @@ Public Class FacturacionTests
             Pre.Item("Cliente") = "000001"
             Assert.True(Pre.Update(), Pre.ICONN.LastErrorMsg?.Message)
             Lin.Clear()
-            Lin.ID = "0000000001"
+            Lin.ID = "0000000501"
             Lin.Item("Presupuesto") = "PRE0000001"
             Lin.Item("Articulo") = "ART1"
             Lin.Item("Unidades") = 3
