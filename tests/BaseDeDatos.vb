@@ -53,6 +53,13 @@ Friend Module BaseDeDatos
             TEmpresas.NIF = "B12345678"
             TEmpresas.NombreFiscal = "EMPRESA DE PRUEBA SL"
             TEmpresas.NombreComercial = "PRUEBA"
+            ' The code lengths and decimals EmpresaWizard's second page starts with.
+            TEmpresas.CdArFixed = True
+            TEmpresas.CdArChars = 5
+            TEmpresas.PgcChars = 9
+            TEmpresas.DecimalesUnidades = 2
+            TEmpresas.DecimalesCompra = 2
+            TEmpresas.DecimalesVenta = 2
             Assert.True(TEmpresas.Update(Tr), If(IConn.DefaultConnection.LastErrorMsg?.ToString, ""))
             Tr.Commit()
             Empresa = TEmpresas.ID

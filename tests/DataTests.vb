@@ -222,4 +222,37 @@ Public Class FacturacionTests
         End Using
     End Sub
 
+
+    ''' <summary>
+    ''' Stock moves: a delivery note's line takes its units out of the warehouse's stock (the company's triggers), and
+    ''' deleting the line puts them back, as Articulos.GetStock reads it.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaLineaDeAlbaranMueveElStock()
+        BaseDeDatos.EmpresaDePrueba()
+        Using Art As New Maestros.Articulos.Articulos, Alb As New Movimientos.Almacen.AlbaranesVenta, Lin As New Movimientos.Almacen.LineasAlbaranesVenta
+            Art.Clear()
+            Art.ID = "STK01"
+            Art.Item("Nombre") = "Artículo con stock"
+            Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+            Alb.Clear()
+            Alb.ID = "ALB0000077"
+            Alb.Item("Almacen") = "01"
+            Alb.Item("Cliente") = "000001"
+            Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
+            Lin.Clear()
+            Lin.ID = "0000000777"
+            Lin.Item("Albaran") = "ALB0000077"
+            Lin.Item("Articulo") = "STK01"
+            Lin.Item("Almacen") = "01"
+            Lin.Item("Unidades") = 4
+            Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+
+            Assert.True(Art.Read("STK01"))
+            Assert.Equal(-4D, Art.GetStock("01"))
+            Assert.True(Lin.Delete(), Lin.ICONN.LastErrorMsg?.Message)
+            Assert.Equal(0D, Art.GetStock("01"))
+        End Using
+    End Sub
+
 End Class
