@@ -576,6 +576,17 @@ Partial Public Class FrmPedidosAProveedores
 		Next
 	End Sub
 
+	Private Sub MnuAlternarMarcas_Click( _
+		ByVal sender As Object, ByVal e As EventArgs) _
+		Handles MnuAlternarMarcas.Click
+
+		For Each Row As DGVRow In Me.DgvArticulos.Rows
+			If Not Row.IsNewRow Then
+				Row.Cells(ClCancelado).Value = Not Row.Cells(ClCancelado).Value
+			End If
+		Next
+	End Sub
+
 #End Region
 
 End Class
