@@ -1,0 +1,128 @@
+Imports System.Windows.Forms
+Imports Pribeza.WinForms
+Imports FENLEREN.Windows.Tools.Tools
+
+Namespace Movimientos.Contabilidad
+Partial Public Class FrmConciliacionBancaria
+
+    ' Grid handlers of the bank reconciliation, after FrmExtracto: the clicked row is coloured and
+    ' the amounts equal to it are highlighted in the other grid, so entries and bank movements
+    ' can be matched by eye.
+
+    Private Sub TsbActualizar_Click(sender As Object, e As EventArgs) Handles TsbActualizar.Click
+        RefreshDataGrid()
+    End Sub
+
+    Private Sub DgvDetalles_CellClick(sender As Object, e As DGVCellEventArgs) Handles DgvDetalles.CellClick
+        SelectRow(DgvDetalles, e.RowIndex, LastRowDetalle, ClDebe, ClHaber, DgvBanco, ClDebeB, ClHaberB, HighlightedCellsBancos)
+    End Sub
+
+    Private Sub DgvBanco_CellClick(sender As Object, e As DGVCellEventArgs) Handles DgvBanco.CellClick
+        SelectRow(DgvBanco, e.RowIndex, LastRowBanco, ClDebeB, ClHaberB, DgvDetalles, ClDebe, ClHaber, HighlightedCellsDetalle)
+    End Sub
+
+    ''' <summary>
+    ''' Colours row RowIndex of Grid (the previous row LastRow loses its colour) and highlights in
+    ''' Other every Debe or Haber cell holding the row's amount (Debe, or Haber when Debe is zero).
+    ''' </summary>
+    Private Sub SelectRow(Grid As FENLEREN.Windows.BaseControls.DataGridView, RowIndex As Integer, ByRef LastRow As Integer,
+                          Debe As DGVColumn, Haber As DGVColumn,
+                          Other As FENLEREN.Windows.BaseControls.DataGridView, OtherDebe As DGVColumn, OtherHaber As DGVColumn,
+                          Highlighted As List(Of DGVCell))
+        Grid.Select()
+        If RowIndex < 0 OrElse RowIndex >= Grid.Rows.Count OrElse RowIndex = LastRow Then Exit Sub
+
+        If LastRow >= 0 AndAlso LastRow < Grid.Rows.Count Then Grid.Rows(LastRow).DefaultCellStyle.BackColor = Color.Empty
+        Grid.Rows(RowIndex).DefaultCellStyle.BackColor = Color.LightBlue
+        LastRow = RowIndex
+        Grid.Refresh()
+
+        For Each Cell As DGVCell In Highlighted
+            Cell.Style.BackColor = Color.Empty
+        Next
+        Highlighted.Clear()
+
+        Dim Importe As Decimal = CDec(Grid.Rows(RowIndex).Cells(Debe).Value)
+        If Importe = 0 Then Importe = CDec(Grid.Rows(RowIndex).Cells(Haber).Value)
+        If Importe <> 0 Then
+            For Each V As DGVRow In Other.Rows
+                If V.IsNewRow Then Continue For
+                If CDec(V.Cells(OtherDebe).Value) = Importe Then
+                    V.Cells(OtherDebe).Style.BackColor = Color.LightGray
+                    Highlighted.Add(V.Cells(OtherDebe))
+                End If
+                If CDec(V.Cells(OtherHaber).Value) = Importe Then
+                    V.Cells(OtherHaber).Style.BackColor = Color.LightGray
+                    Highlighted.Add(V.Cells(OtherHaber))
+                End If
+            Next
+        End If
+        Other.Invalidate()
+    End Sub
+
+    Private Sub DgvDetalles_CellDoubleClick(sender As Object, e As DGVCellEventArgs) Handles DgvDetalles.CellDoubleClick
+        ' Opens the entry of the row in the entries form of its fiscal year; the tick column is
+        ' left to its own click.
+        If e.RowIndex >= 0 AndAlso e.RowIndex < DgvDetalles.Rows.Count AndAlso Not e.ColumnIndex = ClRevisado.ColumnIndex _
+           AndAlso DgvDetalles.Rows(e.RowIndex).Cells(ClAsiento).Value <> String.Empty Then
+            Dim Ejercicio As Short = CShort(DgvDetalles.Rows(e.RowIndex).Cells(ClEjercicio).Value)
+            Dim Apunte As FrmAsientos = ShowForm(GetType(FrmAsientos), New Object() {Ejercicio})
+            If Apunte IsNot Nothing Then
+                Apunte.IDTextBox.Text = DgvDetalles.Rows(e.RowIndex).Cells(ClAsiento).Value
+                Apunte.IDTextBox.Validar()
+            End If
+        End If
+    End Sub
+
+    Private Sub DgvDetalles_KeyDown(sender As Object, e As KeyEventArgs) Handles DgvDetalles.KeyDown
+        If MoveByKey(DgvDetalles, e, LastRowDetalle, AddressOf DgvDetalles_CellClick) Then Exit Sub
+        If e.KeyCode = Keys.Enter AndAlso LastRowDetalle >= 0 Then
+            e.Handled = True
+            e.SuppressKeyPress = True
+            DgvDetalles_CellDoubleClick(DgvDetalles, New DGVCellEventArgs(LastRowDetalle, 0))
+        End If
+    End Sub
+
+    Private Sub DgvBanco_KeyDown(sender As Object, e As KeyEventArgs) Handles DgvBanco.KeyDown
+        MoveByKey(DgvBanco, e, LastRowBanco, AddressOf DgvBanco_CellClick)
+    End Sub
+
+    ''' <summary>
+    ''' Up, Down, PageUp and PageDown move the coloured row through the click handler, so the
+    ''' highlights follow the keyboard. Returns True when the key was one of them.
+    ''' </summary>
+    Private Function MoveByKey(Grid As FENLEREN.Windows.BaseControls.DataGridView, e As KeyEventArgs, LastRow As Integer,
+                               Click As Action(Of Object, DGVCellEventArgs)) As Boolean
+        Dim Target As Integer
+        Select Case e.KeyCode
+            Case Keys.Up : Target = LastRow - 1
+            Case Keys.Down : Target = LastRow + 1
+            Case Keys.PageUp : Target = System.Math.Max(LastRow - Grid.RowsPerPage, 0)
+            Case Keys.PageDown : Target = System.Math.Min(LastRow + Grid.RowsPerPage, Grid.Rows.Count - 1)
+            Case Else : Return False
+        End Select
+        e.Handled = True
+        e.SuppressKeyPress = True
+        If Target >= 0 AndAlso Target < Grid.Rows.Count Then
+            Click(Grid, New DGVCellEventArgs(Target, 0))
+            Grid.EnsureVisible(0, Target)
+        End If
+        Return True
+    End Function
+
+    Private Sub Dgv_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles DgvDetalles.PreviewKeyDown, DgvBanco.PreviewKeyDown
+        ' Arrow and page keys are input keys, so that KeyDown receives them.
+        If e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down OrElse e.KeyCode = Keys.Left OrElse
+           e.KeyCode = Keys.Right OrElse e.KeyCode = Keys.PageUp OrElse e.KeyCode = Keys.PageDown Then e.IsInputKey = True
+    End Sub
+
+    Private Sub DgvDetalles_UpdateSummaryCell(sender As Object, e As UpdateSummaryEventArgs) Handles DgvDetalles.UpdateSummaryCell
+        If e.ColumnIndex = ClSaldo.ColumnIndex AndAlso DgvDetalles.Rows.Count <> 0 Then
+            ' Saldo is a running balance, so the summary shows the last row's balance.
+            ClSaldo.SummaryCell.Value = DgvDetalles.Rows(DgvDetalles.Rows.Count - 1).Cells(e.ColumnIndex).Value
+            e.Handled = True
+        End If
+    End Sub
+
+End Class
+End Namespace
