@@ -781,6 +781,14 @@ Namespace Movimientos.Ventas
             End Select
         End Sub
 
+        Private Sub ChkIvaIncluido_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkIvaIncluido.CheckedChanged
+            ' With VAT included the lines are priced on the VAT-inclusive columns (CalculaTotales
+            ' reads them in that mode), so those columns are shown and the totals recomputed.
+            ClPrecioConIVA.Visible = ChkIvaIncluido.Checked
+            ClImporteConIVA.Visible = ChkIvaIncluido.Checked
+            If Not IsLoading Then CalculaTotales()
+        End Sub
+
         Protected Overridable Sub CalculaPortes()
             ' Carriage is recalculated only when a carrier is set, as in FrmPedidosClientes.
             If TxtTransportista.Text <> String.Empty Then
