@@ -4,7 +4,7 @@ Namespace Maestros.RRHH
 Partial Public Class FrmEmpleados
 
     ' Handlers of the employee form, after FrmOperarios (name, DNI, postal code, e-mail),
-    ' FrmRPagos (IBAN dialog) and FrmMovCaja (combos reloaded after their master is edited).
+    ' FrmClientes (contacts grid), FrmRPagos (IBAN dialog) and FrmMovCaja (combos reloaded after their master is edited).
 
 #Region "Validaciones"
 
@@ -43,6 +43,26 @@ Partial Public Class FrmEmpleados
                 .ErrorText = "El valor indicado no existe en la base de datos o no es válido."
             End If
         End With
+    End Sub
+
+
+    Private Sub DGVContactos_CellValidating(ByVal sender As Object, ByVal e As DGVCellValidatingEventArgs) Handles DGVContactos.CellValidating
+        If e.ColumnIndex = ClContactoMail.ColumnIndex Then
+            If Not FENLEREN.Data.Validations.Validations.ValidateEmail(CType(e.NewValue, String)) Then
+                DGVContactos.Rows.Item(e.RowIndex).Cells.Item(e.ColumnIndex).ErrorText = "El Formato del Correo electrónico no parece correcto. Revíselo antes de continuar."
+                e.Cancel = True
+            End If
+        End If
+    End Sub
+
+    Private Sub DGVContactos_RowValidating(ByVal sender As Object, ByVal e As DGVRowValidatingEventArgs) Handles DGVContactos.RowValidating
+        ' As in FrmClientes: the e-mail cell is marked, the row is not held.
+        Dim intColEMail As Int32 = ClContactoMail.ColumnIndex
+        If Not DGVContactos.Rows(e.RowIndex).IsNewRow AndAlso Not FENLEREN.Data.Validations.Validations.ValidateEmail(CType(DGVContactos.Rows(e.RowIndex).Cells.Item(intColEMail).Value, String)) Then
+            DGVContactos.Rows(e.RowIndex).Cells(intColEMail).ErrorText = "El Formato del correo electrónico no parece correcto. Revíselo antes de continuar."
+        Else
+            DGVContactos.Rows(e.RowIndex).Cells(intColEMail).ErrorText = Nothing
+        End If
     End Sub
 
 #End Region
