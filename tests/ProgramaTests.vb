@@ -28,4 +28,16 @@ Public Class ProgramaTests
         Assert.Equal(BaseDeDatos.Instancia, P.CurrentServer)
     End Sub
 
+    <Fact>
+    Public Sub LaVentanaPrincipalAbreConElUsuarioYLaEmpresaYSusMenus()
+        Dim F = Programa.VentanaPrincipal()
+        Dim Estado = F.Controls.OfType(Of System.Windows.Forms.StatusStrip).Single
+        Assert.Equal(GlobalCompoments.Preferences.CurrentEmpresa.NombreFiscal, Estado.Items("TsEmpresa").Text)
+        Assert.Equal(GlobalCompoments.Preferences.CurrentUser.Nombre, Estado.Items("TsUsuario").Text)
+        ' Each menu opens the window it names, inside the main window.
+        Dim Ventana = Programa.AbreVentana("MnuZonas")
+        Assert.Equal("FrmZonas", Ventana.GetType.Name)
+        Programa.Cierra(Ventana)
+    End Sub
+
 End Class

@@ -545,7 +545,8 @@ Public Class DataForm
         If Not CType(Ctrl, ListView).ClearWithForm Then
         Else
           CType(Ctrl, ListView).SelectedIndices.Clear()
-          CType(Ctrl, ListView).Items.Clear()
+          ' Mono refuses Items.Clear on a list in virtual mode, which holds no items of its own.
+          If Not CType(Ctrl, ListView).VirtualMode Then CType(Ctrl, ListView).Items.Clear()
         End If
       End If
       ' Recursion also enters controls handled above, such as the pages of a TabControl.
