@@ -324,6 +324,8 @@ Namespace WinForms
         End Sub
 
         Protected Overrides Sub OnValidating(e As CancelEventArgs)
+            ' Mono validates the focused box while its form is disposed (removed from its tab), past the AutoValidate.Disable DataForm.Dispose sets; .NET does not.
+            If FindForm()?.Disposing Then Return
             ' If a PreviewValidating handler sets Cancel, OrElse short-circuits and Validar is not
             ' called at all.
             OnPreviewValidating(e)

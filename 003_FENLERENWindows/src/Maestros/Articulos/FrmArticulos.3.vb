@@ -342,17 +342,17 @@ Namespace Maestros.Articulos
 	  Me.LoDiagramaArticulos.TabIndex = 1
 	  Me.MainChart.BackColor = System.Drawing.Color.GhostWhite
 	  ChartArea2.Name = "ChartArea1"
-	  Me.MainChart.ChartAreas.Add(ChartArea2)
+	  If ConGrafico Then Me.MainChart.ChartAreas.Add(ChartArea2)
 	  Me.MainChart.Dock = System.Windows.Forms.DockStyle.Fill
 	  Legend2.BorderColor = System.Drawing.Color.DarkOliveGreen
 	  Legend2.Name = "Legend1"
-	  Me.MainChart.Legends.Add(Legend2)
+	  If ConGrafico Then Me.MainChart.Legends.Add(Legend2)
 	  Me.MainChart.Location = New System.Drawing.Point(3, 3)
 	  Me.MainChart.Name = "MainChart"
 	  Series2.ChartArea = "ChartArea1"
 	  Series2.Legend = "Legend1"
 	  Series2.Name = "Series1"
-	  Me.MainChart.Series.Add(Series2)
+	  If ConGrafico Then Me.MainChart.Series.Add(Series2)
 	  Me.MainChart.Size = New System.Drawing.Size(486, 294)
 	  Me.MainChart.TabIndex = 2
 	  Me.MainChart.Text = "Chart1"
@@ -724,7 +724,7 @@ Namespace Maestros.Articulos
 	  Me.LoHistVentas.PerformLayout()
 	  Me.TbDiagrama.ResumeLayout(False)
 	  Me.LoDiagramaArticulos.ResumeLayout(False)
-	  CType(Me.MainChart, System.ComponentModel.ISupportInitialize).EndInit()
+	  If ConGrafico Then CType(Me.MainChart, System.ComponentModel.ISupportInitialize).EndInit()
 	  Me.Panel1.ResumeLayout(False)
 	  Me.Panel1.PerformLayout()
 	  Me.SecondaryStrip.ResumeLayout(False)

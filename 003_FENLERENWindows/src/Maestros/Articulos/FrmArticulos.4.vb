@@ -139,12 +139,12 @@ Partial Public Class FrmArticulos
             RbgChartContent.SelectedIndex = GlobalCompoments.Preferences.CurrentUser.ChartValue
             RbgChartStyle.SelectedIndex = GlobalCompoments.Preferences.CurrentUser.ChartStyle
             ChkChart3D.Checked = GlobalCompoments.Preferences.CurrentUser.Chart3D
-            MainChart.ChartAreas(0).Area3DStyle.Inclination = GlobalCompoments.Preferences.CurrentUser.ChartInclination
-            MainChart.ChartAreas(0).Area3DStyle.Rotation = GlobalCompoments.Preferences.CurrentUser.ChartRotation
+            If ConGrafico Then MainChart.ChartAreas(0).Area3DStyle.Inclination = GlobalCompoments.Preferences.CurrentUser.ChartInclination
+            If ConGrafico Then MainChart.ChartAreas(0).Area3DStyle.Rotation = GlobalCompoments.Preferences.CurrentUser.ChartRotation
 
             ' An interval of 1 labels every category on the X axis.
-            MainChart.ChartAreas("ChartArea1").AxisX.Interval = 1
-            MainChart.ChartAreas("ChartArea1").AxisY.IntervalAutoMode = IntervalAutoMode.VariableCount
+            If ConGrafico Then MainChart.ChartAreas("ChartArea1").AxisX.Interval = 1
+            If ConGrafico Then MainChart.ChartAreas("ChartArea1").AxisY.IntervalAutoMode = IntervalAutoMode.VariableCount
 
         End If
     End Sub

@@ -394,6 +394,7 @@ Namespace Maestros.Articulos
         End Sub
 
         Private Sub DibujaDiagrama()
+            If Not ConGrafico Then Exit Sub
             MainChart.Series.Clear()
 
             ' One series per list group, named by its header. Insert(0) puts the last group first.
@@ -435,7 +436,7 @@ Namespace Maestros.Articulos
                 GlobalCompoments.Preferences.CurrentUser.Update()
             End If
 
-            MainChart.ChartAreas(0).Area3DStyle.Enable3D = ChkChart3D.Checked
+            If ConGrafico Then MainChart.ChartAreas(0).Area3DStyle.Enable3D = ChkChart3D.Checked
 
         End Sub
 
@@ -457,6 +458,7 @@ Namespace Maestros.Articulos
         End Sub
 
         Private Sub MainChart_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MainChart.MouseDown
+            If Not ConGrafico Then Exit Sub
 
             ' Dragging only rotates in 3D mode, and only with the left button.
             If e.Button = MouseButtons.Left AndAlso _
@@ -488,6 +490,7 @@ Namespace Maestros.Articulos
 
         End Sub
         Private Sub MainChart_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MainChart.MouseUp
+            If Not ConGrafico Then Exit Sub
 
             ' This runs on every mouse up, even without a drag, and saves the current angles.
             GlobalCompoments.Preferences.CurrentUser.ChartRotation = MainChart.ChartAreas(0).Area3DStyle.Rotation

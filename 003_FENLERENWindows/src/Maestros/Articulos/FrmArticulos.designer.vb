@@ -444,7 +444,7 @@ Partial Class FrmArticulos
         Me.LoHistVentas.SuspendLayout()
         Me.TbDiagrama.SuspendLayout()
         Me.LoDiagramaArticulos.SuspendLayout()
-        CType(Me.MainChart, System.ComponentModel.ISupportInitialize).BeginInit()
+        If ConGrafico Then CType(Me.MainChart, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel1.SuspendLayout()
         Me.SecondaryStrip.SuspendLayout()
         Me.SuspendLayout()

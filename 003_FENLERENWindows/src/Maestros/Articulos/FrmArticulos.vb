@@ -8,6 +8,8 @@ Namespace Maestros.Articulos
 <BlockableForm("Articulos", "Gestión de Artículos")>
 Partial Public Class FrmArticulos
     Inherits FENLEREN.Windows.Components.BaseWindow
+    ' Mono's Chart (DataVisualization) implements no ChartAreas, Legends, Series nor BeginInit/EndInit: the diagram is left empty there.
+    Private Shared ReadOnly ConGrafico As Boolean = Type.GetType("Mono.Runtime") Is Nothing
 
     'Requerido por el Diseñador de Windows Forms
     Private components As System.ComponentModel.IContainer

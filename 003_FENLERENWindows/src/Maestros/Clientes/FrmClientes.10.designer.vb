@@ -235,7 +235,7 @@ Partial Public Class FrmClientes
         Me.LoHistVentas.PerformLayout
         Me.TbDiagrama.ResumeLayout(False)
         Me.LoDiagramaArticulos.ResumeLayout(False)
-        CType(Me.MainChart, System.ComponentModel.ISupportInitialize).EndInit()
+        If ConGrafico Then CType(Me.MainChart, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout
         Me.SecondaryStrip.ResumeLayout(False)

@@ -52,7 +52,7 @@ Namespace Maestros.Clientes
             'CmbPeriodoFact
             '
             Me.CmbPeriodoFact.BackColor = System.Drawing.Color.Empty
-            Me.CmbPeriodoFact.ContentType = Pribeza.WinForms.DbContentType.List
+            Me.CmbPeriodoFact.ContentType = Pribeza.WinForms.DbContentType.ForeignKey ' the code of a Periodos row (LoadTable in Load), as its "" value says
             Me.CmbPeriodoFact.DataBaseField = "Periodo"
             Me.CmbPeriodoFact.DataBaseValue = ""
             Me.CmbPeriodoFact.Dock = System.Windows.Forms.DockStyle.Fill

@@ -114,14 +114,14 @@ Namespace Maestros.Clientes
                 RbgChartContent.SelectedIndex = Preferences.CurrentUser.ChartValue
                 RbgChartStyle.SelectedIndex = Preferences.CurrentUser.ChartStyle
                 ChkChart3D.Checked = Preferences.CurrentUser.Chart3D
-                MainChart.ChartAreas(0).Area3DStyle.Inclination = Preferences.CurrentUser.ChartInclination
-                MainChart.ChartAreas(0).Area3DStyle.Rotation = Preferences.CurrentUser.ChartRotation
+                If ConGrafico Then MainChart.ChartAreas(0).Area3DStyle.Inclination = Preferences.CurrentUser.ChartInclination
+                If ConGrafico Then MainChart.ChartAreas(0).Area3DStyle.Rotation = Preferences.CurrentUser.ChartRotation
 
                 CmbAgrupar.SelectedIndex = 0
                 ' An X interval of 1 shows a label for every point. The Y axis picks its own
                 ' number of intervals.
-                MainChart.ChartAreas("ChartArea1").AxisX.Interval = 1.0
-                MainChart.ChartAreas("ChartArea1").AxisY.IntervalAutoMode = IntervalAutoMode.VariableCount
+                If ConGrafico Then MainChart.ChartAreas("ChartArea1").AxisX.Interval = 1.0
+                If ConGrafico Then MainChart.ChartAreas("ChartArea1").AxisY.IntervalAutoMode = IntervalAutoMode.VariableCount
             End If
         End Sub
 

@@ -270,6 +270,7 @@ Partial Public Class FrmClientes
     End Sub
 
     Private Sub DibujaDiagrama()
+        If Not ConGrafico Then Exit Sub
         Me.MainChart.Series.Clear()
         For Each TmpG As ListViewGroup In Me.LstVentasAnuales.Groups
             Dim TmpSerie As New System.Windows.Forms.DataVisualization.Charting.Series(TmpG.Header)
@@ -300,7 +301,7 @@ Partial Public Class FrmClientes
             GlobalCompoments.Preferences.CurrentUser.Update()
         End If
 
-        Me.MainChart.ChartAreas(0).Area3DStyle.Enable3D = Me.ChkChart3D.Checked
+        If ConGrafico Then Me.MainChart.ChartAreas(0).Area3DStyle.Enable3D = Me.ChkChart3D.Checked
     End Sub
 
     Private Sub ChartChanged(sender As Object, e As EventArgs) Handles RbgChartContent.SelectedIndexChanged, RbgChartStyle.SelectedIndexChanged
@@ -313,6 +314,7 @@ Partial Public Class FrmClientes
     End Sub
 
     Private Sub MainChart_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MainChart.MouseDown
+        If Not ConGrafico Then Exit Sub
         If e.Button = MouseButtons.Left AndAlso Me.MainChart.ChartAreas(0).Area3DStyle.Enable3D Then
             ChartMouseLocation = e.Location
         End If
@@ -334,6 +336,7 @@ Partial Public Class FrmClientes
     End Sub
 
     Private Sub MainChart_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MainChart.MouseUp
+        If Not ConGrafico Then Exit Sub
         GlobalCompoments.Preferences.CurrentUser.ChartRotation = CByte(Me.MainChart.ChartAreas(0).Area3DStyle.Rotation)
         GlobalCompoments.Preferences.CurrentUser.ChartInclination = CByte(Me.MainChart.ChartAreas(0).Area3DStyle.Inclination)
         GlobalCompoments.Preferences.CurrentUser.Update()

@@ -799,17 +799,17 @@ Partial Public Class FrmClientes
         '
         Me.MainChart.BackColor = System.Drawing.Color.GhostWhite
         ChartArea1.Name = "ChartArea1"
-        Me.MainChart.ChartAreas.Add(ChartArea1)
+        If ConGrafico Then Me.MainChart.ChartAreas.Add(ChartArea1)
         Me.MainChart.Dock = System.Windows.Forms.DockStyle.Fill
         legend1.BorderColor = System.Drawing.Color.DarkOliveGreen
         legend1.Name = "Legend1"
-        Me.MainChart.Legends.Add(legend1)
+        If ConGrafico Then Me.MainChart.Legends.Add(legend1)
         Me.MainChart.Location = New System.Drawing.Point(3, 3)
         Me.MainChart.Name = "MainChart"
         series1.ChartArea = "ChartArea1"
         series1.Legend = "Legend1"
         series1.Name = "Series1"
-        Me.MainChart.Series.Add(series1)
+        If ConGrafico Then Me.MainChart.Series.Add(series1)
         Me.MainChart.Size = New System.Drawing.Size(421, 334)
         Me.MainChart.TabIndex = 2
         Me.MainChart.Text = "Chart1"

@@ -627,7 +627,7 @@ Partial Class FrmClientes
       Me.LoHistVentas.SuspendLayout()
       Me.TbDiagrama.SuspendLayout()
       Me.LoDiagramaArticulos.SuspendLayout()
-      CType(Me.MainChart, System.ComponentModel.ISupportInitialize).BeginInit()
+      If ConGrafico Then CType(Me.MainChart, System.ComponentModel.ISupportInitialize).BeginInit()
       Me.Panel1.SuspendLayout()
       Me.SecondaryStrip.SuspendLayout()
       Me.SuspendLayout()

@@ -39,6 +39,8 @@ Namespace Maestros.Clientes
 <BlockableForm("Clientes y Proveedores", "Gestión de Clientes")>
 Partial Public Class FrmClientes
     Inherits BaseWindow
+    ' Mono's Chart (DataVisualization) implements no ChartAreas, Legends, Series nor BeginInit/EndInit: the diagram is left empty there.
+    Private Shared ReadOnly ConGrafico As Boolean = Type.GetType("Mono.Runtime") Is Nothing
 
     'Requerido por el Diseñador de Windows Forms
     Private components As System.ComponentModel.IContainer

@@ -162,7 +162,7 @@ Partial Class FrmProveedores
         Me.LoHistVentas.SuspendLayout()
         Me.TbpDiagrama.SuspendLayout()
         Me.LoDiagramaArticulos.SuspendLayout()
-        CType(Me.MainChart, System.ComponentModel.ISupportInitialize).BeginInit()
+        If ConGrafico Then CType(Me.MainChart, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -1126,17 +1126,17 @@ Partial Class FrmProveedores
         '
         Me.MainChart.BackColor = System.Drawing.Color.GhostWhite
         ChartArea3.Name = "ChartArea1"
-        Me.MainChart.ChartAreas.Add(ChartArea3)
+        If ConGrafico Then Me.MainChart.ChartAreas.Add(ChartArea3)
         Me.MainChart.Dock = System.Windows.Forms.DockStyle.Fill
         Legend3.BorderColor = System.Drawing.Color.DarkOliveGreen
         Legend3.Name = "Legend1"
-        Me.MainChart.Legends.Add(Legend3)
+        If ConGrafico Then Me.MainChart.Legends.Add(Legend3)
         Me.MainChart.Location = New System.Drawing.Point(3, 3)
         Me.MainChart.Name = "MainChart"
         Series3.ChartArea = "ChartArea1"
         Series3.Legend = "Legend1"
         Series3.Name = "Series1"
-        Me.MainChart.Series.Add(Series3)
+        If ConGrafico Then Me.MainChart.Series.Add(Series3)
         Me.MainChart.Size = New System.Drawing.Size(374, 334)
         Me.MainChart.TabIndex = 2
         Me.MainChart.Text = "Chart1"
@@ -1475,7 +1475,7 @@ Partial Class FrmProveedores
         Me.LoHistVentas.PerformLayout()
         Me.TbpDiagrama.ResumeLayout(False)
         Me.LoDiagramaArticulos.ResumeLayout(False)
-        CType(Me.MainChart, System.ComponentModel.ISupportInitialize).EndInit()
+        If ConGrafico Then CType(Me.MainChart, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
         Me.ResumeLayout(False)

@@ -3,6 +3,8 @@ Imports FENLEREN.Data.GlobalCompoments
 Namespace Maestros.Clientes
 Partial Public Class FrmProveedores
     Inherits FrmAcreedores
+    ' Mono's Chart (DataVisualization) implements no ChartAreas, Legends, Series nor BeginInit/EndInit: the diagram is left empty there.
+    Private Shared ReadOnly ConGrafico As Boolean = Type.GetType("Mono.Runtime") Is Nothing
 
     Public Sub New()
 
@@ -16,13 +18,13 @@ Partial Public Class FrmProveedores
         ' takes effect here when it differs from the designer value.
         ChkChart3D.Checked = Preferences.CurrentUser.Chart3D
         ' Restores the angles last saved on mouse-up.
-        MainChart.ChartAreas(0).Area3DStyle.Inclination = Preferences.CurrentUser.ChartInclination
-        MainChart.ChartAreas(0).Area3DStyle.Rotation = Preferences.CurrentUser.ChartRotation
+        If ConGrafico Then MainChart.ChartAreas(0).Area3DStyle.Inclination = Preferences.CurrentUser.ChartInclination
+        If ConGrafico Then MainChart.ChartAreas(0).Area3DStyle.Rotation = Preferences.CurrentUser.ChartRotation
         LblCuentaCliente.Text = "Cuenta Proveedor"
         CmbAgrupar.SelectedIndex = 0
         ' An interval of 1 puts a label under every category on the X axis.
-        MainChart.ChartAreas("ChartArea1").AxisX.Interval = 1
-        MainChart.ChartAreas("ChartArea1").AxisY.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
+        If ConGrafico Then MainChart.ChartAreas("ChartArea1").AxisX.Interval = 1
+        If ConGrafico Then MainChart.ChartAreas("ChartArea1").AxisY.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
     End Sub
     Protected Overrides Sub LoadDocuments()
         Dim C_CONSULTA_PEDIDOS As String = String.Format("SELECT ID, Fecha, Neto, Impuestos, Liquido, CASE ESTADO WHEN 0 THEN 'Pendiente' WHEN 1 THEN 'Parcial' ELSE 'Finalizado' END AS Estado, Referencia 
@@ -210,6 +212,7 @@ Partial Public Class FrmProveedores
         If Not Me.IsLoading Then LoadDocuments()
     End Sub
     Private Sub DibujaDiagrama()
+        If Not ConGrafico Then Exit Sub
         MainChart.Series.Clear()
 
         For Each G As ListViewGroup In LstComprasAnuales.Groups
@@ -245,7 +248,7 @@ Partial Public Class FrmProveedores
             Preferences.CurrentUser.Chart3D = ChkChart3D.Checked
             DirectCast(Preferences.CurrentUser, Pribeza.Data.DataTable).Update()
         End If
-        MainChart.ChartAreas(0).Area3DStyle.Enable3D = ChkChart3D.Checked
+        If ConGrafico Then MainChart.ChartAreas(0).Area3DStyle.Enable3D = ChkChart3D.Checked
     End Sub
     Private Sub ChartChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles RbgChartContent.SelectedIndexChanged, RbgChartStyle.SelectedIndexChanged
@@ -258,6 +261,7 @@ Partial Public Class FrmProveedores
         End If
     End Sub
     Private Sub MainChart_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MainChart.MouseDown
+        If Not ConGrafico Then Exit Sub
         ' A drag only starts with the left button and with 3D enabled. Otherwise the location
         ' stays Nothing and mouse moves are ignored.
         If e.Button = MouseButtons.Left AndAlso MainChart.ChartAreas(0).Area3DStyle.Enable3D Then
@@ -288,6 +292,7 @@ Partial Public Class FrmProveedores
     End Sub
 
     Private Sub MainChart_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MainChart.MouseUp
+        If Not ConGrafico Then Exit Sub
         ' Saves the angles on every mouse release with any button, whether or not a drag took
         ' place.
         Preferences.CurrentUser.ChartRotation = MainChart.ChartAreas(0).Area3DStyle.Rotation
