@@ -326,6 +326,8 @@ Namespace WinForms
         Protected Overrides Sub OnValidating(e As CancelEventArgs)
             ' If a PreviewValidating handler sets Cancel, OrElse short-circuits and Validar is not
             ' called at all.
+            ' Mono validates the focused box while its form is disposed (removed from its tab), past the AutoValidate.Disable DataForm.Dispose sets; .NET does not.
+            If FindForm()?.Disposing Then Return
             OnPreviewValidating(e)
 
             'Se ha validado el control. Esto significa que tenemos que lanzar la carga del objeto correspondiente, dejándolo en disposición de mostrar el registro relacionado

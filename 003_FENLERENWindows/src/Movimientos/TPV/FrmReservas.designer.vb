@@ -2195,7 +2195,7 @@ Partial Class FrmReservas
         Me.LblTipoNif.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         'CmbTipoNif
         Me.CmbTipoNif.BackColor = System.Drawing.Color.Empty
-        Me.CmbTipoNif.ContentType = CType(Pribeza.WinForms.DbContentType.SIITipoNif, Pribeza.WinForms.DbContentType)
+        Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.NullableIndex
         Me.CmbTipoNif.DataBaseField = "ClTipoNIF"
         Me.CmbTipoNif.DataBaseValue = Nothing
         Me.CmbTipoNif.Dock = System.Windows.Forms.DockStyle.Fill

@@ -441,7 +441,7 @@ Partial Class FrmTickets
         'CmbTipoNif
         '
         Me.CmbTipoNif.BackColor = System.Drawing.Color.Empty
-        Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.Tabulator
+        Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.NullableIndex
         Me.CmbTipoNif.DataBaseField = "ClTipoNIF"
         Me.CmbTipoNif.DataBaseValue = Nothing
         Me.CmbTipoNif.Dock = System.Windows.Forms.DockStyle.Fill
@@ -530,7 +530,7 @@ Partial Class FrmTickets
         Me.CmbPais.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.Suggest
         Me.CmbPais.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
         Me.CmbPais.BackColor = System.Drawing.Color.Empty
-        Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.Combinado
+        Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.CmbPais.DataBaseField = "Pais"
         Me.CmbPais.DataBaseValue = Nothing
         Me.CmbPais.Dock = System.Windows.Forms.DockStyle.Fill

@@ -157,7 +157,7 @@ Partial Class FrmAlbaranesVenta
         'CmbIvaPortes
         '
         Me.CmbIvaPortes.BackColor = System.Drawing.Color.Empty
-        Me.CmbIvaPortes.ContentType = Pribeza.WinForms.DbContentType.Numeric
+        Me.CmbIvaPortes.ContentType = Pribeza.WinForms.DbContentType.Iva
         Me.CmbIvaPortes.DataBaseField = "IvaPortes"
         Me.CmbIvaPortes.DataBaseValue = Nothing
         Me.CmbIvaPortes.Dock = System.Windows.Forms.DockStyle.Fill
@@ -589,7 +589,7 @@ Partial Class FrmAlbaranesVenta
         'CmbBanco
         '
         Me.CmbBanco.BackColor = System.Drawing.Color.Empty
-        Me.CmbBanco.ContentType = Pribeza.WinForms.DbContentType.Numeric
+        Me.CmbBanco.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.CmbBanco.DataBaseField = "Banco"
         Me.CmbBanco.DataBaseValue = Nothing
         Me.CmbBanco.Dock = System.Windows.Forms.DockStyle.Fill

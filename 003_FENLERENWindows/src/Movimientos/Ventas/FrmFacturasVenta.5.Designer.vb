@@ -118,7 +118,7 @@ Partial Class FrmFacturasVenta
         Me.LblTipoNif.Text = "Tipo NIF SII"
         Me.LblTipoNif.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.CmbTipoNif.BackColor = System.Drawing.Color.Empty
-        Me.CmbTipoNif.ContentType = Global.Pribeza.WinForms.DbContentType.Ninguno
+        Me.CmbTipoNif.ContentType = Global.Pribeza.WinForms.DbContentType.NullableIndex
         Me.CmbTipoNif.DataBaseField = "ClTipoNIF"
         Me.CmbTipoNif.DataBaseValue = Nothing
         Me.CmbTipoNif.Dock = System.Windows.Forms.DockStyle.Fill

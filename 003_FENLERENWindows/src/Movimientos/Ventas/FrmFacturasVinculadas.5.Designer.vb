@@ -388,7 +388,7 @@ Partial Class FrmFacturasVinculadas
         'CmbIvaPortes
         '
         Me.CmbIvaPortes.BackColor = System.Drawing.Color.Empty
-        Me.CmbIvaPortes.ContentType = Pribeza.WinForms.DbContentType.DbIntop
+        Me.CmbIvaPortes.ContentType = Pribeza.WinForms.DbContentType.Iva
         Me.CmbIvaPortes.DataBaseField = "IvaPortes"
         Me.CmbIvaPortes.DataBaseValue = Nothing
         Me.CmbIvaPortes.Dock = System.Windows.Forms.DockStyle.Fill
@@ -730,7 +730,7 @@ Partial Class FrmFacturasVinculadas
         'CmbBanco
         '
         Me.CmbBanco.BackColor = System.Drawing.Color.Empty
-        Me.CmbBanco.ContentType = Pribeza.WinForms.DbContentType.DbIntop
+        Me.CmbBanco.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.CmbBanco.DataBaseField = "Banco"
         Me.CmbBanco.DataBaseValue = Nothing
         Me.CmbBanco.Dock = System.Windows.Forms.DockStyle.Fill

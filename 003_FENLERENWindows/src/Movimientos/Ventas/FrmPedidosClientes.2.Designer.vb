@@ -176,7 +176,7 @@ Partial Public Class FrmPedidosClientes
         'CmbPaisEnvio
         '
         Me.CmbPaisEnvio.BackColor = System.Drawing.Color.Empty
-        Me.CmbPaisEnvio.ContentType = Pribeza.WinForms.DbContentType.Separator
+        Me.CmbPaisEnvio.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.CmbPaisEnvio.DataBaseField = "PaisEnvio"
         Me.CmbPaisEnvio.DataBaseValue = Nothing
         Me.CmbPaisEnvio.Dock = System.Windows.Forms.DockStyle.Fill

@@ -550,7 +550,7 @@ Partial Class FrmPedidosClientes
         'CmbEstado
         '
         Me.CmbEstado.BackColor = System.Drawing.Color.Empty
-        Me.CmbEstado.ContentType = Pribeza.WinForms.DbContentType.[String]
+        Me.CmbEstado.ContentType = Pribeza.WinForms.DbContentType.Index
         Me.CmbEstado.DataBaseField = "Estado"
         Me.CmbEstado.DataBaseValue = -1
         Me.CmbEstado.Dock = System.Windows.Forms.DockStyle.Fill

@@ -466,7 +466,7 @@ Namespace Movimientos.Ventas
             'CmbBanco
             '
             Me.CmbBanco.BackColor = System.Drawing.Color.Empty
-            Me.CmbBanco.ContentType = Pribeza.WinForms.DbContentType.Image
+            Me.CmbBanco.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
             Me.CmbBanco.DataBaseField = "Banco"
             Me.CmbBanco.DataBaseValue = Nothing
             Me.CmbBanco.Dock = System.Windows.Forms.DockStyle.Fill

@@ -419,8 +419,6 @@ Partial Class FrmPedidosClientes
         Me.Text = "Pedidos de Venta"
         Me.Controls.SetChildIndex(Me.SecondaryStrip, 0)
         Me.Controls.SetChildIndex(Me.MainTabControl, 0)
-        CType(Me.TxtLiquido, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.CmdCentimo, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ErrorProvider, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.WarningProvider, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MainLayout.ResumeLayout(False)

@@ -697,7 +697,7 @@ Partial Class FrmPedidosClientes
         'CmbPais
         '
         Me.CmbPais.BackColor = System.Drawing.Color.Empty
-        Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.Integer
+        Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.CmbPais.DataBaseField = "Pais"
         Me.CmbPais.DataBaseValue = Nothing
         Me.CmbPais.Dock = System.Windows.Forms.DockStyle.Fill
@@ -812,7 +812,7 @@ Partial Class FrmPedidosClientes
         'CmbPeriodo
         '
         Me.CmbPeriodo.BackColor = System.Drawing.Color.Empty
-        Me.CmbPeriodo.ContentType = Pribeza.WinForms.DbContentType.Integer
+        Me.CmbPeriodo.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.CmbPeriodo.DataBaseField = "Periodo"
         Me.CmbPeriodo.DataBaseValue = Nothing
         Me.CmbPeriodo.Dock = System.Windows.Forms.DockStyle.Fill

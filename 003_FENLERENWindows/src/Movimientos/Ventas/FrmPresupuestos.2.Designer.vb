@@ -140,7 +140,7 @@ Partial Public Class FrmPresupuestos
         'CmbPaisEnvio
         '
         Me.CmbPaisEnvio.BackColor = System.Drawing.Color.Empty
-        Me.CmbPaisEnvio.ContentType = Pribeza.WinForms.DbContentType.Listas
+        Me.CmbPaisEnvio.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.CmbPaisEnvio.DataBaseField = "PaisEnvio"
         Me.CmbPaisEnvio.DataBaseValue = Nothing
         Me.CmbPaisEnvio.Dock = System.Windows.Forms.DockStyle.Fill

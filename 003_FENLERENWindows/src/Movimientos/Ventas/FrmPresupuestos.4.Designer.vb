@@ -42,7 +42,7 @@ Partial Class FrmPresupuestos
         'CmbEstado
         '
         Me.CmbEstado.BackColor = System.Drawing.Color.Empty
-        Me.CmbEstado.ContentType = Pribeza.WinForms.DbContentType.DbString
+        Me.CmbEstado.ContentType = Pribeza.WinForms.DbContentType.Index
         Me.CmbEstado.DataBaseField = "Estado"
         Me.CmbEstado.DataBaseValue = -1
         Me.CmbEstado.Dock = System.Windows.Forms.DockStyle.Fill
@@ -587,7 +587,7 @@ Partial Class FrmPresupuestos
         'CmbTipoPortes
         '
         Me.CmbTipoPortes.BackColor = System.Drawing.Color.Empty
-        Me.CmbTipoPortes.ContentType = Pribeza.WinForms.DbContentType.DbString
+        Me.CmbTipoPortes.ContentType = Pribeza.WinForms.DbContentType.Index
         Me.CmbTipoPortes.DataBaseField = "TipoPortes"
         Me.CmbTipoPortes.DataBaseValue = -1
         Me.CmbTipoPortes.Dock = System.Windows.Forms.DockStyle.Fill
@@ -622,7 +622,7 @@ Partial Class FrmPresupuestos
         'CmbIvaPortes
         '
         Me.CmbIvaPortes.BackColor = System.Drawing.Color.Empty
-        Me.CmbIvaPortes.ContentType = Pribeza.WinForms.DbContentType.DbNumeric
+        Me.CmbIvaPortes.ContentType = Pribeza.WinForms.DbContentType.Iva
         Me.CmbIvaPortes.DataBaseField = "IvaPortes"
         Me.CmbIvaPortes.DataBaseValue = Nothing
         Me.CmbIvaPortes.Dock = System.Windows.Forms.DockStyle.Fill

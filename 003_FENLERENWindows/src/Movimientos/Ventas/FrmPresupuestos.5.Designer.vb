@@ -799,7 +799,7 @@ Partial Public Class FrmPresupuestos
         'CmbBanco
         '
         Me.CmbBanco.BackColor = System.Drawing.Color.Empty
-        Me.CmbBanco.ContentType = Pribeza.WinForms.DbContentType.List
+        Me.CmbBanco.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.CmbBanco.DataBaseField = "Banco"
         Me.CmbBanco.DataBaseValue = Nothing
         Me.CmbBanco.Dock = System.Windows.Forms.DockStyle.Fill

@@ -487,7 +487,7 @@ Partial Class FrmPresupuestos
         'CmbTipoNif
         '
         Me.CmbTipoNif.BackColor = System.Drawing.Color.Empty
-        Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.InitialCap_OFF
+        Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.NullableIndex
         Me.CmbTipoNif.DataBaseField = "ClTipoNIF"
         Me.CmbTipoNif.DataBaseValue = Nothing
         Me.CmbTipoNif.Dock = System.Windows.Forms.DockStyle.Fill
@@ -661,7 +661,7 @@ Partial Class FrmPresupuestos
         'CmbPais
         '
         Me.CmbPais.BackColor = System.Drawing.Color.Empty
-        Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.Date_ON
+        Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.CmbPais.DataBaseField = "Pais"
         Me.CmbPais.DataBaseValue = Nothing
         Me.CmbPais.Dock = System.Windows.Forms.DockStyle.Fill
@@ -775,7 +775,7 @@ Partial Class FrmPresupuestos
         'CmbPeriodo
         '
         Me.CmbPeriodo.BackColor = System.Drawing.Color.Empty
-        Me.CmbPeriodo.ContentType = Pribeza.WinForms.DbContentType.Date_ON
+        Me.CmbPeriodo.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.CmbPeriodo.DataBaseField = "Periodo"
         Me.CmbPeriodo.DataBaseValue = Nothing
         Me.CmbPeriodo.Dock = System.Windows.Forms.DockStyle.Fill
