@@ -328,8 +328,6 @@ Namespace WinForms
             If FindForm()?.Disposing Then Return
             ' If a PreviewValidating handler sets Cancel, OrElse short-circuits and Validar is not
             ' called at all.
-            ' Mono validates the focused box while its form is disposed (removed from its tab), past the AutoValidate.Disable DataForm.Dispose sets; .NET does not.
-            If FindForm()?.Disposing Then Return
             OnPreviewValidating(e)
 
             'Se ha validado el control. Esto significa que tenemos que lanzar la carga del objeto correspondiente, dejándolo en disposición de mostrar el registro relacionado
