@@ -39,6 +39,49 @@ Namespace Movimientos.Almacen
         ''' </summary>
         Private AvoidCallStack As Boolean
 
+        Public Sub New()
+            Me.PrintHelper = New Components.PrintHelper(Data.Maestros.Otros.TipoPlantillas.RegularizacionAlmacen)
+
+            AvoidCallStack = False
+
+            Me.InitializeComponent()
+
+            ' The secondary strip's items are merged into the main strip.
+            ToolStripManager.Merge(Me.SecondaryStrip, Me.MainStrip)
+
+            ' Article code length, decimals and optional columns all follow the current company's
+            ' settings.
+            TArticulos.FixedLenght = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed
+            TArticulos.MaxIdLenght = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArChars
+            Me.ClUndMedida.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaUdMedida
+            Me.ClVariante.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaVariantes
+            Me.ClNombreVariante.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaVariantes
+            Me.ClUbicacion.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.UbicacionesCaoticas
+            Me.ClLote.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaLotes
+            Me.ClCaducidad.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaCaducidad
+
+            ' A regularization has no units column: the generator reads article, variant, warehouse,
+            ' lot and location of each line.
+            Dim requeridos As New FENLEREN.Data.Movimientos.Almacen.BasesRequiredValues With {
+                .DGV = Me.DgvArticulos,
+                .ClArticulo = Me.ClArticulo,
+                .ClVariante = Me.ClVariante,
+                .ClUdMedida = Me.ClUndMedida,
+                .ClAlmacen = Me.ClAlmacen,
+                .ClLote = Me.ClLote,
+                .ClUbicacion = Me.ClUbicacion
+            }
+
+            Me.DialogHelper = New FENLEREN.Data.Movimientos.Almacen.BasesGenerator(FENLEREN.Data.Movimientos.Almacen.BasesGenerator.TipoDocumento.Reg_almacen, requeridos)
+            Me.ClUndMedida.LoadTable(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "UnidMedidas", "Nombre")
+
+            FENLEREN.Windows.Cache.Plantillas.CachePlantillas.TemplateToToolStrip(FENLEREN.Data.Maestros.Otros.TipoPlantillas.RegularizacionAlmacen, New ToolStripSplitButton() {Me.CmdPrint, Me.CmdPrintPreview, Me.CmdExportPDF, Me.CmdSendMail})
+
+            ' The ID box gets the focus when the window opens.
+            Me.IDTextBox.Select()
+
+        End Sub
+
         Private Sub ClearErrorText(sender As Object, e As EventArgs) Handles TxtAlmacen.Validated, TxtFecha.Validated, TxtFechaValidez.Validated, TxtOperario.Validated, TxtTarifa.Validated, TxtTipo.Validated
             ' Once a header field passes validation, its earlier error icon is removed.
             ErrorProvider.SetError(sender, Nothing)
@@ -350,7 +393,7 @@ Namespace Movimientos.Almacen
             ' shown only while the variant column is visible.
             Dim Stock_Articulo As Decimal = TArticulos.GetStock(
                 CodArticulo,
-                DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value)
+                CStr(DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value))
             ' The number uses the company's unit decimals with a leading digit, no parentheses for
             ' negatives and digit grouping, e.g. 1234.5 with 2 decimals gives "1,234.50".
             ClNombreArticulo.SummaryCell.Value = FormatNumber(
@@ -362,8 +405,8 @@ Namespace Movimientos.Almacen
             If ClVariante.Visible Then
                 Dim Stock_Variante As Decimal = TArticulos.GetStock(
                     CodArticulo,
-                    DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value,
-                    DgvArticulos.Rows(RowIndex).Cells(ClVariante).Value)
+                    CStr(DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value),
+                    CStr(DgvArticulos.Rows(RowIndex).Cells(ClVariante).Value))
                 ClNombreVariante.SummaryCell.Value = FormatNumber(
                     Stock_Variante,
                     Preferences.CurrentEmpresa.DecimalesUnidades,

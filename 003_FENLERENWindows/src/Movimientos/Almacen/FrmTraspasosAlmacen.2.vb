@@ -29,6 +29,67 @@ Partial Public Class FrmTraspasosAlmacen
     ''' </summary>
     Private _loading As Boolean
 
+    Public Sub New()
+        Me.PrintHelper = New Components.PrintHelper(Data.Maestros.Otros.TipoPlantillas.TraspasoDeAlmacen)
+
+        AvoidCallStack = False
+
+        Me.InitializeComponent()
+
+        ' The secondary strip's items are merged into the main strip.
+        ToolStripManager.Merge(Me.SecondaryStrip, Me.MainStrip)
+
+        ' Article code length, decimals and optional columns all follow the current company's
+        ' settings.
+        TArticulos.FixedLenght = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed
+        TArticulos.MaxIdLenght = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArChars
+        Me.ClUds.Decimals = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades
+        Me.ClUndMedida.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaUdMedida
+        Me.ClVariante.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaVariantes
+        Me.ClNombreVariante.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaVariantes
+        Me.ClUbicacionOrigen.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.UbicacionesCaoticas
+        Me.ClUbicacionDestino.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.UbicacionesCaoticas
+        Me.ClLote.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaLotes
+        Me.ClCaducidad.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaCaducidad
+
+        ' The lines leave from the origin warehouse and location: these are the columns the generator
+        ' reads for each line.
+        Dim requeridos As New FENLEREN.Data.Movimientos.Almacen.BasesRequiredValues With {
+            .DGV = Me.DgvArticulos,
+            .ClArticulo = Me.ClArticulo,
+            .ClUnidades = Me.ClUds,
+            .ClVariante = Me.ClVariante,
+            .ClUdMedida = Me.ClUndMedida,
+            .ClAlmacen = Me.ClAlmacenOrigen,
+            .ClLote = Me.ClLote,
+            .ClUbicacion = Me.ClUbicacionOrigen,
+            .ClCoste = Me.ClCoste
+        }
+
+        Me.DialogHelper = New Data.Movimientos.Almacen.BasesGenerator(Data.Movimientos.Almacen.BasesGenerator.TipoDocumento.Traspasos_Almacen, requeridos)
+        Me.ClUndMedida.LoadTable(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "UnidMedidas", "Nombre")
+
+        FENLEREN.Windows.Cache.Plantillas.CachePlantillas.TemplateToToolStrip(FENLEREN.Data.Maestros.Otros.TipoPlantillas.TraspasoDeAlmacen, New ToolStripSplitButton() {Me.CmdPrint, Me.CmdPrintPreview, Me.CmdExportPDF, Me.CmdSendMail})
+
+        ' The ID box gets the focus when the window opens.
+        Me.IDTextBox.Select()
+
+    End Sub
+
+    Private Sub DgvArticulos_CellButtonClick(sender As Object, e As CellButtonClickEventArgs) _
+        Handles DgvArticulos.CellButtonClick
+        ' The goods leave the origin warehouse (factor -1); the destination location is chosen
+        ' against the stock of both warehouses.
+        Select Case e.ColumnIndex
+            Case Me.ClUbicacionOrigen.ColumnIndex
+                Me.DialogHelper.ShowUbicaciones(Me, Me.DB.ID, e.RowIndex, -1, Nothing)
+            Case Me.ClUbicacionDestino.ColumnIndex
+                Me.DialogHelper.ShowUbicaciones_Traspaso(Me, Me.DB.ID, e.RowIndex, Me.ClAlmacenDestino.ColumnIndex, Me.ClUbicacionDestino.ColumnIndex)
+            Case Me.ClLote.ColumnIndex
+                Me.DialogHelper.ShowLotes(Me, Me.DB.ID, e.RowIndex, -1, Nothing)
+        End Select
+    End Sub
+
     Private Sub CalculaTotales()
         If Not (IsLoading OrElse _loading) Then
             If TxtFecha.DateValue.HasValue Then

@@ -450,7 +450,7 @@ Namespace Movimientos.Almacen
             ' shown only while the variant column is visible.
             Dim Stock_Articulo As Decimal = TArticulos.GetStock(
                 CodArticulo,
-                DgvArticulos.Rows(RowIndex).Cells(ClAlmacenOrigen).Value)
+                CStr(DgvArticulos.Rows(RowIndex).Cells(ClAlmacenOrigen).Value))
             ' The number uses the company's unit decimals with a leading digit, no parentheses for
             ' negatives and digit grouping, e.g. 1234.5 with 2 decimals gives "1,234.50".
             ClNombreArticulo.SummaryCell.Value = FormatNumber(
@@ -462,8 +462,8 @@ Namespace Movimientos.Almacen
             If ClVariante.Visible Then
                 Dim Stock_Variante As Decimal = TArticulos.GetStock(
                     CodArticulo,
-                    DgvArticulos.Rows(RowIndex).Cells(ClAlmacenOrigen).Value,
-                    DgvArticulos.Rows(RowIndex).Cells(ClVariante).Value)
+                    CStr(DgvArticulos.Rows(RowIndex).Cells(ClAlmacenOrigen).Value),
+                    CStr(DgvArticulos.Rows(RowIndex).Cells(ClVariante).Value))
                 ClNombreVariante.SummaryCell.Value = FormatNumber(
                     Stock_Variante,
                     Preferences.CurrentEmpresa.DecimalesUnidades,

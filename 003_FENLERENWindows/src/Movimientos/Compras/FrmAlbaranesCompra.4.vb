@@ -193,7 +193,7 @@ Partial Public Class FrmAlbaranesCompra
     Dim CdArticulo As String = DgvArticulos.Rows(RowIndex).Cells(ClArticulo).Value
 
     Dim Stock As Decimal = TArticulos.GetStock(CdArticulo, _
-                                               DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value)
+                                               CStr(DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value))
 
     ' The summary cell shows stock for the current line's article and warehouse.
     ClNombreArticulo.SummaryCell.Value = FormatNumber(Stock, Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True) + " Unidades en Stock"
@@ -202,8 +202,8 @@ Partial Public Class FrmAlbaranesCompra
     If ClVariante.Visible Then
 
       Stock = TArticulos.GetStock(CdArticulo, _
-                                  DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value, _
-                                  DgvArticulos.Rows(RowIndex).Cells(ClVariante).Value)
+                                  CStr(DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value), _
+                                  CStr(DgvArticulos.Rows(RowIndex).Cells(ClVariante).Value))
 
       ClNombreVariante.SummaryCell.Value = FormatNumber(Stock, Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True) + " Uds en Stock"
 

@@ -404,10 +404,10 @@ Partial Public Class FrmDevolucionesCompra
         ' Stock per article and warehouse appears in the article name summary. Per-variant stock
         ' is shown only when the variant column is visible.
         Dim Articulo As String = DgvArticulos.Rows(RowIndex).Cells(ClArticulo).Value
-        Dim Num As Decimal = Me.TArticulos.GetStock(Articulo, DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value)
+        Dim Num As Decimal = Me.TArticulos.GetStock(Articulo, CStr(DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value))
         ClNombreArticulo.SummaryCell.Value = FormatNumber(Num, Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True) & " Unidades en Stock"
         If ClVariante.Visible Then
-            Num = Me.TArticulos.GetStock(Articulo, DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value, DgvArticulos.Rows(RowIndex).Cells(ClVariante).Value)
+            Num = Me.TArticulos.GetStock(Articulo, CStr(DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value), CStr(DgvArticulos.Rows(RowIndex).Cells(ClVariante).Value))
             ClNombreVariante.SummaryCell.Value = FormatNumber(Num, Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True) & " Uds en Stock"
         End If
 

@@ -19,12 +19,12 @@ Namespace Movimientos.Compras
         Private Sub UdpateStockInfo(ByVal RowIndex As Integer)
             Dim ArticuloID As String = DgvArticulos.Rows(RowIndex).Cells(CldArticulo).Value
 
-            Dim Stock As Decimal = TArticulos.GetStock(ArticuloID, DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value)
+            Dim Stock As Decimal = TArticulos.GetStock(ArticuloID, CStr(DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value))
 
             Me.CldDescripción.SummaryCell.Value = FormatNumber(Stock, Preferences.CurrentEmpresa.DecimalesUnidades, True, False, True) & " Unidades en Stock"
 
             If Me.ClVariante.Visible Then
-                Dim StockVar As Decimal = TArticulos.GetStock(ArticuloID, DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value, DgvArticulos.Rows(RowIndex).Cells(ClVariante).Value)
+                Dim StockVar As Decimal = TArticulos.GetStock(ArticuloID, CStr(DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value), CStr(DgvArticulos.Rows(RowIndex).Cells(ClVariante).Value))
                 Me.ClVariante.SummaryCell.Value = FormatNumber(StockVar, Preferences.CurrentEmpresa.DecimalesUnidades, True, False, True) & " Uds en Stock"
             End If
         End Sub

@@ -449,7 +449,7 @@ Partial Class FrmOrdenesProduccion
         'CmbUndMedida
         '
         Me.CmbUndMedida.BackColor = System.Drawing.Color.Empty
-        Me.CmbUndMedida.ContentType = Pribeza.WinForms.DbContentType.StaticList
+        Me.CmbUndMedida.ContentType = Pribeza.WinForms.DbContentType.UnidadMedida
         Me.CmbUndMedida.DataBaseField = "UndMedida"
         Me.CmbUndMedida.DataBaseValue = ""
         Me.CmbUndMedida.Dock = System.Windows.Forms.DockStyle.Fill

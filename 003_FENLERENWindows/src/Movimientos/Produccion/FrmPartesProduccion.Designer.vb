@@ -529,7 +529,7 @@ Partial Class FrmPartesProduccion
         'CmbUndMedida
         '
         CmbUndMedida.BackColor = System.Drawing.Color.Empty
-        CmbUndMedida.ContentType = Pribeza.WinForms.DbContentType.CheckBox
+        CmbUndMedida.ContentType = Pribeza.WinForms.DbContentType.UnidadMedida
         CmbUndMedida.DataBaseField = "UndMedida"
         CmbUndMedida.DataBaseValue = ""
         CmbUndMedida.Dock = System.Windows.Forms.DockStyle.Fill
