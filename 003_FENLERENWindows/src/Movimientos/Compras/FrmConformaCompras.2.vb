@@ -112,7 +112,8 @@ Partial Public Class FrmConformaCompras
     Protected Overridable Sub DoSearch(ShowDialog As Boolean)
         ' The list is emptied before querying, so a failed search leaves it empty rather than
         ' showing stale rows.
-        LstAlbaranes.Items.Clear()
+        ' Mono refuses Items.Clear on a list in virtual mode, which holds no items of its own.
+        If Not LstAlbaranes.VirtualMode Then LstAlbaranes.Items.Clear()
         Dim Dt As System.Data.DataTable = RD.CreateDataTable(ShowDialog, Me)
         ' A Nothing table is treated as a database error, and Origenes and the bases are then left
         ' unchanged.

@@ -126,6 +126,8 @@ DoNothing:
     ''' </summary>
     Private Sub ChkDeducible_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ChkDeducible.CheckedChanged
         For Each row As DGVRow In DgvDetalle.Rows
+            ' The blank new row is there from the start, before the grid has its columns (the designer checks the box first): no line to recompute.
+            If row.IsNewRow Then Continue For
             If (ChkDeducible.Checked) Then
                 row.Cells(ClNoDeducible).Value = 0D
             Else
