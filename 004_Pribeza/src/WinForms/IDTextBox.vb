@@ -362,8 +362,7 @@ Namespace WinForms
 
             'Para controlar si un control se ha validado o no, tenemos que tener en cuenta 2 variables: La propiedad Validated y un control encapsulado UltimoValor en el
             'formulario. En UltimoValor guardaremos el último texto valido para posibles comprobaciones
-            ' Mono validates the active control while its form is being disposed (taken off its tab): no record to load then.
-            If DesignMode OrElse (Text = UltimoValor And Text <> String.Empty) OrElse (FindForm() IsNot Nothing AndAlso FindForm().Disposing) Then
+            If DesignMode OrElse (Text = UltimoValor And Text <> String.Empty) Then
                 ' Empty text is never accepted here, so it always goes on to become "." below.
                 Return True
             End If
