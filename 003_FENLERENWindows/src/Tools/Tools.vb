@@ -190,8 +190,8 @@ Public Module Tools
         Try
             Return Pribeza.Injection.Injection.Resolve(Of Form)(FormType, If(Args, New Object() {}))
         Catch ex As TargetInvocationException When ex.InnerException IsNot Nothing
-            ' VerifyDenied has already told the user.
-            If TypeOf ex.InnerException Is UnauthorizedAccessException Then Return Nothing
+            ' VerifyDenied, or the window refusing with DeniedAccessException, has already told the user.
+            If TypeOf ex.InnerException Is UnauthorizedAccessException OrElse TypeOf ex.InnerException Is Components.DeniedAccessException Then Return Nothing
             ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
             Throw
         End Try

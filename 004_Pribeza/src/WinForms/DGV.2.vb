@@ -93,7 +93,9 @@ Partial Public Class DGV
     Public Sub LoadData(ParentDataTable As Pribeza.Data.DataTable) Implements IDbGrid.LoadData
         If DataTable Is Nothing Then Exit Sub
         For Each Campo As Pribeza.Data.DbField In DataTable.FieldCollection.GetForeignKeyList()
-            Campo.After = If(ParentDataTable Is Nothing, Nothing, ParentDataTable.ID)
+            ' A foreign key named as a key field of the parent (Ejercicio beside the parent's ID) takes that field's value.
+            Dim Clave As Pribeza.Data.DbField = ParentDataTable?.FieldCollection.GetKeyList().FirstOrDefault(Function(K) K.FieldName = Campo.FieldName)
+            Campo.After = If(ParentDataTable Is Nothing, Nothing, If(Clave IsNot Nothing, Clave.After, ParentDataTable.ID))
         Next
         LoadData()
     End Sub

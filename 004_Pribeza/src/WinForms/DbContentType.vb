@@ -28,7 +28,7 @@ Namespace WinForms
         Numeric = Index : NumericContent = Index : NumericValue = Index : NumericList = Index : DbNumeric = Index : [Decimal] = Index
         Bit = Index : Bool = Index : [Boolean] = Index : BooleanValue = Index : CheckBox = Index : YesNoSelection = Index
         IsFalse = Index : [Enum] = Index : Enums = Index : Enumeration = Index : ListIndex = Index : IndexID = Index
-        Options = Index : Selection = Index : Discrete = Index : Sequence = Index : List = Index : Listas = Index
+        Options = Index : Selection = Index : Discrete = Index : List = Index : Listas = Index
         ListBased = Index : Items = Index : Array = Index : LiteralList = Index : StaticList = Index : StringList = Index
         CustomList = Index : ListItemLabel = Index : Fixed = Index : Moneda = Index
         Code = ForeignKey : SqlString = ForeignKey : Sql = ForeignKey : ID = ForeignKey : Key = ForeignKey : PrimaryKey = ForeignKey
@@ -36,7 +36,7 @@ Namespace WinForms
         DataTable = ForeignKey : DbObject = ForeignKey : OjbectRelation = ForeignKey : SearchBox = ForeignKey : DbSearch = ForeignKey : CustomSearch = ForeignKey
         Numerical_ID = ForeignKey : String_IdString = ForeignKey : NameID = ForeignKey : SortKey_ID = ForeignKey : CuentaContable = ForeignKey : Iva = ForeignKey
         Paises = ForeignKey : TipoNif = ForeignKey : SIITipoNif = ForeignKey : UnidadMedida = ForeignKey : Viasdato = ForeignKey : StringContent = ForeignKey
-        Main = ForeignKey
+        Main = ForeignKey : Sequence = ForeignKey
         IsNull = NullForeignKey
         [Byte] = Index : Características = Index : [JOIN] = ForeignKey
     End Enum

@@ -110,6 +110,11 @@ Namespace WinForms
             InternalStateImages.Images.Add(Checked)
         End Sub
 
+        ' Mono sizes an auto-sized column by walking Items, which a list in virtual mode refuses: there the widths stay.
+        Public Shadows Sub AutoResizeColumns(HeaderAutoResize As ColumnHeaderAutoResizeStyle)
+            If Not (VirtualMode AndAlso Type.GetType("Mono.Runtime") IsNot Nothing) Then MyBase.AutoResizeColumns(HeaderAutoResize)
+        End Sub
+
         Protected Overrides Sub OnHandleCreated(e As System.EventArgs)
             ' The header wrapper is tied to the current handle. It is rebuilt on each handle
             ' creation and disposed when the handle is destroyed.

@@ -303,7 +303,7 @@ Partial Public Class FrmMod303
 
         ' Received invoices pick their rate by FechaValor instead of the operation date.
         SqlStr = String.Format("SELECT A.FacturaRecibida, B.Nfra, B.FechaFactura, B.FechaValor, B.FechaContable,  CASE B.EsAcreedor WHEN 0 THEN 'Proveedor' ELSE 'Acreedor' END AS Tercero, 
-		                B.Proveedor, B.PrNombreFiscal, Main.GetRegimenName(B.TipoIva), Main.GetRecibidaName(B.TipoFactura), A.BaseImponible, C.IVA, A.ImpIVA, A.Deducible
+		                B.Proveedor, B.PrNombreFiscal, Main.GetRegimenName(B.TipoIva), Main.GetRecibidaName(B.TipoFactura), A.BaseImponible, C.IVA, A.ImpIVA, A.NoDeducible
 	                    FROM {0}.DetalleFacturasRecibidas A
 	                    LEFT JOIN {1}.FacturasRecibidas B ON B.ID = A.FacturaRecibida
 	                    CROSS APPLY (SELECT TOP(1) IVA, Req FROM {2}.DetalleImpuestos WHERE Impuesto = A.IDIVA AND Fecha < B.FechaValor ORDER BY Fecha DESC) C

@@ -338,7 +338,7 @@ Partial Public Class FrmMod303_Junio2021
 
 		' Purchase rates are taken as of FechaValor rather than the invoice date.
 		sql = String.Format("SELECT A.FacturaRecibida, B.Nfra, B.FechaFactura, B.FechaValor, B.FechaContable,  CASE B.EsAcreedor WHEN 0 THEN 'Proveedor' ELSE 'Acreedor' END AS Tercero, 
-		                B.Proveedor, B.PrNombreFiscal, Main.GetRegimenName(B.TipoIva), Main.GetRecibidaName(B.TipoFactura), A.BaseImponible, C.IVA, A.ImpIVA, A.Deducible
+		                B.Proveedor, B.PrNombreFiscal, Main.GetRegimenName(B.TipoIva), Main.GetRecibidaName(B.TipoFactura), A.BaseImponible, C.IVA, A.ImpIVA, A.NoDeducible
 	                    FROM {0}.DetalleFacturasRecibidas A
 	                    LEFT JOIN {1}.FacturasRecibidas B ON B.ID = A.FacturaRecibida
 	                    CROSS APPLY (SELECT TOP(1) IVA, Req FROM {2}.DetalleImpuestos WHERE Impuesto = A.IDIVA AND Fecha < B.FechaValor ORDER BY Fecha DESC) C

@@ -325,7 +325,7 @@ Partial Class FrmMod347
         Me.ClEsAcreedor.AutoCompleteCustomSource.AddRange(New String() {" ", "  ", "    "})
         Me.ClEsAcreedor.ButtonImage = Nothing
         Me.ClEsAcreedor.ColumnTitle = "Tipo Tercero"
-        Me.ClEsAcreedor.ContentType = Pribeza.WinForms.DbContentType.VarChar
+        Me.ClEsAcreedor.ContentType = Pribeza.WinForms.DbContentType.Index
         Me.ClEsAcreedor.DataBaseField = "TipoTercero"
         Me.ClEsAcreedor.DefaultCellStyle.BackColor = System.Drawing.Color.Empty
         Me.ClEsAcreedor.DefaultCellStyle.Font = Nothing

@@ -315,7 +315,8 @@ Partial Public Class FrmMod347
     Private Sub DgvOperadores_RowEnter(sender As Object, e As DGVCellEventArgs) Handles DgvOperadores.RowEnter
         ' A new row has no ID, so its invoice list is cleared instead of loaded.
         If DgvOperadores.Rows(e.RowIndex).IsNewRow Then
-            LstFacturasOperacion.Items.Clear()
+            ' Mono refuses Items.Clear on a list in virtual mode, which holds no items of its own.
+            If Not LstFacturasOperacion.VirtualMode Then LstFacturasOperacion.Items.Clear()
         Else
             LoadFrasOperación(DgvOperadores.Rows(e.RowIndex).GetID)
         End If
@@ -377,7 +378,8 @@ Partial Public Class FrmMod347
 
     Private Sub DgvInmuebles_RowEnter(sender As Object, e As DGVCellEventArgs) Handles DgvInmuebles.RowEnter
         If DgvInmuebles.Rows(e.RowIndex).IsNewRow Then
-            LstFacturasInmueble.Items.Clear()
+            ' Mono refuses Items.Clear on a list in virtual mode, which holds no items of its own.
+            If Not LstFacturasInmueble.VirtualMode Then LstFacturasInmueble.Items.Clear()
         Else
             LoadFrasInmuebles(DgvInmuebles.Rows(e.RowIndex).GetID)
         End If
@@ -391,7 +393,8 @@ Partial Public Class FrmMod347
 
     Protected Overrides Sub OnDBLoadFields(e As EventArgs)
         'Borramos la Relación.
-        LstFacturasOperacion.Items.Clear()
+        ' Mono refuses Items.Clear on a list in virtual mode, which holds no items of its own.
+        If Not LstFacturasOperacion.VirtualMode Then LstFacturasOperacion.Items.Clear()
 
 
         Me.LoadFras()

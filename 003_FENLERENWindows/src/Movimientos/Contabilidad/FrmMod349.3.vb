@@ -109,7 +109,8 @@ Partial Public Class FrmMod349
     Private Sub DgvOperadores_RowEnter(sender As Object, e As Pribeza.WinForms.DGVCellEventArgs) Handles DgvOperadores.RowEnter
         ' The new row has no ID, so its invoice list is only cleared.
         If Me.DgvOperadores.Rows(e.RowIndex).IsNewRow Then
-            LstFacturasOperacion.Items.Clear()
+            ' Mono refuses Items.Clear on a list in virtual mode, which holds no items of its own.
+            If Not LstFacturasOperacion.VirtualMode Then LstFacturasOperacion.Items.Clear()
         Else
             LoadFrasOperación(Me.DgvOperadores.Rows(e.RowIndex).GetID)
         End If
@@ -120,7 +121,8 @@ Partial Public Class FrmMod349
     Protected Overrides Sub OnDBLoadFields(e As EventArgs)
         ' The invoice list is cleared and reloaded, and the grid repainted with totals recomputed,
         ' before the base class finishes loading.
-        Me.LstFacturasOperacion.Items.Clear()
+        ' Mono refuses Items.Clear on a list in virtual mode, which holds no items of its own.
+        If Not Me.LstFacturasOperacion.VirtualMode Then Me.LstFacturasOperacion.Items.Clear()
         LoadFras()
         RepintaDGV()
         CalculaTotales()

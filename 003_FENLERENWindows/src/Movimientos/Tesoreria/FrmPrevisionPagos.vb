@@ -41,7 +41,7 @@ Public Class FrmPrevisionPagos
         ' Fields(2) creditor code, which RP_ResultPreview reads by index.
         Dim filtro As Pribeza.Data.SearchComboBoxField = Me.RP.AddComboBoxFilter("Acreedor o Proveedor", SearchCondition.Equal, {"Proveedor", "Acreedor"}, {"EsAcreedor"})
         filtro.CanDelete = True
-        filtro.ResultType = Pribeza.WinForms.DbContentType.String
+        filtro.ResultType = Pribeza.WinForms.DbContentType.Index
         filtro.SelectedIndex = 0
         Me.RP.AddTextFilter("Código Proveedor", SearchCondition.Equal, True, 6, {"Proveedor"}).RelatedTable = proveedor
         Me.RP.AddTextFilter("Código Acreedor", SearchCondition.Equal, True, 6, {"Proveedor"}).RelatedTable = acreedor
