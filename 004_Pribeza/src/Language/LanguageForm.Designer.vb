@@ -21,16 +21,7 @@ Namespace Language
                     components = Nothing
                 End If
             End If
-            ' Mono validates the focused box of a form shown inside another window while the form is disposed.
-            If disposing AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then SinValidacion(Me)
             MyBase.Dispose(disposing)
-        End Sub
-
-        Private Shared Sub SinValidacion(Padre As Control)
-            For Each Hijo As Control In Padre.Controls
-                Hijo.CausesValidation = False
-                SinValidacion(Hijo)
-            Next
         End Sub
 #End Region
     End Class
