@@ -112,8 +112,9 @@ Public Class NegocioTests
         End Using
     End Sub
 
-    ''' <summary>A delivery note with one line per article (units), made through the program's classes.</summary>
+    ''' <summary>A delivery note with its lines, made through the program's classes.</summary>
     Private Shared Sub Albaran(Id As String, Fecha As Date, Cliente As String, ParamArray Lineas As Object())
+        ' Lineas: article, units and VAT code of each line; the price is 10.
         Using Alb As New Movimientos.Almacen.AlbaranesVenta, Lin As New Movimientos.Almacen.LineasAlbaranesVenta
             Alb.Clear()
             Alb.ID = Id
@@ -122,14 +123,17 @@ Public Class NegocioTests
             Alb.Item("Cliente") = Cliente
             Alb.Item("ClNombreFiscal") = "CLIENTE " & Cliente
             Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
-            For I = 0 To Lineas.Length - 1 Step 2
+            For I = 0 To Lineas.Length - 1 Step 3
                 Lin.Clear()
-                Lin.ID = Id.Substring(1) & (I \ 2).ToString
+                Lin.ID = Id.Substring(1) & (I \ 3).ToString
                 Lin.Item("Albaran") = Id
                 Lin.Item("Articulo") = Lineas(I)
                 Lin.Item("Almacen") = "01"
                 Lin.Item("Unidades") = Lineas(I + 1)
                 Lin.Item("Precio") = 10
+                Lin.Item("Importe") = 10 * CDec(Lineas(I + 1))
+                Lin.Item("Neto") = 10 * CDec(Lineas(I + 1))
+                Lin.Item("Iva") = Lineas(I + 2)
                 Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
             Next
         End Using
@@ -150,8 +154,8 @@ Public Class NegocioTests
                 Art.Item("Nombre") = "Artículo " & Id
                 Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
             Next
-            Albaran("DAL0000001", New Date(2026, 11, 5), "D00001", "DREC1", 5)
-            Albaran("DAL0000002", New Date(2026, 12, 10), "D00001", "DREC1", 2, "DREC2", 1)
+            Albaran("DAL0000001", New Date(2026, 11, 5), "D00001", "DREC1", 5, "01")
+            Albaran("DAL0000002", New Date(2026, 12, 10), "D00001", "DREC1", 2, "01", "DREC2", 1, "01")
 
             Dim Tabla As String = Nothing
             Assert.True(Maestros.Articulos.Articulos.RecalStock(Cnn, Esquema, New Date(2026, 11, 30), Tabla), Cnn.LastErrorMsg?.Message)
@@ -168,5 +172,115 @@ Public Class NegocioTests
             Assert.Equal(2D, CDec(L.GetVirtualItem(0).SubItems(9).Text))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Runs the user's action while a timer closes each modal window it opens (a MessageBox), as the user would;
+    ''' gives the titles of the windows closed.
+    ''' </summary>
+    Private Shared Function ConModales(Accion As Action) As List(Of String)
+        Dim Cerradas As New List(Of String)
+        Using Cerrador As New System.Windows.Forms.Timer With {.Interval = 300}
+            AddHandler Cerrador.Tick, Sub()
+                                          For Each Fo In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList
+                                              If Fo.Modal Then Cerradas.Add(Fo.Text) : Fo.Close()
+                                          Next
+                                      End Sub
+            Cerrador.Start()
+            Accion.Invoke()
+            Cerrador.Stop()
+        End Using
+        Return Cerradas
+    End Function
+
+    ''' <summary>A self-signed PKCS#12 certificate made with openssl (3DES legacy form, the one Mono reads).</summary>
+    Private Shared Function Certificado(Carpeta As String, Clave As String) As Byte()
+        Dim Openssl = Sub(Args As String)
+                          Dim P = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("openssl", Args) With {.UseShellExecute = False, .RedirectStandardError = True, .WorkingDirectory = Carpeta})
+                          P.StandardError.ReadToEnd()
+                          P.WaitForExit()
+                          Assert.Equal(0, P.ExitCode)
+                      End Sub
+        Openssl("req -x509 -newkey rsa:2048 -nodes -days 30 -subj /CN=B12345678 -keyout c.key -out c.crt")
+        Openssl("pkcs12 -export -legacy -passout pass:" & Clave & " -inkey c.key -in c.crt -out c.pfx")
+        Return IO.File.ReadAllBytes(IO.Path.Combine(Carpeta, "c.pfx"))
+    End Function
+
+    ''' <summary>
+    ''' The export of sales invoices (Herramientas, FrmExportarFacturas, through Facturae.ExportFactura) writes the
+    ''' invoice as Facturae signed with the company's certificate (XAdES enveloped signature that SignedXml
+    ''' verifies against that certificate); with a certificate whose password is not the company's, the invoice is
+    ''' listed as not exported and no file is left.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportaLaFacturaeFirmadaConElCertificadoDeLaEmpresa()
+        BaseDeDatos.EmpresaDePrueba()
+        Programa.VentanaPrincipal()
+        Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath, "dfacturae" & Guid.NewGuid.ToString("N").Substring(0, 6))
+        IO.Directory.CreateDirectory(Carpeta)
+        Albaran("DAL0000E01", New Date(2026, 10, 20), "D00002", "DFAE1", 3, "01")
+        Using Alb As New Movimientos.Almacen.AlbaranesVenta
+            Assert.True(Alb.Read("DAL0000E01"))
+            Alb.Item("ClNif") = "12345678Z"
+            Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
+            Dim Factura As String = ""
+            Assert.True(Alb.Facturar(Factura, New Date(2026, 10, 21), "", False), Alb.ICONN.LastErrorMsg?.Message)
+        End Using
+
+        ' The company keeps its certificate password encrypted with the program's key, a placeholder in this copy
+        ' that encrypts nothing: the company here keeps none, and its certificate has an empty password.
+        Dim Pfx = Certificado(Carpeta, "")
+        Dim Empresa = GlobalCompoments.Preferences.CurrentEmpresa
+        Try
+            ' As the company's configuration keeps it (FrmConfiguracion): the certificate saved with the company.
+            Empresa.Certificado = Pfx
+            Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+            Dim Ventana = Programa.AbreVentana("MnuExportFactVenta")
+            Try
+                Dim F = Ventana
+                Campo(Of System.Windows.Forms.DateTimePicker)(F, "TxtDesde").Value = New Date(2026, 10, 21)
+                Campo(Of System.Windows.Forms.DateTimePicker)(F, "TxtHasta").Value = New Date(2026, 10, 21)
+                Campo(Of System.Windows.Forms.TextBox)(F, "TxtCarpeta").Text = Carpeta
+                Campo(Of System.Windows.Forms.Button)(F, "CmdBuscar").PerformClick()
+                Assert.Equal(1, Campo(Of System.Windows.Forms.ListView)(F, "LstFacturas").Items.Count)
+                Dim Avisos = ConModales(Sub() Campo(Of System.Windows.Forms.Button)(F, "CmdExportar").PerformClick())
+                Assert.Contains("Exportación de facturas", Avisos)
+                Dim Fichero = Campo(Of System.Windows.Forms.ListView)(F, "LstFacturas").Items(0).SubItems(4).Text
+                Assert.True(IO.File.Exists(Fichero), Fichero)
+
+                Dim Xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
+                Xml.Load(Fichero)
+                Assert.Equal("Facturae", Xml.DocumentElement.LocalName)
+                Dim Firma = CType(Xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")(0), Xml.XmlElement)
+                Assert.NotNull(Firma)
+                Dim Comprobador As New Security.Cryptography.Xml.SignedXml(Xml)
+                Comprobador.LoadXml(Firma)
+                Dim Cert As New Security.Cryptography.X509Certificates.X509Certificate2(Pfx, "")
+                Assert.True(Comprobador.CheckSignature(Cert, True))
+                ' Another certificate does not verify it.
+                Dim Otro As New Security.Cryptography.X509Certificates.X509Certificate2(Certificado(Carpeta, ""), "")
+                Assert.False(Comprobador.CheckSignature(Otro, True))
+
+                ' A certificate whose password is not the one the company keeps is refused.
+                IO.File.Delete(Fichero)
+                Empresa.Certificado = Certificado(Carpeta, "otra")
+                Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+                ConModales(Sub() Campo(Of System.Windows.Forms.Button)(F, "CmdExportar").PerformClick())
+                Assert.StartsWith("No exportada", Campo(Of System.Windows.Forms.ListView)(F, "LstFacturas").Items(0).SubItems(4).Text)
+                Assert.False(IO.File.Exists(Fichero))
+            Finally
+                Programa.Cierra(Ventana)
+            End Try
+        Finally
+            Empresa.Certificado = Nothing
+            Empresa.Update()
+        End Try
+    End Sub
+
+    ''' <summary>A form's designer field (Friend WithEvents) by name.</summary>
+    Private Shared Function Campo(Of T)(Ventana As Object, Nombre As String) As T
+        Dim P = Ventana.GetType.GetProperty(Nombre, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
+        Assert.True(P IsNot Nothing, Nombre)
+        Return CType(P.GetValue(Ventana), T)
+    End Function
 
 End Class
