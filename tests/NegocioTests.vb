@@ -283,4 +283,114 @@ Public Class NegocioTests
         Return CType(P.GetValue(Ventana), T)
     End Function
 
+    ''' <summary>An article of the test, made through Articulos; NoREQ when its sales bear no equivalence surcharge.</summary>
+    Private Shared Sub Articulo(Id As String, Iva As String, Optional NoReq As Boolean = False)
+        Using Art As New Maestros.Articulos.Articulos
+            Assert.True(Art.Read(Id))
+            If Art.Found Then Return
+            Art.Clear()
+            Art.ID = Id
+            Art.Item("Nombre") = "Artículo " & Id
+            Art.Item("IVA") = Iva
+            Art.Item("NoREQ") = NoReq
+            Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A document's lines grid as the document forms map it to their BasesGenerator (article, measure, units,
+    ''' amount and VAT code), holding the given lines (article, amount, VAT code).
+    ''' </summary>
+    Private Function Rejilla(ParamArray Lineas As Object()) As Movimientos.Almacen.BasesRequiredValues
+        Dim G As New Pribeza.WinForms.DGV With {.Dock = System.Windows.Forms.DockStyle.Fill, .AllowUserToAddRows = False}
+        Dim ClArticulo As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Artículo"}
+        Dim ClUdMedida As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Ud"}
+        Dim ClUds As New Pribeza.WinForms.DGVNumericColumn With {.ColumnTitle = "Uds", .Decimals = 2}
+        Dim ClImporte As New Pribeza.WinForms.DGVNumericColumn With {.ColumnTitle = "Importe", .Decimals = 2}
+        Dim ClIva As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "IVA"}
+        For Each Columna As Pribeza.WinForms.DgvColumn In {ClArticulo, ClUdMedida, ClUds, ClImporte, ClIva}
+            G.Columns.Add(Columna)
+        Next
+        Dim Ventana As New System.Windows.Forms.Form With {.Width = 600, .Height = 300}
+        Ventana.Controls.Add(G)
+        Ventana.Show()
+        Ventanas.Add(Ventana)
+        For I = 0 To Lineas.Length - 1 Step 3
+            G.Rows.Add(Lineas(I), Nothing, 1D, CDec(Lineas(I + 1)), Lineas(I + 2))
+        Next
+        Return New Movimientos.Almacen.BasesRequiredValues With {.DGV = G, .ClArticulo = ClArticulo, .ClUdMedida = ClUdMedida, .ClUnidades = ClUds,
+                                                                  .ClImporte = ClImporte, .ClIva = ClIva, .Fecha = New Date(2026, 12, 1)}
+    End Function
+
+    ''' <summary>
+    ''' A delivery note's totals (BasesGenerator, as FrmAlbaranesVenta computes them): one VAT base per rate, the
+    ''' general and prompt-payment discounts taken in cascade and rounded per base, VAT per base.
+    ''' </summary>
+    <Fact>
+    Public Sub CalculaLasBasesDeIvaDeUnDocumentoConDescuentos()
+        BaseDeDatos.EmpresaDePrueba()
+        Articulo("DBAS1", "01")
+        Articulo("DBAS2", "02", NoReq:=True)
+        Dim V = Rejilla("DBAS1", 200, "01", "DBAS2", 100, "02", "DBAS1", 100, "01")
+        V.DtoGral = 10
+        V.DtoPp = 2
+        Dim B As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, V)
+        B.ComputeTotals()
+        Assert.Equal(2, B.InternalDict.Count)
+        Assert.Equal(400D, B.TotalBruto)
+        Assert.Equal(40D, B.TotalDtoGral)
+        ' 300 - 30 = 270 gives 5.40; 100 - 10 = 90 gives 1.80.
+        Assert.Equal(7.2D, B.TotalDtoPp)
+        Assert.Equal(352.8D, B.TotalNeto)
+        ' 264.60 at 21% = 55.566 -> 55.57; 88.20 at 10% = 8.82.
+        Assert.Equal(64.39D, B.TotalIVA)
+        Assert.Equal(0D, B.TotalRecargo)
+        Assert.Equal(417.19D, B.TotalLiquido)
+    End Sub
+
+    ''' <summary>
+    ''' The rules the totals rest on: the equivalence surcharge only for a customer under that regime and an
+    ''' article that bears it (its own base); shipping charged with its VAT code joins that base after the
+    ''' discounts; prices with VAT included are split back into base and VAT; a recomputation starts afresh.
+    ''' </summary>
+    <Fact>
+    Public Sub RecargoPortesEIvaIncluidoEnLasBases()
+        BaseDeDatos.EmpresaDePrueba()
+        Articulo("DBAS1", "01")
+        Articulo("DBAS2", "02", NoReq:=True)
+
+        Dim V = Rejilla("DBAS1", 100, "01", "DBAS2", 100, "02")
+        V.Regimen = Maestros.Clientes.RegimenesDeIva.Recargo
+        Dim B As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, V)
+        B.ComputeTotals()
+        Dim ConRecargo = B.InternalDict.Values.Single(Function(L) L.Req <> 0)
+        Assert.Equal(5.2D, ConRecargo.Req)
+        Assert.Equal(5.2D, ConRecargo.ImpReq)
+        Assert.Equal(5.2D, B.TotalRecargo)
+        Assert.Equal(236.2D, B.TotalLiquido)
+
+        ' Shipping charged (Cargados) at the general rate: after a 10% discount, in the 21% base.
+        V.Regimen = Maestros.Clientes.RegimenesDeIva.RegimenGeneral
+        V.DtoGral = 10
+        V.Portes = 20
+        V.TipoPortes = Movimientos.Almacen.TiposDePortes.Cargados
+        V.IvaPortes = "01"
+        B.ComputeTotals()
+        Assert.Equal(2, B.InternalDict.Count)
+        Dim General = B.InternalDict.Values.Single(Function(L) L.IVA = 21D)
+        Assert.Equal(20D, General.Portes)
+        Assert.Equal(110D, General.Neto)
+        Assert.Equal(23.1D, General.ImpIva)
+        Assert.Equal(0D, B.TotalRecargo)
+
+        ' Prices with VAT included: 121 at 21% is a base of 100 and 21 of VAT.
+        Dim I = Rejilla("DBAS1", 121, "01")
+        I.IvaIncluido = True
+        Dim BI As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, I)
+        BI.ComputeTotals()
+        Assert.Equal(100D, BI.TotalNeto)
+        Assert.Equal(21D, BI.TotalIVA)
+        Assert.Equal(121D, BI.TotalLiquido)
+    End Sub
+
 End Class
