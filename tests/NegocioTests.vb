@@ -393,4 +393,103 @@ Public Class NegocioTests
         Assert.Equal(121D, BI.TotalLiquido)
     End Sub
 
+    Private Shared Sub Cuenta(Id As String, Nombre As String)
+        Using Pgc As New Maestros.Contabilidad.PGC
+            Assert.True(Pgc.Read(Id))
+            If Pgc.Found Then Return
+            Pgc.Clear()
+            Pgc.ID = Id
+            Pgc.Item("Nombre") = Nombre
+            Assert.True(Pgc.Update(), Pgc.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' An invoice posted to the books: a delivery note with lines at 21% and 10% and a general discount, its bases
+    ''' saved by BasesGenerator as FrmAlbaranesVenta saves them, invoiced (Facturacion), recorded as issued invoice
+    ''' (FacturasVenta.UpdateFactEmi, as the invoice form saves it) and posted by Contabilizador.ContabilizarFactEmi
+    ''' (as FrmFacturasEmitidas posts it): one entry that balances, the customer debited with the total, sales and
+    ''' each VAT account credited with the bases and the VAT; posting the same number again is refused.
+    ''' </summary>
+    <Fact>
+    Public Sub ContabilizaUnaFacturaEnUnAsientoCuadrado()
+        BaseDeDatos.EmpresaDePrueba()
+        Articulo("DBAS1", "01")
+        Articulo("DBAS2", "02", NoReq:=True)
+        Cuenta("430000077", "CLIENTE D00077")
+        Cuenta("700000000", "VENTAS")
+        Cuenta("477000021", "IVA REPERCUTIDO 21")
+        Cuenta("477000010", "IVA REPERCUTIDO 10")
+        For Each Iva In {New String() {"01", "477000021"}, New String() {"02", "477000010"}}
+            Using Imp As New Maestros.Tesoreria.Impuestos
+                Assert.True(Imp.Read(Iva(0)))
+                Imp.Item("CtaVentas") = "700000000"
+                Imp.Item("CtaIvaVentas") = Iva(1)
+                Assert.True(Imp.Update(), Imp.ICONN.LastErrorMsg?.Message)
+            End Using
+        Next
+        Using Cli As New Maestros.Clientes.Clientes
+            Assert.True(Cli.Read("D00077"))
+            If Not Cli.Found Then
+                Cli.Clear()
+                Cli.ID = "D00077"
+                Cli.Item("NombreFiscal") = "CLIENTE D00077 SL"
+                Cli.Item("NIF") = "B00000077"
+                Cli.Item("CuentaCliente") = "430000077"
+                Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+
+        Albaran("DAL0000C01", New Date(2026, 9, 10), "D00077", "DBAS1", 20, "01", "DBAS2", 10, "02")
+        Dim Factura As String = ""
+        Using Alb As New Movimientos.Almacen.AlbaranesVenta
+            Assert.True(Alb.Read("DAL0000C01"))
+            Dim V = Rejilla("DBAS1", 200, "01", "DBAS2", 100, "02")
+            V.DtoGral = 10
+            Dim B As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, V)
+            B.ComputeTotals()
+            Using Tr = Cnn.NewTransaction
+                Assert.True(B.Save(Alb, Tr), Cnn.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+            Assert.True(Alb.Facturar(Factura, New Date(2026, 9, 15), "", False), Alb.ICONN.LastErrorMsg?.Message)
+        End Using
+
+        Dim FactEmi As String
+        Using Fra As New Movimientos.Almacen.FacturasVenta
+            Assert.True(Fra.Read(Factura))
+            Using Tr = Cnn.NewTransaction
+                Assert.True(Fra.UpdateFactEmi(Tr), Cnn.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+            Assert.True(Fra.Read(Factura))
+            FactEmi = Fra.FactEmi
+        End Using
+        Assert.False(String.IsNullOrEmpty(FactEmi))
+
+        Using Tr = Cnn.NewTransaction
+            Dim R = Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarFactEmi(2026, FactEmi, Tr, Nothing, Nothing)
+            Assert.True(R = Movimientos.Contabilidad.ResultadoContabilizacion.OK, Cnn.LastErrorMsg?.Message)
+            Tr.Commit()
+        End Using
+        Dim Asiento = CStr(Cnn.ExecuteScalar("SELECT NumeroAsiento FROM " & Esquema & ".FacturasEmitidas WHERE Ejercicio = 2026 AND ID = @F", New SqlParameter("@F", FactEmi)))
+        Assert.False(String.IsNullOrEmpty(Asiento))
+        Dim Apuntes = Cnn.ExecuteReadToTable("SELECT Cuenta, SUM(Debe) AS Debe, SUM(Haber) AS Haber FROM " & Esquema & ".DetalleAsientos WHERE Ejercicio = 2026 AND Asiento = @A GROUP BY Cuenta",
+                                             New SqlParameter("@A", Asiento))
+        Dim Saldo = Function(C As String) Apuntes.Rows.Cast(Of System.Data.DataRow).Where(Function(Fi) CStr(Fi("Cuenta")).Trim = C).Select(Function(Fi) CDec(Fi("Debe")) - CDec(Fi("Haber"))).Sum()
+        ' Bases: 180 at 21% (37.80) and 90 at 10% (9.00): 316.80 in all.
+        Assert.Equal(316.8D, Saldo("430000077"))
+        Assert.Equal(-270D, Saldo("700000000"))
+        Assert.Equal(-37.8D, Saldo("477000021"))
+        Assert.Equal(-9D, Saldo("477000010"))
+        Assert.Equal(Apuntes.Rows.Cast(Of System.Data.DataRow).Sum(Function(Fi) CDec(Fi("Debe"))), Apuntes.Rows.Cast(Of System.Data.DataRow).Sum(Function(Fi) CDec(Fi("Haber"))))
+
+        ' The entry number just used can't be used again.
+        Using Tr = Cnn.NewTransaction
+            Dim R = Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarFactEmi(2026, FactEmi, Tr, Asiento, Nothing)
+            Assert.Equal(Movimientos.Contabilidad.ResultadoContabilizacion.Fail, R)
+            Assert.Contains(Asiento, Cnn.LastErrorMsg.Message)
+        End Using
+    End Sub
+
 End Class

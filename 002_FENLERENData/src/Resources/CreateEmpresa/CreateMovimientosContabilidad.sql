@@ -161,7 +161,7 @@ CREATE TABLE CODEMP.[DetalleFacturasRecibidas] (
 )
 GO
 CREATE TABLE CODEMP.[VinculosAsiento] (
-	ID nchar(10) NOT NULL,
+	ID int IDENTITY(1,1) NOT NULL,
 	[Ejercicio] int NOT NULL DEFAULT (0),
 	[Asiento] nvarchar(6) NOT NULL DEFAULT (N''),
 	[EjercicioFactEmi] int NULL,
