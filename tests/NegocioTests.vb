@@ -1,0 +1,495 @@
+Imports System.Data.SqlClient
+Imports Xunit
+Imports Pribeza.Data
+Imports FENLEREN.Data
+
+''' <summary>
+''' The business jobs of the data layer against the SQL Server stand-in: the stock recalculation, the kept queries
+''' (DbQueriesAlmacen, DbQueriesContabilidad, Informes) as their callers fill them, document totals, due dates,
+''' accounting entries and the Facturae signature. Codes made here start with "D".
+''' </summary>
+Public Class NegocioTests
+    Implements IDisposable
+
+    Private ReadOnly Ventanas As New List(Of System.Windows.Forms.Form)
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each V In Ventanas
+            V.Dispose()
+        Next
+    End Sub
+
+    Private Shared ReadOnly Property Cnn As IConn
+        Get
+            Return GlobalCompoments.Preferences.CurrentConection
+        End Get
+    End Property
+
+    Private Shared ReadOnly Property Esquema As String
+        Get
+            Return GlobalCompoments.Preferences.CurrentSchema
+        End Get
+    End Property
+
+    ''' <summary>Runs each caller; gives the ones that failed with the error they left.</summary>
+    Private Shared Function Fallos(Llamadas As Dictionary(Of String, Action)) As List(Of String)
+        Dim Lista As New List(Of String)
+        For Each Llamada In Llamadas
+            Cnn.LastErrorMsg = Nothing
+            Try
+                Llamada.Value.Invoke()
+                If Cnn.LastErrorMsg IsNot Nothing Then Lista.Add(Llamada.Key & ": " & Cnn.LastErrorMsg.Message)
+            Catch Ex As Exception
+                Lista.Add(Llamada.Key & ": " & Ex.ToString)
+            End Try
+        Next
+        Return Lista
+    End Function
+
+    ''' <summary>A list as the forms' designers make them: virtual where the caller fills it with SetVirtualData.</summary>
+    Private Function Lista(Columnas As Integer, Optional Virtual As Boolean = True) As Pribeza.WinForms.ListView
+        Dim L As New Pribeza.WinForms.ListView With {.VirtualMode = Virtual, .View = System.Windows.Forms.View.Details, .Dock = System.Windows.Forms.DockStyle.Fill}
+        Dim Ventana As New System.Windows.Forms.Form
+        Ventana.Controls.Add(L)
+        Ventana.Show()
+        Ventanas.Add(Ventana)
+        For I = 1 To Columnas
+            L.Columns.Add("C" & I)
+        Next
+        Return L
+    End Function
+
+    Private Shared Sub Lee(Reader As System.Data.Common.DbDataReader)
+        If Reader Is Nothing Then Return
+        Using Reader
+            While Reader.Read
+            End While
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CadaConsultaDeAlmacenCorreComoLaLlamaSuMetodo()
+        BaseDeDatos.EmpresaDePrueba()
+        Dim Tipos = [Enum].GetValues(GetType(Maestros.Clientes.TipoDiagramaHistorico)).Cast(Of Maestros.Clientes.TipoDiagramaHistorico)
+        Using Art As New Maestros.Articulos.Articulos, Cli As New Maestros.Clientes.Clientes, Prv As New Maestros.Clientes.Proveedores,
+              PedC As New Movimientos.Almacen.PedidosCliente, PedP As New Movimientos.Almacen.PedidosAProveedor
+            Art.ID = "DART1"
+            Cli.ID = "D00001"
+            Prv.ID = "D00001"
+            Dim Pantalla As New SqlDataTypes.LinesOnScreen
+            Pantalla.AddRow("DART1", "01", Nothing, Nothing, 0)
+            Dim L As New Dictionary(Of String, Action) From {
+                {"GetHistCompraArt", Sub() Art.FillHistCompras(Lista(20))},
+                {"GetHistCompraArt_Det", Sub() Art.FillHistCompras(Lista(20), "D00001")},
+                {"GetHistVentaArt", Sub() Art.FillHistVentas(Lista(20))},
+                {"GetHistVentaArt_Det", Sub() Art.FillHistVentas(Lista(20), "D00001", "")},
+                {"GetDiagVentaArt", Sub() Art.FillDiagVentas(Lista(6, False), 2026, 3)},
+                {"GetDiagVentaArt_Det", Sub() Art.FillDiagVentas(Lista(6, False), 2026, 3, "D00001")},
+                {"GetExistencias", Sub() Art.FillExistencias(Lista(12, False), 0D, 0D, Nothing, Nothing)},
+                {"GetPmpOnScreen", Sub() Lee(Art.GetPmpDataGrid(Pantalla, False))},
+                {"GetPmpOnScreenDetailed", Sub() Lee(Art.GetPmpDataGrid(Pantalla, True))},
+                {"GetHistVentaCli", Sub() Cli.FillHistVentas(Lista(20))},
+                {"GetHistVentaArt_Det (cliente)", Sub() Cli.FillHistVentas(Lista(20), "DART1")},
+                {"GetHistPresupuestoArt_Det", Sub() Cli.FillHistPresupuestos(Lista(20), "DART1")},
+                {"GetHistCompraProv", Sub() Prv.FillHistCompras(Lista(20))},
+                {"GetHistCompraPrv_Det", Sub() Prv.FillHistCompras(Lista(20), "DART1")},
+                {"CheckMinimoAlmacen", Sub() Lee(Movimientos.Almacen.AlbaranesVenta.CheckMinimoAlmacen(Pantalla, "DALB"))},
+                {"CheckMaximoAlmacen", Sub() Lee(Movimientos.Almacen.AlbaranesVenta.CheckMaximoAlmacen(Pantalla, "DALB"))},
+                {"CheckMinimoAlmacen (tickets)", Sub() Lee(Movimientos.Almacen.Tickets.CheckMinimoAlmacen(Pantalla, "DTCK"))},
+                {"CheckMinimoAlmacen (movimientos)", Sub() Lee(Movimientos.Almacen.MovimientosAlmacen.CheckStock(Pantalla, "DMOV"))},
+                {"ServirPedidoVenta", Sub() Lee(PedC.CalculaDatosAlbaran("DPED1"))},
+                {"ServirPedidoCompra", Sub() Lee(PedP.CalculaDatosAlbaran("DPED1"))}
+            }
+            For Each T In Tipos
+                Dim Tipo = T
+                L.Add("GetDiagVentaCli " & Tipo.ToString, Sub() Cli.FillDiagVentas(Lista(6), 2026, 3, Tipo))
+                L.Add("GetDiagVentaArt_Det (cliente) " & Tipo.ToString, Sub() Cli.FillDiagVentas(Lista(6, False), 2026, 3, "X", Tipo))
+                L.Add("GetDiagCompraProv " & Tipo.ToString, Sub() Prv.FillDiagCompras(Lista(6), 2026, 3, Tipo))
+                L.Add("GetDiagCompraArt_Det " & Tipo.ToString, Sub() Prv.FillDiagCompras(Lista(6, False), 2026, 3, "X", Tipo))
+            Next
+            Dim F = Fallos(L)
+            Assert.True(F.Count = 0, String.Join(vbLf, F))
+        End Using
+    End Sub
+
+    ''' <summary>A delivery note with its lines, made through the program's classes.</summary>
+    Private Shared Sub Albaran(Id As String, Fecha As Date, Cliente As String, ParamArray Lineas As Object())
+        ' Lineas: article, units and VAT code of each line; the price is 10.
+        Using Alb As New Movimientos.Almacen.AlbaranesVenta, Lin As New Movimientos.Almacen.LineasAlbaranesVenta
+            Alb.Clear()
+            Alb.ID = Id
+            Alb.Item("Fecha") = Fecha
+            Alb.Item("Almacen") = "01"
+            Alb.Item("Cliente") = Cliente
+            Alb.Item("ClNombreFiscal") = "CLIENTE " & Cliente
+            Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
+            For I = 0 To Lineas.Length - 1 Step 3
+                Lin.Clear()
+                Lin.ID = Id.Substring(1) & (I \ 3).ToString
+                Lin.Item("Albaran") = Id
+                Lin.Item("Articulo") = Lineas(I)
+                Lin.Item("Almacen") = "01"
+                Lin.Item("Unidades") = Lineas(I + 1)
+                Lin.Item("Precio") = 10
+                Lin.Item("Importe") = 10 * CDec(Lineas(I + 1))
+                Lin.Item("Neto") = 10 * CDec(Lineas(I + 1))
+                Lin.Item("Iva") = Lineas(I + 2)
+                Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The stock at a date (FrmStockToDate's path, Articulos.RecalStock into a ## table through the RecalStock
+    ''' procedure) counts only the moves up to that date; the sales history lists, per article, the customer's last
+    ''' note of that article only.
+    ''' </summary>
+    <Fact>
+    Public Sub RecalculaElStockAUnaFechaYFiltraElHistoricoPorArticulo()
+        BaseDeDatos.EmpresaDePrueba()
+        Using Art As New Maestros.Articulos.Articulos
+            For Each Id In {"DREC1", "DREC2"}
+                Art.Clear()
+                Art.ID = Id
+                Art.Item("Nombre") = "Artículo " & Id
+                Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+            Next
+            Albaran("DAL0000001", New Date(2026, 11, 5), "D00001", "DREC1", 5, "01")
+            Albaran("DAL0000002", New Date(2026, 12, 10), "D00001", "DREC1", 2, "01", "DREC2", 1, "01")
+
+            Dim Tabla As String = Nothing
+            Assert.True(Maestros.Articulos.Articulos.RecalStock(Cnn, Esquema, New Date(2026, 11, 30), Tabla), Cnn.LastErrorMsg?.Message)
+            Assert.StartsWith("##T", Tabla)
+            Assert.True(Art.Read("DREC1"))
+            Assert.Equal(-5D, Art.GetStock("DREC1", "01", TablaExistencias:=Tabla))
+            Assert.Equal(0D, Art.GetStock("DREC2", "01", TablaExistencias:=Tabla))
+            Assert.Equal(-7D, Art.GetStock("01"))
+
+            Dim L = Lista(20)
+            Art.FillHistVentas(L)
+            Assert.Equal(1, L.VirtualListSize)
+            Assert.Equal("DAL0000002", L.GetVirtualItem(0).SubItems(4).Text.Trim)
+            Assert.Equal(2D, CDec(L.GetVirtualItem(0).SubItems(9).Text))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Runs the user's action while a timer closes each modal window it opens (a MessageBox), as the user would;
+    ''' gives the titles of the windows closed.
+    ''' </summary>
+    Private Shared Function ConModales(Accion As Action) As List(Of String)
+        Dim Cerradas As New List(Of String)
+        Using Cerrador As New System.Windows.Forms.Timer With {.Interval = 300}
+            AddHandler Cerrador.Tick, Sub()
+                                          For Each Fo In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList
+                                              If Fo.Modal Then Cerradas.Add(Fo.Text) : Fo.Close()
+                                          Next
+                                      End Sub
+            Cerrador.Start()
+            Accion.Invoke()
+            Cerrador.Stop()
+        End Using
+        Return Cerradas
+    End Function
+
+    ''' <summary>A self-signed PKCS#12 certificate made with openssl (3DES legacy form, the one Mono reads).</summary>
+    Private Shared Function Certificado(Carpeta As String, Clave As String) As Byte()
+        Dim Openssl = Sub(Args As String)
+                          Dim P = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("openssl", Args) With {.UseShellExecute = False, .RedirectStandardError = True, .WorkingDirectory = Carpeta})
+                          P.StandardError.ReadToEnd()
+                          P.WaitForExit()
+                          Assert.Equal(0, P.ExitCode)
+                      End Sub
+        Openssl("req -x509 -newkey rsa:2048 -nodes -days 30 -subj /CN=B12345678 -keyout c.key -out c.crt")
+        Openssl("pkcs12 -export -legacy -passout pass:" & Clave & " -inkey c.key -in c.crt -out c.pfx")
+        Return IO.File.ReadAllBytes(IO.Path.Combine(Carpeta, "c.pfx"))
+    End Function
+
+    ''' <summary>
+    ''' The export of sales invoices (Herramientas, FrmExportarFacturas, through Facturae.ExportFactura) writes the
+    ''' invoice as Facturae signed with the company's certificate (XAdES enveloped signature that SignedXml
+    ''' verifies against that certificate); with a certificate whose password is not the company's, the invoice is
+    ''' listed as not exported and no file is left.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportaLaFacturaeFirmadaConElCertificadoDeLaEmpresa()
+        BaseDeDatos.EmpresaDePrueba()
+        Programa.VentanaPrincipal()
+        Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath, "dfacturae" & Guid.NewGuid.ToString("N").Substring(0, 6))
+        IO.Directory.CreateDirectory(Carpeta)
+        Albaran("DAL0000E01", New Date(2026, 10, 20), "D00002", "DFAE1", 3, "01")
+        Using Alb As New Movimientos.Almacen.AlbaranesVenta
+            Assert.True(Alb.Read("DAL0000E01"))
+            Alb.Item("ClNif") = "12345678Z"
+            Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
+            Dim Factura As String = ""
+            Assert.True(Alb.Facturar(Factura, New Date(2026, 10, 21), "", False), Alb.ICONN.LastErrorMsg?.Message)
+        End Using
+
+        ' The company keeps its certificate password encrypted with the program's key, a placeholder in this copy
+        ' that encrypts nothing: the company here keeps none, and its certificate has an empty password.
+        Dim Pfx = Certificado(Carpeta, "")
+        Dim Empresa = GlobalCompoments.Preferences.CurrentEmpresa
+        Try
+            ' As the company's configuration keeps it (FrmConfiguracion): the certificate saved with the company.
+            Empresa.Certificado = Pfx
+            Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+            Dim Ventana = Programa.AbreVentana("MnuExportFactVenta")
+            Try
+                Dim F = Ventana
+                Campo(Of System.Windows.Forms.DateTimePicker)(F, "TxtDesde").Value = New Date(2026, 10, 21)
+                Campo(Of System.Windows.Forms.DateTimePicker)(F, "TxtHasta").Value = New Date(2026, 10, 21)
+                Campo(Of System.Windows.Forms.TextBox)(F, "TxtCarpeta").Text = Carpeta
+                Campo(Of System.Windows.Forms.Button)(F, "CmdBuscar").PerformClick()
+                Assert.Equal(1, Campo(Of System.Windows.Forms.ListView)(F, "LstFacturas").Items.Count)
+                Dim Avisos = ConModales(Sub() Campo(Of System.Windows.Forms.Button)(F, "CmdExportar").PerformClick())
+                Assert.Contains("Exportación de facturas", Avisos)
+                Dim Fichero = Campo(Of System.Windows.Forms.ListView)(F, "LstFacturas").Items(0).SubItems(4).Text
+                Assert.True(IO.File.Exists(Fichero), Fichero)
+
+                Dim Xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
+                Xml.Load(Fichero)
+                Assert.Equal("Facturae", Xml.DocumentElement.LocalName)
+                Dim Firma = CType(Xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")(0), Xml.XmlElement)
+                Assert.NotNull(Firma)
+                Dim Comprobador As New Security.Cryptography.Xml.SignedXml(Xml)
+                Comprobador.LoadXml(Firma)
+                Dim Cert As New Security.Cryptography.X509Certificates.X509Certificate2(Pfx, "")
+                Assert.True(Comprobador.CheckSignature(Cert, True))
+                ' Another certificate does not verify it.
+                Dim Otro As New Security.Cryptography.X509Certificates.X509Certificate2(Certificado(Carpeta, ""), "")
+                Assert.False(Comprobador.CheckSignature(Otro, True))
+
+                ' A certificate whose password is not the one the company keeps is refused.
+                IO.File.Delete(Fichero)
+                Empresa.Certificado = Certificado(Carpeta, "otra")
+                Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+                ConModales(Sub() Campo(Of System.Windows.Forms.Button)(F, "CmdExportar").PerformClick())
+                Assert.StartsWith("No exportada", Campo(Of System.Windows.Forms.ListView)(F, "LstFacturas").Items(0).SubItems(4).Text)
+                Assert.False(IO.File.Exists(Fichero))
+            Finally
+                Programa.Cierra(Ventana)
+            End Try
+        Finally
+            Empresa.Certificado = Nothing
+            Empresa.Update()
+        End Try
+    End Sub
+
+    ''' <summary>A form's designer field (Friend WithEvents) by name.</summary>
+    Private Shared Function Campo(Of T)(Ventana As Object, Nombre As String) As T
+        Dim P = Ventana.GetType.GetProperty(Nombre, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
+        Assert.True(P IsNot Nothing, Nombre)
+        Return CType(P.GetValue(Ventana), T)
+    End Function
+
+    ''' <summary>An article of the test, made through Articulos; NoREQ when its sales bear no equivalence surcharge.</summary>
+    Private Shared Sub Articulo(Id As String, Iva As String, Optional NoReq As Boolean = False)
+        Using Art As New Maestros.Articulos.Articulos
+            Assert.True(Art.Read(Id))
+            If Art.Found Then Return
+            Art.Clear()
+            Art.ID = Id
+            Art.Item("Nombre") = "Artículo " & Id
+            Art.Item("IVA") = Iva
+            Art.Item("NoREQ") = NoReq
+            Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A document's lines grid as the document forms map it to their BasesGenerator (article, measure, units,
+    ''' amount and VAT code), holding the given lines (article, amount, VAT code).
+    ''' </summary>
+    Private Function Rejilla(ParamArray Lineas As Object()) As Movimientos.Almacen.BasesRequiredValues
+        Dim G As New Pribeza.WinForms.DGV With {.Dock = System.Windows.Forms.DockStyle.Fill, .AllowUserToAddRows = False}
+        Dim ClArticulo As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Artículo"}
+        Dim ClUdMedida As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Ud"}
+        Dim ClUds As New Pribeza.WinForms.DGVNumericColumn With {.ColumnTitle = "Uds", .Decimals = 2}
+        Dim ClImporte As New Pribeza.WinForms.DGVNumericColumn With {.ColumnTitle = "Importe", .Decimals = 2}
+        Dim ClIva As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "IVA"}
+        For Each Columna As Pribeza.WinForms.DgvColumn In {ClArticulo, ClUdMedida, ClUds, ClImporte, ClIva}
+            G.Columns.Add(Columna)
+        Next
+        Dim Ventana As New System.Windows.Forms.Form With {.Width = 600, .Height = 300}
+        Ventana.Controls.Add(G)
+        Ventana.Show()
+        Ventanas.Add(Ventana)
+        For I = 0 To Lineas.Length - 1 Step 3
+            G.Rows.Add(Lineas(I), Nothing, 1D, CDec(Lineas(I + 1)), Lineas(I + 2))
+        Next
+        Return New Movimientos.Almacen.BasesRequiredValues With {.DGV = G, .ClArticulo = ClArticulo, .ClUdMedida = ClUdMedida, .ClUnidades = ClUds,
+                                                                  .ClImporte = ClImporte, .ClIva = ClIva, .Fecha = New Date(2026, 12, 1)}
+    End Function
+
+    ''' <summary>
+    ''' A delivery note's totals (BasesGenerator, as FrmAlbaranesVenta computes them): one VAT base per rate, the
+    ''' general and prompt-payment discounts taken in cascade and rounded per base, VAT per base.
+    ''' </summary>
+    <Fact>
+    Public Sub CalculaLasBasesDeIvaDeUnDocumentoConDescuentos()
+        BaseDeDatos.EmpresaDePrueba()
+        Articulo("DBAS1", "01")
+        Articulo("DBAS2", "02", NoReq:=True)
+        Dim V = Rejilla("DBAS1", 200, "01", "DBAS2", 100, "02", "DBAS1", 100, "01")
+        V.DtoGral = 10
+        V.DtoPp = 2
+        Dim B As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, V)
+        B.ComputeTotals()
+        Assert.Equal(2, B.InternalDict.Count)
+        Assert.Equal(400D, B.TotalBruto)
+        Assert.Equal(40D, B.TotalDtoGral)
+        ' 300 - 30 = 270 gives 5.40; 100 - 10 = 90 gives 1.80.
+        Assert.Equal(7.2D, B.TotalDtoPp)
+        Assert.Equal(352.8D, B.TotalNeto)
+        ' 264.60 at 21% = 55.566 -> 55.57; 88.20 at 10% = 8.82.
+        Assert.Equal(64.39D, B.TotalIVA)
+        Assert.Equal(0D, B.TotalRecargo)
+        Assert.Equal(417.19D, B.TotalLiquido)
+    End Sub
+
+    ''' <summary>
+    ''' The rules the totals rest on: the equivalence surcharge only for a customer under that regime and an
+    ''' article that bears it (its own base); shipping charged with its VAT code joins that base after the
+    ''' discounts; prices with VAT included are split back into base and VAT; a recomputation starts afresh.
+    ''' </summary>
+    <Fact>
+    Public Sub RecargoPortesEIvaIncluidoEnLasBases()
+        BaseDeDatos.EmpresaDePrueba()
+        Articulo("DBAS1", "01")
+        Articulo("DBAS2", "02", NoReq:=True)
+
+        Dim V = Rejilla("DBAS1", 100, "01", "DBAS2", 100, "02")
+        V.Regimen = Maestros.Clientes.RegimenesDeIva.Recargo
+        Dim B As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, V)
+        B.ComputeTotals()
+        Dim ConRecargo = B.InternalDict.Values.Single(Function(L) L.Req <> 0)
+        Assert.Equal(5.2D, ConRecargo.Req)
+        Assert.Equal(5.2D, ConRecargo.ImpReq)
+        Assert.Equal(5.2D, B.TotalRecargo)
+        Assert.Equal(236.2D, B.TotalLiquido)
+
+        ' Shipping charged (Cargados) at the general rate: after a 10% discount, in the 21% base.
+        V.Regimen = Maestros.Clientes.RegimenesDeIva.RegimenGeneral
+        V.DtoGral = 10
+        V.Portes = 20
+        V.TipoPortes = Movimientos.Almacen.TiposDePortes.Cargados
+        V.IvaPortes = "01"
+        B.ComputeTotals()
+        Assert.Equal(2, B.InternalDict.Count)
+        Dim General = B.InternalDict.Values.Single(Function(L) L.IVA = 21D)
+        Assert.Equal(20D, General.Portes)
+        Assert.Equal(110D, General.Neto)
+        Assert.Equal(23.1D, General.ImpIva)
+        Assert.Equal(0D, B.TotalRecargo)
+
+        ' Prices with VAT included: 121 at 21% is a base of 100 and 21 of VAT.
+        Dim I = Rejilla("DBAS1", 121, "01")
+        I.IvaIncluido = True
+        Dim BI As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, I)
+        BI.ComputeTotals()
+        Assert.Equal(100D, BI.TotalNeto)
+        Assert.Equal(21D, BI.TotalIVA)
+        Assert.Equal(121D, BI.TotalLiquido)
+    End Sub
+
+    Private Shared Sub Cuenta(Id As String, Nombre As String)
+        Using Pgc As New Maestros.Contabilidad.PGC
+            Assert.True(Pgc.Read(Id))
+            If Pgc.Found Then Return
+            Pgc.Clear()
+            Pgc.ID = Id
+            Pgc.Item("Nombre") = Nombre
+            Assert.True(Pgc.Update(), Pgc.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' An invoice posted to the books: a delivery note with lines at 21% and 10% and a general discount, its bases
+    ''' saved by BasesGenerator as FrmAlbaranesVenta saves them, invoiced (Facturacion), recorded as issued invoice
+    ''' (FacturasVenta.UpdateFactEmi, as the invoice form saves it) and posted by Contabilizador.ContabilizarFactEmi
+    ''' (as FrmFacturasEmitidas posts it): one entry that balances, the customer debited with the total, sales and
+    ''' each VAT account credited with the bases and the VAT; posting the same number again is refused.
+    ''' </summary>
+    <Fact>
+    Public Sub ContabilizaUnaFacturaEnUnAsientoCuadrado()
+        BaseDeDatos.EmpresaDePrueba()
+        Articulo("DBAS1", "01")
+        Articulo("DBAS2", "02", NoReq:=True)
+        Cuenta("430000077", "CLIENTE D00077")
+        Cuenta("700000000", "VENTAS")
+        Cuenta("477000021", "IVA REPERCUTIDO 21")
+        Cuenta("477000010", "IVA REPERCUTIDO 10")
+        For Each Iva In {New String() {"01", "477000021"}, New String() {"02", "477000010"}}
+            Using Imp As New Maestros.Tesoreria.Impuestos
+                Assert.True(Imp.Read(Iva(0)))
+                Imp.Item("CtaVentas") = "700000000"
+                Imp.Item("CtaIvaVentas") = Iva(1)
+                Assert.True(Imp.Update(), Imp.ICONN.LastErrorMsg?.Message)
+            End Using
+        Next
+        Using Cli As New Maestros.Clientes.Clientes
+            Assert.True(Cli.Read("D00077"))
+            If Not Cli.Found Then
+                Cli.Clear()
+                Cli.ID = "D00077"
+                Cli.Item("NombreFiscal") = "CLIENTE D00077 SL"
+                Cli.Item("NIF") = "B00000077"
+                Cli.Item("CuentaCliente") = "430000077"
+                Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+
+        Albaran("DAL0000C01", New Date(2026, 9, 10), "D00077", "DBAS1", 20, "01", "DBAS2", 10, "02")
+        Dim Factura As String = ""
+        Using Alb As New Movimientos.Almacen.AlbaranesVenta
+            Assert.True(Alb.Read("DAL0000C01"))
+            Dim V = Rejilla("DBAS1", 200, "01", "DBAS2", 100, "02")
+            V.DtoGral = 10
+            Dim B As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, V)
+            B.ComputeTotals()
+            Using Tr = Cnn.NewTransaction
+                Assert.True(B.Save(Alb, Tr), Cnn.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+            Assert.True(Alb.Facturar(Factura, New Date(2026, 9, 15), "", False), Alb.ICONN.LastErrorMsg?.Message)
+        End Using
+
+        Dim FactEmi As String
+        Using Fra As New Movimientos.Almacen.FacturasVenta
+            Assert.True(Fra.Read(Factura))
+            Using Tr = Cnn.NewTransaction
+                Assert.True(Fra.UpdateFactEmi(Tr), Cnn.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+            Assert.True(Fra.Read(Factura))
+            FactEmi = Fra.FactEmi
+        End Using
+        Assert.False(String.IsNullOrEmpty(FactEmi))
+
+        Using Tr = Cnn.NewTransaction
+            Dim R = Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarFactEmi(2026, FactEmi, Tr, Nothing, Nothing)
+            Assert.True(R = Movimientos.Contabilidad.ResultadoContabilizacion.OK, Cnn.LastErrorMsg?.Message)
+            Tr.Commit()
+        End Using
+        Dim Asiento = CStr(Cnn.ExecuteScalar("SELECT NumeroAsiento FROM " & Esquema & ".FacturasEmitidas WHERE Ejercicio = 2026 AND ID = @F", New SqlParameter("@F", FactEmi)))
+        Assert.False(String.IsNullOrEmpty(Asiento))
+        Dim Apuntes = Cnn.ExecuteReadToTable("SELECT Cuenta, SUM(Debe) AS Debe, SUM(Haber) AS Haber FROM " & Esquema & ".DetalleAsientos WHERE Ejercicio = 2026 AND Asiento = @A GROUP BY Cuenta",
+                                             New SqlParameter("@A", Asiento))
+        Dim Saldo = Function(C As String) Apuntes.Rows.Cast(Of System.Data.DataRow).Where(Function(Fi) CStr(Fi("Cuenta")).Trim = C).Select(Function(Fi) CDec(Fi("Debe")) - CDec(Fi("Haber"))).Sum()
+        ' Bases: 180 at 21% (37.80) and 90 at 10% (9.00): 316.80 in all.
+        Assert.Equal(316.8D, Saldo("430000077"))
+        Assert.Equal(-270D, Saldo("700000000"))
+        Assert.Equal(-37.8D, Saldo("477000021"))
+        Assert.Equal(-9D, Saldo("477000010"))
+        Assert.Equal(Apuntes.Rows.Cast(Of System.Data.DataRow).Sum(Function(Fi) CDec(Fi("Debe"))), Apuntes.Rows.Cast(Of System.Data.DataRow).Sum(Function(Fi) CDec(Fi("Haber"))))
+
+        ' The entry number just used can't be used again.
+        Using Tr = Cnn.NewTransaction
+            Dim R = Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarFactEmi(2026, FactEmi, Tr, Asiento, Nothing)
+            Assert.Equal(Movimientos.Contabilidad.ResultadoContabilizacion.Fail, R)
+            Assert.Contains(Asiento, Cnn.LastErrorMsg.Message)
+        End Using
+    End Sub
+
+End Class
