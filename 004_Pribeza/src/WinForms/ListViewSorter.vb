@@ -16,8 +16,8 @@ Class ListViewSorter
 		FirstItem = Nothing
 		SecondItem = Nothing
 
-		' Every sorted column's Tag must hold a Type, which picks text or typed comparison.
-		If Me.ListView.Columns(SubItemIndex).Tag.Equals(GetType(String)) Then
+		' The column's SortDataType picks text or typed comparison.
+		If Me.ListView.SortDataType(SubItemIndex).Equals(GetType(String)) Then
 			FirstItem = CType(x, ListViewItem).SubItems(SubItemIndex).Text
 			SecondItem = CType(y, ListViewItem).SubItems(SubItemIndex).Text
 			' Descending order swaps the operands instead of negating the result.
@@ -28,22 +28,22 @@ Class ListViewSorter
 			End If
 		Else
 
-			If Me.ListView.Columns(SubItemIndex).Tag.Equals(GetType(Int16)) Or Me.ListView.Columns(SubItemIndex).Tag.Equals(GetType(Int32)) Or Me.ListView.Columns(SubItemIndex).Tag.Equals(GetType(Int64)) Then
+			If Me.ListView.SortDataType(SubItemIndex).Equals(GetType(Int16)) Or Me.ListView.SortDataType(SubItemIndex).Equals(GetType(Int32)) Or Me.ListView.SortDataType(SubItemIndex).Equals(GetType(Int64)) Then
 				If CType(x, ListViewItem).SubItems(SubItemIndex).Text <> String.Empty Then
 					' Group separators are stripped before converting, e.g. "1,234" becomes 1234
 					' where the separator is a comma.
-					FirstItem = Convert.ChangeType(CType(x, ListViewItem).SubItems(SubItemIndex).Text.Replace(System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator, ""), Me.ListView.Columns(SubItemIndex).Tag)
+					FirstItem = Convert.ChangeType(CType(x, ListViewItem).SubItems(SubItemIndex).Text.Replace(System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator, ""), Me.ListView.SortDataType(SubItemIndex))
 				End If
 				If CType(y, ListViewItem).SubItems(SubItemIndex).Text <> String.Empty Then
-					SecondItem = Convert.ChangeType(CType(y, ListViewItem).SubItems(SubItemIndex).Text.Replace(System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator, ""), Me.ListView.Columns(SubItemIndex).Tag)
+					SecondItem = Convert.ChangeType(CType(y, ListViewItem).SubItems(SubItemIndex).Text.Replace(System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator, ""), Me.ListView.SortDataType(SubItemIndex))
 				End If
 			Else
-				' Other Tag types convert the raw text, so it must parse as that type.
+				' Other types convert the raw text, so it must parse as that type.
 				If CType(x, ListViewItem).SubItems(SubItemIndex).Text <> String.Empty Then
-					FirstItem = Convert.ChangeType(CType(x, ListViewItem).SubItems(SubItemIndex).Text, Me.ListView.Columns(SubItemIndex).Tag)
+					FirstItem = Convert.ChangeType(CType(x, ListViewItem).SubItems(SubItemIndex).Text, Me.ListView.SortDataType(SubItemIndex))
 				End If
 				If CType(y, ListViewItem).SubItems(SubItemIndex).Text <> String.Empty Then
-					SecondItem = Convert.ChangeType(CType(y, ListViewItem).SubItems(SubItemIndex).Text, Me.ListView.Columns(SubItemIndex).Tag)
+					SecondItem = Convert.ChangeType(CType(y, ListViewItem).SubItems(SubItemIndex).Text, Me.ListView.SortDataType(SubItemIndex))
 				End If
             End If
 
