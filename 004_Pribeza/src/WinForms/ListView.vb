@@ -952,23 +952,6 @@ Namespace WinForms
             Return ColumnIndex
         End Function
 
-        ''' <summary>
-        ''' Mono sizes columns by enumerating Items, which a list in virtual mode refuses: there each column takes the
-        ''' width of its header text and, by content, of the virtual data's cells.
-        ''' </summary>
-        Public Shadows Sub AutoResizeColumns(HeaderAutoResize As ColumnHeaderAutoResizeStyle)
-            If Not VirtualMode OrElse Type.GetType("Mono.Runtime") Is Nothing Then MyBase.AutoResizeColumns(HeaderAutoResize) : Return
-            For Each Col As ColumnHeader In Columns
-                Dim Ancho As Integer = TextRenderer.MeasureText(Col.Text, Font).Width
-                If HeaderAutoResize = ColumnHeaderAutoResizeStyle.ColumnContent AndAlso VirtualData IsNot Nothing AndAlso Col.Index < VirtualData.Columns.Count Then
-                    For Each Row As DataRow In VirtualData.Rows
-                        Ancho = System.Math.Max(Ancho, TextRenderer.MeasureText(Row(Col.Index).ToString, Font).Width)
-                    Next
-                End If
-                Col.Width = Ancho + 8
-            Next
-        End Sub
-
         Public Sub SetVirtualData(VirtualData As System.Data.DataTable)
             SetVirtualData(VirtualData, Nothing)
         End Sub
