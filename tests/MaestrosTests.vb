@@ -104,4 +104,64 @@ Public Class MaestrosTests
         End Try
     End Sub
 
+    ''' <summary>The control validated as when the user leaves it (its Validating and Validated handlers run).</summary>
+    Private Shared Sub Deja(Ctrl As Control)
+        Dim Metodo = Ctrl.GetType.GetMethod("OnValidating", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim Args As New System.ComponentModel.CancelEventArgs
+        Metodo.Invoke(Ctrl, {Args})
+        If Not Args.Cancel Then Ctrl.GetType.GetMethod("OnValidated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ctrl, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Aviso(Ventana As BaseWindow, Ctrl As Control) As String
+        Return Ventana.WarningProvider.GetError(Ctrl)
+    End Function
+
+    ''' <summary>
+    ''' A customer: the fiscal name made from name and surnames, the DNI given its letter, kept and read back; a second
+    ''' customer with the same NIF is warned of the duplicate; one without a name is not saved.
+    ''' </summary>
+    <Fact>
+    Public Sub UnClienteGuardaSuNombreFiscalYSuNifYAvisaDelNifDuplicado()
+        Dim Ventana = Abre("MnuClientes")
+        Try
+            Assert.True(Codigo(Ventana, "MC1"))
+            Dim Id = Ventana.IDTextBox.Text
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "JUAN"
+            Campo(Of Control)(Ventana, "TxtApellido1").Text = "PEREZ"
+            Campo(Of Control)(Ventana, "TxtApellido2").Text = "GOMEZ"
+            Assert.Equal("JUAN PEREZ GOMEZ", Campo(Of Control)(Ventana, "TxtFiscal").Text)
+            Dim Nif = Campo(Of Control)(Ventana, "TxtNIF")
+            Nif.Text = "12345678"
+            Deja(Nif)
+            Assert.Equal("12345678Z", Nif.Text)
+            Assert.True(Ventana.Save(), "El cliente no se guardó")
+            Ventana.ClearForm()
+
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal("JUAN PEREZ GOMEZ", Campo(Of Control)(Ventana, "TxtFiscal").Text)
+            Assert.Equal("12345678Z", Nif.Text)
+            Ventana.ClearForm()
+
+            ' Another customer with that NIF: warned, not refused.
+            Assert.True(Codigo(Ventana, "MC2"))
+            Nif.Text = "12345678Z"
+            Deja(Nif)
+            Assert.Equal("El NIF/DNI que ha proporcionado se encuentra duplicado.", Aviso(Ventana, Nif))
+            ' Without a name it is not saved, and the name box tells why.
+            Assert.False(Ventana.Save())
+            Assert.NotEqual("", Ventana.ErrorProvider.GetError(Campo(Of Control)(Ventana, "TxtNombre")))
+            Ventana.DB.Read("0000MC2")
+            Assert.False(Ventana.DB.Found())
+            ' Leaving it asks whether to keep the changes; No drops them.
+            Dim Vistos = Respondiendo(DialogResult.No, Sub() Ventana.ClearForm())
+            Assert.Contains(Vistos, Function(V) V.Contains("¿Desea guardar los cambios antes de continuar?"))
+            Assert.False(Ventana.Modified)
+
+            Assert.True(Codigo(Ventana, Id))
+            Assert.True(Borra(Ventana))
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+    End Sub
+
 End Class

@@ -866,7 +866,7 @@ Namespace Maestros.CRM
             Me.CmbPais.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.Suggest
             Me.CmbPais.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
             Me.CmbPais.BackColor = System.Drawing.Color.Empty
-            Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.Enumeration
+            Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.NullForeignKey ' the code of a Paises row or none (LoadTable in Load), as its Nothing value says
             Me.CmbPais.DataBaseField = "Pais"
             Me.CmbPais.DataBaseValue = Nothing
             Me.CmbPais.Dock = System.Windows.Forms.DockStyle.Fill

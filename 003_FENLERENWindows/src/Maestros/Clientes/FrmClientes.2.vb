@@ -742,7 +742,7 @@ Namespace Maestros.Clientes
       'CmbTipoNif
       '
       Me.CmbTipoNif.BackColor = System.Drawing.Color.Empty
-      Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.Otro
+      Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.NullableIndex ' the position in its list or none (TipoNIF is a nullable number), as its Nothing value says
       Me.CmbTipoNif.DataBaseField = "TipoNIF"
       Me.CmbTipoNif.DataBaseValue = Nothing
       Me.CmbTipoNif.Dock = System.Windows.Forms.DockStyle.Fill

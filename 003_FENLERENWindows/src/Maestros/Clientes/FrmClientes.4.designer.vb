@@ -616,7 +616,7 @@ Namespace Maestros.Clientes
             'CmbTarjetaDto
             '
             Me.CmbTarjetaDto.BackColor = System.Drawing.Color.Empty
-            Me.CmbTarjetaDto.ContentType = Pribeza.WinForms.DbContentType.[Integer]
+            Me.CmbTarjetaDto.ContentType = Pribeza.WinForms.DbContentType.NullForeignKey ' the code of a TarjetasDescuento row or none (LoadTable in Load), as its Nothing value says
             Me.CmbTarjetaDto.DataBaseField = "TarjetaDTo"
             Me.CmbTarjetaDto.DataBaseValue = Nothing
             Me.CmbTarjetaDto.Dock = System.Windows.Forms.DockStyle.Fill

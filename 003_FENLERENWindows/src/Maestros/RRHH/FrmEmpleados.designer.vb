@@ -1776,7 +1776,7 @@ Partial Class FrmEmpleados
         'CmbEstadoCivil
         '
         Me.CmbEstadoCivil.BackColor = System.Drawing.Color.Empty
-        Me.CmbEstadoCivil.ContentType = Pribeza.WinForms.DbContentType.LongText
+        Me.CmbEstadoCivil.ContentType = Pribeza.WinForms.DbContentType.Index ' the position in its list, as its -1 value says
         Me.CmbEstadoCivil.DataBaseField = "EstadoCivil"
         Me.CmbEstadoCivil.DataBaseValue = -1
         Me.CmbEstadoCivil.Dock = System.Windows.Forms.DockStyle.Fill
