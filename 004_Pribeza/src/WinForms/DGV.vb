@@ -1009,6 +1009,8 @@ Public Class DGV
     ''' los campos obligatorios de todas las filas.
     ''' </summary>
     Protected Overrides Sub OnValidating(e As System.ComponentModel.CancelEventArgs)
+        ' Mono validates the focused grid while its form is disposed (removed from its tab), as IDTextBox.OnValidating notes.
+        If FindForm()?.Disposing Then Return
         If Not CommitEdit() Then
             e.Cancel = True
         ElseIf Not ComprobarObligatorios() Then

@@ -971,7 +971,7 @@ Partial Class FrmRegularizacionesAlmacen
         '
         Me.ClUndMedida.ButtonImage = Nothing
         Me.ClUndMedida.ColumnTitle = "Unidad de medida"
-        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.Integer
+        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.UnidadMedida
         Me.ClUndMedida.DataBaseField = "UndMedida"
         Me.ClUndMedida.DefaultCellStyle.BackColor = System.Drawing.Color.Empty
         Me.ClUndMedida.DefaultCellStyle.Font = Nothing

@@ -34,7 +34,7 @@ Partial Public Class FrmPedidosAProveedores
         'CmbIvaPortes
         '
         Me.CmbIvaPortes.BackColor = System.Drawing.Color.Empty
-        Me.CmbIvaPortes.ContentType = Pribeza.WinForms.DbContentType.List
+        Me.CmbIvaPortes.ContentType = Pribeza.WinForms.DbContentType.Iva
         Me.CmbIvaPortes.DataBaseField = "IvaPortes"
         Me.CmbIvaPortes.DataBaseValue = Nothing
         Me.CmbIvaPortes.Dock = System.Windows.Forms.DockStyle.Fill
@@ -602,7 +602,7 @@ Partial Public Class FrmPedidosAProveedores
         '
         Me.ClUndMedida.ButtonImage = Nothing
         Me.ClUndMedida.ColumnTitle = "Unidad Medidad"
-        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.List
+        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.UnidadMedida
         Me.ClUndMedida.DataBaseField = "UndMedida"
         Me.ClUndMedida.DefaultCellStyle.BackColor = System.Drawing.Color.Empty
         Me.ClUndMedida.DefaultCellStyle.Font = Nothing

@@ -406,7 +406,7 @@ Partial Class FrmPedidosAProveedores
         'CmbEstado
         '
         Me.CmbEstado.BackColor = System.Drawing.Color.Empty
-        Me.CmbEstado.ContentType = Pribeza.WinForms.DbContentType.None
+        Me.CmbEstado.ContentType = Pribeza.WinForms.DbContentType.Index
         Me.CmbEstado.DataBaseField = "Estado"
         Me.CmbEstado.DataBaseValue = -1
         Me.CmbEstado.Dock = System.Windows.Forms.DockStyle.Fill

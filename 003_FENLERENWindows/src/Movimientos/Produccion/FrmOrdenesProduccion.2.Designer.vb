@@ -2003,7 +2003,7 @@ Partial Class FrmOrdenesProduccion
         '
         Me.ClUndMedida.ButtonImage = Nothing
         Me.ClUndMedida.ColumnTitle = "Und.Medida"
-        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.StaticList
+        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.UnidadMedida
         Me.ClUndMedida.DataBaseField = "UndMedida"
         Me.ClUndMedida.DefaultCellStyle.BackColor = System.Drawing.Color.Empty
         Me.ClUndMedida.DefaultCellStyle.Font = Nothing

@@ -624,7 +624,7 @@ Partial Class FrmPartesProduccion
         Me.TSUAlmacenes.TableName = "Almacenes"
         ClSuUndMedida.ButtonImage = Nothing
         ClSuUndMedida.ColumnTitle = "Und. Medida"
-        ClSuUndMedida.ContentType = Pribeza.WinForms.DbContentType.Fixed
+        ClSuUndMedida.ContentType = Pribeza.WinForms.DbContentType.UnidadMedida
         ClSuUndMedida.DataBaseField = "UndMedida"
         ClSuUndMedida.DefaultCellStyle.BackColor = System.Drawing.Color.Empty
         ClSuUndMedida.DefaultCellStyle.Font = Nothing

@@ -313,7 +313,7 @@ Partial Class FrmPartesProduccion
         '
         Me.ClCoUndMedida.ButtonImage = Nothing
         Me.ClCoUndMedida.ColumnTitle = "Und. Medida"
-        Me.ClCoUndMedida.ContentType = Pribeza.WinForms.DbContentType.ListBased
+        Me.ClCoUndMedida.ContentType = Pribeza.WinForms.DbContentType.UnidadMedida
         Me.ClCoUndMedida.DataBaseField = "UndMedida"
         Me.ClCoUndMedida.DefaultCellStyle.BackColor = System.Drawing.Color.Empty
         Me.ClCoUndMedida.DefaultCellStyle.Font = Nothing

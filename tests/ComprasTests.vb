@@ -1,0 +1,152 @@
+Imports Xunit
+Imports System.Windows.Forms
+Imports Pribeza.WinForms
+Imports FENLEREN.Data
+
+''' <summary>
+''' Compras, Almacén and Producción from FrmInicio's menu, behind the licence, against the SQL Server stand-in: each
+''' document is filled in its window as the user fills it and saved with the window's own Save; stock is read back
+''' with Articulos.GetStock. Suppliers, articles and warehouses of these tests have codes starting with "C".
+''' </summary>
+Public Class ComprasTests
+
+    Private Shared Preparado As Boolean
+
+    ''' <summary>Supplier C00001, articles C0001..C0003 and warehouses C1, C2, made with the program's data classes.</summary>
+    Private Shared Sub Datos()
+        Programa.VentanaPrincipal()
+        CierraModales()
+        Avisos.Clear()
+        If Preparado Then Return
+        Using Prv As New Maestros.Clientes.Proveedores
+            Prv.Clear()
+            Prv.ID = "C00001"
+            Prv.Item("Nombre") = "PROVEEDOR C"
+            Prv.Item("NombreFiscal") = "PROVEEDOR C SL"
+            Prv.Item("FPago") = "001"
+            Prv.Item("NombreComercial") = "PROVEEDOR C"
+            Prv.Item("NIF") = "B87654321"
+            Assert.True(Prv.Update(), Prv.ICONN.LastErrorMsg?.Message)
+        End Using
+        For Each Alm In {"C1", "C2"}
+            Using A As New Maestros.Articulos.Almacenes
+                A.Clear()
+                A.ID = Alm
+                A.Item("Nombre") = "ALMACÉN " & Alm
+                Assert.True(A.Update(), A.ICONN.LastErrorMsg?.Message)
+            End Using
+        Next
+        For Each Art In {"C0001", "C0002", "C0003"}
+            Using A As New Maestros.Articulos.Articulos
+                A.Clear()
+                A.ID = Art
+                A.Item("Nombre") = "ARTÍCULO " & Art
+                A.Item("UndMedida") = "01"
+                A.Item("UndMedidaCompra") = "01"
+                A.Item("UndMedidaVenta") = "01"
+                Assert.True(A.Update(), A.ICONN.LastErrorMsg?.Message)
+            End Using
+        Next
+        Preparado = True
+    End Sub
+
+    ''' <summary>Captions of the modal windows (message boxes, dialogs) the program showed, closed as they open.</summary>
+    Private Shared ReadOnly Avisos As New List(Of String)
+    Private Shared Cerrador As Timer
+
+    Private Shared Sub CierraModales()
+        If Cerrador IsNot Nothing Then Return
+        Cerrador = New Timer With {.Interval = 300}
+        AddHandler Cerrador.Tick, Sub()
+                                      For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
+                                          If Fo.Modal Then
+                                              Dim Mb = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                              Avisos.Add(Fo.Text & ": " & If(Mb IsNot Nothing, CStr(Mb.GetValue(Fo)), Fo.GetType.Name))
+                                              Fo.Close()
+                                          End If
+                                      Next
+                                  End Sub
+        Cerrador.Start()
+    End Sub
+
+    ''' <summary>A value read from the company's tables ({0} is its schema).</summary>
+    Private Shared Function Valor(Sql As String) As Object
+        Return GlobalCompoments.Preferences.CurrentConection.ExecuteScalar(String.Format(Sql, GlobalCompoments.Preferences.CurrentSchema))
+    End Function
+
+    Private Shared Function Stock(Articulo As String, Almacen As String) As Decimal
+        Using A As New Maestros.Articulos.Articulos
+            Return A.GetStock(Articulo, Almacen)
+        End Using
+    End Function
+
+    Private Shared Function Campo(Of T As Control)(F As Form, Nombre As String) As T
+        Dim C = F.Controls.Find(Nombre, True)
+        Assert.True(C.Length > 0, "No hay control " & Nombre)
+        Return DirectCast(C(0), T)
+    End Function
+
+    ''' <summary>Types the text into the field and leaves it, as the user does: its validation runs.</summary>
+    Private Shared Sub Escribe(F As Form, Nombre As String, Texto As String)
+        Dim C = Campo(Of Control)(F, Nombre)
+        C.Focus()
+        C.Text = Texto
+        Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim Ev As New System.ComponentModel.CancelEventArgs
+        GetType(Control).GetMethod("OnValidating", Privado).Invoke(C, New Object() {Ev})
+        Assert.False(Ev.Cancel, Nombre & " no admite " & Texto)
+        GetType(Control).GetMethod("OnValidated", Privado).Invoke(C, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Goes to the grid cell, types the value with the cell's editor and confirms it (the grid's own move and commit).</summary>
+    Private Shared Function Celda(F As Form, G As DGV, Fila As Integer, Columna As String, Valor As Object) As Boolean
+        Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim Col = G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = Columna).ColumnIndex
+        G.Focus()
+        If Not CBool(GetType(DGV).GetMethod("MoveTo", Privado).Invoke(G, New Object() {Fila, Col})) Then Return False
+        G.EditorValue = Valor
+        Dim Ok = CBool(GetType(DGV).GetMethod("CommitEdit", Privado).Invoke(G, Nothing))
+        If Not Ok Then Console.WriteLine(Columna & ": " & G.Rows(Fila).Cells(Col).ErrorText & " / " & String.Join(" | ", Avisos))
+        Application.DoEvents()
+        Return Ok
+    End Function
+
+    Private Shared Iterator Function Todos(C As Control) As IEnumerable(Of Control)
+        For Each H As Control In C.Controls
+            Yield H
+            For Each N In Todos(H)
+                Yield N
+            Next
+        Next
+    End Function
+
+    Private Shared Function Rejilla(F As Form, Nombre As String) As DGV
+        Return Campo(Of DGV)(F, Nombre)
+    End Function
+
+    <Fact>
+    Public Sub UnPedidoAProveedorConDosLineasSeGuarda()
+        Datos()
+        Dim F = DirectCast(Programa.AbreVentana("MnuPedProveedor"), FENLEREN.Windows.Components.BaseWindow)
+            Escribe(F, "IdTxt", "CPED000001")
+            Escribe(F, "TxtFecha", "01/12/2026")
+            Escribe(F, "TxtAlmacen", "C1")
+            Escribe(F, "TxtProveedor", "C00001")
+            Escribe(F, "TxtVendedor", "001")
+            Dim G = Rejilla(F, "DgvArticulos")
+            Assert.True(Celda(F, G, 0, "ClArticulo", "C0001"))
+            Assert.True(Celda(F, G, 0, "ClUds", 5D))
+            Assert.True(Celda(F, G, 0, "ClPrecio", 2D))
+            Assert.True(Celda(F, G, 1, "ClArticulo", "C0002"))
+            Assert.True(Celda(F, G, 1, "ClUds", 3D))
+            Dim Ok = F.Save()
+            Assert.True(Ok, F.DB?.ICONN?.LastErrorMsg?.Message)
+            Programa.Cierra(F)
+            ' The order and its two lines, with the line amounts the window computed.
+            Assert.Equal("C00001", CStr(Valor("SELECT Proveedor FROM {0}.PedidosAProveedor WHERE ID = 'CPED000001'")).Trim)
+            Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM {0}.LineasPedidosAProveedor WHERE Pedido = 'CPED000001'")))
+            Assert.Equal(10D, CDec(Valor("SELECT Importe FROM {0}.LineasPedidosAProveedor WHERE Pedido = 'CPED000001' AND Articulo = 'C0001'")))
+    End Sub
+
+End Class
