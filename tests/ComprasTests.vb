@@ -59,7 +59,7 @@ Public Class ComprasTests
         Cerrador = New Timer With {.Interval = 300}
         AddHandler Cerrador.Tick, Sub()
                                       For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
-                                          If Fo.Modal Then
+                                          If Fo.Modal AndAlso Not Fo.GetType.Name.StartsWith("DlgProgress") AndAlso Not Fo.GetType.Name.StartsWith("Progress") Then
                                               Dim Mb = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                               Avisos.Add(Fo.Text & ": " & If(Mb IsNot Nothing, CStr(Mb.GetValue(Fo)), Fo.GetType.Name))
                                               Fo.Close()
@@ -99,6 +99,17 @@ Public Class ComprasTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Types the text into the field and leaves it; gives whether the field accepted it.</summary>
+    Private Shared Function Acepta(F As Form, Nombre As String, Texto As String) As Boolean
+        Dim C = Campo(Of Control)(F, Nombre)
+        C.Focus()
+        C.Text = Texto
+        Dim Ev As New System.ComponentModel.CancelEventArgs
+        GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {Ev})
+        Application.DoEvents()
+        Return Not Ev.Cancel
+    End Function
+
     ''' <summary>Goes to the grid cell, types the value with the cell's editor and confirms it (the grid's own move and commit).</summary>
     Private Shared Function Celda(F As Form, G As DGV, Fila As Integer, Columna As String, Valor As Object) As Boolean
         Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
@@ -119,6 +130,11 @@ Public Class ComprasTests
                 Yield N
             Next
         Next
+    End Function
+
+    ''' <summary>A toolbar button of the window (designer fields are Friend).</summary>
+    Private Shared Function Boton(F As Form, Nombre As String) As ToolStripItem
+        Return DirectCast(F.GetType.GetProperty(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(F), ToolStripItem)
     End Function
 
     Private Shared Function Rejilla(F As Form, Nombre As String) As DGV
@@ -147,6 +163,40 @@ Public Class ComprasTests
             Assert.Equal("C00001", CStr(Valor("SELECT Proveedor FROM {0}.PedidosAProveedor WHERE ID = 'CPED000001'")).Trim)
             Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM {0}.LineasPedidosAProveedor WHERE Pedido = 'CPED000001'")))
             Assert.Equal(10D, CDec(Valor("SELECT Importe FROM {0}.LineasPedidosAProveedor WHERE Pedido = 'CPED000001' AND Articulo = 'C0001'")))
+    End Sub
+
+    ''' <summary>
+    ''' The order received in FrmPasaPedidoCompra: "*2" sets the multiplier, each scanned code serves its units times
+    ''' it on the order's line; Finalizar makes the purchase delivery note, which puts the units into the warehouse.
+    ''' </summary>
+    <Fact>
+    Public Sub UnPedidoSeRecibeEnAlbaranPorCodigoYMultiplicador()
+        UnPedidoAProveedorConDosLineasSeGuarda()
+        Dim Antes1 = Stock("C0001", "C1"), Antes2 = Stock("C0002", "C1")
+        Dim F = Programa.AbreVentana("MnuRecibirPedidos")
+        Assert.True(CBool(F.GetType.GetMethod("LoadPedidos").Invoke(F, New Object() {New String() {"CPED000001"}})), String.Join(" | ", Avisos))
+        Dim G = Rejilla(F, "DgvArticulos")
+        Assert.Equal(2, G.Rows.Cast(Of DGVRow).Count(Function(R) Not R.IsNewRow))
+        Assert.False(Acepta(F, "TxtCodBar", "*2"))
+        Assert.Equal(2D, CDec(Campo(Of FENLEREN.Windows.BaseControls.NumericTextBox)(F, "TxtMultiplicador").Value))
+        ' A scan keeps the focus in the box for the next one (the box always cancels its own validation).
+        Acepta(F, "TxtCodBar", "C0001")
+        Assert.Equal(1D, CDec(Campo(Of FENLEREN.Windows.BaseControls.NumericTextBox)(F, "TxtMultiplicador").Value))
+        Acepta(F, "TxtCodBar", "C0002")
+        Acepta(F, "TxtCodBar", "C0002")
+        Dim Servir = Function(Art As String) CDec(G.Rows.Cast(Of DGVRow).First(Function(R) Not R.IsNewRow AndAlso CStr(R.Cells(G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = "CldArticulo").ColumnIndex).Value) = Art).Cells(G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = "CldUdsServir").ColumnIndex).Value)
+        Assert.Equal(2D, Servir("C0001"))
+        Assert.Equal(2D, Servir("C0002"))
+        Boton(F, "CmdFinalizar").PerformClick()
+        Application.DoEvents()
+        Assert.True(Avisos.Count = 0, String.Join(" | ", Avisos))
+        Dim Albaran = Application.OpenForms.OfType(Of FENLEREN.Windows.Movimientos.Compras.FrmAlbaranesCompra).LastOrDefault
+        Assert.NotNull(Albaran)
+        Dim Id = Albaran.IDTextBox.Text
+        Programa.Cierra(Albaran)
+        Assert.Equal(Antes1 + 2D, Stock("C0001", "C1"))
+        Assert.Equal(Antes2 + 2D, Stock("C0002", "C1"))
+        Assert.Equal(4D, CDec(Valor("SELECT SUM(Unidades) FROM {0}.LineasAlbaranesCompra WHERE Albaran = '" & Id & "'")))
     End Sub
 
 End Class

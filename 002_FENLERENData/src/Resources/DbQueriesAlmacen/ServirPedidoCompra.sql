@@ -15,9 +15,11 @@ INNER JOIN (SELECT P.ID, DENSE_RANK() OVER (ORDER BY P.Proveedor, P.RegimenIVA, 
 LEFT JOIN {0}.Variantes V ON V.Articulo = L.Articulo AND V.ID = L.Variante
 LEFT JOIN {0}.Almacenes A ON A.ID = L.Almacen
 ORDER BY L.Pedido, L.SortIndex
-SELECT G.Checksum, P.Proveedor, P.PrNif, P.PrTipoNIF, P.PrNombre, P.PrApellido1, P.PrApellido2, P.PrNombreFiscal, P.PrNombreComercial, P.PrDomicilio,
-	P.PrPoblacion, P.PrProvincia, P.PrCP AS PrCp, P.PrTelfs, P.Pais, P.RegimenIVA, P.FPago, P.DiaVcto1, P.DiaVcto2, P.DiaVcto3, P.Tarifa, P.Transporte,
-	P.Vendedor, P.Referencia, P.DtoGen, P.DtoPp, P.Rappel, P.GasFinan, P.IRPF, ISNULL(P.IvaPortes, N'') AS IvaPortes, G.Portes, G.OtrosPortes, P.TipoPortes
+SELECT G.Checksum, P.Proveedor, ISNULL(P.PrNif, N'') AS PrNif, P.PrTipoNIF, ISNULL(P.PrNombre, N'') AS PrNombre, ISNULL(P.PrApellido1, N'') AS PrApellido1,
+	ISNULL(P.PrApellido2, N'') AS PrApellido2, ISNULL(P.PrNombreFiscal, N'') AS PrNombreFiscal, ISNULL(P.PrNombreComercial, N'') AS PrNombreComercial,
+	ISNULL(P.PrDomicilio, N'') AS PrDomicilio, ISNULL(P.PrPoblacion, N'') AS PrPoblacion, ISNULL(P.PrProvincia, N'') AS PrProvincia, ISNULL(P.PrCP, N'') AS PrCp,
+	ISNULL(P.PrTelfs, N'') AS PrTelfs, ISNULL(P.Pais, N'') AS Pais, P.RegimenIVA, ISNULL(P.FPago, N'') AS FPago, P.DiaVcto1, P.DiaVcto2, P.DiaVcto3,
+	ISNULL(P.Tarifa, N'') AS Tarifa, ISNULL(P.Transporte, N'') AS Transporte, ISNULL(P.Vendedor, N'') AS Vendedor, ISNULL(P.Referencia, N'') AS Referencia, P.DtoGen, P.DtoPp, P.Rappel, P.GasFinan, P.IRPF, ISNULL(P.IvaPortes, N'') AS IvaPortes, G.Portes, G.OtrosPortes, P.TipoPortes
 FROM (SELECT MIN(P.ID) AS ID, Checksum, SUM(P.Portes) AS Portes, SUM(P.OtrosPortes) AS OtrosPortes
 	  FROM (SELECT P.ID, P.Portes, P.OtrosPortes, DENSE_RANK() OVER (ORDER BY P.Proveedor, P.RegimenIVA, ISNULL(P.FPago, N''), ISNULL(P.Tarifa, N''), ISNULL(P.Transporte, N''),
 				P.Vendedor, P.DtoGen, P.DtoPp, P.Rappel, P.GasFinan, P.IRPF, ISNULL(P.IvaPortes, N''), P.TipoPortes) AS Checksum

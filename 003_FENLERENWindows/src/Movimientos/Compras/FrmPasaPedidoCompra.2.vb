@@ -113,7 +113,8 @@ Partial Public Class FrmPasaPedidoCompra
         newBase.ClDto2 = CldDto2
         newBase.ClDto3 = CldDto3
         ' The generator is created only after every column above is assigned.
-        Bases = New BasesGenerator(BasesGenerator.TipoDocumento.PedidosCompra, newBase)
+        ' The bases are saved with the purchase delivery notes this window makes (BasesAlbaranesCompra).
+        Bases = New BasesGenerator(BasesGenerator.TipoDocumento.AlbaranCompra, newBase)
 
         ClUdMedida.LoadTable(Preferences.CurrentSchema, "UnidMedidas", "Nombre")
 
