@@ -15,6 +15,8 @@ Public Class ComprasTests
     ''' <summary>Supplier C00001, articles C0001..C0003 and warehouses C1, C2, made with the program's data classes.</summary>
     Private Shared Sub Datos()
         Programa.VentanaPrincipal()
+        ' The program runs in Spanish; each test may run on another thread of the runner.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
         CierraModales()
         Avisos.Clear()
         If Preparado Then Return
@@ -61,7 +63,7 @@ Public Class ComprasTests
                                       For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
                                           If Fo.Modal AndAlso Not Fo.GetType.Name.StartsWith("DlgProgress") AndAlso Not Fo.GetType.Name.StartsWith("Progress") Then
                                               Dim Mb = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                              Avisos.Add(Fo.Text & ": " & If(Mb IsNot Nothing, CStr(Mb.GetValue(Fo)), Fo.GetType.Name))
+                                              Avisos.Add(Fo.Text & ": " & If(Mb IsNot Nothing, CStr(Mb.GetValue(Fo)), Fo.GetType.Name) & " [" & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(x) x.GetType.Name)) & "]")
                                               Fo.Close()
                                           End If
                                       Next
@@ -143,9 +145,18 @@ Public Class ComprasTests
 
     <Fact>
     Public Sub UnPedidoAProveedorConDosLineasSeGuarda()
+        Pedido("CPED000001")
+        ' The order and its two lines, with the line amounts the window computed.
+        Assert.Equal("C00001", CStr(Valor("SELECT Proveedor FROM {0}.PedidosAProveedor WHERE ID = 'CPED000001'")).Trim)
+        Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM {0}.LineasPedidosAProveedor WHERE Pedido = 'CPED000001'")))
+        Assert.Equal(10D, CDec(Valor("SELECT Importe FROM {0}.LineasPedidosAProveedor WHERE Pedido = 'CPED000001' AND Articulo = 'C0001'")))
+    End Sub
+
+    ''' <summary>An order of 5 C0001 at 2 and 3 C0002 for supplier C00001 into C1, filled and saved in its window.</summary>
+    Private Shared Sub Pedido(Id As String)
         Datos()
         Dim F = DirectCast(Programa.AbreVentana("MnuPedProveedor"), FENLEREN.Windows.Components.BaseWindow)
-            Escribe(F, "IdTxt", "CPED000001")
+            Escribe(F, "IdTxt", Id)
             Escribe(F, "TxtFecha", "01/12/2026")
             Escribe(F, "TxtAlmacen", "C1")
             Escribe(F, "TxtProveedor", "C00001")
@@ -159,10 +170,6 @@ Public Class ComprasTests
             Dim Ok = F.Save()
             Assert.True(Ok, F.DB?.ICONN?.LastErrorMsg?.Message)
             Programa.Cierra(F)
-            ' The order and its two lines, with the line amounts the window computed.
-            Assert.Equal("C00001", CStr(Valor("SELECT Proveedor FROM {0}.PedidosAProveedor WHERE ID = 'CPED000001'")).Trim)
-            Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM {0}.LineasPedidosAProveedor WHERE Pedido = 'CPED000001'")))
-            Assert.Equal(10D, CDec(Valor("SELECT Importe FROM {0}.LineasPedidosAProveedor WHERE Pedido = 'CPED000001' AND Articulo = 'C0001'")))
     End Sub
 
     ''' <summary>
@@ -171,10 +178,11 @@ Public Class ComprasTests
     ''' </summary>
     <Fact>
     Public Sub UnPedidoSeRecibeEnAlbaranPorCodigoYMultiplicador()
-        UnPedidoAProveedorConDosLineasSeGuarda()
+        Pedido("CPED000002")
+        Avisos.Clear()
         Dim Antes1 = Stock("C0001", "C1"), Antes2 = Stock("C0002", "C1")
         Dim F = Programa.AbreVentana("MnuRecibirPedidos")
-        Assert.True(CBool(F.GetType.GetMethod("LoadPedidos").Invoke(F, New Object() {New String() {"CPED000001"}})), String.Join(" | ", Avisos))
+        Assert.True(CBool(F.GetType.GetMethod("LoadPedidos").Invoke(F, New Object() {New String() {"CPED000002"}})), String.Join(" | ", Avisos))
         Dim G = Rejilla(F, "DgvArticulos")
         Assert.Equal(2, G.Rows.Cast(Of DGVRow).Count(Function(R) Not R.IsNewRow))
         Assert.False(Acepta(F, "TxtCodBar", "*2"))
