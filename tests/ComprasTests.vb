@@ -207,4 +207,62 @@ Public Class ComprasTests
         Assert.Equal(4D, CDec(Valor("SELECT SUM(Unidades) FROM {0}.LineasAlbaranesCompra WHERE Albaran = '" & Id & "'")))
     End Sub
 
+    ''' <summary>
+    ''' A document filled in the window the menu item opens: its code, the header fields in order, then each line's
+    ''' cells; saved with the window's Save. Gives the program's messages shown on the way.
+    ''' </summary>
+    Private Shared Function Documento(Menu As String, Id As String, Cabecera As String(,), Lineas As Object()()) As Boolean
+        Datos()
+        Dim F = DirectCast(Programa.AbreVentana(Menu), FENLEREN.Windows.Components.BaseWindow)
+        Escribe(F, F.IDTextBox.Name, Id)
+        For i = 0 To Cabecera.GetLength(0) - 1
+            Escribe(F, Cabecera(i, 0), Cabecera(i, 1))
+        Next
+        Dim G = Rejilla(F, "DgvArticulos")
+        For Fila = 0 To Lineas.Length - 1
+            For c = 0 To Lineas(Fila).Length - 1 Step 2
+                Assert.True(Celda(F, G, Fila, CStr(Lineas(Fila)(c)), Lineas(Fila)(c + 1)), CStr(Lineas(Fila)(c)) & " " & String.Join(" | ", Avisos))
+            Next
+        Next
+        Dim Ok = F.Save()
+        Programa.Cierra(F)
+        Return Ok
+    End Function
+
+    ''' <summary>A return of one unit of C0003 to supplier C00001 from C1 takes it out of the warehouse.</summary>
+    <Fact>
+    Public Sub UnaDevolucionACompraSacaLaUnidadDelAlmacen()
+        Datos()
+        Dim Antes = Stock("C0003", "C1")
+        Assert.True(Documento("MnuDevolucionesCompra", "CDEV000001",
+                              {{"TxtFecha", "02/12/2026"}, {"TxtAlmacen", "C1"}, {"TxtProveedor", "C00001"}, {"TxtVendedor", "001"}},
+                              {New Object() {"ClArticulo", "C0003", "ClUds", 1D, "ClPrecio", 2D}}), String.Join(" | ", Avisos))
+        Assert.Equal(Antes - 1D, Stock("C0003", "C1"))
+        Assert.Equal(1D, CDec(Valor("SELECT SUM(Unidades) FROM {0}.LineasDevolucionesCompra WHERE Devolucion = 'CDEV000001'")))
+    End Sub
+
+    ''' <summary>A transfer of two articles from C1 to C2 moves their units from one warehouse to the other.</summary>
+    <Fact>
+    Public Sub UnTraspasoMueveElStockEntreAlmacenes()
+        Datos()
+        Dim A1 = Stock("C0001", "C1"), A2 = Stock("C0001", "C2"), B1 = Stock("C0002", "C1"), B2 = Stock("C0002", "C2")
+        Assert.True(Documento("MnuTraspasosAlmacen", "CTRA000001",
+                              {{"TxtFecha", "03/12/2026"}, {"TxtAlmacenOrigen", "C1"}, {"TxtAlmacenDestino", "C2"}, {"TxtVendedor", "001"}},
+                              {New Object() {"ClArticulo", "C0001", "ClUds", 1D}, New Object() {"ClArticulo", "C0002", "ClUds", 2D}}), String.Join(" | ", Avisos))
+        Assert.Equal(A1 - 1D, Stock("C0001", "C1"))
+        Assert.Equal(A2 + 1D, Stock("C0001", "C2"))
+        Assert.Equal(B1 - 2D, Stock("C0002", "C1"))
+        Assert.Equal(B2 + 2D, Stock("C0002", "C2"))
+    End Sub
+
+    ''' <summary>A regularization counts 7 units of C0003 in C2: the warehouse's stock becomes 7.</summary>
+    <Fact>
+    Public Sub UnaRegularizacionFijaElStockContado()
+        Datos()
+        Assert.True(Documento("MnuRegularizacionesAlmacén", "CREG01",
+                              {{"TxtFecha", "04/12/2026"}, {"TxtAlmacen", "C2"}},
+                              {New Object() {"ClArticulo", "C0003", "CLStockReal", 7D}}), String.Join(" | ", Avisos))
+        Assert.Equal(7D, Stock("C0003", "C2"))
+    End Sub
+
 End Class

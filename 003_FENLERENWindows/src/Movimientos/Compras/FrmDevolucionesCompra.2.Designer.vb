@@ -154,7 +154,7 @@ Partial Class FrmDevolucionesCompra
         'CmbTipoPortes
         '
         Me.CmbTipoPortes.BackColor = System.Drawing.Color.Empty
-        Me.CmbTipoPortes.ContentType = Pribeza.WinForms.DbContentType.Text
+        Me.CmbTipoPortes.ContentType = Pribeza.WinForms.DbContentType.[Integer]
         Me.CmbTipoPortes.DataBaseField = "TipoPortes"
         Me.CmbTipoPortes.DataBaseValue = -1
         Me.CmbTipoPortes.Dock = System.Windows.Forms.DockStyle.Fill
@@ -175,7 +175,7 @@ Partial Class FrmDevolucionesCompra
         'CmbRegimenIva
         '
         Me.CmbRegimenIva.BackColor = System.Drawing.Color.Empty
-        Me.CmbRegimenIva.ContentType = Pribeza.WinForms.DbContentType.Text
+        Me.CmbRegimenIva.ContentType = Pribeza.WinForms.DbContentType.[Integer]
         Me.CmbRegimenIva.DataBaseField = "RegimenIVA"
         Me.CmbRegimenIva.DataBaseValue = -1
         Me.CmbRegimenIva.Dock = System.Windows.Forms.DockStyle.Fill
