@@ -225,6 +225,18 @@ Public Class ComprasTests
             Next
         Next
         Dim Ok = F.Save()
+        If Not Ok Then
+            For Each C In Todos(F)
+                Dim Evx As New System.ComponentModel.CancelEventArgs
+                GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {Evx})
+                If Evx.Cancel Then Console.WriteLine("DBG invalid " & C.Name & " '" & C.Text & "'")
+            Next
+            For Each R As DGVRow In G.Rows
+                For Each Ce As DGVCell In R.Cells
+                    If Not String.IsNullOrEmpty(Ce.ErrorText) Then Console.WriteLine("DBG cell " & Ce.RowIndex & "," & Ce.ColumnIndex & " " & Ce.ErrorText)
+                Next
+            Next
+        End If
         Programa.Cierra(F)
         Return Ok
     End Function
@@ -263,6 +275,54 @@ Public Class ComprasTests
                               {{"TxtFecha", "04/12/2026"}, {"TxtAlmacen", "C2"}},
                               {New Object() {"ClArticulo", "C0003", "CLStockReal", 7D}}), String.Join(" | ", Avisos))
         Assert.Equal(7D, Stock("C0003", "C2"))
+    End Sub
+
+    ''' <summary>A stock movement of the entry type 01 puts its units into the warehouse.</summary>
+    <Fact>
+    Public Sub UnMovimientoDeEntradaSumaAlStock()
+        Datos()
+        Dim Antes = Stock("C0003", "C1")
+        Assert.True(Documento("MnuMovimientosAlmacen", "CMOV000001",
+                              {{"TxtFecha", "05/12/2026"}, {"TxtAlmacen", "C1"}, {"TxtTipoMov", "01"}, {"TxtVendedor", "001"}},
+                              {New Object() {"ClArticulo", "C0003", "ClUds", 2D}}), String.Join(" | ", Avisos))
+        Assert.Equal(Antes + 2D, Stock("C0003", "C1"))
+        Assert.Equal("01", CStr(Valor("SELECT TipoMovimiento FROM {0}.MovimientosAlmacen WHERE ID = 'CMOV000001'")).Trim)
+    End Sub
+
+    ''' <summary>
+    ''' A lot entered with a stock movement (lot CLOTE-77 of C0002 in C2) is found by the lot locator from part of its
+    ''' code, with its warehouse and units.
+    ''' </summary>
+    <Fact>
+    Public Sub ElLocalizadorEncuentraElLoteEnSuAlmacen()
+        Datos()
+        Using M As New Movimientos.Almacen.MovimientosAlmacen, L As New Movimientos.Almacen.LMovimientosAlmacen
+            M.Clear()
+            M.ID = "CMOV000077"
+            M.Item("Fecha") = New Date(2026, 12, 6)
+            M.Item("Almacen") = "C2"
+            M.Item("TipoMovimiento") = "01"
+            Assert.True(M.Update(), M.ICONN.LastErrorMsg?.Message)
+            L.Clear()
+            L.ID = "C000000077"
+            L.Item("Movimiento") = "CMOV000077"
+            L.Item("Articulo") = "C0002"
+            L.Item("Almacen") = "C2"
+            L.Item("Lote") = "CLOTE-77"
+            L.Item("Unidades") = 4
+            Assert.True(L.Update(), L.ICONN.LastErrorMsg?.Message)
+        End Using
+        Dim F = Programa.AbreVentana("MnuLocalizadorLoteSerie")
+        Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim Txt = DirectCast(F.GetType.GetProperty("TxtLote", Privado).GetValue(F), System.Windows.Forms.TextBox)
+        Txt.Text = "LOTE-7"
+        DirectCast(F.GetType.GetProperty("CmdBuscar", Privado).GetValue(F), Button).PerformClick()
+        Dim Lista = DirectCast(F.GetType.GetProperty("LstLotes", Privado).GetValue(F), System.Windows.Forms.ListView)
+        Dim Fila = Lista.Items.Cast(Of ListViewItem).Single(Function(I) I.Text = "CLOTE-77")
+        Assert.Equal("C0002", Fila.SubItems(1).Text)
+        Assert.Equal("C2", Fila.SubItems(4).Text)
+        Assert.Equal(4D, CDec(Fila.SubItems(8).Text))
+        Programa.Cierra(F)
     End Sub
 
 End Class
