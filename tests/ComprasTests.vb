@@ -38,7 +38,7 @@ Public Class ComprasTests
                 Assert.True(A.Update(), A.ICONN.LastErrorMsg?.Message)
             End Using
         Next
-        For Each Art In {"C0001", "C0002", "C0003"}
+        For Each Art In {"C0001", "C0002", "C0003", "C0004", "C0005"}
             Using A As New Maestros.Articulos.Articulos
                 A.Clear()
                 A.ID = Art
@@ -49,6 +49,43 @@ Public Class ComprasTests
                 Assert.True(A.Update(), A.ICONN.LastErrorMsg?.Message)
             End Using
         Next
+        ' Work centre CC01 takes materials from C1 and leaves product and by-product in C2; formula CF0001 makes
+        ' C0004 from 1 C0001 and 2 C0002 per unit, with 1 C0005 as by-product.
+        Using C As New Maestros.Produccion.CentrosTrabajo
+            C.Clear()
+            C.ID = "CC01"
+            C.Item("Nombre") = "CENTRO C"
+            For Each Alm In {"AlmacenMatPrima", "AlmacenConsumibles", "AlmacenReciclaje"}
+                C.Item(Alm) = "C1"
+            Next
+            C.Item("AlmacenResultado") = "C2"
+            C.Item("AlmacenSubProd") = "C2"
+            Assert.True(C.Update(), C.ICONN.LastErrorMsg?.Message)
+        End Using
+        Using Fo As New Maestros.Produccion.FormulasEscandallo, M As New Maestros.Produccion.MateriasEscandallo, S As New Maestros.Produccion.SubProductoEscandallo
+            Fo.Clear()
+            Fo.ID = "CF0001"
+            Fo.Item("Articulo") = "C0004"
+            Fo.Item("UndMedida") = "01"
+            Fo.Item("Nombre") = "FÓRMULA C0004"
+            Assert.True(Fo.Update(), Fo.ICONN.LastErrorMsg?.Message)
+            For Each Materia In {({"C00001", "C0001", "1"}), ({"C00002", "C0002", "2"})}
+                M.Clear()
+                M.ID = Materia(0)
+                M.Item("Formula") = "CF0001"
+                M.Item("Articulo") = Materia(1)
+                M.Item("UndMedida") = "01"
+                M.Item("Unidades") = CDec(Materia(2))
+                Assert.True(M.Update(), M.ICONN.LastErrorMsg?.Message)
+            Next
+            S.Clear()
+            S.ID = "C00001"
+            S.Item("Formula") = "CF0001"
+            S.Item("Articulo") = "C0005"
+            S.Item("UndMedida") = "01"
+            S.Item("Unidades") = 1D
+            Assert.True(S.Update(), S.ICONN.LastErrorMsg?.Message)
+        End Using
         Preparado = True
     End Sub
 
@@ -88,11 +125,11 @@ Public Class ComprasTests
         Return DirectCast(C(0), T)
     End Function
 
-    ''' <summary>Types the text into the field and leaves it, as the user does: its validation runs.</summary>
+    ''' <summary>Types the text into the field and leaves it, as the user does: its validation runs once the focus is gone.</summary>
     Private Shared Sub Escribe(F As Form, Nombre As String, Texto As String)
         Dim C = Campo(Of Control)(F, Nombre)
-        C.Focus()
-        C.Text = Texto
+        ' A numeric box takes its figure through Value (its Text is only typed in).
+        If TypeOf C Is Pribeza.WinForms.NumericTextBox Then CType(C, Pribeza.WinForms.NumericTextBox).Value = CDec(Texto) Else C.Text = Texto
         Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         Dim Ev As New System.ComponentModel.CancelEventArgs
         GetType(Control).GetMethod("OnValidating", Privado).Invoke(C, New Object() {Ev})
@@ -323,6 +360,40 @@ Public Class ComprasTests
         Assert.Equal("C2", Fila.SubItems(4).Text)
         Assert.Equal(4D, CDec(Fila.SubItems(8).Text))
         Programa.Cierra(F)
+    End Sub
+
+    ''' <summary>
+    ''' A production order of 3 C0004 with formula CF0001 in centre CC01: the window estimates the consumption from the
+    ''' formula (3 C0001 and 6 C0002 from the centre's material warehouse) and saves it with the order.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaOrdenDeProduccionEstimaSusConsumosDeLaFormula()
+        OrdenDeProduccion("CORD000001")
+        Assert.Equal(3D, CDec(Valor("SELECT Unidades FROM {0}.ConsumosEstimadosProduccion WHERE Orden = 'CORD000001' AND Articulo = 'C0001'")))
+        Assert.Equal(6D, CDec(Valor("SELECT Unidades FROM {0}.ConsumosEstimadosProduccion WHERE Orden = 'CORD000001' AND Articulo = 'C0002'")))
+        Assert.Equal("C1", CStr(Valor("SELECT Almacen FROM {0}.ConsumosEstimadosProduccion WHERE Orden = 'CORD000001' AND Articulo = 'C0002'")).Trim)
+    End Sub
+
+    Private Shared Sub OrdenDeProduccion(Id As String)
+        Datos()
+        Dim F = DirectCast(Programa.AbreVentana("MnuOrdenesDeProduccion"), FENLEREN.Windows.Components.BaseWindow)
+        Escribe(F, F.IDTextBox.Name, Id)
+        Escribe(F, "TxtFechaAlta", "07/12/2026")
+        Escribe(F, "TxtArticulo", "C0004")
+        Escribe(F, "TxtCentro", "CC01")
+        Escribe(F, "TxtFormula", "CF0001")
+        Escribe(F, "TxtUnidades", "3")
+        Dim G = Rejilla(F, "DGVConsumosEstimados")
+        Dim Ok = F.Save()
+        If Not Ok Then
+            For Each C In Todos(F)
+                Dim Evx As New System.ComponentModel.CancelEventArgs
+                GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {Evx})
+                If Evx.Cancel Then Console.WriteLine("DBG invalid " & C.Name & " '" & C.Text & "'")
+            Next
+        End If
+        Programa.Cierra(F)
+        Assert.True(Ok, String.Join(" | ", Avisos))
     End Sub
 
 End Class
