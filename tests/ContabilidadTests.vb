@@ -1,0 +1,109 @@
+Imports Xunit
+Imports System.Windows.Forms
+Imports Pribeza.WinForms
+Imports FENLEREN.Data.GlobalCompoments
+
+''' <summary>
+''' The Contabilidad and Tesorería menus of the main window: each job through its menu item, its form and the
+''' form's own actions, behind the licence against the SQL Server stand-in. Accounts and codes of this file end
+''' in 99xx or begin with T, so they meet no other test's.
+''' </summary>
+Public Class ContabilidadTests
+
+    Private Const CtaCaja As String = "570009901"
+    Private Const CtaCliente As String = "430009901"
+
+    ''' <summary>A control of the form by its designer name.</summary>
+    Private Shared Function Control(Of T As System.Windows.Forms.Control)(F As Form, Nombre As String) As T
+        Dim Hallados = F.Controls.Find(Nombre, True)
+        Assert.True(Hallados.Length > 0, "No hay control " & Nombre)
+        Return CType(CObj(Hallados(0)), T)
+    End Function
+
+    Private Shared Function Escalar(Sql As String) As Object
+        Return Preferences.CurrentConection.ExecuteScalar(String.Format(Sql, Preferences.CurrentSchema))
+    End Function
+
+    ''' <summary>
+    ''' Answers the next message box with the button of that text, as the user does, and gives back what it said.
+    ''' </summary>
+    Private NotInheritable Class Respuesta
+        Implements IDisposable
+        Private ReadOnly Reloj As New Timer With {.Interval = 200}
+        Friend Texto As String
+        Friend ReadOnly Todos As New List(Of String)
+        Friend Sub New(Boton As String)
+            AddHandler Reloj.Tick, Sub()
+                                       For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
+                                           If Fo.GetType.Name <> "MessageBoxForm" Then Continue For
+                                           Texto = Fo.Text & ": " & String.Join("|", Fo.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                               Where(Function(Fi) Fi.FieldType Is GetType(String)).Select(Function(Fi) CStr(Fi.GetValue(Fo))))
+                                           Todos.Add(Texto)
+                                           Dim B = Fo.Controls.OfType(Of Button).FirstOrDefault(Function(X) X.Text.Replace("&", "") = Boton)
+                                           If B IsNot Nothing Then B.PerformClick() Else Fo.Close()
+                                       Next
+                                   End Sub
+            Reloj.Start()
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Reloj.Dispose()
+        End Sub
+    End Class
+
+    Private Shared Sub Cuenta(ID As String, Nombre As String)
+        Using T As New FENLEREN.Data.Maestros.Contabilidad.PGC
+            If T.Read(ID) AndAlso T.Found Then Return
+            T.Clear()
+            T.ID = ID
+            T.Nombre = Nombre
+            Dim Tr = T.ICONN.NewTransaction
+            Assert.True(T.Update(Tr), T.ICONN.LastErrorMsg?.Message)
+            Tr.Commit()
+        End Using
+        Assert.Equal(1, CInt(Escalar("SELECT COUNT(*) FROM {0}.PGC WHERE ID = '" & ID & "'")))
+    End Sub
+
+    ''' <summary>A line of the entry grid as the user types it: account, comment, debit, credit.</summary>
+    Private Shared Sub Apunte(G As DGV, Cta As String, Comentario As String, Debe As Decimal, Haber As Decimal)
+        Dim Fila As Integer = G.Rows.Count - 1
+        For Each Par In {New KeyValuePair(Of String, Object)("ClCuenta", Cta), New KeyValuePair(Of String, Object)("ClComentario", Comentario),
+                         New KeyValuePair(Of String, Object)("ClDebe", Debe), New KeyValuePair(Of String, Object)("ClHaber", Haber)}
+            G.CurrentCell = G.Rows(Fila).Cells(G.Columns.OfType(Of DgvColumn).First(Function(C) C.Name = Par.Key).ColumnIndex)
+            G.BeginEdit()
+            G.EditorValue = Par.Value
+            Assert.True(G.FindForm.ValidateChildren(), Par.Key & ": " & G.CurrentCell?.ErrorText & " " & Preferences.CurrentConection.LastErrorMsg?.Message)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub UnAsientoCuadradoSeGuardaYUnoDescuadradoSeRechazaConElMensajeDelPrograma()
+        VentanaPrincipal()
+        Cuenta(CtaCaja, "CAJA T")
+        Cuenta(CtaCliente, "CLIENTE T")
+        Dim F As DataForm = CType(AbreVentana("MnuAsientosContables"), DataForm)
+        Dim R As New Respuesta("No")
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Dim G = Control(Of DGV)(F, "DgvDetalle")
+            Apunte(G, CtaCaja, "Cobro T", 100D, 0D)
+            Apunte(G, CtaCliente, "Cobro T", 0D, 100D)
+            Assert.True(F.Save(), String.Join(" / ", R.Todos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Assert.Equal(2, CInt(Escalar("SELECT COUNT(*) FROM {0}.DetalleAsientos WHERE Comentario = 'Cobro T'")))
+            Assert.Equal(100D, CDec(Escalar("SELECT SUM(Debe) - SUM(Haber) + 100 FROM {0}.DetalleAsientos WHERE Comentario = 'Cobro T'")))
+
+            ' A new entry whose debit and credit differ: the program asks, the user answers No, nothing is stored.
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Apunte(G, CtaCaja, "Descuadre T", 50D, 0D)
+            Apunte(G, CtaCliente, "Descuadre T", 0D, 40D)
+            Assert.False(F.Save())
+            Assert.Contains("El asiento está descuadrado", R.Texto)
+            Assert.Equal(0, CInt(Escalar("SELECT COUNT(*) FROM {0}.DetalleAsientos WHERE Comentario = 'Descuadre T'")))
+        Finally
+            Cierra(F)
+            R.Dispose()
+        End Try
+    End Sub
+
+End Class
