@@ -106,4 +106,63 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>An issued invoice of the accounting book with one VAT line at 21%.</summary>
+    Private Shared Sub FacturaEmitida(ID As String, Nfra As String, Nif As String, Nombre As String, Comentario As String)
+        Dim Sql As String = String.Format("INSERT INTO {0}.FacturasEmitidas (ID, Ejercicio, Fecha, FechaOperacion, Nfra, Comentario, ImporteTotal, ImporteBase, ImporteIVA, ClNif, ClNombreFiscal, Contabilizable)" &
+                                          " VALUES (@ID, @Ej, @Fecha, @Fecha, @Nfra, @Com, 121, 100, 21, @Nif, @Nombre, 1);" &
+                                          " INSERT INTO {0}.DetalleFacturasEmitidas (ID, Ejercicio, FacturaEmitida, IDIva, BaseImponible, ImpIVA) VALUES (@ID, @Ej, @ID, '01', 100, 21)", Preferences.CurrentSchema)
+        Assert.True(Preferences.CurrentConection.ExecuteNonQuery(Sql, New SqlClient.SqlParameter("@ID", ID), New SqlClient.SqlParameter("@Ej", Preferences.CurrentEjercicio),
+                                                                 New SqlClient.SqlParameter("@Fecha", Today), New SqlClient.SqlParameter("@Nfra", Nfra), New SqlClient.SqlParameter("@Com", Comentario),
+                                                                 New SqlClient.SqlParameter("@Nif", Nif), New SqlClient.SqlParameter("@Nombre", Nombre)), Preferences.CurrentConection.LastErrorMsg?.Message)
+    End Sub
+
+    ''' <summary>
+    ''' FrmSII sends the checked issued invoices to the agency's stand-in (tests/run starts it and sets SII_SERVIDOR
+    ''' and SII_CERTIFICADO) with the company's certificate, and stores the state each record gets back.
+    ''' </summary>
+    <Fact>
+    Public Sub FrmSIIEnviaLasFacturasEmitidasYGuardaElEstadoDeCadaUna()
+        VentanaPrincipal()
+        ' The company's certificate, stored without a password as the company record keeps it.
+        Using Cert As New Security.Cryptography.X509Certificates.X509Certificate2(Environment.GetEnvironmentVariable("SII_CERTIFICADO"), "x", Security.Cryptography.X509Certificates.X509KeyStorageFlags.Exportable)
+            Preferences.CurrentEmpresa.Certificado = Cert.Export(Security.Cryptography.X509Certificates.X509ContentType.Pkcs12, "")
+        End Using
+        Dim Tr = Preferences.CurrentConection.NewTransaction
+        Assert.True(Preferences.CurrentEmpresa.Update(Tr), Preferences.CurrentConection.LastErrorMsg?.Message)
+        Tr.Commit()
+        Dim Serie As String = "TS" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        FacturaEmitida("T99101", Serie & "-1", "A87654321", "CLIENTE T SA", "Venta T")
+        ' No description of the operation: the agency refuses the record.
+        FacturaEmitida("T99102", Serie & "-2", "A87654321", "CLIENTE T SA", "")
+
+        Dim F As Form = AbreVentana("MnuSII")
+        Dim R As New Respuesta("Aceptar")
+        Dim Buscar = Sub() F.GetType.GetMethod("DoSearch", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, New Object() {False})
+        Try
+            Buscar()
+            Dim L = Control(Of Pribeza.WinForms.ListView)(F, "LstFacturasEmitidas")
+            For i As Integer = 0 To L.VirtualListSize - 1
+                If CStr(L.GetVirtualValue(i, "NFra")).StartsWith(Serie) Then L.SetVirtualItemCheck(i, True)
+            Next
+            Assert.Equal(2, L.VirtualCheckedIndices.Count)
+            Control(Of ToolStrip)(F, "MainToolStrip").Items.Find("TsEnviarDatos", True).First.PerformClick()
+            Application.DoEvents()
+
+            Dim Estado = Function(N As String) Escalar("SELECT Estado FROM {0}.SII WHERE TipoRegistro = 0 AND Nfra = '" & N & "'")
+            Assert.True(Estado(Serie & "-1") IsNot Nothing, String.Join(" / ", R.Todos))
+            Assert.Equal(CInt(FENLEREN.Data.Movimientos.Contabilidad.EstadosSII.Aceptada), CInt(Estado(Serie & "-1")))
+            Assert.Equal(CInt(FENLEREN.Data.Movimientos.Contabilidad.EstadosSII.Rechazada), CInt(Estado(Serie & "-2")))
+            ' The agency's answer is kept with the record: the refusal names the missing field.
+            Assert.Contains("DescripcionOperacion", CStr(Escalar("SELECT TOP(1) D.Mensaje FROM {0}.DetalleSII D JOIN {0}.SII S ON S.ID = D.SII WHERE S.Nfra = '" & Serie & "-2'")))
+            ' Listed again, the accepted one shows as sent and the refused one is still to be sent (alta).
+            Buscar()
+            Dim Envios = Enumerable.Range(0, L.VirtualListSize).Where(Function(i) CStr(L.GetVirtualValue(i, "NFra")).StartsWith(Serie)).
+                OrderBy(Function(i) CStr(L.GetVirtualValue(i, "NFra"))).Select(Function(i) CStr(L.GetVirtualValue(i, "Envio"))).ToArray
+            Assert.Equal({"OK", "ALTA"}, Envios)
+        Finally
+            Cierra(F)
+            R.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -36,7 +36,10 @@ Namespace Threading
                 Params = New ProgressArguments(DLG)
                 ' The dialog and arguments must exist before the work starts, because the work
                 ' writes to the dialog and the callback closes it.
-                Dim Ar As IAsyncResult = Funcion.BeginInvoke(Parameters, Params, AddressOf EndFunction, Nothing)
+                ' Mono ends a short work before the dialog has a window, and the callback then disposed the dialog
+                ' ShowDialog was about to show: the work starts once the dialog is shown.
+                Dim Ar As IAsyncResult = Nothing
+                AddHandler DLG.Shown, Sub() Ar = Funcion.BeginInvoke(Parameters, Params, AddressOf EndFunction, Nothing)
                 DLG.ShowDialog(Parent)
                 ' EndInvoke rethrows here any exception raised by the work, after the dialog has
                 ' closed.

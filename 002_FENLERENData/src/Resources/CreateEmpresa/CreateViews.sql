@@ -1,7 +1,7 @@
 -- Company schema CODEMP: views. Vw_EnvioSII_Emitidas / Vw_EnvioSII_Recibidas list the issued and
 -- received invoices with their state in the SII register (FrmSII): Envio is ALTA (never sent),
 -- MOD (changed since it was sent), REV (the agency returned errors or rejected it) or OK;
--- EstadoAEAT is the EstadosSII code and Bloqueada the SII.Bloquear flag.
+-- EstadoAEAT is the EstadosSII code and Bloqueada the SII.Bloquear flag; SiiHash is empty for one never sent (FrmSII compares it as bytes).
 CREATE VIEW CODEMP.Vw_EnvioSII_Emitidas
 AS
 SELECT
@@ -14,7 +14,7 @@ SELECT
 	F.ClNif AS NIF, F.Cliente AS IDTercero, F.ClNombreFiscal AS NombreFiscal,
 	F.ImporteBase, F.ImporteIVA, F.ImporteReq, F.ImporteTotal, F.Comentario,
 	F.ID, F.Ejercicio, F.TipoIva, F.Tipo340 AS TipoFactura, F.ClTipoNIF AS TipoNIF, F.Pais,
-	ISNULL(S.NoCensado, CAST(0 AS bit)) AS NoCensado, ISNULL(S.Bloquear, CAST(0 AS bit)) AS Bloqueada, S.SiiHash,
+	ISNULL(S.NoCensado, CAST(0 AS bit)) AS NoCensado, ISNULL(S.Bloquear, CAST(0 AS bit)) AS Bloqueada, ISNULL(S.SiiHash, CAST('' AS varbinary(max))) AS SiiHash,
 	CAST(CASE F.Tipo340 WHEN 2 THEN 1 ELSE 0 END AS bit) AS Tickets,
 	F.[Version]
 FROM CODEMP.FacturasEmitidas F
@@ -35,7 +35,7 @@ SELECT
 	F.Proveedor AS IDTercero, F.PrNombreFiscal AS NombreFiscal,
 	F.ImporteBase, F.ImporteIVA, F.ImporteReq, F.ImporteTotal, F.Comentario,
 	F.ID, F.Ejercicio, F.TipoIva, F.TipoFactura, F.PrTipoNIF AS TipoNIF, F.Pais, F.NoDeducible AS Deducible,
-	ISNULL(S.NoCensado, CAST(0 AS bit)) AS NoCensado, ISNULL(S.Bloquear, CAST(0 AS bit)) AS Bloqueada, S.SiiHash,
+	ISNULL(S.NoCensado, CAST(0 AS bit)) AS NoCensado, ISNULL(S.Bloquear, CAST(0 AS bit)) AS Bloqueada, ISNULL(S.SiiHash, CAST('' AS varbinary(max))) AS SiiHash,
 	F.[Version]
 FROM CODEMP.FacturasRecibidas F
 OUTER APPLY (SELECT TOP(1) X.ID, X.Estado, X.LastRowVersion, X.SiiHash, X.NoCensado, X.Bloquear FROM CODEMP.SII X

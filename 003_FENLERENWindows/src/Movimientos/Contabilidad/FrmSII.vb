@@ -1092,7 +1092,7 @@ Public Class FrmSII
         If Response.EstadoEnvio = Respuesta.Estados.Incorrecto Then
             TDetalleSII.Resultado = EstadosSII.Err
             TDetalleSII.Mensaje = Response.MensajeError
-        ElseIf Response.EstadoEnvio = Respuesta.Estados.CorrectoParcial OrElse Factura.Estado = SumFactEmi.EstadoRegistroType.Incorrecto Then
+        ElseIf Response.EstadoEnvio = Respuesta.Estados.CorrectoParcial AndAlso Factura.Estado = SumFactEmi.EstadoRegistroType.Incorrecto Then
             If Baja = False AndAlso TSii.Estado = EstadosSII.Nothing Then TSii.Estado = EstadosSII.Err 'No actualizo la fila porque necesita un envio de Alta o Modificación
             ' Hash and version are left untouched, so the invoice stays pending and a later send
             ' is not skipped by the hash check.
@@ -1108,7 +1108,8 @@ Public Class FrmSII
                 TSii.LastRowVersion = Version
                 TSii.SiiHash = Factura.Hash
                 TSii.NombreFiscal = NombreFiscal
-                TSii.TipoNIF = Factura.TipoDocumentoIVA
+                ' Mono refuses to unbox the SII record's document type as the table's enum: it goes across as its byte.
+                TSii.TipoNIF = CByte(Factura.TipoDocumentoIVA)
                 TSii.Pais = Factura.CodigoPais
             End If
             ' Acceptance with errors still stores hash and version like a full acceptance. Only
@@ -1124,7 +1125,8 @@ Public Class FrmSII
                 TSii.LastRowVersion = Version
                 TSii.SiiHash = Factura.Hash
                 TSii.NombreFiscal = NombreFiscal
-                TSii.TipoNIF = Factura.TipoDocumentoIVA
+                ' Mono refuses to unbox the SII record's document type as the table's enum: it goes across as its byte.
+                TSii.TipoNIF = CByte(Factura.TipoDocumentoIVA)
                 TSii.Pais = Factura.CodigoPais
             End If
             ' Only a fully accepted invoice stores the CSV on the header. The detail row takes it
