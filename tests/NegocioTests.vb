@@ -492,4 +492,58 @@ Public Class NegocioTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The due dates of an invoice's instalments, as FrmConformaCompras.RecalculaVencimientos asks Main.GetVcto for
+    ''' each one (the terms' first payment plus the cadence per instalment, the supplier's paying days and month
+    ''' without payments): each date moves to the next paying day, a paying day past a short month's end pays on its
+    ''' last day, the month without payments is skipped, and terms with no paying days keep the plain date.
+    ''' (FrmConformaCompras itself does not open under Mono yet: its ChkDeducible handler fails in the designer.)
+    ''' </summary>
+    <Fact>
+    Public Sub CalculaLosVencimientosSegunLosDiasDePagoYElMesSinPagos()
+        BaseDeDatos.EmpresaDePrueba()
+        Dim Vcto = Function(Fecha As Date, Periodo As Integer, Dia1 As Object, Dia2 As Object, Dia3 As Object, MesNoPago As Integer)
+                       Dim R = Cnn.ExecuteScalar("SELECT Main.GetVcto(@Fecha, @Periodo, @DiaPago1, @DiaPago2, @DiaPago3, @MesNoPago)",
+                                                      New SqlParameter("@Fecha", Fecha), New SqlParameter("@Periodo", Periodo),
+                                                      New SqlParameter("@DiaPago1", If(Dia1, DBNull.Value)), New SqlParameter("@DiaPago2", If(Dia2, DBNull.Value)),
+                                                      New SqlParameter("@DiaPago3", If(Dia3, DBNull.Value)), New SqlParameter("@MesNoPago", MesNoPago))
+                       Assert.True(R IsNot Nothing, Cnn.LastErrorMsg?.Message)
+                       Return CDate(R)
+                   End Function
+        Dim Factura As New Date(2026, 6, 10)
+        ' 30, 60 and 90 days, paying on the 31st, nothing paid in August.
+        Assert.Equal(New Date(2026, 7, 31), Vcto(Factura, 30, 31, Nothing, Nothing, 8))
+        Assert.Equal(New Date(2026, 9, 30), Vcto(Factura, 60, 31, Nothing, Nothing, 8))
+        Assert.Equal(New Date(2026, 9, 30), Vcto(Factura, 90, 31, Nothing, Nothing, 8))
+        ' Two paying days: the next one after the date counts.
+        Assert.Equal(New Date(2026, 7, 15), Vcto(Factura, 30, 5, 15, Nothing, 0))
+        Assert.Equal(New Date(2026, 8, 5), Vcto(New Date(2026, 7, 16), 0, 5, 15, Nothing, 0))
+        ' No paying days: the plain date; no payments in its month moves it to the 1st of the next.
+        Assert.Equal(New Date(2026, 7, 10), Vcto(Factura, 30, Nothing, Nothing, Nothing, 0))
+        Assert.Equal(New Date(2026, 8, 1), Vcto(Factura, 30, Nothing, Nothing, Nothing, 7))
+    End Sub
+
+    ''' <summary>
+    ''' After connecting again (Tools.ConnectDb drops the preferences, as a new login does), a document's totals
+    ''' read the articles and VAT rates through the new connection, not through the caches of the dropped one.
+    ''' </summary>
+    <Fact>
+    Public Sub LosTotalesSiguenCalculandoseTrasVolverAConectar()
+        Dim Empresa = BaseDeDatos.EmpresaDePrueba()
+        Articulo("DBAS1", "01")
+        Articulo("DBAS3", "02")
+        Dim Antes As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, Rejilla("DBAS1", 100, "01"))
+        Antes.ComputeTotals()
+        Assert.Equal(21D, Antes.TotalIVA)
+
+        Dim Cfg As New Common.DbConfig With {.InstanceName = BaseDeDatos.Instancia, .AuthSQL = True, .DbUserName = BaseDeDatos.Usuario, .DbPassword = "",
+                                             .DbName = GlobalCompoments.Preferences.CurrentConection.DataBase}
+        Assert.True(FENLEREN.Windows.Tools.Tools.ConnectDb(Cfg))
+        Assert.True(GlobalCompoments.Preferences.SetUser("Admin", False))
+        Assert.True(GlobalCompoments.Preferences.SetCompany(Empresa))
+        Dim Despues As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, Rejilla("DBAS3", 200, "02"))
+        Despues.ComputeTotals()
+        Assert.Equal(20D, Despues.TotalIVA)
+    End Sub
+
 End Class

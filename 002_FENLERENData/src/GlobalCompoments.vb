@@ -40,6 +40,8 @@ Public Module GlobalCompoments
                 _Preferences.Dispose()
                 _Preferences = Nothing
             End If
+            ' The caches were built on the preferences just dropped (their company and connection).
+            Cache.Cache.DisposeCache()
         End SyncLock
     End Sub
 

@@ -241,6 +241,30 @@ class Translator : TSqlFragmentVisitor
             if (node.CallTarget is MultiPartIdentifierCallTarget mp && mp.MultiPartIdentifier.Identifiers[^1] is Identifier sch
                 && sch.Value.Equals("dbo", StringComparison.OrdinalIgnoreCase))
                 Replace(sch, () => "public");
+            // SQL Server converts each argument to the parameter's declared type (a datetime to a date, a NULL sent as
+            // nvarchar to an int); PostgreSQL picks a function by the argument types, so each one is cast to the
+            // declared type of the function of that name and argument count.
+            if (ScalarProbe != null && node.Parameters.Count > 0 && node.CallTarget is MultiPartIdentifierCallTarget mpc)
+            {
+                string schema = mpc.MultiPartIdentifier.Identifiers[^1].Value.ToLowerInvariant();
+                if (schema == "dbo") schema = "public";
+                string types = null;
+                try
+                {
+                    types = ScalarProbe("SELECT array_to_string(p.proargtypes::regtype[], ',') FROM pg_proc p JOIN pg_namespace n ON n.oid = p.pronamespace " +
+                        $"WHERE n.nspname = '{schema.Replace("'", "''")}' AND p.proname = '{name.Replace("'", "''")}' AND p.pronargs = {node.Parameters.Count} LIMIT 1") as string;
+                }
+                catch (Exception) { }
+                if (!string.IsNullOrEmpty(types))
+                {
+                    var ts = types.Split(',');
+                    for (int i = 0; i < node.Parameters.Count && i < ts.Length; i++)
+                    {
+                        Before(node.Parameters[i].FirstTokenIndex, "(");
+                        After(node.Parameters[i].LastTokenIndex, ")::" + ts[i]);
+                    }
+                }
+            }
         }
     }
 
