@@ -72,12 +72,14 @@ Public Class NegocioTests
         BaseDeDatos.EmpresaDePrueba()
         Dim Tipos = [Enum].GetValues(GetType(Maestros.Clientes.TipoDiagramaHistorico)).Cast(Of Maestros.Clientes.TipoDiagramaHistorico)
         Using Art As New Maestros.Articulos.Articulos, Cli As New Maestros.Clientes.Clientes, Prv As New Maestros.Clientes.Proveedores,
-              PedC As New Movimientos.Almacen.PedidosCliente, PedP As New Movimientos.Almacen.PedidosAProveedor
-            Art.ID = "DART1"
+              PedC As New Movimientos.Almacen.PedidosCliente, PedP As New Movimientos.Almacen.PedidosAProveedor, Tarifa As New Maestros.Articulos.Tarifas
+            Articulo("DBAS1", "01")
+            Assert.True(Art.Read("DBAS1"))
+            Tarifa.ID = "01"
             Cli.ID = "D00001"
             Prv.ID = "D00001"
             Dim Pantalla As New SqlDataTypes.LinesOnScreen
-            Pantalla.AddRow("DART1", "01", Nothing, Nothing, 0)
+            Pantalla.AddRow("DBAS1", "01", Nothing, Nothing, 0)
             Dim L As New Dictionary(Of String, Action) From {
                 {"GetHistCompraArt", Sub() Art.FillHistCompras(Lista(20))},
                 {"GetHistCompraArt_Det", Sub() Art.FillHistCompras(Lista(20), "D00001")},
@@ -89,16 +91,25 @@ Public Class NegocioTests
                 {"GetPmpOnScreen", Sub() Lee(Art.GetPmpDataGrid(Pantalla, False))},
                 {"GetPmpOnScreenDetailed", Sub() Lee(Art.GetPmpDataGrid(Pantalla, True))},
                 {"GetHistVentaCli", Sub() Cli.FillHistVentas(Lista(20))},
-                {"GetHistVentaArt_Det (cliente)", Sub() Cli.FillHistVentas(Lista(20), "DART1")},
-                {"GetHistPresupuestoArt_Det", Sub() Cli.FillHistPresupuestos(Lista(20), "DART1")},
+                {"GetHistVentaArt_Det (cliente)", Sub() Cli.FillHistVentas(Lista(20), "DBAS1")},
+                {"GetHistPresupuestoArt_Det", Sub() Cli.FillHistPresupuestos(Lista(20), "DBAS1")},
                 {"GetHistCompraProv", Sub() Prv.FillHistCompras(Lista(20))},
-                {"GetHistCompraPrv_Det", Sub() Prv.FillHistCompras(Lista(20), "DART1")},
+                {"GetHistCompraPrv_Det", Sub() Prv.FillHistCompras(Lista(20), "DBAS1")},
                 {"CheckMinimoAlmacen", Sub() Lee(Movimientos.Almacen.AlbaranesVenta.CheckMinimoAlmacen(Pantalla, "DALB"))},
                 {"CheckMaximoAlmacen", Sub() Lee(Movimientos.Almacen.AlbaranesVenta.CheckMaximoAlmacen(Pantalla, "DALB"))},
                 {"CheckMinimoAlmacen (tickets)", Sub() Lee(Movimientos.Almacen.Tickets.CheckMinimoAlmacen(Pantalla, "DTCK"))},
                 {"CheckMinimoAlmacen (movimientos)", Sub() Lee(Movimientos.Almacen.MovimientosAlmacen.CheckStock(Pantalla, "DMOV"))},
                 {"ServirPedidoVenta", Sub() Lee(PedC.CalculaDatosAlbaran("DPED1"))},
-                {"ServirPedidoCompra", Sub() Lee(PedP.CalculaDatosAlbaran("DPED1"))}
+                {"ServirPedidoCompra", Sub() Lee(PedP.CalculaDatosAlbaran("DPED1"))},
+                {"GetPrecioVenta", Sub()
+                                       Dim Precio, Dto1, Dto2 As Decimal
+                                       FENLEREN.Data.Math.Math.GetPrecioCli(New Date(2026, 12, 1), Art, Tarifa, "D00001", "", False, Nothing, Nothing, 1D, Precio, Dto1, Dto2)
+                                   End Sub},
+                {"LoteAutomatico", Sub()
+                                       Dim Bases As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, Rejilla("DBAS1", 10, "01"))
+                                       Dim Recalculo As Boolean
+                                       Bases.ValidaLoteYCaducidad(Nothing, True, Recalculo, Maestros.Otros.TipoMovimientos.Salida)
+                                   End Sub}
             }
             For Each T In Tipos
                 Dim Tipo = T
@@ -182,7 +193,15 @@ Public Class NegocioTests
         Using Cerrador As New System.Windows.Forms.Timer With {.Interval = 300}
             AddHandler Cerrador.Tick, Sub()
                                           For Each Fo In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList
-                                              If Fo.Modal Then Cerradas.Add(Fo.Text) : Fo.Close()
+                                              If Not Fo.Modal Then Continue For
+                                              Cerradas.Add(Fo.Text)
+                                              ' A report's filter window is accepted as it comes (its search button); any other is closed.
+                                              If TypeOf Fo Is FENLEREN.Windows.Components.FindWindow Then
+                                                  Dim Buscar As Object = Campo(Of Object)(Fo, "CmdBuscar")
+                                                  Buscar.PerformClick()
+                                              Else
+                                                  Fo.Close()
+                                              End If
                                           Next
                                       End Sub
             Cerrador.Start()
@@ -299,7 +318,7 @@ Public Class NegocioTests
 
     ''' <summary>
     ''' A document's lines grid as the document forms map it to their BasesGenerator (article, measure, units,
-    ''' amount and VAT code), holding the given lines (article, amount, VAT code).
+    ''' amount, VAT code, warehouse 01, lot and variant), holding the given lines (article, amount, VAT code).
     ''' </summary>
     Private Function Rejilla(ParamArray Lineas As Object()) As Movimientos.Almacen.BasesRequiredValues
         Dim G As New Pribeza.WinForms.DGV With {.Dock = System.Windows.Forms.DockStyle.Fill, .AllowUserToAddRows = False}
@@ -308,7 +327,10 @@ Public Class NegocioTests
         Dim ClUds As New Pribeza.WinForms.DGVNumericColumn With {.ColumnTitle = "Uds", .Decimals = 2}
         Dim ClImporte As New Pribeza.WinForms.DGVNumericColumn With {.ColumnTitle = "Importe", .Decimals = 2}
         Dim ClIva As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "IVA"}
-        For Each Columna As Pribeza.WinForms.DgvColumn In {ClArticulo, ClUdMedida, ClUds, ClImporte, ClIva}
+        Dim ClAlmacen As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Almacén"}
+        Dim ClLote As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Lote"}
+        Dim ClVariante As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Variante"}
+        For Each Columna As Pribeza.WinForms.DgvColumn In {ClArticulo, ClUdMedida, ClUds, ClImporte, ClIva, ClAlmacen, ClLote, ClVariante}
             G.Columns.Add(Columna)
         Next
         Dim Ventana As New System.Windows.Forms.Form With {.Width = 600, .Height = 300}
@@ -316,10 +338,11 @@ Public Class NegocioTests
         Ventana.Show()
         Ventanas.Add(Ventana)
         For I = 0 To Lineas.Length - 1 Step 3
-            G.Rows.Add(Lineas(I), Nothing, 1D, CDec(Lineas(I + 1)), Lineas(I + 2))
+            G.Rows.Add(Lineas(I), Nothing, 1D, CDec(Lineas(I + 1)), Lineas(I + 2), "01", "", "")
         Next
         Return New Movimientos.Almacen.BasesRequiredValues With {.DGV = G, .ClArticulo = ClArticulo, .ClUdMedida = ClUdMedida, .ClUnidades = ClUds,
-                                                                  .ClImporte = ClImporte, .ClIva = ClIva, .Fecha = New Date(2026, 12, 1)}
+                                                                  .ClImporte = ClImporte, .ClIva = ClIva, .ClAlmacen = ClAlmacen, .ClLote = ClLote,
+                                                                  .ClVariante = ClVariante, .Fecha = New Date(2026, 12, 1)}
     End Function
 
     ''' <summary>
@@ -544,6 +567,104 @@ Public Class NegocioTests
         Dim Despues As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, Rejilla("DBAS3", 200, "02"))
         Despues.ComputeTotals()
         Assert.Equal(20D, Despues.TotalIVA)
+    End Sub
+
+    ''' <summary>
+    ''' The Intrastat listings of sales invoices (Informes: GetListadoIntrastatDetallado and Resumido), run as their
+    ''' report functions build them, through the report window and its filter window accepted as it comes: the
+    ''' query runs without an SQL error and the report window opens.
+    ''' </summary>
+    <Fact>
+    Public Sub LosListadosIntrastatSeEjecutanSinErrorDeSql()
+        BaseDeDatos.EmpresaDePrueba()
+        Dim Inicio = Programa.VentanaPrincipal()
+        For Each Informe As Action(Of System.Windows.Forms.Form) In {
+                New Action(Of System.Windows.Forms.Form)(AddressOf FENLEREN.Windows.Movimientos.Ventas.ReportFunctions.Reports.ListadoFacturasVentaIntrastatDetallado),
+                New Action(Of System.Windows.Forms.Form)(AddressOf FENLEREN.Windows.Movimientos.Ventas.ReportFunctions.Reports.ListadoFacturasVentaIntrastatResumido)}
+            Dim Antes = System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList
+            Dim Avisos = ConModales(Sub()
+                                        Informe(Inicio)
+                                        System.Windows.Forms.Application.DoEvents()
+                                    End Sub)
+            Assert.DoesNotContain("Error de SQL", Avisos)
+            Dim Ventana = System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Except(Antes).FirstOrDefault
+            Assert.True(Ventana IsNot Nothing, String.Join(", ", Avisos))
+            Programa.Cierra(Ventana)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A received invoice posted by Contabilizador.ContabilizarFactRecb (its VAT lines read by
+    ''' SelectContabilizarFactRcb): purchases and deductible VAT debited, the supplier credited with the total,
+    ''' and the non-deductible part of the VAT kept out of the deductible VAT account.
+    ''' </summary>
+    <Fact>
+    Public Sub ContabilizaUnaFacturaRecibidaConIvaNoDeducible()
+        BaseDeDatos.EmpresaDePrueba()
+        Cuenta("400000040", "PROVEEDOR D00040")
+        Cuenta("600000000", "COMPRAS")
+        Cuenta("472000021", "IVA SOPORTADO 21")
+        Cuenta("634000000", "IVA NO DEDUCIBLE")
+        Using Imp As New Maestros.Tesoreria.Impuestos
+            Assert.True(Imp.Read("01"))
+            Imp.Item("CtaCompras") = "600000000"
+            Imp.Item("CtaIvaCompras") = "472000021"
+            Assert.True(Imp.Update(), Imp.ICONN.LastErrorMsg?.Message)
+        End Using
+        Using Prv As New Maestros.Clientes.Proveedores
+            Prv.EsAcreedor = False
+            Assert.True(Prv.Read("D00040"))
+            If Not Prv.Found Then
+                Prv.Clear()
+                Prv.ID = "D00040"
+                Prv.Item("NombreFiscal") = "PROVEEDOR D00040 SL"
+                Prv.Item("CuentaProveedor") = "400000040"
+                Assert.True(Prv.Update(), Prv.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+
+        Using Fra As New Movimientos.Contabilidad.FacturasRecibidas, Det As New Movimientos.Contabilidad.DetalleFactRecb
+            Fra.Ejercicio = 2026
+            Fra.Clear()
+            Fra.Item("Ejercicio") = 2026
+            Fra.Item("FechaFactura") = New Date(2026, 9, 20)
+            Fra.Item("FechaValor") = New Date(2026, 9, 20)
+            Fra.Item("FechaContable") = New Date(2026, 9, 20)
+            Fra.Item("Nfra") = "DFR-0001"
+            Fra.Item("Proveedor") = "D00040"
+            Fra.Item("EsAcreedor") = False
+            Fra.Item("PrNombreFiscal") = "PROVEEDOR D00040 SL"
+            Fra.Item("ImporteTotal") = 121D
+            Fra.Item("ImporteBase") = 100D
+            Fra.Item("ImporteIVA") = 21D
+            Fra.Item("NoDeducible") = 5D
+            Assert.True(Fra.Update(), Fra.ICONN.LastErrorMsg?.Message)
+            Det.Clear()
+            Det.Item("Ejercicio") = 2026
+            Det.Item("FacturaRecibida") = Fra.ID
+            Det.Item("IDIva") = "01"
+            Det.Item("BaseImponible") = 100D
+            Det.Item("ImpIVA") = 21D
+            Det.Item("NoDeducible") = 5D
+            Det.Item("Total") = 121D
+            Assert.True(Det.Update(), Det.ICONN.LastErrorMsg?.Message)
+
+            Assert.True(Fra.Read(Fra.ID))
+            Using Tr = Cnn.NewTransaction
+                Dim R = Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarFactRecb(Fra, Tr)
+                Assert.True(R = Movimientos.Contabilidad.ResultadoContabilizacion.OK, Cnn.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+            Assert.True(Fra.Read(Fra.ID))
+            Assert.False(String.IsNullOrEmpty(CStr(Fra.Item("NumeroAsiento"))))
+            Dim Apuntes = Cnn.ExecuteReadToTable("SELECT Cuenta, SUM(Debe) AS Debe, SUM(Haber) AS Haber FROM " & Esquema & ".DetalleAsientos WHERE Ejercicio = 2026 AND Asiento = @A GROUP BY Cuenta",
+                                                 New SqlParameter("@A", Fra.Item("NumeroAsiento")))
+            Dim Saldo = Function(C As String) Apuntes.Rows.Cast(Of System.Data.DataRow).Where(Function(Fi) CStr(Fi("Cuenta")).Trim = C).Select(Function(Fi) CDec(Fi("Debe")) - CDec(Fi("Haber"))).Sum()
+            Assert.Equal(-121D, Saldo("400000040"))
+            Assert.Equal(16D, Saldo("472000021"))
+            Assert.Equal(121D, Apuntes.Rows.Cast(Of System.Data.DataRow).Sum(Function(Fi) CDec(Fi("Debe"))))
+            Assert.Equal(121D, Apuntes.Rows.Cast(Of System.Data.DataRow).Sum(Function(Fi) CDec(Fi("Haber"))))
+        End Using
     End Sub
 
 End Class
