@@ -74,6 +74,8 @@ Public Class NegocioTests
         Using Art As New Maestros.Articulos.Articulos, Cli As New Maestros.Clientes.Clientes, Prv As New Maestros.Clientes.Proveedores,
               PedC As New Movimientos.Almacen.PedidosCliente, PedP As New Movimientos.Almacen.PedidosAProveedor, Tarifa As New Maestros.Articulos.Tarifas
             Articulo("DBAS1", "01")
+            ' A sale, so that the article has stock, history and diagram rows to list.
+            Albaran("DAL0000Q01", New Date(2026, 3, 2), "D00001", "DBAS1", 2, "01")
             Assert.True(Art.Read("DBAS1"))
             Tarifa.ID = "01"
             Cli.ID = "D00001"
