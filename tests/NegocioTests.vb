@@ -82,6 +82,10 @@ Public Class NegocioTests
             Prv.ID = "D00001"
             Dim Pantalla As New SqlDataTypes.LinesOnScreen
             Pantalla.AddRow("DBAS1", "01", Nothing, Nothing, 0)
+            ' The stock pickers of a document's line (location and lot lists), for a sale and for a transfer whose
+            ' destination columns are the grid's warehouse (5) and location (8).
+            Dim Venta As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, Rejilla("DBAS1", 10, "01"))
+            Dim Traspaso As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Traspasos_Almacen, Rejilla("DBAS1", 10, "01"))
             Dim L As New Dictionary(Of String, Action) From {
                 {"GetHistCompraArt", Sub() Art.FillHistCompras(Lista(20))},
                 {"GetHistCompraArt_Det", Sub() Art.FillHistCompras(Lista(20), "D00001")},
@@ -107,6 +111,10 @@ Public Class NegocioTests
                                        Dim Precio, Dto1, Dto2 As Decimal
                                        FENLEREN.Data.Math.Math.GetPrecioCli(New Date(2026, 12, 1), Art, Tarifa, "D00001", "", False, Nothing, Nothing, 1D, Precio, Dto1, Dto2)
                                    End Sub},
+                {"ShowUbicaciones", Sub() ConModales(Sub() Venta.ShowUbicaciones(Nothing, "DAL0000Q01", 0))},
+                {"ShowLotes", Sub() ConModales(Sub() Venta.ShowLotes(Nothing, "DAL0000Q01", 0))},
+                {"ShowUbicaciones_Traspaso", Sub() ConModales(Sub() Traspaso.ShowUbicaciones_Traspaso(Nothing, "DTR0000001", 0, 5, 8))},
+                {"ShowLotes_Traspaso", Sub() ConModales(Sub() Traspaso.ShowLotes_Traspaso(Nothing, "DTR0000001", 0, 5))},
                 {"LoteAutomatico", Sub()
                                        Dim Bases As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, Rejilla("DBAS1", 10, "01"))
                                        Dim Recalculo As Boolean
@@ -320,7 +328,7 @@ Public Class NegocioTests
 
     ''' <summary>
     ''' A document's lines grid as the document forms map it to their BasesGenerator (article, measure, units,
-    ''' amount, VAT code, warehouse 01, lot and variant), holding the given lines (article, amount, VAT code).
+    ''' amount, VAT code, warehouse 01, lot, variant and location), holding the given lines (article, amount, VAT code).
     ''' </summary>
     Private Function Rejilla(ParamArray Lineas As Object()) As Movimientos.Almacen.BasesRequiredValues
         Dim G As New Pribeza.WinForms.DGV With {.Dock = System.Windows.Forms.DockStyle.Fill, .AllowUserToAddRows = False}
@@ -332,7 +340,8 @@ Public Class NegocioTests
         Dim ClAlmacen As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Almacén"}
         Dim ClLote As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Lote"}
         Dim ClVariante As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Variante"}
-        For Each Columna As Pribeza.WinForms.DgvColumn In {ClArticulo, ClUdMedida, ClUds, ClImporte, ClIva, ClAlmacen, ClLote, ClVariante}
+        Dim ClUbicacion As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Ubicación"}
+        For Each Columna As Pribeza.WinForms.DgvColumn In {ClArticulo, ClUdMedida, ClUds, ClImporte, ClIva, ClAlmacen, ClLote, ClVariante, ClUbicacion}
             G.Columns.Add(Columna)
         Next
         Dim Ventana As New System.Windows.Forms.Form With {.Width = 600, .Height = 300}
@@ -340,11 +349,11 @@ Public Class NegocioTests
         Ventana.Show()
         Ventanas.Add(Ventana)
         For I = 0 To Lineas.Length - 1 Step 3
-            G.Rows.Add(Lineas(I), Nothing, 1D, CDec(Lineas(I + 1)), Lineas(I + 2), "01", "", "")
+            G.Rows.Add(Lineas(I), Nothing, 1D, CDec(Lineas(I + 1)), Lineas(I + 2), "01", "", "", "")
         Next
         Return New Movimientos.Almacen.BasesRequiredValues With {.DGV = G, .ClArticulo = ClArticulo, .ClUdMedida = ClUdMedida, .ClUnidades = ClUds,
                                                                   .ClImporte = ClImporte, .ClIva = ClIva, .ClAlmacen = ClAlmacen, .ClLote = ClLote,
-                                                                  .ClVariante = ClVariante, .Fecha = New Date(2026, 12, 1)}
+                                                                  .ClVariante = ClVariante, .ClUbicacion = ClUbicacion, .Fecha = New Date(2026, 12, 1)}
     End Function
 
     ''' <summary>

@@ -780,7 +780,8 @@ Public Class ReportDefinition
                 Next
                 Ventana.ClientSize = New Size(System.Math.Min(w, MaxSize.Width), System.Math.Min(h, MaxSize.Height))
                 If buscado IsNot Nothing Then
-                    buscado.Focused = True : buscado.Selected = True : buscado.EnsureVisible()
+                    ' Mono scrolls the list at once, before the window lays it out, and throws; .NET does nothing until shown.
+                    buscado.Focused = True : buscado.Selected = True : If Type.GetType("Mono.Runtime") Is Nothing Then buscado.EnsureVisible()
                 Else
                     ' With no row matching Result, the first row after sorting is selected.
                     Ventana.Lista.SelectedIndices.Add(0)
