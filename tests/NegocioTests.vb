@@ -308,7 +308,7 @@ Public Class NegocioTests
     ''' <summary>A form's designer field (Friend WithEvents) by name.</summary>
     Private Shared Function Campo(Of T)(Ventana As Object, Nombre As String) As T
         Dim P = Ventana.GetType.GetProperty(Nombre, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
-        Assert.True(P IsNot Nothing, Nombre)
+        Assert.True(P IsNot Nothing, Ventana.GetType.Name & "." & Nombre)
         Return CType(P.GetValue(Ventana), T)
     End Function
 
@@ -676,6 +676,47 @@ Public Class NegocioTests
             Assert.Equal(121D, Apuntes.Rows.Cast(Of System.Data.DataRow).Sum(Function(Fi) CDec(Fi("Debe"))))
             Assert.Equal(121D, Apuntes.Rows.Cast(Of System.Data.DataRow).Sum(Function(Fi) CDec(Fi("Haber"))))
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' The lot finder (FrmLocalizadorLote, BuscadorDeLote): a part of a lot number finds the stock of that lot with
+    ''' its article and warehouse; a lot nobody holds finds nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub ElLocalizadorDeLotesEncuentraElStockDeUnLote()
+        BaseDeDatos.EmpresaDePrueba()
+        Articulo("DLOT1", "01")
+        Albaran("DAL0000L01", New Date(2026, 4, 1), "D00001")
+        Using Lin As New Movimientos.Almacen.LineasAlbaranesVenta
+            Lin.Clear()
+            Lin.ID = "AL0000L010"
+            Lin.Item("Albaran") = "DAL0000L01"
+            Lin.Item("Articulo") = "DLOT1"
+            Lin.Item("Almacen") = "01"
+            Lin.Item("Lote") = "DLOTE-2026-07"
+            Lin.Item("Unidades") = 3
+            Lin.Item("Iva") = "01"
+            Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+        End Using
+
+        Programa.VentanaPrincipal()
+        Dim F = Programa.AbreVentana("MnuLocalizadorLoteSerie")
+        Try
+            Dim Lista = Campo(Of System.Windows.Forms.ListView)(F, "LstLotes")
+            Campo(Of System.Windows.Forms.TextBox)(F, "TxtLote").Text = "2026-07"
+            Campo(Of System.Windows.Forms.Button)(F, "CmdBuscar").PerformClick()
+            Assert.Equal(1, Lista.Items.Count)
+            Assert.Equal("DLOTE-2026-07", Lista.Items(0).Text)
+            Assert.Equal("DLOT1", Lista.Items(0).SubItems(1).Text.Trim)
+            Assert.Equal("01", Lista.Items(0).SubItems(4).Text.Trim)
+            Assert.Equal(-3D, CDec(Lista.Items(0).SubItems(8).Text))
+
+            Campo(Of System.Windows.Forms.TextBox)(F, "TxtLote").Text = "DLOTE-NADIE"
+            Campo(Of System.Windows.Forms.Button)(F, "CmdBuscar").PerformClick()
+            Assert.Equal(0, Lista.Items.Count)
+        Finally
+            Programa.Cierra(F)
+        End Try
     End Sub
 
 End Class
