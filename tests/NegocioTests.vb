@@ -285,6 +285,11 @@ Public Class NegocioTests
                 Comprobador.LoadXml(Firma)
                 Dim Cert As New Security.Cryptography.X509Certificates.X509Certificate2(Pfx, "")
                 Assert.True(Comprobador.CheckSignature(Cert, True))
+                ' XAdES-BES with the Facturae policy: signed properties naming the signing certificate and the policy.
+                Const Xades As String = "http://uri.etsi.org/01903/v1.3.2#"
+                Assert.Equal(1, Xml.GetElementsByTagName("SignedProperties", Xades).Count)
+                Assert.Equal(1, Xml.GetElementsByTagName("SigningCertificate", Xades).Count)
+                Assert.Equal(1, Xml.GetElementsByTagName("SignaturePolicyIdentifier", Xades).Count)
                 ' Another certificate does not verify it.
                 Dim Otro As New Security.Cryptography.X509Certificates.X509Certificate2(Certificado(Carpeta, ""), "")
                 Assert.False(Comprobador.CheckSignature(Otro, True))
