@@ -237,8 +237,8 @@ Public Class NegocioTests
     ''' <summary>
     ''' The export of sales invoices (Herramientas, FrmExportarFacturas, through Facturae.ExportFactura) writes the
     ''' invoice as Facturae signed with the company's certificate (XAdES enveloped signature that SignedXml
-    ''' verifies against that certificate); with a certificate whose password is not the company's, the invoice is
-    ''' listed as not exported and no file is left.
+    ''' verifies against that certificate); without a certificate it is written unsigned; with a certificate whose
+    ''' password is not the company's, the invoice is listed as not exported and no file is left.
     ''' </summary>
     <Fact>
     Public Sub ExportaLaFacturaeFirmadaConElCertificadoDeLaEmpresa()
@@ -260,9 +260,6 @@ Public Class NegocioTests
         Dim Pfx = Certificado(Carpeta, "")
         Dim Empresa = GlobalCompoments.Preferences.CurrentEmpresa
         Try
-            ' As the company's configuration keeps it (FrmConfiguracion): the certificate saved with the company.
-            Empresa.Certificado = Pfx
-            Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
             Dim Ventana = Programa.AbreVentana("MnuExportFactVenta")
             Try
                 Dim F = Ventana
@@ -271,9 +268,23 @@ Public Class NegocioTests
                 Campo(Of System.Windows.Forms.TextBox)(F, "TxtCarpeta").Text = Carpeta
                 Campo(Of System.Windows.Forms.Button)(F, "CmdBuscar").PerformClick()
                 Assert.Equal(1, Campo(Of System.Windows.Forms.ListView)(F, "LstFacturas").Items.Count)
+
+                ' A company without a certificate writes the invoice unsigned.
+                Empresa.Certificado = Nothing
+                Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+                ConModales(Sub() Campo(Of System.Windows.Forms.Button)(F, "CmdExportar").PerformClick())
+                Dim Fichero = Campo(Of System.Windows.Forms.ListView)(F, "LstFacturas").Items(0).SubItems(4).Text
+                Assert.True(IO.File.Exists(Fichero), Fichero)
+                Dim SinFirma As New Xml.XmlDocument
+                SinFirma.Load(Fichero)
+                Assert.Equal(0, SinFirma.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#").Count)
+                IO.File.Delete(Fichero)
+
+                ' As the company's configuration keeps it (FrmConfiguracion): the certificate saved with the company.
+                Empresa.Certificado = Pfx
+                Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
                 Dim Avisos = ConModales(Sub() Campo(Of System.Windows.Forms.Button)(F, "CmdExportar").PerformClick())
                 Assert.Contains("Exportación de facturas", Avisos)
-                Dim Fichero = Campo(Of System.Windows.Forms.ListView)(F, "LstFacturas").Items(0).SubItems(4).Text
                 Assert.True(IO.File.Exists(Fichero), Fichero)
 
                 Dim Xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
