@@ -67,6 +67,12 @@ Public Class NegocioTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Each DbQueriesAlmacen query run by the program's method that fills its placeholders and parameters (history
+    ''' and diagram lists of articles, customers and suppliers, stock list, stock checks of the document forms, order
+    ''' serving, sale price, a line's location and lot pickers, automatic lots), on an article with stock and
+    ''' history: none leaves an SQL error or misses a column its caller reads.
+    ''' </summary>
     <Fact>
     Public Sub CadaConsultaDeAlmacenCorreComoLaLlamaSuMetodo()
         BaseDeDatos.EmpresaDePrueba()
@@ -733,6 +739,61 @@ Public Class NegocioTests
         Finally
             Programa.Cierra(F)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The audit trail as DlgConfigAudit sets it (UpdateColumns and CreateTrigger from DbQueriesAuditTrail, in one
+    ''' transaction): a change of an audited column of a company table is logged with its old and new value, an
+    ''' insert with its new value; once the trigger is dropped, changes are no longer logged.
+    ''' </summary>
+    <Fact>
+    Public Sub LaAuditoriaRegistraLosCambiosDeLasColumnasAuditadas()
+        BaseDeDatos.EmpresaDePrueba()
+        Dim Auditados = Function() CInt(Cnn.ExecuteScalar("SELECT COUNT(*) FROM Main.AuditTrail_Columns C INNER JOIN Main.AuditTrail_Tables T ON T.ID = C.Parent WHERE T.Tabla = 'Zonas' AND T.IDX LIKE '%DZ1'"))
+        Using Tr = CType(Cnn.NewTransaction, SqlTransaction)
+            Assert.True(Common.AuditTrail.AuditTrail.UpdateColumns(Tr, Esquema, "Zonas", "Nombre"), Cnn.LastErrorMsg?.Message)
+            Assert.True(Common.AuditTrail.AuditTrail.CreateTrigger(Tr, Esquema, "Zonas", Common.AuditTrail.AuditTrail.TriggerTypes.Insert, "Nombre"), Cnn.LastErrorMsg?.Message)
+            Assert.True(Common.AuditTrail.AuditTrail.CreateTrigger(Tr, Esquema, "Zonas", Common.AuditTrail.AuditTrail.TriggerTypes.Update, "Nombre"), Cnn.LastErrorMsg?.Message)
+            Tr.Commit()
+        End Using
+        Try
+            Using Zona As New Maestros.Clientes.Zonas
+                Zona.Clear()
+                Zona.ID = "DZ1"
+                Zona.Item("Nombre") = "NORTE"
+                Assert.True(Zona.Update(), Zona.ICONN.LastErrorMsg?.Message)
+                Assert.True(Zona.Read("DZ1"))
+                Zona.Item("Nombre") = "NORESTE"
+                Assert.True(Zona.Update(), Zona.ICONN.LastErrorMsg?.Message)
+            End Using
+            Dim Cambios = Cnn.ExecuteReadToTable("SELECT T.Tipo, C.FieldName, C.OldValue, C.NewValue FROM Main.AuditTrail_Columns C INNER JOIN Main.AuditTrail_Tables T ON T.ID = C.Parent " &
+                                                 "WHERE T.Esquema = @E AND T.Tabla = 'Zonas' AND T.IDX LIKE '%DZ1' ORDER BY C.ID", New SqlParameter("@E", Esquema))
+            Assert.Equal(2, Cambios.Rows.Count)
+            Assert.Equal("NORTE", CStr(Cambios.Rows(0)("NewValue")).Trim)
+            Assert.Equal("Nombre", CStr(Cambios.Rows(1)("FieldName")))
+            Assert.Equal("NORTE", CStr(Cambios.Rows(1)("OldValue")).Trim)
+            Assert.Equal("NORESTE", CStr(Cambios.Rows(1)("NewValue")).Trim)
+            Using Dr = Common.AuditTrail.AuditTrail.GetTriggers()
+                Dim Nombres As New List(Of String)
+                While Dr.Read
+                    Nombres.Add(CStr(Dr("Nombre")))
+                End While
+                Assert.Contains("Zonas_AuditTrail_Update", Nombres)
+            End Using
+        Finally
+            Using Tr = CType(Cnn.NewTransaction, SqlTransaction)
+                Assert.True(Common.AuditTrail.AuditTrail.DropTrigger(Tr, Esquema, "Zonas", Common.AuditTrail.AuditTrail.TriggerTypes.Insert), Cnn.LastErrorMsg?.Message)
+                Assert.True(Common.AuditTrail.AuditTrail.DropTrigger(Tr, Esquema, "Zonas", Common.AuditTrail.AuditTrail.TriggerTypes.Update), Cnn.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+        End Try
+        Dim Antes = Auditados()
+        Using Zona As New Maestros.Clientes.Zonas
+            Assert.True(Zona.Read("DZ1"))
+            Zona.Item("Nombre") = "ESTE"
+            Assert.True(Zona.Update(), Zona.ICONN.LastErrorMsg?.Message)
+        End Using
+        Assert.Equal(Antes, Auditados())
     End Sub
 
 End Class

@@ -396,7 +396,7 @@ CREATE OR REPLACE VIEW sys.foreign_key_columns AS
          c.confrelid::int AS referenced_object_id, c.confkey[k.i]::int AS referenced_column_id
   FROM pg_constraint c CROSS JOIN LATERAL generate_subscripts(c.conkey, 1) AS k(i) WHERE c.contype = 'f';
 CREATE OR REPLACE VIEW sys.triggers AS
-  SELECT t.tgname::citext AS name, t.oid::int AS object_id, t.tgrelid::int AS parent_id, (t.tgenabled = 'D') AS is_disabled, false AS is_ms_shipped
+  SELECT tds_meta.disp(t.tgname) AS name, t.oid::int AS object_id, t.tgrelid::int AS parent_id, (t.tgenabled = 'D') AS is_disabled, false AS is_ms_shipped
   FROM pg_trigger t WHERE NOT t.tgisinternal AND t.tgname NOT LIKE 'tds_%'
   UNION ALL
   SELECT tr.name::citext, public.object_id(tr.schema_name || '.' || tr.name), public.object_id(tr.table_name), tr.disabled, false FROM tds_meta.triggers tr;
