@@ -67,17 +67,31 @@ Public Class NegocioTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Each DbQueriesAlmacen query run by the program's method that fills its placeholders and parameters (history
+    ''' and diagram lists of articles, customers and suppliers, stock list, stock checks of the document forms, order
+    ''' serving, sale price, a line's location and lot pickers, automatic lots), on an article with stock and
+    ''' history: none leaves an SQL error or misses a column its caller reads.
+    ''' </summary>
     <Fact>
     Public Sub CadaConsultaDeAlmacenCorreComoLaLlamaSuMetodo()
         BaseDeDatos.EmpresaDePrueba()
         Dim Tipos = [Enum].GetValues(GetType(Maestros.Clientes.TipoDiagramaHistorico)).Cast(Of Maestros.Clientes.TipoDiagramaHistorico)
         Using Art As New Maestros.Articulos.Articulos, Cli As New Maestros.Clientes.Clientes, Prv As New Maestros.Clientes.Proveedores,
-              PedC As New Movimientos.Almacen.PedidosCliente, PedP As New Movimientos.Almacen.PedidosAProveedor
-            Art.ID = "DART1"
+              PedC As New Movimientos.Almacen.PedidosCliente, PedP As New Movimientos.Almacen.PedidosAProveedor, Tarifa As New Maestros.Articulos.Tarifas
+            Articulo("DBAS1", "01")
+            ' A sale, so that the article has stock, history and diagram rows to list.
+            Albaran("DAL0000Q01", New Date(2026, 3, 2), "D00001", "DBAS1", 2, "01")
+            Assert.True(Art.Read("DBAS1"))
+            Tarifa.ID = "01"
             Cli.ID = "D00001"
             Prv.ID = "D00001"
             Dim Pantalla As New SqlDataTypes.LinesOnScreen
-            Pantalla.AddRow("DART1", "01", Nothing, Nothing, 0)
+            Pantalla.AddRow("DBAS1", "01", Nothing, Nothing, 0)
+            ' The stock pickers of a document's line (location and lot lists), for a sale and for a transfer whose
+            ' destination columns are the grid's warehouse (5) and location (8).
+            Dim Venta As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, Rejilla("DBAS1", 10, "01"))
+            Dim Traspaso As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Traspasos_Almacen, Rejilla("DBAS1", 10, "01"))
             Dim L As New Dictionary(Of String, Action) From {
                 {"GetHistCompraArt", Sub() Art.FillHistCompras(Lista(20))},
                 {"GetHistCompraArt_Det", Sub() Art.FillHistCompras(Lista(20), "D00001")},
@@ -89,16 +103,29 @@ Public Class NegocioTests
                 {"GetPmpOnScreen", Sub() Lee(Art.GetPmpDataGrid(Pantalla, False))},
                 {"GetPmpOnScreenDetailed", Sub() Lee(Art.GetPmpDataGrid(Pantalla, True))},
                 {"GetHistVentaCli", Sub() Cli.FillHistVentas(Lista(20))},
-                {"GetHistVentaArt_Det (cliente)", Sub() Cli.FillHistVentas(Lista(20), "DART1")},
-                {"GetHistPresupuestoArt_Det", Sub() Cli.FillHistPresupuestos(Lista(20), "DART1")},
+                {"GetHistVentaArt_Det (cliente)", Sub() Cli.FillHistVentas(Lista(20), "DBAS1")},
+                {"GetHistPresupuestoArt_Det", Sub() Cli.FillHistPresupuestos(Lista(20), "DBAS1")},
                 {"GetHistCompraProv", Sub() Prv.FillHistCompras(Lista(20))},
-                {"GetHistCompraPrv_Det", Sub() Prv.FillHistCompras(Lista(20), "DART1")},
+                {"GetHistCompraPrv_Det", Sub() Prv.FillHistCompras(Lista(20), "DBAS1")},
                 {"CheckMinimoAlmacen", Sub() Lee(Movimientos.Almacen.AlbaranesVenta.CheckMinimoAlmacen(Pantalla, "DALB"))},
                 {"CheckMaximoAlmacen", Sub() Lee(Movimientos.Almacen.AlbaranesVenta.CheckMaximoAlmacen(Pantalla, "DALB"))},
                 {"CheckMinimoAlmacen (tickets)", Sub() Lee(Movimientos.Almacen.Tickets.CheckMinimoAlmacen(Pantalla, "DTCK"))},
                 {"CheckMinimoAlmacen (movimientos)", Sub() Lee(Movimientos.Almacen.MovimientosAlmacen.CheckStock(Pantalla, "DMOV"))},
                 {"ServirPedidoVenta", Sub() Lee(PedC.CalculaDatosAlbaran("DPED1"))},
-                {"ServirPedidoCompra", Sub() Lee(PedP.CalculaDatosAlbaran("DPED1"))}
+                {"ServirPedidoCompra", Sub() Lee(PedP.CalculaDatosAlbaran("DPED1"))},
+                {"GetPrecioVenta", Sub()
+                                       Dim Precio, Dto1, Dto2 As Decimal
+                                       FENLEREN.Data.Math.Math.GetPrecioCli(New Date(2026, 12, 1), Art, Tarifa, "D00001", "", False, Nothing, Nothing, 1D, Precio, Dto1, Dto2)
+                                   End Sub},
+                {"ShowUbicaciones", Sub() ConModales(Sub() Venta.ShowUbicaciones(Nothing, "DAL0000Q01", 0))},
+                {"ShowLotes", Sub() ConModales(Sub() Venta.ShowLotes(Nothing, "DAL0000Q01", 0))},
+                {"ShowUbicaciones_Traspaso", Sub() ConModales(Sub() Traspaso.ShowUbicaciones_Traspaso(Nothing, "DTR0000001", 0, 5, 8))},
+                {"ShowLotes_Traspaso", Sub() ConModales(Sub() Traspaso.ShowLotes_Traspaso(Nothing, "DTR0000001", 0, 5))},
+                {"LoteAutomatico", Sub()
+                                       Dim Bases As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, Rejilla("DBAS1", 10, "01"))
+                                       Dim Recalculo As Boolean
+                                       Bases.ValidaLoteYCaducidad(Nothing, True, Recalculo, Maestros.Otros.TipoMovimientos.Salida)
+                                   End Sub}
             }
             For Each T In Tipos
                 Dim Tipo = T
@@ -182,7 +209,15 @@ Public Class NegocioTests
         Using Cerrador As New System.Windows.Forms.Timer With {.Interval = 300}
             AddHandler Cerrador.Tick, Sub()
                                           For Each Fo In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList
-                                              If Fo.Modal Then Cerradas.Add(Fo.Text) : Fo.Close()
+                                              If Not Fo.Modal Then Continue For
+                                              Cerradas.Add(Fo.Text)
+                                              ' A report's filter window is accepted as it comes (its search button); any other is closed.
+                                              If TypeOf Fo Is FENLEREN.Windows.Components.FindWindow Then
+                                                  Dim Buscar As Object = Campo(Of Object)(Fo, "CmdBuscar")
+                                                  Buscar.PerformClick()
+                                              Else
+                                                  Fo.Close()
+                                              End If
                                           Next
                                       End Sub
             Cerrador.Start()
@@ -208,8 +243,8 @@ Public Class NegocioTests
     ''' <summary>
     ''' The export of sales invoices (Herramientas, FrmExportarFacturas, through Facturae.ExportFactura) writes the
     ''' invoice as Facturae signed with the company's certificate (XAdES enveloped signature that SignedXml
-    ''' verifies against that certificate); with a certificate whose password is not the company's, the invoice is
-    ''' listed as not exported and no file is left.
+    ''' verifies against that certificate); without a certificate it is written unsigned; with a certificate whose
+    ''' password is not the company's, the invoice is listed as not exported and no file is left.
     ''' </summary>
     <Fact>
     Public Sub ExportaLaFacturaeFirmadaConElCertificadoDeLaEmpresa()
@@ -231,9 +266,6 @@ Public Class NegocioTests
         Dim Pfx = Certificado(Carpeta, "")
         Dim Empresa = GlobalCompoments.Preferences.CurrentEmpresa
         Try
-            ' As the company's configuration keeps it (FrmConfiguracion): the certificate saved with the company.
-            Empresa.Certificado = Pfx
-            Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
             Dim Ventana = Programa.AbreVentana("MnuExportFactVenta")
             Try
                 Dim F = Ventana
@@ -242,9 +274,23 @@ Public Class NegocioTests
                 Campo(Of System.Windows.Forms.TextBox)(F, "TxtCarpeta").Text = Carpeta
                 Campo(Of System.Windows.Forms.Button)(F, "CmdBuscar").PerformClick()
                 Assert.Equal(1, Campo(Of System.Windows.Forms.ListView)(F, "LstFacturas").Items.Count)
+
+                ' A company without a certificate writes the invoice unsigned.
+                Empresa.Certificado = Nothing
+                Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+                ConModales(Sub() Campo(Of System.Windows.Forms.Button)(F, "CmdExportar").PerformClick())
+                Dim Fichero = Campo(Of System.Windows.Forms.ListView)(F, "LstFacturas").Items(0).SubItems(4).Text
+                Assert.True(IO.File.Exists(Fichero), Fichero)
+                Dim SinFirma As New Xml.XmlDocument
+                SinFirma.Load(Fichero)
+                Assert.Equal(0, SinFirma.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#").Count)
+                IO.File.Delete(Fichero)
+
+                ' As the company's configuration keeps it (FrmConfiguracion): the certificate saved with the company.
+                Empresa.Certificado = Pfx
+                Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
                 Dim Avisos = ConModales(Sub() Campo(Of System.Windows.Forms.Button)(F, "CmdExportar").PerformClick())
                 Assert.Contains("Exportación de facturas", Avisos)
-                Dim Fichero = Campo(Of System.Windows.Forms.ListView)(F, "LstFacturas").Items(0).SubItems(4).Text
                 Assert.True(IO.File.Exists(Fichero), Fichero)
 
                 Dim Xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
@@ -256,6 +302,11 @@ Public Class NegocioTests
                 Comprobador.LoadXml(Firma)
                 Dim Cert As New Security.Cryptography.X509Certificates.X509Certificate2(Pfx, "")
                 Assert.True(Comprobador.CheckSignature(Cert, True))
+                ' XAdES-BES with the Facturae policy: signed properties naming the signing certificate and the policy.
+                Const Xades As String = "http://uri.etsi.org/01903/v1.3.2#"
+                Assert.Equal(1, Xml.GetElementsByTagName("SignedProperties", Xades).Count)
+                Assert.Equal(1, Xml.GetElementsByTagName("SigningCertificate", Xades).Count)
+                Assert.Equal(1, Xml.GetElementsByTagName("SignaturePolicyIdentifier", Xades).Count)
                 ' Another certificate does not verify it.
                 Dim Otro As New Security.Cryptography.X509Certificates.X509Certificate2(Certificado(Carpeta, ""), "")
                 Assert.False(Comprobador.CheckSignature(Otro, True))
@@ -279,7 +330,7 @@ Public Class NegocioTests
     ''' <summary>A form's designer field (Friend WithEvents) by name.</summary>
     Private Shared Function Campo(Of T)(Ventana As Object, Nombre As String) As T
         Dim P = Ventana.GetType.GetProperty(Nombre, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
-        Assert.True(P IsNot Nothing, Nombre)
+        Assert.True(P IsNot Nothing, Ventana.GetType.Name & "." & Nombre)
         Return CType(P.GetValue(Ventana), T)
     End Function
 
@@ -299,7 +350,7 @@ Public Class NegocioTests
 
     ''' <summary>
     ''' A document's lines grid as the document forms map it to their BasesGenerator (article, measure, units,
-    ''' amount and VAT code), holding the given lines (article, amount, VAT code).
+    ''' amount, VAT code, warehouse 01, lot, variant and location), holding the given lines (article, amount, VAT code).
     ''' </summary>
     Private Function Rejilla(ParamArray Lineas As Object()) As Movimientos.Almacen.BasesRequiredValues
         Dim G As New Pribeza.WinForms.DGV With {.Dock = System.Windows.Forms.DockStyle.Fill, .AllowUserToAddRows = False}
@@ -308,7 +359,11 @@ Public Class NegocioTests
         Dim ClUds As New Pribeza.WinForms.DGVNumericColumn With {.ColumnTitle = "Uds", .Decimals = 2}
         Dim ClImporte As New Pribeza.WinForms.DGVNumericColumn With {.ColumnTitle = "Importe", .Decimals = 2}
         Dim ClIva As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "IVA"}
-        For Each Columna As Pribeza.WinForms.DgvColumn In {ClArticulo, ClUdMedida, ClUds, ClImporte, ClIva}
+        Dim ClAlmacen As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Almacén"}
+        Dim ClLote As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Lote"}
+        Dim ClVariante As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Variante"}
+        Dim ClUbicacion As New Pribeza.WinForms.DGVTextBoxColumn With {.ColumnTitle = "Ubicación"}
+        For Each Columna As Pribeza.WinForms.DgvColumn In {ClArticulo, ClUdMedida, ClUds, ClImporte, ClIva, ClAlmacen, ClLote, ClVariante, ClUbicacion}
             G.Columns.Add(Columna)
         Next
         Dim Ventana As New System.Windows.Forms.Form With {.Width = 600, .Height = 300}
@@ -316,10 +371,11 @@ Public Class NegocioTests
         Ventana.Show()
         Ventanas.Add(Ventana)
         For I = 0 To Lineas.Length - 1 Step 3
-            G.Rows.Add(Lineas(I), Nothing, 1D, CDec(Lineas(I + 1)), Lineas(I + 2))
+            G.Rows.Add(Lineas(I), Nothing, 1D, CDec(Lineas(I + 1)), Lineas(I + 2), "01", "", "", "")
         Next
         Return New Movimientos.Almacen.BasesRequiredValues With {.DGV = G, .ClArticulo = ClArticulo, .ClUdMedida = ClUdMedida, .ClUnidades = ClUds,
-                                                                  .ClImporte = ClImporte, .ClIva = ClIva, .Fecha = New Date(2026, 12, 1)}
+                                                                  .ClImporte = ClImporte, .ClIva = ClIva, .ClAlmacen = ClAlmacen, .ClLote = ClLote,
+                                                                  .ClVariante = ClVariante, .ClUbicacion = ClUbicacion, .Fecha = New Date(2026, 12, 1)}
     End Function
 
     ''' <summary>
@@ -490,6 +546,254 @@ Public Class NegocioTests
             Assert.Equal(Movimientos.Contabilidad.ResultadoContabilizacion.Fail, R)
             Assert.Contains(Asiento, Cnn.LastErrorMsg.Message)
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' The due dates of an invoice's instalments, as FrmConformaCompras.RecalculaVencimientos asks Main.GetVcto for
+    ''' each one (the terms' first payment plus the cadence per instalment, the supplier's paying days and month
+    ''' without payments): each date moves to the next paying day, a paying day past a short month's end pays on its
+    ''' last day, the month without payments is skipped, and terms with no paying days keep the plain date.
+    ''' (FrmConformaCompras itself does not open under Mono yet: its ChkDeducible handler fails in the designer.)
+    ''' </summary>
+    <Fact>
+    Public Sub CalculaLosVencimientosSegunLosDiasDePagoYElMesSinPagos()
+        BaseDeDatos.EmpresaDePrueba()
+        Dim Vcto = Function(Fecha As Date, Periodo As Integer, Dia1 As Object, Dia2 As Object, Dia3 As Object, MesNoPago As Integer)
+                       Dim R = Cnn.ExecuteScalar("SELECT Main.GetVcto(@Fecha, @Periodo, @DiaPago1, @DiaPago2, @DiaPago3, @MesNoPago)",
+                                                      New SqlParameter("@Fecha", Fecha), New SqlParameter("@Periodo", Periodo),
+                                                      New SqlParameter("@DiaPago1", If(Dia1, DBNull.Value)), New SqlParameter("@DiaPago2", If(Dia2, DBNull.Value)),
+                                                      New SqlParameter("@DiaPago3", If(Dia3, DBNull.Value)), New SqlParameter("@MesNoPago", MesNoPago))
+                       Assert.True(R IsNot Nothing, Cnn.LastErrorMsg?.Message)
+                       Return CDate(R)
+                   End Function
+        Dim Factura As New Date(2026, 6, 10)
+        ' 30, 60 and 90 days, paying on the 31st, nothing paid in August.
+        Assert.Equal(New Date(2026, 7, 31), Vcto(Factura, 30, 31, Nothing, Nothing, 8))
+        Assert.Equal(New Date(2026, 9, 30), Vcto(Factura, 60, 31, Nothing, Nothing, 8))
+        Assert.Equal(New Date(2026, 9, 30), Vcto(Factura, 90, 31, Nothing, Nothing, 8))
+        ' Two paying days: the next one after the date counts.
+        Assert.Equal(New Date(2026, 7, 15), Vcto(Factura, 30, 5, 15, Nothing, 0))
+        Assert.Equal(New Date(2026, 8, 5), Vcto(New Date(2026, 7, 16), 0, 5, 15, Nothing, 0))
+        ' No paying days: the plain date; no payments in its month moves it to the 1st of the next.
+        Assert.Equal(New Date(2026, 7, 10), Vcto(Factura, 30, Nothing, Nothing, Nothing, 0))
+        Assert.Equal(New Date(2026, 8, 1), Vcto(Factura, 30, Nothing, Nothing, Nothing, 7))
+    End Sub
+
+    ''' <summary>
+    ''' After connecting again (Tools.ConnectDb drops the preferences, as a new login does), a document's totals
+    ''' read the articles and VAT rates through the new connection, not through the caches of the dropped one.
+    ''' </summary>
+    <Fact>
+    Public Sub LosTotalesSiguenCalculandoseTrasVolverAConectar()
+        Dim Empresa = BaseDeDatos.EmpresaDePrueba()
+        Articulo("DBAS1", "01")
+        Articulo("DBAS3", "02")
+        Dim Antes As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, Rejilla("DBAS1", 100, "01"))
+        Antes.ComputeTotals()
+        Assert.Equal(21D, Antes.TotalIVA)
+
+        Dim Cfg As New Common.DbConfig With {.InstanceName = BaseDeDatos.Instancia, .AuthSQL = True, .DbUserName = BaseDeDatos.Usuario, .DbPassword = "",
+                                             .DbName = GlobalCompoments.Preferences.CurrentConection.DataBase}
+        Assert.True(FENLEREN.Windows.Tools.Tools.ConnectDb(Cfg))
+        Assert.True(GlobalCompoments.Preferences.SetUser("Admin", False))
+        Assert.True(GlobalCompoments.Preferences.SetCompany(Empresa))
+        Dim Despues As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, Rejilla("DBAS3", 200, "02"))
+        Despues.ComputeTotals()
+        Assert.Equal(20D, Despues.TotalIVA)
+    End Sub
+
+    ''' <summary>
+    ''' The Intrastat listings of sales invoices (Informes: GetListadoIntrastatDetallado and Resumido), run as their
+    ''' report functions build them, through the report window and its filter window accepted as it comes: the
+    ''' query runs without an SQL error and the report window opens.
+    ''' </summary>
+    <Fact>
+    Public Sub LosListadosIntrastatSeEjecutanSinErrorDeSql()
+        BaseDeDatos.EmpresaDePrueba()
+        Dim Inicio = Programa.VentanaPrincipal()
+        For Each Informe As Action(Of System.Windows.Forms.Form) In {
+                New Action(Of System.Windows.Forms.Form)(AddressOf FENLEREN.Windows.Movimientos.Ventas.ReportFunctions.Reports.ListadoFacturasVentaIntrastatDetallado),
+                New Action(Of System.Windows.Forms.Form)(AddressOf FENLEREN.Windows.Movimientos.Ventas.ReportFunctions.Reports.ListadoFacturasVentaIntrastatResumido)}
+            Dim Antes = System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList
+            Dim Avisos = ConModales(Sub()
+                                        Informe(Inicio)
+                                        System.Windows.Forms.Application.DoEvents()
+                                    End Sub)
+            Assert.DoesNotContain("Error de SQL", Avisos)
+            Dim Ventana = System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Except(Antes).FirstOrDefault
+            Assert.True(Ventana IsNot Nothing, String.Join(", ", Avisos))
+            Programa.Cierra(Ventana)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A received invoice posted by Contabilizador.ContabilizarFactRecb (its VAT lines read by
+    ''' SelectContabilizarFactRcb): purchases and deductible VAT debited, the supplier credited with the total,
+    ''' and the non-deductible part of the VAT kept out of the deductible VAT account.
+    ''' </summary>
+    <Fact>
+    Public Sub ContabilizaUnaFacturaRecibidaConIvaNoDeducible()
+        BaseDeDatos.EmpresaDePrueba()
+        Cuenta("400000040", "PROVEEDOR D00040")
+        Cuenta("600000000", "COMPRAS")
+        Cuenta("472000021", "IVA SOPORTADO 21")
+        Cuenta("634000000", "IVA NO DEDUCIBLE")
+        Using Imp As New Maestros.Tesoreria.Impuestos
+            Assert.True(Imp.Read("01"))
+            Imp.Item("CtaCompras") = "600000000"
+            Imp.Item("CtaIvaCompras") = "472000021"
+            Assert.True(Imp.Update(), Imp.ICONN.LastErrorMsg?.Message)
+        End Using
+        Using Prv As New Maestros.Clientes.Proveedores
+            Prv.EsAcreedor = False
+            Assert.True(Prv.Read("D00040"))
+            If Not Prv.Found Then
+                Prv.Clear()
+                Prv.ID = "D00040"
+                Prv.Item("NombreFiscal") = "PROVEEDOR D00040 SL"
+                Prv.Item("CuentaProveedor") = "400000040"
+                Assert.True(Prv.Update(), Prv.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+
+        Using Fra As New Movimientos.Contabilidad.FacturasRecibidas, Det As New Movimientos.Contabilidad.DetalleFactRecb
+            Fra.Ejercicio = 2026
+            Fra.Clear()
+            Fra.Item("Ejercicio") = 2026
+            Fra.Item("FechaFactura") = New Date(2026, 9, 20)
+            Fra.Item("FechaValor") = New Date(2026, 9, 20)
+            Fra.Item("FechaContable") = New Date(2026, 9, 20)
+            Fra.Item("Nfra") = "DFR-0001"
+            Fra.Item("Proveedor") = "D00040"
+            Fra.Item("EsAcreedor") = False
+            Fra.Item("PrNombreFiscal") = "PROVEEDOR D00040 SL"
+            Fra.Item("ImporteTotal") = 121D
+            Fra.Item("ImporteBase") = 100D
+            Fra.Item("ImporteIVA") = 21D
+            Fra.Item("NoDeducible") = 5D
+            Assert.True(Fra.Update(), Fra.ICONN.LastErrorMsg?.Message)
+            Det.Clear()
+            Det.Item("Ejercicio") = 2026
+            Det.Item("FacturaRecibida") = Fra.ID
+            Det.Item("IDIva") = "01"
+            Det.Item("BaseImponible") = 100D
+            Det.Item("ImpIVA") = 21D
+            Det.Item("NoDeducible") = 5D
+            Det.Item("Total") = 121D
+            Assert.True(Det.Update(), Det.ICONN.LastErrorMsg?.Message)
+
+            Assert.True(Fra.Read(Fra.ID))
+            Using Tr = Cnn.NewTransaction
+                Dim R = Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarFactRecb(Fra, Tr)
+                Assert.True(R = Movimientos.Contabilidad.ResultadoContabilizacion.OK, Cnn.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+            Assert.True(Fra.Read(Fra.ID))
+            Assert.False(String.IsNullOrEmpty(CStr(Fra.Item("NumeroAsiento"))))
+            Dim Apuntes = Cnn.ExecuteReadToTable("SELECT Cuenta, SUM(Debe) AS Debe, SUM(Haber) AS Haber FROM " & Esquema & ".DetalleAsientos WHERE Ejercicio = 2026 AND Asiento = @A GROUP BY Cuenta",
+                                                 New SqlParameter("@A", Fra.Item("NumeroAsiento")))
+            Dim Saldo = Function(C As String) Apuntes.Rows.Cast(Of System.Data.DataRow).Where(Function(Fi) CStr(Fi("Cuenta")).Trim = C).Select(Function(Fi) CDec(Fi("Debe")) - CDec(Fi("Haber"))).Sum()
+            Assert.Equal(-121D, Saldo("400000040"))
+            Assert.Equal(16D, Saldo("472000021"))
+            Assert.Equal(121D, Apuntes.Rows.Cast(Of System.Data.DataRow).Sum(Function(Fi) CDec(Fi("Debe"))))
+            Assert.Equal(121D, Apuntes.Rows.Cast(Of System.Data.DataRow).Sum(Function(Fi) CDec(Fi("Haber"))))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The lot finder (FrmLocalizadorLote, BuscadorDeLote): a part of a lot number finds the stock of that lot with
+    ''' its article and warehouse; a lot nobody holds finds nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub ElLocalizadorDeLotesEncuentraElStockDeUnLote()
+        BaseDeDatos.EmpresaDePrueba()
+        Articulo("DLOT1", "01")
+        Albaran("DAL0000L01", New Date(2026, 4, 1), "D00001")
+        Using Lin As New Movimientos.Almacen.LineasAlbaranesVenta
+            Lin.Clear()
+            Lin.ID = "AL0000L010"
+            Lin.Item("Albaran") = "DAL0000L01"
+            Lin.Item("Articulo") = "DLOT1"
+            Lin.Item("Almacen") = "01"
+            Lin.Item("Lote") = "DLOTE-2026-07"
+            Lin.Item("Unidades") = 3
+            Lin.Item("Iva") = "01"
+            Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+        End Using
+
+        Programa.VentanaPrincipal()
+        Dim F = Programa.AbreVentana("MnuLocalizadorLoteSerie")
+        Try
+            Dim Lista = Campo(Of System.Windows.Forms.ListView)(F, "LstLotes")
+            Campo(Of System.Windows.Forms.TextBox)(F, "TxtLote").Text = "2026-07"
+            Campo(Of System.Windows.Forms.Button)(F, "CmdBuscar").PerformClick()
+            Assert.Equal(1, Lista.Items.Count)
+            Assert.Equal("DLOTE-2026-07", Lista.Items(0).Text)
+            Assert.Equal("DLOT1", Lista.Items(0).SubItems(1).Text.Trim)
+            Assert.Equal("01", Lista.Items(0).SubItems(4).Text.Trim)
+            Assert.Equal(-3D, CDec(Lista.Items(0).SubItems(8).Text))
+
+            Campo(Of System.Windows.Forms.TextBox)(F, "TxtLote").Text = "DLOTE-NADIE"
+            Campo(Of System.Windows.Forms.Button)(F, "CmdBuscar").PerformClick()
+            Assert.Equal(0, Lista.Items.Count)
+        Finally
+            Programa.Cierra(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The audit trail as DlgConfigAudit sets it (UpdateColumns and CreateTrigger from DbQueriesAuditTrail, in one
+    ''' transaction): a change of an audited column of a company table is logged with its old and new value, an
+    ''' insert with its new value; once the trigger is dropped, changes are no longer logged.
+    ''' </summary>
+    <Fact>
+    Public Sub LaAuditoriaRegistraLosCambiosDeLasColumnasAuditadas()
+        BaseDeDatos.EmpresaDePrueba()
+        Dim Auditados = Function() CInt(Cnn.ExecuteScalar("SELECT COUNT(*) FROM Main.AuditTrail_Columns C INNER JOIN Main.AuditTrail_Tables T ON T.ID = C.Parent WHERE T.Tabla = 'Zonas' AND T.IDX LIKE '%DZ1'"))
+        Using Tr = CType(Cnn.NewTransaction, SqlTransaction)
+            Assert.True(Common.AuditTrail.AuditTrail.UpdateColumns(Tr, Esquema, "Zonas", "Nombre"), Cnn.LastErrorMsg?.Message)
+            Assert.True(Common.AuditTrail.AuditTrail.CreateTrigger(Tr, Esquema, "Zonas", Common.AuditTrail.AuditTrail.TriggerTypes.Insert, "Nombre"), Cnn.LastErrorMsg?.Message)
+            Assert.True(Common.AuditTrail.AuditTrail.CreateTrigger(Tr, Esquema, "Zonas", Common.AuditTrail.AuditTrail.TriggerTypes.Update, "Nombre"), Cnn.LastErrorMsg?.Message)
+            Tr.Commit()
+        End Using
+        Try
+            Using Zona As New Maestros.Clientes.Zonas
+                Zona.Clear()
+                Zona.ID = "DZ1"
+                Zona.Item("Nombre") = "NORTE"
+                Assert.True(Zona.Update(), Zona.ICONN.LastErrorMsg?.Message)
+                Assert.True(Zona.Read("DZ1"))
+                Zona.Item("Nombre") = "NORESTE"
+                Assert.True(Zona.Update(), Zona.ICONN.LastErrorMsg?.Message)
+            End Using
+            Dim Cambios = Cnn.ExecuteReadToTable("SELECT T.Tipo, C.FieldName, C.OldValue, C.NewValue FROM Main.AuditTrail_Columns C INNER JOIN Main.AuditTrail_Tables T ON T.ID = C.Parent " &
+                                                 "WHERE T.Esquema = @E AND T.Tabla = 'Zonas' AND T.IDX LIKE '%DZ1' ORDER BY C.ID", New SqlParameter("@E", Esquema))
+            Assert.Equal(2, Cambios.Rows.Count)
+            Assert.Equal("NORTE", CStr(Cambios.Rows(0)("NewValue")).Trim)
+            Assert.Equal("Nombre", CStr(Cambios.Rows(1)("FieldName")))
+            Assert.Equal("NORTE", CStr(Cambios.Rows(1)("OldValue")).Trim)
+            Assert.Equal("NORESTE", CStr(Cambios.Rows(1)("NewValue")).Trim)
+            Using Dr = Common.AuditTrail.AuditTrail.GetTriggers()
+                Dim Nombres As New List(Of String)
+                While Dr.Read
+                    Nombres.Add(CStr(Dr("Nombre")))
+                End While
+                Assert.Contains("Zonas_AuditTrail_Update", Nombres)
+            End Using
+        Finally
+            Using Tr = CType(Cnn.NewTransaction, SqlTransaction)
+                Assert.True(Common.AuditTrail.AuditTrail.DropTrigger(Tr, Esquema, "Zonas", Common.AuditTrail.AuditTrail.TriggerTypes.Insert), Cnn.LastErrorMsg?.Message)
+                Assert.True(Common.AuditTrail.AuditTrail.DropTrigger(Tr, Esquema, "Zonas", Common.AuditTrail.AuditTrail.TriggerTypes.Update), Cnn.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+        End Try
+        Dim Antes = Auditados()
+        Using Zona As New Maestros.Clientes.Zonas
+            Assert.True(Zona.Read("DZ1"))
+            Zona.Item("Nombre") = "ESTE"
+            Assert.True(Zona.Update(), Zona.ICONN.LastErrorMsg?.Message)
+        End Using
+        Assert.Equal(Antes, Auditados())
     End Sub
 
 End Class
