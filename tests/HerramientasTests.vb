@@ -1,0 +1,211 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+Imports FENLEREN.Data
+Imports FENLEREN.Windows
+
+''' <summary>
+''' The Herramientas menu (users, groups and their permissions, series, templates, queries) and the start (login,
+''' company, main window, idle lock), through the program's own windows, behind the licence, against the SQL Server
+''' stand-in. Codes begin with "H".
+''' </summary>
+Public Class HerramientasTests
+
+#Region " Ayudas "
+
+    ''' <summary>A designer field (Friend) or a member of the window, by name.</summary>
+    Private Shared Function Campo(Of T)(Objeto As Object, Nombre As String) As T
+        Dim Tipo = Objeto.GetType
+        Const Flags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly
+        While Tipo IsNot Nothing
+            Dim P = Tipo.GetProperty(Nombre, Flags)
+            If P IsNot Nothing AndAlso P.GetIndexParameters.Length = 0 Then Return CType(P.GetValue(Objeto), T)
+            Dim F = Tipo.GetField(Nombre, Flags)
+            If F IsNot Nothing Then Return CType(F.GetValue(Objeto), T)
+            Tipo = Tipo.BaseType
+        End While
+        Throw New MissingMemberException(Objeto.GetType.Name, Nombre)
+    End Function
+
+    Private Shared Sub Escribe(Ventana As Object, Nombre As String, Texto As String)
+        Campo(Of Control)(Ventana, Nombre).Text = Texto
+    End Sub
+
+    ''' <summary>Types the code in the window's ID box and leaves it, as the user starts a record.</summary>
+    Private Shared Sub Codigo(Ventana As Pribeza.WinForms.DataForm, Id As String)
+        Ventana.IDTextBox.Text = Id
+        Assert.True(Ventana.IDTextBox.Validar(), "No se aceptó el código " & Id)
+    End Sub
+
+    ''' <summary>Saves the record as the window's Guardar does; a message it shows fails the test.</summary>
+    Private Shared Sub Guarda(Ventana As Pribeza.WinForms.DataForm)
+        Dim Bien As Boolean
+        Dim Vistos = Contestando(Sub() Bien = Ventana.Save())
+        Assert.True(Bien And Vistos.Count = 0, String.Join(", ", Vistos) & " " & Ventana.DB?.ICONN?.LastErrorMsg?.Message)
+    End Sub
+
+    ''' <summary>Closes the window, answering what it asks.</summary>
+    Private Shared Sub Cierra(Ventana As Form)
+        Contestando(Sub() Programa.Cierra(Ventana))
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action while a timer answers each modal window it opens, as the user would: with Responde when
+    ''' given (it closes the window itself), else closing it. Gives the titles of the windows answered.
+    ''' </summary>
+    Private Shared Function Contestando(Accion As Action, Optional Responde As Action(Of Form) = Nothing) As List(Of String)
+        Dim Vistos As New List(Of String)
+        Using Reloj As New Timer With {.Interval = 250}
+            AddHandler Reloj.Tick, Sub()
+                                       For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                           If Not F.Modal OrElse Vistos.Contains(F.GetHashCode & F.Text) Then Continue For
+                                           Vistos.Add(F.GetHashCode & F.Text)
+                                           If Responde IsNot Nothing Then Responde(F) Else F.Close()
+                                       Next
+                                   End Sub
+            Reloj.Start()
+            Accion()
+            Reloj.Stop()
+        End Using
+        Return Vistos.Select(Function(V) V.Substring(V.IndexOfAny("ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz¡¿".ToCharArray))).ToList
+    End Function
+
+    ''' <summary>The profile of the test database, as the login dialog holds it.</summary>
+    Private Shared Function Perfil() As Common.DbConfig
+        Return New Common.DbConfig With {.InstanceName = BaseDeDatos.Instancia, .AuthSQL = True, .DbUserName = BaseDeDatos.Usuario, .DbPassword = "",
+                                         .DbName = GlobalCompoments.Preferences.CurrentConection.DataBase}
+    End Function
+
+    ''' <summary>Back to the Admin user in the test company, as ProgramaTests logs in, for the tests that follow.</summary>
+    Private Shared Sub VuelveAdmin(Cfg As Common.DbConfig)
+        Using Admin As New MainTables.Usuarios
+            Assert.True(Admin.Read("Admin"))
+            Admin.PassWord = ""
+            Admin.SelectEmpresa = False
+            Admin.Empresa = BaseDeDatos.EmpresaDePrueba()
+            Assert.True(Admin.Update(), Admin.ICONN.LastErrorMsg?.Message)
+        End Using
+        Assert.True(Tools.Tools.ConnectDb(Cfg, "Admin", ""))
+    End Sub
+
+    ''' <summary>A user made in FrmUsuarios from the Herramientas menu.</summary>
+    Private Shared Sub CreaUsuario(Id As String, Clave As String, Optional Grupo As String = Nothing, Optional Bloqueado As Boolean = False)
+        Dim F = CType(Programa.AbreVentana("MnuDefineUsuarios"), Pribeza.WinForms.DataForm)
+        Try
+            Codigo(F, Id)
+            Escribe(F, "TxtNombre", "Usuario " & Id)
+            Escribe(F, "TxtPassword", Clave)
+            If Grupo IsNot Nothing Then Escribe(F, "TxtGrupo", Grupo)
+            Campo(Of CheckBox)(F, "ChkBloqueado").Checked = Bloqueado
+            Guarda(F)
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
+    ''' <summary>Answers DlgSelectEmpresa with the test company, as the user picks it and accepts.</summary>
+    Private Shared Sub EligeEmpresa(F As Form)
+        If TypeOf F Is CommonDialogs.DlgSelectEmpresa Then
+            Dim Lista = Campo(Of ListView)(F, "LstEmpresas")
+            Lista.Items.Cast(Of ListViewItem).Single(Function(I) I.Text = BaseDeDatos.EmpresaDePrueba()).Selected = True
+            Campo(Of Button)(F, "OK_Button").PerformClick()
+        Else
+            F.Close()
+        End If
+    End Sub
+
+#End Region
+
+#Region " Usuarios, grupos y permisos "
+
+    <Fact>
+    Public Sub H01_UnUsuarioCreadoEnFrmUsuariosEntraYEligeSuEmpresa()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        CreaUsuario("HU1", "")
+        Try
+            ' Without a company of his own, the login asks for one (DlgSelectEmpresa) and keeps it.
+            Dim Vistos As List(Of String) = Nothing
+            Dim Entra As Boolean
+            Vistos = Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU1", ""), AddressOf EligeEmpresa)
+            Assert.True(Entra, String.Join(", ", Vistos))
+            Assert.Equal("HU1", GlobalCompoments.Preferences.CurrentUser.ID)
+            Assert.Equal(BaseDeDatos.EmpresaDePrueba(), GlobalCompoments.Preferences.CurrentEmpresa.ID)
+            Using U As New MainTables.Usuarios
+                Assert.True(U.Read("HU1"))
+                Assert.Equal(BaseDeDatos.EmpresaDePrueba(), U.Empresa)
+            End Using
+        Finally
+            VuelveAdmin(Cfg)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub H02_LaClaveEquivocadaYElUsuarioBloqueadoNoEntran()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        CreaUsuario("HU2", "")
+        CreaUsuario("HU3", "", Bloqueado:=True)
+        Try
+            Dim Entra As Boolean = True
+            Dim Vistos = Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU2", "otra"))
+            Assert.False(Entra)
+            Assert.Contains("Contraseña incorrecta", Vistos)
+            Entra = True
+            Vistos = Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU3", ""))
+            Assert.False(Entra)
+            Assert.Contains("Usuario bloqueado", Vistos)
+        Finally
+            VuelveAdmin(Cfg)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub H03_UnPermisoDelGrupoNiegaUnaVentanaASusUsuarios()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        ' The group, from the Herramientas menu, and its permissions (FrmBloqueos, as TsSecurity opens it): the
+        ' windows of FrmZonas's section denied in every company.
+        Dim G = CType(Programa.AbreVentana("MnuDefineGrupos"), Pribeza.WinForms.DataForm)
+        Try
+            Codigo(G, "HG1")
+            Escribe(G, "TxtNombre", "Grupo H1")
+            Guarda(G)
+        Finally
+            Cierra(G)
+        End Try
+        Using B As New Herramientas.Dialogos.FrmBloqueos("HG1", "Grupo H1", Nothing, Nothing)
+            B.Show()
+            Application.DoEvents()
+            Dim Dgv = Campo(Of Pribeza.WinForms.DGV)(B, "DgvBloqueos")
+            Dim Fila = Dgv.Rows.Cast(Of Pribeza.WinForms.DGVRow).Single(Function(R) CStr(R.Cells(5).Value) = GetType(Maestros.Clientes.FrmZonas).FullName)
+            Dgv.CurrentCell = Fila.Cells(1)
+            Campo(Of ToolStripMenuItem)(B, "TsGrupoDenegar").PerformClick()
+            Assert.Equal(CInt(Common.TiposDeAcceso.Denegar), CInt(Fila.Cells(3).DataValue))
+        End Using
+        CreaUsuario("HU4", "", Grupo:="HG1")
+        Using U As New MainTables.Usuarios
+            Assert.True(U.Read("HU4"))
+            U.Empresa = BaseDeDatos.EmpresaDePrueba()
+            Assert.True(U.Update())
+        End Using
+        Try
+            Dim Entra As Boolean
+            Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU4", ""), AddressOf EligeEmpresa)
+            Assert.True(Entra)
+            Dim Abierta As Form = Nothing
+            Dim Vistos = Contestando(Sub() Abierta = Tools.Tools.ShowForm(GetType(Maestros.Clientes.FrmZonas)))
+            Assert.Null(Abierta)
+            Assert.Contains("Acceso Denegado", Vistos)
+        Finally
+            VuelveAdmin(Cfg)
+        End Try
+        ' Admin, outside the group, still opens it.
+        Dim Zonas = Tools.Tools.ShowForm(GetType(Maestros.Clientes.FrmZonas))
+        Assert.NotNull(Zonas)
+        Cierra(Zonas)
+    End Sub
+
+#End Region
+
+End Class
