@@ -208,4 +208,90 @@ Public Class HerramientasTests
 
 #End Region
 
+#Region " Valores de impresión: plantillas, series y querys "
+
+    <Fact>
+    Public Sub H04_UnaPlantillaRenombradaYUnaSerieQueLaUsa()
+        Programa.VentanaPrincipal()
+        ' The template's row as FrmPlantillas.TsNew writes it once the file is read (the Crystal stand-in can't read
+        ' the document type out of a .rpt, so the file step is left out); then renamed with the window's TsEdit.
+        Dim IdPlantilla As String
+        Using T As New Maestros.Otros.Plantillas
+            T.Clear()
+            T.Nombre = "HPLANTILLA"
+            T.Tipo = Maestros.Otros.TipoPlantillas.FacturaDeVenta
+            T.Content = New Byte() {1, 2, 3}
+            Assert.True(T.Update(), T.ICONN.LastErrorMsg?.Message)
+            IdPlantilla = T.ID
+        End Using
+        Dim P = Programa.AbreVentana("MnuPlantillas")
+        Try
+            Dim Lista = Campo(Of ListView)(P, "LstPlantillas")
+            Dim Item = Lista.Items.Cast(Of ListViewItem).Single(Function(I) I.Text = IdPlantilla)
+            Item.Selected = True
+            Dim Vistos = Contestando(Sub() Campo(Of ToolStripButton)(P, "TsEdit").PerformClick(),
+                                     Sub(Dlg)
+                                         Escribe(Dlg, "TextBox", "H Factura de venta")
+                                         Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                     End Sub)
+            Assert.Equal(1, Vistos.Count)
+            Assert.Equal("H Factura de venta", Item.SubItems(1).Text)
+        Finally
+            Cierra(P)
+        End Try
+        Using T As New Maestros.Otros.Plantillas
+            Assert.True(T.Read(IdPlantilla))
+            Assert.Equal("H Factura de venta", T.Nombre)
+        End Using
+
+        ' The series, with that template for its sales invoices.
+        Dim S = CType(Programa.AbreVentana("MnuSeries"), Pribeza.WinForms.DataForm)
+        Try
+            Codigo(S, "HS1")
+            Escribe(S, "TxtDescripcion", "Serie H1")
+            Dim Combo = Campo(Of ComboBox)(S, "CmbTemplateFactVenta")
+            Combo.SelectedItem = Combo.Items.Cast(Of Pribeza.WinForms.ExtendedComboItem).Single(Function(I) I.Codigo = IdPlantilla)
+            Guarda(S)
+        Finally
+            Cierra(S)
+        End Try
+        Using T As New Maestros.Otros.Series
+            Assert.True(T.Read("HS1"))
+            Assert.True(T.Found)
+            Assert.Equal("Serie H1", CStr(T("Nombre")))
+            Assert.Equal(IdPlantilla, CStr(T("Plantilla_FactVenta")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub H05_UnaQueryDefinidaSeListaConSuTipoDeDocumento()
+        Programa.VentanaPrincipal()
+        Dim F = Programa.AbreVentana("MnuQuerys")
+        Try
+            Dim Vistos = Contestando(Sub() Campo(Of ToolStripButton)(F, "TsNew").PerformClick(),
+                                     Sub(Dlg)
+                                         Escribe(Dlg, "TxtNombre", "H Totales por cliente")
+                                         Escribe(Dlg, "TxtQuery", "SELECT Cliente, SUM(Total) AS Total FROM FacturasVenta GROUP BY Cliente")
+                                         Escribe(Dlg, "TxtDataSet", "HTotales")
+                                         Dim Tipo = Campo(Of ComboBox)(Dlg, "CmbTipoDocumento")
+                                         Tipo.SelectedItem = Tipo.Items.Cast(Of Pribeza.WinForms.ExtendedComboItem).Single(Function(I) I.Codigo = CStr(CInt(Maestros.Otros.TipoPlantillas.FacturaDeVenta)))
+                                         Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                     End Sub)
+            Assert.Equal(1, Vistos.Count)
+            ' The query is listed under its document type.
+            Dim Tipos = Campo(Of ListView)(F, "LstTipoPlantilla")
+            Tipos.Items.Cast(Of ListViewItem).Single(Function(I) I.Text = CStr(CInt(Maestros.Otros.TipoPlantillas.FacturaDeVenta))).Selected = True
+            Application.DoEvents()
+            Dim Querys = Campo(Of ListView)(F, "LstQuerys")
+            Dim Item = Querys.Items.Cast(Of ListViewItem).Single(Function(I) I.SubItems(1).Text = "H Totales por cliente")
+            Assert.Equal("HTotales", Item.SubItems(3).Text)
+            ' And the cache the templates read gives its SQL and data set.
+            Assert.Equal("HTotales", Cache.Querys.CacheQuerys.GetDataSet(Item.Text))
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
+#End Region
+
 End Class

@@ -1,6 +1,6 @@
 Namespace WinForms
     ''' <summary>
-    ''' Numbered 0 to 4 in order and stored as a Byte.
+    ''' Numbered 0 to 5 in order and stored as a Byte.
     ''' </summary>
     Public Enum DbContentType As Byte
         [String]
@@ -8,6 +8,9 @@ Namespace WinForms
         ForeignKey
         NullForeignKey
         NullableIndex
+        ' The item's code, or Nothing with no item (the other kinds of ComboBox and DGVComboBoxCell): FrmSeries's
+        ' template combos store the template's ID so.
+        [DATE]
         ' Other names the callers use. Each takes the value of the kind it stores: the text
         ' (String), the position (Index), the item's code (ForeignKey) or the code or Nothing
         ' (NullForeignKey).
@@ -20,7 +23,7 @@ Namespace WinForms
         All = [String] : None = [String] : Ninguno = [String] : NoContent = [String] : Undefined = [String] : Otro = [String]
         Self = [String] : Separator = [String] : Tabulator = [String] : CustomContent = [String] : ExtendedCustomContent = [String] : Predefined = [String]
         StaticData = [String] : DatosInternos = [String] : SystemTranslationTable = [String] : Combinado = [String] : Combo = [String] : ComboBox = [String]
-        ConstantComboBox = [String] : ConstantEditableCombo = [String] : EditableCombo = [String] : CreateAndSearch = [String] : FechaHora = [String] : [DATE] = [String]
+        ConstantComboBox = [String] : ConstantEditableCombo = [String] : EditableCombo = [String] : CreateAndSearch = [String] : FechaHora = [String]
         Date_ON = [String] : Image = [String]
         [Integer] = Index : Int = Index : Int16 = Index : Int32 = Index : Entero = Index : Enteros = Index
         EnteroSimple = Index : CTInteger = Index : dctInteger = Index : DbInt = Index : DbIntop = Index : IntegerData = Index
