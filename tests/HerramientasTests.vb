@@ -294,4 +294,40 @@ Public Class HerramientasTests
 
 #End Region
 
+#Region " Ventana principal: panel de navegación "
+
+    <Fact>
+    Public Sub H06_ElPanelDeNavegacionGuardaSusBandasYSiEstaPlegado()
+        Dim F = Programa.VentanaPrincipal()
+        Dim Barra = Campo(Of Guifreaks.NavigationBar.NaviBar)(F, "NavigationBar")
+        Assert.True(Barra.Controls.OfType(Of Guifreaks.NavigationBar.NaviBand).Count() >= 6)
+        Dim Bandas = Windows.Config.VisibleBandsCount
+        Dim Plegado = Windows.Config.NavBarCollapsed
+        Try
+            ' The user drags the grip to show fewer large buttons, and folds the pane: both kept at once.
+            Barra.VisibleLargeButtons = If(Bandas = 2, 3, 2)
+            Barra.Collapsed = Not Plegado
+            Dim Fichero As New Xml.XmlDocument
+            Fichero.Load(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Landeto", "FENLEREN", "config.xml"))
+            Assert.Equal(Barra.VisibleLargeButtons.ToString, Fichero.DocumentElement("VisibleBandsCount").InnerText)
+            Assert.Equal((Not Plegado).ToString, Fichero.DocumentElement("NavBarCollapsed").InnerText)
+            ' A main window opened afterwards shows the pane as it was left.
+            Using Otra As New FrmInicio
+                Dim OtraBarra = Campo(Of Guifreaks.NavigationBar.NaviBar)(Otra, "NavigationBar")
+                Otra.Show()
+                Application.DoEvents()
+                Assert.Equal(Barra.VisibleLargeButtons, OtraBarra.VisibleLargeButtons)
+                Assert.Equal(Not Plegado, OtraBarra.Collapsed)
+                Otra.Close()
+            End Using
+        Finally
+            Barra.VisibleLargeButtons = Bandas
+            Barra.Collapsed = Plegado
+        End Try
+        Assert.Equal(Bandas, Windows.Config.VisibleBandsCount)
+        Assert.Equal(Plegado, Windows.Config.NavBarCollapsed)
+    End Sub
+
+#End Region
+
 End Class
