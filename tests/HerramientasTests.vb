@@ -1,0 +1,333 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+Imports FENLEREN.Data
+Imports FENLEREN.Windows
+
+''' <summary>
+''' The Herramientas menu (users, groups and their permissions, series, templates, queries) and the start (login,
+''' company, main window, idle lock), through the program's own windows, behind the licence, against the SQL Server
+''' stand-in. Codes begin with "H".
+''' </summary>
+Public Class HerramientasTests
+
+#Region " Ayudas "
+
+    ''' <summary>A designer field (Friend) or a member of the window, by name.</summary>
+    Private Shared Function Campo(Of T)(Objeto As Object, Nombre As String) As T
+        Dim Tipo = Objeto.GetType
+        Const Flags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly
+        While Tipo IsNot Nothing
+            Dim P = Tipo.GetProperty(Nombre, Flags)
+            If P IsNot Nothing AndAlso P.GetIndexParameters.Length = 0 Then Return CType(P.GetValue(Objeto), T)
+            Dim F = Tipo.GetField(Nombre, Flags)
+            If F IsNot Nothing Then Return CType(F.GetValue(Objeto), T)
+            Tipo = Tipo.BaseType
+        End While
+        Throw New MissingMemberException(Objeto.GetType.Name, Nombre)
+    End Function
+
+    Private Shared Sub Escribe(Ventana As Object, Nombre As String, Texto As String)
+        Campo(Of Control)(Ventana, Nombre).Text = Texto
+    End Sub
+
+    ''' <summary>Types the code in the window's ID box and leaves it, as the user starts a record.</summary>
+    Private Shared Sub Codigo(Ventana As Pribeza.WinForms.DataForm, Id As String)
+        Ventana.IDTextBox.Text = Id
+        Assert.True(Ventana.IDTextBox.Validar(), "No se aceptó el código " & Id)
+    End Sub
+
+    ''' <summary>Saves the record as the window's Guardar does; a message it shows fails the test.</summary>
+    Private Shared Sub Guarda(Ventana As Pribeza.WinForms.DataForm)
+        Dim Bien As Boolean
+        Dim Vistos = Contestando(Sub() Bien = Ventana.Save())
+        Assert.True(Bien And Vistos.Count = 0, String.Join(", ", Vistos) & " " & Ventana.DB?.ICONN?.LastErrorMsg?.Message)
+    End Sub
+
+    ''' <summary>Closes the window, answering what it asks.</summary>
+    Private Shared Sub Cierra(Ventana As Form)
+        Contestando(Sub() Programa.Cierra(Ventana))
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action while a timer answers each modal window it opens, as the user would: with Responde when
+    ''' given (it closes the window itself), else closing it. Gives the titles of the windows answered.
+    ''' </summary>
+    Private Shared Function Contestando(Accion As Action, Optional Responde As Action(Of Form) = Nothing) As List(Of String)
+        Dim Vistos As New List(Of String)
+        Using Reloj As New Timer With {.Interval = 250}
+            AddHandler Reloj.Tick, Sub()
+                                       For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                           If Not F.Modal OrElse Vistos.Contains(F.GetHashCode & F.Text) Then Continue For
+                                           Vistos.Add(F.GetHashCode & F.Text)
+                                           If Responde IsNot Nothing Then Responde(F) Else F.Close()
+                                       Next
+                                   End Sub
+            Reloj.Start()
+            Accion()
+            Reloj.Stop()
+        End Using
+        Return Vistos.Select(Function(V) V.Substring(V.IndexOfAny("ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz¡¿".ToCharArray))).ToList
+    End Function
+
+    ''' <summary>The profile of the test database, as the login dialog holds it.</summary>
+    Private Shared Function Perfil() As Common.DbConfig
+        Return New Common.DbConfig With {.InstanceName = BaseDeDatos.Instancia, .AuthSQL = True, .DbUserName = BaseDeDatos.Usuario, .DbPassword = "",
+                                         .DbName = GlobalCompoments.Preferences.CurrentConection.DataBase}
+    End Function
+
+    ''' <summary>Back to the Admin user in the test company, as ProgramaTests logs in, for the tests that follow.</summary>
+    Private Shared Sub VuelveAdmin(Cfg As Common.DbConfig)
+        Using Admin As New MainTables.Usuarios
+            Assert.True(Admin.Read("Admin"))
+            Admin.PassWord = ""
+            Admin.SelectEmpresa = False
+            Admin.Empresa = BaseDeDatos.EmpresaDePrueba()
+            Assert.True(Admin.Update(), Admin.ICONN.LastErrorMsg?.Message)
+        End Using
+        Assert.True(Tools.Tools.ConnectDb(Cfg, "Admin", ""))
+    End Sub
+
+    ''' <summary>A user made in FrmUsuarios from the Herramientas menu.</summary>
+    Private Shared Sub CreaUsuario(Id As String, Clave As String, Optional Grupo As String = Nothing, Optional Bloqueado As Boolean = False)
+        Dim F = CType(Programa.AbreVentana("MnuDefineUsuarios"), Pribeza.WinForms.DataForm)
+        Try
+            Codigo(F, Id)
+            Escribe(F, "TxtNombre", "Usuario " & Id)
+            Escribe(F, "TxtPassword", Clave)
+            If Grupo IsNot Nothing Then Escribe(F, "TxtGrupo", Grupo)
+            Campo(Of CheckBox)(F, "ChkBloqueado").Checked = Bloqueado
+            Guarda(F)
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
+    ''' <summary>Answers DlgSelectEmpresa with the test company, as the user picks it and accepts.</summary>
+    Private Shared Sub EligeEmpresa(F As Form)
+        If TypeOf F Is CommonDialogs.DlgSelectEmpresa Then
+            Dim Lista = Campo(Of ListView)(F, "LstEmpresas")
+            Lista.Items.Cast(Of ListViewItem).Single(Function(I) I.Text = BaseDeDatos.EmpresaDePrueba()).Selected = True
+            Campo(Of Button)(F, "OK_Button").PerformClick()
+        Else
+            F.Close()
+        End If
+    End Sub
+
+#End Region
+
+#Region " Usuarios, grupos y permisos "
+
+    <Fact>
+    Public Sub H01_UnUsuarioCreadoEnFrmUsuariosEntraYEligeSuEmpresa()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        CreaUsuario("HU1", "")
+        Try
+            ' Without a company of his own, the login asks for one (DlgSelectEmpresa) and keeps it.
+            Dim Vistos As List(Of String) = Nothing
+            Dim Entra As Boolean
+            Vistos = Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU1", ""), AddressOf EligeEmpresa)
+            Assert.True(Entra, String.Join(", ", Vistos))
+            Assert.Equal("HU1", GlobalCompoments.Preferences.CurrentUser.ID)
+            Assert.Equal(BaseDeDatos.EmpresaDePrueba(), GlobalCompoments.Preferences.CurrentEmpresa.ID)
+            Using U As New MainTables.Usuarios
+                Assert.True(U.Read("HU1"))
+                Assert.Equal(BaseDeDatos.EmpresaDePrueba(), U.Empresa)
+            End Using
+        Finally
+            VuelveAdmin(Cfg)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub H02_LaClaveEquivocadaYElUsuarioBloqueadoNoEntran()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        CreaUsuario("HU2", "")
+        CreaUsuario("HU3", "", Bloqueado:=True)
+        Try
+            Dim Entra As Boolean = True
+            Dim Vistos = Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU2", "otra"))
+            Assert.False(Entra)
+            Assert.Contains("Contraseña incorrecta", Vistos)
+            Entra = True
+            Vistos = Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU3", ""))
+            Assert.False(Entra)
+            Assert.Contains("Usuario bloqueado", Vistos)
+        Finally
+            VuelveAdmin(Cfg)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub H03_UnPermisoDelGrupoNiegaUnaVentanaASusUsuarios()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        ' The group, from the Herramientas menu, and its permissions (FrmBloqueos, as TsSecurity opens it): the
+        ' windows of FrmZonas's section denied in every company.
+        Dim G = CType(Programa.AbreVentana("MnuDefineGrupos"), Pribeza.WinForms.DataForm)
+        Try
+            Codigo(G, "HG1")
+            Escribe(G, "TxtNombre", "Grupo H1")
+            Guarda(G)
+        Finally
+            Cierra(G)
+        End Try
+        Using B As New Herramientas.Dialogos.FrmBloqueos("HG1", "Grupo H1", Nothing, Nothing)
+            B.Show()
+            Application.DoEvents()
+            Dim Dgv = Campo(Of Pribeza.WinForms.DGV)(B, "DgvBloqueos")
+            Dim Fila = Dgv.Rows.Cast(Of Pribeza.WinForms.DGVRow).Single(Function(R) CStr(R.Cells(5).Value) = GetType(Maestros.Clientes.FrmZonas).FullName)
+            Dgv.CurrentCell = Fila.Cells(1)
+            Campo(Of ToolStripMenuItem)(B, "TsGrupoDenegar").PerformClick()
+            Assert.Equal(CInt(Common.TiposDeAcceso.Denegar), CInt(Fila.Cells(3).DataValue))
+        End Using
+        CreaUsuario("HU4", "", Grupo:="HG1")
+        Using U As New MainTables.Usuarios
+            Assert.True(U.Read("HU4"))
+            U.Empresa = BaseDeDatos.EmpresaDePrueba()
+            Assert.True(U.Update())
+        End Using
+        Try
+            Dim Entra As Boolean
+            Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU4", ""), AddressOf EligeEmpresa)
+            Assert.True(Entra)
+            Dim Abierta As Form = Nothing
+            Dim Vistos = Contestando(Sub() Abierta = Tools.Tools.ShowForm(GetType(Maestros.Clientes.FrmZonas)))
+            Assert.Null(Abierta)
+            Assert.Contains("Acceso Denegado", Vistos)
+        Finally
+            VuelveAdmin(Cfg)
+        End Try
+        ' Admin, outside the group, still opens it.
+        Dim Zonas = Tools.Tools.ShowForm(GetType(Maestros.Clientes.FrmZonas))
+        Assert.NotNull(Zonas)
+        Cierra(Zonas)
+    End Sub
+
+#End Region
+
+#Region " Valores de impresión: plantillas, series y querys "
+
+    <Fact>
+    Public Sub H04_UnaPlantillaRenombradaYUnaSerieQueLaUsa()
+        Programa.VentanaPrincipal()
+        ' The template's row as FrmPlantillas.TsNew writes it once the file is read (the Crystal stand-in can't read
+        ' the document type out of a .rpt, so the file step is left out); then renamed with the window's TsEdit.
+        Dim IdPlantilla As String
+        Using T As New Maestros.Otros.Plantillas
+            T.Clear()
+            T.Nombre = "HPLANTILLA"
+            T.Tipo = Maestros.Otros.TipoPlantillas.FacturaDeVenta
+            T.Content = New Byte() {1, 2, 3}
+            Assert.True(T.Update(), T.ICONN.LastErrorMsg?.Message)
+            IdPlantilla = T.ID
+        End Using
+        Dim P = Programa.AbreVentana("MnuPlantillas")
+        Try
+            Dim Lista = Campo(Of ListView)(P, "LstPlantillas")
+            Dim Item = Lista.Items.Cast(Of ListViewItem).Single(Function(I) I.Text = IdPlantilla)
+            Item.Selected = True
+            Dim Vistos = Contestando(Sub() Campo(Of ToolStripButton)(P, "TsEdit").PerformClick(),
+                                     Sub(Dlg)
+                                         Escribe(Dlg, "TextBox", "H Factura de venta")
+                                         Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                     End Sub)
+            Assert.Equal(1, Vistos.Count)
+            Assert.Equal("H Factura de venta", Item.SubItems(1).Text)
+        Finally
+            Cierra(P)
+        End Try
+        Using T As New Maestros.Otros.Plantillas
+            Assert.True(T.Read(IdPlantilla))
+            Assert.Equal("H Factura de venta", T.Nombre)
+        End Using
+
+        ' The series, with that template for its sales invoices.
+        Dim S = CType(Programa.AbreVentana("MnuSeries"), Pribeza.WinForms.DataForm)
+        Try
+            Codigo(S, "HS1")
+            Escribe(S, "TxtDescripcion", "Serie H1")
+            Dim Combo = Campo(Of ComboBox)(S, "CmbTemplateFactVenta")
+            Combo.SelectedItem = Combo.Items.Cast(Of Pribeza.WinForms.ExtendedComboItem).Single(Function(I) I.Codigo = IdPlantilla)
+            Guarda(S)
+        Finally
+            Cierra(S)
+        End Try
+        Using T As New Maestros.Otros.Series
+            Assert.True(T.Read("HS1"))
+            Assert.True(T.Found)
+            Assert.Equal("Serie H1", CStr(T("Nombre")))
+            Assert.Equal(IdPlantilla, CStr(T("Plantilla_FactVenta")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub H05_UnaQueryDefinidaSeListaConSuTipoDeDocumento()
+        Programa.VentanaPrincipal()
+        Dim F = Programa.AbreVentana("MnuQuerys")
+        Try
+            Dim Vistos = Contestando(Sub() Campo(Of ToolStripButton)(F, "TsNew").PerformClick(),
+                                     Sub(Dlg)
+                                         Escribe(Dlg, "TxtNombre", "H Totales por cliente")
+                                         Escribe(Dlg, "TxtQuery", "SELECT Cliente, SUM(Total) AS Total FROM FacturasVenta GROUP BY Cliente")
+                                         Escribe(Dlg, "TxtDataSet", "HTotales")
+                                         Dim Tipo = Campo(Of ComboBox)(Dlg, "CmbTipoDocumento")
+                                         Tipo.SelectedItem = Tipo.Items.Cast(Of Pribeza.WinForms.ExtendedComboItem).Single(Function(I) I.Codigo = CStr(CInt(Maestros.Otros.TipoPlantillas.FacturaDeVenta)))
+                                         Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                     End Sub)
+            Assert.Equal(1, Vistos.Count)
+            ' The query is listed under its document type.
+            Dim Tipos = Campo(Of ListView)(F, "LstTipoPlantilla")
+            Tipos.Items.Cast(Of ListViewItem).Single(Function(I) I.Text = CStr(CInt(Maestros.Otros.TipoPlantillas.FacturaDeVenta))).Selected = True
+            Application.DoEvents()
+            Dim Querys = Campo(Of ListView)(F, "LstQuerys")
+            Dim Item = Querys.Items.Cast(Of ListViewItem).Single(Function(I) I.SubItems(1).Text = "H Totales por cliente")
+            Assert.Equal("HTotales", Item.SubItems(3).Text)
+            ' And the cache the templates read gives its SQL and data set.
+            Assert.Equal("HTotales", Cache.Querys.CacheQuerys.GetDataSet(Item.Text))
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Ventana principal: panel de navegación "
+
+    <Fact>
+    Public Sub H06_ElPanelDeNavegacionGuardaSusBandasYSiEstaPlegado()
+        Dim F = Programa.VentanaPrincipal()
+        Dim Barra = Campo(Of Guifreaks.NavigationBar.NaviBar)(F, "NavigationBar")
+        Assert.True(Barra.Controls.OfType(Of Guifreaks.NavigationBar.NaviBand).Count() >= 6)
+        Dim Bandas = Windows.Config.VisibleBandsCount
+        Dim Plegado = Windows.Config.NavBarCollapsed
+        Try
+            ' The user drags the grip to show fewer large buttons, and folds the pane: both kept at once.
+            Barra.VisibleLargeButtons = If(Bandas = 2, 3, 2)
+            Barra.Collapsed = Not Plegado
+            Dim Fichero As New Xml.XmlDocument
+            Fichero.Load(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Landeto", "FENLEREN", "config.xml"))
+            Assert.Equal(Barra.VisibleLargeButtons.ToString, Fichero.DocumentElement("VisibleBandsCount").InnerText)
+            Assert.Equal((Not Plegado).ToString, Fichero.DocumentElement("NavBarCollapsed").InnerText)
+            ' A main window opened afterwards shows the pane as it was left.
+            Using Otra As New FrmInicio
+                Dim OtraBarra = Campo(Of Guifreaks.NavigationBar.NaviBar)(Otra, "NavigationBar")
+                Otra.Show()
+                Application.DoEvents()
+                Assert.Equal(Barra.VisibleLargeButtons, OtraBarra.VisibleLargeButtons)
+                Assert.Equal(Not Plegado, OtraBarra.Collapsed)
+                Otra.Close()
+            End Using
+        Finally
+            Barra.VisibleLargeButtons = Bandas
+            Barra.Collapsed = Plegado
+        End Try
+        Assert.Equal(Bandas, Windows.Config.VisibleBandsCount)
+        Assert.Equal(Plegado, Windows.Config.NavBarCollapsed)
+    End Sub
+
+#End Region
+
+End Class
