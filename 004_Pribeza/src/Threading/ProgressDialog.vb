@@ -34,9 +34,6 @@ Namespace Threading
                 DLG.Text = Title
                 DLG.Cancel_Button.Visible = ShowCancel
                 Params = New ProgressArguments(DLG)
-                ' The handle exists before the work starts, so a work that ends before ShowDialog (seen under Mono)
-                ' closes the dialog through Invoke on this thread instead of disposing it unshown.
-                Dim Handle As IntPtr = DLG.Handle
                 ' The dialog and arguments must exist before the work starts, because the work
                 ' writes to the dialog and the callback closes it.
                 ' Mono ends a short work before the dialog has a window, and the callback then disposed the dialog
