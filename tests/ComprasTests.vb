@@ -9,6 +9,12 @@ Imports FENLEREN.Data
 ''' with Articulos.GetStock. Suppliers, articles and warehouses of these tests have codes starting with "C".
 ''' </summary>
 Public Class ComprasTests
+    Implements IDisposable
+
+    ''' <summary>The modal windows of the other test classes are theirs to see: the closer stops after each test.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Cerrador IsNot Nothing Then Cerrador.Dispose() : Cerrador = Nothing
+    End Sub
 
     Private Shared Preparado As Boolean
 

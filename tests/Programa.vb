@@ -42,6 +42,7 @@ Friend Module Programa
     ''' loads fails the test.
     ''' </summary>
     Friend Function AbreVentana(Nombre As String) As Form
+        VentanaPrincipal()
         Dim Antes = Application.OpenForms.Cast(Of Form).ToList
         Dim Fallo As Exception = Nothing
         Dim H As Threading.ThreadExceptionEventHandler = Sub(s, e) If Fallo Is Nothing Then Fallo = e.Exception
