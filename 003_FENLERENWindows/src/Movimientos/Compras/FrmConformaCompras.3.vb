@@ -167,13 +167,13 @@ Namespace Movimientos.Compras
                 Else
                     DPs.Add(New SqlClient.SqlParameter("@DiaPago1", DBNull.Value))
                 End If
-                If TProveedores.DiaPago1.HasValue Then
-                    DPs.Add(New SqlClient.SqlParameter("@DiaPago2", TProveedores.DiaPago1))
+                If TProveedores.Item("DiaPago2") IsNot Nothing Then
+                    DPs.Add(New SqlClient.SqlParameter("@DiaPago2", TProveedores.Item("DiaPago2")))
                 Else
                     DPs.Add(New SqlClient.SqlParameter("@DiaPago2", DBNull.Value))
                 End If
-                If TProveedores.DiaPago1.HasValue Then
-                    DPs.Add(New SqlClient.SqlParameter("@DiaPago3", TProveedores.DiaPago1))
+                If TProveedores.Item("DiaPago3") IsNot Nothing Then
+                    DPs.Add(New SqlClient.SqlParameter("@DiaPago3", TProveedores.Item("DiaPago3")))
                 Else
                     DPs.Add(New SqlClient.SqlParameter("@DiaPago3", DBNull.Value))
                 End If
