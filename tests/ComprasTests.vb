@@ -396,4 +396,36 @@ Public Class ComprasTests
         Assert.True(Ok, String.Join(" | ", Avisos))
     End Sub
 
+    ''' <summary>
+    ''' A production part of 2 C0004 for an order of formula CF0001: the window works out the consumption (2 C0001 and
+    ''' 4 C0002 from C1) and the by-product (2 C0005); saved, the components leave C1 and product and by-product enter C2.
+    ''' </summary>
+    <Fact>
+    Public Sub UnParteDeProduccionConsumeLosComponentesYDaElProducto()
+        OrdenDeProduccion("CORD000002")
+        Dim A = Stock("C0001", "C1"), B = Stock("C0002", "C1"), P = Stock("C0004", "C2"), S = Stock("C0005", "C2")
+        Dim F = DirectCast(Programa.AbreVentana("MnuPartesProduccion"), FENLEREN.Windows.Components.BaseWindow)
+        Escribe(F, F.IDTextBox.Name, "CPAR000001")
+        Escribe(F, "TxtFecha", "08/12/2026")
+        Escribe(F, "TxtOrdenProduccion", "CORD000002")
+        Escribe(F, "TxtArticulo", "C0004")
+        Escribe(F, "TxtCentro", "CC01")
+        Escribe(F, "TxtAlmacen", "C2")
+        Escribe(F, "TxtUnidades", "2")
+        Dim Ok = F.Save()
+        If Not Ok Then
+            For Each C In Todos(F)
+                Dim Evx As New System.ComponentModel.CancelEventArgs
+                GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {Evx})
+                If Evx.Cancel Then Console.WriteLine("DBG invalid " & C.Name & " '" & C.Text & "'")
+            Next
+        End If
+        Programa.Cierra(F)
+        Assert.True(Ok, String.Join(" | ", Avisos))
+        Assert.Equal(A - 2D, Stock("C0001", "C1"))
+        Assert.Equal(B - 4D, Stock("C0002", "C1"))
+        Assert.Equal(P + 2D, Stock("C0004", "C2"))
+        Assert.Equal(S + 2D, Stock("C0005", "C2"))
+    End Sub
+
 End Class
