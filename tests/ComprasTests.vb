@@ -428,4 +428,35 @@ Public Class ComprasTests
         Assert.Equal(S + 2D, Stock("C0005", "C2"))
     End Sub
 
+    Private Shared Function Aviso(F As Form, Nombre As String) As String
+        Dim Ep = DirectCast(F.GetType.GetProperty("ErrorProvider", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(F), ErrorProvider)
+        Return Ep.GetError(Campo(Of Control)(F, Nombre))
+    End Function
+
+    ''' <summary>
+    ''' What the windows' own checks refuse: the order window an article that is not in the database, with its message
+    ''' in the cell; the transfer window the origin warehouse as destination.
+    ''' </summary>
+    <Fact>
+    Public Sub UnArticuloInexistenteOUnTraspasoAlMismoAlmacenSeRechazan()
+        Datos()
+        Dim F = Programa.AbreVentana("MnuPedProveedor")
+        Escribe(F, "IdTxt", "CPED000099")
+        Escribe(F, "TxtAlmacen", "C1")
+        Dim G = Rejilla(F, "DgvArticulos")
+        Assert.False(Celda(F, G, 0, "ClArticulo", "C9999"))
+        Assert.False(String.IsNullOrEmpty(G.Rows(0).Cells(0).ErrorText))
+        Assert.NotEqual("C9999", CStr(G.Rows(0).Cells(0).Value))
+        DirectCast(F, FENLEREN.Windows.Components.BaseWindow).Modified = False
+        Programa.Cierra(F)
+
+        Dim T = Programa.AbreVentana("MnuTraspasosAlmacen")
+        Escribe(T, "IdTxt", "CTRA000099")
+        Escribe(T, "TxtAlmacenOrigen", "C1")
+        Assert.False(Acepta(T, "TxtAlmacenDestino", "C1"))
+        Assert.Equal("El almacén de destino debe ser distinto del almacén de origen.", Aviso(T, "TxtAlmacenDestino"))
+        DirectCast(T, FENLEREN.Windows.Components.BaseWindow).Modified = False
+        Programa.Cierra(T)
+    End Sub
+
 End Class
