@@ -26,6 +26,8 @@ Public Class ComprasTests
             Prv.Item("Nombre") = "PROVEEDOR C"
             Prv.Item("NombreFiscal") = "PROVEEDOR C SL"
             Prv.Item("FPago") = "001"
+            ' Its purchases are posted to 600000001 (the invoice matching posts the received invoice).
+            Prv.Item("CuentaContrapartida") = "600000001"
             Prv.Item("NombreComercial") = "PROVEEDOR C"
             Prv.Item("NIF") = "B87654321"
             Assert.True(Prv.Update(), Prv.ICONN.LastErrorMsg?.Message)
@@ -46,6 +48,7 @@ Public Class ComprasTests
                 A.Item("UndMedida") = "01"
                 A.Item("UndMedidaCompra") = "01"
                 A.Item("UndMedidaVenta") = "01"
+                A.Item("IVA") = "01"
                 Assert.True(A.Update(), A.ICONN.LastErrorMsg?.Message)
             End Using
         Next
@@ -86,12 +89,19 @@ Public Class ComprasTests
             S.Item("Unidades") = 1D
             Assert.True(S.Update(), S.ICONN.LastErrorMsg?.Message)
         End Using
+        Using Iva As New Maestros.Tesoreria.Impuestos
+            Assert.True(Iva.Read("01"))
+            Iva.Item("CtaIvaCompras") = "472000001"
+            Assert.True(Iva.Update(), Iva.ICONN.LastErrorMsg?.Message)
+        End Using
         Preparado = True
     End Sub
 
     ''' <summary>Captions of the modal windows (message boxes, dialogs) the program showed, closed as they open.</summary>
     Private Shared ReadOnly Avisos As New List(Of String)
     Private Shared Cerrador As Timer
+    ''' <summary>Captions of the questions answered Yes (the others are closed unanswered).</summary>
+    Private Shared ReadOnly Sies As New List(Of String)
 
     Private Shared Sub CierraModales()
         If Cerrador IsNot Nothing Then Return
@@ -100,8 +110,9 @@ Public Class ComprasTests
                                       For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
                                           If Fo.Modal AndAlso Not Fo.GetType.Name.StartsWith("DlgProgress") AndAlso Not Fo.GetType.Name.StartsWith("Progress") Then
                                               Dim Mb = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                              Avisos.Add(Fo.Text & ": " & If(Mb IsNot Nothing, CStr(Mb.GetValue(Fo)), Fo.GetType.Name) & " [" & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(x) x.GetType.Name)) & "]")
-                                              Fo.Close()
+                                              Avisos.Add(Fo.Text & ": " & If(Mb IsNot Nothing, CStr(Mb.GetValue(Fo)), Fo.GetType.Name))
+                                              Dim Si = Todos(Fo).OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Sí" OrElse B.Text.Replace("&", "") = "Yes")
+                                              If Si IsNot Nothing AndAlso Sies.Contains(Fo.Text) Then Si.PerformClick() Else Fo.Close()
                                           End If
                                       Next
                                   End Sub
@@ -262,18 +273,6 @@ Public Class ComprasTests
             Next
         Next
         Dim Ok = F.Save()
-        If Not Ok Then
-            For Each C In Todos(F)
-                Dim Evx As New System.ComponentModel.CancelEventArgs
-                GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {Evx})
-                If Evx.Cancel Then Console.WriteLine("DBG invalid " & C.Name & " '" & C.Text & "'")
-            Next
-            For Each R As DGVRow In G.Rows
-                For Each Ce As DGVCell In R.Cells
-                    If Not String.IsNullOrEmpty(Ce.ErrorText) Then Console.WriteLine("DBG cell " & Ce.RowIndex & "," & Ce.ColumnIndex & " " & Ce.ErrorText)
-                Next
-            Next
-        End If
         Programa.Cierra(F)
         Return Ok
     End Function
@@ -385,13 +384,6 @@ Public Class ComprasTests
         Escribe(F, "TxtUnidades", "3")
         Dim G = Rejilla(F, "DGVConsumosEstimados")
         Dim Ok = F.Save()
-        If Not Ok Then
-            For Each C In Todos(F)
-                Dim Evx As New System.ComponentModel.CancelEventArgs
-                GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {Evx})
-                If Evx.Cancel Then Console.WriteLine("DBG invalid " & C.Name & " '" & C.Text & "'")
-            Next
-        End If
         Programa.Cierra(F)
         Assert.True(Ok, String.Join(" | ", Avisos))
     End Sub
@@ -413,13 +405,6 @@ Public Class ComprasTests
         Escribe(F, "TxtAlmacen", "C2")
         Escribe(F, "TxtUnidades", "2")
         Dim Ok = F.Save()
-        If Not Ok Then
-            For Each C In Todos(F)
-                Dim Evx As New System.ComponentModel.CancelEventArgs
-                GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {Evx})
-                If Evx.Cancel Then Console.WriteLine("DBG invalid " & C.Name & " '" & C.Text & "'")
-            Next
-        End If
         Programa.Cierra(F)
         Assert.True(Ok, String.Join(" | ", Avisos))
         Assert.Equal(A - 2D, Stock("C0001", "C1"))
@@ -457,6 +442,54 @@ Public Class ComprasTests
         Assert.Equal("El almacén de destino debe ser distinto del almacén de origen.", Aviso(T, "TxtAlmacenDestino"))
         DirectCast(T, FENLEREN.Windows.Components.BaseWindow).Modified = False
         Programa.Cierra(T)
+    End Sub
+
+    ''' <summary>
+    ''' A purchase delivery note saved in its window (2 C0003 at 5 into C1) is matched into a received invoice in
+    ''' FrmConformaCompras: checked in the list, invoice number, dates, amount and payment method given, executed and
+    ''' confirmed; the invoice is made with the note's base and the note is marked as matched.
+    ''' </summary>
+    <Fact>
+    Public Sub UnAlbaranDeCompraSeConformaEnFacturaRecibida()
+        Datos()
+        Dim Antes = Stock("C0003", "C1")
+        Assert.True(Documento("MnuAlbcompra", "CALB000001",
+                              {{"TxtFecha", "09/12/2026"}, {"TxtAlmacen", "C1"}, {"TxtProveedor", "C00001"}, {"TxtVendedor", "001"}},
+                              {New Object() {"ClArticulo", "C0003", "ClUds", 2D, "ClPrecio", 5D}}), String.Join(" | ", Avisos))
+        Assert.Equal(Antes + 2D, Stock("C0003", "C1"))
+        Dim Total = CDec(Valor("SELECT Liquido FROM {0}.AlbaranesCompra WHERE ID = 'CALB000001'"))
+
+        Dim F = Programa.AbreVentana("MnuConformacion")
+        Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        ' The supplier filters the list of notes to match; then its note is checked.
+        Escribe(F, "TxtProveedor", "C00001")
+        Dim Lista = Campo(Of Pribeza.WinForms.ListView)(F, "LstAlbaranes")
+        Dim Indice = Enumerable.Range(0, Lista.VirtualListSize).First(Function(i) CStr(Lista.GetVirtualValue(i, "ID")).Trim = "CALB000001")
+        ' The user's double click on the row: the list checks it and tells the window.
+        Assert.True(Lista.SetVirtualItemCheck(Indice, True), String.Join(" | ", Avisos))
+        Lista.OnVirtualCheckChanged(EventArgs.Empty)
+        Application.DoEvents()
+        Escribe(F, "TxtFactura", "CFRA-1")
+        Escribe(F, "TxtFechaFra", "10/12/2026")
+        Escribe(F, "TxtFechaOperacion", "10/12/2026")
+        Escribe(F, "TxtFechaContable", "10/12/2026")
+        Escribe(F, "TxtFormaPago", "001")
+        Escribe(F, "TxtImporte", CStr(Total))
+        ' The due date comes from Main.GetVcto, which the stand-in can't resolve for a datetime argument (reported):
+        ' it is typed in the due-date grid, as the user may.
+        Assert.True(Celda(F, Rejilla(F, "DgvVencimientos"), 0, "ClFechaVto", New Date(2026, 12, 10)), String.Join(" | ", Avisos))
+        Sies.Add("¿Realizar factura?")
+        Boton(F, "TsExecute").PerformClick()
+        Application.DoEvents()
+        ' The window opens the new invoice in FrmFacturasRecibidas.
+        For Each Abierta In Application.OpenForms.OfType(Of FENLEREN.Windows.Movimientos.Contabilidad.FrmFacturasRecibidas).ToList
+            Abierta.Modified = False
+            Programa.Cierra(Abierta)
+        Next
+        Programa.Cierra(F)
+        Assert.Equal(12.1D, CDec(Valor("SELECT ImporteTotal FROM {0}.FacturasRecibidas WHERE NFra = 'CFRA-1' AND Proveedor = 'C00001'")))
+        Assert.Equal(10D, CDec(Valor("SELECT ImporteBase FROM {0}.FacturasRecibidas WHERE NFra = 'CFRA-1' AND Proveedor = 'C00001'")))
+        Assert.True(CBool(Valor("SELECT Conformado FROM {0}.AlbaranesCompra WHERE ID = 'CALB000001'")))
     End Sub
 
 End Class

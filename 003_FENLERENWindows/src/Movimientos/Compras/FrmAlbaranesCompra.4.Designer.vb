@@ -169,7 +169,7 @@ Partial Class FrmAlbaranesCompra
         'CmbIvaPortes
         '
         Me.CmbIvaPortes.BackColor = System.Drawing.Color.Empty
-        Me.CmbIvaPortes.ContentType = Pribeza.WinForms.DbContentType.SystemTranslationTable
+        Me.CmbIvaPortes.ContentType = Pribeza.WinForms.DbContentType.Iva
         Me.CmbIvaPortes.DataBaseField = "IvaPortes"
         Me.CmbIvaPortes.DataBaseValue = Nothing
         Me.CmbIvaPortes.Dock = System.Windows.Forms.DockStyle.Fill

@@ -506,7 +506,7 @@ Partial Class FrmAlbaranesCompra
         'CmbTipoNif
         '
         Me.CmbTipoNif.BackColor = System.Drawing.Color.Empty
-        Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.LongString
+        Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.NullableIndex
         Me.CmbTipoNif.DataBaseField = "PrTipoNIF"
         Me.CmbTipoNif.DataBaseValue = Nothing
         Me.CmbTipoNif.Dock = System.Windows.Forms.DockStyle.Fill
@@ -693,7 +693,7 @@ Partial Class FrmAlbaranesCompra
         'CmbPais
         '
         Me.CmbPais.BackColor = System.Drawing.Color.Empty
-        Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.StaticData
+        Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.Key
         Me.CmbPais.DataBaseField = "Pais"
         Me.CmbPais.DataBaseValue = Nothing
         Me.CmbPais.Dock = System.Windows.Forms.DockStyle.Fill

@@ -40,7 +40,9 @@ Namespace Movimientos.Compras
                         ' Each row Tag holds the ListViewItems of the documents grouped in that
                         ' row, and every one of them is read and checked.
                         For Each row As DGVRow In Me.DgvDetalle.Rows
-                            For Each DGVItem As System.Windows.Forms.ListViewItem In row.Tag
+                            ' The row's Tag lists its origin lines; each origin line's Tag is its document's item.
+                            For Each Origen As DGVRow In CType(row.Tag, IEnumerable)
+                                Dim DGVItem As System.Windows.Forms.ListViewItem = CType(Origen.Tag, System.Windows.Forms.ListViewItem)
                                 ' Any item whose text is not "Alb" is read as a purchase return,
                                 ' so a new document kind would be looked up in the returns table.
                                 If DGVItem.Text = "Alb" Then
