@@ -139,6 +139,26 @@ Partial Public Class FrmPartesProduccion
         End If
     End Sub
 
+    ' The lot and location buttons list the stock to pick from, after FrmMovimientosAlmacen: consumptions leave the
+    ' warehouse (factor -1), by-products enter it (factor 1).
+    Private Sub DGVConsumos_CellButtonClick(sender As Object, e As CellButtonClickEventArgs) Handles DGVConsumos.CellButtonClick
+        Select Case e.ColumnIndex
+            Case Me.ClCoUbicacion.ColumnIndex
+                Me.BasesConsumos.ShowUbicaciones(Me, Me.DB.ID, e.RowIndex, -1, Nothing)
+            Case Me.ClCoLote.ColumnIndex
+                Me.BasesConsumos.ShowLotes(Me, Me.DB.ID, e.RowIndex, -1, Nothing)
+        End Select
+    End Sub
+
+    Private Sub DGVSubProductos_CellButtonClick(sender As Object, e As CellButtonClickEventArgs) Handles DGVSubProductos.CellButtonClick
+        Select Case e.ColumnIndex
+            Case Me.ClSuUbicacion.ColumnIndex
+                Me.BasesSubProductos.ShowUbicaciones(Me, Me.DB.ID, e.RowIndex, 1, Nothing)
+            Case Me.ClSuLote.ColumnIndex
+                Me.BasesSubProductos.ShowLotes(Me, Me.DB.ID, e.RowIndex, 1, Nothing)
+        End Select
+    End Sub
+
     Private Sub DGVConsumos_CellValidating(ByVal sender As Object, ByVal e As DGVCellValidatingEventArgs) Handles DGVConsumos.CellValidating
         Select Case e.ColumnIndex
             Case ClCoArticulo.ColumnIndex
