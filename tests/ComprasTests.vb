@@ -153,7 +153,10 @@ Public Class ComprasTests
     Private Shared Function Acepta(F As Form, Nombre As String, Texto As String) As Boolean
         Dim C = Campo(Of Control)(F, Nombre)
         C.Focus()
-        C.Text = Texto
+        ' Typed over the selection, as the keyboard does (a code box's Text setter looks the code up first).
+        Dim Caja = DirectCast(C, TextBoxBase)
+        Caja.SelectAll()
+        Caja.SelectedText = Texto
         Dim Ev As New System.ComponentModel.CancelEventArgs
         GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {Ev})
         Application.DoEvents()
@@ -419,14 +422,16 @@ Public Class ComprasTests
     End Function
 
     ''' <summary>
-    ''' What the windows' own checks refuse: the order window an article that is not in the database, with its message
-    ''' in the cell; the transfer window the origin warehouse as destination.
+    ''' What the windows' own checks refuse: the order window a supplier and an article that are not in the database,
+    ''' each with its message; the transfer window the origin warehouse as destination.
     ''' </summary>
     <Fact>
-    Public Sub UnArticuloInexistenteOUnTraspasoAlMismoAlmacenSeRechazan()
+    Public Sub UnProveedorOArticuloInexistenteOUnTraspasoAlMismoAlmacenSeRechazan()
         Datos()
         Dim F = Programa.AbreVentana("MnuPedProveedor")
         Escribe(F, "IdTxt", "CPED000099")
+        Assert.False(Acepta(F, "TxtProveedor", "C99999"))
+        Assert.Equal("El Código de Proveedor que ha indicado no existe en la base de datos.", Aviso(F, "TxtProveedor"))
         Escribe(F, "TxtAlmacen", "C1")
         Dim G = Rejilla(F, "DgvArticulos")
         Assert.False(Celda(F, G, 0, "ClArticulo", "C9999"))
