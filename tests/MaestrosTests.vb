@@ -23,6 +23,21 @@ Public Class MaestrosTests
         Return CType(Programa.AbreVentana(Opcion), BaseWindow)
     End Function
 
+    ''' <summary>A row of a master table, made through its data class unless this run's company has it.</summary>
+    Private Shared Sub Nuevo(Tabla As Pribeza.Data.DataTable, Id As String, Nombre As String)
+        Using Tabla
+            Tabla.Read(Id)
+            If Tabla.Found Then Return
+            Tabla.Item("Nombre") = Nombre
+            Assert.True(Tabla.Update(), Tabla.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>Closes the window, dropping what a failed step left unsaved.</summary>
+    Private Shared Sub Cierra(Ventana As BaseWindow)
+        Respondiendo(DialogResult.No, Sub() Programa.Cierra(Ventana))
+    End Sub
+
     ''' <summary>Types the code in the window's ID box and leaves it, which loads the record or starts a new one.</summary>
     Private Shared Function Codigo(Ventana As BaseWindow, Valor As String) As Boolean
         Ventana.IDTextBox.Text = Valor
@@ -100,7 +115,7 @@ Public Class MaestrosTests
             Ventana.DB.Read(Id)
             Assert.False(Ventana.DB.Found())
         Finally
-            Programa.Cierra(Ventana)
+            Cierra(Ventana)
         End Try
     End Sub
 
@@ -160,7 +175,86 @@ Public Class MaestrosTests
             Assert.True(Codigo(Ventana, Id))
             Assert.True(Borra(Ventana))
         Finally
-            Programa.Cierra(Ventana)
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A supplier (the creditor's form with its purchases): kept with its NIF letter, read back; another supplier with
+    ''' that NIF is warned; deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub UnProveedorGuardaSuNifYAvisaDelDuplicado()
+        Dim Ventana = Abre("MnuProveedores")
+        Try
+            Assert.True(Codigo(Ventana, "MP1"))
+            Dim Id = Ventana.IDTextBox.Text
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "SUMINISTROS"
+            Dim Nif = Campo(Of Control)(Ventana, "TxtNIF")
+            Nif.Text = "11111111"
+            Deja(Nif)
+            Assert.Equal("11111111H", Nif.Text)
+            Assert.True(Ventana.Save(), "El proveedor no se guardó")
+            Ventana.ClearForm()
+
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal("SUMINISTROS", Campo(Of Control)(Ventana, "TxtNombre").Text)
+            Assert.Equal("11111111H", Nif.Text)
+            Ventana.ClearForm()
+
+            Assert.True(Codigo(Ventana, "MP2"))
+            Nif.Text = "11111111H"
+            Deja(Nif)
+            Assert.Equal("El NIF/DNI que ha proporcionado se encuentra duplicado.", Aviso(Ventana, Nif))
+            Respondiendo(DialogResult.No, Sub() Ventana.ClearForm())
+
+            Assert.True(Codigo(Ventana, Id))
+            Assert.True(Borra(Ventana))
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' An article of an existing family (its name shown beside the code) is kept and read back; a family code that
+    ''' does not exist is refused with the form's message; an article without a name is not saved.
+    ''' </summary>
+    <Fact>
+    Public Sub UnArticuloGuardaSuFamiliaYRechazaUnaFamiliaQueNoExiste()
+        Programa.VentanaPrincipal()
+        ' What an article refers to: a family, a VAT type and a unit of measure of the company.
+        Nuevo(New FENLEREN.Data.Maestros.Articulos.Familias, "MAF", "FAMILIA DE PRUEBA")
+        Nuevo(New FENLEREN.Data.Maestros.Tesoreria.Impuestos, "M1", "IVA DE PRUEBA")
+        Nuevo(New FENLEREN.Data.Maestros.Articulos.UnidMedidas, "M1", "UNIDAD DE PRUEBA")
+        Dim Ventana = Abre("MnuArticulos")
+        Try
+            Assert.True(Codigo(Ventana, "MAR01"))
+            Dim Id = Ventana.IDTextBox.Text
+            Dim Familia = Campo(Of Control)(Ventana, "TxtFamilia")
+            ' The box takes no code that its table lacks.
+            Familia.Text = "MZZ"
+            Assert.Equal("", Familia.Text)
+            Assert.Equal("El Código de Familia que ha indicado no existe en la base de datos.", Ventana.ErrorProvider.GetError(Familia))
+            Familia.Text = "MAF"
+            Deja(Familia)
+            Assert.Equal("", Ventana.ErrorProvider.GetError(Familia))
+            Assert.Equal("FAMILIA DE PRUEBA", Campo(Of Control)(Ventana, "TxtNombreFamilia").Text)
+            ' Without a name, VAT type or unit it is not saved, and the boxes tell why.
+            Assert.False(Ventana.Save())
+            Dim Iva = Campo(Of Pribeza.WinForms.ComboBox)(Ventana, "CmbIVA")
+            Assert.Equal("Debe indicar un Tipo de IVA.", Ventana.ErrorProvider.GetError(Iva))
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "TORNILLO"
+            Iva.IdValue = "M1"
+            Campo(Of Pribeza.WinForms.ComboBox)(Ventana, "CmbUdMedida").IdValue = "M1"
+            Assert.True(Ventana.Save(), "El artículo no se guardó")
+            Ventana.ClearForm()
+
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal("TORNILLO", Campo(Of Control)(Ventana, "TxtNombre").Text)
+            Assert.Equal("000MAF", Familia.Text)
+            Assert.True(Borra(Ventana))
+        Finally
+            Cierra(Ventana)
         End Try
     End Sub
 
