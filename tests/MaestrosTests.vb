@@ -20,6 +20,8 @@ Public Class MaestrosTests
     ''' <summary>The master window the menu item opens (the main window shown first, so it is not taken for it).</summary>
     Private Shared Function Abre(Opcion As String) As BaseWindow
         Programa.VentanaPrincipal()
+        ' The culture the main window was opened in (xunit may run this test on another thread).
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
         Return CType(Programa.AbreVentana(Opcion), BaseWindow)
     End Function
 
@@ -252,6 +254,72 @@ Public Class MaestrosTests
             Assert.True(Codigo(Ventana, Id))
             Assert.Equal("TORNILLO", Campo(Of Control)(Ventana, "TxtNombre").Text)
             Assert.Equal("000MAF", Familia.Text)
+            Assert.True(Borra(Ventana))
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>Runs the action; the modal dialog it opens is filled by Rellena (which then accepts or closes it).</summary>
+    Private Shared Sub ConDialogo(Rellena As Action(Of Form), Accion As Action)
+        Dim Reloj As New Timer With {.Interval = 100}
+        AddHandler Reloj.Tick, Sub()
+                                   Dim Dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.Modal)
+                                   If Dlg Is Nothing Then Return
+                                   Reloj.Stop()
+                                   Rellena(Dlg)
+                               End Sub
+        Reloj.Start()
+        Try
+            Accion()
+        Finally
+            Reloj.Stop()
+            Reloj.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' An employee's absences (issue 23): one added through the absence dialog is listed under its year with the
+    ''' days it counts, the selection enables edit and delete, and deleting it (confirmed) takes it off the table.
+    ''' </summary>
+    <Fact>
+    Public Sub LasAusenciasDeUnEmpleadoSeAnadenSeCuentanPorAnoYSeBorran()
+        Dim Ventana = Abre("MnuEmpleados")
+        Try
+            Assert.True(Codigo(Ventana, "ME1"))
+            Dim Id = Ventana.IDTextBox.Text
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "ANA"
+            Campo(Of Control)(Ventana, "TxtDNI").Text = "22222222"
+            Assert.True(Ventana.Save(), "El empleado no se guardó")
+
+            ' The absences tab, as the user opens it.
+            Dim Pestaña = Campo(Of TabPage)(Ventana, "TbpAusencias")
+            CType(Pestaña.Parent, TabControl).SelectedTab = Pestaña
+            Application.DoEvents()
+            Dim Barra = Campo(Of ToolStrip)(Ventana, "ToolStripAusencias")
+            ConDialogo(Sub(Dlg)
+                           Campo(Of Pribeza.WinForms.DatePicker)(Dlg, "TxtDesdeFecha").DateValue = New Date(2026, 3, 2)
+                           Campo(Of Pribeza.WinForms.DatePicker)(Dlg, "TxtHastaFecha").DateValue = New Date(2026, 3, 6)
+                           Campo(Of Control)(Dlg, "TxtNotas").Text = "GRIPE"
+                           Campo(Of Button)(Dlg, "CmdAceptar").PerformClick()
+                       End Sub, Sub() Barra.Items("TsAddAusencia").PerformClick())
+
+            Dim Lista = Campo(Of ListView)(Ventana, "LstAusencias")
+            Assert.Equal(1, Lista.Items.Count)
+            Assert.Equal("2026: 5 días", Lista.Items(0).Group.Header)
+            Assert.Equal("GRIPE", Lista.Items(0).SubItems(3).Text)
+            Assert.False(Barra.Items("TsRemoveAusencia").Enabled)
+            Lista.Items(0).Selected = True
+            Application.DoEvents()
+            Assert.True(Barra.Items("TsEditAusencia").Enabled)
+            Assert.True(Barra.Items("TsRemoveAusencia").Enabled)
+
+            Dim Vistos = Respondiendo(DialogResult.Yes, Sub() Barra.Items("TsRemoveAusencia").PerformClick())
+            Assert.Contains(Vistos, Function(V) V.Contains("Se va a eliminar la ausencia seleccionada"))
+            Assert.Equal(0, Lista.Items.Count)
+            Using Ausencias As New FENLEREN.Data.Maestros.RRHH.Empleados_Ausencias With {.Empleado = Id}
+                Assert.Equal(0, CInt(Ausencias.ICONN.ExecuteScalar("SELECT COUNT(*) FROM " & FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema & ".Empleados_Ausencias WHERE Empleado=@E", {New SqlClient.SqlParameter("@E", Id)})))
+            End Using
             Assert.True(Borra(Ventana))
         Finally
             Cierra(Ventana)

@@ -6,6 +6,141 @@ Partial Public Class FrmEmpleados
     ' Handlers of the employee form, after FrmOperarios (name, DNI, postal code, e-mail),
     ' FrmClientes (contacts grid), FrmRPagos (IBAN dialog) and FrmMovCaja (combos reloaded after their master is edited).
 
+#Region " Ausencias"
+
+    ' The absences list, after FrmClientes' branch list (LstObras: toolbar, keys, enabled buttons): each absence is a
+    ' row of TAusencias (Empleados_Ausencias) of the employee shown, edited in DlgAusencias, grouped by year
+    ' (Ejercicio) in DCAusencias with its days added up in DCTotales.
+
+    Protected Overrides Sub OnDBLoadFields(ByVal e As System.EventArgs)
+        LoadAusencias()
+        MyBase.OnDBLoadFields(e)
+    End Sub
+
+    Protected Overrides Sub OnDBClearFields(ByVal e As System.EventArgs)
+        LoadAusencias()
+        MyBase.OnDBClearFields(e)
+    End Sub
+
+    Private Sub LoadAusencias()
+        LstAusencias.BeginUpdate()
+        LstAusencias.SelectedIndices.Clear()
+        LstAusencias.Items.Clear()
+        LstAusencias.Groups.Clear()
+        DCAusencias = New Dictionary(Of String, ListViewGroup)
+        DCTotales = New Dictionary(Of ListViewGroup, Integer)
+        Using R As System.Data.Common.DbDataReader = Pribeza.Data.IConn.DefaultConnection.ExecuteRead("SELECT ID, Tipo, Ejercicio, DesdeFecha, HastaFecha, ComputoDias, Notas FROM " &
+                FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema & ".Empleados_Ausencias WHERE Empleado=@Empleado ORDER BY DesdeFecha", {New SqlClient.SqlParameter("@Empleado", IDTextBox.Text)})
+            While R IsNot Nothing AndAlso R.Read()
+                Dim Grupo As ListViewGroup = Nothing
+                If Not DCAusencias.TryGetValue(R("Ejercicio").ToString, Grupo) Then
+                    Grupo = LstAusencias.Groups.Add(R("Ejercicio").ToString, R("Ejercicio").ToString)
+                    DCAusencias.Add(R("Ejercicio").ToString, Grupo)
+                    DCTotales.Add(Grupo, 0)
+                End If
+                Dim Item As New ListViewItem(CDate(R("DesdeFecha")).ToShortDateString, Grupo) With {.Name = R("ID").ToString, .Tag = CType(CByte(R("Tipo")), FENLEREN.Data.Maestros.RRHH.TiposAusencias)}
+                Item.SubItems.Add(CDate(R("HastaFecha")).ToShortDateString)
+                Item.SubItems.Add(R("ComputoDias").ToString)
+                Item.SubItems.Add(R("Notas").ToString)
+                LstAusencias.Items.Add(Item)
+                DCTotales(Grupo) += CInt(R("ComputoDias"))
+            End While
+        End Using
+        ' Each year's header tells the days of absence counted in it.
+        For Each Par In DCAusencias
+            Par.Value.Header = String.Format("{0}: {1} días", Par.Key, DCTotales(Par.Value))
+        Next
+        LstAusencias.EndUpdate()
+    End Sub
+
+    ''' <summary>
+    ''' The absence dialog for a new absence (Item Nothing) or the selected one; accepted, the row is kept in
+    ''' Empleados_Ausencias and the list read again.
+    ''' </summary>
+    Private Sub EditaAusencia(Item As ListViewItem)
+        Using Dlg As New DlgAusencias
+            TAusencias.Empleado = IDTextBox.Text
+            If Item IsNot Nothing Then
+                If Not TAusencias.Read(Item.Name) OrElse Not TAusencias.Found Then Return
+                Dlg.CmbTipo.SelectedIndex = TAusencias.Tipo
+                Dlg.TxtDesdeFecha.DateValue = TAusencias.DesdeFecha
+                Dlg.TxtHastaFecha.DateValue = TAusencias.HastaFecha
+                Dlg.TxtDias.Value = TAusencias.ComputoDias
+                Dlg.TxtNotas.Text = TAusencias.Notas
+            End If
+            If Dlg.ShowDialog(Me) <> DialogResult.OK Then Return
+            TAusencias.Read(If(Item Is Nothing, ".", Item.Name))
+            TAusencias.Empleado = IDTextBox.Text
+            TAusencias.Tipo = CType(Dlg.CmbTipo.SelectedIndex, FENLEREN.Data.Maestros.RRHH.TiposAusencias)
+            TAusencias.Ejercicio = CStr(Dlg.TxtEjercicio.Value)
+            TAusencias.DesdeFecha = Dlg.TxtDesdeFecha.DateValue.Value
+            TAusencias.HastaFecha = Dlg.TxtHastaFecha.DateValue.Value
+            TAusencias.ComputoDias = CShort(Dlg.TxtDias.Value)
+            TAusencias.Notas = Dlg.TxtNotas.Text
+            If Not TAusencias.Update() Then Tools.Tools.ShowDbErrorMessage(TAusencias.ICONN.LastErrorMsg)
+        End Using
+        LoadAusencias()
+    End Sub
+
+    Private Sub TsAddAusencia_Click(sender As Object, e As EventArgs) Handles TsAddAusencia.Click
+        ' An absence belongs to a saved employee.
+        If Not AskForSave(SaveReasons.SubDialog) OrElse Not DB.Found Then Return
+        EditaAusencia(Nothing)
+    End Sub
+
+    Private Sub TsEditAusencia_Click(sender As Object, e As EventArgs) Handles TsEditAusencia.Click
+        If LstAusencias.SelectedItems.Count = 0 Then Return
+        EditaAusencia(LstAusencias.SelectedItems(0))
+    End Sub
+
+    Private Sub TsRemoveAusencia_Click(sender As Object, e As EventArgs) Handles TsRemoveAusencia.Click
+        If LstAusencias.SelectedItems.Count = 0 Then Return
+        Dim Cancela As New System.ComponentModel.CancelEventArgs
+        LstAusencias_ItemRemoving(LstAusencias, Cancela)
+        If Not Cancela.Cancel Then LoadAusencias()
+    End Sub
+
+    Private Sub LstAusencias_ItemRemoving(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles LstAusencias.ItemRemoving
+        ' No is the default button, so pressing Enter does not delete.
+        If MessageBox.Show("Se va a eliminar la ausencia seleccionada" & vbNewLine & "¿Desea Continuar?", "¿Borrar ausencia?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then
+            e.Cancel = True
+            Return
+        End If
+        TAusencias.Empleado = IDTextBox.Text
+        For Each Item As ListViewItem In LstAusencias.SelectedItems
+            If Not TAusencias.Delete(Item.Name) Then
+                Tools.Tools.ShowDbErrorMessage(TAusencias.ICONN.LastErrorMsg)
+                e.Cancel = True
+                Return
+            End If
+        Next
+    End Sub
+
+    Private Sub LstAusencias_ItemActivate(sender As Object, e As EventArgs) Handles LstAusencias.ItemActivate
+        TsEditAusencia.PerformClick()
+    End Sub
+
+    Private Sub LstAusencias_KeyDown(sender As Object, e As KeyEventArgs) Handles LstAusencias.KeyDown
+        ' Delete and Backspace delete, Insert adds; the key press is kept from the list.
+        If e.KeyCode = Keys.Delete OrElse e.KeyCode = Keys.Back Then
+            e.Handled = True
+            e.SuppressKeyPress = True
+            TsRemoveAusencia.PerformClick()
+        ElseIf e.KeyCode = Keys.Insert Then
+            e.Handled = True
+            e.SuppressKeyPress = True
+            TsAddAusencia.PerformClick()
+        End If
+    End Sub
+
+    Private Sub LstAusencias_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LstAusencias.SelectedIndexChanged
+        ' Edit and delete need a selected absence.
+        TsEditAusencia.Enabled = LstAusencias.SelectedItems.Count > 0
+        TsRemoveAusencia.Enabled = LstAusencias.SelectedItems.Count > 0
+    End Sub
+
+#End Region
+
 #Region "Validaciones"
 
     Private Sub ClearErrorText(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNombre.Validated, TxtDNI.Validated
