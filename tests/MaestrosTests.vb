@@ -101,6 +101,24 @@ Public Class MaestrosTests
     <InlineData("MnuDivisas", "TxtDescripción", "M1")>
     <InlineData("MnuCajas", "TxtDescripción", "M1")>
     <InlineData("MnuTiposPago", "TxtDescripción", "M1")>
+    <InlineData("MnuPaises", "TxtNombre", "M1")>
+    <InlineData("MnuAlmacenes", "TxtNombre", "M1")>
+    <InlineData("MnuTarifas", "TxtNombre", "M1")>
+    <InlineData("MnuAtributos", "TxtNombre", "M1")>
+    <InlineData("MnuLineasNegocio", "TxtNombre", "M1")>
+    <InlineData("MnuAranceles", "TxtNombre", "M1")>
+    <InlineData("MnuTiposArticulo", "TxtDescripcion", "M1")>
+    <InlineData("MnuModelosArt", "TxtDescripcion", "M1")>
+    <InlineData("MnuCanalEntradaCRM", "txtNombre", "M1")>
+    <InlineData("MnuMotivoSalidaCRM", "txtNombre", "M1")>
+    <InlineData("MnuTipoActividadCrm", "txtNombre", "M1")>
+    <InlineData("MnuUndNegocioCRM", "txtNombre", "M1")>
+    <InlineData("MnuResultadosCRM", "txtNombre", "M1")>
+    <InlineData("MnuCategoriasCRM", "txtNombre", "M1")>
+    <InlineData("MnuCompañiasCredito", "TxtNombre", "M1")>
+    <InlineData("AutomatedMenuItem4", "TxtDescripcion", "M1")>
+    <InlineData("AutomatedMenuItem3", "TxtDescripcion", "M1")>
+    <InlineData("MnuOperarios", "TxtNombre", "M1")>
     Public Sub UnMaestroSimpleGuardaEncuentraYBorraSuRegistro(Opcion As String, Nombre As String, Cod As String)
         Dim Ventana = Abre(Opcion)
         Try
