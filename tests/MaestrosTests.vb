@@ -344,4 +344,49 @@ Public Class MaestrosTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A customer's contacts grid: an e-mail that is not one is kept from the cell with the form's message; a good
+    ''' one is taken, and the contact is saved with the customer and read back with it.
+    ''' </summary>
+    <Fact>
+    Public Sub LosContactosDeUnClienteRechazanUnCorreoMalFormadoYSeGuardanConEl()
+        Dim Ventana = Abre("MnuClientes")
+        Try
+            Assert.True(Codigo(Ventana, "MC3"))
+            Dim Id = Ventana.IDTextBox.Text
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "LUIS"
+            Dim G = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DGVContactos")
+            Dim Pagina As Control = G
+            While Not TypeOf Pagina Is TabPage
+                Pagina = Pagina.Parent
+            End While
+            CType(Pagina.Parent, TabControl).SelectedTab = CType(Pagina, TabPage)
+            Application.DoEvents()
+
+            Dim Editar = Function(Col As Integer, Valor As Object) As Boolean
+                             G.CurrentCell = G.Rows(0).Cells(Col)
+                             G.BeginEdit()
+                             G.EditorValue = Valor
+                             Return Ventana.ValidateChildren()
+                         End Function
+            Assert.True(Editar(0, "PEPE"))
+            Assert.False(Editar(4, "pepe@"))
+            Assert.Equal("El Formato del Correo electrónico no parece correcto. Revíselo antes de continuar.", G.Rows(0).Cells(4).ErrorText)
+            Assert.True(Editar(4, "pepe@ejemplo.es"))
+            Assert.True(Ventana.Save(), "El cliente no se guardó")
+
+            Dim Contactos = Function() CInt(Ventana.DB.ICONN.ExecuteScalar("SELECT COUNT(*) FROM " & FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema & ".Contactos WHERE Cliente=@C AND Email='pepe@ejemplo.es'", {New SqlClient.SqlParameter("@C", Id)}))
+            Assert.Equal(1, Contactos())
+            Ventana.ClearForm()
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal("PEPE", G.Rows(0).Cells(0).Value)
+            Assert.True(Borra(Ventana))
+            ' The stand-in's company schema has no foreign key from Contactos to Clientes, so the contact is left
+            ' behind: it is taken away here for the next run.
+            Ventana.DB.ICONN.ExecuteNonQuery("DELETE FROM " & FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema & ".Contactos WHERE Cliente=@C", {New SqlClient.SqlParameter("@C", Id)})
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
 End Class
