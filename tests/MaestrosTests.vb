@@ -20,8 +20,25 @@ Public Class MaestrosTests
     ''' <summary>The master window the menu item opens (the main window shown first, so it is not taken for it).</summary>
     Private Shared Function Abre(Opcion As String) As BaseWindow
         Programa.VentanaPrincipal()
+        ' The culture the main window was opened in (xunit may run this test on another thread).
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
         Return CType(Programa.AbreVentana(Opcion), BaseWindow)
     End Function
+
+    ''' <summary>A row of a master table, made through its data class unless this run's company has it.</summary>
+    Private Shared Sub Nuevo(Tabla As Pribeza.Data.DataTable, Id As String, Nombre As String)
+        Using Tabla
+            Tabla.Read(Id)
+            If Tabla.Found Then Return
+            Tabla.Item("Nombre") = Nombre
+            Assert.True(Tabla.Update(), Tabla.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>Closes the window, dropping what a failed step left unsaved.</summary>
+    Private Shared Sub Cierra(Ventana As BaseWindow)
+        Respondiendo(DialogResult.No, Sub() Programa.Cierra(Ventana))
+    End Sub
 
     ''' <summary>Types the code in the window's ID box and leaves it, which loads the record or starts a new one.</summary>
     Private Shared Function Codigo(Ventana As BaseWindow, Valor As String) As Boolean
@@ -84,6 +101,24 @@ Public Class MaestrosTests
     <InlineData("MnuDivisas", "TxtDescripción", "M1")>
     <InlineData("MnuCajas", "TxtDescripción", "M1")>
     <InlineData("MnuTiposPago", "TxtDescripción", "M1")>
+    <InlineData("MnuPaises", "TxtNombre", "M1")>
+    <InlineData("MnuAlmacenes", "TxtNombre", "M1")>
+    <InlineData("MnuTarifas", "TxtNombre", "M1")>
+    <InlineData("MnuAtributos", "TxtNombre", "M1")>
+    <InlineData("MnuLineasNegocio", "TxtNombre", "M1")>
+    <InlineData("MnuAranceles", "TxtNombre", "M1")>
+    <InlineData("MnuTiposArticulo", "TxtDescripcion", "M1")>
+    <InlineData("MnuModelosArt", "TxtDescripcion", "M1")>
+    <InlineData("MnuCanalEntradaCRM", "txtNombre", "M1")>
+    <InlineData("MnuMotivoSalidaCRM", "txtNombre", "M1")>
+    <InlineData("MnuTipoActividadCrm", "txtNombre", "M1")>
+    <InlineData("MnuUndNegocioCRM", "txtNombre", "M1")>
+    <InlineData("MnuResultadosCRM", "txtNombre", "M1")>
+    <InlineData("MnuCategoriasCRM", "txtNombre", "M1")>
+    <InlineData("MnuCompañiasCredito", "TxtNombre", "M1")>
+    <InlineData("AutomatedMenuItem4", "TxtDescripcion", "M1")>
+    <InlineData("AutomatedMenuItem3", "TxtDescripcion", "M1")>
+    <InlineData("MnuOperarios", "TxtNombre", "M1")>
     Public Sub UnMaestroSimpleGuardaEncuentraYBorraSuRegistro(Opcion As String, Nombre As String, Cod As String)
         Dim Ventana = Abre(Opcion)
         Try
@@ -100,7 +135,7 @@ Public Class MaestrosTests
             Ventana.DB.Read(Id)
             Assert.False(Ventana.DB.Found())
         Finally
-            Programa.Cierra(Ventana)
+            Cierra(Ventana)
         End Try
     End Sub
 
@@ -160,7 +195,197 @@ Public Class MaestrosTests
             Assert.True(Codigo(Ventana, Id))
             Assert.True(Borra(Ventana))
         Finally
-            Programa.Cierra(Ventana)
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A supplier (the creditor's form with its purchases): kept with its NIF letter, read back; another supplier with
+    ''' that NIF is warned; deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub UnProveedorGuardaSuNifYAvisaDelDuplicado()
+        Dim Ventana = Abre("MnuProveedores")
+        Try
+            Assert.True(Codigo(Ventana, "MP1"))
+            Dim Id = Ventana.IDTextBox.Text
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "SUMINISTROS"
+            Dim Nif = Campo(Of Control)(Ventana, "TxtNIF")
+            Nif.Text = "11111111"
+            Deja(Nif)
+            Assert.Equal("11111111H", Nif.Text)
+            Assert.True(Ventana.Save(), "El proveedor no se guardó")
+            Ventana.ClearForm()
+
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal("SUMINISTROS", Campo(Of Control)(Ventana, "TxtNombre").Text)
+            Assert.Equal("11111111H", Nif.Text)
+            Ventana.ClearForm()
+
+            Assert.True(Codigo(Ventana, "MP2"))
+            Nif.Text = "11111111H"
+            Deja(Nif)
+            Assert.Equal("El NIF/DNI que ha proporcionado se encuentra duplicado.", Aviso(Ventana, Nif))
+            Respondiendo(DialogResult.No, Sub() Ventana.ClearForm())
+
+            Assert.True(Codigo(Ventana, Id))
+            Assert.True(Borra(Ventana))
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' An article of an existing family (its name shown beside the code) is kept and read back; a family code that
+    ''' does not exist is refused with the form's message; an article without a name is not saved.
+    ''' </summary>
+    <Fact>
+    Public Sub UnArticuloGuardaSuFamiliaYRechazaUnaFamiliaQueNoExiste()
+        Programa.VentanaPrincipal()
+        ' What an article refers to: a family, a VAT type and a unit of measure of the company.
+        Nuevo(New FENLEREN.Data.Maestros.Articulos.Familias, "MAF", "FAMILIA DE PRUEBA")
+        Nuevo(New FENLEREN.Data.Maestros.Tesoreria.Impuestos, "M1", "IVA DE PRUEBA")
+        Nuevo(New FENLEREN.Data.Maestros.Articulos.UnidMedidas, "M1", "UNIDAD DE PRUEBA")
+        Dim Ventana = Abre("MnuArticulos")
+        Try
+            Assert.True(Codigo(Ventana, "MAR01"))
+            Dim Id = Ventana.IDTextBox.Text
+            Dim Familia = Campo(Of Control)(Ventana, "TxtFamilia")
+            ' The box takes no code that its table lacks.
+            Familia.Text = "MZZ"
+            Assert.Equal("", Familia.Text)
+            Assert.Equal("El Código de Familia que ha indicado no existe en la base de datos.", Ventana.ErrorProvider.GetError(Familia))
+            Familia.Text = "MAF"
+            Deja(Familia)
+            Assert.Equal("", Ventana.ErrorProvider.GetError(Familia))
+            Assert.Equal("FAMILIA DE PRUEBA", Campo(Of Control)(Ventana, "TxtNombreFamilia").Text)
+            ' Without a name, VAT type or unit it is not saved, and the boxes tell why.
+            Assert.False(Ventana.Save())
+            Dim Iva = Campo(Of Pribeza.WinForms.ComboBox)(Ventana, "CmbIVA")
+            Assert.Equal("Debe indicar un Tipo de IVA.", Ventana.ErrorProvider.GetError(Iva))
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "TORNILLO"
+            Iva.IdValue = "M1"
+            Campo(Of Pribeza.WinForms.ComboBox)(Ventana, "CmbUdMedida").IdValue = "M1"
+            Assert.True(Ventana.Save(), "El artículo no se guardó")
+            Ventana.ClearForm()
+
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal("TORNILLO", Campo(Of Control)(Ventana, "TxtNombre").Text)
+            Assert.Equal("000MAF", Familia.Text)
+            Assert.True(Borra(Ventana))
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>Runs the action; the modal dialog it opens is filled by Rellena (which then accepts or closes it).</summary>
+    Private Shared Sub ConDialogo(Rellena As Action(Of Form), Accion As Action)
+        Dim Reloj As New Timer With {.Interval = 100}
+        AddHandler Reloj.Tick, Sub()
+                                   Dim Dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.Modal)
+                                   If Dlg Is Nothing Then Return
+                                   Reloj.Stop()
+                                   Rellena(Dlg)
+                               End Sub
+        Reloj.Start()
+        Try
+            Accion()
+        Finally
+            Reloj.Stop()
+            Reloj.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' An employee's absences (issue 23): one added through the absence dialog is listed under its year with the
+    ''' days it counts, the selection enables edit and delete, and deleting it (confirmed) takes it off the table.
+    ''' </summary>
+    <Fact>
+    Public Sub LasAusenciasDeUnEmpleadoSeAnadenSeCuentanPorAnoYSeBorran()
+        Dim Ventana = Abre("MnuEmpleados")
+        Try
+            Assert.True(Codigo(Ventana, "ME1"))
+            Dim Id = Ventana.IDTextBox.Text
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "ANA"
+            Campo(Of Control)(Ventana, "TxtDNI").Text = "22222222"
+            Assert.True(Ventana.Save(), "El empleado no se guardó")
+
+            ' The absences tab, as the user opens it.
+            Dim Pestaña = Campo(Of TabPage)(Ventana, "TbpAusencias")
+            CType(Pestaña.Parent, TabControl).SelectedTab = Pestaña
+            Application.DoEvents()
+            Dim Barra = Campo(Of ToolStrip)(Ventana, "ToolStripAusencias")
+            ConDialogo(Sub(Dlg)
+                           Campo(Of Pribeza.WinForms.DatePicker)(Dlg, "TxtDesdeFecha").DateValue = New Date(2026, 3, 2)
+                           Campo(Of Pribeza.WinForms.DatePicker)(Dlg, "TxtHastaFecha").DateValue = New Date(2026, 3, 6)
+                           Campo(Of Control)(Dlg, "TxtNotas").Text = "GRIPE"
+                           Campo(Of Button)(Dlg, "CmdAceptar").PerformClick()
+                       End Sub, Sub() Barra.Items("TsAddAusencia").PerformClick())
+
+            Dim Lista = Campo(Of ListView)(Ventana, "LstAusencias")
+            Assert.Equal(1, Lista.Items.Count)
+            Assert.Equal("2026: 5 días", Lista.Items(0).Group.Header)
+            Assert.Equal("GRIPE", Lista.Items(0).SubItems(3).Text)
+            Assert.False(Barra.Items("TsRemoveAusencia").Enabled)
+            Lista.Items(0).Selected = True
+            Application.DoEvents()
+            Assert.True(Barra.Items("TsEditAusencia").Enabled)
+            Assert.True(Barra.Items("TsRemoveAusencia").Enabled)
+
+            Dim Vistos = Respondiendo(DialogResult.Yes, Sub() Barra.Items("TsRemoveAusencia").PerformClick())
+            Assert.Contains(Vistos, Function(V) V.Contains("Se va a eliminar la ausencia seleccionada"))
+            Assert.Equal(0, Lista.Items.Count)
+            Using Ausencias As New FENLEREN.Data.Maestros.RRHH.Empleados_Ausencias With {.Empleado = Id}
+                Assert.Equal(0, CInt(Ausencias.ICONN.ExecuteScalar("SELECT COUNT(*) FROM " & FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema & ".Empleados_Ausencias WHERE Empleado=@E", {New SqlClient.SqlParameter("@E", Id)})))
+            End Using
+            Assert.True(Borra(Ventana))
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A customer's contacts grid: an e-mail that is not one is kept from the cell with the form's message; a good
+    ''' one is taken, and the contact is saved with the customer and read back with it.
+    ''' </summary>
+    <Fact>
+    Public Sub LosContactosDeUnClienteRechazanUnCorreoMalFormadoYSeGuardanConEl()
+        Dim Ventana = Abre("MnuClientes")
+        Try
+            Assert.True(Codigo(Ventana, "MC3"))
+            Dim Id = Ventana.IDTextBox.Text
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "LUIS"
+            Dim G = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DGVContactos")
+            Dim Pagina As Control = G
+            While Not TypeOf Pagina Is TabPage
+                Pagina = Pagina.Parent
+            End While
+            CType(Pagina.Parent, TabControl).SelectedTab = CType(Pagina, TabPage)
+            Application.DoEvents()
+
+            Dim Editar = Function(Col As Integer, Valor As Object) As Boolean
+                             G.CurrentCell = G.Rows(0).Cells(Col)
+                             G.BeginEdit()
+                             G.EditorValue = Valor
+                             Return Ventana.ValidateChildren()
+                         End Function
+            Assert.True(Editar(0, "PEPE"))
+            Assert.False(Editar(4, "pepe@"))
+            Assert.Equal("El Formato del Correo electrónico no parece correcto. Revíselo antes de continuar.", G.Rows(0).Cells(4).ErrorText)
+            Assert.True(Editar(4, "pepe@ejemplo.es"))
+            Assert.True(Ventana.Save(), "El cliente no se guardó")
+
+            Dim Contactos = Function() CInt(Ventana.DB.ICONN.ExecuteScalar("SELECT COUNT(*) FROM " & FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema & ".Contactos WHERE Cliente=@C AND Email='pepe@ejemplo.es'", {New SqlClient.SqlParameter("@C", Id)}))
+            Assert.Equal(1, Contactos())
+            Ventana.ClearForm()
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal("PEPE", G.Rows(0).Cells(0).Value)
+            Assert.True(Borra(Ventana))
+            ' The stand-in's company schema has no foreign key from Contactos to Clientes, so the contact is left
+            ' behind: it is taken away here for the next run.
+            Ventana.DB.ICONN.ExecuteNonQuery("DELETE FROM " & FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema & ".Contactos WHERE Cliente=@C", {New SqlClient.SqlParameter("@C", Id)})
+        Finally
+            Cierra(Ventana)
         End Try
     End Sub
 
