@@ -342,6 +342,7 @@ CREATE TABLE CODEMP.[Tickets] (
 	[PuntosObtenidos] int NOT NULL DEFAULT (0),
 	[PuntosConsumidos] int NOT NULL DEFAULT (0),
 	[PuntosDtoEnEuros] numeric(18,2) NOT NULL DEFAULT (0),
+	[Efectivo] AS (Entrega - Cambio),
 	[Pendiente] AS (Total - Pagado),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_Tickets PRIMARY KEY (ID)

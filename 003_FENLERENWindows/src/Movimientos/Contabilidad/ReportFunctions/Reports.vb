@@ -81,7 +81,7 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             ReportDefinition.AddColumn("sum(DF.total)", "importeTotal")
             ReportDefinition.AddColumn("sum(DF.irpf)", "IRPF")
 
-            ReportDefinition.GroupBy.Add("p.Nombre")
+            ReportDefinition.GroupBy.Add("p.NombreFiscal")
             ReportDefinition.GroupBy.Add("F.PrNif")
             ReportDefinition.GroupBy.Add("F.Proveedor")
             ReportDefinition.GroupBy.Add("p.Provincia")

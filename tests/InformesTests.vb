@@ -1,0 +1,390 @@
+Imports System.Windows.Forms
+Imports Xunit
+Imports CrystalDecisions.Shared
+Imports FENLEREN.Data
+Imports FENLEREN.Data.GlobalCompoments
+Imports FENLEREN.Windows.CommonDialogs
+
+''' <summary>
+''' The Informes menu (a menu item runs its ReportFunctions method: the filter window FindWindow, then FrmReportWindow
+''' with the data the ReportDefinition computed, shown by the Crystal Reports stand-in) and document printing
+''' (Components.PrintHelper with the company's template from Plantillas: preview, PDF, mail through the SMTP sink).
+''' Codes of this file start with "I".
+''' </summary>
+Public Class InformesTests
+
+#Region " Helpers "
+
+    ''' <summary>
+    ''' Clicks the report's menu item; when its filter window opens, the filters named get their values, the sort
+    ''' row (if given) its item, and the window is accepted with its own button (CmdBuscar). Any other modal window
+    ''' (a message) is closed and fails the test. Gives the report window opened.
+    ''' </summary>
+    Private Shared Function Informe(Menu As String, Filtros As Dictionary(Of String, Object), Optional Orden As String = Nothing) As FrmReportWindow
+        Programa.VentanaPrincipal()
+        Dim Mensajes As New List(Of String)
+        Dim Faltan As New List(Of String)
+        Dim Reloj As New Timer With {.Interval = 200}
+        AddHandler Reloj.Tick,
+            Sub()
+                For Each Modal In Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal).ToList
+                    Dim Busqueda = TryCast(Modal, FENLEREN.Windows.Components.FindWindow)
+                    If Busqueda Is Nothing Then
+                        Mensajes.Add(Modal.Text & ": " & TextoDe(Modal))
+                        Modal.Close()
+                        Continue For
+                    End If
+                    Dim Usados As New List(Of String)
+                    For Each Fila As Pribeza.WinForms.DGVRow In Busqueda.DgvFiltros.Rows
+                        Dim Nombre = CStr(Fila.Cells(0).Value)
+                        If Filtros.ContainsKey(Nombre) Then
+                            Fila.Cells(2).Value = Filtros(Nombre) : Usados.Add(Nombre)
+                        ElseIf Orden IsNot Nothing AndAlso Nombre.StartsWith("Ordenar") AndAlso TypeOf Fila.Cells(2) Is Pribeza.WinForms.DGVComboBoxCell Then
+                            Dim Items = DirectCast(Fila.Cells(2), Pribeza.WinForms.DGVComboBoxCell).Items
+                            Dim Item = Items.FirstOrDefault(Function(I) I.ToString = Orden)
+                            If Item IsNot Nothing Then Fila.Cells(2).Value = Item : Usados.Add(Orden)
+                        End If
+                    Next
+                    Faltan.AddRange(Filtros.Keys.Except(Usados))
+                    If Orden IsNot Nothing AndAlso Not Usados.Contains(Orden) Then Faltan.Add(Orden)
+                    Miembro(Of ToolStripButton)(Busqueda, "CmdBuscar").PerformClick()
+                Next
+            End Sub
+        Dim Antes = Application.OpenForms.OfType(Of FrmReportWindow).ToList
+        Reloj.Start()
+        Try
+            Programa.Opcion(Menu).PerformClick()
+            Application.DoEvents()
+        Finally
+            Reloj.Stop()
+            Reloj.Dispose()
+        End Try
+        Assert.True(Faltan.Count = 0, "Filtros que no están en " & Menu & ": " & String.Join(", ", Faltan))
+        Assert.True(Mensajes.Count = 0, String.Join(vbLf, Mensajes))
+        Dim Ventana = Application.OpenForms.OfType(Of FrmReportWindow).Except(Antes).FirstOrDefault
+        Assert.True(Ventana IsNot Nothing, Menu & " no abrió la ventana del informe")
+        Return Ventana
+    End Function
+
+    ''' <summary>Runs the action closing each message it shows; gives their titles and texts.</summary>
+    Private Shared Function Mensajes(Accion As Action) As List(Of String)
+        Dim Lista As New List(Of String)
+        Dim Reloj As New Timer With {.Interval = 200}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each Modal In Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal).ToList
+                                       Lista.Add(Modal.Text & ": " & TextoDe(Modal)) : Modal.Close()
+                                   Next
+                               End Sub
+        Reloj.Start()
+        Try
+            Accion()
+        Finally
+            Reloj.Stop()
+            Reloj.Dispose()
+        End Try
+        Return Lista
+    End Function
+
+    ''' <summary>The data the viewer shows: the data set handed to the report (SetDataSource).</summary>
+    Private Shared Function Datos(Report As CrystalDecisions.CrystalReports.Engine.ReportDocument) As DataSet
+        Return DirectCast(Miembro(Of Object)(Report, "Data"), DataSet)
+    End Function
+
+    Private Shared Function Miembro(Of T)(Objeto As Object, Nombre As String) As T
+        Dim Tipo = Objeto.GetType
+        Const Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+        While Tipo IsNot Nothing
+            Dim P = Tipo.GetProperty(Nombre, Flags Or Reflection.BindingFlags.DeclaredOnly)
+            If P IsNot Nothing Then Return CType(P.GetValue(Objeto), T)
+            Tipo = Tipo.BaseType
+        End While
+        Throw New MissingMemberException(Objeto.GetType.Name, Nombre)
+    End Function
+
+    ''' <summary>The text of a message box (Mono keeps it in a private field).</summary>
+    Private Shared Function TextoDe(F As Form) As String
+        Return String.Join(" ", F.GetType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                           Where(Function(C) C.FieldType Is GetType(String)).Select(Function(C) CStr(C.GetValue(F))))
+    End Function
+
+    Private Shared Function Columna(Tabla As DataTable, Nombre As String) As List(Of String)
+        Return Tabla.Rows.Cast(Of DataRow).Select(Function(R) R(Nombre).ToString.Trim).ToList
+    End Function
+
+    Private Shared Sub Cliente(ID As String, Nombre As String, Poblacion As String)
+        Using C As New Maestros.Clientes.Clientes
+            If C.Read(ID) AndAlso C.Found Then Return
+            C.Clear()
+            C.ID = ID
+            C.Item("NombreFiscal") = Nombre
+            C.Item("Nombre") = Nombre
+            C.Item("Poblacion") = Poblacion
+            C.Item("Email") = ID.ToLower & "@cliente.test"
+            Assert.True(C.Update(), C.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    Private Shared ReadOnly ClientesCreados As New Lazy(Of Boolean)(
+        Function()
+            BaseDeDatos.EmpresaDePrueba()
+            Cliente("IC0001", "ZAPATERIA IRUN", "IRUN")
+            Cliente("IC0002", "ALFARERIA IBIZA", "IBIZA")
+            Cliente("IC0003", "MERCERIA ITZIAR", "ITZIAR")
+            Using D As New Maestros.Clientes.Delegaciones
+                D.Clear()
+                D.Item("Cliente") = "IC0001"
+                D.ID = "I001"
+                D.Item("Nombre") = "TIENDA IRUN"
+                Assert.True(D.Update(), D.ICONN.LastErrorMsg?.Message)
+                D.Clear()
+                D.Item("Cliente") = "IC0002"
+                D.ID = "I001"
+                D.Item("Nombre") = "TIENDA IBIZA"
+                Assert.True(D.Update(), D.ICONN.LastErrorMsg?.Message)
+            End Using
+            Return True
+        End Function)
+
+    ''' <summary>A delivery note of customer IC0001 with two lines, made with the data classes.</summary>
+    Private Shared Sub Albaran(ID As String, Primera As String, Optional Cliente As String = "IC0001")
+        Using Alb As New Movimientos.Almacen.AlbaranesVenta, Lin As New Movimientos.Almacen.LineasAlbaranesVenta
+            If Alb.Read(ID) AndAlso Alb.Found Then Return
+            Alb.Clear()
+            Alb.ID = ID
+            Alb.Item("Fecha") = New Date(2026, 11, 20)
+            Alb.Item("Almacen") = "01"
+            Alb.Item("Cliente") = Cliente
+            Alb.Item("Delegacion") = "I001"
+            Alb.Item("ClNombreFiscal") = If(Cliente = "IC0001", "ZAPATERIA IRUN", "OTRO")
+            Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
+            Dim N = 0
+            For Each Articulo In {Primera, "IARTICULO DOS"}
+                N += 1
+                Lin.Clear()
+                Lin.ID = ID.Substring(ID.Length - 8) & N.ToString("00")
+                Lin.Item("Albaran") = ID
+                Lin.Item("Articulo") = "IA" & N
+                Lin.Item("Descripcion") = Articulo
+                Lin.Item("Almacen") = "01"
+                Lin.Item("Unidades") = N * 2
+                Lin.Item("Precio") = 10
+                Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>A template of that kind in the company's Plantillas (its content is the .rpt file FrmPlantillas loads).</summary>
+    Private Shared Sub Plantilla(ID As String, Nombre As String, Tipo As Maestros.Otros.TipoPlantillas)
+        Dim Cnn = Preferences.CurrentConection
+        If CInt(Cnn.ExecuteScalar("SELECT COUNT(*) FROM " & Preferences.CurrentSchema & ".Plantillas WHERE ID = @ID", New SqlClient.SqlParameter("@ID", ID))) > 0 Then Return
+        Cnn.ExecuteNonQuery("INSERT INTO " & Preferences.CurrentSchema & ".Plantillas (ID, Nombre, Tipo, Content) VALUES (@ID, @Nombre, @Tipo, @Content)",
+                            New SqlClient.SqlParameter("@ID", ID), New SqlClient.SqlParameter("@Nombre", Nombre),
+                            New SqlClient.SqlParameter("@Tipo", CInt(Tipo)), New SqlClient.SqlParameter("@Content", New Byte() {1, 2, 3}))
+    End Sub
+
+    Private Shared Function Carpeta() As String
+        Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "fenleren-informes-" & Guid.NewGuid.ToString("N").Substring(0, 6))
+        IO.Directory.CreateDirectory(Dir)
+        Return Dir
+    End Function
+
+    ''' <summary>The cells of every sheet of an exported workbook (a sheet per table), row by row.</summary>
+    Private Shared Function Celdas(Archivo As String) As List(Of String)
+        Using P As New OfficeOpenXml.ExcelPackage(New IO.FileInfo(Archivo))
+            Dim Filas As New List(Of String)
+            For Each Hoja In P.Workbook.Worksheets
+            For F = 1 To Hoja.Dimension.End.Row
+                Dim Fila As New List(Of String)
+                For C = 1 To Hoja.Dimension.End.Column
+                    Fila.Add(If(Hoja.Cells(F, C).Value?.ToString, ""))
+                Next
+                Filas.Add(String.Join("|", Fila))
+            Next
+            Next
+            Return Filas
+        End Using
+    End Function
+
+    Private Shared Function PaginasPdf(Archivo As String) As PdfSharp.Pdf.PdfDocument
+        Return PdfSharp.Pdf.IO.PdfReader.Open(Archivo, PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import)
+    End Function
+
+#End Region
+
+#Region " Informes "
+
+    ''' <summary>
+    ''' Listado general de clientes from the menu: the code range given in the filter window limits the rows, the sort
+    ''' chosen orders them, the viewer shows them under the report's title and the export writes them to PDF and Excel.
+    ''' </summary>
+    <Fact>
+    Public Sub ListadoDeClientesFiltraOrdenaYExporta()
+        Assert.True(ClientesCreados.Value)
+        Dim Ventana = Informe("MnuListadoClientesGeneral", New Dictionary(Of String, Object) From {{"Desde Codigo", "IC0001"}, {"Hasta Codigo", "IC0002"}}, "Código")
+        Try
+            Dim Tabla = Datos(Ventana.LocalReport).Tables("Clientes")
+            Assert.Equal({"IC0001", "IC0002"}, Columna(Tabla, "ID"))
+            Assert.Equal({"ZAPATERIA IRUN", "ALFARERIA IBIZA"}, Columna(Tabla, "NombreFiscal"))
+            Assert.Equal("Listado general de clientes", Ventana.Text)
+
+            Dim Dir = Carpeta()
+            Ventana.LocalReport.ExportToDisk(ExportFormatType.PortableDocFormat, IO.Path.Combine(Dir, "clientes.pdf"))
+            Ventana.LocalReport.ExportToDisk(ExportFormatType.Excel, IO.Path.Combine(Dir, "clientes.xls"))
+            Using Pdf = PaginasPdf(IO.Path.Combine(Dir, "clientes.pdf"))
+                Assert.True(Pdf.PageCount >= 1)
+                Assert.Equal("Listado general de clientes", Pdf.Info.Title)
+            End Using
+            Dim Filas = Celdas(IO.Path.Combine(Dir, "clientes.xls"))
+            Assert.Contains(Filas, Function(F) F.StartsWith("IC0001|ZAPATERIA IRUN"))
+            Assert.Contains(Filas, Function(F) F.StartsWith("IC0002|ALFARERIA IBIZA"))
+            Assert.DoesNotContain(Filas, Function(F) F.Contains("IC0003"))
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+
+        ' The default sort (Nombre Fiscal) and a filter that matches nothing: the window opens with no rows.
+        Ventana = Informe("MnuListadoClientesGeneral", New Dictionary(Of String, Object) From {{"Desde Codigo", "IC0001"}, {"Hasta Codigo", "IC0003"}})
+        Try
+            Assert.Equal({"IC0002", "IC0003", "IC0001"}, Columna(Datos(Ventana.LocalReport).Tables("Clientes"), "ID"))
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+        Ventana = Informe("MnuListadoClientesGeneral", New Dictionary(Of String, Object) From {{"Desde Codigo", "IC0001"}, {"Hasta Codigo", "IC0003"}, {"Población", "NINGUNA"}})
+        Try
+            Assert.Equal(0, Datos(Ventana.LocalReport).Tables("Clientes").Rows.Count)
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A sales report joined over the document tables (Listado general de albaranes): the customer range gives the
+    ''' notes of that customer only, with the customer's name kept on each note; another customer's note is left out.
+    ''' </summary>
+    <Fact>
+    Public Sub ListadoDeAlbaranesDeUnCliente()
+        Assert.True(ClientesCreados.Value)
+        Albaran("IALB000001", "IARTICULO UNO")
+        Albaran("IALB000002", "IARTICULO TRES")
+        Albaran("IALB000003", "IARTICULO CUATRO", "IC0002")
+        Dim Ventana = Informe("MnuInformeGeneral", New Dictionary(Of String, Object) From {{"Desde Cliente", "IC0001"}, {"Hasta Cliente", "IC0001"}})
+        Try
+            Dim Tabla = Datos(Ventana.LocalReport).Tables(0)
+            Assert.Equal({"IALB000001", "IALB000002"}, Columna(Tabla, "ID"))
+            Assert.Equal({"ZAPATERIA IRUN", "ZAPATERIA IRUN"}, Columna(Tabla, "ClNombreFiscal"))
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Documentos "
+
+    ''' <summary>
+    ''' A delivery note through PrintHelper, as the form's buttons call it: the preview shows its lines with the
+    ''' company's template, the PDF is written where asked, and the mail reaches the SMTP sink with that PDF attached.
+    ''' Two notes at once (as DlgPrintDocuments prints them) give one document with the lines of both.
+    ''' </summary>
+    <Fact>
+    Public Sub AlbaranSeVeSeExportaYSeEnviaPorCorreo()
+        Assert.True(ClientesCreados.Value)
+        Programa.VentanaPrincipal()
+        Albaran("IALB000001", "IARTICULO UNO")
+        Albaran("IALB000002", "IARTICULO TRES")
+        Plantilla("IAV", "Albarán de prueba", Maestros.Otros.TipoPlantillas.AlbaranDeVenta)
+        Dim Helper As New FENLEREN.Windows.Components.PrintHelper(Maestros.Otros.TipoPlantillas.AlbaranDeVenta)
+
+        Dim Antes = Application.OpenForms.OfType(Of FrmReportWindow).ToList
+        Helper.PrintPreview("IALB000001")
+        Application.DoEvents()
+        Dim Vista = Application.OpenForms.OfType(Of FrmReportWindow).Except(Antes).Single
+        Try
+            Assert.Equal("Albarán IALB000001", Vista.Text)
+            Dim Lineas = Datos(Vista.LocalReport).Tables("LineasAlbaranesVenta")
+            Assert.Equal({"IARTICULO UNO", "IARTICULO DOS"}, Columna(Lineas, "Descripcion"))
+        Finally
+            Programa.Cierra(Vista)
+        End Try
+
+        Dim Dir = Carpeta()
+        Dim Pdf = IO.Path.Combine(Dir, "albaran.pdf")
+        Assert.True(Helper.ExportToDisk("IALB000001", ExportFormatType.PortableDocFormat, Nothing, Pdf))
+        Using Doc = PaginasPdf(Pdf)
+            Assert.Equal("Albarán IALB000001", Doc.Info.Title)
+        End Using
+        Dim Xls = IO.Path.Combine(Dir, "albaranes.xls")
+        Assert.True(Helper.ExportToDisk({"IALB000001", "IALB000002"}, ExportFormatType.Excel, Nothing, False, Xls))
+        Dim Filas = Celdas(Xls)
+        Assert.Contains(Filas, Function(F) F.Contains("IARTICULO UNO"))
+        Assert.Contains(Filas, Function(F) F.Contains("IARTICULO TRES"))
+
+        Dim Buzon = SmtpSink.Buzon()
+        ' The company sends from its own address (Empresas.Email), saved as FrmEmpresas saves it.
+        Dim Empresa = Preferences.CurrentEmpresa
+        Empresa.Email = "informes@empresa.test"
+        Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+        Dim Avisos = Mensajes(Sub() Helper.SendByEmail("IALB000001", ExportFormatType.PortableDocFormat, {New Pribeza.IO.MAPI.Recipient("Zapatería", "ic0001@cliente.test")}))
+        Assert.True(Avisos.Count = 0, String.Join(vbLf, Avisos))
+        Dim Correo = SmtpSink.Espera(Buzon, "ic0001@cliente.test")
+        Assert.Contains("Subject: =?utf-8?", Correo, StringComparison.OrdinalIgnoreCase)
+        Assert.Contains("application/pdf", Correo)
+        Assert.Contains("Albar", Correo)
+    End Sub
+
+    ''' <summary>Without a template of the document's kind nothing is made, and the user is told so.</summary>
+    <Fact>
+    Public Sub SinPlantillaNoSeExporta()
+        Assert.True(ClientesCreados.Value)
+        Programa.VentanaPrincipal()
+        Dim Archivo = IO.Path.Combine(Carpeta(), "devolucion.pdf")
+        Dim Helper As New FENLEREN.Windows.Components.PrintHelper(Maestros.Otros.TipoPlantillas.DevolucionDeCompra)
+        Dim Hecho As Boolean = True
+        Dim Avisos = Mensajes(Sub() Hecho = Helper.ExportToDisk("IDEV000001", ExportFormatType.PortableDocFormat, Nothing, Archivo))
+        Assert.False(Hecho)
+        Assert.Single(Avisos)
+        Assert.StartsWith("Falta la plantilla: ", Avisos(0))
+        Assert.False(IO.File.Exists(Archivo))
+    End Sub
+
+#End Region
+
+End Class
+
+''' <summary>The SMTP sink of stubs/SmtpSink, started once for these tests unless SMTP_SERVIDOR names one already.</summary>
+Friend Module SmtpSink
+
+    Private Carpeta As String
+
+    Friend Function Buzon() As String
+        If Carpeta IsNot Nothing Then Return Carpeta
+        Dim Estado = If(Environment.GetEnvironmentVariable("SMTP_STATE"), IO.Path.Combine(IO.Path.GetTempPath(), "fenleren-smtp-tests"))
+        If String.IsNullOrEmpty(Environment.GetEnvironmentVariable("SMTP_SERVIDOR")) Then
+            Dim Puerto = If(Environment.GetEnvironmentVariable("SMTP_PORT"), "2525")
+            Dim Raiz = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+            Dim Info As New ProcessStartInfo("sh", IO.Path.Combine(Raiz, "stubs", "SmtpSink", "start-smtp.sh")) With {.UseShellExecute = False}
+            Info.EnvironmentVariables("SMTP_PORT") = Puerto
+            Info.EnvironmentVariables("SMTP_STATE") = Estado
+            Using P = Process.Start(Info)
+                P.WaitForExit()
+                Assert.Equal(0, P.ExitCode)
+            End Using
+            Environment.SetEnvironmentVariable("SMTP_SERVIDOR", "127.0.0.1:" & Puerto)
+        End If
+        Carpeta = IO.Path.Combine(Estado, "mail")
+        Return Carpeta
+    End Function
+
+    ''' <summary>The message that reached the sink for that address.</summary>
+    Friend Function Espera(Carpeta As String, Direccion As String) As String
+        For i = 1 To 50
+            For Each Archivo In IO.Directory.GetFiles(Carpeta, "*.eml")
+                Dim Texto = IO.File.ReadAllText(Archivo)
+                If Texto.Contains(Direccion) Then Return Texto
+            Next
+            Threading.Thread.Sleep(100)
+        Next
+        Throw New Xunit.Sdk.XunitException("No ha llegado ningún correo para " & Direccion)
+    End Function
+
+End Module
