@@ -277,6 +277,34 @@ Public Class InformesTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' ReportDefinition's query as the listings build it (CreateDataTable without the dialog): a related table joined
+    ''' under its alias, a code range from two filters, a count grouped by the related table's name, and the order
+    ''' the sort field gives (descending); the range bounds are included and a note outside it is not counted.
+    ''' </summary>
+    <Fact>
+    Public Sub ReportDefinitionRelacionaFiltraAgrupaYOrdena()
+        Assert.True(ClientesCreados.Value)
+        Albaran("IALB000001", "IARTICULO UNO")
+        Albaran("IALB000002", "IARTICULO TRES")
+        Albaran("IALB000003", "IARTICULO CUATRO", "IC0002")
+        Albaran("IALB000004", "IARTICULO CINCO", "IC0002")
+        Using R As New Pribeza.Data.ReportDefinition(Preferences.CurrentConection, "AlbaranesVenta", Preferences.CurrentSchema, "AV")
+            R.AddRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", Pribeza.Data.RelationType.Inner, "C")
+            R.AddTextFilter("Desde", Pribeza.Data.SearchCondition.GreaterOrEqual, "AV.ID").Resultado = "IALB000001"
+            R.AddTextFilter("Hasta", Pribeza.Data.SearchCondition.LessOrEqual, "AV.ID").Resultado = "IALB000003"
+            R.AddColumn("C.NombreFiscal", "Nombre")
+            R.AddColumn("COUNT(*)", "Albaranes")
+            R.GroupBy.Add("C.NombreFiscal")
+            R.SortBy.Add(New Pribeza.Data.SortField("Orden", True, Pribeza.Data.SortField.SortType.Descending, New Pribeza.WinForms.ExtendedComboItem("Nombre", "C.NombreFiscal")))
+            Using Tabla = R.CreateDataTable(False)
+                Assert.True(Tabla IsNot Nothing, Preferences.CurrentConection.LastErrorMsg?.Message)
+                Assert.Equal({"ZAPATERIA IRUN", "ALFARERIA IBIZA"}, Columna(Tabla, "Nombre"))
+                Assert.Equal({"2", "1"}, Columna(Tabla, "Albaranes"))
+            End Using
+        End Using
+    End Sub
+
 #End Region
 
 #Region " Documentos "
@@ -330,6 +358,27 @@ Public Class InformesTests
         Assert.Contains("Subject: =?utf-8?", Correo, StringComparison.OrdinalIgnoreCase)
         Assert.Contains("application/pdf", Correo)
         Assert.Contains("Albar", Correo)
+
+        ' The note invoiced (AlbaranesVenta.Facturar): the invoice prints with its own kind of template and the note's lines.
+        Plantilla("IFV", "Factura de prueba", Maestros.Otros.TipoPlantillas.FacturaDeVenta)
+        Dim Factura As String = ""
+        Using Alb As New Movimientos.Almacen.AlbaranesVenta
+            Assert.True(Alb.Read("IALB000002"))
+            If IsDBNull(Alb.Item("Factura")) OrElse String.IsNullOrEmpty(CStr(Alb.Item("Factura"))) Then
+                Assert.True(Alb.Facturar(Factura, New Date(2026, 11, 30), "", False), Alb.ICONN.LastErrorMsg?.Message)
+            Else
+                Factura = CStr(Alb.Item("Factura"))
+            End If
+        End Using
+        Dim Facturas As New FENLEREN.Windows.Components.PrintHelper(Maestros.Otros.TipoPlantillas.FacturaDeVenta)
+        Dim PdfFactura = IO.Path.Combine(Dir, "factura.pdf")
+        Assert.True(Facturas.ExportToDisk(Factura.Trim, ExportFormatType.PortableDocFormat, Nothing, PdfFactura))
+        Using Doc = PaginasPdf(PdfFactura)
+            Assert.Equal("Factura " & Factura.Trim, Doc.Info.Title)
+        End Using
+        Dim XlsFactura = IO.Path.Combine(Dir, "factura.xls")
+        Assert.True(Facturas.ExportToDisk({Factura.Trim}, ExportFormatType.Excel, Nothing, False, XlsFactura))
+        Assert.Contains(Celdas(XlsFactura), Function(F) F.Contains("IARTICULO TRES"))
     End Sub
 
     ''' <summary>Without a template of the document's kind nothing is made, and the user is told so.</summary>
@@ -351,14 +400,17 @@ Public Class InformesTests
 
 End Class
 
-''' <summary>The SMTP sink of stubs/SmtpSink, started once for these tests unless SMTP_SERVIDOR names one already.</summary>
+''' <summary>
+''' The SMTP sink of stubs/SmtpSink (its messages in ${SMTP_STATE:-/tmp/fenleren-smtp}/mail), started once for these
+''' tests on ${SMTP_PORT:-2525} unless SMTP_SERVIDOR names a running one.
+''' </summary>
 Friend Module SmtpSink
 
     Private Carpeta As String
 
     Friend Function Buzon() As String
         If Carpeta IsNot Nothing Then Return Carpeta
-        Dim Estado = If(Environment.GetEnvironmentVariable("SMTP_STATE"), IO.Path.Combine(IO.Path.GetTempPath(), "fenleren-smtp-tests"))
+        Dim Estado = If(Environment.GetEnvironmentVariable("SMTP_STATE"), IO.Path.Combine(IO.Path.GetTempPath(), "fenleren-smtp"))
         If String.IsNullOrEmpty(Environment.GetEnvironmentVariable("SMTP_SERVIDOR")) Then
             Dim Puerto = If(Environment.GetEnvironmentVariable("SMTP_PORT"), "2525")
             Dim Raiz = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
