@@ -381,6 +381,77 @@ Public Class InformesTests
         Assert.Contains(Celdas(XlsFactura), Function(F) F.Contains("IARTICULO TRES"))
     End Sub
 
+    ''' <summary>
+    ''' Several documents at once (the forms' CmdPrintMany: PrintHelper.PrintMany opens DlgPrintDocuments): a search
+    ''' (Buscar) for one customer lists both of its delivery notes with their template, and the preview of both shows
+    ''' the lines of each.
+    ''' </summary>
+    <Fact>
+    Public Sub VariosAlbaranesSeImprimenJuntos()
+        Assert.True(ClientesCreados.Value)
+        Programa.VentanaPrincipal()
+        Albaran("IALB000001", "IARTICULO UNO")
+        Albaran("IALB000002", "IARTICULO TRES")
+        Plantilla("IAV", "Albarán de prueba", Maestros.Otros.TipoPlantillas.AlbaranDeVenta)
+        Dim Helper As New FENLEREN.Windows.Components.PrintHelper(Maestros.Otros.TipoPlantillas.AlbaranDeVenta)
+        Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+        Dim Avisos As New List(Of String)
+        Dim Reloj As New Timer With {.Interval = 200}
+        AddHandler Reloj.Tick,
+            Sub()
+                For Each Modal In Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal).ToList
+                    ' The document search uses Pribeza's own filter window.
+                    Dim Busqueda = TryCast(Modal, Pribeza.Data.IFindWindow)
+                    If Busqueda Is Nothing Then Avisos.Add(Modal.Text & ": " & TextoDe(Modal)) : Modal.Close() : Continue For
+                    For Each Fila As Pribeza.WinForms.DGVRow In Busqueda.DgvFiltros.Rows
+                        If CStr(Fila.Cells(0).Value) = "Cliente" Then Fila.Cells(2).Value = "IC0001"
+                    Next
+                    CallByName(Miembro(Of Object)(Busqueda, "CmdBuscar"), "PerformClick", CallType.Method)
+                Next
+            End Sub
+        Reloj.Start()
+        Try
+            Helper.PrintMany()
+            Application.DoEvents()
+        Finally
+            Reloj.Stop()
+        End Try
+        Assert.True(Avisos.Count = 0, String.Join(vbLf, Avisos))
+        Dim Dialogo = Application.OpenForms.OfType(Of FENLEREN.Windows.Movimientos.CommonDialogs.DlgPrintDocuments).Single
+        Try
+            ' The user searches again (Buscar) with the customer as filter.
+            Reloj.Start()
+            Try
+                Miembro(Of ToolStripButton)(Dialogo, "TsBuscar").PerformClick()
+                Application.DoEvents()
+            Finally
+                Reloj.Stop()
+            End Try
+            Assert.True(Avisos.Count = 0, String.Join(vbLf, Avisos))
+            Dim Lista = Miembro(Of ListView)(Dialogo, "LstDocumentos")
+            Assert.Equal({"IALB000001", "IALB000002"}, Lista.Items.Cast(Of ListViewItem).Select(Function(I) I.Text.Trim).OrderBy(Function(I) I))
+            For Each Item As ListViewItem In Lista.Items
+                Item.Selected = True
+            Next
+            Application.DoEvents()
+            Dim Vistas = Application.OpenForms.OfType(Of FrmReportWindow).ToList
+            Miembro(Of ToolStripButton)(Dialogo, "TsPrintPreview").PerformClick()
+            Application.DoEvents()
+            Dim Vista = Application.OpenForms.OfType(Of FrmReportWindow).Except(Vistas).Single
+            Try
+                Dim Lineas = Datos(Vista.LocalReport).Tables("LineasAlbaranesVenta")
+                Dim De = Function(Alb As String) Lineas.Rows.Cast(Of DataRow).Where(Function(R) R("Albaran").ToString.Trim = Alb).Select(Function(R) R("Descripcion").ToString).ToList
+                Assert.Equal(4, Lineas.Rows.Count)
+                Assert.Equal({"IARTICULO UNO", "IARTICULO DOS"}, De("IALB000001"))
+                Assert.Equal({"IARTICULO TRES", "IARTICULO DOS"}, De("IALB000002"))
+            Finally
+                Programa.Cierra(Vista)
+            End Try
+        Finally
+            Programa.Cierra(Dialogo)
+        End Try
+    End Sub
+
     ''' <summary>Without a template of the document's kind nothing is made, and the user is told so.</summary>
     <Fact>
     Public Sub SinPlantillaNoSeExporta()
