@@ -452,6 +452,59 @@ Public Class InformesTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Labels of an article (FrmArticulos' TsImpEtiquetas opens DlgImprimirEtiquetasArt): with the article's row and a
+    ''' label template, the preview shows the label data Articulos.GetEtiquetas computed, one per copy.
+    ''' </summary>
+    <Fact>
+    Public Sub EtiquetasDeUnArticulo()
+        Assert.True(ClientesCreados.Value)
+        Programa.VentanaPrincipal()
+        Dim Unidad As String
+        Using Art As New Maestros.Articulos.Articulos
+            If Not (Art.Read("IET01") AndAlso Art.Found) Then
+                Art.Clear()
+                Art.ID = "IET01"
+                Art.Item("Nombre") = "ETIQUETA DE PRUEBA"
+                ' The seeded unit (FillInitialValues); the label dialog requires one.
+                Art.Item("UndMedida") = "01"
+                Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+                Assert.True(Art.Read("IET01"))
+            End If
+            Unidad = CStr(Art.Item("UndMedida"))
+        End Using
+        Plantilla("IET", "Etiqueta de prueba", CType(100, Maestros.Otros.TipoPlantillas))
+        Dim Etiquetas As DataSet = Nothing
+        Dim Avisos As New List(Of String)
+        Dim Reloj As New Timer With {.Interval = 200}
+        AddHandler Reloj.Tick,
+            Sub()
+                For Each Modal In Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal).ToList
+                    Dim Vista = TryCast(Modal, FrmReportWindow)
+                    If Vista IsNot Nothing Then Etiquetas = Datos(Vista.LocalReport) Else Avisos.Add(Modal.Text & ": " & TextoDe(Modal))
+                    Modal.Close()
+                Next
+            End Sub
+        Using Dlg As New FENLEREN.Windows.Maestros.Articulos.Dialogos.DlgImprimirEtiquetasArt
+            Dlg.Show()
+            Dlg.AddRow("IET01", "ETIQUETA DE PRUEBA", String.Empty, String.Empty, Unidad, String.Empty, Nothing, 2)
+            Miembro(Of FENLEREN.Windows.BaseControls.ComboBox)(Dlg, "CmbPlantilla").IdValue = "IET"
+            Reloj.Start()
+            Try
+                Miembro(Of Button)(Dlg, "CmdPreview").PerformClick()
+                Application.DoEvents()
+            Finally
+                Reloj.Stop()
+            End Try
+            Dlg.Close()
+        End Using
+        Assert.True(Avisos.Count = 0, String.Join(vbLf, Avisos))
+        Assert.True(Etiquetas IsNot Nothing, "No se mostró la vista previa de las etiquetas")
+        Dim Filas = Etiquetas.Tables(0).Rows.Cast(Of DataRow).ToList
+        Assert.Equal(2, Filas.Count)
+        Assert.All(Filas, Sub(R) Assert.Contains("IET01", String.Join("|", R.ItemArray.Select(Function(V) V.ToString.Trim))))
+    End Sub
+
     ''' <summary>Without a template of the document's kind nothing is made, and the user is told so.</summary>
     <Fact>
     Public Sub SinPlantillaNoSeExporta()
