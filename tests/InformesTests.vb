@@ -278,6 +278,54 @@ Public Class InformesTests
     End Sub
 
     ''' <summary>
+    ''' The other areas' listings from the menu, each over its own table: article families (Artículos) in a code range,
+    ''' and purchase delivery notes (Compras) in a number range sorted by the supplier's name.
+    ''' </summary>
+    <Fact>
+    Public Sub ListadosDeFamiliasYDeAlbaranesDeCompra()
+        BaseDeDatos.EmpresaDePrueba()
+        Using F As New Maestros.Articulos.Familias
+            For Each Par In {({"IF0001", "CALZADO"}), ({"IF0002", "BOLSOS"}), ({"IF0003", "CINTURONES"})}
+                If F.Read(Par(0)) AndAlso F.Found Then Continue For
+                F.Clear()
+                F.ID = Par(0)
+                F.Item("Nombre") = Par(1)
+                Assert.True(F.Update(), F.ICONN.LastErrorMsg?.Message)
+            Next
+        End Using
+        Using A As New Movimientos.Almacen.AlbaranesCompra
+            For Each Par In {({"IALC000001", "IP0001", "ZURRADOS IRUN"}), ({"IALC000002", "IP0002", "ALMACENES ILLA"}), ({"IALC000003", "IP0003", "MOLINOS ISABA"})}
+                If A.Read(Par(0)) AndAlso A.Found Then Continue For
+                A.Clear()
+                A.ID = Par(0)
+                A.Item("Fecha") = New Date(2026, 11, 25)
+                A.Item("Almacen") = "01"
+                A.Item("Proveedor") = Par(1)
+                A.Item("PrNombreFiscal") = Par(2)
+                Assert.True(A.Update(), A.ICONN.LastErrorMsg?.Message)
+            Next
+        End Using
+
+        Dim Ventana = Informe("MnuListadoFamilias", New Dictionary(Of String, Object) From {{"Desde Código", "IF0001"}, {"Hasta Código", "IF0002"}})
+        Try
+            Assert.Equal({"IF0001", "IF0002"}, Columna(Datos(Ventana.LocalReport).Tables(0), "ID").OrderBy(Function(I) I))
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+        Ventana = Informe("MnuInformesAlbaranesDecompra", New Dictionary(Of String, Object) From {{"Desde Nº Albarán", "IALC000001"}, {"Hasta Nº Albarán", "IALC000003"}}, "Nombre Proveedor")
+        Try
+            Dim Tabla = Datos(Ventana.LocalReport).Tables(0)
+            Assert.Equal({"IALC000002", "IALC000003", "IALC000001"}, Columna(Tabla, "ID"))
+            Assert.Equal({"IP0002", "IP0003", "IP0001"}, Columna(Tabla, "Proveedor"))
+            Dim Archivo = IO.Path.Combine(Carpeta(), "compras.xls")
+            Ventana.LocalReport.ExportToDisk(ExportFormatType.Excel, Archivo)
+            Assert.Contains(Celdas(Archivo), Function(F) F.StartsWith("IALC000002|"))
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' ReportDefinition's query as the listings build it (CreateDataTable without the dialog): a related table joined
     ''' under its alias, a code range from two filters, a count grouped by the related table's name, and the order
     ''' the sort field gives (descending); the range bounds are included and a note outside it is not counted.
