@@ -169,6 +169,8 @@ CREATE OR REPLACE FUNCTION public.tds_booleqt(boolean, text) RETURNS boolean LAN
 CREATE OR REPLACE FUNCTION public.tds_boolnet(boolean, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 <> $2::boolean';
 CREATE OR REPLACE FUNCTION public.tds_texteqb(text, boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::boolean = $2';
 CREATE OR REPLACE FUNCTION public.tds_textneb(text, boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::boolean <> $2';
+-- bit LIKE int (a hidden filter: EsAcreedor LIKE 0)
+CREATE OR REPLACE FUNCTION public.tds_boollikei(boolean, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS $f$SELECT (CASE WHEN $1 THEN '1' ELSE '0' END) LIKE $2::text$f$;
 CREATE OR REPLACE FUNCTION public.tds_citexteq(citext, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 = $2::citext';
 CREATE OR REPLACE FUNCTION public.tds_citextne(citext, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 <> $2::citext';
 CREATE OR REPLACE FUNCTION public.tds_textceq(text, citext) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::citext = $2';
@@ -176,6 +178,7 @@ CREATE OR REPLACE FUNCTION public.tds_textcne(text, citext) RETURNS boolean LANG
 DO $d$ BEGIN
   CREATE OPERATOR public.= (LEFTARG = boolean, RIGHTARG = integer, FUNCTION = public.tds_booleq);
   CREATE OPERATOR public.<> (LEFTARG = boolean, RIGHTARG = integer, FUNCTION = public.tds_boolne);
+  CREATE OPERATOR public.~~ (LEFTARG = boolean, RIGHTARG = integer, FUNCTION = public.tds_boollikei);
   CREATE OPERATOR public.= (LEFTARG = integer, RIGHTARG = boolean, FUNCTION = public.tds_inteqb);
   CREATE OPERATOR public.<> (LEFTARG = integer, RIGHTARG = boolean, FUNCTION = public.tds_intneb);
   CREATE OPERATOR public.+ (LEFTARG = boolean, RIGHTARG = integer, FUNCTION = public.tds_boolplus);
