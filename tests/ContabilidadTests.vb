@@ -39,7 +39,7 @@ Public Class ContabilidadTests
                                            Texto = Fo.Text & ": " & String.Join("|", Fo.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
                                                Where(Function(Fi) Fi.FieldType Is GetType(String)).Select(Function(Fi) CStr(Fi.GetValue(Fo))))
                                            Todos.Add(Texto)
-                                           Dim B = Fo.Controls.OfType(Of Button).FirstOrDefault(Function(X) X.Text.Replace("&", "") = Boton)
+                                           Dim B = Fo.Controls.OfType(Of Button).FirstOrDefault(Function(X) Boton.Split("|"c).Contains(X.Text.Replace("&", "")))
                                            If B IsNot Nothing Then B.PerformClick() Else Fo.Close()
                                        Next
                                    End Sub
@@ -161,6 +161,56 @@ Public Class ContabilidadTests
             Assert.Equal({"OK", "ALTA"}, Envios)
         Finally
             Cierra(F)
+            R.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A cash expense entered in FrmMovCaja (Tesorería > Movimientos de caja) and the register's closing in FrmCierreCaja:
+    ''' the closing lists the movement, computes the cash expected and the difference counted, and claims the movement.
+    ''' </summary>
+    <Fact>
+    Public Sub UnMovimientoDeCajaSeGuardaYElCierreDeCajaLoCuentaYLoCierra()
+        VentanaPrincipal()
+        Preferences.CurrentConection.ExecuteNonQuery(String.Format("IF NOT EXISTS (SELECT 1 FROM {0}.Cajas WHERE ID = 'T9') INSERT INTO {0}.Cajas (ID, Nombre) VALUES ('T9', 'CAJA T')", Preferences.CurrentSchema))
+        Preferences.CurrentConection.ExecuteNonQuery("IF NOT EXISTS (SELECT 1 FROM Main.Conceptos WHERE ID = 'T9') INSERT INTO Main.Conceptos (ID, Descripcion) VALUES ('T9', 'GASTOS T')")
+        Dim Vendedor As String = CStr(Escalar("SELECT MIN(ID) FROM {0}.Vendedores"))
+
+        Dim F As DataForm = CType(AbreVentana("MnuMovCaja"), DataForm)
+        Dim R As New Respuesta("Yes|Sí")
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Control(Of Pribeza.WinForms.ComboBox)(F, "CmbCaja").DataBaseValue = "T9"
+            Control(Of Pribeza.WinForms.ComboBox)(F, "CmbConcepto").DataBaseValue = "T9"
+            Control(Of Pribeza.WinForms.ComboBox)(F, "CmbTipo").DataBaseValue = CInt(FENLEREN.Data.Movimientos.Tesoreria.MovsCaja.TiposDeMovimiento.Gasto)
+            Control(Of Pribeza.WinForms.NumericTextBox)(F, "TxtImporte").Value = 25D
+            Control(Of Pribeza.WinForms.TextBox)(F, "TxtObservaciones").Text = "Taxi T"
+            Dim TxtVendedor = Control(Of Pribeza.WinForms.TextBox)(F, "TxtVendedor")
+            TxtVendedor.Text = Vendedor
+            Assert.True(F.Save(), String.Join(" / ", R.Todos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Assert.Equal(1, CInt(Escalar("SELECT COUNT(*) FROM {0}.MovsCaja WHERE Caja = 'T9' AND Concepto = 'T9' AND TipoMovimiento = 1 AND Importe = 25 AND CierreCaja IS NULL")))
+        Finally
+            Cierra(F)
+        End Try
+
+        Dim C As Form = AbreVentana("MnuCierreCaja")
+        Try
+            Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            Dim Campo = Function(Nombre As String) If(C.GetType.GetField(Nombre, Privado), C.GetType.GetField("_" & Nombre, Privado)).GetValue(C)
+            CType(Campo("TxtCaja"), System.Windows.Forms.TextBox).Text = "T9"
+            CType(Campo("CmdCargar"), System.Windows.Forms.Button).PerformClick()
+            Assert.Equal(-25D, CDec(CType(Campo("TxtMovimientos"), Pribeza.WinForms.NumericTextBox).Value))
+            CType(Campo("TxtArqueo"), Pribeza.WinForms.NumericTextBox).Value = 100D
+            CType(Campo("TxtRecuento"), Pribeza.WinForms.NumericTextBox).Value = 70D
+            ' Opening float 100 less the expense of 25 leaves 75 expected; 70 counted is 5 short.
+            Assert.Equal(75D, CDec(CType(Campo("TxtTotalEfectivo"), Pribeza.WinForms.NumericTextBox).Value))
+            Assert.Equal(-5D, CDec(CType(Campo("TxtDescuadre"), Pribeza.WinForms.NumericTextBox).Value))
+            CType(Campo("CmdCerrar"), System.Windows.Forms.Button).PerformClick()
+            Assert.Equal(0, CInt(Escalar("SELECT COUNT(*) FROM {0}.MovsCaja WHERE Caja = 'T9' AND CierreCaja IS NULL")))
+            Assert.Equal(-5D, CDec(Escalar("SELECT Recuento - TotalEfectivo FROM {0}.CierresCaja WHERE Caja = 'T9'")))
+        Finally
+            Cierra(C)
             R.Dispose()
         End Try
     End Sub

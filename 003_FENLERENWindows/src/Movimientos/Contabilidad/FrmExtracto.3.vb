@@ -165,6 +165,8 @@ Partial Public Class FrmExtracto
 #End Region
 
 	Private Sub TextField_Validated(sender As Object, e As EventArgs) Handles TxtCuenta.Validated, TxtDesdeCoste.Validated, TxtHastaCoste.Validated
+		' Mono validates the focused box while the form is disposed (removed from its tab); .NET does not.
+		If Disposing Then Return
 		ErrorProvider.SetError(sender, Nothing)
 		RefreshDataGrid()
 	End Sub

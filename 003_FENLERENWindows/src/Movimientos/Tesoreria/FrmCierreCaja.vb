@@ -22,10 +22,11 @@ Public Class FrmCierreCaja
     Private ReadOnly LstMovimientos As New System.Windows.Forms.ListView With {.View = View.Details, .FullRowSelect = True, .GridLines = True, .Dock = DockStyle.Fill}
     Private WithEvents TxtArqueo As New BaseControls.NumericTextBox With {.Decimals = 2, .Value = 0}
     Private ReadOnly TxtEfectivo As New BaseControls.NumericTextBox With {.Decimals = 2, .Value = 0, .ReadOnly = True}
-    Private ReadOnly TxtMovimientos As New BaseControls.NumericTextBox With {.Decimals = 2, .Value = 0, .ReadOnly = True}
-    Private ReadOnly TxtTotalEfectivo As New BaseControls.NumericTextBox With {.Decimals = 2, .Value = 0, .ReadOnly = True}
+    ' Expenses over incomes, and a count short of the cash expected, are negative.
+    Private ReadOnly TxtMovimientos As New BaseControls.NumericTextBox With {.Decimals = 2, .MinValue = -99999999D, .Value = 0, .ReadOnly = True}
+    Private ReadOnly TxtTotalEfectivo As New BaseControls.NumericTextBox With {.Decimals = 2, .MinValue = -99999999D, .Value = 0, .ReadOnly = True}
     Private WithEvents TxtRecuento As New BaseControls.NumericTextBox With {.Decimals = 2, .Value = 0}
-    Private ReadOnly TxtDescuadre As New BaseControls.NumericTextBox With {.Decimals = 2, .Value = 0, .ReadOnly = True}
+    Private ReadOnly TxtDescuadre As New BaseControls.NumericTextBox With {.Decimals = 2, .MinValue = -99999999D, .Value = 0, .ReadOnly = True}
     Private WithEvents CmdCerrar As New Button With {.Text = "Cerrar caja", .AutoSize = True, .Enabled = False}
 
     ' The register whose payments and movements are listed.

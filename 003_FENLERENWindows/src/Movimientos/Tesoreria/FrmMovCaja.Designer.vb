@@ -334,7 +334,7 @@ Partial Class FrmMovCaja
         'CmbConcepto
         '
         Me.CmbConcepto.BackColor = System.Drawing.Color.Empty
-        Me.CmbConcepto.ContentType = Pribeza.WinForms.DbContentType.Text
+        Me.CmbConcepto.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.CmbConcepto.DataBaseField = "Concepto"
         Me.CmbConcepto.DataBaseValue = ""
         Me.CmbConcepto.Dock = System.Windows.Forms.DockStyle.Fill
@@ -367,7 +367,7 @@ Partial Class FrmMovCaja
         'CmbCaja
         '
         Me.CmbCaja.BackColor = System.Drawing.Color.Empty
-        Me.CmbCaja.ContentType = Pribeza.WinForms.DbContentType.Text
+        Me.CmbCaja.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.CmbCaja.DataBaseField = "Caja"
         Me.CmbCaja.DataBaseValue = ""
         Me.CmbCaja.Dock = System.Windows.Forms.DockStyle.Fill
