@@ -20,6 +20,12 @@ Public Class ContabilidadTests
         Return CType(CObj(Hallados(0)), T)
     End Function
 
+    ''' <summary>The main window, on this test's thread in the program's culture (its dates are day-first).</summary>
+    Private Shared Sub Inicio()
+        VentanaPrincipal()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+    End Sub
+
     Private Shared Function Escalar(Sql As String) As Object
         Return Preferences.CurrentConection.ExecuteScalar(String.Format(Sql, Preferences.CurrentSchema))
     End Function
@@ -66,18 +72,20 @@ Public Class ContabilidadTests
     ''' <summary>A line of the entry grid as the user types it: account, comment, debit, credit.</summary>
     Private Shared Sub Apunte(G As DGV, Cta As String, Comentario As String, Debe As Decimal, Haber As Decimal)
         Dim Fila As Integer = G.Rows.Count - 1
+        Dim Fallos As New List(Of String)
+        AddHandler G.CellValidationFails, Sub(s, e) Fallos.Add(e.FailReason.ToString)
         For Each Par In {New KeyValuePair(Of String, Object)("ClCuenta", Cta), New KeyValuePair(Of String, Object)("ClComentario", Comentario),
                          New KeyValuePair(Of String, Object)("ClDebe", Debe), New KeyValuePair(Of String, Object)("ClHaber", Haber)}
             G.CurrentCell = G.Rows(Fila).Cells(G.Columns.OfType(Of DgvColumn).First(Function(C) C.Name = Par.Key).ColumnIndex)
             G.BeginEdit()
             G.EditorValue = Par.Value
-            Assert.True(G.FindForm.ValidateChildren(), Par.Key & ": " & G.CurrentCell?.ErrorText & " " & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Assert.True(G.FindForm.ValidateChildren(), Par.Key & ": " & G.CurrentCell?.ErrorText & " " & String.Join(",", Fallos))
         Next
     End Sub
 
     <Fact>
     Public Sub UnAsientoCuadradoSeGuardaYUnoDescuadradoSeRechazaConElMensajeDelPrograma()
-        VentanaPrincipal()
+        Inicio()
         Cuenta(CtaCaja, "CAJA T")
         Cuenta(CtaCliente, "CLIENTE T")
         Dim F As DataForm = CType(AbreVentana("MnuAsientosContables"), DataForm)
@@ -85,6 +93,9 @@ Public Class ContabilidadTests
         Try
             F.IDTextBox.Text = ""
             Assert.True(F.IDTextBox.Validar())
+            ' The entry's date, in the year the form works in.
+            Dim Fecha = Control(Of Pribeza.WinForms.DatePicker)(F, "TxtFecha")
+            Fecha.DateValue = New Date(Preferences.CurrentEjercicio, 6, 30)
             Dim G = Control(Of DGV)(F, "DgvDetalle")
             Apunte(G, CtaCaja, "Cobro T", 100D, 0D)
             Apunte(G, CtaCliente, "Cobro T", 0D, 100D)
@@ -95,6 +106,7 @@ Public Class ContabilidadTests
             ' A new entry whose debit and credit differ: the program asks, the user answers No, nothing is stored.
             F.IDTextBox.Text = ""
             Assert.True(F.IDTextBox.Validar())
+            Fecha.DateValue = New Date(Preferences.CurrentEjercicio, 6, 30)
             Apunte(G, CtaCaja, "Descuadre T", 50D, 0D)
             Apunte(G, CtaCliente, "Descuadre T", 0D, 40D)
             Assert.False(F.Save())
@@ -122,7 +134,7 @@ Public Class ContabilidadTests
     ''' </summary>
     <Fact>
     Public Sub FrmSIIEnviaLasFacturasEmitidasYGuardaElEstadoDeCadaUna()
-        VentanaPrincipal()
+        Inicio()
         ' The company's certificate, stored without a password as the company record keeps it.
         Using Cert As New Security.Cryptography.X509Certificates.X509Certificate2(Environment.GetEnvironmentVariable("SII_CERTIFICADO"), "x", Security.Cryptography.X509Certificates.X509KeyStorageFlags.Exportable)
             Preferences.CurrentEmpresa.Certificado = Cert.Export(Security.Cryptography.X509Certificates.X509ContentType.Pkcs12, "")
@@ -171,7 +183,7 @@ Public Class ContabilidadTests
     ''' </summary>
     <Fact>
     Public Sub UnMovimientoDeCajaSeGuardaYElCierreDeCajaLoCuentaYLoCierra()
-        VentanaPrincipal()
+        Inicio()
         Preferences.CurrentConection.ExecuteNonQuery(String.Format("IF NOT EXISTS (SELECT 1 FROM {0}.Cajas WHERE ID = 'T9') INSERT INTO {0}.Cajas (ID, Nombre) VALUES ('T9', 'CAJA T')", Preferences.CurrentSchema))
         Preferences.CurrentConection.ExecuteNonQuery("IF NOT EXISTS (SELECT 1 FROM Main.Conceptos WHERE ID = 'T9') INSERT INTO Main.Conceptos (ID, Descripcion) VALUES ('T9', 'GASTOS T')")
         Dim Vendedor As String = CStr(Escalar("SELECT MIN(ID) FROM {0}.Vendedores"))
