@@ -227,4 +227,38 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' FrmFacturasRecibidas: the receipts list's menu opens the due-date dialog of the invoice (DlgModificaPagos) and the
+    ''' strip's payments button opens the window that posts payment receipts.
+    ''' </summary>
+    <Fact>
+    Public Sub FrmFacturasRecibidasAbreSusVencimientosYLaContabilizacionDePagos()
+        Inicio()
+        Dim F As Form = AbreVentana("MnuFactRecb")
+        Dim Vistos As New List(Of String)
+        Dim Reloj As New Timer With {.Interval = 200}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
+                                       If Fo.Modal Then Vistos.Add(Fo.GetType.Name) : Fo.Close()
+                                   Next
+                               End Sub
+        Reloj.Start()
+        Dim Abierta As Form = Nothing
+        Try
+            Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+            CType(F.GetType.GetProperty("MnuModificaVctos", Privado).GetValue(F), ToolStripItem).PerformClick()
+            Assert.Contains("DlgModificaPagos", Vistos)
+
+            Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+            CType(F.GetType.GetProperty("TsContabilizarPagos", Privado).GetValue(F), ToolStripItem).PerformClick()
+            Application.DoEvents()
+            Abierta = Application.OpenForms.Cast(Of Form).Except(Antes).FirstOrDefault
+            Assert.Equal("FrmContaRecibosPago", Abierta?.GetType.Name)
+        Finally
+            If Abierta IsNot Nothing Then Cierra(Abierta)
+            Cierra(F)
+            Reloj.Dispose()
+        End Try
+    End Sub
+
 End Class

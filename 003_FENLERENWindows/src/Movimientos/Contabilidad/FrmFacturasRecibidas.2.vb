@@ -180,6 +180,21 @@ Partial Public Class FrmFacturasRecibidas
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
+    ''' <summary>
+    ''' The payment receipts of the invoice shown are edited in DlgModificaPagos, with the supplier's payment
+    ''' method for new ones (the company's when the supplier has none).
+    ''' </summary>
+    Private Sub MnuModificaVctos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuModificaVctos.Click
+        Using Dlg As New DlgModificaPagos(TFacturasRecibidas, TProveedores.FPago)
+            Dlg.ShowDialog(Me)
+        End Using
+    End Sub
+
+    ''' <summary>The payments are posted in the window that posts payment receipts.</summary>
+    Private Sub TsContabilizarPagos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TsContabilizarPagos.Click
+        Tools.Tools.ShowForm(GetType(Tesoreria.FrmContaRecibosPago))
+    End Sub
+
     Private Sub TsbExtracto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TsbExtracto.Click
         If TProveedores.ID = String.Empty Then Exit Sub
         Dim F As FrmExtracto = CType(Tools.Tools.ShowForm(GetType(FrmExtracto)), FrmExtracto)
