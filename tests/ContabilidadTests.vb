@@ -261,4 +261,38 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' FrmMod303 (Contabilidad > Modelo 303): the VAT charged and the VAT deducted, typed in their boxes, carry through
+    ''' the return's totals to the result (27 - 45 = 46, the attributable share in 66, the result in 71).
+    ''' </summary>
+    <Fact>
+    Public Sub ElModelo303CalculaElResultadoDesdeLasCuotas()
+        Inicio()
+        Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
+        Dim R As New Respuesta("No")
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Dim Casilla = Function(N As String) Control(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCasilla" & N)
+            For Each N In {"03", "06", "09", "11", "13", "15", "18", "21", "24", "26", "29", "31", "33", "35", "37", "39", "41", "42", "43", "44", "68", "70", "76", "77", "78"}
+                Casilla(N).Value = 0D
+            Next
+            Casilla("65").Value = 100D
+            Casilla("03").Value = 210D    ' 21% of 1.000
+            Casilla("06").Value = 10D     ' 10% of 100
+            Casilla("29").Value = 42D     ' 21% of 200 deducted
+            Assert.Equal(220D, CDec(Casilla("27").Value))
+            Assert.Equal(42D, CDec(Casilla("45").Value))
+            Assert.Equal(178D, CDec(Casilla("46").Value))
+            ' Half the result attributable to the State: 89.00.
+            Casilla("65").Value = 50D
+            Assert.Equal(89D, CDec(Casilla("66").Value))
+            Casilla("70").Value = 9D
+            Assert.Equal(80D, CDec(Casilla("71").Value))
+        Finally
+            Cierra(F)
+            R.Dispose()
+        End Try
+    End Sub
+
 End Class
