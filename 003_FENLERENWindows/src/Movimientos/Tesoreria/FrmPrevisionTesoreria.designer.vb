@@ -96,7 +96,7 @@ Partial Class FrmPrevisionTesoreria
         Me.TableLayoutPanel1.SuspendLayout()
         CType(Me.DGVCalendario, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TableLayoutPanel2.SuspendLayout()
-        CType(Me.Grafico, System.ComponentModel.ISupportInitialize).BeginInit()
+        If ConGrafico Then CType(Me.Grafico, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'TxtDescPGC
@@ -1132,34 +1132,34 @@ Partial Class FrmPrevisionTesoreria
         '
         'Grafico
         '
-        ChartArea1.AxisX.Enabled = System.Windows.Forms.DataVisualization.Charting.AxisEnabled.[True]
-        ChartArea1.AxisX.InterlacedColor = System.Drawing.Color.Transparent
-        ChartArea1.AxisX.LineColor = System.Drawing.Color.Transparent
-        ChartArea1.AxisX.LineDashStyle = System.Windows.Forms.DataVisualization.Charting.ChartDashStyle.NotSet
-        ChartArea1.AxisX.LineWidth = 0
-        ChartArea1.AxisX.MaximumAutoSize = 95.0!
-        ChartArea1.AxisX.Title = "Dias"
-        ChartArea1.AxisY.MaximumAutoSize = 95.0!
-        StripLine1.BorderColor = System.Drawing.Color.Blue
-        StripLine1.BorderWidth = 2
-        ChartArea1.AxisY.StripLines.Add(StripLine1)
-        ChartArea1.AxisY.Title = "Saldo"
-        ChartArea1.Name = "Saldo"
-        Me.Grafico.ChartAreas.Add(ChartArea1)
+        If ConGrafico Then ChartArea1.AxisX.Enabled = System.Windows.Forms.DataVisualization.Charting.AxisEnabled.[True]
+        If ConGrafico Then ChartArea1.AxisX.InterlacedColor = System.Drawing.Color.Transparent
+        If ConGrafico Then ChartArea1.AxisX.LineColor = System.Drawing.Color.Transparent
+        If ConGrafico Then ChartArea1.AxisX.LineDashStyle = System.Windows.Forms.DataVisualization.Charting.ChartDashStyle.NotSet
+        If ConGrafico Then ChartArea1.AxisX.LineWidth = 0
+        If ConGrafico Then ChartArea1.AxisX.MaximumAutoSize = 95.0!
+        If ConGrafico Then ChartArea1.AxisX.Title = "Dias"
+        If ConGrafico Then ChartArea1.AxisY.MaximumAutoSize = 95.0!
+        If ConGrafico Then StripLine1.BorderColor = System.Drawing.Color.Blue
+        If ConGrafico Then StripLine1.BorderWidth = 2
+        If ConGrafico Then ChartArea1.AxisY.StripLines.Add(StripLine1)
+        If ConGrafico Then ChartArea1.AxisY.Title = "Saldo"
+        If ConGrafico Then ChartArea1.Name = "Saldo"
+        If ConGrafico Then Me.Grafico.ChartAreas.Add(ChartArea1)
         Me.Grafico.Dock = System.Windows.Forms.DockStyle.Fill
-        Legend1.Name = "Legend1"
-        Me.Grafico.Legends.Add(Legend1)
+        If ConGrafico Then Legend1.Name = "Legend1"
+        If ConGrafico Then Me.Grafico.Legends.Add(Legend1)
         Me.Grafico.Location = New System.Drawing.Point(3, 3)
         Me.Grafico.Name = "Grafico"
         Me.TableLayoutPanel2.SetRowSpan(Me.Grafico, 6)
-        Series1.BorderWidth = 2
-        Series1.ChartArea = "Saldo"
-        Series1.ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Line
-        Series1.Color = System.Drawing.Color.Red
-        Series1.Legend = "Legend1"
-        Series1.Name = "Saldo"
-        Series1.YValuesPerPoint = 2
-        Me.Grafico.Series.Add(Series1)
+        If ConGrafico Then Series1.BorderWidth = 2
+        If ConGrafico Then Series1.ChartArea = "Saldo"
+        If ConGrafico Then Series1.ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Line
+        If ConGrafico Then Series1.Color = System.Drawing.Color.Red
+        If ConGrafico Then Series1.Legend = "Legend1"
+        If ConGrafico Then Series1.Name = "Saldo"
+        If ConGrafico Then Series1.YValuesPerPoint = 2
+        If ConGrafico Then Me.Grafico.Series.Add(Series1)
         Me.Grafico.Size = New System.Drawing.Size(617, 138)
         Me.Grafico.TabIndex = 16
         Me.Grafico.Text = "Anual"
@@ -1184,7 +1184,7 @@ Partial Class FrmPrevisionTesoreria
         CType(Me.DGVCalendario, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TableLayoutPanel2.ResumeLayout(False)
         Me.TableLayoutPanel2.PerformLayout()
-        CType(Me.Grafico, System.ComponentModel.ISupportInitialize).EndInit()
+        If ConGrafico Then CType(Me.Grafico, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

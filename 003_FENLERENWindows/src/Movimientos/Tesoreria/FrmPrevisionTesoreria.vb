@@ -317,6 +317,9 @@ Public Class FrmPrevisionTesoreria
 
     End Sub
 
+    ' Mono's Chart (DataVisualization) implements no ChartAreas, Legends, Series nor BeginInit/EndInit: the balance chart is left empty there.
+    Private Shared ReadOnly ConGrafico As Boolean = Type.GetType("Mono.Runtime") Is Nothing
+
     Private Sub CalcuTotales()
 
         If IsLoading Then Exit Sub
@@ -324,7 +327,7 @@ Public Class FrmPrevisionTesoreria
         TxtTTT.Value = TxtSaldoIni.Value + TxtTTTCobros.Value - TxtTTTPagos.Value
 
         'Borra la Grafica
-        Grafico.Series("Saldo").Points.Clear()
+        If ConGrafico Then Grafico.Series("Saldo").Points.Clear()
 
         'Calcula los Datos del grafico
         Dim Saldo As Decimal = TxtSaldoIni.Value
@@ -358,14 +361,14 @@ Public Class FrmPrevisionTesoreria
 
                         ' There is one point per day row of each month column, 372 in all,
                         ' including rows for days a month lacks.
-                        Grafico.Series("Saldo").Points.AddXY(Punto, Saldo)
+                        If ConGrafico Then Grafico.Series("Saldo").Points.AddXY(Punto, Saldo)
                         Punto += 1
                     End If
                 Next
             End If
         Next
 
-        Grafico.ChartAreas.Item(0).AxisX.LabelStyle.Enabled = False
+        If ConGrafico Then Grafico.ChartAreas.Item(0).AxisX.LabelStyle.Enabled = False
 
     End Sub
 
@@ -477,6 +480,7 @@ Public Class FrmPrevisionTesoreria
 
         TxtSaldoDia.Value = Saldo
 
+        If Not ConGrafico Then Exit Sub
         Grafico.ChartAreas.Item(0).AxisX.StripLines.Clear()
 
         Dim sl As New StripLine
