@@ -20,6 +20,12 @@ Public Class ContabilidadTests
         Return CType(CObj(Hallados(0)), T)
     End Function
 
+    ''' <summary>The main window, on this test's thread in the program's culture (its dates are day-first).</summary>
+    Private Shared Sub Inicio()
+        VentanaPrincipal()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+    End Sub
+
     Private Shared Function Escalar(Sql As String) As Object
         Return Preferences.CurrentConection.ExecuteScalar(String.Format(Sql, Preferences.CurrentSchema))
     End Function
@@ -39,7 +45,7 @@ Public Class ContabilidadTests
                                            Texto = Fo.Text & ": " & String.Join("|", Fo.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
                                                Where(Function(Fi) Fi.FieldType Is GetType(String)).Select(Function(Fi) CStr(Fi.GetValue(Fo))))
                                            Todos.Add(Texto)
-                                           Dim B = Fo.Controls.OfType(Of Button).FirstOrDefault(Function(X) X.Text.Replace("&", "") = Boton)
+                                           Dim B = Fo.Controls.OfType(Of Button).FirstOrDefault(Function(X) Boton.Split("|"c).Contains(X.Text.Replace("&", "")))
                                            If B IsNot Nothing Then B.PerformClick() Else Fo.Close()
                                        Next
                                    End Sub
@@ -66,18 +72,20 @@ Public Class ContabilidadTests
     ''' <summary>A line of the entry grid as the user types it: account, comment, debit, credit.</summary>
     Private Shared Sub Apunte(G As DGV, Cta As String, Comentario As String, Debe As Decimal, Haber As Decimal)
         Dim Fila As Integer = G.Rows.Count - 1
+        Dim Fallos As New List(Of String)
+        AddHandler G.CellValidationFails, Sub(s, e) Fallos.Add(e.FailReason.ToString)
         For Each Par In {New KeyValuePair(Of String, Object)("ClCuenta", Cta), New KeyValuePair(Of String, Object)("ClComentario", Comentario),
                          New KeyValuePair(Of String, Object)("ClDebe", Debe), New KeyValuePair(Of String, Object)("ClHaber", Haber)}
             G.CurrentCell = G.Rows(Fila).Cells(G.Columns.OfType(Of DgvColumn).First(Function(C) C.Name = Par.Key).ColumnIndex)
             G.BeginEdit()
             G.EditorValue = Par.Value
-            Assert.True(G.FindForm.ValidateChildren(), Par.Key & ": " & G.CurrentCell?.ErrorText & " " & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Assert.True(G.FindForm.ValidateChildren(), Par.Key & ": " & G.CurrentCell?.ErrorText & " " & String.Join(",", Fallos))
         Next
     End Sub
 
     <Fact>
     Public Sub UnAsientoCuadradoSeGuardaYUnoDescuadradoSeRechazaConElMensajeDelPrograma()
-        VentanaPrincipal()
+        Inicio()
         Cuenta(CtaCaja, "CAJA T")
         Cuenta(CtaCliente, "CLIENTE T")
         Dim F As DataForm = CType(AbreVentana("MnuAsientosContables"), DataForm)
@@ -85,6 +93,9 @@ Public Class ContabilidadTests
         Try
             F.IDTextBox.Text = ""
             Assert.True(F.IDTextBox.Validar())
+            ' The entry's date, in the year the form works in.
+            Dim Fecha = Control(Of Pribeza.WinForms.DatePicker)(F, "TxtFecha")
+            Fecha.DateValue = New Date(Preferences.CurrentEjercicio, 6, 30)
             Dim G = Control(Of DGV)(F, "DgvDetalle")
             Apunte(G, CtaCaja, "Cobro T", 100D, 0D)
             Apunte(G, CtaCliente, "Cobro T", 0D, 100D)
@@ -95,6 +106,7 @@ Public Class ContabilidadTests
             ' A new entry whose debit and credit differ: the program asks, the user answers No, nothing is stored.
             F.IDTextBox.Text = ""
             Assert.True(F.IDTextBox.Validar())
+            Fecha.DateValue = New Date(Preferences.CurrentEjercicio, 6, 30)
             Apunte(G, CtaCaja, "Descuadre T", 50D, 0D)
             Apunte(G, CtaCliente, "Descuadre T", 0D, 40D)
             Assert.False(F.Save())
@@ -122,7 +134,7 @@ Public Class ContabilidadTests
     ''' </summary>
     <Fact>
     Public Sub FrmSIIEnviaLasFacturasEmitidasYGuardaElEstadoDeCadaUna()
-        VentanaPrincipal()
+        Inicio()
         ' The company's certificate, stored without a password as the company record keeps it.
         Using Cert As New Security.Cryptography.X509Certificates.X509Certificate2(Environment.GetEnvironmentVariable("SII_CERTIFICADO"), "x", Security.Cryptography.X509Certificates.X509KeyStorageFlags.Exportable)
             Preferences.CurrentEmpresa.Certificado = Cert.Export(Security.Cryptography.X509Certificates.X509ContentType.Pkcs12, "")
@@ -159,6 +171,124 @@ Public Class ContabilidadTests
             Dim Envios = Enumerable.Range(0, L.VirtualListSize).Where(Function(i) CStr(L.GetVirtualValue(i, "NFra")).StartsWith(Serie)).
                 OrderBy(Function(i) CStr(L.GetVirtualValue(i, "NFra"))).Select(Function(i) CStr(L.GetVirtualValue(i, "Envio"))).ToArray
             Assert.Equal({"OK", "ALTA"}, Envios)
+        Finally
+            Cierra(F)
+            R.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A cash expense entered in FrmMovCaja (Tesorería > Movimientos de caja) and the register's closing in FrmCierreCaja:
+    ''' the closing lists the movement, computes the cash expected and the difference counted, and claims the movement.
+    ''' </summary>
+    <Fact>
+    Public Sub UnMovimientoDeCajaSeGuardaYElCierreDeCajaLoCuentaYLoCierra()
+        Inicio()
+        Preferences.CurrentConection.ExecuteNonQuery(String.Format("IF NOT EXISTS (SELECT 1 FROM {0}.Cajas WHERE ID = 'T9') INSERT INTO {0}.Cajas (ID, Nombre) VALUES ('T9', 'CAJA T')", Preferences.CurrentSchema))
+        Preferences.CurrentConection.ExecuteNonQuery("IF NOT EXISTS (SELECT 1 FROM Main.Conceptos WHERE ID = 'T9') INSERT INTO Main.Conceptos (ID, Descripcion) VALUES ('T9', 'GASTOS T')")
+        Dim Vendedor As String = CStr(Escalar("SELECT MIN(ID) FROM {0}.Vendedores"))
+
+        Dim F As DataForm = CType(AbreVentana("MnuMovCaja"), DataForm)
+        Dim R As New Respuesta("Yes|Sí")
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Control(Of Pribeza.WinForms.ComboBox)(F, "CmbCaja").DataBaseValue = "T9"
+            Control(Of Pribeza.WinForms.ComboBox)(F, "CmbConcepto").DataBaseValue = "T9"
+            Control(Of Pribeza.WinForms.ComboBox)(F, "CmbTipo").DataBaseValue = CInt(FENLEREN.Data.Movimientos.Tesoreria.MovsCaja.TiposDeMovimiento.Gasto)
+            Control(Of Pribeza.WinForms.NumericTextBox)(F, "TxtImporte").Value = 25D
+            Control(Of Pribeza.WinForms.TextBox)(F, "TxtObservaciones").Text = "Taxi T"
+            Dim TxtVendedor = Control(Of Pribeza.WinForms.TextBox)(F, "TxtVendedor")
+            TxtVendedor.Text = Vendedor
+            Assert.True(F.Save(), String.Join(" / ", R.Todos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Assert.Equal(1, CInt(Escalar("SELECT COUNT(*) FROM {0}.MovsCaja WHERE Caja = 'T9' AND Concepto = 'T9' AND TipoMovimiento = 1 AND Importe = 25 AND CierreCaja IS NULL")))
+        Finally
+            Cierra(F)
+        End Try
+
+        Dim C As Form = AbreVentana("MnuCierreCaja")
+        Try
+            Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            Dim Campo = Function(Nombre As String) If(C.GetType.GetField(Nombre, Privado), C.GetType.GetField("_" & Nombre, Privado)).GetValue(C)
+            CType(Campo("TxtCaja"), System.Windows.Forms.TextBox).Text = "T9"
+            CType(Campo("CmdCargar"), System.Windows.Forms.Button).PerformClick()
+            Assert.Equal(-25D, CDec(CType(Campo("TxtMovimientos"), Pribeza.WinForms.NumericTextBox).Value))
+            CType(Campo("TxtArqueo"), Pribeza.WinForms.NumericTextBox).Value = 100D
+            CType(Campo("TxtRecuento"), Pribeza.WinForms.NumericTextBox).Value = 70D
+            ' Opening float 100 less the expense of 25 leaves 75 expected; 70 counted is 5 short.
+            Assert.Equal(75D, CDec(CType(Campo("TxtTotalEfectivo"), Pribeza.WinForms.NumericTextBox).Value))
+            Assert.Equal(-5D, CDec(CType(Campo("TxtDescuadre"), Pribeza.WinForms.NumericTextBox).Value))
+            CType(Campo("CmdCerrar"), System.Windows.Forms.Button).PerformClick()
+            Assert.Equal(0, CInt(Escalar("SELECT COUNT(*) FROM {0}.MovsCaja WHERE Caja = 'T9' AND CierreCaja IS NULL")))
+            Assert.Equal(-5D, CDec(Escalar("SELECT Recuento - TotalEfectivo FROM {0}.CierresCaja WHERE Caja = 'T9'")))
+        Finally
+            Cierra(C)
+            R.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmFacturasRecibidas: the receipts list's menu opens the due-date dialog of the invoice (DlgModificaPagos) and the
+    ''' strip's payments button opens the window that posts payment receipts.
+    ''' </summary>
+    <Fact>
+    Public Sub FrmFacturasRecibidasAbreSusVencimientosYLaContabilizacionDePagos()
+        Inicio()
+        Dim F As Form = AbreVentana("MnuFactRecb")
+        Dim Vistos As New List(Of String)
+        Dim Reloj As New Timer With {.Interval = 200}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
+                                       If Fo.Modal Then Vistos.Add(Fo.GetType.Name) : Fo.Close()
+                                   Next
+                               End Sub
+        Reloj.Start()
+        Dim Abierta As Form = Nothing
+        Try
+            Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+            CType(F.GetType.GetProperty("MnuModificaVctos", Privado).GetValue(F), ToolStripItem).PerformClick()
+            Assert.Contains("DlgModificaPagos", Vistos)
+
+            Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+            CType(F.GetType.GetProperty("TsContabilizarPagos", Privado).GetValue(F), ToolStripItem).PerformClick()
+            Application.DoEvents()
+            Abierta = Application.OpenForms.Cast(Of Form).Except(Antes).FirstOrDefault
+            Assert.Equal("FrmContaRecibosPago", Abierta?.GetType.Name)
+        Finally
+            If Abierta IsNot Nothing Then Cierra(Abierta)
+            Cierra(F)
+            Reloj.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmMod303 (Contabilidad > Modelo 303): the VAT charged and the VAT deducted, typed in their boxes, carry through
+    ''' the return's totals to the result (27 - 45 = 46, the attributable share in 66, the result in 71).
+    ''' </summary>
+    <Fact>
+    Public Sub ElModelo303CalculaElResultadoDesdeLasCuotas()
+        Inicio()
+        Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
+        Dim R As New Respuesta("No")
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Dim Casilla = Function(N As String) Control(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCasilla" & N)
+            For Each N In {"03", "06", "09", "11", "13", "15", "18", "21", "24", "26", "29", "31", "33", "35", "37", "39", "41", "42", "43", "44", "68", "70", "76", "77", "78"}
+                Casilla(N).Value = 0D
+            Next
+            Casilla("65").Value = 100D
+            Casilla("03").Value = 210D    ' 21% of 1.000
+            Casilla("06").Value = 10D     ' 10% of 100
+            Casilla("29").Value = 42D     ' 21% of 200 deducted
+            Assert.Equal(220D, CDec(Casilla("27").Value))
+            Assert.Equal(42D, CDec(Casilla("45").Value))
+            Assert.Equal(178D, CDec(Casilla("46").Value))
+            ' Half the result attributable to the State: 89.00.
+            Casilla("65").Value = 50D
+            Assert.Equal(89D, CDec(Casilla("66").Value))
+            Casilla("70").Value = 9D
+            Assert.Equal(80D, CDec(Casilla("71").Value))
         Finally
             Cierra(F)
             R.Dispose()
