@@ -60,7 +60,7 @@ Public Class HerramientasTests
                                        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
                                            If Not F.Modal OrElse Vistos.Contains(F.GetHashCode & F.Text) Then Continue For
                                            Vistos.Add(F.GetHashCode & F.Text)
-                                           If Responde IsNot Nothing Then Responde(F) Else F.Close()
+                                           Dim Esta = F : F.BeginInvoke(Sub() If Responde IsNot Nothing Then Responde(Esta) Else Esta.Close())
                                        Next
                                    End Sub
             Reloj.Start()
@@ -289,6 +289,69 @@ Public Class HerramientasTests
             Assert.Equal("HTotales", Cache.Querys.CacheQuerys.GetDataSet(Item.Text))
         Finally
             Cierra(F)
+        End Try
+    End Sub
+
+#End Region
+
+#Region " El arranque "
+
+    <Fact>
+    Public Sub H07_ElArranqueEntraEligeEmpresaYAbreLaVentanaPrincipal()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        Cfg.Name = "H Prueba"
+        CreaUsuario("HU5", "")
+        Dim Anterior = (Windows.Config.LastConfigID, Windows.Config.LastUserName, Windows.Config.AutoConectar)
+        Windows.Config.DbConfigList.Add(Cfg.ID, Cfg)
+        Try
+            ' As MyApplication's Startup: the login dialog, the profile chosen, user and password typed and Aceptar;
+            ' the user asks to choose the company each time (DlgSelectEmpresa's check box).
+            Dim Login As Boolean
+            Dim Vistos As List(Of String)
+            Using Dlg As CommonDialogs.DlgLogin = Pribeza.Injection.Injection.Resolve(Of CommonDialogs.DlgLogin)()
+                Vistos = Contestando(Sub() Login = Dlg.Login(),
+                                     Sub(Ventana)
+                                         If TypeOf Ventana Is CommonDialogs.DlgLogin Then
+                                             Dim L = CType(Ventana, CommonDialogs.DlgLogin)
+                                             L.CmbConfig.IdValue = Cfg.ID
+                                             L.TXTNomUsu.Text = "HU5"
+                                             L.TXTPass.Text = ""
+                                             L.ChkAutoconectar.Checked = False
+                                             L.BtnAceptar.PerformClick()
+                                         ElseIf TypeOf Ventana Is CommonDialogs.DlgSelectEmpresa Then
+                                             Campo(Of CheckBox)(Ventana, "ChkShow").Checked = True
+                                             EligeEmpresa(Ventana)
+                                         Else
+                                             Ventana.Close()
+                                         End If
+                                     End Sub)
+            End Using
+            Assert.True(Login, String.Join(", ", Vistos))
+            Assert.Equal({"Identificación", "Selección de empresa"}.Length, Vistos.Count)
+            Assert.Equal("HU5", Windows.Config.LastUserName)
+            Assert.Equal(Cfg.ID, Windows.Config.LastConfigID)
+            Using U As New MainTables.Usuarios
+                Assert.True(U.Read("HU5"))
+                Assert.True(U.SelectEmpresa)
+            End Using
+            ' Then the main form (MyApplication.OnCreateMainForm), with the user and company in its status bar.
+            Using Inicio As New FrmInicio
+                Inicio.Show()
+                Application.DoEvents()
+                Dim Estado = Inicio.Controls.OfType(Of StatusStrip).Single
+                Assert.Equal("Usuario HU5", Estado.Items("TsUsuario").Text)
+                Assert.Equal(GlobalCompoments.Preferences.CurrentEmpresa.NombreFiscal, Estado.Items("TsEmpresa").Text)
+                Assert.True(Inicio.MainMenuStrip.Items.Count > 5)
+                Inicio.Close()
+            End Using
+        Finally
+            Windows.Config.DbConfigList.Remove(Cfg.ID)
+            Windows.Config.LastConfigID = Anterior.LastConfigID
+            Windows.Config.LastUserName = Anterior.LastUserName
+            Windows.Config.AutoConectar = Anterior.AutoConectar
+            Windows.Config.Save()
+            VuelveAdmin(Perfil())
         End Try
     End Sub
 
