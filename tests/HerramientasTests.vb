@@ -355,6 +355,99 @@ Public Class HerramientasTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub H08_EmpresaWizardCreaUnaSegundaEmpresaDesdeLaSeleccionDeEmpresa()
+        Programa.VentanaPrincipal()
+        Dim Antes As Integer
+        Using T As New MainTables.Empresas
+            Antes = CInt(T.ICONN.ExecuteScalar("SELECT COUNT(*) FROM Main.Empresas"))
+        End Using
+        ' DlgSelectEmpresa's "new company" (TsAddEmpresa) opens EmpresaWizard: its two pages are filled and
+        ' finished; back in the list the new company is chosen.
+        Dim Pasos As New List(Of String)
+        Dim Elegida As String = Nothing
+        Dim Ocupado As Boolean
+        Dim Intentos As Integer
+        Using Reloj As New Timer With {.Interval = 300}
+            AddHandler Reloj.Tick,
+                Sub()
+                    If Ocupado Then Return
+                    ' The window opened last is the one that waits for the user.
+                    For Each F As Form In Application.OpenForms.Cast(Of Form).Reverse.ToList
+                        If Not F.Modal Then Continue For
+                        Dim Esta = F
+                        If TypeOf F Is CommonDialogs.DlgSelectEmpresa AndAlso Pasos.LastOrDefault = "Nueva" Then Continue For
+                        Ocupado = True
+                        If TypeOf F Is CommonDialogs.DlgSelectEmpresa AndAlso Not Pasos.Contains("Asistente") Then
+                            Pasos.Add("Nueva")
+                            F.BeginInvoke(Sub()
+                                              Ocupado = False
+                                              Campo(Of ToolStripButton)(Esta, "TsAddEmpresa").PerformClick()
+                                          End Sub)
+                        ElseIf TypeOf F Is CommonDialogs.DlgSelectEmpresa Then
+                            Pasos.Add("Elige")
+                            F.BeginInvoke(Sub()
+                                              Dim Lista = Campo(Of ListView)(Esta, "LstEmpresas")
+                                              Dim Nueva = Lista.Items.Cast(Of ListViewItem).FirstOrDefault(Function(I) I.SubItems(1).Text = "H SEGUNDA EMPRESA SL")
+                                              If Nueva Is Nothing Then
+                                                  ' Not listed yet: the dialog reloads its list once the wizard has returned.
+                                                  Pasos.RemoveAt(Pasos.Count - 1)
+                                                  Intentos += 1
+                                                  If Intentos > 20 Then Esta.Close()
+                                              Else
+                                                  Elegida = Nueva.Text
+                                                  Nueva.Selected = True
+                                                  Campo(Of Button)(Esta, "OK_Button").PerformClick()
+                                              End If
+                                              Ocupado = False
+                                          End Sub)
+                        ElseIf F.GetType.Name = "WizardForm" Then
+                            Pasos.Add("Asistente")
+                            F.BeginInvoke(Sub()
+                                              Dim P1 = Application.OpenForms.OfType(Of Wizards.EW_Page1).Single
+                                              Escribe(P1, "TxtNif", "B87654321")
+                                              Escribe(P1, "TxtNombreFiscal", "H SEGUNDA EMPRESA SL")
+                                              Escribe(P1, "TxtNombreComercial", "H SEGUNDA")
+                                              Escribe(P1, "TxtPoblacion", "Madrid")
+                                              Campo(Of Button)(Esta, "CmdSiguiente").PerformClick()
+                                              Application.DoEvents()
+                                              Campo(Of Button)(Esta, "CmdFinalizar").PerformClick()
+                                              Ocupado = False
+                                          End Sub)
+                        Else
+                            Pasos.Add(F.Text)
+                            F.BeginInvoke(Sub()
+                                              Esta.Close()
+                                              Ocupado = False
+                                          End Sub)
+                        End If
+                        Exit For
+                    Next
+                End Sub
+            Reloj.Start()
+            Dim Elige As Boolean
+            Using Dlg As CommonDialogs.DlgSelectEmpresa = Pribeza.Injection.Injection.Resolve(Of CommonDialogs.DlgSelectEmpresa)()
+                Dim Empresa As String = Nothing
+                Elige = Dlg.SelectEmpresa(Empresa)
+                Assert.Equal(Elegida, Empresa)
+            End Using
+            Reloj.Stop()
+            Assert.True(Elige, String.Join(", ", Pasos))
+        End Using
+        Try
+            Assert.Equal({"Nueva", "Asistente", "Elige"}, Pasos.ToArray)
+            Assert.Equal(Elegida, GlobalCompoments.Preferences.CurrentEmpresa.ID)
+            Using T As New MainTables.Empresas
+                Assert.Equal(Antes + 1, CInt(T.ICONN.ExecuteScalar("SELECT COUNT(*) FROM Main.Empresas")))
+                Assert.True(T.Read(Elegida))
+                Assert.Equal("B87654321", T.NIF)
+                Assert.Equal("H SEGUNDA", T.NombreComercial)
+            End Using
+        Finally
+            Assert.True(GlobalCompoments.Preferences.SetCompany(BaseDeDatos.EmpresaDePrueba()))
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Ventana principal: panel de navegación "
