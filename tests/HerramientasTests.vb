@@ -450,6 +450,59 @@ Public Class HerramientasTests
 
 #End Region
 
+#Region " Recursos de los formularios "
+
+    Private ReadOnly Salida As Abstractions.ITestOutputHelper
+
+    Public Sub New(Salida As Abstractions.ITestOutputHelper)
+        Me.Salida = Salida
+    End Sub
+
+    ''' <summary>
+    ''' Every window of 003 whose .resx is in the build is built from it, one at a time, and disposed before the next
+    ''' (kept alive, their handles, fonts and images pile up until GDI+ gives out). None may fail on a resource
+    ''' its designer reads; other refusals (a window that needs arguments or data) are only listed.
+    ''' </summary>
+    <Fact>
+    Public Sub H09_CadaVentanaConSuResxSeConstruyeSinFaltarleRecursos()
+        Programa.VentanaPrincipal()
+        Dim Ensamblado = GetType(FrmInicio).Assembly
+        Dim FaltanRecursos As New List(Of String)
+        Dim Construidas As Integer
+        For Each Nombre In Ensamblado.GetManifestResourceNames.Where(Function(N) N.EndsWith(".resources")).OrderBy(Function(N) N)
+            Dim Tipo = Ensamblado.GetType(Nombre.Substring(0, Nombre.Length - ".resources".Length))
+            If Tipo Is Nothing OrElse Tipo.IsAbstract OrElse Not GetType(Control).IsAssignableFrom(Tipo) Then Continue For
+            If Tipo Is GetType(FrmInicio) OrElse Tipo.GetConstructor(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing, Type.EmptyTypes, Nothing) Is Nothing Then
+                Salida.WriteLine("sin constructor vacío: " & Tipo.FullName)
+                Continue For
+            End If
+            Dim Fallo As Exception = Nothing
+            Dim Vistos = Contestando(Sub()
+                                         Try
+                                             Using C = CType(Activator.CreateInstance(Tipo, True), Control)
+                                                 Construidas += 1
+                                             End Using
+                                         Catch ex As TargetInvocationException
+                                             Fallo = If(ex.InnerException, ex)
+                                         Catch ex As Exception
+                                             Fallo = ex
+                                         End Try
+                                     End Sub)
+            If Fallo Is Nothing Then Continue For
+            Dim Texto = Tipo.FullName & ": " & Fallo.GetType.Name & " " & Fallo.Message
+            If TypeOf Fallo Is Resources.MissingManifestResourceException OrElse If(Fallo.StackTrace, "").Contains("ResourceManager") Then
+                FaltanRecursos.Add(Texto)
+            Else
+                Salida.WriteLine("no construida: " & Texto.Replace(vbLf, " "))
+            End If
+        Next
+        Salida.WriteLine("construidas: " & Construidas)
+        Assert.True(Construidas > 150, "Sólo se construyeron " & Construidas)
+        Assert.True(FaltanRecursos.Count = 0, String.Join(vbLf, FaltanRecursos))
+    End Sub
+
+#End Region
+
 #Region " Ventana principal: panel de navegación "
 
     <Fact>
