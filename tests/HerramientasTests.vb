@@ -448,6 +448,47 @@ Public Class HerramientasTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub H10_SinActividadLaVentanaSeBloqueaYSoloSeDesbloqueaConLaClave()
+        Dim F = Programa.VentanaPrincipal()
+        ' The Admin user with the empty password (the seeded one can't be read with this copy's placeholder key).
+        VuelveAdmin(Perfil())
+        Dim Bloquea = Windows.Config.LockOnIdle
+        Windows.Config.LockOnIdle = True
+        Dim Pasos As New List(Of String)
+        Try
+            ' The program's idle timer runs out (as after Config.IdleTime seconds without input): DlgLockOnIdle
+            ' over the main window. A wrong password is refused with its message; the right one unlocks.
+            Dim Vistos = Contestando(Sub()
+                                         Tools.Tools.IdleTimer.Change(300, Threading.Timeout.Infinite)
+                                         Dim Hasta = Date.Now.AddSeconds(20)
+                                         While Not Pasos.Contains("Desbloqueado") AndAlso Date.Now < Hasta
+                                             Application.DoEvents()
+                                             Threading.Thread.Sleep(20)
+                                         End While
+                                     End Sub,
+                                     Sub(Dlg)
+                                         If TypeOf Dlg Is CommonDialogs.DlgLockOnIdle Then
+                                             Escribe(Dlg, "TxtPassword", "mal")
+                                             Campo(Of Button)(Dlg, "CmdAccept").PerformClick()
+                                             Pasos.Add(If(Dlg.Visible, "Sigue bloqueado", "Se abrió"))
+                                             Escribe(Dlg, "TxtPassword", "")
+                                             Campo(Of Button)(Dlg, "CmdAccept").PerformClick()
+                                             If Not Dlg.Visible AndAlso Dlg.DialogResult = DialogResult.OK Then Pasos.Add("Desbloqueado")
+                                         Else
+                                             Dlg.Close()
+                                         End If
+                                     End Sub)
+            Assert.Equal({"Sigue bloqueado", "Desbloqueado"}, Pasos.ToArray)
+            Assert.Equal(2, Vistos.Count)
+            Assert.Contains("Contraseña incorrecta", Vistos)
+            Assert.False(F.IsDisposed)
+        Finally
+            Windows.Config.LockOnIdle = Bloquea
+            Tools.Tools.IdleTimer.Change(Threading.Timeout.Infinite, Threading.Timeout.Infinite)
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Recursos de los formularios "
