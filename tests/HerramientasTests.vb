@@ -489,6 +489,21 @@ Public Class HerramientasTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub H11_LaFirmaDeUnAlbaranSinTabletaLoDiceComoElPrograma()
+        Programa.VentanaPrincipal()
+        ' A delivery note's signature window; with no signature tablet attached (wgssSTU finds no USB device),
+        ' capturing tells the user so and leaves the window as it was.
+        Using F As New Movimientos.Ventas.FrmSignForm("Albaran", "H00000001")
+            F.Show()
+            Application.DoEvents()
+            Dim Vistos = Contestando(Sub() Campo(Of ToolStripItem)(F, "TsCapturaFirma").PerformClick())
+            Assert.Equal({"Falta dispositivo"}, Vistos.ToArray)
+            Assert.Null(Campo(Of PictureBox)(F, "TxtFirma").Image)
+            F.Close()
+        End Using
+    End Sub
+
 #End Region
 
 #Region " Recursos de los formularios "
