@@ -506,6 +506,42 @@ Public Class HerramientasTests
 
 #End Region
 
+#Region " Copia de seguridad "
+
+    <Fact(Skip:="stubs/SqlServer Session.Backup takes BACKUP DATABASE @DbName's variable name as the database name (pg_dump: database ""@dbname"" does not exist)")>
+    Public Sub H12_LaCopiaDeSeguridadEscribeElFicheroDeLaBase()
+        Programa.VentanaPrincipal()
+        ' The backup names the database of the profile the user logged in with (Config.LastConfigID).
+        Dim Cfg = Perfil()
+        Dim Anterior = Windows.Config.LastConfigID
+        Windows.Config.DbConfigList.Add(Cfg.ID, Cfg)
+        Windows.Config.LastConfigID = Cfg.ID
+        Dim Fichero = IO.Path.Combine(IO.Path.GetTempPath, "HCopia" & Guid.NewGuid.ToString("N").Substring(0, 6) & ".bak")
+        Try
+            Dim Vistos = Contestando(Sub() Programa.Opcion("MnuBackup").PerformClick(),
+                                     Sub(Dlg)
+                                         If TypeOf Dlg Is Herramientas.DlgBackup Then
+                                             Escribe(Dlg, "TxtUbicacion", Fichero)
+                                             Campo(Of Button)(Dlg, "CmdBackup").PerformClick()
+                                             Dlg.Close()
+                                         ElseIf Dlg.Text = "¿Realizar copia de seguridad?" Then
+                                             Dlg.DialogResult = DialogResult.Yes
+                                         Else
+                                             Dlg.Close()
+                                         End If
+                                     End Sub)
+            Assert.Equal({"Copia de seguridad de la Base de datos", "¿Realizar copia de seguridad?", "Copia de seguridad terminada"}, Vistos.ToArray)
+            Assert.True(IO.File.Exists(Fichero))
+            Assert.True(New IO.FileInfo(Fichero).Length > 0)
+        Finally
+            Windows.Config.DbConfigList.Remove(Cfg.ID)
+            Windows.Config.LastConfigID = Anterior
+            If IO.File.Exists(Fichero) Then IO.File.Delete(Fichero)
+        End Try
+    End Sub
+
+#End Region
+
 #Region " Recursos de los formularios "
 
     Private ReadOnly Salida As Abstractions.ITestOutputHelper
