@@ -504,6 +504,34 @@ Public Class HerramientasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub H13_LasPreferenciasDelUsuarioSeGuardanYVuelvenEnLaSiguienteEntrada()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        CreaUsuario("HU6", "")
+        Try
+            Dim Entra As Boolean
+            Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU6", ""), AddressOf EligeEmpresa)
+            Assert.True(Entra)
+            ' Herramientas > Preferencias: lists open the record's window, odd rows in another colour; Aceptar.
+            Dim Vistos = Contestando(Sub() Programa.Opcion("MnuPreferencias").PerformClick(),
+                                     Sub(Dlg)
+                                         Campo(Of ComboBox)(Dlg, "CmbAccesoFichas").SelectedIndex = 1
+                                         Campo(Of Button)(Dlg, "CmdOddRowBackColor").BackColor = Drawing.Color.FromArgb(255, 250, 240, 200)
+                                         Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                     End Sub)
+            Assert.Equal(1, Vistos.Count)
+            ' The next login reads them back.
+            Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU6", ""), AddressOf EligeEmpresa)
+            Assert.True(Entra)
+            Assert.Equal("HU6", GlobalCompoments.Preferences.CurrentUser.ID)
+            Assert.True(GlobalCompoments.Preferences.CurrentUser.OpenDataFormOnList)
+            Assert.Equal(Drawing.Color.FromArgb(255, 250, 240, 200).ToArgb, CInt(GlobalCompoments.Preferences.CurrentUser("OddRowBackColor")))
+        Finally
+            VuelveAdmin(Cfg)
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Copia de seguridad "
