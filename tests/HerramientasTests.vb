@@ -60,7 +60,7 @@ Public Class HerramientasTests
                                        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
                                            If Not F.Modal OrElse Vistos.Contains(F.GetHashCode & F.Text) Then Continue For
                                            Vistos.Add(F.GetHashCode & F.Text)
-                                           If Responde IsNot Nothing Then Responde(F) Else F.Close()
+                                           Dim Esta = F : F.BeginInvoke(Sub() If Responde IsNot Nothing Then Responde(Esta) Else Esta.Close())
                                        Next
                                    End Sub
             Reloj.Start()
@@ -290,6 +290,335 @@ Public Class HerramientasTests
         Finally
             Cierra(F)
         End Try
+    End Sub
+
+#End Region
+
+#Region " El arranque "
+
+    <Fact>
+    Public Sub H07_ElArranqueEntraEligeEmpresaYAbreLaVentanaPrincipal()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        Cfg.Name = "H Prueba"
+        CreaUsuario("HU5", "")
+        Dim Anterior = (Windows.Config.LastConfigID, Windows.Config.LastUserName, Windows.Config.AutoConectar)
+        Windows.Config.DbConfigList.Add(Cfg.ID, Cfg)
+        Try
+            ' As MyApplication's Startup: the login dialog, the profile chosen, user and password typed and Aceptar;
+            ' the user asks to choose the company each time (DlgSelectEmpresa's check box).
+            Dim Login As Boolean
+            Dim Vistos As List(Of String)
+            Using Dlg As CommonDialogs.DlgLogin = Pribeza.Injection.Injection.Resolve(Of CommonDialogs.DlgLogin)()
+                Vistos = Contestando(Sub() Login = Dlg.Login(),
+                                     Sub(Ventana)
+                                         If TypeOf Ventana Is CommonDialogs.DlgLogin Then
+                                             Dim L = CType(Ventana, CommonDialogs.DlgLogin)
+                                             L.CmbConfig.IdValue = Cfg.ID
+                                             L.TXTNomUsu.Text = "HU5"
+                                             L.TXTPass.Text = ""
+                                             L.ChkAutoconectar.Checked = False
+                                             L.BtnAceptar.PerformClick()
+                                         ElseIf TypeOf Ventana Is CommonDialogs.DlgSelectEmpresa Then
+                                             Campo(Of CheckBox)(Ventana, "ChkShow").Checked = True
+                                             EligeEmpresa(Ventana)
+                                         Else
+                                             Ventana.Close()
+                                         End If
+                                     End Sub)
+            End Using
+            Assert.True(Login, String.Join(", ", Vistos))
+            Assert.Equal({"Identificación", "Selección de empresa"}.Length, Vistos.Count)
+            Assert.Equal("HU5", Windows.Config.LastUserName)
+            Assert.Equal(Cfg.ID, Windows.Config.LastConfigID)
+            Using U As New MainTables.Usuarios
+                Assert.True(U.Read("HU5"))
+                Assert.True(U.SelectEmpresa)
+            End Using
+            ' Then the main form (MyApplication.OnCreateMainForm), with the user and company in its status bar.
+            Using Inicio As New FrmInicio
+                Inicio.Show()
+                Application.DoEvents()
+                Dim Estado = Inicio.Controls.OfType(Of StatusStrip).Single
+                Assert.Equal("Usuario HU5", Estado.Items("TsUsuario").Text)
+                Assert.Equal(GlobalCompoments.Preferences.CurrentEmpresa.NombreFiscal, Estado.Items("TsEmpresa").Text)
+                Assert.True(Inicio.MainMenuStrip.Items.Count > 5)
+                Inicio.Close()
+            End Using
+        Finally
+            Windows.Config.DbConfigList.Remove(Cfg.ID)
+            Windows.Config.LastConfigID = Anterior.LastConfigID
+            Windows.Config.LastUserName = Anterior.LastUserName
+            Windows.Config.AutoConectar = Anterior.AutoConectar
+            Windows.Config.Save()
+            VuelveAdmin(Perfil())
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub H08_EmpresaWizardCreaUnaSegundaEmpresaDesdeLaSeleccionDeEmpresa()
+        Programa.VentanaPrincipal()
+        Dim Antes As Integer
+        Using T As New MainTables.Empresas
+            Antes = CInt(T.ICONN.ExecuteScalar("SELECT COUNT(*) FROM Main.Empresas"))
+        End Using
+        ' DlgSelectEmpresa's "new company" (TsAddEmpresa) opens EmpresaWizard: its two pages are filled and
+        ' finished; back in the list the new company is chosen.
+        Dim Pasos As New List(Of String)
+        Dim Elegida As String = Nothing
+        Dim Ocupado As Boolean
+        Dim Intentos As Integer
+        Using Reloj As New Timer With {.Interval = 300}
+            AddHandler Reloj.Tick,
+                Sub()
+                    If Ocupado Then Return
+                    ' The window opened last is the one that waits for the user.
+                    For Each F As Form In Application.OpenForms.Cast(Of Form).Reverse.ToList
+                        If Not F.Modal Then Continue For
+                        Dim Esta = F
+                        If TypeOf F Is CommonDialogs.DlgSelectEmpresa AndAlso Pasos.LastOrDefault = "Nueva" Then Continue For
+                        Ocupado = True
+                        If TypeOf F Is CommonDialogs.DlgSelectEmpresa AndAlso Not Pasos.Contains("Asistente") Then
+                            Pasos.Add("Nueva")
+                            F.BeginInvoke(Sub()
+                                              Ocupado = False
+                                              Campo(Of ToolStripButton)(Esta, "TsAddEmpresa").PerformClick()
+                                          End Sub)
+                        ElseIf TypeOf F Is CommonDialogs.DlgSelectEmpresa Then
+                            Pasos.Add("Elige")
+                            F.BeginInvoke(Sub()
+                                              Dim Lista = Campo(Of ListView)(Esta, "LstEmpresas")
+                                              Dim Nueva = Lista.Items.Cast(Of ListViewItem).FirstOrDefault(Function(I) I.SubItems(1).Text = "H SEGUNDA EMPRESA SL")
+                                              If Nueva Is Nothing Then
+                                                  ' Not listed yet: the dialog reloads its list once the wizard has returned.
+                                                  Pasos.RemoveAt(Pasos.Count - 1)
+                                                  Intentos += 1
+                                                  If Intentos > 20 Then Esta.Close()
+                                              Else
+                                                  Elegida = Nueva.Text
+                                                  Nueva.Selected = True
+                                                  Campo(Of Button)(Esta, "OK_Button").PerformClick()
+                                              End If
+                                              Ocupado = False
+                                          End Sub)
+                        ElseIf F.GetType.Name = "WizardForm" Then
+                            Pasos.Add("Asistente")
+                            F.BeginInvoke(Sub()
+                                              Dim P1 = Application.OpenForms.OfType(Of Wizards.EW_Page1).Single
+                                              Escribe(P1, "TxtNif", "B87654321")
+                                              Escribe(P1, "TxtNombreFiscal", "H SEGUNDA EMPRESA SL")
+                                              Escribe(P1, "TxtNombreComercial", "H SEGUNDA")
+                                              Escribe(P1, "TxtPoblacion", "Madrid")
+                                              Campo(Of Button)(Esta, "CmdSiguiente").PerformClick()
+                                              Application.DoEvents()
+                                              Campo(Of Button)(Esta, "CmdFinalizar").PerformClick()
+                                              Ocupado = False
+                                          End Sub)
+                        Else
+                            Pasos.Add(F.Text)
+                            F.BeginInvoke(Sub()
+                                              Esta.Close()
+                                              Ocupado = False
+                                          End Sub)
+                        End If
+                        Exit For
+                    Next
+                End Sub
+            Reloj.Start()
+            Dim Elige As Boolean
+            Using Dlg As CommonDialogs.DlgSelectEmpresa = Pribeza.Injection.Injection.Resolve(Of CommonDialogs.DlgSelectEmpresa)()
+                Dim Empresa As String = Nothing
+                Elige = Dlg.SelectEmpresa(Empresa)
+                Assert.Equal(Elegida, Empresa)
+            End Using
+            Reloj.Stop()
+            Assert.True(Elige, String.Join(", ", Pasos))
+        End Using
+        Try
+            Assert.Equal({"Nueva", "Asistente", "Elige"}, Pasos.ToArray)
+            Assert.Equal(Elegida, GlobalCompoments.Preferences.CurrentEmpresa.ID)
+            Using T As New MainTables.Empresas
+                Assert.Equal(Antes + 1, CInt(T.ICONN.ExecuteScalar("SELECT COUNT(*) FROM Main.Empresas")))
+                Assert.True(T.Read(Elegida))
+                Assert.Equal("B87654321", T.NIF)
+                Assert.Equal("H SEGUNDA", T.NombreComercial)
+            End Using
+        Finally
+            Assert.True(GlobalCompoments.Preferences.SetCompany(BaseDeDatos.EmpresaDePrueba()))
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub H10_SinActividadLaVentanaSeBloqueaYSoloSeDesbloqueaConLaClave()
+        Dim F = Programa.VentanaPrincipal()
+        ' The Admin user with the empty password (the seeded one can't be read with this copy's placeholder key).
+        VuelveAdmin(Perfil())
+        Dim Bloquea = Windows.Config.LockOnIdle
+        Windows.Config.LockOnIdle = True
+        Dim Pasos As New List(Of String)
+        Try
+            ' The program's idle timer runs out (as after Config.IdleTime seconds without input): DlgLockOnIdle
+            ' over the main window. A wrong password is refused with its message; the right one unlocks.
+            Dim Vistos = Contestando(Sub()
+                                         Tools.Tools.IdleTimer.Change(300, Threading.Timeout.Infinite)
+                                         Dim Hasta = Date.Now.AddSeconds(20)
+                                         While Not Pasos.Contains("Desbloqueado") AndAlso Date.Now < Hasta
+                                             Application.DoEvents()
+                                             Threading.Thread.Sleep(20)
+                                         End While
+                                     End Sub,
+                                     Sub(Dlg)
+                                         If TypeOf Dlg Is CommonDialogs.DlgLockOnIdle Then
+                                             Escribe(Dlg, "TxtPassword", "mal")
+                                             Campo(Of Button)(Dlg, "CmdAccept").PerformClick()
+                                             Pasos.Add(If(Dlg.Visible, "Sigue bloqueado", "Se abrió"))
+                                             Escribe(Dlg, "TxtPassword", "")
+                                             Campo(Of Button)(Dlg, "CmdAccept").PerformClick()
+                                             If Not Dlg.Visible AndAlso Dlg.DialogResult = DialogResult.OK Then Pasos.Add("Desbloqueado")
+                                         Else
+                                             Dlg.Close()
+                                         End If
+                                     End Sub)
+            Assert.Equal({"Sigue bloqueado", "Desbloqueado"}, Pasos.ToArray)
+            Assert.Equal(2, Vistos.Count)
+            Assert.Contains("Contraseña incorrecta", Vistos)
+            Assert.False(F.IsDisposed)
+        Finally
+            Windows.Config.LockOnIdle = Bloquea
+            Tools.Tools.IdleTimer.Change(Threading.Timeout.Infinite, Threading.Timeout.Infinite)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub H11_LaFirmaDeUnAlbaranSinTabletaLoDiceComoElPrograma()
+        Programa.VentanaPrincipal()
+        ' A delivery note's signature window; with no signature tablet attached (wgssSTU finds no USB device),
+        ' capturing tells the user so and leaves the window as it was.
+        Using F As New Movimientos.Ventas.FrmSignForm("Albaran", "H00000001")
+            F.Show()
+            Application.DoEvents()
+            Dim Vistos = Contestando(Sub() Campo(Of ToolStripItem)(F, "TsCapturaFirma").PerformClick())
+            Assert.Equal({"Falta dispositivo"}, Vistos.ToArray)
+            Assert.Null(Campo(Of PictureBox)(F, "TxtFirma").Image)
+            F.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub H13_LasPreferenciasDelUsuarioSeGuardanYVuelvenEnLaSiguienteEntrada()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        CreaUsuario("HU6", "")
+        Try
+            Dim Entra As Boolean
+            Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU6", ""), AddressOf EligeEmpresa)
+            Assert.True(Entra)
+            ' Herramientas > Preferencias: lists open the record's window, odd rows in another colour; Aceptar.
+            Dim Vistos = Contestando(Sub() Programa.Opcion("MnuPreferencias").PerformClick(),
+                                     Sub(Dlg)
+                                         Campo(Of ComboBox)(Dlg, "CmbAccesoFichas").SelectedIndex = 1
+                                         Campo(Of Button)(Dlg, "CmdOddRowBackColor").BackColor = Drawing.Color.FromArgb(255, 250, 240, 200)
+                                         Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                     End Sub)
+            Assert.Equal(1, Vistos.Count)
+            ' The next login reads them back.
+            Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU6", ""), AddressOf EligeEmpresa)
+            Assert.True(Entra)
+            Assert.Equal("HU6", GlobalCompoments.Preferences.CurrentUser.ID)
+            Assert.True(GlobalCompoments.Preferences.CurrentUser.OpenDataFormOnList)
+            Assert.Equal(Drawing.Color.FromArgb(255, 250, 240, 200).ToArgb, CInt(GlobalCompoments.Preferences.CurrentUser("OddRowBackColor")))
+        Finally
+            VuelveAdmin(Cfg)
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Copia de seguridad "
+
+    <Fact(Skip:="stubs/SqlServer Session.Backup takes BACKUP DATABASE @DbName's variable name as the database name (pg_dump: database ""@dbname"" does not exist)")>
+    Public Sub H12_LaCopiaDeSeguridadEscribeElFicheroDeLaBase()
+        Programa.VentanaPrincipal()
+        ' The backup names the database of the profile the user logged in with (Config.LastConfigID).
+        Dim Cfg = Perfil()
+        Dim Anterior = Windows.Config.LastConfigID
+        Windows.Config.DbConfigList.Add(Cfg.ID, Cfg)
+        Windows.Config.LastConfigID = Cfg.ID
+        Dim Fichero = IO.Path.Combine(IO.Path.GetTempPath, "HCopia" & Guid.NewGuid.ToString("N").Substring(0, 6) & ".bak")
+        Try
+            Dim Vistos = Contestando(Sub() Programa.Opcion("MnuBackup").PerformClick(),
+                                     Sub(Dlg)
+                                         If TypeOf Dlg Is Herramientas.DlgBackup Then
+                                             Escribe(Dlg, "TxtUbicacion", Fichero)
+                                             Campo(Of Button)(Dlg, "CmdBackup").PerformClick()
+                                             Dlg.Close()
+                                         ElseIf Dlg.Text = "¿Realizar copia de seguridad?" Then
+                                             Dlg.DialogResult = DialogResult.Yes
+                                         Else
+                                             Dlg.Close()
+                                         End If
+                                     End Sub)
+            Assert.Equal({"Copia de seguridad de la Base de datos", "¿Realizar copia de seguridad?", "Copia de seguridad terminada"}, Vistos.ToArray)
+            Assert.True(IO.File.Exists(Fichero))
+            Assert.True(New IO.FileInfo(Fichero).Length > 0)
+        Finally
+            Windows.Config.DbConfigList.Remove(Cfg.ID)
+            Windows.Config.LastConfigID = Anterior
+            If IO.File.Exists(Fichero) Then IO.File.Delete(Fichero)
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Recursos de los formularios "
+
+    Private ReadOnly Salida As Abstractions.ITestOutputHelper
+
+    Public Sub New(Salida As Abstractions.ITestOutputHelper)
+        Me.Salida = Salida
+    End Sub
+
+    ''' <summary>
+    ''' Every window of 003 whose .resx is in the build is built from it, one at a time, and disposed before the next
+    ''' (kept alive, their handles, fonts and images pile up until GDI+ gives out). None may fail on a resource
+    ''' its designer reads; other refusals (a window that needs arguments or data) are only listed.
+    ''' </summary>
+    <Fact>
+    Public Sub H09_CadaVentanaConSuResxSeConstruyeSinFaltarleRecursos()
+        Programa.VentanaPrincipal()
+        Dim Ensamblado = GetType(FrmInicio).Assembly
+        Dim FaltanRecursos As New List(Of String)
+        Dim Construidas As Integer
+        For Each Nombre In Ensamblado.GetManifestResourceNames.Where(Function(N) N.EndsWith(".resources")).OrderBy(Function(N) N)
+            Dim Tipo = Ensamblado.GetType(Nombre.Substring(0, Nombre.Length - ".resources".Length))
+            If Tipo Is Nothing OrElse Tipo.IsAbstract OrElse Not GetType(Control).IsAssignableFrom(Tipo) Then Continue For
+            If Tipo Is GetType(FrmInicio) OrElse Tipo.GetConstructor(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing, Type.EmptyTypes, Nothing) Is Nothing Then
+                Salida.WriteLine("sin constructor vacío: " & Tipo.FullName)
+                Continue For
+            End If
+            Dim Fallo As Exception = Nothing
+            Dim Vistos = Contestando(Sub()
+                                         Try
+                                             Using C = CType(Activator.CreateInstance(Tipo, True), Control)
+                                                 Construidas += 1
+                                             End Using
+                                         Catch ex As TargetInvocationException
+                                             Fallo = If(ex.InnerException, ex)
+                                         Catch ex As Exception
+                                             Fallo = ex
+                                         End Try
+                                     End Sub)
+            If Fallo Is Nothing Then Continue For
+            Dim Texto = Tipo.FullName & ": " & Fallo.GetType.Name & " " & Fallo.Message
+            If TypeOf Fallo Is Resources.MissingManifestResourceException OrElse If(Fallo.StackTrace, "").Contains("ResourceManager") Then
+                FaltanRecursos.Add(Texto)
+            Else
+                Salida.WriteLine("no construida: " & Texto.Replace(vbLf, " "))
+            End If
+        Next
+        Salida.WriteLine("construidas: " & Construidas)
+        Assert.True(Construidas > 150, "Sólo se construyeron " & Construidas)
+        Assert.True(FaltanRecursos.Count = 0, String.Join(vbLf, FaltanRecursos))
     End Sub
 
 #End Region
