@@ -536,7 +536,7 @@ Public Class HerramientasTests
 
 #Region " Copia de seguridad "
 
-    <Fact(Skip:="stubs/SqlServer Session.Backup takes BACKUP DATABASE @DbName's variable name as the database name (pg_dump: database ""@dbname"" does not exist)")>
+    <Fact>
     Public Sub H12_LaCopiaDeSeguridadEscribeElFicheroDeLaBase()
         Programa.VentanaPrincipal()
         ' The backup names the database of the profile the user logged in with (Config.LastConfigID).

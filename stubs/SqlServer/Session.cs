@@ -1380,7 +1380,7 @@ class Session
     /// <summary>BACKUP DATABASE → pg_dump (custom format) of the PostgreSQL database to the given file.</summary>
     void Backup(BackupDatabaseStatement bk, Ctx c)
     {
-        string name = bk.DatabaseName.Value ?? Conv.ToStr(Eval(bk.DatabaseName.ValueExpression, c));
+        string name = bk.DatabaseName.ValueExpression != null ? Conv.ToStr(Eval(bk.DatabaseName.ValueExpression, c)) : bk.DatabaseName.Value;
         var dev = bk.Devices.FirstOrDefault();
         string file = dev == null ? null : dev.PhysicalDevice != null ? Conv.ToStr(Eval(dev.PhysicalDevice, c)) : dev.LogicalDevice?.Value;
         if (string.IsNullOrEmpty(file)) throw new SqlError(3201, 1, 16, "Cannot open backup device ''.");
