@@ -128,6 +128,8 @@ Namespace WinForms
         Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
             ' The control's own checks run first. Validating handlers are only raised when those
             ' pass, and LastValue is only updated when no handler cancels either.
+            ' Mono validates a box while it is taken off its form (a grid's editor closing); .NET does not.
+            If FindForm() Is Nothing Then Return
             e.Cancel = Not Validar()
             If Not e.Cancel Then
                 MyBase.OnValidating(e)

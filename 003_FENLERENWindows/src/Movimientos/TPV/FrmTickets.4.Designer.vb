@@ -372,7 +372,7 @@ Partial Public Class FrmTickets
         '
         Me.ClUndMedida.ButtonImage = Nothing
         Me.ClUndMedida.ColumnTitle = "Unidad Medida"
-        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.Combo
+        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.ClUndMedida.DataBaseField = "UndMedida"
         Me.ClUndMedida.DefaultCellStyle.BackColor = System.Drawing.Color.Empty
         Me.ClUndMedida.DefaultCellStyle.Font = Nothing

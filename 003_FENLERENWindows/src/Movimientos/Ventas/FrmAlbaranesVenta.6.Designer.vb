@@ -649,7 +649,7 @@ Partial Class FrmAlbaranesVenta
 		'
 		Me.ClUndMedida.ButtonImage = Nothing
 		Me.ClUndMedida.ColumnTitle = "Unidad Medida"
-		Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.String_IdString
+		Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
 		Me.ClUndMedida.DataBaseField = "UndMedida"
 		Me.ClUndMedida.DefaultCellStyle.BackColor = System.Drawing.Color.Empty
 		Me.ClUndMedida.DefaultCellStyle.Font = Nothing

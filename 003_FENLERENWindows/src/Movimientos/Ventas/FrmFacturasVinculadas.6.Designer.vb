@@ -542,7 +542,7 @@ Partial Class FrmFacturasVinculadas
         Me.TVariantes.TableName = "Variantes"
         Me.ClUndMedida.ButtonImage = Nothing
         Me.ClUndMedida.ColumnTitle = "Unidad Medida"
-        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.AlfaNumeric
+        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.ClUndMedida.DataBaseField = "UndMedida"
         Me.ClUndMedida.DefaultCellStyle.BackColor = System.Drawing.Color.Empty
         Me.ClUndMedida.DefaultCellStyle.Font = Nothing

@@ -519,7 +519,7 @@ Partial Class FrmPedidosClientes
         '
         Me.ClUndMedida.ButtonImage = Nothing
         Me.ClUndMedida.ColumnTitle = "Unidad Medidad"
-        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.List
+        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.ClUndMedida.DataBaseField = "UndMedida"
         Me.ClUndMedida.DefaultCellStyle.BackColor = System.Drawing.Color.Empty
         Me.ClUndMedida.DefaultCellStyle.Font = Nothing

@@ -210,7 +210,7 @@ Partial Public Class FrmPresupuestos
         Me.TLAlmacenes.TableName = "Almacenes"
         Me.ClUndMedida.ButtonImage = Nothing
         Me.ClUndMedida.ColumnTitle = "Unidad Medidad"
-        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.C
+        Me.ClUndMedida.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
         Me.ClUndMedida.DataBaseField = "UndMedida"
         Me.ClUndMedida.DefaultCellStyle.BackColor = System.Drawing.Color.Empty
         Me.ClUndMedida.DefaultCellStyle.Font = Nothing
