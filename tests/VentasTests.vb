@@ -15,6 +15,8 @@ Public Class VentasTests
 
     ''' <summary>Customer V00001, articles V0001 (21% VAT) and V0002 (10% VAT), made once per run.</summary>
     Private Shared Sub CreaMaestros()
+        ' The program runs in Spanish, and each test may run on another thread: its dates are typed and read in es-ES.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
         If Maestros Then Return
         BaseDeDatos.EmpresaDePrueba()
         Using Cli As New Maestros.Clientes.Clientes
@@ -61,6 +63,13 @@ Public Class VentasTests
         Return DirectCast(P.GetValue(F), T)
     End Function
 
+    ''' <summary>Clicks a button or toolbar button of the form.</summary>
+    Private Shared Sub Pulsa(F As Object, Nombre As String)
+        Dim B = Campo(Of Object)(F, Nombre)
+        If TypeOf B Is ToolStripItem Then DirectCast(B, ToolStripItem).PerformClick() Else DirectCast(B, IButtonControl).PerformClick()
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Types a value into a box and leaves it, as the user tabs out: its Validating and Validated run.</summary>
     Private Shared Sub Escribe(F As Form, Nombre As String, Valor As String)
         Assert.True(Valida(Ctl(Of Control)(F, Nombre), Valor), "No se aceptó " & Nombre & " = " & Valor)
@@ -94,6 +103,40 @@ Public Class VentasTests
         Return Ok
     End Function
 
+    ''' <summary>
+    ''' An order of customer V00001 with V0001 x 2 at 10 and V0002 x 3 at 5, made as the program makes it from a quote
+    ''' (Presupuestos.CreatePedido). Returns the order's ID.
+    ''' </summary>
+    Private Shared Function PedidoDePrueba(Presupuesto As String) As String
+        CreaMaestros()
+        Using Pre As New Movimientos.Almacen.Presupuestos, Lin As New Movimientos.Almacen.LPresupuestos
+            Pre.Clear()
+            Pre.ID = Presupuesto
+            Pre.Item("Fecha") = Today
+            Pre.Item("Almacen") = "01"
+            Pre.Item("Cliente") = "V00001"
+            Pre.Item("ClNombre") = "CLIENTE VENTAS"
+            Assert.True(Pre.Update(), Pre.ICONN.LastErrorMsg?.Message)
+            Dim N = 0
+            For Each L In {({"V0001", 2D, 10D, "01"}), ({"V0002", 3D, 5D, "02"})}
+                N += 1
+                Lin.Clear()
+                Lin.ID = Presupuesto.Substring(1) & N
+                Lin.Item("Presupuesto") = Presupuesto
+                Lin.Item("Articulo") = L(0)
+                Lin.Item("Almacen") = "01"
+                Lin.Item("UndMedida") = "01"
+                Lin.Item("Unidades") = L(1)
+                Lin.Item("Precio") = L(2)
+                Lin.Item("IVA") = L(3)
+                Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+            Next
+            Assert.True(Pre.Read(Presupuesto))
+            Assert.True(Pre.CreatePedido("", Today, Nothing), Pre.ICONN.LastErrorMsg?.Message)
+            Return CStr(Sql("SELECT Pedido FROM {E}.Presupuestos WHERE ID = @p0", Presupuesto)).Trim
+        End Using
+    End Function
+
     Private Shared Function Col(G As DGV, Nombre As String) As Integer
         Return G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = Nombre).ColumnIndex
     End Function
@@ -108,7 +151,7 @@ Public Class VentasTests
         Dim Vistos As New HashSet(Of Form)
         AddHandler T.Tick, Sub()
                                For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If Not Fo.Modal OrElse Not Fo.Visible OrElse Vistos.Contains(Fo) Then Continue For
+                                   If Not Fo.Modal OrElse Not Fo.Visible OrElse Vistos.Contains(Fo) OrElse Fo.GetType.Name.Contains("Progress") Then Continue For
                                    Vistos.Add(Fo)
                                    Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
                                    If Texto IsNot Nothing Then
@@ -136,6 +179,18 @@ Public Class VentasTests
         ConMensajes(Sub() Cierra(F))
     End Sub
 
+    Private Shared Function Rechazos(F As Control) As String
+        Dim R As New List(Of String)
+        For Each C As Control In F.Controls
+            Dim Ce As New System.ComponentModel.CancelEventArgs
+            GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {Ce})
+            If Ce.Cancel Then R.Add(C.Name & If(C.Enabled, "", "(off)"))
+            Dim H = Rechazos(C)
+            If H <> "" Then R.Add(H)
+        Next
+        Return String.Join(",", R)
+    End Function
+
     Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
         Dim Ps = Valores.Select(Function(v, i) New System.Data.SqlClient.SqlParameter("@p" & i, v)).ToArray
         Return GlobalCompoments.Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", GlobalCompoments.Preferences.CurrentSchema), Ps)
@@ -161,7 +216,7 @@ Public Class VentasTests
                                    Assert.True(Celda(F, G, 1, "ClArticulo", "V0002"))
                                    Assert.True(Celda(F, G, 1, "ClUds", 3D))
                                    Assert.True(Celda(F, G, 1, "ClPrecio", 5D))
-                                   Assert.True(DF.Save(), DF.DB.ICONN.LastErrorMsg?.Message)
+                                   If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " id=" & DF.IDTextBox.Text & " pedido=" & Ctl(Of Control)(F, "TxtPedido").Text & " save=" & Campo(Of ToolStripItem)(F, "CmdSave").Enabled & " lineas=" & G.Rows.Count & " " & Rechazos(F))
                                End Sub, Msgs)
             Dim Id = DF.DB.ID
             Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.LineasPresupuestos WHERE Presupuesto = @p0", Id)))
@@ -169,7 +224,7 @@ Public Class VentasTests
             ' To an order: the quote is accepted on the way (its question answered Yes), DlgDatosPedido takes the
             ' date, and the new order opens in its own window.
             Dim Antes = Application.OpenForms.Cast(Of Form).ToList
-            ConMensajes(Sub() Campo(Of ToolStripItem)(F, "TsPedido").PerformClick(), Msgs,
+            ConMensajes(Sub() Pulsa(F, "TsPedido"), Msgs,
                         Function(Dlg)
                             If Dlg.GetType.Name <> "DlgDatosPedido" Then Return False
                             Ctl(Of Button)(Dlg, "CmdOK").PerformClick()
@@ -187,6 +242,41 @@ Public Class VentasTests
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally
             Cerrar(F)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnPedidoSeSirveEnAlbaranYLoPendienteQueda()
+        Dim Pedido = PedidoDePrueba("0000090002")
+        Dim F = AbreVentana("MnuServirPedidos")
+        Dim Msgs As New List(Of String)
+        Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+        Try
+            ConMensajes(Sub()
+                            Assert.True(CBool(F.GetType.GetMethod("LoadPedidos").Invoke(F, New Object() {New String() {Pedido}})))
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Assert.Equal(2, G.Rows.Cast(Of DGVRow).Count(Function(R) Not R.IsNewRow))
+                            ' The first line is served in part (1 of 2), the second in full.
+                            Assert.True(Celda(F, G, 0, "CldUdsServir", 1D))
+                            Assert.True(Celda(F, G, 1, "CldUdsServir", 3D))
+                            Pulsa(F, "CmdFinalizar")
+                        End Sub, Msgs)
+            Dim Alb = CStr(Sql("SELECT MAX(Albaran) FROM {E}.LineasAlbaranesVenta WHERE NumPedido = @p0", Pedido))
+            Assert.False(String.IsNullOrEmpty(Alb), String.Join(" | ", Msgs))
+            Assert.Equal(4D, CDec(Sql("SELECT SUM(Unidades) FROM {E}.LineasAlbaranesVenta WHERE Albaran = @p0", Alb)))
+            ' What is left of the first line stays pending on the order; stock leaves the warehouse.
+            Assert.Equal(1D, CDec(Sql("SELECT SUM(Unidades - Servidas) FROM {E}.LineasPedCli WHERE Pedido = @p0", Pedido)))
+            Using Art As New Maestros.Articulos.Articulos
+                Assert.True(Art.Read("V0002"))
+                Assert.True(Art.GetStock("01") <= -3D)
+            End Using
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Antes).ToList
+                Cerrar(Fo)
+            Next
+            If Not F.IsDisposed Then Cerrar(F)
         End Try
     End Sub
 

@@ -36,6 +36,9 @@ Namespace Threading
                 Params = New ProgressArguments(DLG)
                 ' The dialog and arguments must exist before the work starts, because the work
                 ' writes to the dialog and the callback closes it.
+                ' Mono ran a quick work's callback before ShowDialog made the handle, so it disposed the dialog on the worker
+                ' thread; with the handle made first, the callback always closes it through Invoke once it is shown.
+                Dim Ventana As IntPtr = DLG.Handle
                 Dim Ar As IAsyncResult = Funcion.BeginInvoke(Parameters, Params, AddressOf EndFunction, Nothing)
                 DLG.ShowDialog(Parent)
                 ' EndInvoke rethrows here any exception raised by the work, after the dialog has

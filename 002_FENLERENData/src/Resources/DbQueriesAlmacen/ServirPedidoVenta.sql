@@ -15,10 +15,10 @@ INNER JOIN (SELECT P.ID, DENSE_RANK() OVER (ORDER BY P.Cliente, ISNULL(P.Delegac
 LEFT JOIN {0}.Variantes V ON V.Articulo = L.Articulo AND V.ID = L.Variante
 LEFT JOIN {0}.Almacenes A ON A.ID = L.Almacen
 ORDER BY L.Pedido, L.SortIndex
-SELECT G.Checksum, P.Cliente, P.Delegacion, P.ClNif, P.ClTipoNIF, P.ClNombre, P.ClApellido1, P.ClApellido2, P.ClNombreFiscal, P.ClNombreComercial,
-	P.ClDomicilio, P.ClPoblacion, P.ClProvincia, P.ClCP, P.ClTelfs, P.Pais, P.Periodo, P.RegimenIVA, P.IBAN, P.Banco, P.DomicilioEnvio, P.CPEnvio,
-	P.PoblacionEnvio, P.ProvinciaEnvio, P.PaisEnvio, P.FPago, P.DiaVcto1, P.DiaVcto2, P.DiaVcto3, P.Tarifa, P.Transporte, P.Vendedor, P.Referencia,
-	P.DtoGen, P.DtoPp, P.Rappel, P.GasFinan, P.IRPF, ISNULL(P.IvaPortes, N'') AS IvaPortes, G.Portes, P.TipoPortes
+SELECT G.Checksum, P.Cliente, ISNULL(P.Delegacion, N'') AS Delegacion, P.ClNif, P.ClTipoNIF, P.ClNombre, P.ClApellido1, P.ClApellido2, P.ClNombreFiscal, P.ClNombreComercial,
+	P.ClDomicilio, P.ClPoblacion, P.ClProvincia, P.ClCP, P.ClTelfs, ISNULL(P.Pais, N'') AS Pais, P.Periodo, P.RegimenIVA, P.IBAN, ISNULL(P.Banco, N'') AS Banco, P.DomicilioEnvio, P.CPEnvio,
+	P.PoblacionEnvio, P.ProvinciaEnvio, ISNULL(P.PaisEnvio, N'') AS PaisEnvio, P.FPago, P.DiaVcto1, P.DiaVcto2, P.DiaVcto3, ISNULL(P.Tarifa, N'') AS Tarifa, ISNULL(P.Transporte, N'') AS Transporte, ISNULL(P.Vendedor, N'') AS Vendedor, P.Referencia,
+	P.DtoGen, P.DtoPp, P.Rappel, P.GasFinan, P.IRPF, ISNULL(P.IvaPortes, N'') AS IvaPortes, G.Portes, P.TipoPortes, P.FacturaVinculada
 FROM (SELECT MIN(P.ID) AS ID, Checksum, SUM(P.Portes) AS Portes
 	  FROM (SELECT P.ID, P.Portes, DENSE_RANK() OVER (ORDER BY P.Cliente, ISNULL(P.Delegacion, N''), P.RegimenIVA, P.FPago, P.Tarifa, ISNULL(P.Transporte, N''),
 				P.Vendedor, P.DtoGen, P.DtoPp, P.Rappel, P.GasFinan, P.IRPF, ISNULL(P.IvaPortes, N''), P.TipoPortes) AS Checksum
