@@ -280,4 +280,64 @@ Public Class VentasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A delivery note typed in FrmAlbaranesVenta (V0001 x 2 at 10, 21% VAT; V0002 x 3 at 5, 10% VAT) and invoiced from
+    ''' the form (TsFacturar, DlgDatosFactura): stock leaves the warehouse, the invoice takes the note's totals
+    ''' (35 + 4,20 + 1,50 = 40,70) and opens in FrmFacturasVenta.
+    ''' </summary>
+    <Fact>
+    Public Sub UnAlbaranSeGrabaYSeFacturaDesdeSuVentana()
+        CreaMaestros()
+        Dim Stock = Function(A As String)
+                        Using Art As New Maestros.Articulos.Articulos
+                            Art.Read(A)
+                            Return Art.GetStock("01")
+                        End Using
+                    End Function
+        Dim Antes = Stock("V0001")
+        Dim F = AbreVentana("MnuAlbaranesVenta")
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim Msgs As New List(Of String)
+        Dim DF = DirectCast(F, DataForm)
+        Try
+            ConMensajes(Sub()
+                            Escribe(F, DF.IDTextBox.Name, "")
+                            Escribe(F, "TxtCliente", "V00001")
+                            Escribe(F, "TxtAlmacen", "01")
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Celda(F, G, 0, "ClArticulo", "V0001")
+                            Celda(F, G, 0, "ClUds", 2D)
+                            Celda(F, G, 0, "ClPrecio", 10D)
+                            Celda(F, G, 1, "ClArticulo", "V0002")
+                            Celda(F, G, 1, "ClUds", 3D)
+                            Celda(F, G, 1, "ClPrecio", 5D)
+                            If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
+                        End Sub, Msgs)
+            Dim Id = DF.DB.ID
+            Assert.Equal(Antes - 2D, Stock("V0001"))
+            Assert.Equal(40.7D, CDec(Sql("SELECT Liquido FROM {E}.AlbaranesVenta WHERE ID = @p0", Id)))
+
+            ConMensajes(Sub() Pulsa(F, "TsFacturar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgDatosFactura" Then Return False
+                            Ctl(Of Button)(Dlg, "CmdOK").PerformClick()
+                            Return True
+                        End Function)
+            Dim Factura = CStr(Sql("SELECT Factura FROM {E}.AlbaranesVenta WHERE ID = @p0", Id))
+            Assert.False(String.IsNullOrWhiteSpace(Factura), String.Join(" | ", Msgs))
+            Assert.Equal(40.7D, CDec(Sql("SELECT Liquido FROM {E}.FacturasVenta WHERE ID = @p0", Factura)))
+            Assert.Equal(5.7D, CDec(Sql("SELECT Impuestos FROM {E}.FacturasVenta WHERE ID = @p0", Factura)))
+            Dim FF = Application.OpenForms.Cast(Of Form).Except(Abiertas).OfType(Of DataForm).Single
+            Assert.Equal("FrmFacturasVenta", FF.GetType.Name)
+            Assert.Equal(Factura.Trim, FF.IDTextBox.Text.Trim)
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+            Cerrar(F)
+        End Try
+    End Sub
+
 End Class

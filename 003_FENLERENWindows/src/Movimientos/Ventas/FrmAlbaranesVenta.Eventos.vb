@@ -164,6 +164,42 @@ Namespace Movimientos.Ventas
             End Try
         End Sub
 
+        ''' <summary>
+        ''' Invoices the note (Ctrl+F5): an invoiced note opens its invoice; otherwise, once saved, DlgDatosFactura takes the
+        ''' series, number, date and customer, and the company's Facturacion procedure makes the invoice, which then opens.
+        ''' </summary>
+        Private Sub TsFacturar_Click(sender As Object, e As EventArgs) Handles TsFacturar.Click
+            If IdTxt.Text = String.Empty OrElse Not TAlbaranesVenta.Found Then Exit Sub
+
+            Dim Factura As String = TxtFactura.Text
+            If Factura = String.Empty Then
+                If ChkNoFacturable.Checked Then
+                    MessageBox.Show("El albarán está marcado como no facturable.", "Albarán no facturable", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Exit Sub
+                End If
+                If Not AskForSave(SaveReasons.SubDialog) Then Exit Sub
+
+                TAlmacenes.Read(TxtAlmacen.Text)
+                Using Dlg As New DlgDatosFactura(TClientes.SerieFact, TAlmacenes.SerieFacturaVenta, TxtAlmacen.Text, String.Empty, Today, String.Empty)
+                    If Dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
+                    Factura = Dlg.NumFactura
+                    If Not TAlbaranesVenta.Facturar(Factura, Dlg.TxtFecha.DateValue.Value, Dlg.TxtCliente.Text, Dlg.ChkObservaciones.Checked) Then
+                        ShowDbErrorMessage(TAlbaranesVenta.ICONN.LastErrorMsg)
+                        Exit Sub
+                    End If
+                End Using
+
+                ' The note is read again: it now shows its invoice.
+                Me.DB.Read(Me.DB.ID)
+                Me.LoadDBRow()
+            End If
+
+            Dim FrmFacturas As FrmFacturasVenta = Pribeza.Injection.Injection.Resolve(Of FrmFacturasVenta)()
+            Tools.Tools.ShowForm(FrmFacturas)
+            FrmFacturas.IDTextBox.Text = Factura
+            FrmFacturas.IDTextBox.Validar()
+        End Sub
+
         Private Sub DgvArticulos_CellKeyDown(sender As Object, e As KeyEventArgs) Handles DgvArticulos.CellKeyDown
 
             ' Alt+Enter opens the line text editor only on a saved row that has an article.
