@@ -90,13 +90,13 @@ Public Class VentasTests
     End Function
 
     ''' <summary>Types a value into a grid cell through its editor and leaves it.</summary>
-    Private Shared Function Celda(F As Form, G As DGV, Fila As Integer, Columna As String, Valor As Object) As Boolean
+    Private Shared Function Celda(F As Form, G As DGV, Fila As Integer, Columna As String, Valor As Object, Optional Exige As Boolean = True) As Boolean
         G.Focus()
         G.CurrentCell = G.Rows(Fila).Cells(Col(G, Columna))
         G.BeginEdit()
         G.EditorValue = Valor
         Dim Ok = Valida(G)
-        If Not Ok Then
+        If Not Ok AndAlso Exige Then
             Dim Errores = G.Rows.Cast(Of DGVRow).SelectMany(Function(R) R.Cells.Cast(Of DGVCell)).Where(Function(C) Not String.IsNullOrEmpty(C.ErrorText)).Select(Function(C) C.RowIndex & "/" & C.ColumnIndex & ": " & C.ErrorText)
             Assert.True(Ok, Columna & " = " & CStr(Valor) & " -> " & String.Join("; ", Errores))
         End If
@@ -336,6 +336,108 @@ Public Class VentasTests
             For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
                 Cerrar(Fo)
             Next
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A till ticket with two articles (prices with VAT: 2 x 10 + 5 = 25), saved from FrmTickets and charged in DlgCobroTicket with 50 in cash: the ticket
+    ''' keeps the cash handed over and the change (cash less total), and its lines take the stock out.
+    ''' </summary>
+    <Fact>
+    Public Sub UnTicketSeCobraEnEfectivoConCambio()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuTickets")
+        Dim Msgs As New List(Of String)
+        Dim DF = DirectCast(F, DataForm)
+        Try
+            ConMensajes(Sub()
+                            Escribe(F, DF.IDTextBox.Name, "")
+                            Escribe(F, "TxtCliente", "V00001")
+                            Escribe(F, "TxtVendedor", "001")
+                            Escribe(F, "TxtAlmacen", "01")
+                            Escribe(F, "TxtCaja", "01")
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Celda(F, G, 0, "ClArticulo", "V0001")
+                            Celda(F, G, 0, "ClUnidades", 2D)
+                            Celda(F, G, 0, "ClPrecio", 10D)
+                            Celda(F, G, 1, "ClArticulo", "V0002")
+                            Celda(F, G, 1, "ClUnidades", 1D)
+                            Celda(F, G, 1, "ClPrecio", 5D)
+                            If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
+                        End Sub, Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgCobroTicket" Then Return False
+                            Dim Efectivo = DirectCast(Dlg.GetType.GetField("TxtEfectivo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Dlg), NumericTextBox)
+                            Efectivo.Value = 50D
+                            Dlg.AcceptButton.PerformClick()
+                            Return True
+                        End Function)
+            Dim Id = DF.DB.ID
+            Dim Total = CDec(Sql("SELECT Total FROM {E}.Tickets WHERE ID = @p0", Id))
+            Assert.Equal(25D, Total)
+            Assert.Equal(50D, CDec(Sql("SELECT Entrega FROM {E}.Tickets WHERE ID = @p0", Id)))
+            Assert.Equal(50D - Total, CDec(Sql("SELECT Cambio FROM {E}.Tickets WHERE ID = @p0", Id)))
+            Assert.Equal(3D, CDec(Sql("SELECT SUM(Unidades) FROM {E}.LineasTickets WHERE Ticket = @p0", Id)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' What the quote's own checks refuse: an article code that does not exist stays off the line with the grid's
+    ''' message, and a quote with no lines is not saved ("debe contener alguna línea").
+    ''' </summary>
+    <Fact>
+    Public Sub UnPresupuestoRechazaUnArticuloDesconocidoYNoSeGrabaSinLineas()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuPresupuestos")
+        Dim Msgs As New List(Of String)
+        Dim DF = DirectCast(F, DataForm)
+        Try
+            Dim Grabado As Boolean = True
+            ConMensajes(Sub()
+                            Escribe(F, DF.IDTextBox.Name, "")
+                            Escribe(F, "TxtCliente", "V00001")
+                            Escribe(F, "TxtAlmacen", "01")
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Assert.False(Celda(F, G, 0, "ClArticulo", "VNOEXISTE", False))
+                            Assert.Contains("rtículo", G.Rows(0).Cells(Col(G, "ClArticulo")).ErrorText)
+                            Assert.NotEqual("VNOEXISTE", CStr(G.Rows(0).Cells(Col(G, "ClArticulo")).Value))
+                            G.CancelEdit()
+                            Grabado = DF.Save()
+                        End Sub, Msgs)
+            Assert.False(Grabado)
+            Assert.Contains(Msgs, Function(M) M.Contains("debe contener alguna línea de detalle"))
+            Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM {E}.Presupuestos WHERE Cliente = 'V00001' AND ID NOT IN (SELECT Presupuesto FROM {E}.LineasPresupuestos)")))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>An unknown code scanned on a till line is refused, with the ticket's own message on the cell.</summary>
+    <Fact>
+    Public Sub UnCodigoDesconocidoEnElTicketSeRechaza()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuTickets")
+        Dim Msgs As New List(Of String)
+        Dim DF = DirectCast(F, DataForm)
+        Try
+            ConMensajes(Sub()
+                            Escribe(F, DF.IDTextBox.Name, "")
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Assert.False(Celda(F, G, 0, "ClArticulo", "8400000000000", False))
+                            Assert.Equal("El Código de Artículo es un campo obligatorio.", G.Rows(0).Cells(Col(G, "ClArticulo")).ErrorText)
+                            Assert.NotEqual("8400000000000", CStr(G.Rows(0).Cells(Col(G, "ClArticulo")).Value))
+                            G.CancelEdit()
+                        End Sub, Msgs)
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
             Cerrar(F)
         End Try
     End Sub
