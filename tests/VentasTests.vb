@@ -442,4 +442,64 @@ Public Class VentasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Two delivery notes of customer V00001 (made with the data classes, as FacturacionTests makes one) invoiced at once
+    ''' in FrmFacturacionMultiple: both are checked in its list and CmdFacturar makes one invoice of that customer for both.
+    ''' </summary>
+    <Fact>
+    Public Sub DosAlbaranesDeUnClienteSeFacturanJuntos()
+        CreaMaestros()
+        Dim Albaranes = {"VA00000201", "VA00000202"}
+        Using Alb As New Movimientos.Almacen.AlbaranesVenta, Lin As New Movimientos.Almacen.LineasAlbaranesVenta
+            For Each A In Albaranes
+                Alb.Clear()
+                Alb.ID = A
+                Alb.Item("Fecha") = Today
+                Alb.Item("Almacen") = "01"
+                Alb.Item("Cliente") = "V00001"
+                Alb.Item("ClNombre") = "CLIENTE VENTAS"
+                Alb.Item("FPago") = "001"
+                Alb.Item("Tarifa") = "01"
+                Alb.Item("Vendedor") = "001"
+                Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
+                Lin.Clear()
+                Lin.ID = "VL" & A.Substring(2)
+                Lin.Item("Albaran") = A
+                Lin.Item("Articulo") = "V0001"
+                Lin.Item("Almacen") = "01"
+                Lin.Item("UndMedida") = "01"
+                Lin.Item("Unidades") = 1
+                Lin.Item("Precio") = 10
+                Lin.Item("IVA") = "01"
+                Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+            Next
+        End Using
+
+        Dim F = AbreVentana("MnuGeneraFacturas")
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim Msgs As New List(Of String)
+        Try
+            ConMensajes(Sub()
+                            F.GetType.GetMethod("Busca", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, New Object() {False})
+                            Dim L = Campo(Of Pribeza.WinForms.ListView)(F, "LstAlbaranes")
+                            For I = 0 To L.VirtualListSize - 1
+                                If Albaranes.Contains(CStr(L.GetVirtualValue(I, "ID")).Trim) Then L.SetVirtualItemCheck(I, True)
+                            Next
+                            Assert.Equal(2, L.VirtualCheckedIndices.Count)
+                            Pulsa(F, "CmdFacturar")
+                        End Sub, Msgs)
+            Dim Facturas = Albaranes.Select(Function(A) CStr(Sql("SELECT Factura FROM {E}.AlbaranesVenta WHERE ID = @p0", A))).ToList
+            Assert.False(String.IsNullOrWhiteSpace(Facturas(0)), String.Join(" | ", Msgs))
+            Assert.Equal(Facturas(0), Facturas(1))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.FacturasVenta WHERE ID = @p0 AND Cliente = 'V00001'", Facturas(0))))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+            Cerrar(F)
+        End Try
+    End Sub
+
 End Class

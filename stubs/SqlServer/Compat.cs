@@ -193,6 +193,13 @@ DO $d$ BEGIN
   CREATE OPERATOR public.= (LEFTARG = text, RIGHTARG = boolean, FUNCTION = public.tds_texteqb);
   CREATE OPERATOR public.<> (LEFTARG = text, RIGHTARG = boolean, FUNCTION = public.tds_textneb);
 EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $d$;
+-- bit compared with a decimal parameter (a numeric filter's value)
+CREATE OR REPLACE FUNCTION public.tds_booleqn(boolean, numeric) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 = ($2 <> 0)';
+CREATE OR REPLACE FUNCTION public.tds_boolnen(boolean, numeric) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 <> ($2 <> 0)';
+DO $d$ BEGIN
+  CREATE OPERATOR public.= (LEFTARG = boolean, RIGHTARG = numeric, FUNCTION = public.tds_booleqn);
+  CREATE OPERATOR public.<> (LEFTARG = boolean, RIGHTARG = numeric, FUNCTION = public.tds_boolnen);
+EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $d$;
 -- numbers compared with string parameters: SQL Server converts the string
 DO $d$ DECLARE t text; BEGIN
   FOREACH t IN ARRAY ARRAY['integer','smallint','bigint','numeric'] LOOP

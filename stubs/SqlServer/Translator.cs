@@ -220,11 +220,14 @@ class Translator : TSqlFragmentVisitor
                 "count" => "count",
                 "stdev" => "stddev_samp",
                 "var" => "var_samp",
+                "checksum" => "hashtext",
                 _ => name
             };
             Replace(ft, ft, () => n2);
             if (name == "count" && node.OverClause == null) After(node.LastTokenIndex, "::int");
             if (name == "sum") { Before(node.FirstTokenIndex, "tds_meta.sumtype("); After(node.LastTokenIndex, ")"); }
+            // CHECKSUM(a, b, …): one int hash of the values together
+            if (name == "checksum" && node.Parameters.Count > 0) { Before(node.Parameters[0].FirstTokenIndex, "concat_ws(chr(1), "); After(node.Parameters[^1].LastTokenIndex, ")"); }
             if (name is "scope_identity" or "ident_current") Replace(node, () => VarRef("@@IDENTITY"));
             if (name == "xact_state") Replace(node, () => VarRef("@@XACT_STATE"));
             if (name is "error_message" or "error_number" or "error_severity" or "error_state" or "error_line" or "error_procedure") Replace(node, () => VarRef("@@" + name));

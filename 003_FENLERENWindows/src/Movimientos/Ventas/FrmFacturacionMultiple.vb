@@ -495,7 +495,8 @@ Public Class FrmFacturacionMultiple
             LstAlbaranes.EnsureVisible(0)
             LstAlbaranes.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
         End If
-        LstAlbaranes.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
+        ' Mono refuses to size the columns of an empty virtual list (it enumerates its items).
+        If LstAlbaranes.VirtualListSize > 0 Then LstAlbaranes.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
         LstAlbaranes.EndUpdate()
     End Sub
     Protected Overridable Sub Facturar(ByVal Parameters As Object, ByVal PA As ProgressArguments)
