@@ -282,7 +282,7 @@ Public Class VentasTests
 
     ''' <summary>
     ''' A delivery note typed in FrmAlbaranesVenta (V0001 x 2 at 10, 21% VAT; V0002 x 3 at 5, 10% VAT) and invoiced from
-    ''' the form (TsFacturar, DlgDatosFactura): stock leaves the warehouse, the invoice takes the note's totals
+    ''' the form (TsFacturar, DlgDatosFactura): stock leaves the warehouse, the note is charged in cash (CmdCobrar), the invoice takes the note's totals
     ''' (35 + 4,20 + 1,50 = 40,70) and opens in FrmFacturasVenta.
     ''' </summary>
     <Fact>
@@ -316,6 +316,24 @@ Public Class VentasTests
             Dim Id = DF.DB.ID
             Assert.Equal(Antes - 2D, Stock("V0001"))
             Assert.Equal(40.7D, CDec(Sql("SELECT Liquido FROM {E}.AlbaranesVenta WHERE ID = @p0", Id)))
+
+            ' Charged in cash (CmdCobrar: DlgCobroAlbaran takes the till and seller, DlgCobroTicket the amounts).
+            ConMensajes(Sub() Pulsa(F, "CmdCobrar"), Msgs,
+                        Function(Dlg)
+                            Select Case Dlg.GetType.Name
+                                Case "DlgCobroAlbaran"
+                                    Ctl(Of Control)(Dlg, "TxtCaja").Text = "01"
+                                    Ctl(Of Control)(Dlg, "TxtVendedor").Text = "001"
+                                    Ctl(Of Button)(Dlg, "CmdCobrar").PerformClick()
+                                Case "DlgCobroTicket"
+                                    Dlg.AcceptButton.PerformClick()
+                                Case Else
+                                    Return False
+                            End Select
+                            Return True
+                        End Function)
+            Assert.Contains(Msgs, Function(M) M.Contains("Pago de Albarán insertado correctamente"))
+            Assert.Equal(40.7D, CDec(Sql("SELECT SUM(Importe) FROM {E}.DetalleEntregas WHERE Albaran = @p0", Id)))
 
             ConMensajes(Sub() Pulsa(F, "TsFacturar"), Msgs,
                         Function(Dlg)
