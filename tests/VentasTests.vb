@@ -1,0 +1,523 @@
+Imports System.Windows.Forms
+Imports Xunit
+Imports Pribeza.WinForms
+Imports FENLEREN.Data
+
+''' <summary>
+''' Sales (issue 16) and the till (issue 18), through FrmInicio's menu and each form's own actions, against the SQL
+''' Server stand-in. Customers and articles of this file are made with the data classes, with codes starting "V".
+''' </summary>
+Public Class VentasTests
+
+#Region " Ayudas "
+
+    Private Shared Maestros As Boolean
+
+    ''' <summary>Customer V00001, articles V0001 (21% VAT) and V0002 (10% VAT), made once per run.</summary>
+    Private Shared Sub CreaMaestros()
+        ' The program runs in Spanish, and each test may run on another thread: its dates are typed and read in es-ES.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        If Maestros Then Return
+        BaseDeDatos.EmpresaDePrueba()
+        Using Cli As New Maestros.Clientes.Clientes
+            If Not Cli.Read("V00001") OrElse Not Cli.Found Then
+                Cli.Clear()
+                Cli.ID = "V00001"
+                Cli.Item("Nombre") = "CLIENTE VENTAS"
+                Cli.Item("NombreFiscal") = "CLIENTE VENTAS SL"
+                Cli.Item("NIF") = "B00000001"
+                Cli.Item("FPago") = "001"
+                Cli.Item("Vendedor") = "001"
+                Cli.Item("Tarifa") = "01"
+                Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        For Each A In {({"V0001", "ARTICULO VENTAS 1", "01"}), ({"V0002", "ARTICULO VENTAS 2", "02"})}
+            Using Art As New Maestros.Articulos.Articulos
+                If Art.Read(A(0)) AndAlso Art.Found Then Continue For
+                Art.Clear()
+                Art.ID = A(0)
+                Art.Item("Nombre") = A(1)
+                Art.Item("IVA") = A(2)
+                Art.Item("UndMedida") = "01"
+                Art.Item("UndMedidaVenta") = "01"
+                Art.Item("UndMedidaCompra") = "01"
+                Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+            End Using
+        Next
+        Maestros = True
+        ' The main window is opened first: AbreVentana gives the first window that was not open before the click.
+        VentanaPrincipal()
+    End Sub
+
+    Private Shared Function Ctl(Of T As Control)(F As Control, Nombre As String) As T
+        Dim C = F.Controls.Find(Nombre, True)
+        Assert.True(C.Length > 0, "No hay control " & Nombre)
+        Return DirectCast(C(0), T)
+    End Function
+
+    ''' <summary>A designer field of the form (toolbar buttons, columns: what Controls.Find can't reach).</summary>
+    Private Shared Function Campo(Of T)(F As Object, Nombre As String) As T
+        Dim P = F.GetType.GetProperty(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        Assert.True(P IsNot Nothing, "No hay campo " & Nombre)
+        Return DirectCast(P.GetValue(F), T)
+    End Function
+
+    ''' <summary>Clicks a button or toolbar button of the form.</summary>
+    Private Shared Sub Pulsa(F As Object, Nombre As String)
+        Dim B = Campo(Of Object)(F, Nombre)
+        If TypeOf B Is ToolStripItem Then DirectCast(B, ToolStripItem).PerformClick() Else DirectCast(B, IButtonControl).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types a value into a box and leaves it, as the user tabs out: its Validating and Validated run.</summary>
+    Private Shared Sub Escribe(F As Form, Nombre As String, Valor As String)
+        Assert.True(Valida(Ctl(Of Control)(F, Nombre), Valor), "No se aceptó " & Nombre & " = " & Valor)
+    End Sub
+
+    Private Shared Function Valida(C As Control, Optional Valor As String = Nothing) As Boolean
+        Const Protegido = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        If Valor IsNot Nothing Then
+            C.Focus()
+            C.Text = Valor
+        End If
+        Dim Ce As New System.ComponentModel.CancelEventArgs
+        GetType(Control).GetMethod("OnValidating", Protegido).Invoke(C, New Object() {Ce})
+        If Ce.Cancel Then Return False
+        GetType(Control).GetMethod("OnValidated", Protegido).Invoke(C, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+        Return True
+    End Function
+
+    ''' <summary>Types a value into a grid cell through its editor and leaves it.</summary>
+    Private Shared Function Celda(F As Form, G As DGV, Fila As Integer, Columna As String, Valor As Object, Optional Exige As Boolean = True) As Boolean
+        G.Focus()
+        G.CurrentCell = G.Rows(Fila).Cells(Col(G, Columna))
+        G.BeginEdit()
+        G.EditorValue = Valor
+        Dim Ok = Valida(G)
+        If Not Ok AndAlso Exige Then
+            Dim Errores = G.Rows.Cast(Of DGVRow).SelectMany(Function(R) R.Cells.Cast(Of DGVCell)).Where(Function(C) Not String.IsNullOrEmpty(C.ErrorText)).Select(Function(C) C.RowIndex & "/" & C.ColumnIndex & ": " & C.ErrorText)
+            Assert.True(Ok, Columna & " = " & CStr(Valor) & " -> " & String.Join("; ", Errores))
+        End If
+        Return Ok
+    End Function
+
+    ''' <summary>
+    ''' An order of customer V00001 with V0001 x 2 at 10 and V0002 x 3 at 5, made as the program makes it from a quote
+    ''' (Presupuestos.CreatePedido). Returns the order's ID.
+    ''' </summary>
+    Private Shared Function PedidoDePrueba(Presupuesto As String) As String
+        CreaMaestros()
+        Using Pre As New Movimientos.Almacen.Presupuestos, Lin As New Movimientos.Almacen.LPresupuestos
+            Pre.Clear()
+            Pre.ID = Presupuesto
+            Pre.Item("Fecha") = Today
+            Pre.Item("Almacen") = "01"
+            Pre.Item("Cliente") = "V00001"
+            Pre.Item("ClNombre") = "CLIENTE VENTAS"
+            Assert.True(Pre.Update(), Pre.ICONN.LastErrorMsg?.Message)
+            Dim N = 0
+            For Each L In {({"V0001", 2D, 10D, "01"}), ({"V0002", 3D, 5D, "02"})}
+                N += 1
+                Lin.Clear()
+                Lin.ID = Presupuesto.Substring(1) & N
+                Lin.Item("Presupuesto") = Presupuesto
+                Lin.Item("Articulo") = L(0)
+                Lin.Item("Almacen") = "01"
+                Lin.Item("UndMedida") = "01"
+                Lin.Item("Unidades") = L(1)
+                Lin.Item("Precio") = L(2)
+                Lin.Item("IVA") = L(3)
+                Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+            Next
+            Assert.True(Pre.Read(Presupuesto))
+            Assert.True(Pre.CreatePedido("", Today, Nothing), Pre.ICONN.LastErrorMsg?.Message)
+            Return CStr(Sql("SELECT Pedido FROM {E}.Presupuestos WHERE ID = @p0", Presupuesto)).Trim
+        End Using
+    End Function
+
+    Private Shared Function Col(G As DGV, Nombre As String) As Integer
+        Return G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = Nombre).ColumnIndex
+    End Function
+
+    ''' <summary>
+    ''' Runs an action that shows modal windows. Each message box is answered with its default button (Enter) and its
+    ''' text kept in Textos; any other dialog is given to Responde (which fills and accepts it, True) or else closed.
+    ''' </summary>
+    Private Shared Function ConMensajes(Accion As Action, Optional Textos As List(Of String) = Nothing, Optional Responde As Func(Of Form, Boolean) = Nothing) As List(Of String)
+        If Textos Is Nothing Then Textos = New List(Of String)
+        Dim T As New Timer With {.Interval = 300}
+        Dim Vistos As New HashSet(Of Form)
+        AddHandler T.Tick, Sub()
+                               For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If Not Fo.Modal OrElse Not Fo.Visible OrElse Vistos.Contains(Fo) OrElse Fo.GetType.Name.Contains("Progress") Then Continue For
+                                   Vistos.Add(Fo)
+                                   Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
+                                   If Texto IsNot Nothing Then
+                                       Textos.Add(Fo.Text & ": " & CStr(Texto))
+                                       If Fo.AcceptButton IsNot Nothing Then Fo.AcceptButton.PerformClick() Else Fo.Close()
+                                   Else
+                                       Textos.Add(Fo.GetType.Name)
+                                       If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
+                                   End If
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            Accion()
+        Finally
+            T.Stop()
+            T.Dispose()
+        End Try
+        Return Textos
+    End Function
+
+    ''' <summary>Closes the window, its unsaved changes dropped (the save prompt is not what the tests look at).</summary>
+    Private Shared Sub Cerrar(F As Form)
+        If TypeOf F Is DataForm Then DirectCast(F, DataForm).Modified = False
+        ConMensajes(Sub() Cierra(F))
+    End Sub
+
+    Private Shared Function Rechazos(F As Control) As String
+        Dim R As New List(Of String)
+        For Each C As Control In F.Controls
+            Dim Ce As New System.ComponentModel.CancelEventArgs
+            GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {Ce})
+            If Ce.Cancel Then R.Add(C.Name & If(C.Enabled, "", "(off)"))
+            Dim H = Rechazos(C)
+            If H <> "" Then R.Add(H)
+        Next
+        Return String.Join(",", R)
+    End Function
+
+    Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
+        Dim Ps = Valores.Select(Function(v, i) New System.Data.SqlClient.SqlParameter("@p" & i, v)).ToArray
+        Return GlobalCompoments.Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", GlobalCompoments.Preferences.CurrentSchema), Ps)
+    End Function
+
+#End Region
+
+    <Fact>
+    Public Sub UnPresupuestoConDosLineasSeGrabaDesdeSuVentana()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuPresupuestos")
+        Dim Msgs As New List(Of String)
+        Try
+            Dim DF = DirectCast(F, DataForm)
+            ConMensajes(Sub()
+                                   Escribe(F, DF.IDTextBox.Name, "")
+                                   Escribe(F, "TxtCliente", "V00001")
+                                   Escribe(F, "TxtAlmacen", "01")
+                                   Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                                   Assert.True(Celda(F, G, 0, "ClArticulo", "V0001"))
+                                   Assert.True(Celda(F, G, 0, "ClUds", 2D))
+                                   Assert.True(Celda(F, G, 0, "ClPrecio", 10D))
+                                   Assert.True(Celda(F, G, 1, "ClArticulo", "V0002"))
+                                   Assert.True(Celda(F, G, 1, "ClUds", 3D))
+                                   Assert.True(Celda(F, G, 1, "ClPrecio", 5D))
+                                   If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " id=" & DF.IDTextBox.Text & " pedido=" & Ctl(Of Control)(F, "TxtPedido").Text & " save=" & Campo(Of ToolStripItem)(F, "CmdSave").Enabled & " lineas=" & G.Rows.Count & " " & Rechazos(F))
+                               End Sub, Msgs)
+            Dim Id = DF.DB.ID
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.LineasPresupuestos WHERE Presupuesto = @p0", Id)))
+
+            ' To an order: the quote is accepted on the way (its question answered Yes), DlgDatosPedido takes the
+            ' date, and the new order opens in its own window.
+            Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+            ConMensajes(Sub() Pulsa(F, "TsPedido"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgDatosPedido" Then Return False
+                            Ctl(Of Button)(Dlg, "CmdOK").PerformClick()
+                            Return True
+                        End Function)
+            Dim Pedido = CStr(Sql("SELECT Pedido FROM {E}.Presupuestos WHERE ID = @p0", Id)).Trim
+            Assert.NotEqual("", Pedido)
+            Assert.Equal(1, CInt(Sql("SELECT Estado FROM {E}.Presupuestos WHERE ID = @p0", Id)))
+            Assert.Equal(5D, CDec(Sql("SELECT SUM(Unidades) FROM {E}.LineasPedCli WHERE Pedido = @p0", Pedido)))
+            Dim FP = Application.OpenForms.Cast(Of Form).Except(Antes).OfType(Of DataForm).Single
+            Assert.Equal("FrmPedidosClientes", FP.GetType.Name)
+            Assert.Equal(Pedido, FP.IDTextBox.Text.Trim)
+            Cerrar(FP)
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnPedidoSeSirveEnAlbaranYLoPendienteQueda()
+        Dim Pedido = PedidoDePrueba("0000090002")
+        Dim F = AbreVentana("MnuServirPedidos")
+        Dim Msgs As New List(Of String)
+        Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+        Try
+            ConMensajes(Sub()
+                            Assert.True(CBool(F.GetType.GetMethod("LoadPedidos").Invoke(F, New Object() {New String() {Pedido}})))
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Assert.Equal(2, G.Rows.Cast(Of DGVRow).Count(Function(R) Not R.IsNewRow))
+                            ' The first line is served in part (1 of 2), the second in full.
+                            Assert.True(Celda(F, G, 0, "CldUdsServir", 1D))
+                            Assert.True(Celda(F, G, 1, "CldUdsServir", 3D))
+                            Pulsa(F, "CmdFinalizar")
+                        End Sub, Msgs)
+            Dim Alb = CStr(Sql("SELECT MAX(Albaran) FROM {E}.LineasAlbaranesVenta WHERE NumPedido = @p0", Pedido))
+            Assert.False(String.IsNullOrEmpty(Alb), String.Join(" | ", Msgs))
+            Assert.Equal(4D, CDec(Sql("SELECT SUM(Unidades) FROM {E}.LineasAlbaranesVenta WHERE Albaran = @p0", Alb)))
+            ' What is left of the first line stays pending on the order; stock leaves the warehouse.
+            Assert.Equal(1D, CDec(Sql("SELECT SUM(Unidades - Servidas) FROM {E}.LineasPedCli WHERE Pedido = @p0", Pedido)))
+            Using Art As New Maestros.Articulos.Articulos
+                Assert.True(Art.Read("V0002"))
+                Assert.True(Art.GetStock("01") <= -3D)
+            End Using
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Antes).ToList
+                Cerrar(Fo)
+            Next
+            If Not F.IsDisposed Then Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A delivery note typed in FrmAlbaranesVenta (V0001 x 2 at 10, 21% VAT; V0002 x 3 at 5, 10% VAT) and invoiced from
+    ''' the form (TsFacturar, DlgDatosFactura): stock leaves the warehouse, the note is charged in cash (CmdCobrar), the invoice takes the note's totals
+    ''' (35 + 4,20 + 1,50 = 40,70) and opens in FrmFacturasVenta.
+    ''' </summary>
+    <Fact>
+    Public Sub UnAlbaranSeGrabaYSeFacturaDesdeSuVentana()
+        CreaMaestros()
+        Dim Stock = Function(A As String)
+                        Using Art As New Maestros.Articulos.Articulos
+                            Art.Read(A)
+                            Return Art.GetStock("01")
+                        End Using
+                    End Function
+        Dim Antes = Stock("V0001")
+        Dim F = AbreVentana("MnuAlbaranesVenta")
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim Msgs As New List(Of String)
+        Dim DF = DirectCast(F, DataForm)
+        Try
+            ConMensajes(Sub()
+                            Escribe(F, DF.IDTextBox.Name, "")
+                            Escribe(F, "TxtCliente", "V00001")
+                            Escribe(F, "TxtAlmacen", "01")
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Celda(F, G, 0, "ClArticulo", "V0001")
+                            Celda(F, G, 0, "ClUds", 2D)
+                            Celda(F, G, 0, "ClPrecio", 10D)
+                            Celda(F, G, 1, "ClArticulo", "V0002")
+                            Celda(F, G, 1, "ClUds", 3D)
+                            Celda(F, G, 1, "ClPrecio", 5D)
+                            If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
+                        End Sub, Msgs)
+            Dim Id = DF.DB.ID
+            Assert.Equal(Antes - 2D, Stock("V0001"))
+            Assert.Equal(40.7D, CDec(Sql("SELECT Liquido FROM {E}.AlbaranesVenta WHERE ID = @p0", Id)))
+
+            ' Charged in cash (CmdCobrar: DlgCobroAlbaran takes the till and seller, DlgCobroTicket the amounts).
+            ConMensajes(Sub() Pulsa(F, "CmdCobrar"), Msgs,
+                        Function(Dlg)
+                            Select Case Dlg.GetType.Name
+                                Case "DlgCobroAlbaran"
+                                    Ctl(Of Control)(Dlg, "TxtCaja").Text = "01"
+                                    Ctl(Of Control)(Dlg, "TxtVendedor").Text = "001"
+                                    Ctl(Of Button)(Dlg, "CmdCobrar").PerformClick()
+                                Case "DlgCobroTicket"
+                                    Dlg.AcceptButton.PerformClick()
+                                Case Else
+                                    Return False
+                            End Select
+                            Return True
+                        End Function)
+            Assert.Contains(Msgs, Function(M) M.Contains("Pago de Albarán insertado correctamente"))
+            Assert.Equal(40.7D, CDec(Sql("SELECT SUM(Importe) FROM {E}.DetalleEntregas WHERE Albaran = @p0", Id)))
+
+            ConMensajes(Sub() Pulsa(F, "TsFacturar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgDatosFactura" Then Return False
+                            Ctl(Of Button)(Dlg, "CmdOK").PerformClick()
+                            Return True
+                        End Function)
+            Dim Factura = CStr(Sql("SELECT Factura FROM {E}.AlbaranesVenta WHERE ID = @p0", Id))
+            Assert.False(String.IsNullOrWhiteSpace(Factura), String.Join(" | ", Msgs))
+            Assert.Equal(40.7D, CDec(Sql("SELECT Liquido FROM {E}.FacturasVenta WHERE ID = @p0", Factura)))
+            Assert.Equal(5.7D, CDec(Sql("SELECT Impuestos FROM {E}.FacturasVenta WHERE ID = @p0", Factura)))
+            Dim FF = Application.OpenForms.Cast(Of Form).Except(Abiertas).OfType(Of DataForm).Single
+            Assert.Equal("FrmFacturasVenta", FF.GetType.Name)
+            Assert.Equal(Factura.Trim, FF.IDTextBox.Text.Trim)
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A till ticket with two articles (prices with VAT: 2 x 10 + 5 = 25), saved from FrmTickets and charged in DlgCobroTicket with 50 in cash: the ticket
+    ''' keeps the cash handed over and the change (cash less total), and its lines take the stock out.
+    ''' </summary>
+    <Fact>
+    Public Sub UnTicketSeCobraEnEfectivoConCambio()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuTickets")
+        Dim Msgs As New List(Of String)
+        Dim DF = DirectCast(F, DataForm)
+        Try
+            ConMensajes(Sub()
+                            Escribe(F, DF.IDTextBox.Name, "")
+                            Escribe(F, "TxtCliente", "V00001")
+                            Escribe(F, "TxtVendedor", "001")
+                            Escribe(F, "TxtAlmacen", "01")
+                            Escribe(F, "TxtCaja", "01")
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Celda(F, G, 0, "ClArticulo", "V0001")
+                            Celda(F, G, 0, "ClUnidades", 2D)
+                            Celda(F, G, 0, "ClPrecio", 10D)
+                            Celda(F, G, 1, "ClArticulo", "V0002")
+                            Celda(F, G, 1, "ClUnidades", 1D)
+                            Celda(F, G, 1, "ClPrecio", 5D)
+                            If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
+                        End Sub, Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgCobroTicket" Then Return False
+                            Dim Efectivo = DirectCast(Dlg.GetType.GetField("TxtEfectivo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Dlg), NumericTextBox)
+                            Efectivo.Value = 50D
+                            Dlg.AcceptButton.PerformClick()
+                            Return True
+                        End Function)
+            Dim Id = DF.DB.ID
+            Dim Total = CDec(Sql("SELECT Total FROM {E}.Tickets WHERE ID = @p0", Id))
+            Assert.Equal(25D, Total)
+            Assert.Equal(50D, CDec(Sql("SELECT Entrega FROM {E}.Tickets WHERE ID = @p0", Id)))
+            Assert.Equal(50D - Total, CDec(Sql("SELECT Cambio FROM {E}.Tickets WHERE ID = @p0", Id)))
+            Assert.Equal(3D, CDec(Sql("SELECT SUM(Unidades) FROM {E}.LineasTickets WHERE Ticket = @p0", Id)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' What the quote's own checks refuse: an article code that does not exist stays off the line with the grid's
+    ''' message, and a quote with no lines is not saved ("debe contener alguna línea").
+    ''' </summary>
+    <Fact>
+    Public Sub UnPresupuestoRechazaUnArticuloDesconocidoYNoSeGrabaSinLineas()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuPresupuestos")
+        Dim Msgs As New List(Of String)
+        Dim DF = DirectCast(F, DataForm)
+        Try
+            Dim Grabado As Boolean = True
+            ConMensajes(Sub()
+                            Escribe(F, DF.IDTextBox.Name, "")
+                            Escribe(F, "TxtCliente", "V00001")
+                            Escribe(F, "TxtAlmacen", "01")
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Assert.False(Celda(F, G, 0, "ClArticulo", "VNOEXISTE", False))
+                            Assert.Contains("rtículo", G.Rows(0).Cells(Col(G, "ClArticulo")).ErrorText)
+                            Assert.NotEqual("VNOEXISTE", CStr(G.Rows(0).Cells(Col(G, "ClArticulo")).Value))
+                            G.CancelEdit()
+                            Grabado = DF.Save()
+                        End Sub, Msgs)
+            Assert.False(Grabado)
+            Assert.Contains(Msgs, Function(M) M.Contains("debe contener alguna línea de detalle"))
+            Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM {E}.Presupuestos WHERE Cliente = 'V00001' AND ID NOT IN (SELECT Presupuesto FROM {E}.LineasPresupuestos)")))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>An unknown code scanned on a till line is refused, with the ticket's own message on the cell.</summary>
+    <Fact>
+    Public Sub UnCodigoDesconocidoEnElTicketSeRechaza()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuTickets")
+        Dim Msgs As New List(Of String)
+        Dim DF = DirectCast(F, DataForm)
+        Try
+            ConMensajes(Sub()
+                            Escribe(F, DF.IDTextBox.Name, "")
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Assert.False(Celda(F, G, 0, "ClArticulo", "8400000000000", False))
+                            Assert.Equal("El Código de Artículo es un campo obligatorio.", G.Rows(0).Cells(Col(G, "ClArticulo")).ErrorText)
+                            Assert.NotEqual("8400000000000", CStr(G.Rows(0).Cells(Col(G, "ClArticulo")).Value))
+                            G.CancelEdit()
+                        End Sub, Msgs)
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Two delivery notes of customer V00001 (made with the data classes, as FacturacionTests makes one) invoiced at once
+    ''' in FrmFacturacionMultiple: both are checked in its list and CmdFacturar makes one invoice of that customer for both.
+    ''' </summary>
+    <Fact>
+    Public Sub DosAlbaranesDeUnClienteSeFacturanJuntos()
+        CreaMaestros()
+        Dim Albaranes = {"VA00000201", "VA00000202"}
+        Using Alb As New Movimientos.Almacen.AlbaranesVenta, Lin As New Movimientos.Almacen.LineasAlbaranesVenta
+            For Each A In Albaranes
+                Alb.Clear()
+                Alb.ID = A
+                Alb.Item("Fecha") = Today
+                Alb.Item("Almacen") = "01"
+                Alb.Item("Cliente") = "V00001"
+                Alb.Item("ClNombre") = "CLIENTE VENTAS"
+                Alb.Item("FPago") = "001"
+                Alb.Item("Tarifa") = "01"
+                Alb.Item("Vendedor") = "001"
+                Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
+                Lin.Clear()
+                Lin.ID = "VL" & A.Substring(2)
+                Lin.Item("Albaran") = A
+                Lin.Item("Articulo") = "V0001"
+                Lin.Item("Almacen") = "01"
+                Lin.Item("UndMedida") = "01"
+                Lin.Item("Unidades") = 1
+                Lin.Item("Precio") = 10
+                Lin.Item("IVA") = "01"
+                Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+            Next
+        End Using
+
+        Dim F = AbreVentana("MnuGeneraFacturas")
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim Msgs As New List(Of String)
+        Try
+            ConMensajes(Sub()
+                            F.GetType.GetMethod("Busca", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, New Object() {False})
+                            Dim L = Campo(Of Pribeza.WinForms.ListView)(F, "LstAlbaranes")
+                            For I = 0 To L.VirtualListSize - 1
+                                If Albaranes.Contains(CStr(L.GetVirtualValue(I, "ID")).Trim) Then L.SetVirtualItemCheck(I, True)
+                            Next
+                            Assert.Equal(2, L.VirtualCheckedIndices.Count)
+                            Pulsa(F, "CmdFacturar")
+                        End Sub, Msgs)
+            Dim Facturas = Albaranes.Select(Function(A) CStr(Sql("SELECT Factura FROM {E}.AlbaranesVenta WHERE ID = @p0", A))).ToList
+            Assert.False(String.IsNullOrWhiteSpace(Facturas(0)), String.Join(" | ", Msgs))
+            Assert.Equal(Facturas(0), Facturas(1))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.FacturasVenta WHERE ID = @p0 AND Cliente = 'V00001'", Facturas(0))))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+            Cerrar(F)
+        End Try
+    End Sub
+
+End Class
