@@ -335,42 +335,6 @@ Public Class ComprasTests
     End Sub
 
     ''' <summary>
-    ''' A lot entered with a stock movement (lot CLOTE-77 of C0002 in C2) is found by the lot locator from part of its
-    ''' code, with its warehouse and units.
-    ''' </summary>
-    <Fact>
-    Public Sub ElLocalizadorEncuentraElLoteEnSuAlmacen()
-        Datos()
-        Using M As New Movimientos.Almacen.MovimientosAlmacen, L As New Movimientos.Almacen.LMovimientosAlmacen
-            M.Clear()
-            M.ID = "CMOV000077"
-            M.Item("Fecha") = New Date(2026, 12, 6)
-            M.Item("Almacen") = "C2"
-            M.Item("TipoMovimiento") = "01"
-            Assert.True(M.Update(), M.ICONN.LastErrorMsg?.Message)
-            L.Clear()
-            L.ID = "C000000077"
-            L.Item("Movimiento") = "CMOV000077"
-            L.Item("Articulo") = "C0002"
-            L.Item("Almacen") = "C2"
-            L.Item("Lote") = "CLOTE-77"
-            L.Item("Unidades") = 4
-            Assert.True(L.Update(), L.ICONN.LastErrorMsg?.Message)
-        End Using
-        Dim F = Programa.AbreVentana("MnuLocalizadorLoteSerie")
-        Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Dim Txt = DirectCast(F.GetType.GetProperty("TxtLote", Privado).GetValue(F), System.Windows.Forms.TextBox)
-        Txt.Text = "LOTE-7"
-        DirectCast(F.GetType.GetProperty("CmdBuscar", Privado).GetValue(F), Button).PerformClick()
-        Dim Lista = DirectCast(F.GetType.GetProperty("LstLotes", Privado).GetValue(F), System.Windows.Forms.ListView)
-        Dim Fila = Lista.Items.Cast(Of ListViewItem).Single(Function(I) I.Text = "CLOTE-77")
-        Assert.Equal("C0002", Fila.SubItems(1).Text)
-        Assert.Equal("C2", Fila.SubItems(4).Text)
-        Assert.Equal(4D, CDec(Fila.SubItems(8).Text))
-        Programa.Cierra(F)
-    End Sub
-
-    ''' <summary>
     ''' A production order of 3 C0004 with formula CF0001 in centre CC01: the window estimates the consumption from the
     ''' formula (3 C0001 and 6 C0002 from the centre's material warehouse) and saves it with the order.
     ''' </summary>

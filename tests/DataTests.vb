@@ -131,7 +131,7 @@ Public Class EmpresaTests
         BaseDeDatos.EmpresaDePrueba()
         Using Linea As New Movimientos.Almacen.LineasAlbaranesVenta
             Linea.Clear()
-            Linea.ID = "0000000547"
+            Linea.ID = "DT00000547"
             Linea.Item("Albaran") = "NOEXISTE"
             Linea.Item("Articulo") = "ART"
             Assert.False(Linea.Update())
@@ -157,31 +157,31 @@ Public Class FacturacionTests
         BaseDeDatos.EmpresaDePrueba()
         Using Alb As New Movimientos.Almacen.AlbaranesVenta, Lin As New Movimientos.Almacen.LineasAlbaranesVenta
             Alb.Clear()
-            Alb.ID = "ALB0000001"
+            Alb.ID = "DTA0000001"
             Alb.Item("Fecha") = New Date(2026, 12, 1)
             Alb.Item("Almacen") = "01"
             Alb.Item("Cliente") = "000001"
             Alb.Item("ClNombre") = "CLIENTE DE PRUEBA"
             Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
             Lin.Clear()
-            Lin.ID = "0000000001"
-            Lin.Item("Albaran") = "ALB0000001"
+            Lin.ID = "DT00000001"
+            Lin.Item("Albaran") = "DTA0000001"
             Lin.Item("Articulo") = "ART1"
             Lin.Item("Descripcion") = "Artículo de prueba"
             Lin.Item("Unidades") = 2
             Lin.Item("Precio") = 10
             Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
 
-            Assert.True(Alb.Read("ALB0000001"))
+            Assert.True(Alb.Read("DTA0000001"))
             Dim Factura As String = ""
             Assert.True(Alb.Facturar(Factura, New Date(2026, 12, 2), "", False), Alb.ICONN.LastErrorMsg?.Message)
             Assert.False(String.IsNullOrWhiteSpace(Factura))
             Dim Cnn = GlobalCompoments.Preferences.CurrentConection
             Dim Esquema = GlobalCompoments.Preferences.CurrentSchema
-            Assert.Equal(Factura.Trim, CStr(Cnn.ExecuteScalar("SELECT Factura FROM " & Esquema & ".AlbaranesVenta WHERE ID = 'ALB0000001'")).Trim)
+            Assert.Equal(Factura.Trim, CStr(Cnn.ExecuteScalar("SELECT Factura FROM " & Esquema & ".AlbaranesVenta WHERE ID = 'DTA0000001'")).Trim)
             Assert.Equal(1, CInt(Cnn.ExecuteScalar("SELECT COUNT(*) FROM " & Esquema & ".FacturasVenta WHERE ID = @F", New System.Data.SqlClient.SqlParameter("@F", Factura))))
 
-            Assert.True(Alb.Read("ALB0000001"))
+            Assert.True(Alb.Read("DTA0000001"))
             Dim Otra As String = ""
             Assert.False(Alb.Facturar(Otra, New Date(2026, 12, 2), "", False))
             Assert.Contains("ya está facturado", Alb.ICONN.LastErrorMsg.Message)
@@ -197,27 +197,27 @@ Public Class FacturacionTests
         BaseDeDatos.EmpresaDePrueba()
         Using Pre As New Movimientos.Almacen.Presupuestos, Lin As New Movimientos.Almacen.LPresupuestos
             Pre.Clear()
-            Pre.ID = "PRE0000001"
+            Pre.ID = "DTP0000001"
             Pre.Item("Fecha") = New Date(2026, 12, 1)
             Pre.Item("Almacen") = "01"
             Pre.Item("Cliente") = "000001"
             Assert.True(Pre.Update(), Pre.ICONN.LastErrorMsg?.Message)
             Lin.Clear()
-            Lin.ID = "0000000501"
-            Lin.Item("Presupuesto") = "PRE0000001"
+            Lin.ID = "DT00000501"
+            Lin.Item("Presupuesto") = "DTP0000001"
             Lin.Item("Articulo") = "ART1"
             Lin.Item("Unidades") = 3
             Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
 
-            Assert.True(Pre.Read("PRE0000001"))
-            Dim Pedido As String = "PED0000001"
+            Assert.True(Pre.Read("DTP0000001"))
+            Dim Pedido As String = "DTD0000001"
             Assert.True(Pre.CreatePedido(Pedido, New Date(2026, 12, 3), Nothing), Pre.ICONN.LastErrorMsg?.Message)
             Dim Cnn = GlobalCompoments.Preferences.CurrentConection
             Dim Esquema = GlobalCompoments.Preferences.CurrentSchema
-            Assert.Equal("PED0000001", CStr(Cnn.ExecuteScalar("SELECT Pedido FROM " & Esquema & ".Presupuestos WHERE ID = 'PRE0000001'")).Trim)
-            Assert.Equal(3D, CDec(Cnn.ExecuteScalar("SELECT SUM(Unidades) FROM " & Esquema & ".LineasPedCli WHERE Pedido = 'PED0000001'")))
+            Assert.Equal("DTD0000001", CStr(Cnn.ExecuteScalar("SELECT Pedido FROM " & Esquema & ".Presupuestos WHERE ID = 'DTP0000001'")).Trim)
+            Assert.Equal(3D, CDec(Cnn.ExecuteScalar("SELECT SUM(Unidades) FROM " & Esquema & ".LineasPedCli WHERE Pedido = 'DTD0000001'")))
 
-            Assert.False(Pre.CreatePedido("PED0000002", New Date(2026, 12, 3), Nothing))
+            Assert.False(Pre.CreatePedido("DTD0000002", New Date(2026, 12, 3), Nothing))
             Assert.Contains("ya ha sido pasado a pedido", Pre.ICONN.LastErrorMsg.Message)
         End Using
     End Sub
@@ -236,13 +236,13 @@ Public Class FacturacionTests
             Art.Item("Nombre") = "Artículo con stock"
             Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
             Alb.Clear()
-            Alb.ID = "ALB0000077"
+            Alb.ID = "DTA0000077"
             Alb.Item("Almacen") = "01"
             Alb.Item("Cliente") = "000001"
             Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
             Lin.Clear()
-            Lin.ID = "0000000777"
-            Lin.Item("Albaran") = "ALB0000077"
+            Lin.ID = "DT00000777"
+            Lin.Item("Albaran") = "DTA0000077"
             Lin.Item("Articulo") = "STK01"
             Lin.Item("Almacen") = "01"
             Lin.Item("Unidades") = 4
