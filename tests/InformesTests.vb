@@ -553,6 +553,35 @@ Public Class InformesTests
         Assert.All(Filas, Sub(R) Assert.Contains("IET01", String.Join("|", R.ItemArray.Select(Function(V) V.ToString.Trim))))
     End Sub
 
+    ''' <summary>
+    ''' The fixed-asset listings read each asset's purchase date and amount, its state, account and cost centre: an
+    ''' asset kept with the data class is listed with them, and the listing grouped by cost centre runs.
+    ''' </summary>
+    <Fact>
+    Public Sub ListadosDeInmovilizado()
+        BaseDeDatos.EmpresaDePrueba()
+        Using I As New Maestros.Contabilidad.Inmovilizado
+            If Not (I.Read("IIN001") AndAlso I.Found) Then
+                I.Clear()
+                I.ID = "IIN001"
+                I.Item("Nombre") = "FURGONETA DE REPARTO"
+                I.Item("FCompra") = New Date(2026, 3, 1)
+                I.Item("ImporteCompra") = 18000D
+                Assert.True(I.Update(), I.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Dim Ventana = Informe("MnuInformeListadoDeInmovilizado", New Dictionary(Of String, Object) From {{"Desde Código", "IIN001"}, {"Hasta Código", "IIN001"}})
+        Try
+            Dim Tabla = Datos(Ventana.LocalReport).Tables(0)
+            Assert.Equal({"IIN001"}, Columna(Tabla, "ID"))
+            Assert.Equal({"Alta"}, Columna(Tabla, "Estado"))
+            Assert.Equal(18000D, CDec(Tabla.Rows(0)("ImporteCompra")))
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+        Programa.Cierra(Informe("MnuInformeListadoDeInmovilizadoAgrupado", New Dictionary(Of String, Object)))
+    End Sub
+
     ''' <summary>Without a template of the document's kind nothing is made, and the user is told so.</summary>
     <Fact>
     Public Sub SinPlantillaNoSeExporta()

@@ -1058,7 +1058,7 @@ Partial Class FrmInicio
         '
         Me.MnuInformeListadoDeInmovilizado.Form = Nothing
         Me.MnuInformeListadoDeInmovilizado.Name = "MnuInformeListadoDeInmovilizado"
-        Me.MnuInformeListadoDeInmovilizado.Report = "FENLEREN.Windows.Maestros.Contabilidad.ReportFunctions.Reports:ListadoGruposInmovilizad" & "o"
+        Me.MnuInformeListadoDeInmovilizado.Report = "FENLEREN.Windows.Maestros.Contabilidad.ReportFunctions.Reports:ListadoInmovilizado"
         Me.MnuInformeListadoDeInmovilizado.Size = New System.Drawing.Size(255, 22)
         Me.MnuInformeListadoDeInmovilizado.Text = "Listado de Inmovilizado"
         '

@@ -1,7 +1,7 @@
 Namespace Maestros.Contabilidad
 ''' <summary>
 ''' Fixed-asset records (fichas de inmovilizado), with IDs of up to 6 characters. Naturaleza, Grupo
-''' and TablaAmortizacion point to their masters; Cuenta, CuentaAmortizacion and CuentaGasto to the
+''' and TablaAmortizacion point to their masters; CuentaInmovilizado, CuentaAmortizacion and CuentaGasto to the
 ''' chart of accounts, and Proveedor to the supplier it was bought from.
 ''' </summary>
 <FENLEREN.Data.Common.Auditable("Maestros de Contabilidad", "Fichas de Inmovilizado", "Inmovilizado")> _
@@ -17,13 +17,13 @@ Public Class Inmovilizado
         Me.FieldCollection.AddText("Naturaleza", 3, True)
         Me.FieldCollection.AddText("Grupo", 3, True)
         Me.FieldCollection.AddText("TablaAmortizacion", 5, True)
-        Me.FieldCollection.AddDate("FechaCompra", False, True)
+        Me.FieldCollection.AddDate("FCompra", False, True)
         Me.FieldCollection.AddDate("FechaAlta", False, True)
         Me.FieldCollection.AddDate("FechaBaja", False, True)
-        Me.FieldCollection.AddNumeric("ValorAdquisicion")
+        Me.FieldCollection.AddNumeric("ImporteCompra")
         Me.FieldCollection.AddNumeric("ValorResidual")
         Me.FieldCollection.AddNumeric("Coeficiente")
-        Me.FieldCollection.AddText("Cuenta", 12, True)
+        Me.FieldCollection.AddText("CuentaInmovilizado", 12, True)
         Me.FieldCollection.AddText("CuentaAmortizacion", 12, True)
         Me.FieldCollection.AddText("CuentaGasto", 12, True)
         Me.FieldCollection.AddText("Proveedor", 6, True)
@@ -46,11 +46,11 @@ Public Class Inmovilizado
     Protected Overrides Sub OnSearchBegin(ByVal e As Pribeza.Data.SearchEventArgs)
         e.Title = "Búsqueda de fichas de inmovilizado"
         e.AddTextFilter("Nombre", Pribeza.Data.SearchCondition.Contains, "Nombre")
-        e.AddTextFilter("Cuenta", Pribeza.Data.SearchCondition.StartsWith, "Cuenta")
+        e.AddTextFilter("Cuenta", Pribeza.Data.SearchCondition.StartsWith, "CuentaInmovilizado")
         e.AddColumn("Nombre")
-        e.AddColumn("Cuenta")
+        e.AddColumn("CuentaInmovilizado")
         e.AddColumn("FechaAlta")
-        e.AddColumn("ValorAdquisicion")
+        e.AddColumn("ImporteCompra")
         MyBase.OnSearchBegin(e)
     End Sub
 End Class

@@ -520,7 +520,7 @@ Partial Class FrmFichaInmovilizado
     'TxtFechaCompra
     '
     Me.TxtFechaCompra.BackColor = System.Drawing.SystemColors.Window
-    Me.TxtFechaCompra.DataBaseField = "FechaCompra"
+    Me.TxtFechaCompra.DataBaseField = "FCompra"
     Me.TxtFechaCompra.DateValue = Nothing
     Me.TxtFechaCompra.Dock = System.Windows.Forms.DockStyle.Fill
     Me.TxtFechaCompra.DropDownHeight = 1
@@ -601,7 +601,7 @@ Partial Class FrmFichaInmovilizado
     'TxtValorAdquisicion
     '
     Me.TxtValorAdquisicion.BackColor = System.Drawing.Color.Empty
-    Me.TxtValorAdquisicion.DataBaseField = "ValorAdquisicion"
+    Me.TxtValorAdquisicion.DataBaseField = "ImporteCompra"
     Me.TxtValorAdquisicion.DataBaseValue = Nothing
     Me.TxtValorAdquisicion.Decimals = CType(2, Byte)
     Me.TxtValorAdquisicion.Dock = System.Windows.Forms.DockStyle.Fill
@@ -697,7 +697,7 @@ Partial Class FrmFichaInmovilizado
     'TxtCuenta
     '
     Me.TxtCuenta.BackColor = System.Drawing.Color.Empty
-    Me.TxtCuenta.DataBaseField = "Cuenta"
+    Me.TxtCuenta.DataBaseField = "CuentaInmovilizado"
     Me.TxtCuenta.DataBaseValue = ""
     Me.TxtCuenta.Dock = System.Windows.Forms.DockStyle.Fill
     Me.TxtCuenta.FillCharacter = Global.Microsoft.VisualBasic.ChrW(48)
