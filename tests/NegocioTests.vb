@@ -796,4 +796,51 @@ Public Class NegocioTests
         Assert.Equal(Antes, Auditados())
     End Sub
 
+    ''' <summary>A customer receipt of the test, due on that date.</summary>
+    Private Shared Function Recibo(Vencimiento As Date, Importe As Decimal) As String
+        Using R As New Movimientos.Tesoreria.RecibosCobro
+            R.Clear()
+            R.Item("Cliente") = "D00001"
+            R.Item("FechaEmision") = New Date(2026, 4, 30)
+            R.Item("FechaVcto") = Vencimiento
+            R.Item("NumeroVcto") = 1
+            R.Item("Concepto") = "RECIBO DE PRUEBA"
+            R.Item("Importe") = Importe
+            Assert.True(R.Update(), R.ICONN.LastErrorMsg?.Message)
+            Return R.ID
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Receipts grouped into one (RecibosCobro.Agrupar, as FrmGestionCobros groups them): the grouped receipt is
+    ''' due on the latest or the earliest date as asked and carries the amounts grouped; the receipts grouped stay
+    ''' collected by it (their collection lines leave nothing pending), and the grouped one is pending in full.
+    ''' </summary>
+    <Fact>
+    Public Sub AgrupaRecibosConElVencimientoElegidoYLosDaPorCobrados()
+        BaseDeDatos.EmpresaDePrueba()
+        For Each Caso In {New Object() {Movimientos.Tesoreria.TipoAgrupacionVcto.FechaMasAlta, New Date(2026, 5, 12)},
+                          New Object() {Movimientos.Tesoreria.TipoAgrupacionVcto.FechaMasBaja, New Date(2026, 5, 5)}}
+            Dim R1 = Recibo(New Date(2026, 5, 5), 40)
+            Dim R2 = Recibo(New Date(2026, 5, 12), 60)
+            Using Tr = CType(Cnn.NewTransaction, SqlTransaction)
+                Movimientos.Tesoreria.RecibosCobro.Agrupar(Tr, New List(Of Tuple(Of String, Decimal)) From {Tuple.Create(R1, 40D), Tuple.Create(R2, 60D)},
+                                                           CType(Caso(0), Movimientos.Tesoreria.TipoAgrupacionVcto))
+                Tr.Commit()
+            End Using
+            Dim Agrupado = CStr(Cnn.ExecuteScalar("SELECT MAX(RAgrupado) FROM " & Esquema & ".DetalleEntregas WHERE Recibo = @R", New SqlParameter("@R", R1)))
+            Using R As New Movimientos.Tesoreria.RecibosCobro
+                Assert.True(R.Read(Agrupado))
+                Assert.True(R.StatusAgrupado)
+                Assert.Equal(CDate(Caso(1)), R.FechaVcto)
+                Assert.Equal(100D, CDec(R.Item("Importe")))
+                Assert.Equal(100D, R.Pendiente)
+                For Each Original In {R1, R2}
+                    Assert.True(R.Read(Original))
+                    Assert.Equal(0D, R.Pendiente)
+                Next
+            End Using
+        Next
+    End Sub
+
 End Class

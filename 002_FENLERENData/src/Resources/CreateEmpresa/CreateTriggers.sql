@@ -470,6 +470,25 @@ BEGIN
 	WHERE D.ID IN (SELECT Devolucion FROM inserted WHERE Devolucion IS NOT NULL UNION SELECT Devolucion FROM deleted WHERE Devolucion IS NOT NULL)
 END
 GO
+-- What has been collected of each receipt, delivery note and invoice is the sum of its collection lines
+-- (DetalleEntregas: a collection, a remittance, a grouping of receipts); Pendiente follows from it. The
+-- program reads Pendiente to decide what is still to collect (Contabilizador, RecibosCobro.Agrupar).
+CREATE TRIGGER CODEMP.TR_DetalleEntregas_Pagado ON CODEMP.DetalleEntregas
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	UPDATE R SET Pagado = ISNULL((SELECT SUM(E.Importe) FROM CODEMP.DetalleEntregas E WHERE E.Recibo = R.ID), 0)
+		FROM CODEMP.RecibosCobro R
+		WHERE R.ID IN (SELECT Recibo FROM inserted UNION SELECT Recibo FROM deleted)
+	UPDATE A SET Pagado = ISNULL((SELECT SUM(E.Importe) FROM CODEMP.DetalleEntregas E WHERE E.Albaran = A.ID), 0)
+		FROM CODEMP.AlbaranesVenta A
+		WHERE A.ID IN (SELECT Albaran FROM inserted UNION SELECT Albaran FROM deleted)
+	UPDATE F SET Pagado = ISNULL((SELECT SUM(E.Importe) FROM CODEMP.DetalleEntregas E WHERE E.Factura = F.ID), 0)
+		FROM CODEMP.FacturasVenta F
+		WHERE F.ID IN (SELECT Factura FROM inserted UNION SELECT Factura FROM deleted)
+END
+GO
 -- A received invoice that is deleted, or moved to another year or number, releases its tax lines
 -- and the delivery notes matched to them. Conformación switches it off while it writes an invoice.
 CREATE TRIGGER CODEMP.UpdateFactRec ON CODEMP.FacturasRecibidas
