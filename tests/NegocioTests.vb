@@ -843,4 +843,64 @@ Public Class NegocioTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' A supplier receipt paid through Contabilizador.ContabilizarRecibosPago (as FrmContaRecibosPago pays it): the
+    ''' entry credits the cash account and debits the supplier, the receipt is left with nothing pending, and paying
+    ''' it again is refused with the program's own message.
+    ''' </summary>
+    <Fact>
+    Public Sub PagaUnReciboDeProveedorYNoLoPagaDosVeces()
+        BaseDeDatos.EmpresaDePrueba()
+        Cuenta("400000041", "PROVEEDOR D00041")
+        Cuenta("570000000", "CAJA")
+        Using Prv As New Maestros.Clientes.Proveedores
+            Prv.EsAcreedor = False
+            Assert.True(Prv.Read("D00041"))
+            If Not Prv.Found Then
+                Prv.Clear()
+                Prv.ID = "D00041"
+                Prv.Item("NombreFiscal") = "PROVEEDOR D00041 SL"
+                Prv.Item("CuentaProveedor") = "400000041"
+                Assert.True(Prv.Update(), Prv.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Dim Id As String
+        Using R As New Movimientos.Tesoreria.RecibosPago
+            R.Clear()
+            R.Item("Proveedor") = "D00041"
+            R.Item("EsAcreedor") = False
+            R.Item("SuFactura") = "DFP-1"
+            R.Item("FechaVcto") = New Date(2026, 6, 30)
+            R.Item("NumeroVcto") = 1
+            R.Item("Importe") = 250D
+            Assert.True(R.Update(), R.ICONN.LastErrorMsg?.Message)
+            Id = R.ID
+        End Using
+
+        Dim Pagar = Function()
+                        Dim Asiento As String = Nothing
+                        Using Tr = CType(Cnn.NewTransaction, SqlTransaction)
+                            Dim Res = Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarRecibosPago(Tr, "570000000", "Transferencia", "", "", New Date(2026, 6, 30), New Date(2026, 6, 30),
+                                                                                                                    New Dictionary(Of String, Decimal) From {{Id, 250D}}, False, Asiento)
+                            If Res = Movimientos.Contabilidad.ResultadoContabilizacion.OK Then Tr.Commit()
+                            Return Tuple.Create(Res, Asiento)
+                        End Using
+                    End Function
+        Dim Primero = Pagar()
+        Assert.True(Primero.Item1 = Movimientos.Contabilidad.ResultadoContabilizacion.OK, Cnn.LastErrorMsg?.Message)
+        Dim Apuntes = Cnn.ExecuteReadToTable("SELECT Cuenta, SUM(Debe) - SUM(Haber) AS Saldo FROM " & Esquema & ".DetalleAsientos WHERE Ejercicio = 2026 AND Asiento = @A GROUP BY Cuenta",
+                                             New SqlParameter("@A", Primero.Item2))
+        Dim Saldo = Function(C As String) Apuntes.Rows.Cast(Of System.Data.DataRow).Where(Function(Fi) CStr(Fi("Cuenta")).Trim = C).Sum(Function(Fi) CDec(Fi("Saldo")))
+        Assert.Equal(250D, Saldo("400000041"))
+        Assert.Equal(-250D, Saldo("570000000"))
+        Using R As New Movimientos.Tesoreria.RecibosPago
+            Assert.True(R.Read(Id))
+            Assert.Equal(0D, CDec(R.Item("Pendiente")))
+        End Using
+
+        Dim Segundo = Pagar()
+        Assert.Equal(Movimientos.Contabilidad.ResultadoContabilizacion.Fail, Segundo.Item1)
+        Assert.Contains("no coincide con el importe pendiente", Cnn.LastErrorMsg.Message)
+    End Sub
+
 End Class

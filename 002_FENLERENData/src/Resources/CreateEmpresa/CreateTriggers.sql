@@ -489,6 +489,17 @@ BEGIN
 		WHERE F.ID IN (SELECT Factura FROM inserted UNION SELECT Factura FROM deleted)
 END
 GO
+-- Likewise what has been paid of each supplier receipt is the sum of its payment lines (DetallePagos).
+CREATE TRIGGER CODEMP.TR_DetallePagos_Pagado ON CODEMP.DetallePagos
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	UPDATE R SET Pagado = ISNULL((SELECT SUM(P.Importe) FROM CODEMP.DetallePagos P WHERE P.Recibo = R.ID), 0)
+		FROM CODEMP.RecibosPago R
+		WHERE R.ID IN (SELECT Recibo FROM inserted UNION SELECT Recibo FROM deleted)
+END
+GO
 -- A received invoice that is deleted, or moved to another year or number, releases its tax lines
 -- and the delivery notes matched to them. Conformación switches it off while it writes an invoice.
 CREATE TRIGGER CODEMP.UpdateFactRec ON CODEMP.FacturasRecibidas
