@@ -5,8 +5,8 @@ Imports FENLEREN.Data
 
 ''' <summary>
 ''' The business jobs of the data layer against the SQL Server stand-in: the stock recalculation, the kept queries
-''' (DbQueriesAlmacen, DbQueriesContabilidad, Informes) as their callers fill them, document totals, due dates,
-''' accounting entries and the Facturae signature. Codes made here start with "D".
+''' (DbQueriesAlmacen, DbQueriesContabilidad, DbQueriesAuditTrail, Informes) as their callers fill them, document
+''' totals, due dates and receipts, accounting entries and the Facturae signature. Codes made here start with "D".
 ''' </summary>
 Public Class NegocioTests
     Implements IDisposable
