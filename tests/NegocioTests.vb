@@ -5,8 +5,8 @@ Imports FENLEREN.Data
 
 ''' <summary>
 ''' The business jobs of the data layer against the SQL Server stand-in: the stock recalculation, the kept queries
-''' (DbQueriesAlmacen, DbQueriesContabilidad, Informes) as their callers fill them, document totals, due dates,
-''' accounting entries and the Facturae signature. Codes made here start with "D".
+''' (DbQueriesAlmacen, DbQueriesContabilidad, DbQueriesAuditTrail, Informes) as their callers fill them, document
+''' totals, due dates and receipts, accounting entries and the Facturae signature. Codes made here start with "D".
 ''' </summary>
 Public Class NegocioTests
     Implements IDisposable
@@ -794,6 +794,113 @@ Public Class NegocioTests
             Assert.True(Zona.Update(), Zona.ICONN.LastErrorMsg?.Message)
         End Using
         Assert.Equal(Antes, Auditados())
+    End Sub
+
+    ''' <summary>A customer receipt of the test, due on that date.</summary>
+    Private Shared Function Recibo(Vencimiento As Date, Importe As Decimal) As String
+        Using R As New Movimientos.Tesoreria.RecibosCobro
+            R.Clear()
+            R.Item("Cliente") = "D00001"
+            R.Item("FechaEmision") = New Date(2026, 4, 30)
+            R.Item("FechaVcto") = Vencimiento
+            R.Item("NumeroVcto") = 1
+            R.Item("Concepto") = "RECIBO DE PRUEBA"
+            R.Item("Importe") = Importe
+            Assert.True(R.Update(), R.ICONN.LastErrorMsg?.Message)
+            Return R.ID
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Receipts grouped into one (RecibosCobro.Agrupar, as FrmGestionCobros groups them): the grouped receipt is
+    ''' due on the latest or the earliest date as asked and carries the amounts grouped; the receipts grouped stay
+    ''' collected by it (their collection lines leave nothing pending), and the grouped one is pending in full.
+    ''' </summary>
+    <Fact>
+    Public Sub AgrupaRecibosConElVencimientoElegidoYLosDaPorCobrados()
+        BaseDeDatos.EmpresaDePrueba()
+        For Each Caso In {New Object() {Movimientos.Tesoreria.TipoAgrupacionVcto.FechaMasAlta, New Date(2026, 5, 12)},
+                          New Object() {Movimientos.Tesoreria.TipoAgrupacionVcto.FechaMasBaja, New Date(2026, 5, 5)}}
+            Dim R1 = Recibo(New Date(2026, 5, 5), 40)
+            Dim R2 = Recibo(New Date(2026, 5, 12), 60)
+            Using Tr = CType(Cnn.NewTransaction, SqlTransaction)
+                Movimientos.Tesoreria.RecibosCobro.Agrupar(Tr, New List(Of Tuple(Of String, Decimal)) From {Tuple.Create(R1, 40D), Tuple.Create(R2, 60D)},
+                                                           CType(Caso(0), Movimientos.Tesoreria.TipoAgrupacionVcto))
+                Tr.Commit()
+            End Using
+            Dim Agrupado = CStr(Cnn.ExecuteScalar("SELECT MAX(RAgrupado) FROM " & Esquema & ".DetalleEntregas WHERE Recibo = @R", New SqlParameter("@R", R1)))
+            Using R As New Movimientos.Tesoreria.RecibosCobro
+                Assert.True(R.Read(Agrupado))
+                Assert.True(R.StatusAgrupado)
+                Assert.Equal(CDate(Caso(1)), R.FechaVcto)
+                Assert.Equal(100D, CDec(R.Item("Importe")))
+                Assert.Equal(100D, R.Pendiente)
+                For Each Original In {R1, R2}
+                    Assert.True(R.Read(Original))
+                    Assert.Equal(0D, R.Pendiente)
+                Next
+            End Using
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A supplier receipt paid through Contabilizador.ContabilizarRecibosPago (as FrmContaRecibosPago pays it): the
+    ''' entry credits the cash account and debits the supplier, the receipt is left with nothing pending, and paying
+    ''' it again is refused with the program's own message.
+    ''' </summary>
+    <Fact>
+    Public Sub PagaUnReciboDeProveedorYNoLoPagaDosVeces()
+        BaseDeDatos.EmpresaDePrueba()
+        Cuenta("400000041", "PROVEEDOR D00041")
+        Cuenta("570000000", "CAJA")
+        Using Prv As New Maestros.Clientes.Proveedores
+            Prv.EsAcreedor = False
+            Assert.True(Prv.Read("D00041"))
+            If Not Prv.Found Then
+                Prv.Clear()
+                Prv.ID = "D00041"
+                Prv.Item("NombreFiscal") = "PROVEEDOR D00041 SL"
+                Prv.Item("CuentaProveedor") = "400000041"
+                Assert.True(Prv.Update(), Prv.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Dim Id As String
+        Using R As New Movimientos.Tesoreria.RecibosPago
+            R.Clear()
+            R.Item("Proveedor") = "D00041"
+            R.Item("EsAcreedor") = False
+            R.Item("SuFactura") = "DFP-1"
+            R.Item("FechaVcto") = New Date(2026, 6, 30)
+            R.Item("NumeroVcto") = 1
+            R.Item("Importe") = 250D
+            Assert.True(R.Update(), R.ICONN.LastErrorMsg?.Message)
+            Id = R.ID
+        End Using
+
+        Dim Pagar = Function()
+                        Dim Asiento As String = Nothing
+                        Using Tr = CType(Cnn.NewTransaction, SqlTransaction)
+                            Dim Res = Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarRecibosPago(Tr, "570000000", "Transferencia", "", "", New Date(2026, 6, 30), New Date(2026, 6, 30),
+                                                                                                                    New Dictionary(Of String, Decimal) From {{Id, 250D}}, False, Asiento)
+                            If Res = Movimientos.Contabilidad.ResultadoContabilizacion.OK Then Tr.Commit()
+                            Return Tuple.Create(Res, Asiento)
+                        End Using
+                    End Function
+        Dim Primero = Pagar()
+        Assert.True(Primero.Item1 = Movimientos.Contabilidad.ResultadoContabilizacion.OK, Cnn.LastErrorMsg?.Message)
+        Dim Apuntes = Cnn.ExecuteReadToTable("SELECT Cuenta, SUM(Debe) - SUM(Haber) AS Saldo FROM " & Esquema & ".DetalleAsientos WHERE Ejercicio = 2026 AND Asiento = @A GROUP BY Cuenta",
+                                             New SqlParameter("@A", Primero.Item2))
+        Dim Saldo = Function(C As String) Apuntes.Rows.Cast(Of System.Data.DataRow).Where(Function(Fi) CStr(Fi("Cuenta")).Trim = C).Sum(Function(Fi) CDec(Fi("Saldo")))
+        Assert.Equal(250D, Saldo("400000041"))
+        Assert.Equal(-250D, Saldo("570000000"))
+        Using R As New Movimientos.Tesoreria.RecibosPago
+            Assert.True(R.Read(Id))
+            Assert.Equal(0D, CDec(R.Item("Pendiente")))
+        End Using
+
+        Dim Segundo = Pagar()
+        Assert.Equal(Movimientos.Contabilidad.ResultadoContabilizacion.Fail, Segundo.Item1)
+        Assert.Contains("no coincide con el importe pendiente", Cnn.LastErrorMsg.Message)
     End Sub
 
 End Class
