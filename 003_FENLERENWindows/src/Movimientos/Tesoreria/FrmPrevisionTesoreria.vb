@@ -32,7 +32,8 @@ Public Class FrmPrevisionTesoreria
     Public Sub New()
         InitializeComponent()
 
-        TsYear.Text = Preferences.CurrentEjercicio
+        ' Mono raises TextChanged of a ToolStripTextBox before its box holds the new text: the box is set, and its change reaches TsYear_TextChanged.
+        TsYear.TextBox.Text = Preferences.CurrentEjercicio
 
         TxtPGC.MaxLength = Preferences.CurrentEmpresa.PgcChars
         Tpgc.MaxIdLenght = Preferences.CurrentEmpresa.PgcChars
