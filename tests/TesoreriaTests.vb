@@ -18,17 +18,157 @@ Public Class TesoreriaTests
     Private Shared Sub Inicio()
         VentanaPrincipal()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        Using Cli As New FENLEREN.Data.Maestros.Clientes.Clientes
+            If Cli.Read("W00001") AndAlso Cli.Found Then Return
+            Cli.Clear()
+            Cli.ID = "W00001"
+            Cli.Item("Nombre") = "CLIENTE TESORERIA"
+            Cli.Item("NombreFiscal") = "CLIENTE TESORERIA SL"
+            Cli.Item("NIF") = "B00000019"
+            Cli.Item("FPago") = "001"
+            Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
+        End Using
     End Sub
 
+    ''' <summary>A collection receipt of client W00001, written through its data class.</summary>
+    Private Shared Sub Recibo(Id As String, Vcto As Date, Importe As Decimal)
+        Sql("DELETE FROM {E}.DetalleEntregas WHERE Recibo = @p0", Id)
+        Sql("DELETE FROM {E}.RecibosCobro WHERE ID = @p0", Id)
+        Using R As New FENLEREN.Data.Movimientos.Tesoreria.RecibosCobro
+            R.Clear()
+            R.ID = Id
+            R.SuFactura = "W-" & Id
+            R.FechaEmision = Vcto.AddDays(-30)
+            R.FechaVcto = Vcto
+            R.NumeroVcto = 1
+            R.Cliente = "W00001"
+            R.FPago = "001"
+            R.Concepto = "RECIBO " & Id
+            R.Importe = Importe
+            Assert.True(R.Update(), R.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
+        Dim Ps = Valores.Select(Function(v, i) New System.Data.SqlClient.SqlParameter("@p" & i, v)).ToArray
+        Return Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", Preferences.CurrentSchema), Ps)
+    End Function
+
+    ''' <summary>Runs the action answering each modal window: message boxes with their default button, the rest by Responde.</summary>
+    Private Shared Function ConMensajes(Accion As Action, Optional Textos As List(Of String) = Nothing, Optional Responde As Func(Of Form, Boolean) = Nothing) As List(Of String)
+        If Textos Is Nothing Then Textos = New List(Of String)
+        Dim T As New Timer With {.Interval = 300}
+        Dim Vistos As New HashSet(Of Form)
+        AddHandler T.Tick, Sub()
+                               For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If Not Fo.Modal OrElse Not Fo.Visible OrElse Vistos.Contains(Fo) OrElse Fo.GetType.Name.Contains("Progress") Then Continue For
+                                   Vistos.Add(Fo)
+                                   Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
+                                   If Texto IsNot Nothing Then
+                                       Textos.Add(Fo.Text & ": " & CStr(Texto))
+                                       If Fo.AcceptButton IsNot Nothing Then Fo.AcceptButton.PerformClick() Else Fo.Close()
+                                   Else
+                                       Textos.Add(Fo.GetType.Name)
+                                       If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
+                                   End If
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            Accion()
+        Finally
+            T.Stop()
+            T.Dispose()
+        End Try
+        Return Textos
+    End Function
+
+    ''' <summary>A designer field of the form (toolbar buttons: what Controls.Find can't reach).</summary>
+    Private Shared Function Campo(Of T)(F As Object, Nombre As String) As T
+        Dim P = F.GetType.GetProperty(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        Assert.True(P IsNot Nothing, "No hay campo " & Nombre)
+        Return DirectCast(P.GetValue(F), T)
+    End Function
+
+    Private Shared Sub Pulsa(F As Object, Nombre As String)
+        Dim B = Campo(Of Object)(F, Nombre)
+        If TypeOf B Is ToolStripItem Then DirectCast(B, ToolStripItem).PerformClick() Else DirectCast(B, IButtonControl).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types a value into a box and leaves it, as the user tabs out: its Validating and Validated run.</summary>
+    Private Shared Sub Escribe(F As Form, Nombre As String, Valor As String)
+        Const Protegido = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim C = Control(Of Control)(F, Nombre)
+        C.Focus()
+        C.Text = Valor
+        Dim Ce As New System.ComponentModel.CancelEventArgs
+        GetType(Control).GetMethod("OnValidating", Protegido).Invoke(C, New Object() {Ce})
+        Assert.False(Ce.Cancel, "No se aceptó " & Nombre & " = " & Valor)
+        GetType(Control).GetMethod("OnValidated", Protegido).Invoke(C, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Cerrar(F As Form)
+        If TypeOf F Is Pribeza.WinForms.DataForm Then DirectCast(F, Pribeza.WinForms.DataForm).Modified = False
+        ConMensajes(Sub() Cierra(F))
+    End Sub
+
+    ''' <summary>
+    ''' The treasury forecast opened from the menu shows a receipt due this year on its day row, in its month's
+    ''' column (January first), with what is pending that day.
+    ''' </summary>
     <Fact>
-    Public Sub PrevisionTesoreriaMuestraElCalendarioDelEjercicio()
+    Public Sub PrevisionTesoreriaMuestraLoPendienteCadaDia()
         Inicio()
+        Dim Vcto As New Date(Preferences.CurrentEjercicio, 10, 29)
+        Recibo("W000000001", Vcto, 123.45D)
         Dim F = AbreVentana("MnuPrevisionTesoreria")
         Try
             Dim Dgv = Control(Of FENLEREN.Windows.BaseControls.DataGridView)(F, "DGVCalendario")
             Assert.Equal(31, Dgv.Rows.Count)
+            Dim Esperado = CDec(Sql("SELECT COALESCE((SELECT SUM(Pendiente) FROM {E}.RecibosCobro WHERE FechaVcto = @p0), 0) - COALESCE((SELECT SUM(Pendiente) FROM {E}.RecibosPago WHERE FechaVcto = @p0), 0)", Vcto))
+            Assert.True(Esperado >= 123.45D)
+            Assert.Equal(Esperado, CDec(Dgv.Rows(28).Cells(2 + 9).Value))
+            Assert.StartsWith("Octubre", Dgv.Columns(2 + 9).ColumnTitle)
         Finally
             Cierra(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A receipt loaded in FrmRCobros (Recibos de cobro) is collected with CmdCobrar: DlgCobroAlbaran takes the
+    ''' till and seller, DlgCobroTicket the amount; the receipt is left paid.
+    ''' </summary>
+    <Fact>
+    Public Sub UnReciboSeCobraDesdeSuVentana()
+        Inicio()
+        Recibo("W000000002", Today, 80D)
+        Dim F = AbreVentana("MnuRecibosCobro")
+        Dim Msgs As New List(Of String)
+        Try
+            Escribe(F, "TxtCodigo", "W000000002")
+            ConMensajes(Sub() Pulsa(F, "CmdCobrar"), Msgs,
+                        Function(Dlg)
+                            Select Case Dlg.GetType.Name
+                                Case "DlgCobroAlbaran"
+                                    Control(Of Control)(Dlg, "TxtCaja").Text = "01"
+                                    Control(Of Control)(Dlg, "TxtVendedor").Text = "001"
+                                    Control(Of Button)(Dlg, "CmdCobrar").PerformClick()
+                                Case "DlgCobroTicket"
+                                    Dlg.AcceptButton.PerformClick()
+                                Case Else
+                                    Return False
+                            End Select
+                            Return True
+                        End Function)
+            Assert.Contains(Msgs, Function(M) M.Contains("insertado correctamente"))
+            Assert.Equal(80D, CDec(Sql("SELECT Pagado FROM {E}.RecibosCobro WHERE ID = @p0", "W000000002")))
+            Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000002")))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
         End Try
     End Sub
 
