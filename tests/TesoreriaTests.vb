@@ -172,4 +172,60 @@ Public Class TesoreriaTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Two pending receipts checked in FrmGestionCobros (Gestión de cobros) are remitted with TsRemesar: DlgNuevaRemesa
+    ''' takes the number and our bank; the remittance holds both, for their pending total, and FrmRemesas shows it.
+    ''' </summary>
+    <Fact>
+    Public Sub DosRecibosSeRemesanDesdeLaGestionDeCobros()
+        Inicio()
+        Using B As New FENLEREN.Data.Maestros.Tesoreria.NuestrosBancos
+            If Not B.Read("W001") OrElse Not B.Found Then
+                B.Clear()
+                B.ID = "W001"
+                B.Item("Nombre") = "BANCO TESORERIA"
+                B.Item("IBAN") = "ES9121000418450200051332"
+                Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Sql("DELETE FROM {E}.DetalleRemesas WHERE Remesa = @p0", "W0000001")
+        Sql("DELETE FROM {E}.Remesas WHERE ID = @p0", "W0000001")
+        Recibo("W000000003", Today.AddDays(20), 30D)
+        Recibo("W000000004", Today.AddDays(21), 40D)
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuGestionCobros")
+        Dim Msgs As New List(Of String)
+        Try
+            Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
+            Dim Marcados = 0
+            For I = 0 To Lst.Items.Count - 1
+                If {"W000000003", "W000000004"}.Contains(CStr(Lst.GetVirtualValue(I, "ID")).Trim) Then
+                    Lst.SetVirtualItemCheck(I, True)
+                    Marcados += 1
+                End If
+            Next
+            ' As a click on the box does: the check, then the list's VirtualCheckChanged.
+            Lst.OnVirtualCheckChanged(EventArgs.Empty)
+            Assert.Equal(2, Marcados)
+            ConMensajes(Sub() Pulsa(F, "TsRemesar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgNuevaRemesa" Then Return False
+                            Control(Of Control)(Dlg, "TxtRemesa").Text = "W0000001"
+                            Control(Of Control)(Dlg, "TxtBanco").Text = "W001"
+                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            Return True
+                        End Function)
+            Assert.Equal(70D, CDec(Sql("SELECT Importe FROM {E}.Remesas WHERE ID = @p0", "W0000001")))
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleRemesas WHERE Remesa = @p0 AND Recibo IN ('W000000003', 'W000000004')", "W0000001")))
+            Dim R = Application.OpenForms.Cast(Of Form).Except(Abiertas).OfType(Of Pribeza.WinForms.DataForm).Single(Function(X) X.GetType.Name = "FrmRemesas")
+            Assert.Equal("W0000001", R.IDTextBox.Text.Trim)
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+        End Try
+    End Sub
+
 End Class

@@ -524,8 +524,8 @@ Public Class FrmGestionCobros
         Dim RRE As New Pribeza.Data.SearchRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "TipoPago", "TipoPago", "ID", Pribeza.Data.RelationType.InnerJoin, "T")
         RP.AddRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "FPagos", "FPago", "ID", Pribeza.Data.RelationType.InnerJoin, "F", RRE)
         RP.AddRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "Clientes", "Cliente", "ID", Pribeza.Data.RelationType.InnerJoin, "C")
-        RP.AddRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "Factura", "ID", Pribeza.Data.RelationType.InnerJoin, "FV")
-        RP.AddRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "SuFactura", "ID", Pribeza.Data.RelationType.InnerJoin, "FVX")
+        RP.AddRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "Factura", "ID", Pribeza.Data.RelationType.LeftJoin, "FV")
+        RP.AddRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "SuFactura", "ID", Pribeza.Data.RelationType.LeftJoin, "FVX")
         '
         RP.AddTextFilter("Nombre de cliente", Pribeza.Data.SearchCondition.Like, "C.NombreFiscal", "C.NombreComercial")
         RP.AddDatePickerFilter("Desde Fecha emisión", Pribeza.Data.SearchCondition.MinorEqualThan, "R.FechaEmision")
