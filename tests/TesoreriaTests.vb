@@ -54,8 +54,8 @@ Public Class TesoreriaTests
         Return Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", Preferences.CurrentSchema), Ps)
     End Function
 
-    ''' <summary>Runs the action answering each modal window: message boxes with their default button, the rest by Responde.</summary>
-    Private Shared Function ConMensajes(Accion As Action, Optional Textos As List(Of String) = Nothing, Optional Responde As Func(Of Form, Boolean) = Nothing) As List(Of String)
+    ''' <summary>Runs the action answering each modal window: message boxes with the button named Boton (else their default one), the rest by Responde.</summary>
+    Private Shared Function ConMensajes(Accion As Action, Optional Textos As List(Of String) = Nothing, Optional Responde As Func(Of Form, Boolean) = Nothing, Optional Boton As String = Nothing) As List(Of String)
         If Textos Is Nothing Then Textos = New List(Of String)
         Dim T As New Timer With {.Interval = 300}
         Dim Vistos As New HashSet(Of Form)
@@ -66,7 +66,14 @@ Public Class TesoreriaTests
                                    Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
                                    If Texto IsNot Nothing Then
                                        Textos.Add(Fo.Text & ": " & CStr(Texto))
-                                       If Fo.AcceptButton IsNot Nothing Then Fo.AcceptButton.PerformClick() Else Fo.Close()
+                                       Dim B = Fo.Controls.OfType(Of Button).FirstOrDefault(Function(X) Boton IsNot Nothing AndAlso Boton.Split("|"c).Contains(X.Text.Replace("&", "")))
+                                       If B IsNot Nothing Then
+                                           B.PerformClick()
+                                       ElseIf Fo.AcceptButton IsNot Nothing Then
+                                           Fo.AcceptButton.PerformClick()
+                                       Else
+                                           Fo.Close()
+                                       End If
                                    Else
                                        Textos.Add(Fo.GetType.Name)
                                        If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
@@ -138,7 +145,8 @@ Public Class TesoreriaTests
 
     ''' <summary>
     ''' A receipt loaded in FrmRCobros (Recibos de cobro) is collected with CmdCobrar: DlgCobroAlbaran takes the
-    ''' till and seller, DlgCobroTicket the amount; the receipt is left paid.
+    ''' till and seller, DlgCobroTicket the amount; the receipt is left paid and refuses a second payment. Its payment
+    ''' deleted from the list leaves it pending again.
     ''' </summary>
     <Fact>
     Public Sub UnReciboSeCobraDesdeSuVentana()
@@ -165,6 +173,21 @@ Public Class TesoreriaTests
             Assert.Contains(Msgs, Function(M) M.Contains("insertado correctamente"))
             Assert.Equal(80D, CDec(Sql("SELECT Pagado FROM {E}.RecibosCobro WHERE ID = @p0", "W000000002")))
             Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000002")))
+
+            ' Fully collected, it takes no second payment.
+            Msgs.Clear()
+            ConMensajes(Sub() Pulsa(F, "CmdCobrar"), Msgs)
+            Assert.Contains(Msgs, Function(M) M.Contains("ya se ha cobrado por completo"))
+            ' The payment deleted from its list (CmdBorrarPago, confirmed) leaves the receipt pending again.
+            Dim Pagos = Control(Of ListView)(F, "LstPagos")
+            Assert.Equal(1, Pagos.Items.Count)
+            Pagos.Items(0).Selected = True
+            Application.DoEvents()
+            Msgs.Clear()
+            ConMensajes(Sub() Pulsa(F, "CmdBorrarPago"), Msgs, Boton:="Sí|Si|Yes")
+            Assert.Contains(Msgs, Function(M) M.Contains("Pago borrado con éxito"))
+            Assert.Equal(80D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000002")))
+            Assert.Equal(0, Pagos.Items.Count)
         Catch ex As Exception
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally

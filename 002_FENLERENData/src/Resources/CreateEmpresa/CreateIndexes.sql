@@ -132,6 +132,8 @@ ALTER TABLE CODEMP.[Empleados_Contratos] ADD CONSTRAINT FK_Empleados_Contratos_E
 GO
 ALTER TABLE CODEMP.[PedidosCliente] ADD CONSTRAINT FK_PedidosCliente_FacturaVinculada FOREIGN KEY ([FacturaVinculada]) REFERENCES CODEMP.[FacturasVenta] (ID) ON DELETE SET NULL
 GO
+ALTER TABLE CODEMP.[DetalleEntregas] ADD CONSTRAINT FK_DetalleEntregas_Entregas FOREIGN KEY ([Entrega]) REFERENCES CODEMP.[Entregas] (ID) ON DELETE CASCADE ON UPDATE CASCADE
+GO
 CREATE INDEX IX_LineasPresupuestos_Presupuesto ON CODEMP.[LineasPresupuestos] ([Presupuesto])
 GO
 CREATE INDEX IX_LineasPedCli_Pedido ON CODEMP.[LineasPedCli] ([Pedido])
