@@ -251,4 +251,38 @@ Public Class TesoreriaTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A receipt highlighted in FrmGestionCobros is split in two with TsDividir (DlgDivideRecibo): two new receipts of
+    ''' the same invoice share its amount, and the original is left settled by them.
+    ''' </summary>
+    <Fact>
+    Public Sub UnReciboSeDivideEnDosDesdeLaGestionDeCobros()
+        Inicio()
+        Sql("DELETE FROM {E}.RecibosCobro WHERE SuFactura = @p0 AND StatusDividido <> 0", "W-W000000005")
+        Recibo("W000000005", Today.AddDays(25), 90.01D)
+        Dim F = AbreVentana("MnuGestionCobros")
+        Dim Msgs As New List(Of String)
+        Try
+            Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
+            Dim Fila = Enumerable.Range(0, Lst.Items.Count).Single(Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000005")
+            Lst.Items(Fila).Selected = True
+            Application.DoEvents()
+            ConMensajes(Sub() Pulsa(F, "TsDividir"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgDivideRecibo" Then Return False
+                            Control(Of Pribeza.WinForms.NumericTextBox)(Dlg, "TxtDivisiones").Value = 2
+                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            Return True
+                        End Function)
+            Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000005")))
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.RecibosCobro WHERE SuFactura = @p0 AND StatusDividido <> 0", "W-W000000005")))
+            Assert.Equal(45.01D, CDec(Sql("SELECT MAX(Importe) FROM {E}.RecibosCobro WHERE SuFactura = @p0 AND StatusDividido <> 0", "W-W000000005")))
+            Assert.Equal(90.01D, CDec(Sql("SELECT SUM(Pendiente) FROM {E}.RecibosCobro WHERE SuFactura = @p0 AND StatusDividido <> 0", "W-W000000005")))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
 End Class
