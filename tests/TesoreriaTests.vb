@@ -197,7 +197,8 @@ Public Class TesoreriaTests
 
     ''' <summary>
     ''' Two pending receipts checked in FrmGestionCobros (Gestión de cobros) are remitted with TsRemesar: DlgNuevaRemesa
-    ''' takes the number and our bank; the remittance holds both, for their pending total, and FrmRemesas shows it.
+    ''' takes the number and our bank; the remittance holds both, for their pending total, and FrmRemesas shows it. A number
+    ''' already used is refused.
     ''' </summary>
     <Fact>
     Public Sub DosRecibosSeRemesanDesdeLaGestionDeCobros()
@@ -242,6 +243,24 @@ Public Class TesoreriaTests
             Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleRemesas WHERE Remesa = @p0 AND Recibo IN ('W000000003', 'W000000004')", "W0000001")))
             Dim R = Application.OpenForms.Cast(Of Form).Except(Abiertas).OfType(Of Pribeza.WinForms.DataForm).Single(Function(X) X.GetType.Name = "FrmRemesas")
             Assert.Equal("W0000001", R.IDTextBox.Text.Trim)
+            ' The same number again is refused by DlgNuevaRemesa, which stays open until cancelled: no second remittance.
+            Dim Fila = Enumerable.Range(0, Lst.Items.Count).First(Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000003")
+            Lst.SetVirtualItemCheck(Fila, True)
+            Lst.OnVirtualCheckChanged(EventArgs.Empty)
+            Dim Rechazada As Boolean = False
+            ConMensajes(Sub() Pulsa(F, "TsRemesar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgNuevaRemesa" Then Return False
+                            Control(Of Control)(Dlg, "TxtRemesa").Text = "W0000001"
+                            Control(Of Control)(Dlg, "TxtBanco").Text = "W001"
+                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            Rechazada = Dlg.Visible
+                            If Rechazada Then Control(Of Button)(Dlg, "CmdCancel").PerformClick()
+                            Return True
+                        End Function)
+            Assert.True(Rechazada)
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleRemesas WHERE Remesa = @p0", "W0000001")))
+            Assert.Equal(70D, CDec(Sql("SELECT Importe FROM {E}.Remesas WHERE ID = @p0", "W0000001")))
         Catch ex As Exception
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally
