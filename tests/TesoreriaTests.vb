@@ -209,6 +209,8 @@ Public Class TesoreriaTests
                 B.ID = "W001"
                 B.Item("Nombre") = "BANCO TESORERIA"
                 B.Item("IBAN") = "ES9121000418450200051332"
+                B.Item("CuentaTesoreria") = "572009919"
+                B.Item("CuentaDtoEfectos") = "520809919"
                 Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
             End If
         End Using
@@ -261,6 +263,18 @@ Public Class TesoreriaTests
             Assert.True(Rechazada)
             Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleRemesas WHERE Remesa = @p0", "W0000001")))
             Assert.Equal(70D, CDec(Sql("SELECT Importe FROM {E}.Remesas WHERE ID = @p0", "W0000001")))
+            ' Posted from FrmRemesas (TsContabilizar, DlgContaRemesa): the remittance gets its entry, which balances.
+            Msgs.Clear()
+            ConMensajes(Sub() Pulsa(R, "TsContabilizar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgContaRemesa" Then Return False
+                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            If Dlg.Visible Then Control(Of Button)(Dlg, "CmdCancel").PerformClick()
+                            Return True
+                        End Function)
+            Dim Asiento = Sql("SELECT Asiento FROM {E}.Remesas WHERE ID = @p0", "W0000001")
+            Assert.False(IsDBNull(Asiento) OrElse CStr(Asiento).Trim = "", String.Join(" | ", Msgs))
+            Assert.Equal(CDec(Sql("SELECT SUM(Debe) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)), CDec(Sql("SELECT SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)))
         Catch ex As Exception
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally
