@@ -198,7 +198,7 @@ Public Class TesoreriaTests
     ''' <summary>
     ''' Two pending receipts checked in FrmGestionCobros (Gestión de cobros) are remitted with TsRemesar: DlgNuevaRemesa
     ''' takes the number and our bank; the remittance holds both, for their pending total, and FrmRemesas shows it. A number
-    ''' already used is refused.
+    ''' already used is refused. Posted from FrmRemesas (DlgContaRemesa), it gets a balanced entry.
     ''' </summary>
     <Fact>
     Public Sub DosRecibosSeRemesanDesdeLaGestionDeCobros()
