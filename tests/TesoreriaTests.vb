@@ -123,7 +123,7 @@ Public Class TesoreriaTests
 
     ''' <summary>
     ''' The treasury forecast opened from the menu shows a receipt due this year on its day row, in its month's
-    ''' column (January first), with what is pending that day.
+    ''' column (January first), with what is pending that day; the next year shows that year's.
     ''' </summary>
     <Fact>
     Public Sub PrevisionTesoreriaMuestraLoPendienteCadaDia()
@@ -138,6 +138,11 @@ Public Class TesoreriaTests
             Assert.True(Esperado >= 123.45D)
             Assert.Equal(Esperado, CDec(Dgv.Rows(28).Cells(2 + 9).Value))
             Assert.StartsWith("Octubre", Dgv.Columns(2 + 9).ColumnTitle)
+            ' The next year (TsNextYear) rebuilds the columns and the cells for it: the receipt falls out of October.
+            Pulsa(F, "TsNextYear")
+            Assert.Equal("Enero " & (Preferences.CurrentEjercicio + 1), Dgv.Columns(2).ColumnTitle)
+            Dim Siguiente = CDec(Sql("SELECT COALESCE((SELECT SUM(Pendiente) FROM {E}.RecibosCobro WHERE FechaVcto = @p0), 0) - COALESCE((SELECT SUM(Pendiente) FROM {E}.RecibosPago WHERE FechaVcto = @p0), 0)", Vcto.AddYears(1)))
+            Assert.Equal(Siguiente, CDec(Dgv.Rows(28).Cells(2 + 9).Value))
         Finally
             Cierra(F)
         End Try
