@@ -1,0 +1,326 @@
+Imports Xunit
+Imports System.Windows.Forms
+Imports FENLEREN.Data.GlobalCompoments
+
+''' <summary>
+''' The Tesorería menu's collection jobs and the treasury forecast, each through its menu item, its form and the
+''' form's own actions, behind the licence against the SQL Server stand-in. Codes of this file begin with W.
+''' </summary>
+Public Class TesoreriaTests
+
+    ''' <summary>A control of the form by its designer name.</summary>
+    Private Shared Function Control(Of T As System.Windows.Forms.Control)(F As Form, Nombre As String) As T
+        Dim Hallados = F.Controls.Find(Nombre, True)
+        Assert.True(Hallados.Length > 0, "No hay control " & Nombre)
+        Return CType(CObj(Hallados(0)), T)
+    End Function
+
+    Private Shared Sub Inicio()
+        VentanaPrincipal()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        Using Cli As New FENLEREN.Data.Maestros.Clientes.Clientes
+            If Cli.Read("W00001") AndAlso Cli.Found Then Return
+            Cli.Clear()
+            Cli.ID = "W00001"
+            Cli.Item("Nombre") = "CLIENTE TESORERIA"
+            Cli.Item("NombreFiscal") = "CLIENTE TESORERIA SL"
+            Cli.Item("NIF") = "B00000019"
+            Cli.Item("FPago") = "001"
+            Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>A collection receipt of client W00001, written through its data class.</summary>
+    Private Shared Sub Recibo(Id As String, Vcto As Date, Importe As Decimal)
+        Sql("DELETE FROM {E}.DetalleEntregas WHERE Recibo = @p0", Id)
+        Sql("DELETE FROM {E}.RecibosCobro WHERE ID = @p0", Id)
+        Using R As New FENLEREN.Data.Movimientos.Tesoreria.RecibosCobro
+            R.Clear()
+            R.ID = Id
+            R.SuFactura = "W-" & Id
+            R.FechaEmision = Vcto.AddDays(-30)
+            R.FechaVcto = Vcto
+            R.NumeroVcto = 1
+            R.Cliente = "W00001"
+            R.FPago = "001"
+            R.Concepto = "RECIBO " & Id
+            R.Importe = Importe
+            Assert.True(R.Update(), R.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
+        Dim Ps = Valores.Select(Function(v, i) New System.Data.SqlClient.SqlParameter("@p" & i, v)).ToArray
+        Return Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", Preferences.CurrentSchema), Ps)
+    End Function
+
+    ''' <summary>Runs the action answering each modal window: message boxes with the button named Boton (else their default one), the rest by Responde.</summary>
+    Private Shared Function ConMensajes(Accion As Action, Optional Textos As List(Of String) = Nothing, Optional Responde As Func(Of Form, Boolean) = Nothing, Optional Boton As String = Nothing) As List(Of String)
+        If Textos Is Nothing Then Textos = New List(Of String)
+        Dim T As New Timer With {.Interval = 300}
+        Dim Vistos As New HashSet(Of Form)
+        AddHandler T.Tick, Sub()
+                               For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If Not Fo.Modal OrElse Not Fo.Visible OrElse Vistos.Contains(Fo) OrElse Fo.GetType.Name.Contains("Progress") Then Continue For
+                                   Vistos.Add(Fo)
+                                   Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
+                                   If Texto IsNot Nothing Then
+                                       Textos.Add(Fo.Text & ": " & CStr(Texto))
+                                       Dim B = Fo.Controls.OfType(Of Button).FirstOrDefault(Function(X) Boton IsNot Nothing AndAlso Boton.Split("|"c).Contains(X.Text.Replace("&", "")))
+                                       If B IsNot Nothing Then
+                                           B.PerformClick()
+                                       ElseIf Fo.AcceptButton IsNot Nothing Then
+                                           Fo.AcceptButton.PerformClick()
+                                       Else
+                                           Fo.Close()
+                                       End If
+                                   Else
+                                       Textos.Add(Fo.GetType.Name)
+                                       If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
+                                   End If
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            Accion()
+        Finally
+            T.Stop()
+            T.Dispose()
+        End Try
+        Return Textos
+    End Function
+
+    ''' <summary>A designer field of the form (toolbar buttons: what Controls.Find can't reach).</summary>
+    Private Shared Function Campo(Of T)(F As Object, Nombre As String) As T
+        Dim P = F.GetType.GetProperty(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        Assert.True(P IsNot Nothing, "No hay campo " & Nombre)
+        Return DirectCast(P.GetValue(F), T)
+    End Function
+
+    Private Shared Sub Pulsa(F As Object, Nombre As String)
+        Dim B = Campo(Of Object)(F, Nombre)
+        If TypeOf B Is ToolStripItem Then DirectCast(B, ToolStripItem).PerformClick() Else DirectCast(B, IButtonControl).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types a value into a box and leaves it, as the user tabs out: its Validating and Validated run.</summary>
+    Private Shared Sub Escribe(F As Form, Nombre As String, Valor As String)
+        Const Protegido = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim C = Control(Of Control)(F, Nombre)
+        C.Focus()
+        C.Text = Valor
+        Dim Ce As New System.ComponentModel.CancelEventArgs
+        GetType(Control).GetMethod("OnValidating", Protegido).Invoke(C, New Object() {Ce})
+        Assert.False(Ce.Cancel, "No se aceptó " & Nombre & " = " & Valor)
+        GetType(Control).GetMethod("OnValidated", Protegido).Invoke(C, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Cerrar(F As Form)
+        If TypeOf F Is Pribeza.WinForms.DataForm Then DirectCast(F, Pribeza.WinForms.DataForm).Modified = False
+        ConMensajes(Sub() Cierra(F))
+    End Sub
+
+    ''' <summary>
+    ''' The treasury forecast opened from the menu shows a receipt due this year on its day row, in its month's
+    ''' column (January first), with what is pending that day; the next year shows that year's.
+    ''' </summary>
+    <Fact>
+    Public Sub PrevisionTesoreriaMuestraLoPendienteCadaDia()
+        Inicio()
+        Dim Vcto As New Date(Preferences.CurrentEjercicio, 10, 29)
+        Recibo("W000000001", Vcto, 123.45D)
+        Dim F = AbreVentana("MnuPrevisionTesoreria")
+        Try
+            Dim Dgv = Control(Of FENLEREN.Windows.BaseControls.DataGridView)(F, "DGVCalendario")
+            Assert.Equal(31, Dgv.Rows.Count)
+            Dim Esperado = CDec(Sql("SELECT COALESCE((SELECT SUM(Pendiente) FROM {E}.RecibosCobro WHERE FechaVcto = @p0), 0) - COALESCE((SELECT SUM(Pendiente) FROM {E}.RecibosPago WHERE FechaVcto = @p0), 0)", Vcto))
+            Assert.True(Esperado >= 123.45D)
+            Assert.Equal(Esperado, CDec(Dgv.Rows(28).Cells(2 + 9).Value))
+            Assert.StartsWith("Octubre", Dgv.Columns(2 + 9).ColumnTitle)
+            ' The next year (TsNextYear) rebuilds the columns and the cells for it: the receipt falls out of October.
+            Pulsa(F, "TsNextYear")
+            Assert.Equal("Enero " & (Preferences.CurrentEjercicio + 1), Dgv.Columns(2).ColumnTitle)
+            Dim Siguiente = CDec(Sql("SELECT COALESCE((SELECT SUM(Pendiente) FROM {E}.RecibosCobro WHERE FechaVcto = @p0), 0) - COALESCE((SELECT SUM(Pendiente) FROM {E}.RecibosPago WHERE FechaVcto = @p0), 0)", Vcto.AddYears(1)))
+            Assert.Equal(Siguiente, CDec(Dgv.Rows(28).Cells(2 + 9).Value))
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A receipt loaded in FrmRCobros (Recibos de cobro) is collected with CmdCobrar: DlgCobroAlbaran takes the
+    ''' till and seller, DlgCobroTicket the amount; the receipt is left paid and refuses a second payment. Its payment
+    ''' deleted from the list leaves it pending again.
+    ''' </summary>
+    <Fact>
+    Public Sub UnReciboSeCobraDesdeSuVentana()
+        Inicio()
+        Recibo("W000000002", Today, 80D)
+        Dim F = AbreVentana("MnuRecibosCobro")
+        Dim Msgs As New List(Of String)
+        Try
+            Escribe(F, "TxtCodigo", "W000000002")
+            ConMensajes(Sub() Pulsa(F, "CmdCobrar"), Msgs,
+                        Function(Dlg)
+                            Select Case Dlg.GetType.Name
+                                Case "DlgCobroAlbaran"
+                                    Control(Of Control)(Dlg, "TxtCaja").Text = "01"
+                                    Control(Of Control)(Dlg, "TxtVendedor").Text = "001"
+                                    Control(Of Button)(Dlg, "CmdCobrar").PerformClick()
+                                Case "DlgCobroTicket"
+                                    Dlg.AcceptButton.PerformClick()
+                                Case Else
+                                    Return False
+                            End Select
+                            Return True
+                        End Function)
+            Assert.Contains(Msgs, Function(M) M.Contains("insertado correctamente"))
+            Assert.Equal(80D, CDec(Sql("SELECT Pagado FROM {E}.RecibosCobro WHERE ID = @p0", "W000000002")))
+            Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000002")))
+
+            ' Fully collected, it takes no second payment.
+            Msgs.Clear()
+            ConMensajes(Sub() Pulsa(F, "CmdCobrar"), Msgs)
+            Assert.Contains(Msgs, Function(M) M.Contains("ya se ha cobrado por completo"))
+            ' The payment deleted from its list (CmdBorrarPago, confirmed) leaves the receipt pending again.
+            Dim Pagos = Control(Of ListView)(F, "LstPagos")
+            Assert.Equal(1, Pagos.Items.Count)
+            Pagos.Items(0).Selected = True
+            Application.DoEvents()
+            Msgs.Clear()
+            ConMensajes(Sub() Pulsa(F, "CmdBorrarPago"), Msgs, Boton:="Sí|Si|Yes")
+            Assert.Contains(Msgs, Function(M) M.Contains("Pago borrado con éxito"))
+            Assert.Equal(80D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000002")))
+            Assert.Equal(0, Pagos.Items.Count)
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Two pending receipts checked in FrmGestionCobros (Gestión de cobros) are remitted with TsRemesar: DlgNuevaRemesa
+    ''' takes the number and our bank; the remittance holds both, for their pending total, and FrmRemesas shows it. A number
+    ''' already used is refused. Posted from FrmRemesas (DlgContaRemesa), it gets a balanced entry.
+    ''' </summary>
+    <Fact>
+    Public Sub DosRecibosSeRemesanDesdeLaGestionDeCobros()
+        Inicio()
+        Using B As New FENLEREN.Data.Maestros.Tesoreria.NuestrosBancos
+            If Not B.Read("W001") OrElse Not B.Found Then
+                B.Clear()
+                B.ID = "W001"
+                B.Item("Nombre") = "BANCO TESORERIA"
+                B.Item("IBAN") = "ES9121000418450200051332"
+                B.Item("CuentaTesoreria") = "572009919"
+                B.Item("CuentaDtoEfectos") = "520809919"
+                Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Sql("DELETE FROM {E}.DetalleRemesas WHERE Remesa = @p0", "W0000001")
+        Sql("DELETE FROM {E}.Remesas WHERE ID = @p0", "W0000001")
+        Recibo("W000000003", Today.AddDays(20), 30D)
+        Recibo("W000000004", Today.AddDays(21), 40D)
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuGestionCobros")
+        Dim Msgs As New List(Of String)
+        Try
+            Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
+            Dim Marcados = 0
+            For I = 0 To Lst.Items.Count - 1
+                If {"W000000003", "W000000004"}.Contains(CStr(Lst.GetVirtualValue(I, "ID")).Trim) Then
+                    Lst.SetVirtualItemCheck(I, True)
+                    Marcados += 1
+                End If
+            Next
+            ' As a click on the box does: the check, then the list's VirtualCheckChanged.
+            Lst.OnVirtualCheckChanged(EventArgs.Empty)
+            Assert.Equal(2, Marcados)
+            ConMensajes(Sub() Pulsa(F, "TsRemesar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgNuevaRemesa" Then Return False
+                            Control(Of Control)(Dlg, "TxtRemesa").Text = "W0000001"
+                            Control(Of Control)(Dlg, "TxtBanco").Text = "W001"
+                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            Return True
+                        End Function)
+            Assert.Equal(70D, CDec(Sql("SELECT Importe FROM {E}.Remesas WHERE ID = @p0", "W0000001")))
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleRemesas WHERE Remesa = @p0 AND Recibo IN ('W000000003', 'W000000004')", "W0000001")))
+            Dim R = Application.OpenForms.Cast(Of Form).Except(Abiertas).OfType(Of Pribeza.WinForms.DataForm).Single(Function(X) X.GetType.Name = "FrmRemesas")
+            Assert.Equal("W0000001", R.IDTextBox.Text.Trim)
+            ' The same number again is refused by DlgNuevaRemesa, which stays open until cancelled: no second remittance.
+            Dim Fila = Enumerable.Range(0, Lst.Items.Count).First(Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000003")
+            Lst.SetVirtualItemCheck(Fila, True)
+            Lst.OnVirtualCheckChanged(EventArgs.Empty)
+            Dim Rechazada As Boolean = False
+            ConMensajes(Sub() Pulsa(F, "TsRemesar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgNuevaRemesa" Then Return False
+                            Control(Of Control)(Dlg, "TxtRemesa").Text = "W0000001"
+                            Control(Of Control)(Dlg, "TxtBanco").Text = "W001"
+                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            Rechazada = Dlg.Visible
+                            If Rechazada Then Control(Of Button)(Dlg, "CmdCancel").PerformClick()
+                            Return True
+                        End Function)
+            Assert.True(Rechazada)
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleRemesas WHERE Remesa = @p0", "W0000001")))
+            Assert.Equal(70D, CDec(Sql("SELECT Importe FROM {E}.Remesas WHERE ID = @p0", "W0000001")))
+            ' Posted from FrmRemesas (TsContabilizar, DlgContaRemesa): the remittance gets its entry, which balances.
+            Msgs.Clear()
+            ConMensajes(Sub() Pulsa(R, "TsContabilizar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgContaRemesa" Then Return False
+                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            If Dlg.Visible Then Control(Of Button)(Dlg, "CmdCancel").PerformClick()
+                            Return True
+                        End Function)
+            Dim Asiento = Sql("SELECT Asiento FROM {E}.Remesas WHERE ID = @p0", "W0000001")
+            Assert.False(IsDBNull(Asiento) OrElse CStr(Asiento).Trim = "", String.Join(" | ", Msgs))
+            Assert.Equal(CDec(Sql("SELECT SUM(Debe) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)), CDec(Sql("SELECT SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A receipt highlighted in FrmGestionCobros is split in two with TsDividir (DlgDivideRecibo): two new receipts of
+    ''' the same invoice share its amount, and the original is left settled by them.
+    ''' </summary>
+    <Fact>
+    Public Sub UnReciboSeDivideEnDosDesdeLaGestionDeCobros()
+        Inicio()
+        Sql("DELETE FROM {E}.RecibosCobro WHERE SuFactura = @p0 AND StatusDividido <> 0", "W-W000000005")
+        Recibo("W000000005", Today.AddDays(25), 90.01D)
+        Dim F = AbreVentana("MnuGestionCobros")
+        Dim Msgs As New List(Of String)
+        Try
+            Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
+            Dim Fila = Enumerable.Range(0, Lst.Items.Count).Single(Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000005")
+            Lst.Items(Fila).Selected = True
+            Application.DoEvents()
+            ConMensajes(Sub() Pulsa(F, "TsDividir"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgDivideRecibo" Then Return False
+                            Control(Of Pribeza.WinForms.NumericTextBox)(Dlg, "TxtDivisiones").Value = 2
+                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            Return True
+                        End Function)
+            Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000005")))
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.RecibosCobro WHERE SuFactura = @p0 AND StatusDividido <> 0", "W-W000000005")))
+            Assert.Equal(45.01D, CDec(Sql("SELECT MAX(Importe) FROM {E}.RecibosCobro WHERE SuFactura = @p0 AND StatusDividido <> 0", "W-W000000005")))
+            Assert.Equal(90.01D, CDec(Sql("SELECT SUM(Pendiente) FROM {E}.RecibosCobro WHERE SuFactura = @p0 AND StatusDividido <> 0", "W-W000000005")))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+End Class
