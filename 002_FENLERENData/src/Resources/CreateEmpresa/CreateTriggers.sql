@@ -534,16 +534,3 @@ BEGIN
 		INNER JOIN @Quitadas Q ON Q.Ejercicio = DF.Ejercicio AND Q.ID = DF.FacturaRecibida
 END
 GO
-CREATE TRIGGER CODEMP.TR_DetalleEntregas_Recibos ON CODEMP.DetalleEntregas
-AFTER INSERT, UPDATE, DELETE
-AS
-BEGIN
-	SET NOCOUNT ON
-	UPDATE R SET Pagado = R.Pagado + M.Importe
-	FROM CODEMP.RecibosCobro R
-	INNER JOIN (SELECT X.Recibo, SUM(X.Importe) AS Importe
-		FROM (SELECT Recibo, Importe FROM inserted WHERE Recibo IS NOT NULL
-			UNION ALL SELECT Recibo, -Importe FROM deleted WHERE Recibo IS NOT NULL) X
-		GROUP BY X.Recibo) M ON M.Recibo = R.ID
-END
-GO
