@@ -927,6 +927,62 @@ Namespace Movimientos.Ventas
             FENLEREN.Data.Math.Math.GetCostesLinea(TxtCosteLinea.Value.Value, TxtNetoLinea.Value, TxtBenefLinea.Value, TxtMargenLineaCoste.Value, TxtMargenLineaPvp.Value, TxtDtoGral.Value.Value, TxtDtoPp.Value.Value, TxtRappel.Value.Value)
         End Sub
 
+        Private Sub CmbMatricula_Enter(sender As Object, e As EventArgs) Handles CmbMatricula.Enter
+            ' The plates offered are the carrier's (Matriculas), as the customer's IBANs in CmbIBAN.
+            CmbMatricula.LoadColumn(Preferences.CurrentSchema, "Matriculas", "Matricula",
+                                    New SearchTextField("Transporte", TxtTransportista.Text, SearchCondition.Equal, New String() {"Transporte"}))
+        End Sub
+
+        Private Sub CmbRetiradoPor_Enter(sender As Object, e As EventArgs) Handles CmbRetiradoPor.Enter
+            ' The carrier's drivers are offered; any other name can still be typed.
+            CmbRetiradoPor.LoadColumn(Preferences.CurrentSchema, "Matriculas", "Conductor",
+                                      New SearchTextField("Transporte", TxtTransportista.Text, SearchCondition.Equal, New String() {"Transporte"}))
+        End Sub
+
+        Private Sub CmdPrintEtiquetas_Click(sender As Object, e As EventArgs) Handles CmdPrintEtiquetas.Click
+            ' One article label row per line, as in FrmAlbaranesCompra.
+            If Not AskForSave(SaveReasons.PrintPreview) Then Exit Sub
+            Using Dlg As FENLEREN.Windows.Maestros.Articulos.Dialogos.DlgImprimirEtiquetasArt = Injection.Resolve(Of FENLEREN.Windows.Maestros.Articulos.Dialogos.DlgImprimirEtiquetasArt)()
+                For Each Row As DGVRow In DgvArticulos.Rows
+                    If Not Row.IsNewRow Then Dlg.AddRow(Row.Cells(ClArticulo).DataValue, Row.Cells(ClNombreArticulo).DataValue, Row.Cells(ClVariante).DataValue, Row.Cells(ClNombreVariante).DataValue,
+                                                        Row.Cells(ClUndMedida).DataValue, Row.Cells(ClLote).DataValue, Row.Cells(ClCaducidad).DataValue, Row.Cells(ClUds).DataValue)
+                Next
+                Dlg.ShowDialog(Me)
+            End Using
+        End Sub
+
+        Private Sub TsbFirma_Click(sender As Object, e As EventArgs) Handles TsbFirma.Click
+            ' The signature (FirmaDigital) belongs to a saved note.
+            If Not AskForSave(SaveReasons.SubDialog) OrElse Not TAlbaranesVenta.Found Then Exit Sub
+            Using Frm As New FrmSignForm("Albaran", TAlbaranesVenta.ID)
+                Frm.ShowDialog(Me)
+            End Using
+        End Sub
+
+        Private Sub TxtFechaEnvio_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TxtFechaEnvio.Validating, TxtHoraEnvio.Validating
+            ' Only warns, as the delivery date of FrmPedidosClientes: a shipment before the note's date.
+            If TxtFechaEnvio.DateValue IsNot Nothing AndAlso TxtFechaEnvio.DateValue < TxtFecha.DateValue Then
+                WarningProvider.SetIconPadding(TxtFechaEnvio, -40)
+                WarningProvider.SetError(TxtFechaEnvio, "La fecha de envío es anterior a la fecha del albarán" & vbNewLine & "Por favor, revise las fechas.")
+            Else
+                WarningProvider.SetError(TxtFechaEnvio, Nothing)
+            End If
+        End Sub
+
+        Private Sub tsbPrintLabel_Click(sender As Object, e As EventArgs) Handles tsbPrintLabel.Click
+            ' DlgImprimirEtiquetaEnvio answers Yes with a shipping-label template, printer and paper size.
+            If Not AskForSave(SaveReasons.Print) Then Exit Sub
+            Using Dlg As New DlgImprimirEtiquetaEnvio
+                If Dlg.ShowDialog(Me) <> DialogResult.Yes Then Exit Sub
+                Config.Config.PlantillaEtiquetaEnvios = Dlg.CmbPlantilla.IdValue
+                Config.Config.ImpresoraEtiquetaEnvio = Dlg.CmbImpresora.Text
+                Config.Config.Save()
+                Dim Printer As New PrinterSettings With {.PrinterName = Dlg.CmbImpresora.Text}
+                Printer.DefaultPageSettings.PaperSize = CType(CType(Dlg.CmbTamañoPapel.SelectedItem, ExtendedComboItem).Tag, PaperSize)
+                PrintHelper.Print(New String() {TAlbaranesVenta.ID}, CachePlantillas.GetPlantilla(Dlg.CmbPlantilla.IdValue), Printer)
+            End Using
+        End Sub
+
         Private Sub UdpateStockInfo(ByVal RowIndex As Integer)
             Dim Articulo As String = CStr(Me.DgvArticulos.Rows(RowIndex).Cells(ClArticulo).Value)
             Dim StockAlmacen As Decimal = TArticulos.GetStock(Articulo, _
