@@ -928,13 +928,15 @@ Namespace Movimientos.Ventas
         End Sub
 
         Private Sub CmbMatricula_Enter(sender As Object, e As EventArgs) Handles CmbMatricula.Enter
-            ' The plates offered are the carrier's (Matriculas), as the customer's IBANs in CmbIBAN.
+            ' The plates offered are the carrier's (Matriculas), rebuilt as the customer's IBANs in CmbIBAN.
+            CmbMatricula.Items.Clear()
             CmbMatricula.LoadColumn(Preferences.CurrentSchema, "Matriculas", "Matricula",
                                     New SearchTextField("Transporte", TxtTransportista.Text, SearchCondition.Equal, New String() {"Transporte"}))
         End Sub
 
         Private Sub CmbRetiradoPor_Enter(sender As Object, e As EventArgs) Handles CmbRetiradoPor.Enter
             ' The carrier's drivers are offered; any other name can still be typed.
+            CmbRetiradoPor.Items.Clear()
             CmbRetiradoPor.LoadColumn(Preferences.CurrentSchema, "Matriculas", "Conductor",
                                       New SearchTextField("Transporte", TxtTransportista.Text, SearchCondition.Equal, New String() {"Transporte"}))
         End Sub

@@ -1,0 +1,260 @@
+Imports System.Windows.Forms
+Imports Xunit
+Imports Pribeza.WinForms
+Imports FENLEREN.Data
+
+''' <summary>
+''' Handlers joined for issue 23 in FrmAlbaranesVenta, raised through their controls on the window the menu opens,
+''' against the SQL Server stand-in. Customer, article, carrier and template of this file have codes starting "J".
+''' </summary>
+Public Class HandlersTests
+
+#Region " Ayudas "
+
+    Private Shared Maestros As Boolean
+
+    ''' <summary>Customer J00001, article J0001, carriers J00001 (plate J-1234, CONDUCTOR J) and J00002 (none); once per run.</summary>
+    Private Shared Sub CreaMaestros()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        If Maestros Then Return
+        BaseDeDatos.EmpresaDePrueba()
+        Using Cli As New Maestros.Clientes.Clientes
+            If Not Cli.Read("J00001") OrElse Not Cli.Found Then
+                Cli.Clear()
+                Cli.ID = "J00001"
+                Cli.Item("Nombre") = "CLIENTE HANDLERS"
+                Cli.Item("NombreFiscal") = "CLIENTE HANDLERS SL"
+                Cli.Item("NIF") = "B00000023"
+                Cli.Item("FPago") = "001"
+                Cli.Item("Vendedor") = "001"
+                Cli.Item("Tarifa") = "01"
+                Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Using Art As New Maestros.Articulos.Articulos
+            If Not Art.Read("J0001") OrElse Not Art.Found Then
+                Art.Clear()
+                Art.ID = "J0001"
+                Art.Item("Nombre") = "ARTICULO HANDLERS"
+                Art.Item("IVA") = "01"
+                Art.Item("UndMedida") = "01"
+                Art.Item("UndMedidaVenta") = "01"
+                Art.Item("UndMedidaCompra") = "01"
+                Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Sql("DELETE FROM {E}.Matriculas WHERE ID = @p0", "J00001")
+        Sql("DELETE FROM {E}.Transportistas WHERE ID IN (@p0, @p1)", "J00001", "J00002")
+        Sql("INSERT INTO {E}.Transportistas (ID, Nombre) VALUES (@p0, @p1)", "J00001", "TRANSPORTES J")
+        Sql("INSERT INTO {E}.Transportistas (ID, Nombre) VALUES (@p0, @p1)", "J00002", "TRANSPORTES J SIN MATRICULAS")
+        Sql("INSERT INTO {E}.Matriculas (ID, Transporte, Conductor, Matricula) VALUES (@p0, @p0, @p1, @p2)", "J00001", "CONDUCTOR J", "J-1234")
+        Maestros = True
+        VentanaPrincipal()
+    End Sub
+
+    Private Shared Function Ctl(Of T As Control)(F As Control, Nombre As String) As T
+        Dim C = F.Controls.Find(Nombre, True)
+        Assert.True(C.Length > 0, "No hay control " & Nombre)
+        Return DirectCast(C(0), T)
+    End Function
+
+    ''' <summary>A designer field of the form (toolbar buttons, which Controls.Find can't reach).</summary>
+    Private Shared Function Campo(Of T)(F As Object, Nombre As String) As T
+        Dim P = F.GetType.GetProperty(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        Assert.True(P IsNot Nothing, "No hay campo " & Nombre)
+        Return DirectCast(P.GetValue(F), T)
+    End Function
+
+    ''' <summary>Raises a control's event as the user's action does (OnEnter, OnValidating...).</summary>
+    Private Shared Sub Lanza(C As Control, Metodo As String, Args As EventArgs)
+        GetType(Control).GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {Args})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Escribe(F As Form, Nombre As String, Valor As String)
+        Dim C = Ctl(Of Control)(F, Nombre)
+        C.Focus()
+        C.Text = Valor
+        Dim Ce As New System.ComponentModel.CancelEventArgs
+        Lanza(C, "OnValidating", Ce)
+        Assert.False(Ce.Cancel, "No se aceptó " & Nombre & " = " & Valor)
+        Lanza(C, "OnValidated", EventArgs.Empty)
+    End Sub
+
+    Private Shared Sub Celda(G As DGV, Fila As Integer, Columna As String, Valor As Object)
+        G.Focus()
+        G.CurrentCell = G.Rows(Fila).Cells(G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = Columna).ColumnIndex)
+        G.BeginEdit()
+        G.EditorValue = Valor
+        Dim Ce As New System.ComponentModel.CancelEventArgs
+        Lanza(G, "OnValidating", Ce)
+        Assert.False(Ce.Cancel, Columna & " = " & CStr(Valor))
+        Lanza(G, "OnValidated", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Runs an action that shows modal windows: message boxes are answered with their default button, any other
+    ''' dialog is given to Responde (True when it closed it) or else closed. Gives the texts and dialog names seen.
+    ''' </summary>
+    Private Shared Function ConMensajes(Accion As Action, Optional Responde As Func(Of Form, Boolean) = Nothing) As List(Of String)
+        Dim Textos As New List(Of String)
+        Dim T As New Timer With {.Interval = 300}
+        Dim Vistos As New HashSet(Of Form)
+        AddHandler T.Tick, Sub()
+                               For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If Not Fo.Modal OrElse Not Fo.Visible OrElse Vistos.Contains(Fo) Then Continue For
+                                   Vistos.Add(Fo)
+                                   Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
+                                   If Texto IsNot Nothing Then
+                                       Textos.Add(Fo.Text & ": " & CStr(Texto))
+                                       If Fo.AcceptButton IsNot Nothing Then Fo.AcceptButton.PerformClick() Else Fo.Close()
+                                   Else
+                                       Textos.Add(Fo.GetType.Name)
+                                       If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
+                                   End If
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            Accion()
+        Finally
+            T.Stop()
+            T.Dispose()
+        End Try
+        Return Textos
+    End Function
+
+    Private Shared Sub Cerrar(F As Form)
+        If TypeOf F Is DataForm Then DirectCast(F, DataForm).Modified = False
+        ConMensajes(Sub() Cierra(F))
+    End Sub
+
+    Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
+        Dim Ps = Valores.Select(Function(v, i) New System.Data.SqlClient.SqlParameter("@p" & i, v)).ToArray
+        Return GlobalCompoments.Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", GlobalCompoments.Preferences.CurrentSchema), Ps)
+    End Function
+
+    ''' <summary>A new delivery note of J00001 with J0001 x 3, saved from its window. Gives its ID.</summary>
+    Private Shared Function AlbaranGrabado(F As Form) As String
+        Dim DF = DirectCast(F, DataForm)
+        Dim Msgs = ConMensajes(Sub()
+                                   Escribe(F, DF.IDTextBox.Name, "")
+                                   Escribe(F, "TxtCliente", "J00001")
+                                   Escribe(F, "TxtAlmacen", "01")
+                                   Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                                   Celda(G, 0, "ClArticulo", "J0001")
+                                   Celda(G, 0, "ClUds", 3D)
+                                   Celda(G, 0, "ClPrecio", 10D)
+                                   Assert.True(DF.Save(), "No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message)
+                               End Sub)
+        Return DF.DB.ID
+    End Function
+
+#End Region
+
+    <Fact>
+    Public Sub AlEntrarEnMatriculaYRetiradoPorSeOfrecenLosDelTransportista()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuAlbaranesVenta")
+        Try
+            Ctl(Of Control)(F, "TxtTransportista").Text = "J00001"
+            Dim Matricula = Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbMatricula")
+            Dim Retirado = Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbRetiradoPor")
+            Lanza(Matricula, "OnEnter", EventArgs.Empty)
+            Lanza(Retirado, "OnEnter", EventArgs.Empty)
+            Assert.Equal({"J-1234"}, Matricula.Items.Cast(Of Object).Select(Function(I) CStr(I).Trim).ToArray)
+            Assert.Equal({"CONDUCTOR J"}, Retirado.Items.Cast(Of Object).Select(Function(I) CStr(I).Trim).ToArray)
+
+            ' A carrier without plates: the other carrier's are not left on offer.
+            Ctl(Of Control)(F, "TxtTransportista").Text = "J00002"
+            Lanza(Matricula, "OnEnter", EventArgs.Empty)
+            Assert.Empty(Matricula.Items)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnaFechaDeEnvioAnteriorAlAlbaranSeAvisaYLaPosteriorNo()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuAlbaranesVenta")
+        Try
+            Dim Aviso = Campo(Of ErrorProvider)(F, "WarningProvider")
+            Dim Envio As Object = Ctl(Of Control)(F, "TxtFechaEnvio")
+            Dim Hora = Ctl(Of Control)(F, "TxtHoraEnvio")
+            Dim Fecha As Object = Ctl(Of Control)(F, "TxtFecha")
+            Fecha.DateValue = Today
+            Envio.DateValue = Today.AddDays(-1)
+            Lanza(Envio, "OnValidating", New System.ComponentModel.CancelEventArgs)
+            Assert.Contains("anterior a la fecha del albarán", Aviso.GetError(Envio))
+
+            ' The hour box checks the same date, and a later shipment clears the warning.
+            Envio.DateValue = Today.AddDays(1)
+            Lanza(Hora, "OnValidating", New System.ComponentModel.CancelEventArgs)
+            Assert.Equal("", Aviso.GetError(Envio))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnAlbaranGrabadoDaSusLineasAEtiquetasYSeFirma()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuAlbaranesVenta")
+        Try
+            Dim Id = AlbaranGrabado(F)
+
+            ' CmdPrintEtiquetas: DlgImprimirEtiquetasArt gets one row per line, with its units.
+            Dim Filas As New List(Of String)
+            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "CmdPrintEtiquetas").PerformClick(),
+                                     Function(Dlg)
+                                         If Dlg.GetType.Name <> "DlgImprimirEtiquetasArt" Then Return False
+                                         For Each R As DGVRow In Ctl(Of DGV)(Dlg, "DgvArticulos").Rows
+                                             If Not R.IsNewRow Then Filas.Add(CStr(R.Cells(0).Value).Trim)
+                                         Next
+                                         Return False
+                                     End Function)
+            Assert.Contains("DlgImprimirEtiquetasArt", Vistos)
+            Assert.Equal({"J0001"}, Filas.ToArray)
+
+            ' TsbFirma: FrmSignForm stores the signer and the signature against this note.
+            Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "TsbFirma").PerformClick(),
+                                 Function(Dlg)
+                                     If Dlg.GetType.Name <> "FrmSignForm" Then Return False
+                                     Ctl(Of Control)(Dlg, "TxtNombre").Text = "FIRMANTE J"
+                                     Ctl(Of Control)(Dlg, "TxtDni").Text = "00000023T"
+                                     Ctl(Of PictureBox)(Dlg, "TxtFirma").Image = New Drawing.Bitmap(20, 10)
+                                     Campo(Of ToolStripItem)(Dlg, "TsAceptar").PerformClick()
+                                     Return True
+                                 End Function)
+            Assert.Contains("FrmSignForm", Vistos)
+            Assert.Equal("FIRMANTE J", CStr(Sql("SELECT Nombre FROM {E}.FirmaDigital WHERE Albaran = @p0", Id)))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LasEtiquetasDeEnvioOfrecenSusPlantillas()
+        CreaMaestros()
+        Sql("DELETE FROM {E}.Plantillas WHERE ID = @p0", "J01")
+        Sql("INSERT INTO {E}.Plantillas (ID, Nombre, Tipo) VALUES (@p0, @p1, 101)", "J01", "ETIQUETA ENVIO J")
+        Dim F = AbreVentana("MnuAlbaranesVenta")
+        Try
+            AlbaranGrabado(F)
+            Dim Plantillas As New List(Of String)
+            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "tsbPrintLabel").PerformClick(),
+                                     Function(Dlg)
+                                         If Dlg.GetType.Name <> "DlgImprimirEtiquetaEnvio" Then Return False
+                                         Plantillas.AddRange(Ctl(Of System.Windows.Forms.ComboBox)(Dlg, "CmbPlantilla").Items.Cast(Of Object).Select(Function(I) I.ToString))
+                                         Return False
+                                     End Function)
+            ' Cancelled: nothing is printed and no message follows.
+            Assert.Equal({"DlgImprimirEtiquetaEnvio"}, Vistos.ToArray)
+            Assert.Contains(Plantillas, Function(P) P.Contains("ETIQUETA ENVIO J"))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+End Class
