@@ -171,6 +171,9 @@ Partial Public Class FrmTraspasosAlmacen
         End If
     End Sub
 
+    ''' <summary>The hidden filter of RD_VaciaAlmacen that TsbVaciarAlm sets to the origin warehouse.</summary>
+    Private FiltroAlmacenOrigen As SearchTextField
+
     Protected Overridable Sub CreateRD_VaciaAlmacen()
         ' Stock rows are the base table, aliased "E". Every other alias hangs off it.
         RD_VaciaAlmacen = New ReportDefinition(Preferences.CurrentConection, "Existencias", Preferences.CurrentSchema, "E")
@@ -231,7 +234,8 @@ Partial Public Class FrmTraspasosAlmacen
 
             ' The hidden filter limits stock to the source warehouse without showing it to the
             ' user.
-            CType(.AddTextFilter("Almacen Origen", SearchCondition.Equal, "E.Almacen"), SearchField).Hidden = True
+            FiltroAlmacenOrigen = .AddTextFilter("Almacen Origen", SearchCondition.Equal, "E.Almacen")
+            FiltroAlmacenOrigen.Hidden = True
             'Columns
             .AddColumn("E.Articulo")
             .AddColumn("A.Nombre", "NombreArticulo")

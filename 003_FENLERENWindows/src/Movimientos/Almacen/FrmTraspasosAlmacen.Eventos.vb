@@ -602,6 +602,30 @@ Namespace Movimientos.Almacen
             End If
         End Sub
 
+        Private Sub TsbVaciarAlm_Click(sender As Object, e As EventArgs) Handles TsbVaciarAlm.Click
+            ' The origin warehouse's stock, as the user filters it in RD_VaciaAlmacen, becomes new lines
+            ' towards the destination; the report's columns are the grid's, in its order.
+            If TxtAlmacenOrigen.Text = String.Empty OrElse TxtAlmacenDestino.Text = String.Empty Then
+                MessageBox.Show("Debe indicar los almacenes de origen y destino.", "Faltan datos", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
+            If RD_VaciaAlmacen Is Nothing Then CreateRD_VaciaAlmacen()
+            FiltroAlmacenOrigen.Result = TxtAlmacenOrigen.Text
+            RD_VaciaAlmacen.CustomParams.Clear()
+            RD_VaciaAlmacen.CustomParams.AddRange({New System.Data.SqlClient.SqlParameter("@AmO", TxtAlmacenOrigen.Text), New System.Data.SqlClient.SqlParameter("@NmAmO", TxtAlmacenOrigenNombre.Text),
+                                                   New System.Data.SqlClient.SqlParameter("@AmD", TxtAlmacenDestino.Text), New System.Data.SqlClient.SqlParameter("@NmAmD", TxtAlmacenDestinoNombre.Text)})
+            Using Tabla As System.Data.DataTable = RD_VaciaAlmacen.CreateDataTable(True, Me)
+                If Tabla Is Nothing Then Exit Sub
+                For Each Fila As System.Data.DataRow In Tabla.Rows
+                    Dim Linea As DGVRow = DgvArticulos.Rows.Add()
+                    For c As Integer = 0 To Tabla.Columns.Count - 1
+                        If Not IsDBNull(Fila(c)) Then Linea.Cells(c).DataValue = Fila(c)
+                    Next
+                Next
+            End Using
+            CalculaTotales()
+        End Sub
+
         Private Sub TsClonaTraspaso_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TsClonaTraspaso.Click
             Dim NewID As String = String.Empty
             ' Duplication needs a saved record. Answering No cancels, and a failed save also stops the
