@@ -4,7 +4,7 @@ Imports Pribeza.WinForms
 Imports FENLEREN.Data
 
 ''' <summary>
-''' Handlers joined for issue 23 in FrmAlbaranesVenta and FrmTraspasosAlmacen, raised through their controls on the window the menu opens,
+''' Handlers joined for issue 23 in FrmAlbaranesVenta, FrmTraspasosAlmacen and FrmConciliacionBancaria, raised through their controls on the window the menu opens,
 ''' against the SQL Server stand-in. Customer, article, carrier and template of this file have codes starting "J".
 ''' </summary>
 Public Class HandlersTests
@@ -290,5 +290,53 @@ Public Class HandlersTests
             Cerrar(F)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub UnExtractoCSB43SeCargaEnLaRejillaDelBanco()
+        CreaMaestros()
+        Dim Archivo = IO.Path.Combine(IO.Path.GetTempPath(), "J-extracto.n43")
+        IO.File.WriteAllLines(Archivo, {
+            "11" & "0049" & "1500" & "0000000023" & "250101" & "250131" & "2" & "00000000100000" & "978" & "3" & "TITULAR J".PadRight(26) & "   ",
+            "22    1500" & "250105" & "250106" & "02000" & "2" & "00000000025050" & "0000000001" & "REF1".PadRight(12) & "TRANSF CLIENTE J",
+            "2301" & "CONCEPTO J".PadRight(76),
+            "22    1500" & "250110" & "250110" & "03000" & "1" & "00000000010000" & "0000000002" & "REF2".PadRight(12) & "RECIBO J".PadRight(16)})
+        Dim F = AbreVentana("MnuConciliaciónBancaria")
+        Try
+            ' The file is chosen in the open dialog (its file name box and its open button).
+            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "TsbCargarFichero").PerformClick(),
+                                     Function(Dlg)
+                                         Dim Todos = Descendientes(Dlg).ToList
+                                         Dim Nombre = Todos.OfType(Of System.Windows.Forms.ComboBox).FirstOrDefault(Function(C) C.DropDownStyle <> ComboBoxStyle.DropDownList)
+                                         Dim Abrir = Todos.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Open")
+                                         If Nombre Is Nothing OrElse Abrir Is Nothing Then
+                                             IO.File.WriteAllText("/tmp/h23-dlg.txt", Dlg.GetType.FullName & ": " & String.Join(", ", Todos.Select(Function(C) C.GetType.Name & "=" & C.Name & "/" & C.Text)))
+                                             Return False
+                                         End If
+                                         Nombre.Text = Archivo
+                                         Abrir.PerformClick()
+                                         Return True
+                                     End Function)
+            Dim G = Ctl(Of DGV)(F, "DgvBanco")
+            Dim Cl = Function(N As String) G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = N).ColumnIndex
+            Assert.True(G.Rows.Count = 2, String.Join(" | ", Vistos))
+            Assert.Equal(#1/5/2025#, CDate(G.Rows(0).Cells(Cl("ClFechaB")).Value))
+            Assert.Equal(250.5D, CDec(G.Rows(0).Cells(Cl("ClDebeB")).Value))
+            Assert.Equal(1250.5D, CDec(G.Rows(0).Cells(Cl("ClSaldoB")).Value))
+            Assert.Equal("TRANSF CLIENTE J CONCEPTO J", CStr(G.Rows(0).Cells(Cl("ClComentarioB")).Value))
+            Assert.Equal(100D, CDec(G.Rows(1).Cells(Cl("ClHaberB")).Value))
+            Assert.Equal(1150.5D, CDec(G.Rows(1).Cells(Cl("ClSaldoB")).Value))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    Private Shared Iterator Function Descendientes(C As Control) As IEnumerable(Of Control)
+        For Each H As Control In C.Controls
+            Yield H
+            For Each N In Descendientes(H)
+                Yield N
+            Next
+        Next
+    End Function
 
 End Class

@@ -13,6 +13,45 @@ Partial Public Class FrmConciliacionBancaria
         RefreshDataGrid()
     End Sub
 
+    Private Sub TsbCargarFichero_Click(sender As Object, e As EventArgs) Handles TsbCargarFichero.Click
+        Using Dlg As New OpenFileDialog With {.Title = "Cargar fichero CSB43", .Filter = "Ficheros CSB43 (*.txt;*.n43;*.aeb)|*.txt;*.n43;*.aeb|Todos los ficheros (*.*)|*.*"}
+            If Dlg.ShowDialog(Me) = DialogResult.OK Then CargaCSB43(Dlg.FileName)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Loads the movements of a CSB43 (Norma 43) statement into DgvBanco, laid out as the ledger
+    ''' grid beside it: credits (key 2) in Debe, charges (key 1) in Haber, and the balance running
+    ''' from the statement's opening balance (record 11). Record 23 adds its concepts to the comment.
+    ''' </summary>
+    Private Sub CargaCSB43(Archivo As String)
+        Dim Saldo As Decimal = 0D
+        Dim Fila As DGVRow = Nothing
+        DgvBanco.Rows.Clear()
+        LastRowBanco = -1
+        HighlightedCellsBancos.Clear()
+        For Each Linea As String In IO.File.ReadAllLines(Archivo, System.Text.Encoding.Default)
+            Linea = Linea.PadRight(80)
+            Select Case Linea.Substring(0, 2)
+                Case "11"
+                    Saldo = CDec(Linea.Substring(33, 14)) / 100D * If(Linea(32) = "1"c, -1D, 1D)
+                Case "22"
+                    Dim Importe As Decimal = CDec(Linea.Substring(28, 14)) / 100D
+                    Fila = DgvBanco.Rows.Add()
+                    Fila.Cells(ClFechaB).Value = Date.ParseExact(Linea.Substring(10, 6), "yyMMdd", Nothing)
+                    Fila.Cells(ClFValorB).Value = Date.ParseExact(Linea.Substring(16, 6), "yyMMdd", Nothing)
+                    Fila.Cells(ClDocumentoB).Value = Linea.Substring(42, 10).Trim
+                    Fila.Cells(ClComentarioB).Value = Linea.Substring(64, 16).Trim
+                    Fila.Cells(ClDebeB).Value = If(Linea(27) = "2"c, Importe, 0D)
+                    Fila.Cells(ClHaberB).Value = If(Linea(27) = "1"c, Importe, 0D)
+                    Saldo += If(Linea(27) = "2"c, Importe, -Importe)
+                    Fila.Cells(ClSaldoB).Value = Saldo
+                Case "23"
+                    If Fila IsNot Nothing Then Fila.Cells(ClComentarioB).Value = (CStr(Fila.Cells(ClComentarioB).Value) & " " & Linea.Substring(4, 76).Trim).Trim
+            End Select
+        Next
+    End Sub
+
     Private Sub DgvDetalles_CellClick(sender As Object, e As DGVCellEventArgs) Handles DgvDetalles.CellClick
         SelectRow(DgvDetalles, e.RowIndex, LastRowDetalle, ClDebe, ClHaber, DgvBanco, ClDebeB, ClHaberB, HighlightedCellsBancos)
     End Sub
