@@ -292,14 +292,38 @@ Public Class HandlersTests
     End Sub
 
     <Fact>
-    Public Sub UnExtractoCSB43SeCargaEnLaRejillaDelBanco()
+    Public Sub UnExtractoCSB43SeCargaYSePunteaContraElMayor()
         CreaMaestros()
+        ' Bank account J: a collection of 250,50 on 5 January and a payment of 100 on the 10th, in the ledger and in the
+        ' statement, and a ledger line of 99 the bank doesn't have.
+        Dim Ejercicio = GlobalCompoments.Preferences.CurrentEjercicio
+        Dim Cta = "572" & "23".PadLeft(GlobalCompoments.Preferences.CurrentEmpresa.PgcChars - 3, "0"c)
+        Using T As New Maestros.Contabilidad.PGC
+            If Not T.Read(Cta) OrElse Not T.Found Then
+                T.Clear()
+                T.ID = Cta
+                T.Nombre = "BANCO J"
+                Dim Tr = T.ICONN.NewTransaction
+                Assert.True(T.Update(Tr), T.ICONN.LastErrorMsg?.Message)
+                Tr.Commit()
+            End If
+        End Using
+        Sql("DELETE FROM {E}.DetalleAsientos WHERE Asiento IN (@p0, @p1)", "J00001", "J00002")
+        Sql("DELETE FROM {E}.Asientos WHERE ID IN (@p0, @p1)", "J00001", "J00002")
+        For Each A In {({"J00001", 5}), ({"J00002", 10})}
+            Sql("INSERT INTO {E}.Asientos (ID, Ejercicio, Fecha, FechaValor) VALUES (@p0, @p1, @p2, @p2)", A(0), Ejercicio, New Date(Ejercicio, 1, CInt(A(1))))
+        Next
+        For Each L In {({"J000000001", "J00001", 5, 250.5D, 0D}), ({"J000000002", "J00002", 10, 0D, 100D}), ({"J000000003", "J00001", 5, 99D, 0D})}
+            Sql("INSERT INTO {E}.DetalleAsientos (ID, Ejercicio, Asiento, Fecha, Cuenta, Comentario, Debe, Haber) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)",
+                L(0), Ejercicio, L(1), New Date(Ejercicio, 1, CInt(L(2))), Cta, "APUNTE J", L(3), L(4))
+        Next
+        Dim Aa = (Ejercicio Mod 100).ToString("00")
         Dim Archivo = IO.Path.Combine(IO.Path.GetTempPath(), "J-extracto.n43")
         IO.File.WriteAllLines(Archivo, {
-            "11" & "0049" & "1500" & "0000000023" & "250101" & "250131" & "2" & "00000000100000" & "978" & "3" & "TITULAR J".PadRight(26) & "   ",
-            "22    1500" & "250105" & "250106" & "02000" & "2" & "00000000025050" & "0000000001" & "REF1".PadRight(12) & "TRANSF CLIENTE J",
+            "11" & "0049" & "1500" & "0000000023" & Aa & "0101" & Aa & "0131" & "2" & "00000000100000" & "978" & "3" & "TITULAR J".PadRight(26) & "   ",
+            "22    1500" & Aa & "0105" & Aa & "0106" & "02000" & "2" & "00000000025050" & "0000000001" & "REF1".PadRight(12) & "TRANSF CLIENTE J",
             "2301" & "CONCEPTO J".PadRight(76),
-            "22    1500" & "250110" & "250110" & "03000" & "1" & "00000000010000" & "0000000002" & "REF2".PadRight(12) & "RECIBO J".PadRight(16)})
+            "22    1500" & Aa & "0110" & Aa & "0110" & "03000" & "1" & "00000000010000" & "0000000002" & "REF2".PadRight(12) & "RECIBO J".PadRight(16)})
         Dim F = AbreVentana("MnuConciliaciónBancaria")
         Try
             ' The file is chosen in the open dialog (its file name box and its open button).
@@ -319,12 +343,22 @@ Public Class HandlersTests
             Dim G = Ctl(Of DGV)(F, "DgvBanco")
             Dim Cl = Function(N As String) G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = N).ColumnIndex
             Assert.True(G.Rows.Count = 2, String.Join(" | ", Vistos))
-            Assert.Equal(#1/5/2025#, CDate(G.Rows(0).Cells(Cl("ClFechaB")).Value))
+            Assert.Equal(New Date(Ejercicio, 1, 5), CDate(G.Rows(0).Cells(Cl("ClFechaB")).Value))
             Assert.Equal(250.5D, CDec(G.Rows(0).Cells(Cl("ClDebeB")).Value))
             Assert.Equal(1250.5D, CDec(G.Rows(0).Cells(Cl("ClSaldoB")).Value))
             Assert.Equal("TRANSF CLIENTE J CONCEPTO J", CStr(G.Rows(0).Cells(Cl("ClComentarioB")).Value))
             Assert.Equal(100D, CDec(G.Rows(1).Cells(Cl("ClHaberB")).Value))
             Assert.Equal(1150.5D, CDec(G.Rows(1).Cells(Cl("ClSaldoB")).Value))
+
+            ' The account's ledger lines, then the automatic punching: each bank movement ticks one equal line.
+            Escribe(F, "TxtCuenta", Cta)
+            Campo(Of ToolStripItem)(F, "TsbActualizar").PerformClick()
+            Assert.Equal(3, Ctl(Of DGV)(F, "DgvDetalles").Rows.Count)
+            Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "tsbPuntearAutomatico").PerformClick())
+            Assert.Contains(Vistos, Function(M) M.Contains("Se han punteado 2 movimientos"))
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleAsientos WHERE Asiento IN (@p0, @p1) AND Punteado = 1", "J00001", "J00002")))
+            Assert.False(CBool(Sql("SELECT Punteado FROM {E}.DetalleAsientos WHERE ID = @p0", "J000000003")))
+            Assert.True(G.Rows.Cast(Of DGVRow).All(Function(R) CBool(R.Cells(Cl("ClRevisaB")).Value)))
         Finally
             Cerrar(F)
         End Try

@@ -1,6 +1,8 @@
 Imports System.Windows.Forms
 Imports Pribeza.WinForms
 Imports FENLEREN.Windows.Tools.Tools
+Imports System.Data.SqlClient
+Imports FENLEREN.Data.GlobalCompoments
 
 Namespace Movimientos.Contabilidad
 Partial Public Class FrmConciliacionBancaria
@@ -51,6 +53,50 @@ Partial Public Class FrmConciliacionBancaria
             End Select
         Next
     End Sub
+
+    Private Sub TsbPuntearIgual_Click(sender As Object, e As EventArgs) Handles TsbPuntearIgual.Click
+        If LastRowBanco < 0 Then
+            MessageBox.Show("Seleccione el movimiento del banco que desea puntear.", "Sin selección", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        PunteaBanco(DgvBanco.Rows(LastRowBanco), True)
+    End Sub
+
+    Private Sub tsbPuntearAutomatico_Click(sender As Object, e As EventArgs) Handles tsbPuntearAutomatico.Click
+        ' Each bank movement not yet ticked is matched with one ledger line.
+        Dim Punteados As Integer = 0
+        For Each Banco As DGVRow In DgvBanco.Rows
+            If CBool(Banco.Cells(ClRevisaB).Value) Then Continue For
+            Dim N As Integer = PunteaBanco(Banco, False)
+            If N < 0 Then Exit Sub
+            If N > 0 Then Punteados += 1
+        Next
+        MessageBox.Show(String.Format("Se han punteado {0} movimientos del banco.", Punteados), "Punteo finalizado", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Ticks the bank movement and the ledger lines not yet ticked with its date and amounts (all of
+    ''' them, or only the first); the ledger's tick is stored as FrmExtracto stores it. Returns how
+    ''' many ledger lines were ticked, or -1 when the update fails.
+    ''' </summary>
+    Private Function PunteaBanco(Banco As DGVRow, Todas As Boolean) As Integer
+        Dim Iguales As List(Of DGVRow) = DgvDetalles.Rows.Cast(Of DGVRow).Where(
+            Function(R) Not CBool(R.Cells(ClRevisado).Value) AndAlso CDate(R.Cells(ClFechaAsiento).Value).Date = CDate(Banco.Cells(ClFechaB).Value).Date AndAlso
+                        CDec(R.Cells(ClDebe).Value) = CDec(Banco.Cells(ClDebeB).Value) AndAlso CDec(R.Cells(ClHaber).Value) = CDec(Banco.Cells(ClHaberB).Value)).ToList
+        If Not Todas Then Iguales = Iguales.Take(1).ToList
+        If Iguales.Count = 0 Then Return 0
+        Dim Params As SqlParameter() = Iguales.Select(Function(R, i) New SqlParameter("@Param" & i, R.Cells(ClIDApunte).Value)).ToArray
+        If Not Preferences.CurrentConection.ExecuteNonQuery(String.Format("UPDATE {0}.DetalleAsientos SET Punteado = 1 WHERE ID IN ({1})", Preferences.CurrentSchema,
+                                                                          String.Join(",", Params.Select(Function(P) P.ParameterName))), Params) Then
+            ShowDbErrorMessage()
+            Return -1
+        End If
+        For Each R As DGVRow In Iguales
+            R.Cells(ClRevisado).Value = True
+        Next
+        Banco.Cells(ClRevisaB).Value = True
+        Return Iguales.Count
+    End Function
 
     Private Sub DgvDetalles_CellClick(sender As Object, e As DGVCellEventArgs) Handles DgvDetalles.CellClick
         SelectRow(DgvDetalles, e.RowIndex, LastRowDetalle, ClDebe, ClHaber, DgvBanco, ClDebeB, ClHaberB, HighlightedCellsBancos)
