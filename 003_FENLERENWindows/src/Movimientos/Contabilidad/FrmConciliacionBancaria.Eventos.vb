@@ -1,6 +1,8 @@
 Imports System.Windows.Forms
 Imports Pribeza.WinForms
 Imports FENLEREN.Windows.Tools.Tools
+Imports System.Data.SqlClient
+Imports FENLEREN.Data.GlobalCompoments
 
 Namespace Movimientos.Contabilidad
 Partial Public Class FrmConciliacionBancaria
@@ -12,6 +14,89 @@ Partial Public Class FrmConciliacionBancaria
     Private Sub TsbActualizar_Click(sender As Object, e As EventArgs) Handles TsbActualizar.Click
         RefreshDataGrid()
     End Sub
+
+    Private Sub TsbCargarFichero_Click(sender As Object, e As EventArgs) Handles TsbCargarFichero.Click
+        Using Dlg As New OpenFileDialog With {.Title = "Cargar fichero CSB43", .Filter = "Ficheros CSB43 (*.txt;*.n43;*.aeb)|*.txt;*.n43;*.aeb|Todos los ficheros (*.*)|*.*"}
+            If Dlg.ShowDialog(Me) = DialogResult.OK Then CargaCSB43(Dlg.FileName)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Loads the movements of a CSB43 (Norma 43) statement into DgvBanco, laid out as the ledger
+    ''' grid beside it: credits (key 2) in Debe, charges (key 1) in Haber, and the balance running
+    ''' from the statement's opening balance (record 11). Record 23 adds its concepts to the comment.
+    ''' </summary>
+    Private Sub CargaCSB43(Archivo As String)
+        Dim Saldo As Decimal = 0D
+        Dim Fila As DGVRow = Nothing
+        DgvBanco.Rows.Clear()
+        LastRowBanco = -1
+        HighlightedCellsBancos.Clear()
+        For Each Linea As String In IO.File.ReadAllLines(Archivo, System.Text.Encoding.Default)
+            Linea = Linea.PadRight(80)
+            Select Case Linea.Substring(0, 2)
+                Case "11"
+                    Saldo = CDec(Linea.Substring(33, 14)) / 100D * If(Linea(32) = "1"c, -1D, 1D)
+                Case "22"
+                    Dim Importe As Decimal = CDec(Linea.Substring(28, 14)) / 100D
+                    Fila = DgvBanco.Rows.Add()
+                    Fila.Cells(ClFechaB).Value = Date.ParseExact(Linea.Substring(10, 6), "yyMMdd", Nothing)
+                    Fila.Cells(ClFValorB).Value = Date.ParseExact(Linea.Substring(16, 6), "yyMMdd", Nothing)
+                    Fila.Cells(ClDocumentoB).Value = Linea.Substring(42, 10).Trim
+                    Fila.Cells(ClComentarioB).Value = Linea.Substring(64, 16).Trim
+                    Fila.Cells(ClDebeB).Value = If(Linea(27) = "2"c, Importe, 0D)
+                    Fila.Cells(ClHaberB).Value = If(Linea(27) = "1"c, Importe, 0D)
+                    Saldo += If(Linea(27) = "2"c, Importe, -Importe)
+                    Fila.Cells(ClSaldoB).Value = Saldo
+                Case "23"
+                    If Fila IsNot Nothing Then Fila.Cells(ClComentarioB).Value = (CStr(Fila.Cells(ClComentarioB).Value) & " " & Linea.Substring(4, 76).Trim).Trim
+            End Select
+        Next
+    End Sub
+
+    Private Sub TsbPuntearIgual_Click(sender As Object, e As EventArgs) Handles TsbPuntearIgual.Click
+        If LastRowBanco < 0 Then
+            MessageBox.Show("Seleccione el movimiento del banco que desea puntear.", "Sin selección", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        PunteaBanco(DgvBanco.Rows(LastRowBanco), True)
+    End Sub
+
+    Private Sub tsbPuntearAutomatico_Click(sender As Object, e As EventArgs) Handles tsbPuntearAutomatico.Click
+        ' Each bank movement not yet ticked is matched with one ledger line.
+        Dim Punteados As Integer = 0
+        For Each Banco As DGVRow In DgvBanco.Rows
+            If CBool(Banco.Cells(ClRevisaB).Value) Then Continue For
+            Dim N As Integer = PunteaBanco(Banco, False)
+            If N < 0 Then Exit Sub
+            If N > 0 Then Punteados += 1
+        Next
+        MessageBox.Show(String.Format("Se han punteado {0} movimientos del banco.", Punteados), "Punteo finalizado", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Ticks the bank movement and the ledger lines not yet ticked with its date and amounts (all of
+    ''' them, or only the first); the ledger's tick is stored as FrmExtracto stores it. Returns how
+    ''' many ledger lines were ticked, or -1 when the update fails.
+    ''' </summary>
+    Private Function PunteaBanco(Banco As DGVRow, Todas As Boolean) As Integer
+        Dim Iguales As List(Of DGVRow) = DgvDetalles.Rows.Cast(Of DGVRow).Where(
+            Function(R) Not CBool(R.Cells(ClRevisado).Value) AndAlso CDate(R.Cells(ClFechaAsiento).Value).Date = CDate(Banco.Cells(ClFechaB).Value).Date AndAlso
+                        CDec(R.Cells(ClDebe).Value) = CDec(Banco.Cells(ClDebeB).Value) AndAlso CDec(R.Cells(ClHaber).Value) = CDec(Banco.Cells(ClHaberB).Value)).ToList
+        If Not Todas Then Iguales = Iguales.Take(1).ToList
+        If Iguales.Count = 0 Then Return 0
+        Dim Params As SqlParameter() = Iguales.Select(Function(R, i) New SqlParameter("@Param" & i, R.Cells(ClIDApunte).Value)).ToArray
+        If Not Preferences.CurrentConection.ExecuteNonQuery(String.Format("UPDATE {0}.DetalleAsientos SET Punteado = 1 WHERE ID IN ({1})", Preferences.CurrentSchema,
+                                                                          String.Join(",", Params.Select(Function(P) P.ParameterName))), Params) Then
+            ShowDbErrorMessage()
+            Return -1
+        End If
+        For Each R As DGVRow In Iguales
+            R.Cells(ClRevisado).Value = True
+        Next
+        Banco.Cells(ClRevisaB).Value = True
+        Return Iguales.Count
+    End Function
 
     Private Sub DgvDetalles_CellClick(sender As Object, e As DGVCellEventArgs) Handles DgvDetalles.CellClick
         SelectRow(DgvDetalles, e.RowIndex, LastRowDetalle, ClDebe, ClHaber, DgvBanco, ClDebeB, ClHaberB, HighlightedCellsBancos)
