@@ -582,6 +582,35 @@ Public Class InformesTests
         Programa.Cierra(Informe("MnuInformeListadoDeInmovilizadoAgrupado", New Dictionary(Of String, Object)))
     End Sub
 
+    ''' <summary>
+    ''' Suppliers and creditors share their table: the supplier listing keeps only the suppliers (its hidden filter
+    ''' compares the EsAcreedor bit with the combo's position).
+    ''' </summary>
+    <Fact>
+    Public Sub ListadoDeProveedoresSinAcreedores()
+        BaseDeDatos.EmpresaDePrueba()
+        For Each Par In {({"IPR001", False}), ({"IPR002", True})}
+            Using P As New Maestros.Clientes.Proveedores
+                P.EsAcreedor = CBool(Par(1))
+                If P.Read(CStr(Par(0))) AndAlso P.Found Then Continue For
+                P.Clear()
+                P.EsAcreedor = CBool(Par(1))
+                P.ID = CStr(Par(0))
+                P.Item("Nombre") = "PROVEEDOR " & CStr(Par(0))
+                P.Item("NombreFiscal") = "PROVEEDOR " & CStr(Par(0))
+                Assert.True(P.Update(), P.ICONN.LastErrorMsg?.Message)
+            End Using
+        Next
+        Dim Ventana = Informe("MnuListadoProveedoresGeneral", New Dictionary(Of String, Object))
+        Try
+            Dim Ids = Columna(Datos(Ventana.LocalReport).Tables(0), "ID")
+            Assert.Contains("IPR001", Ids)
+            Assert.DoesNotContain("IPR002", Ids)
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+    End Sub
+
     ''' <summary>Without a template of the document's kind nothing is made, and the user is told so.</summary>
     <Fact>
     Public Sub SinPlantillaNoSeExporta()
