@@ -1,0 +1,143 @@
+Imports System.Windows.Forms
+Imports Xunit
+Imports Pribeza.WinForms
+Imports FENLEREN.Data
+
+''' <summary>
+''' Linked invoices (issue 16): FrmFacturasVinculadas through FrmInicio's menu, against the SQL Server stand-in. Its
+''' customer and article are made with the data classes, with codes starting "K".
+''' </summary>
+Public Class VinculadasTests
+
+    Private Shared Function Ctl(Of T As Control)(F As Control, Nombre As String) As T
+        Dim C = F.Controls.Find(Nombre, True)
+        Assert.True(C.Length > 0, "No hay control " & Nombre)
+        Return DirectCast(C(0), T)
+    End Function
+
+    ''' <summary>Types a value into a control (or a grid's editor) and leaves it: its Validating and Validated run.</summary>
+    Private Shared Function Valida(C As Control, Optional Valor As String = Nothing) As Boolean
+        Const Protegido = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        If Valor IsNot Nothing Then
+            C.Focus()
+            C.Text = Valor
+        End If
+        Dim Ce As New System.ComponentModel.CancelEventArgs
+        GetType(Control).GetMethod("OnValidating", Protegido).Invoke(C, New Object() {Ce})
+        If Ce.Cancel Then Return False
+        GetType(Control).GetMethod("OnValidated", Protegido).Invoke(C, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+        Return True
+    End Function
+
+    Private Shared Sub Celda(G As DGV, Fila As Integer, Columna As String, Valor As Object)
+        G.Focus()
+        G.CurrentCell = G.Rows(Fila).Cells(G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = Columna).ColumnIndex)
+        G.BeginEdit()
+        G.EditorValue = Valor
+        Assert.True(Valida(G), Columna & " = " & CStr(Valor))
+    End Sub
+
+    Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
+        Dim Ps = Valores.Select(Function(v, i) New System.Data.SqlClient.SqlParameter("@p" & i, v)).ToArray
+        Return GlobalCompoments.Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", GlobalCompoments.Preferences.CurrentSchema), Ps)
+    End Function
+
+    ''' <summary>Message boxes shown by the action are answered with their default button; their texts are returned.</summary>
+    Private Shared Function ConMensajes(Accion As Action) As List(Of String)
+        Dim Textos As New List(Of String)
+        Dim T As New Timer With {.Interval = 300}
+        AddHandler T.Tick, Sub()
+                               For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If Not Fo.Modal OrElse Not Fo.Visible OrElse Fo.GetType.Name.Contains("Progress") Then Continue For
+                                   Textos.Add(Fo.Text & ": " & CStr(Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)))
+                                   If Fo.AcceptButton IsNot Nothing Then Fo.AcceptButton.PerformClick() Else Fo.Close()
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            Accion()
+        Finally
+            T.Stop()
+            T.Dispose()
+        End Try
+        Return Textos
+    End Function
+
+    ''' <summary>
+    ''' A linked invoice typed in FrmFacturasVinculadas for customer K00001 (K0001 x 2 at 10, 21% VAT) and saved with
+    ''' the form's own Save: the invoice keeps its line and totals (20 + 4,20 = 24,20).
+    ''' </summary>
+    <Fact>
+    Public Sub UnaFacturaVinculadaSeGrabaDesdeSuVentana()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        BaseDeDatos.EmpresaDePrueba()
+        Using Cli As New Maestros.Clientes.Clientes
+            If Not Cli.Read("K00001") OrElse Not Cli.Found Then
+                Cli.Clear()
+                Cli.ID = "K00001"
+                Cli.Item("Nombre") = "CLIENTE VINCULADAS"
+                Cli.Item("NombreFiscal") = "CLIENTE VINCULADAS SL"
+                Cli.Item("NIF") = "B00000016"
+                Cli.Item("FPago") = "001"
+                Cli.Item("Vendedor") = "001"
+                Cli.Item("Tarifa") = "01"
+                Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Using Art As New Maestros.Articulos.Articulos
+            If Not Art.Read("K0001") OrElse Not Art.Found Then
+                Art.Clear()
+                Art.ID = "K0001"
+                Art.Item("Nombre") = "ARTICULO VINCULADAS"
+                Art.Item("IVA") = "01"
+                Art.Item("UndMedida") = "01"
+                Art.Item("UndMedidaVenta") = "01"
+                Art.Item("UndMedidaCompra") = "01"
+                Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        VentanaPrincipal()
+        Dim F = AbreVentana("MnuFacturasVinculadas")
+        Dim DF = DirectCast(F, DataForm)
+        Dim Msgs As New List(Of String)
+        Try
+            Msgs = ConMensajes(Sub()
+                                   Assert.True(Valida(DF.IDTextBox, ""))
+                                   Assert.True(Valida(Ctl(Of Control)(F, "TxtCliente"), "K00001"))
+                                   Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                                   Celda(G, 0, "ClArticulo", "K0001")
+                                   Celda(G, 0, "ClUds", 2D)
+                                   Celda(G, 0, "ClPrecio", 10D)
+                                   If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message)
+                               End Sub)
+            Dim Id = DF.DB.ID
+            Assert.Equal("K00001", CStr(Sql("SELECT Cliente FROM {E}.FacturasVenta WHERE ID = @p0", Id)).Trim)
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.LineasFacturasVenta WHERE Factura = @p0", Id)))
+            Assert.Equal(24.2D, CDec(Sql("SELECT Liquido FROM {E}.FacturasVenta WHERE ID = @p0", Id)))
+            Assert.Equal(CInt(Movimientos.Almacen.TiposFactura.FacturaVinculada), CInt(Sql("SELECT Tipo FROM {E}.FacturasVenta WHERE ID = @p0", Id)))
+
+            ' An order linked to it (as FrmPedidosClientes' CmdVincular stores it) shows its amount on the invoice.
+            Using Ped As New Movimientos.Almacen.PedidosCliente
+                Ped.Clear()
+                Ped.ID = "K000000001"
+                Ped.Fecha = Today
+                Ped.Almacen = "01"
+                Ped.Cliente = "K00001"
+                Ped.Liquido = 12.5D
+                Ped.FacturaVinculada = Id
+                Assert.True(Ped.Update(), Ped.ICONN.LastErrorMsg?.Message)
+            End Using
+            Dim Ligado = CDec(Sql("SELECT SUM(Liquido) FROM {E}.PedidosCliente WHERE FacturaVinculada = @p0", Id))
+            Assert.Equal(12.5D, Ligado)
+            ConMensajes(Sub() Assert.True(Valida(DF.IDTextBox, Id)))
+            Assert.Equal(Ligado, CDec(Ctl(Of Control)(F, "TxtPedVinculado").GetType.GetProperty("Value").GetValue(Ctl(Of Control)(F, "TxtPedVinculado"))))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            DF.Modified = False
+            ConMensajes(Sub() Cierra(F))
+        End Try
+    End Sub
+
+End Class
