@@ -43,6 +43,10 @@ Public Class VinculadasTests
         Return GlobalCompoments.Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", GlobalCompoments.Preferences.CurrentSchema), Ps)
     End Function
 
+    Private Shared Function Todos(C As Control) As IEnumerable(Of Control)
+        Return {C}.Concat(C.Controls.Cast(Of Control).SelectMany(Function(x) Todos(x)))
+    End Function
+
     ''' <summary>Message boxes shown by the action are answered with their default button; their texts are returned.</summary>
     Private Shared Function ConMensajes(Accion As Action) As List(Of String)
         Dim Textos As New List(Of String)
@@ -117,7 +121,8 @@ Public Class VinculadasTests
             Assert.Equal(24.2D, CDec(Sql("SELECT Liquido FROM {E}.FacturasVenta WHERE ID = @p0", Id)))
             Assert.Equal(CInt(Movimientos.Almacen.TiposFactura.FacturaVinculada), CInt(Sql("SELECT Tipo FROM {E}.FacturasVenta WHERE ID = @p0", Id)))
 
-            ' An order linked to it (as FrmPedidosClientes' CmdVincular stores it) shows its amount on the invoice.
+            ' An order of the customer is linked to it from FrmPedidosClientes (CmdVincular: the search of linked
+            ' invoices, filtered by number, gives it), and the invoice then shows the order's amount.
             Using Ped As New Movimientos.Almacen.PedidosCliente
                 Ped.Clear()
                 Ped.ID = "K000000001"
@@ -125,9 +130,44 @@ Public Class VinculadasTests
                 Ped.Almacen = "01"
                 Ped.Cliente = "K00001"
                 Ped.Liquido = 12.5D
-                Ped.FacturaVinculada = Id
+                Ped.FacturaVinculada = Nothing
                 Assert.True(Ped.Update(), Ped.ICONN.LastErrorMsg?.Message)
             End Using
+            Dim FP = DirectCast(AbreVentana("MnuPedidosDeCliente"), DataForm)
+            Try
+                Assert.True(Valida(FP.IDTextBox, "K000000001"))
+                Dim T As New Timer With {.Interval = 300}
+                Dim Buscado = False
+                AddHandler T.Tick, Sub()
+                                       For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
+                                           If Not Fo.Modal OrElse Not Fo.Visible OrElse Fo.GetType.Name <> "SearchWindow" Then Continue For
+                                           Dim Filtros = Todos(Fo).OfType(Of DGV).First
+                                           Dim Lista = Todos(Fo).OfType(Of System.Windows.Forms.ListView).First
+                                           If Not Buscado Then
+                                               Filtros.Rows(0).Cells(2).Value = Id
+                                               Filtros.Rows(1).Cells(2).Value = Id
+                                               Todos(Fo).OfType(Of Button).First(Function(b) b.Name = "CmdBuscar").PerformClick()
+                                               Buscado = True
+                                           Else
+                                               Dim It = Lista.Items.Cast(Of ListViewItem).FirstOrDefault(Function(x) x.Text.Trim = Id.Trim)
+                                               If It IsNot Nothing Then It.Selected = True
+                                               Todos(Fo).OfType(Of Button).First(Function(b) b.Name = "CmdOk").PerformClick()
+                                               If Fo.Visible Then Fo.Close()
+                                           End If
+                                       Next
+                                   End Sub
+                T.Start()
+                Try
+                    FP.GetType.GetMethod("CmdVincular_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(FP, New Object() {Nothing, EventArgs.Empty})
+                Finally
+                    T.Stop()
+                    T.Dispose()
+                End Try
+            Finally
+                FP.Modified = False
+                ConMensajes(Sub() Cierra(FP))
+            End Try
+            Assert.Equal(Id.Trim, Convert.ToString(Sql("SELECT FacturaVinculada FROM {E}.PedidosCliente WHERE ID = @p0", "K000000001")).Trim)
             Dim Ligado = CDec(Sql("SELECT SUM(Liquido) FROM {E}.PedidosCliente WHERE FacturaVinculada = @p0", Id))
             Assert.Equal(12.5D, Ligado)
             ConMensajes(Sub() Assert.True(Valida(DF.IDTextBox, Id)))
