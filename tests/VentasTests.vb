@@ -50,59 +50,6 @@ Public Class VentasTests
         VentanaPrincipal()
     End Sub
 
-    Private Shared Function Ctl(Of T As Control)(F As Control, Nombre As String) As T
-        Dim C = F.Controls.Find(Nombre, True)
-        Assert.True(C.Length > 0, "No hay control " & Nombre)
-        Return DirectCast(C(0), T)
-    End Function
-
-    ''' <summary>A designer field of the form (toolbar buttons, columns: what Controls.Find can't reach).</summary>
-    Private Shared Function Campo(Of T)(F As Object, Nombre As String) As T
-        Dim P = F.GetType.GetProperty(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-        Assert.True(P IsNot Nothing, "No hay campo " & Nombre)
-        Return DirectCast(P.GetValue(F), T)
-    End Function
-
-    ''' <summary>Clicks a button or toolbar button of the form.</summary>
-    Private Shared Sub Pulsa(F As Object, Nombre As String)
-        Dim B = Campo(Of Object)(F, Nombre)
-        If TypeOf B Is ToolStripItem Then DirectCast(B, ToolStripItem).PerformClick() Else DirectCast(B, IButtonControl).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>Types a value into a box and leaves it, as the user tabs out: its Validating and Validated run.</summary>
-    Private Shared Sub Escribe(F As Form, Nombre As String, Valor As String)
-        Assert.True(Valida(Ctl(Of Control)(F, Nombre), Valor), "No se aceptó " & Nombre & " = " & Valor)
-    End Sub
-
-    Private Shared Function Valida(C As Control, Optional Valor As String = Nothing) As Boolean
-        Const Protegido = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        If Valor IsNot Nothing Then
-            C.Focus()
-            C.Text = Valor
-        End If
-        Dim Ce As New System.ComponentModel.CancelEventArgs
-        GetType(Control).GetMethod("OnValidating", Protegido).Invoke(C, New Object() {Ce})
-        If Ce.Cancel Then Return False
-        GetType(Control).GetMethod("OnValidated", Protegido).Invoke(C, New Object() {EventArgs.Empty})
-        Application.DoEvents()
-        Return True
-    End Function
-
-    ''' <summary>Types a value into a grid cell through its editor and leaves it.</summary>
-    Private Shared Function Celda(F As Form, G As DGV, Fila As Integer, Columna As String, Valor As Object, Optional Exige As Boolean = True) As Boolean
-        G.Focus()
-        G.CurrentCell = G.Rows(Fila).Cells(Col(G, Columna))
-        G.BeginEdit()
-        G.EditorValue = Valor
-        Dim Ok = Valida(G)
-        If Not Ok AndAlso Exige Then
-            Dim Errores = G.Rows.Cast(Of DGVRow).SelectMany(Function(R) R.Cells.Cast(Of DGVCell)).Where(Function(C) Not String.IsNullOrEmpty(C.ErrorText)).Select(Function(C) C.RowIndex & "/" & C.ColumnIndex & ": " & C.ErrorText)
-            Assert.True(Ok, Columna & " = " & CStr(Valor) & " -> " & String.Join("; ", Errores))
-        End If
-        Return Ok
-    End Function
-
     ''' <summary>
     ''' An order of customer V00001 with V0001 x 2 at 10 and V0002 x 3 at 5, made as the program makes it from a quote
     ''' (Presupuestos.CreatePedido). Returns the order's ID.
@@ -137,48 +84,6 @@ Public Class VentasTests
         End Using
     End Function
 
-    Private Shared Function Col(G As DGV, Nombre As String) As Integer
-        Return G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = Nombre).ColumnIndex
-    End Function
-
-    ''' <summary>
-    ''' Runs an action that shows modal windows. Each message box is answered with its default button (Enter) and its
-    ''' text kept in Textos; any other dialog is given to Responde (which fills and accepts it, True) or else closed.
-    ''' </summary>
-    Private Shared Function ConMensajes(Accion As Action, Optional Textos As List(Of String) = Nothing, Optional Responde As Func(Of Form, Boolean) = Nothing) As List(Of String)
-        If Textos Is Nothing Then Textos = New List(Of String)
-        Dim T As New Timer With {.Interval = 300}
-        Dim Vistos As New HashSet(Of Form)
-        AddHandler T.Tick, Sub()
-                               For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If Not Fo.Modal OrElse Not Fo.Visible OrElse Vistos.Contains(Fo) OrElse Fo.GetType.Name.Contains("Progress") Then Continue For
-                                   Vistos.Add(Fo)
-                                   Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
-                                   If Texto IsNot Nothing Then
-                                       Textos.Add(Fo.Text & ": " & CStr(Texto))
-                                       If Fo.AcceptButton IsNot Nothing Then Fo.AcceptButton.PerformClick() Else Fo.Close()
-                                   Else
-                                       Textos.Add(Fo.GetType.Name)
-                                       If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
-                                   End If
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            Accion()
-        Finally
-            T.Stop()
-            T.Dispose()
-        End Try
-        Return Textos
-    End Function
-
-    ''' <summary>Closes the window, its unsaved changes dropped (the save prompt is not what the tests look at).</summary>
-    Private Shared Sub Cerrar(F As Form)
-        If TypeOf F Is DataForm Then DirectCast(F, DataForm).Modified = False
-        ConMensajes(Sub() Cierra(F))
-    End Sub
-
     Private Shared Function Rechazos(F As Control) As String
         Dim R As New List(Of String)
         For Each C As Control In F.Controls
@@ -189,11 +94,6 @@ Public Class VentasTests
             If H <> "" Then R.Add(H)
         Next
         Return String.Join(",", R)
-    End Function
-
-    Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
-        Dim Ps = Valores.Select(Function(v, i) New System.Data.SqlClient.SqlParameter("@p" & i, v)).ToArray
-        Return GlobalCompoments.Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", GlobalCompoments.Preferences.CurrentSchema), Ps)
     End Function
 
 #End Region
@@ -210,12 +110,12 @@ Public Class VentasTests
                                    Escribe(F, "TxtCliente", "V00001")
                                    Escribe(F, "TxtAlmacen", "01")
                                    Dim G = Ctl(Of DGV)(F, "DgvArticulos")
-                                   Assert.True(Celda(F, G, 0, "ClArticulo", "V0001"))
-                                   Assert.True(Celda(F, G, 0, "ClUds", 2D))
-                                   Assert.True(Celda(F, G, 0, "ClPrecio", 10D))
-                                   Assert.True(Celda(F, G, 1, "ClArticulo", "V0002"))
-                                   Assert.True(Celda(F, G, 1, "ClUds", 3D))
-                                   Assert.True(Celda(F, G, 1, "ClPrecio", 5D))
+                                   Assert.True(Celda(G, 0, "ClArticulo", "V0001"))
+                                   Assert.True(Celda(G, 0, "ClUds", 2D))
+                                   Assert.True(Celda(G, 0, "ClPrecio", 10D))
+                                   Assert.True(Celda(G, 1, "ClArticulo", "V0002"))
+                                   Assert.True(Celda(G, 1, "ClUds", 3D))
+                                   Assert.True(Celda(G, 1, "ClPrecio", 5D))
                                    If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " id=" & DF.IDTextBox.Text & " pedido=" & Ctl(Of Control)(F, "TxtPedido").Text & " save=" & Campo(Of ToolStripItem)(F, "CmdSave").Enabled & " lineas=" & G.Rows.Count & " " & Rechazos(F))
                                End Sub, Msgs)
             Dim Id = DF.DB.ID
@@ -257,8 +157,8 @@ Public Class VentasTests
                             Dim G = Ctl(Of DGV)(F, "DgvArticulos")
                             Assert.Equal(2, G.Rows.Cast(Of DGVRow).Count(Function(R) Not R.IsNewRow))
                             ' The first line is served in part (1 of 2), the second in full.
-                            Assert.True(Celda(F, G, 0, "CldUdsServir", 1D))
-                            Assert.True(Celda(F, G, 1, "CldUdsServir", 3D))
+                            Assert.True(Celda(G, 0, "CldUdsServir", 1D))
+                            Assert.True(Celda(G, 1, "CldUdsServir", 3D))
                             Pulsa(F, "CmdFinalizar")
                         End Sub, Msgs)
             Dim Alb = CStr(Sql("SELECT MAX(Albaran) FROM {E}.LineasAlbaranesVenta WHERE NumPedido = @p0", Pedido))
@@ -305,12 +205,12 @@ Public Class VentasTests
                             Escribe(F, "TxtCliente", "V00001")
                             Escribe(F, "TxtAlmacen", "01")
                             Dim G = Ctl(Of DGV)(F, "DgvArticulos")
-                            Celda(F, G, 0, "ClArticulo", "V0001")
-                            Celda(F, G, 0, "ClUds", 2D)
-                            Celda(F, G, 0, "ClPrecio", 10D)
-                            Celda(F, G, 1, "ClArticulo", "V0002")
-                            Celda(F, G, 1, "ClUds", 3D)
-                            Celda(F, G, 1, "ClPrecio", 5D)
+                            Celda(G, 0, "ClArticulo", "V0001")
+                            Celda(G, 0, "ClUds", 2D)
+                            Celda(G, 0, "ClPrecio", 10D)
+                            Celda(G, 1, "ClArticulo", "V0002")
+                            Celda(G, 1, "ClUds", 3D)
+                            Celda(G, 1, "ClPrecio", 5D)
                             If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
                         End Sub, Msgs)
             Dim Id = DF.DB.ID
@@ -376,12 +276,12 @@ Public Class VentasTests
                             Escribe(F, "TxtAlmacen", "01")
                             Escribe(F, "TxtCaja", "01")
                             Dim G = Ctl(Of DGV)(F, "DgvArticulos")
-                            Celda(F, G, 0, "ClArticulo", "V0001")
-                            Celda(F, G, 0, "ClUnidades", 2D)
-                            Celda(F, G, 0, "ClPrecio", 10D)
-                            Celda(F, G, 1, "ClArticulo", "V0002")
-                            Celda(F, G, 1, "ClUnidades", 1D)
-                            Celda(F, G, 1, "ClPrecio", 5D)
+                            Celda(G, 0, "ClArticulo", "V0001")
+                            Celda(G, 0, "ClUnidades", 2D)
+                            Celda(G, 0, "ClPrecio", 10D)
+                            Celda(G, 1, "ClArticulo", "V0002")
+                            Celda(G, 1, "ClUnidades", 1D)
+                            Celda(G, 1, "ClPrecio", 5D)
                             If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
                         End Sub, Msgs,
                         Function(Dlg)
@@ -421,7 +321,7 @@ Public Class VentasTests
                             Escribe(F, "TxtCliente", "V00001")
                             Escribe(F, "TxtAlmacen", "01")
                             Dim G = Ctl(Of DGV)(F, "DgvArticulos")
-                            Assert.False(Celda(F, G, 0, "ClArticulo", "VNOEXISTE", False))
+                            Assert.False(Celda(G, 0, "ClArticulo", "VNOEXISTE", False))
                             Assert.Contains("rtículo", G.Rows(0).Cells(Col(G, "ClArticulo")).ErrorText)
                             Assert.NotEqual("VNOEXISTE", CStr(G.Rows(0).Cells(Col(G, "ClArticulo")).Value))
                             G.CancelEdit()
@@ -448,7 +348,7 @@ Public Class VentasTests
             ConMensajes(Sub()
                             Escribe(F, DF.IDTextBox.Name, "")
                             Dim G = Ctl(Of DGV)(F, "DgvArticulos")
-                            Assert.False(Celda(F, G, 0, "ClArticulo", "8400000000000", False))
+                            Assert.False(Celda(G, 0, "ClArticulo", "8400000000000", False))
                             Assert.Equal("El Código de Artículo es un campo obligatorio.", G.Rows(0).Cells(Col(G, "ClArticulo")).ErrorText)
                             Assert.NotEqual("8400000000000", CStr(G.Rows(0).Cells(Col(G, "ClArticulo")).Value))
                             G.CancelEdit()

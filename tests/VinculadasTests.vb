@@ -9,63 +9,8 @@ Imports FENLEREN.Data
 ''' </summary>
 Public Class VinculadasTests
 
-    Private Shared Function Ctl(Of T As Control)(F As Control, Nombre As String) As T
-        Dim C = F.Controls.Find(Nombre, True)
-        Assert.True(C.Length > 0, "No hay control " & Nombre)
-        Return DirectCast(C(0), T)
-    End Function
-
-    ''' <summary>Types a value into a control (or a grid's editor) and leaves it: its Validating and Validated run.</summary>
-    Private Shared Function Valida(C As Control, Optional Valor As String = Nothing) As Boolean
-        Const Protegido = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        If Valor IsNot Nothing Then
-            C.Focus()
-            C.Text = Valor
-        End If
-        Dim Ce As New System.ComponentModel.CancelEventArgs
-        GetType(Control).GetMethod("OnValidating", Protegido).Invoke(C, New Object() {Ce})
-        If Ce.Cancel Then Return False
-        GetType(Control).GetMethod("OnValidated", Protegido).Invoke(C, New Object() {EventArgs.Empty})
-        Application.DoEvents()
-        Return True
-    End Function
-
-    Private Shared Sub Celda(G As DGV, Fila As Integer, Columna As String, Valor As Object)
-        G.Focus()
-        G.CurrentCell = G.Rows(Fila).Cells(G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = Columna).ColumnIndex)
-        G.BeginEdit()
-        G.EditorValue = Valor
-        Assert.True(Valida(G), Columna & " = " & CStr(Valor))
-    End Sub
-
-    Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
-        Dim Ps = Valores.Select(Function(v, i) New System.Data.SqlClient.SqlParameter("@p" & i, v)).ToArray
-        Return GlobalCompoments.Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", GlobalCompoments.Preferences.CurrentSchema), Ps)
-    End Function
-
     Private Shared Function Todos(C As Control) As IEnumerable(Of Control)
         Return {C}.Concat(C.Controls.Cast(Of Control).SelectMany(Function(x) Todos(x)))
-    End Function
-
-    ''' <summary>Message boxes shown by the action are answered with their default button; their texts are returned.</summary>
-    Private Shared Function ConMensajes(Accion As Action) As List(Of String)
-        Dim Textos As New List(Of String)
-        Dim T As New Timer With {.Interval = 300}
-        AddHandler T.Tick, Sub()
-                               For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If Not Fo.Modal OrElse Not Fo.Visible OrElse Fo.GetType.Name.Contains("Progress") Then Continue For
-                                   Textos.Add(Fo.Text & ": " & CStr(Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)))
-                                   If Fo.AcceptButton IsNot Nothing Then Fo.AcceptButton.PerformClick() Else Fo.Close()
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            Accion()
-        Finally
-            T.Stop()
-            T.Dispose()
-        End Try
-        Return Textos
     End Function
 
     ''' <summary>
