@@ -18,6 +18,15 @@ Public Class TesoreriaTests
     Private Shared Sub Inicio()
         VentanaPrincipal()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        Using Bic As New FENLEREN.Data.Maestros.Tesoreria.Bancos
+            If Not Bic.Read("WB01") OrElse Not Bic.Found Then
+                Bic.Clear()
+                Bic.ID = "WB01"
+                Bic.Item("Nombre") = "BANCO BIC TESORERIA"
+                Bic.Item("SWIFT") = "CAIXESBBXXX"
+                Assert.True(Bic.Update(), Bic.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
         Using Cli As New FENLEREN.Data.Maestros.Clientes.Clientes
             If Cli.Read("W00001") AndAlso Cli.Found Then Return
             Cli.Clear()
@@ -43,6 +52,8 @@ Public Class TesoreriaTests
             R.NumeroVcto = 1
             R.Cliente = "W00001"
             R.FPago = "001"
+            R.Item("Banco") = "WB01"
+            R.Item("IBAN") = "ES7921000813610123456789"
             R.Concepto = "RECIBO " & Id
             R.Importe = Importe
             Assert.True(R.Update(), R.ICONN.LastErrorMsg?.Message)
@@ -63,21 +74,9 @@ Public Class TesoreriaTests
                                For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
                                    If Not Fo.Modal OrElse Not Fo.Visible OrElse Vistos.Contains(Fo) OrElse Fo.GetType.Name.Contains("Progress") Then Continue For
                                    Vistos.Add(Fo)
-                                   Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
-                                   If Texto IsNot Nothing Then
-                                       Textos.Add(Fo.Text & ": " & CStr(Texto))
-                                       Dim B = Fo.Controls.OfType(Of Button).FirstOrDefault(Function(X) Boton IsNot Nothing AndAlso Boton.Split("|"c).Contains(X.Text.Replace("&", "")))
-                                       If B IsNot Nothing Then
-                                           B.PerformClick()
-                                       ElseIf Fo.AcceptButton IsNot Nothing Then
-                                           Fo.AcceptButton.PerformClick()
-                                       Else
-                                           Fo.Close()
-                                       End If
-                                   Else
-                                       Textos.Add(Fo.GetType.Name)
-                                       If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
-                                   End If
+                                   ' Answered after the tick returns: a modal the answer opens is then seen by the next tick.
+                                   Dim Esta = Fo
+                                   Fo.BeginInvoke(Sub() Responder(Esta, Textos, Responde, Boton))
                                Next
                            End Sub
         T.Start()
@@ -89,6 +88,24 @@ Public Class TesoreriaTests
         End Try
         Return Textos
     End Function
+
+    Private Shared Sub Responder(Fo As Form, Textos As List(Of String), Responde As Func(Of Form, Boolean), Boton As String)
+        Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
+        If Texto IsNot Nothing Then
+            Textos.Add(Fo.Text & ": " & CStr(Texto))
+            Dim B = Fo.Controls.OfType(Of Button).FirstOrDefault(Function(X) Boton IsNot Nothing AndAlso Boton.Split("|"c).Contains(X.Text.Replace("&", "")))
+            If B IsNot Nothing Then
+                B.PerformClick()
+            ElseIf Fo.AcceptButton IsNot Nothing Then
+                Fo.AcceptButton.PerformClick()
+            Else
+                Fo.Close()
+            End If
+        Else
+            Textos.Add(Fo.GetType.Name)
+            If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
+        End If
+    End Sub
 
     ''' <summary>A designer field of the form (toolbar buttons: what Controls.Find can't reach).</summary>
     Private Shared Function Campo(Of T)(F As Object, Nombre As String) As T
@@ -115,6 +132,16 @@ Public Class TesoreriaTests
         GetType(Control).GetMethod("OnValidated", Protegido).Invoke(C, New Object() {EventArgs.Empty})
         Application.DoEvents()
     End Sub
+
+    ''' <summary>Answers Mono's save dialog: the file name typed in its box, then its Save button.</summary>
+    Private Shared Function GuardaComo(Dlg As Form, Ruta As String) As Boolean
+        Const Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim Dueño = Dlg.GetType.GetField("owner", Privado)?.GetValue(Dlg)
+        If TypeOf Dueño IsNot FileDialog Then Return False
+        DirectCast(GetType(FileDialog).GetField("fileNameComboBox", Privado).GetValue(Dueño), ComboBox).Text = Ruta
+        DirectCast(GetType(FileDialog).GetField("openSaveButton", Privado).GetValue(Dueño), Button).PerformClick()
+        Return True
+    End Function
 
     Private Shared Sub Cerrar(F As Form)
         If TypeOf F Is Pribeza.WinForms.DataForm Then DirectCast(F, Pribeza.WinForms.DataForm).Modified = False
@@ -212,12 +239,14 @@ Public Class TesoreriaTests
             If Not B.Read("W001") OrElse Not B.Found Then
                 B.Clear()
                 B.ID = "W001"
-                B.Item("Nombre") = "BANCO TESORERIA"
-                B.Item("IBAN") = "ES9121000418450200051332"
-                B.Item("CuentaTesoreria") = "572009919"
-                B.Item("CuentaDtoEfectos") = "520809919"
-                Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
             End If
+            B.Item("Nombre") = "BANCO TESORERIA"
+            B.Item("IBAN") = "ES9121000418450200051332"
+            B.Item("Banco") = "WB01"
+            B.Item("Sufijo") = "1"
+            B.Item("CuentaTesoreria") = "572009919"
+            B.Item("CuentaDtoEfectos") = "520809919"
+            Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
         End Using
         Sql("DELETE FROM {E}.DetalleRemesas WHERE Remesa = @p0", "W0000001")
         Sql("DELETE FROM {E}.Remesas WHERE ID = @p0", "W0000001")
@@ -268,6 +297,29 @@ Public Class TesoreriaTests
             Assert.True(Rechazada)
             Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleRemesas WHERE Remesa = @p0", "W0000001")))
             Assert.Equal(70D, CDec(Sql("SELECT Importe FROM {E}.Remesas WHERE ID = @p0", "W0000001")))
+            ' Its SEPA file (TsSepaCoreNormal) is written where the save dialog is told, and the remittance is marked.
+            If Preferences.CurrentEmpresa.Poblacion.Trim = "" Then
+                Preferences.CurrentEmpresa.Poblacion = "MADRID"
+                Assert.True(Preferences.CurrentEmpresa.Update(), Preferences.CurrentConection.LastErrorMsg?.Message)
+            End If
+            Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath, "W-remesa-" & Guid.NewGuid.ToString("N"))
+            IO.Directory.CreateDirectory(Carpeta)
+            FENLEREN.Windows.Config.PathExportacionRemesas = Carpeta
+            Dim Fichero = IO.Path.Combine(Carpeta, "W0000001.xml")
+            Msgs.Clear()
+            ConMensajes(Sub() Pulsa(R, "TsSepaCoreNormal"), Msgs, Function(Dlg) GuardaComo(Dlg, Fichero))
+            Try
+                Assert.Contains(Msgs, Function(M) M.Contains("Archivo exportado con éxito"))
+                Dim Xml As New Xml.XmlDocument
+                Xml.Load(Fichero)
+                Dim Ns As New Xml.XmlNamespaceManager(Xml.NameTable)
+                Ns.AddNamespace("s", "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02")
+                Assert.Equal("70.00", Xml.SelectSingleNode("//s:GrpHdr/s:CtrlSum", Ns).InnerText)
+                Assert.Equal(2, Xml.SelectNodes("//s:DrctDbtTxInf", Ns).Count)
+                Assert.NotEqual(0, CInt(Sql("SELECT Fichero FROM {E}.Remesas WHERE ID = @p0", "W0000001")))
+            Finally
+                IO.Directory.Delete(Carpeta, True)
+            End Try
             ' Posted from FrmRemesas (TsContabilizar, DlgContaRemesa): the remittance gets its entry, which balances.
             Msgs.Clear()
             ConMensajes(Sub() Pulsa(R, "TsContabilizar"), Msgs,
