@@ -27,6 +27,7 @@ Public Class TesoreriaTests
                 Assert.True(Bic.Update(), Bic.ICONN.LastErrorMsg?.Message)
             End If
         End Using
+        Cuenta("430W00001", "CLIENTE TESORERIA")
         Using Cli As New FENLEREN.Data.Maestros.Clientes.Clientes
             If Cli.Read("W00001") AndAlso Cli.Found Then Return
             Cli.Clear()
@@ -36,6 +37,36 @@ Public Class TesoreriaTests
             Cli.Item("NIF") = "B00000019"
             Cli.Item("FPago") = "001"
             Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>An account of the chart, made if missing.</summary>
+    Private Shared Sub Cuenta(ID As String, Nombre As String)
+        Using T As New FENLEREN.Data.Maestros.Contabilidad.PGC
+            If T.Read(ID) AndAlso T.Found Then Return
+            T.Clear()
+            T.ID = ID
+            T.Nombre = Nombre
+            Assert.True(T.Update(), T.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>Our bank W001, with its BIC bank and its accounts.</summary>
+    Private Shared Sub NuestroBanco()
+        Cuenta("572009919", "BANCO TESORERIA")
+        Cuenta("520809919", "DESCUENTO EFECTOS TESORERIA")
+        Using B As New FENLEREN.Data.Maestros.Tesoreria.NuestrosBancos
+            If Not B.Read("W001") OrElse Not B.Found Then
+                B.Clear()
+                B.ID = "W001"
+            End If
+            B.Item("Nombre") = "BANCO TESORERIA"
+            B.Item("IBAN") = "ES9121000418450200051332"
+            B.Item("Banco") = "WB01"
+            B.Item("Sufijo") = "1"
+            B.Item("CuentaTesoreria") = "572009919"
+            B.Item("CuentaDtoEfectos") = "520809919"
+            Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
         End Using
     End Sub
 
@@ -235,23 +266,12 @@ Public Class TesoreriaTests
     <Fact>
     Public Sub DosRecibosSeRemesanDesdeLaGestionDeCobros()
         Inicio()
-        Using B As New FENLEREN.Data.Maestros.Tesoreria.NuestrosBancos
-            If Not B.Read("W001") OrElse Not B.Found Then
-                B.Clear()
-                B.ID = "W001"
-            End If
-            B.Item("Nombre") = "BANCO TESORERIA"
-            B.Item("IBAN") = "ES9121000418450200051332"
-            B.Item("Banco") = "WB01"
-            B.Item("Sufijo") = "1"
-            B.Item("CuentaTesoreria") = "572009919"
-            B.Item("CuentaDtoEfectos") = "520809919"
-            Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
-        End Using
+        NuestroBanco()
         Sql("DELETE FROM {E}.DetalleRemesas WHERE Remesa = @p0", "W0000001")
         Sql("DELETE FROM {E}.Remesas WHERE ID = @p0", "W0000001")
         Recibo("W000000003", Today.AddDays(20), 30D)
         Recibo("W000000004", Today.AddDays(21), 40D)
+        Recibo("W000000007", Today.AddDays(22), 10D)
         Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
         Dim F = AbreVentana("MnuGestionCobros")
         Dim Msgs As New List(Of String)
@@ -279,8 +299,11 @@ Public Class TesoreriaTests
             Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleRemesas WHERE Remesa = @p0 AND Recibo IN ('W000000003', 'W000000004')", "W0000001")))
             Dim R = Application.OpenForms.Cast(Of Form).Except(Abiertas).OfType(Of Pribeza.WinForms.DataForm).Single(Function(X) X.GetType.Name = "FrmRemesas")
             Assert.Equal("W0000001", R.IDTextBox.Text.Trim)
+            ' Remitted, they are collected: no longer pending nor listed.
+            Assert.Equal(0D, CDec(Sql("SELECT SUM(Pendiente) FROM {E}.RecibosCobro WHERE ID IN ('W000000003', 'W000000004')")))
+            Assert.DoesNotContain(Enumerable.Range(0, Lst.Items.Count), Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000003")
             ' The same number again is refused by DlgNuevaRemesa, which stays open until cancelled: no second remittance.
-            Dim Fila = Enumerable.Range(0, Lst.Items.Count).First(Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000003")
+            Dim Fila = Enumerable.Range(0, Lst.Items.Count).First(Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000007")
             Lst.SetVirtualItemCheck(Fila, True)
             Lst.OnVirtualCheckChanged(EventArgs.Empty)
             Dim Rechazada As Boolean = False
@@ -372,6 +395,68 @@ Public Class TesoreriaTests
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally
             Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A remitted receipt is returned from FrmDevCobros (Devolución de recibos): its remittance's collection line is
+    ''' named, the bank's charges are billed to the client; the return makes a new receipt for both, and marks the line
+    ''' returned. Posted (TsContabilizar, DlgContaDevolucionRecibo), the return gets a balanced entry.
+    ''' </summary>
+    <Fact>
+    Public Sub UnReciboRemesadoSeDevuelveYSeContabiliza()
+        Inicio()
+        NuestroBanco()
+        Recibo("W000000006", Today.AddDays(15), 50D)
+        Using Rm As New FENLEREN.Data.Movimientos.Tesoreria.Remesas, Lin As New FENLEREN.Data.Movimientos.Tesoreria.DetalleRemesas
+            Rm.Clear()
+            Rm.ID = "W0000002"
+            Rm.Banco = "W001"
+            Rm.Importe = 50D
+            Rm.Fecha = Today
+            Assert.True(Rm.Update(), Rm.ICONN.LastErrorMsg?.Message)
+            Lin.Clear()
+            Lin.Remesa = "W0000002"
+            Lin.Recibo = "W000000006"
+            Lin.Importe = 50D
+            Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+        End Using
+        ' The remittance collects the receipt: its line of collection names the remittance.
+        Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000006")))
+        Dim Entrega = CStr(Sql("SELECT ID FROM {E}.DetalleEntregas WHERE Remesa = @p0 AND Recibo = @p1", "W0000002", "W000000006"))
+        Dim F = CType(AbreVentana("MnuDevolucionRecibosCobro"), Pribeza.WinForms.DataForm)
+        Dim Msgs As New List(Of String)
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Escribe(F, "TxtDetalleEntregaDevuelta", Entrega)
+            Assert.Equal("W000000006", Control(Of Control)(F, "TxtReciboDevuelto").Text.Trim)
+            Control(Of Pribeza.WinForms.NumericTextBox)(F, "TxtGastos").Value = 3.5D
+            Control(Of CheckBox)(F, "ChkCobrarGastosCliente").Checked = True
+            Dim Bien As Boolean
+            ConMensajes(Sub() Bien = F.Save(), Msgs)
+            Assert.True(Bien, F.DB.ICONN.LastErrorMsg?.Message)
+            Dim Devolucion = F.IDTextBox.Text.Trim
+            Dim Generado = CStr(Sql("SELECT RecibosCobroGenerado FROM {E}.DevolucionesRecibosCobro WHERE ID = @p0", Devolucion))
+            Assert.Equal(53.5D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", Generado)))
+            Assert.Equal("W00001", CStr(Sql("SELECT Cliente FROM {E}.RecibosCobro WHERE ID = @p0", Generado)).Trim)
+            Assert.Equal(Devolucion, CStr(Sql("SELECT DevolucionReciboCobro FROM {E}.DetalleEntregas WHERE ID = @p0", Entrega)).Trim)
+            ConMensajes(Sub() Pulsa(F, "TsContabilizar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgContaDevolucionRecibo" Then Return False
+                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            If Dlg.Visible Then Control(Of Button)(Dlg, "CmdCancel").PerformClick()
+                            Return True
+                        End Function)
+            Dim Asiento = Sql("SELECT Asiento FROM {E}.DevolucionesRecibosCobro WHERE ID = @p0", Devolucion)
+            Assert.False(IsDBNull(Asiento) OrElse CStr(Asiento).Trim = "", String.Join(" | ", Msgs))
+            Assert.Equal(CDec(Sql("SELECT SUM(Debe) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)), CDec(Sql("SELECT SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Where(Function(X) X IsNot VentanaPrincipal() AndAlso Not X.Modal).ToList
+                Cerrar(Fo)
+            Next
         End Try
     End Sub
 

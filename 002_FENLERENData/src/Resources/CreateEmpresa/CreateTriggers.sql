@@ -504,6 +504,22 @@ BEGIN
 		WHERE F.ID IN (SELECT Factura FROM inserted UNION SELECT Factura FROM deleted)
 END
 GO
+-- A receipt put in a remittance is collected by it: each remittance line (DetalleRemesas) has its collection
+-- line (DetalleEntregas with Remesa), which a return (FrmDevCobros) takes and RecibosCobro.Agrupar moves.
+CREATE TRIGGER CODEMP.TR_DetalleRemesas_Entregas ON CODEMP.DetalleRemesas
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	DELETE E FROM CODEMP.DetalleEntregas E
+		INNER JOIN deleted D ON D.Remesa = E.Remesa AND D.Recibo = E.Recibo
+	DECLARE @Ultimo bigint
+	SELECT @Ultimo = ISNULL(MAX(CAST(ID AS bigint)), 0) FROM CODEMP.DetalleEntregas WHERE ISNUMERIC(ID) = 1
+	INSERT INTO CODEMP.DetalleEntregas (ID, Recibo, Importe, Remesa)
+		SELECT RIGHT(REPLICATE(N'0', 10) + CAST(@Ultimo + ROW_NUMBER() OVER (ORDER BY I.ID) AS nvarchar(10)), 10), I.Recibo, I.Importe, I.Remesa
+		FROM inserted I
+END
+GO
 -- Likewise what has been paid of each supplier receipt is the sum of its payment lines (DetallePagos).
 CREATE TRIGGER CODEMP.TR_DetallePagos_Pagado ON CODEMP.DetallePagos
 AFTER INSERT, UPDATE, DELETE
