@@ -91,6 +91,51 @@ Public Class TesoreriaTests
         End Using
     End Sub
 
+    ''' <summary>Supplier W00001 (account 400W00001) and a payment receipt of it, written through their data classes.</summary>
+    Private Shared Sub ReciboPago(Id As String, Vcto As Date, Importe As Decimal)
+        Cuenta("400W00001", "PROVEEDOR TESORERIA")
+        Using Prv As New FENLEREN.Data.Maestros.Clientes.Proveedores
+            Prv.EsAcreedor = False
+            If Not Prv.Read("W00001") OrElse Not Prv.Found Then
+                Prv.Clear()
+                Prv.ID = "W00001"
+                Prv.Item("Nombre") = "PROVEEDOR TESORERIA"
+                Prv.Item("NombreFiscal") = "PROVEEDOR TESORERIA SL"
+                Prv.Item("NIF") = "B00000190"
+                Prv.Item("CuentaProveedor") = "400W00001"
+                Assert.True(Prv.Update(), Prv.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Using R As New FENLEREN.Data.Movimientos.Tesoreria.RecibosPago
+            R.Clear()
+            R.ID = Id
+            R.Item("Proveedor") = "W00001"
+            R.Item("EsAcreedor") = False
+            R.Item("SuFactura") = "WP-" & Id
+            R.Item("FechaEmision") = Vcto.AddDays(-30)
+            R.Item("FechaVcto") = Vcto
+            R.Item("NumeroVcto") = 1
+            R.Item("FPago") = "001"
+            R.Item("IBAN") = "ES6000491500051234567892"
+            R.Item("Banco") = "WB01"
+            R.Item("Importe") = Importe
+            Assert.True(R.Update(), R.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>Checks the receipts of those IDs in a management window's list, as a click on their boxes does.</summary>
+    Private Shared Sub Marca(Lst As Pribeza.WinForms.ListView, ParamArray Ids() As String)
+        Dim Marcados = 0
+        For I = 0 To Lst.Items.Count - 1
+            If Ids.Contains(CStr(Lst.GetVirtualValue(I, "ID")).Trim) Then
+                Lst.SetVirtualItemCheck(I, True)
+                Marcados += 1
+            End If
+        Next
+        Lst.OnVirtualCheckChanged(EventArgs.Empty)
+        Assert.True(Ids.Length = Marcados, "Listados: " & String.Join(", ", Enumerable.Range(0, Lst.Items.Count).Select(Function(I) CStr(Lst.GetVirtualValue(I, "ID")))))
+    End Sub
+
     Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
         Dim Ps = Valores.Select(Function(v, i) New System.Data.SqlClient.SqlParameter("@p" & i, v)).ToArray
         Return Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", Preferences.CurrentSchema), Ps)
@@ -457,6 +502,129 @@ Public Class TesoreriaTests
             For Each Fo In Application.OpenForms.Cast(Of Form).Where(Function(X) X IsNot VentanaPrincipal() AndAlso Not X.Modal).ToList
                 Cerrar(Fo)
             Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmContaRecibosCobro (Contabilizar cobros), from the menu: a receipt added to its list is posted against the
+    ''' bank's account (TsContabilizar): it is left collected, and the entry it opens balances.
+    ''' </summary>
+    <Fact>
+    Public Sub UnReciboSeContabilizaDesdeLaContabilizacionDeCobros()
+        Inicio()
+        NuestroBanco()
+        Recibo("W000000008", Today.AddDays(5), 64.2D)
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuContabilizarCobros")
+        Dim Msgs As New List(Of String)
+        Try
+            CallByName(F, "AddRecibo", CallType.Method, "W000000008")
+            Escribe(F, "TxtCuenta", "572009919")
+            ConMensajes(Sub() Campo(Of ToolStripSplitButton)(F, "TsContabilizar").PerformButtonClick(), Msgs)
+            Application.DoEvents()
+            Assert.Equal(64.2D, CDec(Sql("SELECT Pagado FROM {E}.RecibosCobro WHERE ID = @p0", "W000000008")))
+            Dim Asiento = Sql("SELECT MAX(Asiento) FROM {E}.DetalleEntregas WHERE Recibo = @p0", "W000000008")
+            Assert.False(IsDBNull(Asiento), String.Join(" | ", Msgs))
+            Assert.Equal(64.2D, CDec(Sql("SELECT SUM(Debe) FROM {E}.DetalleAsientos WHERE Asiento = @p0 AND Cuenta = '572009919'", Asiento)))
+            Assert.Equal(CDec(Sql("SELECT SUM(Debe) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)), CDec(Sql("SELECT SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A supplier's payment receipt checked in FrmGestionPagos (Gestión de pagos) is paid with TsContabilizar: the
+    ''' posting window (FrmContaRecibosPago) takes the bank's account and posts it; the receipt is left paid and
+    ''' out of the pending list, and its entry debits the supplier.
+    ''' </summary>
+    <Fact>
+    Public Sub UnReciboDePagoSePagaDesdeLaGestionDePagos()
+        Inicio()
+        NuestroBanco()
+        ReciboPago("W000000101", Today.AddDays(10), 121D)
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuGestionPagos")
+        Dim Msgs As New List(Of String)
+        Try
+            Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
+            Marca(Lst, "W000000101")
+            ConMensajes(Sub() Pulsa(F, "TsContabilizar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "FrmContaRecibosPago" Then Return False
+                            Escribe(Dlg, "TxtCuenta", "572009919")
+                            Campo(Of ToolStripSplitButton)(Dlg, "TsContabilizar").PerformButtonClick()
+                            If Dlg.Visible Then Dlg.Close()
+                            Return True
+                        End Function)
+            Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosPago WHERE ID = @p0", "W000000101")))
+            Dim Asiento = Sql("SELECT MAX(Asiento) FROM {E}.DetallePagos WHERE Recibo = @p0", "W000000101")
+            Assert.False(IsDBNull(Asiento), String.Join(" | ", Msgs))
+            Assert.Equal(121D, CDec(Sql("SELECT SUM(Debe) - SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0 AND Cuenta = '400W00001'", Asiento)))
+            Assert.DoesNotContain(Enumerable.Range(0, Lst.Items.Count), Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000101")
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Two payment receipts of one supplier checked in FrmGestionPagos go into one transfer batch (TsRemesarAgrupados,
+    ''' DlgTransferencias with our bank): one line for their total, the receipts paid by it; FrmGestionTransferencias
+    ''' shows the batch and writes its SEPA file (TsSEPA) where the save dialog is told.
+    ''' </summary>
+    <Fact>
+    Public Sub DosRecibosDePagoVanAUnaTransferenciaYSuFichero()
+        Inicio()
+        NuestroBanco()
+        ReciboPago("W000000102", Today.AddDays(11), 100D)
+        ReciboPago("W000000103", Today.AddDays(12), 50.5D)
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuGestionPagos")
+        Dim Msgs As New List(Of String)
+        Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath, "W-transf-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(Carpeta)
+        Try
+            Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
+            Marca(Lst, "W000000102", "W000000103")
+            ConMensajes(Sub() Pulsa(F, "TsRemesarAgrupados"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgTransferencias" Then Return False
+                            CallByName(Dlg, "TxtDescripcion", CallType.Get).Text = "TRANSFERENCIA W"
+                            CallByName(Dlg, "TxtBanco", CallType.Get).Text = "W001"
+                            Dlg.AcceptButton.PerformClick()
+                            Return True
+                        End Function)
+            Dim Transf = CStr(Sql("SELECT MAX(T.ID) FROM {E}.Transferencias T WHERE T.Descripcion = @p0", "TRANSFERENCIA W"))
+            Assert.False(String.IsNullOrEmpty(Transf), String.Join(" | ", Msgs))
+            Assert.Equal(150.5D, CDec(Sql("SELECT Importe FROM {E}.Transferencias WHERE ID = @p0", Transf)))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleTransferencias WHERE Transferencia = @p0", Transf)))
+            Assert.Equal(0D, CDec(Sql("SELECT SUM(Pendiente) FROM {E}.RecibosPago WHERE ID IN ('W000000102', 'W000000103')")))
+            Dim T = Application.OpenForms.Cast(Of Form).Except(Abiertas).OfType(Of Pribeza.WinForms.DataForm).Single(Function(X) X.GetType.Name = "FrmGestionTransferencias")
+            Assert.Equal(Transf.Trim, T.IDTextBox.Text.Trim)
+            ' Its SEPA file.
+            FENLEREN.Windows.Config.PathExportacionRemesas = Carpeta
+            Dim Fichero = IO.Path.Combine(Carpeta, "T" & Transf.Trim & ".xml")
+            Msgs.Clear()
+            ConMensajes(Sub() Pulsa(T, "TsSEPA"), Msgs, Function(Dlg) GuardaComo(Dlg, Fichero))
+            Assert.Contains(Msgs, Function(M) M.Contains("Fichero exportado con éxito"))
+            Dim Xml As New Xml.XmlDocument
+            Xml.Load(Fichero)
+            Assert.Contains("150.50", Xml.OuterXml)
+            Assert.True(CBool(Sql("SELECT Fichero FROM {E}.Transferencias WHERE ID = @p0", Transf)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+            IO.Directory.Delete(Carpeta, True)
         End Try
     End Sub
 

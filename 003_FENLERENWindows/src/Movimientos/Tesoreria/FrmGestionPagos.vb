@@ -145,7 +145,8 @@ Public Class FrmGestionPagos
             New WinForms.ExtendedComboItem("Recibos pendientes de pago", "SI"),
             New WinForms.ExtendedComboItem("Recibos pagados", "NO")}, "CASE WHEN R.Pendiente = 0 THEN 'NO' ELSE 'SI' END")
         Pendiente.CanDelete = True
-        Pendiente.ResultType = WinForms.DbContentType.String
+        ' The filter compares the item's code ('SI'/'NO'): a String combo would send its text.
+        Pendiente.ResultType = WinForms.DbContentType.SqlString
         ' The list opens showing only pending receipts unless the user clears this filter.
         Pendiente.SelectedIndex = 0
 
