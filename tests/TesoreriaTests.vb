@@ -92,24 +92,26 @@ Public Class TesoreriaTests
     End Sub
 
     ''' <summary>Supplier W00001 (account 400W00001) and a payment receipt of it, written through their data classes.</summary>
-    Private Shared Sub ReciboPago(Id As String, Vcto As Date, Importe As Decimal)
-        Cuenta("400W00001", "PROVEEDOR TESORERIA")
+    Private Shared Sub ReciboPago(Id As String, Vcto As Date, Importe As Decimal, Optional Proveedor As String = "W00001")
+        ' Supplier W00002 shares client W00001's NIF (the offset of receipts pairs them by it).
+        Dim Nif = If(Proveedor = "W00001", "B00000190", "B00000019")
+        Cuenta("400" & Proveedor, "PROVEEDOR TESORERIA " & Proveedor)
         Using Prv As New FENLEREN.Data.Maestros.Clientes.Proveedores
             Prv.EsAcreedor = False
-            If Not Prv.Read("W00001") OrElse Not Prv.Found Then
+            If Not Prv.Read(Proveedor) OrElse Not Prv.Found Then
                 Prv.Clear()
-                Prv.ID = "W00001"
-                Prv.Item("Nombre") = "PROVEEDOR TESORERIA"
-                Prv.Item("NombreFiscal") = "PROVEEDOR TESORERIA SL"
-                Prv.Item("NIF") = "B00000190"
-                Prv.Item("CuentaProveedor") = "400W00001"
+                Prv.ID = Proveedor
+                Prv.Item("Nombre") = "PROVEEDOR TESORERIA " & Proveedor
+                Prv.Item("NombreFiscal") = "PROVEEDOR TESORERIA " & Proveedor & " SL"
+                Prv.Item("NIF") = Nif
+                Prv.Item("CuentaProveedor") = "400" & Proveedor
                 Assert.True(Prv.Update(), Prv.ICONN.LastErrorMsg?.Message)
             End If
         End Using
         Using R As New FENLEREN.Data.Movimientos.Tesoreria.RecibosPago
             R.Clear()
             R.ID = Id
-            R.Item("Proveedor") = "W00001"
+            R.Item("Proveedor") = Proveedor
             R.Item("EsAcreedor") = False
             R.Item("SuFactura") = "WP-" & Id
             R.Item("FechaEmision") = Vcto.AddDays(-30)
@@ -626,6 +628,73 @@ Public Class TesoreriaTests
             Next
             IO.Directory.Delete(Carpeta, True)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmCompensacionRecibos (Compensación de recibos) lists the NIF that is both client and supplier; a receivable of
+    ''' 80 and a payable of 50 checked there are offset (CmdCompensar, DlgContaCompensacionRec): the payable is settled,
+    ''' 30 of the receivable stays pending, and the entry balances.
+    ''' </summary>
+    <Fact>
+    Public Sub UnCobroYUnPagoDelMismoNifSeCompensan()
+        Inicio()
+        Recibo("W000000009", Today.AddDays(30), 80D)
+        ReciboPago("W000000104", Today.AddDays(30), 50D, "W00002")
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuCompensacion")
+        Dim Msgs As New List(Of String)
+        Try
+            Dim Nifs = Control(Of Pribeza.WinForms.ListView)(F, "LvNif")
+            Dim Fila = Enumerable.Range(0, Nifs.Items.Count).Single(Function(I) CStr(Nifs.GetVirtualValue(I, "Nif")).Trim = "B00000019")
+            Nifs.Items(Fila).Selected = True
+            Application.DoEvents()
+            Marca(Control(Of Pribeza.WinForms.ListView)(F, "LvRCobro"), "W000000009")
+            Marca(Control(Of Pribeza.WinForms.ListView)(F, "LvRPago"), "W000000104")
+            ConMensajes(Sub() Pulsa(F, "CmdCompensar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgContaCompensacionRec" Then Return False
+                            Control(Of Button)(Dlg, "BtnAceptar").PerformClick()
+                            Return True
+                        End Function)
+            Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosPago WHERE ID = @p0", "W000000104")))
+            Assert.Equal(30D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000009")))
+            Dim Asiento = Sql("SELECT MAX(Asiento) FROM {E}.DetalleEntregas WHERE Recibo = @p0", "W000000009")
+            Assert.False(IsDBNull(Asiento), String.Join(" | ", Msgs))
+            Assert.Equal(CDec(Sql("SELECT SUM(Debe) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)), CDec(Sql("SELECT SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)))
+            Assert.Equal(50D, CDec(Sql("SELECT SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0 AND Cuenta = '430W00001'", Asiento)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The collection and payment forecasts (FrmPrevisionCobros, FrmPrevisionPagos) opened from the menu show what is
+    ''' pending on a day of this year in its day row and month column, and a receipt of next year under Posterior.
+    ''' </summary>
+    <Fact>
+    Public Sub LasPrevisionesDeCobrosYPagosMuestranLoPendiente()
+        Inicio()
+        Dim Dia As New Date(Preferences.CurrentEjercicio, 11, 17)
+        Recibo("W000000010", Dia, 77.7D)
+        Recibo("W000000011", Dia.AddYears(1), 11.1D)
+        ReciboPago("W000000105", Dia, 88.8D)
+        For Each Caso In {("MnuPrevisionCobros", "RecibosCobro"), ("MnuPrevisionPagos", "RecibosPago")}
+            Dim F = AbreVentana(Caso.Item1)
+            Try
+                Dim Dgv = Control(Of FENLEREN.Windows.BaseControls.DataGridView)(F, "DGVCalendario")
+                Dim Pendiente = CDec(Sql("SELECT SUM(Pendiente) FROM {E}." & Caso.Item2 & " WHERE FechaVcto = @p0", Dia))
+                Assert.Equal(Pendiente, CDec(Dgv.Rows(Dia.Day - 1).Cells(Dia.Month + 1).Value))
+                Dim Posterior = CDec(Sql("SELECT COALESCE(SUM(Pendiente), 0) FROM {E}." & Caso.Item2 & " WHERE YEAR(FechaVcto) > @p0 AND DAY(FechaVcto) = @p1", Dia.Year, Dia.Day))
+                Dim Columna As Integer = CallByName(Campo(Of Object)(F, "CIPosterior"), "ColumnIndex", CallType.Get)
+                Assert.Equal(Posterior, CDec(If(Dgv.Rows(Dia.Day - 1).Cells(Columna).Value, 0D)))
+            Finally
+                Cerrar(F)
+            End Try
+        Next
     End Sub
 
 End Class
