@@ -91,29 +91,37 @@ Public Class TesoreriaTests
         End Using
     End Sub
 
-    ''' <summary>Supplier W00001 (account 400W00001) and a payment receipt of it, written through their data classes.</summary>
-    Private Shared Sub ReciboPago(Id As String, Vcto As Date, Importe As Decimal, Optional Proveedor As String = "W00001")
-        ' Supplier W00002 shares client W00001's NIF (the offset of receipts pairs them by it).
-        Dim Nif = If(Proveedor = "W00001", "B00000190", "B00000019")
-        Cuenta("400" & Proveedor, "PROVEEDOR TESORERIA " & Proveedor)
+    ''' <summary>A supplier with its account (400 and its code); W00002 shares client W00001's NIF (the offset of receipts pairs them by it).</summary>
+    Private Shared Sub Proveedor(Codigo As String)
+        Cuenta("400" & Codigo, "PROVEEDOR TESORERIA " & Codigo)
         Using Prv As New FENLEREN.Data.Maestros.Clientes.Proveedores
             Prv.EsAcreedor = False
-            If Not Prv.Read(Proveedor) OrElse Not Prv.Found Then
-                Prv.Clear()
-                Prv.ID = Proveedor
-                Prv.Item("Nombre") = "PROVEEDOR TESORERIA " & Proveedor
-                Prv.Item("NombreFiscal") = "PROVEEDOR TESORERIA " & Proveedor & " SL"
-                Prv.Item("NIF") = Nif
-                Prv.Item("CuentaProveedor") = "400" & Proveedor
-                Assert.True(Prv.Update(), Prv.ICONN.LastErrorMsg?.Message)
-            End If
+            If Prv.Read(Codigo) AndAlso Prv.Found Then Return
+            Prv.Clear()
+            Prv.ID = Codigo
+            Prv.Item("Nombre") = "PROVEEDOR TESORERIA " & Codigo
+            Prv.Item("NombreFiscal") = "PROVEEDOR TESORERIA " & Codigo & " SL"
+            Prv.Item("NIF") = If(Codigo = "W00001", "B00000190", "B00000019")
+            Prv.Item("CuentaProveedor") = "400" & Codigo
+            Assert.True(Prv.Update(), Prv.ICONN.LastErrorMsg?.Message)
         End Using
+    End Sub
+
+    ''' <summary>A payment receipt of the supplier (W00001 unless told), of the received invoice when one is given, written through its data class.</summary>
+    Private Shared Sub ReciboPago(Id As String, Vcto As Date, Importe As Decimal, Optional Codigo As String = "W00001", Optional Factura As FENLEREN.Data.Movimientos.Contabilidad.FacturasRecibidas = Nothing)
+        Proveedor(Codigo)
         Using R As New FENLEREN.Data.Movimientos.Tesoreria.RecibosPago
             R.Clear()
             R.ID = Id
-            R.Item("Proveedor") = Proveedor
+            R.Item("Proveedor") = Codigo
             R.Item("EsAcreedor") = False
             R.Item("SuFactura") = "WP-" & Id
+            If Factura IsNot Nothing Then
+                ' As DlgModificaPagos writes an invoice's receipts: its year, number and supplier's number.
+                R.Item("Ejercicio") = Factura.Ejercicio
+                R.Item("Factura") = Factura.ID
+                R.Item("SuFactura") = Factura.Item("Nfra")
+            End If
             R.Item("FechaEmision") = Vcto.AddDays(-30)
             R.Item("FechaVcto") = Vcto
             R.Item("NumeroVcto") = 1
@@ -539,21 +547,36 @@ Public Class TesoreriaTests
     End Sub
 
     ''' <summary>
-    ''' A supplier's payment receipt checked in FrmGestionPagos (Gestión de pagos) is paid with TsContabilizar: the
-    ''' posting window (FrmContaRecibosPago) takes the bank's account and posts it; the receipt is left paid and
-    ''' out of the pending list, and its entry debits the supplier.
+    ''' The two payment receipts of a received invoice, checked in FrmGestionPagos (Gestión de pagos), are paid with
+    ''' TsContabilizar: the posting window (FrmContaRecibosPago) takes the bank's account and posts them; the receipts
+    ''' are left paid and out of the pending list, and the entry debits the supplier for the invoice's total.
     ''' </summary>
     <Fact>
-    Public Sub UnReciboDePagoSePagaDesdeLaGestionDePagos()
+    Public Sub LosRecibosDeUnaFacturaRecibidaSePaganDesdeLaGestionDePagos()
         Inicio()
         NuestroBanco()
-        ReciboPago("W000000101", Today.AddDays(10), 121D)
+        Proveedor("W00001")
+        Using Fra As New FENLEREN.Data.Movimientos.Contabilidad.FacturasRecibidas
+            Fra.Ejercicio = CShort(Preferences.CurrentEjercicio)
+            Fra.Clear()
+            Fra.Item("Ejercicio") = Preferences.CurrentEjercicio
+            Fra.Item("Nfra") = "WFR-0101"
+            Fra.Item("Proveedor") = "W00001"
+            Fra.Item("EsAcreedor") = False
+            Fra.Item("PrNombreFiscal") = "PROVEEDOR TESORERIA W00001 SL"
+            Fra.Item("ImporteTotal") = 121D
+            Fra.Item("ImporteBase") = 100D
+            Fra.Item("ImporteIVA") = 21D
+            Assert.True(Fra.Update(), Fra.ICONN.LastErrorMsg?.Message)
+            ReciboPago("W000000101", Today.AddDays(10), 60D, Factura:=Fra)
+            ReciboPago("W000000106", Today.AddDays(10), 61D, Factura:=Fra)
+        End Using
         Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
         Dim F = AbreVentana("MnuGestionPagos")
         Dim Msgs As New List(Of String)
         Try
             Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
-            Marca(Lst, "W000000101")
+            Marca(Lst, "W000000101", "W000000106")
             ConMensajes(Sub() Pulsa(F, "TsContabilizar"), Msgs,
                         Function(Dlg)
                             If Dlg.GetType.Name <> "FrmContaRecibosPago" Then Return False
@@ -562,7 +585,7 @@ Public Class TesoreriaTests
                             If Dlg.Visible Then Dlg.Close()
                             Return True
                         End Function)
-            Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosPago WHERE ID = @p0", "W000000101")))
+            Assert.Equal(0D, CDec(Sql("SELECT SUM(Pendiente) FROM {E}.RecibosPago WHERE SuFactura = @p0", "WFR-0101")))
             Dim Asiento = Sql("SELECT MAX(Asiento) FROM {E}.DetallePagos WHERE Recibo = @p0", "W000000101")
             Assert.False(IsDBNull(Asiento), String.Join(" | ", Msgs))
             Assert.Equal(121D, CDec(Sql("SELECT SUM(Debe) - SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0 AND Cuenta = '400W00001'", Asiento)))
