@@ -479,6 +479,10 @@ Public Class TesoreriaTests
         ' The remittance collects the receipt: its line of collection names the remittance.
         Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000006")))
         Dim Entrega = CStr(Sql("SELECT ID FROM {E}.DetalleEntregas WHERE Remesa = @p0 AND Recibo = @p1", "W0000002", "W000000006"))
+        ' The remittance's line saved again keeps that collection line (the return names it).
+        Sql("UPDATE {E}.DetalleRemesas SET Importe = Importe WHERE Remesa = @p0", "W0000002")
+        Assert.Equal(Entrega, CStr(Sql("SELECT ID FROM {E}.DetalleEntregas WHERE Remesa = @p0 AND Recibo = @p1", "W0000002", "W000000006")))
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleEntregas WHERE Recibo = @p0", "W000000006")))
         Dim F = CType(AbreVentana("MnuDevolucionRecibosCobro"), Pribeza.WinForms.DataForm)
         Dim Msgs As New List(Of String)
         Try

@@ -511,13 +511,21 @@ AFTER INSERT, UPDATE, DELETE
 AS
 BEGIN
 	SET NOCOUNT ON
+	-- A line removed, or moved to another receipt or remittance, takes its collection line with it.
 	DELETE E FROM CODEMP.DetalleEntregas E
 		INNER JOIN deleted D ON D.Remesa = E.Remesa AND D.Recibo = E.Recibo
+		WHERE NOT EXISTS (SELECT 1 FROM inserted I WHERE I.Remesa = D.Remesa AND I.Recibo = D.Recibo)
+	-- A line kept keeps its collection line (a return may name it), with the line's amount.
+	UPDATE E SET Importe = I.Importe
+		FROM CODEMP.DetalleEntregas E
+		INNER JOIN inserted I ON I.Remesa = E.Remesa AND I.Recibo = E.Recibo
+		WHERE E.Importe <> I.Importe
 	DECLARE @Ultimo bigint
 	SELECT @Ultimo = ISNULL(MAX(CAST(ID AS bigint)), 0) FROM CODEMP.DetalleEntregas WHERE ISNUMERIC(ID) = 1
 	INSERT INTO CODEMP.DetalleEntregas (ID, Recibo, Importe, Remesa)
 		SELECT RIGHT(REPLICATE(N'0', 10) + CAST(@Ultimo + ROW_NUMBER() OVER (ORDER BY I.ID) AS nvarchar(10)), 10), I.Recibo, I.Importe, I.Remesa
 		FROM inserted I
+		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.DetalleEntregas E WHERE E.Remesa = I.Remesa AND E.Recibo = I.Recibo)
 END
 GO
 -- Likewise what has been paid of each supplier receipt is the sum of its payment lines (DetallePagos).
