@@ -3,8 +3,9 @@ Imports System.Windows.Forms
 Imports FENLEREN.Data.GlobalCompoments
 
 ''' <summary>
-''' The Tesorería menu's collection jobs and the treasury forecast, each through its menu item, its form and the
-''' form's own actions, behind the licence against the SQL Server stand-in. Codes of this file begin with W.
+''' The Tesorería menu's jobs (collections, remittances and returns, payments and transfers, offsets, forecasts), each
+''' through its menu item, its form and the form's own actions, behind the licence against the SQL Server stand-in.
+''' Codes of this file begin with W.
 ''' </summary>
 Public Class TesoreriaTests
 
@@ -315,8 +316,9 @@ Public Class TesoreriaTests
 
     ''' <summary>
     ''' Two pending receipts checked in FrmGestionCobros (Gestión de cobros) are remitted with TsRemesar: DlgNuevaRemesa
-    ''' takes the number and our bank; the remittance holds both, for their pending total, and FrmRemesas shows it. A number
-    ''' already used is refused. Posted from FrmRemesas (DlgContaRemesa), it gets a balanced entry.
+    ''' takes the number and our bank; the remittance holds both, for their pending total, collects them, and FrmRemesas
+    ''' shows it. A number already used is refused. Its SEPA file is written to a folder, and posted from FrmRemesas
+    ''' (DlgContaRemesa) it gets a balanced entry.
     ''' </summary>
     <Fact>
     Public Sub DosRecibosSeRemesanDesdeLaGestionDeCobros()
