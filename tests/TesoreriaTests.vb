@@ -3,8 +3,9 @@ Imports System.Windows.Forms
 Imports FENLEREN.Data.GlobalCompoments
 
 ''' <summary>
-''' The Tesorería menu's collection jobs and the treasury forecast, each through its menu item, its form and the
-''' form's own actions, behind the licence against the SQL Server stand-in. Codes of this file begin with W.
+''' The Tesorería menu's jobs (collections, remittances and returns, payments and transfers, offsets, forecasts), each
+''' through its menu item, its form and the form's own actions, behind the licence against the SQL Server stand-in.
+''' Codes of this file begin with W.
 ''' </summary>
 Public Class TesoreriaTests
 
@@ -18,6 +19,16 @@ Public Class TesoreriaTests
     Private Shared Sub Inicio()
         VentanaPrincipal()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        Using Bic As New FENLEREN.Data.Maestros.Tesoreria.Bancos
+            If Not Bic.Read("WB01") OrElse Not Bic.Found Then
+                Bic.Clear()
+                Bic.ID = "WB01"
+                Bic.Item("Nombre") = "BANCO BIC TESORERIA"
+                Bic.Item("SWIFT") = "CAIXESBBXXX"
+                Assert.True(Bic.Update(), Bic.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Cuenta("430W00001", "CLIENTE TESORERIA")
         Using Cli As New FENLEREN.Data.Maestros.Clientes.Clientes
             If Cli.Read("W00001") AndAlso Cli.Found Then Return
             Cli.Clear()
@@ -27,6 +38,36 @@ Public Class TesoreriaTests
             Cli.Item("NIF") = "B00000019"
             Cli.Item("FPago") = "001"
             Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>An account of the chart, made if missing.</summary>
+    Private Shared Sub Cuenta(ID As String, Nombre As String)
+        Using T As New FENLEREN.Data.Maestros.Contabilidad.PGC
+            If T.Read(ID) AndAlso T.Found Then Return
+            T.Clear()
+            T.ID = ID
+            T.Nombre = Nombre
+            Assert.True(T.Update(), T.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>Our bank W001, with its BIC bank and its accounts.</summary>
+    Private Shared Sub NuestroBanco()
+        Cuenta("572009919", "BANCO TESORERIA")
+        Cuenta("520809919", "DESCUENTO EFECTOS TESORERIA")
+        Using B As New FENLEREN.Data.Maestros.Tesoreria.NuestrosBancos
+            If Not B.Read("W001") OrElse Not B.Found Then
+                B.Clear()
+                B.ID = "W001"
+            End If
+            B.Item("Nombre") = "BANCO TESORERIA"
+            B.Item("IBAN") = "ES9121000418450200051332"
+            B.Item("Banco") = "WB01"
+            B.Item("Sufijo") = "1"
+            B.Item("CuentaTesoreria") = "572009919"
+            B.Item("CuentaDtoEfectos") = "520809919"
+            Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
         End Using
     End Sub
 
@@ -43,10 +84,67 @@ Public Class TesoreriaTests
             R.NumeroVcto = 1
             R.Cliente = "W00001"
             R.FPago = "001"
+            R.Item("Banco") = "WB01"
+            R.Item("IBAN") = "ES7921000813610123456789"
             R.Concepto = "RECIBO " & Id
             R.Importe = Importe
             Assert.True(R.Update(), R.ICONN.LastErrorMsg?.Message)
         End Using
+    End Sub
+
+    ''' <summary>A supplier with its account (400 and its code); W00002 shares client W00001's NIF (the offset of receipts pairs them by it).</summary>
+    Private Shared Sub Proveedor(Codigo As String)
+        Cuenta("400" & Codigo, "PROVEEDOR TESORERIA " & Codigo)
+        Using Prv As New FENLEREN.Data.Maestros.Clientes.Proveedores
+            Prv.EsAcreedor = False
+            If Prv.Read(Codigo) AndAlso Prv.Found Then Return
+            Prv.Clear()
+            Prv.ID = Codigo
+            Prv.Item("Nombre") = "PROVEEDOR TESORERIA " & Codigo
+            Prv.Item("NombreFiscal") = "PROVEEDOR TESORERIA " & Codigo & " SL"
+            Prv.Item("NIF") = If(Codigo = "W00001", "B00000190", "B00000019")
+            Prv.Item("CuentaProveedor") = "400" & Codigo
+            Assert.True(Prv.Update(), Prv.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>A payment receipt of the supplier (W00001 unless told), of the received invoice when one is given, written through its data class.</summary>
+    Private Shared Sub ReciboPago(Id As String, Vcto As Date, Importe As Decimal, Optional Codigo As String = "W00001", Optional Factura As FENLEREN.Data.Movimientos.Contabilidad.FacturasRecibidas = Nothing)
+        Proveedor(Codigo)
+        Using R As New FENLEREN.Data.Movimientos.Tesoreria.RecibosPago
+            R.Clear()
+            R.ID = Id
+            R.Item("Proveedor") = Codigo
+            R.Item("EsAcreedor") = False
+            R.Item("SuFactura") = "WP-" & Id
+            If Factura IsNot Nothing Then
+                ' As DlgModificaPagos writes an invoice's receipts: its year, number and supplier's number.
+                R.Item("Ejercicio") = Factura.Ejercicio
+                R.Item("Factura") = Factura.ID
+                R.Item("SuFactura") = Factura.Item("Nfra")
+            End If
+            R.Item("FechaEmision") = Vcto.AddDays(-30)
+            R.Item("FechaVcto") = Vcto
+            R.Item("NumeroVcto") = 1
+            R.Item("FPago") = "001"
+            R.Item("IBAN") = "ES6000491500051234567892"
+            R.Item("Banco") = "WB01"
+            R.Item("Importe") = Importe
+            Assert.True(R.Update(), R.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>Checks the receipts of those IDs in a management window's list, as a click on their boxes does.</summary>
+    Private Shared Sub Marca(Lst As Pribeza.WinForms.ListView, ParamArray Ids() As String)
+        Dim Marcados = 0
+        For I = 0 To Lst.Items.Count - 1
+            If Ids.Contains(CStr(Lst.GetVirtualValue(I, "ID")).Trim) Then
+                Lst.SetVirtualItemCheck(I, True)
+                Marcados += 1
+            End If
+        Next
+        Lst.OnVirtualCheckChanged(EventArgs.Empty)
+        Assert.True(Ids.Length = Marcados, "Listados: " & String.Join(", ", Enumerable.Range(0, Lst.Items.Count).Select(Function(I) CStr(Lst.GetVirtualValue(I, "ID")))))
     End Sub
 
     Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
@@ -63,21 +161,9 @@ Public Class TesoreriaTests
                                For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
                                    If Not Fo.Modal OrElse Not Fo.Visible OrElse Vistos.Contains(Fo) OrElse Fo.GetType.Name.Contains("Progress") Then Continue For
                                    Vistos.Add(Fo)
-                                   Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
-                                   If Texto IsNot Nothing Then
-                                       Textos.Add(Fo.Text & ": " & CStr(Texto))
-                                       Dim B = Fo.Controls.OfType(Of Button).FirstOrDefault(Function(X) Boton IsNot Nothing AndAlso Boton.Split("|"c).Contains(X.Text.Replace("&", "")))
-                                       If B IsNot Nothing Then
-                                           B.PerformClick()
-                                       ElseIf Fo.AcceptButton IsNot Nothing Then
-                                           Fo.AcceptButton.PerformClick()
-                                       Else
-                                           Fo.Close()
-                                       End If
-                                   Else
-                                       Textos.Add(Fo.GetType.Name)
-                                       If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
-                                   End If
+                                   ' Answered after the tick returns: a modal the answer opens is then seen by the next tick.
+                                   Dim Esta = Fo
+                                   Fo.BeginInvoke(Sub() Responder(Esta, Textos, Responde, Boton))
                                Next
                            End Sub
         T.Start()
@@ -89,6 +175,24 @@ Public Class TesoreriaTests
         End Try
         Return Textos
     End Function
+
+    Private Shared Sub Responder(Fo As Form, Textos As List(Of String), Responde As Func(Of Form, Boolean), Boton As String)
+        Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
+        If Texto IsNot Nothing Then
+            Textos.Add(Fo.Text & ": " & CStr(Texto))
+            Dim B = Fo.Controls.OfType(Of Button).FirstOrDefault(Function(X) Boton IsNot Nothing AndAlso Boton.Split("|"c).Contains(X.Text.Replace("&", "")))
+            If B IsNot Nothing Then
+                B.PerformClick()
+            ElseIf Fo.AcceptButton IsNot Nothing Then
+                Fo.AcceptButton.PerformClick()
+            Else
+                Fo.Close()
+            End If
+        Else
+            Textos.Add(Fo.GetType.Name)
+            If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
+        End If
+    End Sub
 
     ''' <summary>A designer field of the form (toolbar buttons: what Controls.Find can't reach).</summary>
     Private Shared Function Campo(Of T)(F As Object, Nombre As String) As T
@@ -115,6 +219,16 @@ Public Class TesoreriaTests
         GetType(Control).GetMethod("OnValidated", Protegido).Invoke(C, New Object() {EventArgs.Empty})
         Application.DoEvents()
     End Sub
+
+    ''' <summary>Answers Mono's save dialog: the file name typed in its box, then its Save button.</summary>
+    Private Shared Function GuardaComo(Dlg As Form, Ruta As String) As Boolean
+        Const Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim Dueño = Dlg.GetType.GetField("owner", Privado)?.GetValue(Dlg)
+        If TypeOf Dueño IsNot FileDialog Then Return False
+        DirectCast(GetType(FileDialog).GetField("fileNameComboBox", Privado).GetValue(Dueño), ComboBox).Text = Ruta
+        DirectCast(GetType(FileDialog).GetField("openSaveButton", Privado).GetValue(Dueño), Button).PerformClick()
+        Return True
+    End Function
 
     Private Shared Sub Cerrar(F As Form)
         If TypeOf F Is Pribeza.WinForms.DataForm Then DirectCast(F, Pribeza.WinForms.DataForm).Modified = False
@@ -202,27 +316,19 @@ Public Class TesoreriaTests
 
     ''' <summary>
     ''' Two pending receipts checked in FrmGestionCobros (Gestión de cobros) are remitted with TsRemesar: DlgNuevaRemesa
-    ''' takes the number and our bank; the remittance holds both, for their pending total, and FrmRemesas shows it. A number
-    ''' already used is refused. Posted from FrmRemesas (DlgContaRemesa), it gets a balanced entry.
+    ''' takes the number and our bank; the remittance holds both, for their pending total, collects them, and FrmRemesas
+    ''' shows it. A number already used is refused. Its SEPA file is written to a folder, and posted from FrmRemesas
+    ''' (DlgContaRemesa) it gets a balanced entry.
     ''' </summary>
     <Fact>
     Public Sub DosRecibosSeRemesanDesdeLaGestionDeCobros()
         Inicio()
-        Using B As New FENLEREN.Data.Maestros.Tesoreria.NuestrosBancos
-            If Not B.Read("W001") OrElse Not B.Found Then
-                B.Clear()
-                B.ID = "W001"
-                B.Item("Nombre") = "BANCO TESORERIA"
-                B.Item("IBAN") = "ES9121000418450200051332"
-                B.Item("CuentaTesoreria") = "572009919"
-                B.Item("CuentaDtoEfectos") = "520809919"
-                Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
-            End If
-        End Using
+        NuestroBanco()
         Sql("DELETE FROM {E}.DetalleRemesas WHERE Remesa = @p0", "W0000001")
         Sql("DELETE FROM {E}.Remesas WHERE ID = @p0", "W0000001")
         Recibo("W000000003", Today.AddDays(20), 30D)
         Recibo("W000000004", Today.AddDays(21), 40D)
+        Recibo("W000000007", Today.AddDays(22), 10D)
         Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
         Dim F = AbreVentana("MnuGestionCobros")
         Dim Msgs As New List(Of String)
@@ -250,8 +356,11 @@ Public Class TesoreriaTests
             Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleRemesas WHERE Remesa = @p0 AND Recibo IN ('W000000003', 'W000000004')", "W0000001")))
             Dim R = Application.OpenForms.Cast(Of Form).Except(Abiertas).OfType(Of Pribeza.WinForms.DataForm).Single(Function(X) X.GetType.Name = "FrmRemesas")
             Assert.Equal("W0000001", R.IDTextBox.Text.Trim)
+            ' Remitted, they are collected: no longer pending nor listed.
+            Assert.Equal(0D, CDec(Sql("SELECT SUM(Pendiente) FROM {E}.RecibosCobro WHERE ID IN ('W000000003', 'W000000004')")))
+            Assert.DoesNotContain(Enumerable.Range(0, Lst.Items.Count), Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000003")
             ' The same number again is refused by DlgNuevaRemesa, which stays open until cancelled: no second remittance.
-            Dim Fila = Enumerable.Range(0, Lst.Items.Count).First(Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000003")
+            Dim Fila = Enumerable.Range(0, Lst.Items.Count).First(Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000007")
             Lst.SetVirtualItemCheck(Fila, True)
             Lst.OnVirtualCheckChanged(EventArgs.Empty)
             Dim Rechazada As Boolean = False
@@ -268,6 +377,29 @@ Public Class TesoreriaTests
             Assert.True(Rechazada)
             Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleRemesas WHERE Remesa = @p0", "W0000001")))
             Assert.Equal(70D, CDec(Sql("SELECT Importe FROM {E}.Remesas WHERE ID = @p0", "W0000001")))
+            ' Its SEPA file (TsSepaCoreNormal) is written where the save dialog is told, and the remittance is marked.
+            If Preferences.CurrentEmpresa.Poblacion.Trim = "" Then
+                Preferences.CurrentEmpresa.Poblacion = "MADRID"
+                Assert.True(Preferences.CurrentEmpresa.Update(), Preferences.CurrentConection.LastErrorMsg?.Message)
+            End If
+            Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath, "W-remesa-" & Guid.NewGuid.ToString("N"))
+            IO.Directory.CreateDirectory(Carpeta)
+            FENLEREN.Windows.Config.PathExportacionRemesas = Carpeta
+            Dim Fichero = IO.Path.Combine(Carpeta, "W0000001.xml")
+            Msgs.Clear()
+            ConMensajes(Sub() Pulsa(R, "TsSepaCoreNormal"), Msgs, Function(Dlg) GuardaComo(Dlg, Fichero))
+            Try
+                Assert.Contains(Msgs, Function(M) M.Contains("Archivo exportado con éxito"))
+                Dim Xml As New Xml.XmlDocument
+                Xml.Load(Fichero)
+                Dim Ns As New Xml.XmlNamespaceManager(Xml.NameTable)
+                Ns.AddNamespace("s", "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02")
+                Assert.Equal("70.00", Xml.SelectSingleNode("//s:GrpHdr/s:CtrlSum", Ns).InnerText)
+                Assert.Equal(2, Xml.SelectNodes("//s:DrctDbtTxInf", Ns).Count)
+                Assert.NotEqual(0, CInt(Sql("SELECT Fichero FROM {E}.Remesas WHERE ID = @p0", "W0000001")))
+            Finally
+                IO.Directory.Delete(Carpeta, True)
+            End Try
             ' Posted from FrmRemesas (TsContabilizar, DlgContaRemesa): the remittance gets its entry, which balances.
             Msgs.Clear()
             ConMensajes(Sub() Pulsa(R, "TsContabilizar"), Msgs,
@@ -321,6 +453,277 @@ Public Class TesoreriaTests
         Finally
             Cerrar(F)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' A remitted receipt is returned from FrmDevCobros (Devolución de recibos): its remittance's collection line is
+    ''' named, the bank's charges are billed to the client; the return makes a new receipt for both, and marks the line
+    ''' returned. Posted (TsContabilizar, DlgContaDevolucionRecibo), the return gets a balanced entry.
+    ''' </summary>
+    <Fact>
+    Public Sub UnReciboRemesadoSeDevuelveYSeContabiliza()
+        Inicio()
+        NuestroBanco()
+        Recibo("W000000006", Today.AddDays(15), 50D)
+        Using Rm As New FENLEREN.Data.Movimientos.Tesoreria.Remesas, Lin As New FENLEREN.Data.Movimientos.Tesoreria.DetalleRemesas
+            Rm.Clear()
+            Rm.ID = "W0000002"
+            Rm.Banco = "W001"
+            Rm.Importe = 50D
+            Rm.Fecha = Today
+            Assert.True(Rm.Update(), Rm.ICONN.LastErrorMsg?.Message)
+            Lin.Clear()
+            Lin.Remesa = "W0000002"
+            Lin.Recibo = "W000000006"
+            Lin.Importe = 50D
+            Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+        End Using
+        ' The remittance collects the receipt: its line of collection names the remittance.
+        Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000006")))
+        Dim Entrega = CStr(Sql("SELECT ID FROM {E}.DetalleEntregas WHERE Remesa = @p0 AND Recibo = @p1", "W0000002", "W000000006"))
+        ' The remittance's line saved again keeps that collection line (the return names it).
+        Sql("UPDATE {E}.DetalleRemesas SET Importe = Importe WHERE Remesa = @p0", "W0000002")
+        Assert.Equal(Entrega, CStr(Sql("SELECT ID FROM {E}.DetalleEntregas WHERE Remesa = @p0 AND Recibo = @p1", "W0000002", "W000000006")))
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleEntregas WHERE Recibo = @p0", "W000000006")))
+        Dim F = CType(AbreVentana("MnuDevolucionRecibosCobro"), Pribeza.WinForms.DataForm)
+        Dim Msgs As New List(Of String)
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Escribe(F, "TxtDetalleEntregaDevuelta", Entrega)
+            Assert.Equal("W000000006", Control(Of Control)(F, "TxtReciboDevuelto").Text.Trim)
+            Control(Of Pribeza.WinForms.NumericTextBox)(F, "TxtGastos").Value = 3.5D
+            Control(Of CheckBox)(F, "ChkCobrarGastosCliente").Checked = True
+            Dim Bien As Boolean
+            ConMensajes(Sub() Bien = F.Save(), Msgs)
+            Assert.True(Bien, F.DB.ICONN.LastErrorMsg?.Message)
+            Dim Devolucion = F.IDTextBox.Text.Trim
+            Dim Generado = CStr(Sql("SELECT RecibosCobroGenerado FROM {E}.DevolucionesRecibosCobro WHERE ID = @p0", Devolucion))
+            Assert.Equal(53.5D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", Generado)))
+            Assert.Equal("W00001", CStr(Sql("SELECT Cliente FROM {E}.RecibosCobro WHERE ID = @p0", Generado)).Trim)
+            Assert.Equal(Devolucion, CStr(Sql("SELECT DevolucionReciboCobro FROM {E}.DetalleEntregas WHERE ID = @p0", Entrega)).Trim)
+            ConMensajes(Sub() Pulsa(F, "TsContabilizar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgContaDevolucionRecibo" Then Return False
+                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            If Dlg.Visible Then Control(Of Button)(Dlg, "CmdCancel").PerformClick()
+                            Return True
+                        End Function)
+            Dim Asiento = Sql("SELECT Asiento FROM {E}.DevolucionesRecibosCobro WHERE ID = @p0", Devolucion)
+            Assert.False(IsDBNull(Asiento) OrElse CStr(Asiento).Trim = "", String.Join(" | ", Msgs))
+            Assert.Equal(CDec(Sql("SELECT SUM(Debe) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)), CDec(Sql("SELECT SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Where(Function(X) X IsNot VentanaPrincipal() AndAlso Not X.Modal).ToList
+                Cerrar(Fo)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmContaRecibosCobro (Contabilizar cobros), from the menu: a receipt added to its list is posted against the
+    ''' bank's account (TsContabilizar): it is left collected, and the entry it opens balances.
+    ''' </summary>
+    <Fact>
+    Public Sub UnReciboSeContabilizaDesdeLaContabilizacionDeCobros()
+        Inicio()
+        NuestroBanco()
+        Recibo("W000000008", Today.AddDays(5), 64.2D)
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuContabilizarCobros")
+        Dim Msgs As New List(Of String)
+        Try
+            CallByName(F, "AddRecibo", CallType.Method, "W000000008")
+            Escribe(F, "TxtCuenta", "572009919")
+            ConMensajes(Sub() Campo(Of ToolStripSplitButton)(F, "TsContabilizar").PerformButtonClick(), Msgs)
+            Application.DoEvents()
+            Assert.Equal(64.2D, CDec(Sql("SELECT Pagado FROM {E}.RecibosCobro WHERE ID = @p0", "W000000008")))
+            Dim Asiento = Sql("SELECT MAX(Asiento) FROM {E}.DetalleEntregas WHERE Recibo = @p0", "W000000008")
+            Assert.False(IsDBNull(Asiento), String.Join(" | ", Msgs))
+            Assert.Equal(64.2D, CDec(Sql("SELECT SUM(Debe) FROM {E}.DetalleAsientos WHERE Asiento = @p0 AND Cuenta = '572009919'", Asiento)))
+            Assert.Equal(CDec(Sql("SELECT SUM(Debe) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)), CDec(Sql("SELECT SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The two payment receipts of a received invoice, checked in FrmGestionPagos (Gestión de pagos), are paid with
+    ''' TsContabilizar: the posting window (FrmContaRecibosPago) takes the bank's account and posts them; the receipts
+    ''' are left paid and out of the pending list, and the entry debits the supplier for the invoice's total.
+    ''' </summary>
+    <Fact>
+    Public Sub LosRecibosDeUnaFacturaRecibidaSePaganDesdeLaGestionDePagos()
+        Inicio()
+        NuestroBanco()
+        Proveedor("W00001")
+        Using Fra As New FENLEREN.Data.Movimientos.Contabilidad.FacturasRecibidas
+            Fra.Ejercicio = CShort(Preferences.CurrentEjercicio)
+            Fra.Clear()
+            Fra.Item("Ejercicio") = Preferences.CurrentEjercicio
+            Fra.Item("Nfra") = "WFR-0101"
+            Fra.Item("Proveedor") = "W00001"
+            Fra.Item("EsAcreedor") = False
+            Fra.Item("PrNombreFiscal") = "PROVEEDOR TESORERIA W00001 SL"
+            Fra.Item("ImporteTotal") = 121D
+            Fra.Item("ImporteBase") = 100D
+            Fra.Item("ImporteIVA") = 21D
+            Assert.True(Fra.Update(), Fra.ICONN.LastErrorMsg?.Message)
+            ReciboPago("W000000101", Today.AddDays(10), 60D, Factura:=Fra)
+            ReciboPago("W000000106", Today.AddDays(10), 61D, Factura:=Fra)
+        End Using
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuGestionPagos")
+        Dim Msgs As New List(Of String)
+        Try
+            Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
+            Marca(Lst, "W000000101", "W000000106")
+            ConMensajes(Sub() Pulsa(F, "TsContabilizar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "FrmContaRecibosPago" Then Return False
+                            Escribe(Dlg, "TxtCuenta", "572009919")
+                            Campo(Of ToolStripSplitButton)(Dlg, "TsContabilizar").PerformButtonClick()
+                            If Dlg.Visible Then Dlg.Close()
+                            Return True
+                        End Function)
+            Assert.Equal(0D, CDec(Sql("SELECT SUM(Pendiente) FROM {E}.RecibosPago WHERE SuFactura = @p0", "WFR-0101")))
+            Dim Asiento = Sql("SELECT MAX(Asiento) FROM {E}.DetallePagos WHERE Recibo = @p0", "W000000101")
+            Assert.False(IsDBNull(Asiento), String.Join(" | ", Msgs))
+            Assert.Equal(121D, CDec(Sql("SELECT SUM(Debe) - SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0 AND Cuenta = '400W00001'", Asiento)))
+            Assert.DoesNotContain(Enumerable.Range(0, Lst.Items.Count), Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000101")
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Two payment receipts of one supplier checked in FrmGestionPagos go into one transfer batch (TsRemesarAgrupados,
+    ''' DlgTransferencias with our bank): one line for their total, the receipts paid by it; FrmGestionTransferencias
+    ''' shows the batch and writes its SEPA file (TsSEPA) where the save dialog is told.
+    ''' </summary>
+    <Fact>
+    Public Sub DosRecibosDePagoVanAUnaTransferenciaYSuFichero()
+        Inicio()
+        NuestroBanco()
+        ReciboPago("W000000102", Today.AddDays(11), 100D)
+        ReciboPago("W000000103", Today.AddDays(12), 50.5D)
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuGestionPagos")
+        Dim Msgs As New List(Of String)
+        Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath, "W-transf-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(Carpeta)
+        Try
+            Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
+            Marca(Lst, "W000000102", "W000000103")
+            ConMensajes(Sub() Pulsa(F, "TsRemesarAgrupados"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgTransferencias" Then Return False
+                            CallByName(Dlg, "TxtDescripcion", CallType.Get).Text = "TRANSFERENCIA W"
+                            CallByName(Dlg, "TxtBanco", CallType.Get).Text = "W001"
+                            Dlg.AcceptButton.PerformClick()
+                            Return True
+                        End Function)
+            Dim Transf = CStr(Sql("SELECT MAX(T.ID) FROM {E}.Transferencias T WHERE T.Descripcion = @p0", "TRANSFERENCIA W"))
+            Assert.False(String.IsNullOrEmpty(Transf), String.Join(" | ", Msgs))
+            Assert.Equal(150.5D, CDec(Sql("SELECT Importe FROM {E}.Transferencias WHERE ID = @p0", Transf)))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleTransferencias WHERE Transferencia = @p0", Transf)))
+            Assert.Equal(0D, CDec(Sql("SELECT SUM(Pendiente) FROM {E}.RecibosPago WHERE ID IN ('W000000102', 'W000000103')")))
+            Dim T = Application.OpenForms.Cast(Of Form).Except(Abiertas).OfType(Of Pribeza.WinForms.DataForm).Single(Function(X) X.GetType.Name = "FrmGestionTransferencias")
+            Assert.Equal(Transf.Trim, T.IDTextBox.Text.Trim)
+            ' Its SEPA file.
+            FENLEREN.Windows.Config.PathExportacionRemesas = Carpeta
+            Dim Fichero = IO.Path.Combine(Carpeta, "T" & Transf.Trim & ".xml")
+            Msgs.Clear()
+            ConMensajes(Sub() Pulsa(T, "TsSEPA"), Msgs, Function(Dlg) GuardaComo(Dlg, Fichero))
+            Assert.Contains(Msgs, Function(M) M.Contains("Fichero exportado con éxito"))
+            Dim Xml As New Xml.XmlDocument
+            Xml.Load(Fichero)
+            Assert.Contains("150.50", Xml.OuterXml)
+            Assert.True(CBool(Sql("SELECT Fichero FROM {E}.Transferencias WHERE ID = @p0", Transf)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+            IO.Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmCompensacionRecibos (Compensación de recibos) lists the NIF that is both client and supplier; a receivable of
+    ''' 80 and a payable of 50 checked there are offset (CmdCompensar, DlgContaCompensacionRec): the payable is settled,
+    ''' 30 of the receivable stays pending, and the entry balances.
+    ''' </summary>
+    <Fact>
+    Public Sub UnCobroYUnPagoDelMismoNifSeCompensan()
+        Inicio()
+        Recibo("W000000009", Today.AddDays(30), 80D)
+        ReciboPago("W000000104", Today.AddDays(30), 50D, "W00002")
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuCompensacion")
+        Dim Msgs As New List(Of String)
+        Try
+            Dim Nifs = Control(Of Pribeza.WinForms.ListView)(F, "LvNif")
+            Dim Fila = Enumerable.Range(0, Nifs.Items.Count).Single(Function(I) CStr(Nifs.GetVirtualValue(I, "Nif")).Trim = "B00000019")
+            Nifs.Items(Fila).Selected = True
+            Application.DoEvents()
+            Marca(Control(Of Pribeza.WinForms.ListView)(F, "LvRCobro"), "W000000009")
+            Marca(Control(Of Pribeza.WinForms.ListView)(F, "LvRPago"), "W000000104")
+            ConMensajes(Sub() Pulsa(F, "CmdCompensar"), Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgContaCompensacionRec" Then Return False
+                            Control(Of Button)(Dlg, "BtnAceptar").PerformClick()
+                            Return True
+                        End Function)
+            Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosPago WHERE ID = @p0", "W000000104")))
+            Assert.Equal(30D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000009")))
+            Dim Asiento = Sql("SELECT MAX(Asiento) FROM {E}.DetalleEntregas WHERE Recibo = @p0", "W000000009")
+            Assert.False(IsDBNull(Asiento), String.Join(" | ", Msgs))
+            Assert.Equal(CDec(Sql("SELECT SUM(Debe) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)), CDec(Sql("SELECT SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0", Asiento)))
+            Assert.Equal(50D, CDec(Sql("SELECT SUM(Haber) FROM {E}.DetalleAsientos WHERE Asiento = @p0 AND Cuenta = '430W00001'", Asiento)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The collection and payment forecasts (FrmPrevisionCobros, FrmPrevisionPagos) opened from the menu show what is
+    ''' pending on a day of this year in its day row and month column, and a receipt of next year under Posterior.
+    ''' </summary>
+    <Fact>
+    Public Sub LasPrevisionesDeCobrosYPagosMuestranLoPendiente()
+        Inicio()
+        Dim Dia As New Date(Preferences.CurrentEjercicio, 11, 17)
+        Recibo("W000000010", Dia, 77.7D)
+        Recibo("W000000011", Dia.AddYears(1), 11.1D)
+        ReciboPago("W000000105", Dia, 88.8D)
+        For Each Caso In {("MnuPrevisionCobros", "RecibosCobro"), ("MnuPrevisionPagos", "RecibosPago")}
+            Dim F = AbreVentana(Caso.Item1)
+            Try
+                Dim Dgv = Control(Of FENLEREN.Windows.BaseControls.DataGridView)(F, "DGVCalendario")
+                Dim Pendiente = CDec(Sql("SELECT SUM(Pendiente) FROM {E}." & Caso.Item2 & " WHERE FechaVcto = @p0", Dia))
+                Assert.Equal(Pendiente, CDec(Dgv.Rows(Dia.Day - 1).Cells(Dia.Month + 1).Value))
+                Dim Posterior = CDec(Sql("SELECT COALESCE(SUM(Pendiente), 0) FROM {E}." & Caso.Item2 & " WHERE YEAR(FechaVcto) > @p0 AND DAY(FechaVcto) = @p1", Dia.Year, Dia.Day))
+                Dim Columna As Integer = CallByName(Campo(Of Object)(F, "CIPosterior"), "ColumnIndex", CallType.Get)
+                Assert.Equal(Posterior, CDec(If(Dgv.Rows(Dia.Day - 1).Cells(Columna).Value, 0D)))
+            Finally
+                Cerrar(F)
+            End Try
+        Next
     End Sub
 
 End Class
