@@ -9,13 +9,6 @@ Imports FENLEREN.Data.GlobalCompoments
 ''' </summary>
 Public Class TesoreriaTests
 
-    ''' <summary>A control of the form by its designer name.</summary>
-    Private Shared Function Control(Of T As System.Windows.Forms.Control)(F As Form, Nombre As String) As T
-        Dim Hallados = F.Controls.Find(Nombre, True)
-        Assert.True(Hallados.Length > 0, "No hay control " & Nombre)
-        Return CType(CObj(Hallados(0)), T)
-    End Function
-
     Private Shared Sub Inicio()
         VentanaPrincipal()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
@@ -147,79 +140,6 @@ Public Class TesoreriaTests
         Assert.True(Ids.Length = Marcados, "Listados: " & String.Join(", ", Enumerable.Range(0, Lst.Items.Count).Select(Function(I) CStr(Lst.GetVirtualValue(I, "ID")))))
     End Sub
 
-    Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
-        Dim Ps = Valores.Select(Function(v, i) New System.Data.SqlClient.SqlParameter("@p" & i, v)).ToArray
-        Return Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", Preferences.CurrentSchema), Ps)
-    End Function
-
-    ''' <summary>Runs the action answering each modal window: message boxes with the button named Boton (else their default one), the rest by Responde.</summary>
-    Private Shared Function ConMensajes(Accion As Action, Optional Textos As List(Of String) = Nothing, Optional Responde As Func(Of Form, Boolean) = Nothing, Optional Boton As String = Nothing) As List(Of String)
-        If Textos Is Nothing Then Textos = New List(Of String)
-        Dim T As New Timer With {.Interval = 300}
-        Dim Vistos As New HashSet(Of Form)
-        AddHandler T.Tick, Sub()
-                               For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If Not Fo.Modal OrElse Not Fo.Visible OrElse Vistos.Contains(Fo) OrElse Fo.GetType.Name.Contains("Progress") Then Continue For
-                                   Vistos.Add(Fo)
-                                   ' Answered after the tick returns: a modal the answer opens is then seen by the next tick.
-                                   Dim Esta = Fo
-                                   Fo.BeginInvoke(Sub() Responder(Esta, Textos, Responde, Boton))
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            Accion()
-        Finally
-            T.Stop()
-            T.Dispose()
-        End Try
-        Return Textos
-    End Function
-
-    Private Shared Sub Responder(Fo As Form, Textos As List(Of String), Responde As Func(Of Form, Boolean), Boton As String)
-        Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
-        If Texto IsNot Nothing Then
-            Textos.Add(Fo.Text & ": " & CStr(Texto))
-            Dim B = Fo.Controls.OfType(Of Button).FirstOrDefault(Function(X) Boton IsNot Nothing AndAlso Boton.Split("|"c).Contains(X.Text.Replace("&", "")))
-            If B IsNot Nothing Then
-                B.PerformClick()
-            ElseIf Fo.AcceptButton IsNot Nothing Then
-                Fo.AcceptButton.PerformClick()
-            Else
-                Fo.Close()
-            End If
-        Else
-            Textos.Add(Fo.GetType.Name)
-            If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
-        End If
-    End Sub
-
-    ''' <summary>A designer field of the form (toolbar buttons: what Controls.Find can't reach).</summary>
-    Private Shared Function Campo(Of T)(F As Object, Nombre As String) As T
-        Dim P = F.GetType.GetProperty(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-        Assert.True(P IsNot Nothing, "No hay campo " & Nombre)
-        Return DirectCast(P.GetValue(F), T)
-    End Function
-
-    Private Shared Sub Pulsa(F As Object, Nombre As String)
-        Dim B = Campo(Of Object)(F, Nombre)
-        If TypeOf B Is ToolStripItem Then DirectCast(B, ToolStripItem).PerformClick() Else DirectCast(B, IButtonControl).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>Types a value into a box and leaves it, as the user tabs out: its Validating and Validated run.</summary>
-    Private Shared Sub Escribe(F As Form, Nombre As String, Valor As String)
-        Const Protegido = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Dim C = Control(Of Control)(F, Nombre)
-        C.Focus()
-        C.Text = Valor
-        Dim Ce As New System.ComponentModel.CancelEventArgs
-        GetType(Control).GetMethod("OnValidating", Protegido).Invoke(C, New Object() {Ce})
-        Assert.False(Ce.Cancel, "No se aceptó " & Nombre & " = " & Valor)
-        GetType(Control).GetMethod("OnValidated", Protegido).Invoke(C, New Object() {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>Answers Mono's save dialog: the file name typed in its box, then its Save button.</summary>
     Private Shared Function GuardaComo(Dlg As Form, Ruta As String) As Boolean
         Const Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
@@ -229,11 +149,6 @@ Public Class TesoreriaTests
         DirectCast(GetType(FileDialog).GetField("openSaveButton", Privado).GetValue(Dueño), Button).PerformClick()
         Return True
     End Function
-
-    Private Shared Sub Cerrar(F As Form)
-        If TypeOf F Is Pribeza.WinForms.DataForm Then DirectCast(F, Pribeza.WinForms.DataForm).Modified = False
-        ConMensajes(Sub() Cierra(F))
-    End Sub
 
     ''' <summary>
     ''' The treasury forecast opened from the menu shows a receipt due this year on its day row, in its month's
@@ -246,7 +161,7 @@ Public Class TesoreriaTests
         Recibo("W000000001", Vcto, 123.45D)
         Dim F = AbreVentana("MnuPrevisionTesoreria")
         Try
-            Dim Dgv = Control(Of FENLEREN.Windows.BaseControls.DataGridView)(F, "DGVCalendario")
+            Dim Dgv = Ctl(Of FENLEREN.Windows.BaseControls.DataGridView)(F, "DGVCalendario")
             Assert.Equal(31, Dgv.Rows.Count)
             Dim Esperado = CDec(Sql("SELECT COALESCE((SELECT SUM(Pendiente) FROM {E}.RecibosCobro WHERE FechaVcto = @p0), 0) - COALESCE((SELECT SUM(Pendiente) FROM {E}.RecibosPago WHERE FechaVcto = @p0), 0)", Vcto))
             Assert.True(Esperado >= 123.45D)
@@ -279,9 +194,9 @@ Public Class TesoreriaTests
                         Function(Dlg)
                             Select Case Dlg.GetType.Name
                                 Case "DlgCobroAlbaran"
-                                    Control(Of Control)(Dlg, "TxtCaja").Text = "01"
-                                    Control(Of Control)(Dlg, "TxtVendedor").Text = "001"
-                                    Control(Of Button)(Dlg, "CmdCobrar").PerformClick()
+                                    Ctl(Of Control)(Dlg, "TxtCaja").Text = "01"
+                                    Ctl(Of Control)(Dlg, "TxtVendedor").Text = "001"
+                                    Ctl(Of Button)(Dlg, "CmdCobrar").PerformClick()
                                 Case "DlgCobroTicket"
                                     Dlg.AcceptButton.PerformClick()
                                 Case Else
@@ -298,7 +213,7 @@ Public Class TesoreriaTests
             ConMensajes(Sub() Pulsa(F, "CmdCobrar"), Msgs)
             Assert.Contains(Msgs, Function(M) M.Contains("ya se ha cobrado por completo"))
             ' The payment deleted from its list (CmdBorrarPago, confirmed) leaves the receipt pending again.
-            Dim Pagos = Control(Of ListView)(F, "LstPagos")
+            Dim Pagos = Ctl(Of ListView)(F, "LstPagos")
             Assert.Equal(1, Pagos.Items.Count)
             Pagos.Items(0).Selected = True
             Application.DoEvents()
@@ -333,7 +248,7 @@ Public Class TesoreriaTests
         Dim F = AbreVentana("MnuGestionCobros")
         Dim Msgs As New List(Of String)
         Try
-            Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
+            Dim Lst = Ctl(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
             Dim Marcados = 0
             For I = 0 To Lst.Items.Count - 1
                 If {"W000000003", "W000000004"}.Contains(CStr(Lst.GetVirtualValue(I, "ID")).Trim) Then
@@ -347,9 +262,9 @@ Public Class TesoreriaTests
             ConMensajes(Sub() Pulsa(F, "TsRemesar"), Msgs,
                         Function(Dlg)
                             If Dlg.GetType.Name <> "DlgNuevaRemesa" Then Return False
-                            Control(Of Control)(Dlg, "TxtRemesa").Text = "W0000001"
-                            Control(Of Control)(Dlg, "TxtBanco").Text = "W001"
-                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            Ctl(Of Control)(Dlg, "TxtRemesa").Text = "W0000001"
+                            Ctl(Of Control)(Dlg, "TxtBanco").Text = "W001"
+                            Ctl(Of Button)(Dlg, "CmdAccept").PerformClick()
                             Return True
                         End Function)
             Assert.Equal(70D, CDec(Sql("SELECT Importe FROM {E}.Remesas WHERE ID = @p0", "W0000001")))
@@ -367,11 +282,11 @@ Public Class TesoreriaTests
             ConMensajes(Sub() Pulsa(F, "TsRemesar"), Msgs,
                         Function(Dlg)
                             If Dlg.GetType.Name <> "DlgNuevaRemesa" Then Return False
-                            Control(Of Control)(Dlg, "TxtRemesa").Text = "W0000001"
-                            Control(Of Control)(Dlg, "TxtBanco").Text = "W001"
-                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            Ctl(Of Control)(Dlg, "TxtRemesa").Text = "W0000001"
+                            Ctl(Of Control)(Dlg, "TxtBanco").Text = "W001"
+                            Ctl(Of Button)(Dlg, "CmdAccept").PerformClick()
                             Rechazada = Dlg.Visible
-                            If Rechazada Then Control(Of Button)(Dlg, "CmdCancel").PerformClick()
+                            If Rechazada Then Ctl(Of Button)(Dlg, "CmdCancel").PerformClick()
                             Return True
                         End Function)
             Assert.True(Rechazada)
@@ -405,8 +320,8 @@ Public Class TesoreriaTests
             ConMensajes(Sub() Pulsa(R, "TsContabilizar"), Msgs,
                         Function(Dlg)
                             If Dlg.GetType.Name <> "DlgContaRemesa" Then Return False
-                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
-                            If Dlg.Visible Then Control(Of Button)(Dlg, "CmdCancel").PerformClick()
+                            Ctl(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            If Dlg.Visible Then Ctl(Of Button)(Dlg, "CmdCancel").PerformClick()
                             Return True
                         End Function)
             Dim Asiento = Sql("SELECT Asiento FROM {E}.Remesas WHERE ID = @p0", "W0000001")
@@ -433,15 +348,15 @@ Public Class TesoreriaTests
         Dim F = AbreVentana("MnuGestionCobros")
         Dim Msgs As New List(Of String)
         Try
-            Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
+            Dim Lst = Ctl(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
             Dim Fila = Enumerable.Range(0, Lst.Items.Count).Single(Function(I) CStr(Lst.GetVirtualValue(I, "ID")).Trim = "W000000005")
             Lst.Items(Fila).Selected = True
             Application.DoEvents()
             ConMensajes(Sub() Pulsa(F, "TsDividir"), Msgs,
                         Function(Dlg)
                             If Dlg.GetType.Name <> "DlgDivideRecibo" Then Return False
-                            Control(Of Pribeza.WinForms.NumericTextBox)(Dlg, "TxtDivisiones").Value = 2
-                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            Ctl(Of Pribeza.WinForms.NumericTextBox)(Dlg, "TxtDivisiones").Value = 2
+                            Ctl(Of Button)(Dlg, "CmdAccept").PerformClick()
                             Return True
                         End Function)
             Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", "W000000005")))
@@ -491,9 +406,9 @@ Public Class TesoreriaTests
             F.IDTextBox.Text = ""
             Assert.True(F.IDTextBox.Validar())
             Escribe(F, "TxtDetalleEntregaDevuelta", Entrega)
-            Assert.Equal("W000000006", Control(Of Control)(F, "TxtReciboDevuelto").Text.Trim)
-            Control(Of Pribeza.WinForms.NumericTextBox)(F, "TxtGastos").Value = 3.5D
-            Control(Of CheckBox)(F, "ChkCobrarGastosCliente").Checked = True
+            Assert.Equal("W000000006", Ctl(Of Control)(F, "TxtReciboDevuelto").Text.Trim)
+            Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtGastos").Value = 3.5D
+            Ctl(Of CheckBox)(F, "ChkCobrarGastosCliente").Checked = True
             Dim Bien As Boolean
             ConMensajes(Sub() Bien = F.Save(), Msgs)
             Assert.True(Bien, F.DB.ICONN.LastErrorMsg?.Message)
@@ -505,8 +420,8 @@ Public Class TesoreriaTests
             ConMensajes(Sub() Pulsa(F, "TsContabilizar"), Msgs,
                         Function(Dlg)
                             If Dlg.GetType.Name <> "DlgContaDevolucionRecibo" Then Return False
-                            Control(Of Button)(Dlg, "CmdAccept").PerformClick()
-                            If Dlg.Visible Then Control(Of Button)(Dlg, "CmdCancel").PerformClick()
+                            Ctl(Of Button)(Dlg, "CmdAccept").PerformClick()
+                            If Dlg.Visible Then Ctl(Of Button)(Dlg, "CmdCancel").PerformClick()
                             Return True
                         End Function)
             Dim Asiento = Sql("SELECT Asiento FROM {E}.DevolucionesRecibosCobro WHERE ID = @p0", Devolucion)
@@ -581,7 +496,7 @@ Public Class TesoreriaTests
         Dim F = AbreVentana("MnuGestionPagos")
         Dim Msgs As New List(Of String)
         Try
-            Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
+            Dim Lst = Ctl(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
             Marca(Lst, "W000000101", "W000000106")
             ConMensajes(Sub() Pulsa(F, "TsContabilizar"), Msgs,
                         Function(Dlg)
@@ -622,7 +537,7 @@ Public Class TesoreriaTests
         Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath, "W-transf-" & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(Carpeta)
         Try
-            Dim Lst = Control(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
+            Dim Lst = Ctl(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
             Marca(Lst, "W000000102", "W000000103")
             ConMensajes(Sub() Pulsa(F, "TsRemesarAgrupados"), Msgs,
                         Function(Dlg)
@@ -673,16 +588,16 @@ Public Class TesoreriaTests
         Dim F = AbreVentana("MnuCompensacion")
         Dim Msgs As New List(Of String)
         Try
-            Dim Nifs = Control(Of Pribeza.WinForms.ListView)(F, "LvNif")
+            Dim Nifs = Ctl(Of Pribeza.WinForms.ListView)(F, "LvNif")
             Dim Fila = Enumerable.Range(0, Nifs.Items.Count).Single(Function(I) CStr(Nifs.GetVirtualValue(I, "Nif")).Trim = "B00000019")
             Nifs.Items(Fila).Selected = True
             Application.DoEvents()
-            Marca(Control(Of Pribeza.WinForms.ListView)(F, "LvRCobro"), "W000000009")
-            Marca(Control(Of Pribeza.WinForms.ListView)(F, "LvRPago"), "W000000104")
+            Marca(Ctl(Of Pribeza.WinForms.ListView)(F, "LvRCobro"), "W000000009")
+            Marca(Ctl(Of Pribeza.WinForms.ListView)(F, "LvRPago"), "W000000104")
             ConMensajes(Sub() Pulsa(F, "CmdCompensar"), Msgs,
                         Function(Dlg)
                             If Dlg.GetType.Name <> "DlgContaCompensacionRec" Then Return False
-                            Control(Of Button)(Dlg, "BtnAceptar").PerformClick()
+                            Ctl(Of Button)(Dlg, "BtnAceptar").PerformClick()
                             Return True
                         End Function)
             Assert.Equal(0D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosPago WHERE ID = @p0", "W000000104")))
@@ -714,7 +629,7 @@ Public Class TesoreriaTests
         For Each Caso In {("MnuPrevisionCobros", "RecibosCobro"), ("MnuPrevisionPagos", "RecibosPago")}
             Dim F = AbreVentana(Caso.Item1)
             Try
-                Dim Dgv = Control(Of FENLEREN.Windows.BaseControls.DataGridView)(F, "DGVCalendario")
+                Dim Dgv = Ctl(Of FENLEREN.Windows.BaseControls.DataGridView)(F, "DGVCalendario")
                 Dim Pendiente = CDec(Sql("SELECT SUM(Pendiente) FROM {E}." & Caso.Item2 & " WHERE FechaVcto = @p0", Dia))
                 Assert.Equal(Pendiente, CDec(Dgv.Rows(Dia.Day - 1).Cells(Dia.Month + 1).Value))
                 Dim Posterior = CDec(Sql("SELECT COALESCE(SUM(Pendiente), 0) FROM {E}." & Caso.Item2 & " WHERE YEAR(FechaVcto) > @p0 AND DAY(FechaVcto) = @p1", Dia.Year, Dia.Day))
