@@ -1,4 +1,4 @@
-Imports System.Windows.Forms
+﻿Imports System.Windows.Forms
 Imports Xunit
 Imports Pribeza.WinForms
 Imports FENLEREN.Data
@@ -81,16 +81,103 @@ Public Class HandlersTests
         Lanza(C, "OnValidated", EventArgs.Empty)
     End Sub
 
-    Private Shared Sub Celda(G As DGV, Fila As Integer, Columna As String, Valor As Object)
+    ''' <summary>Types Valor into the cell and leaves the grid; Acepta False: the grid must keep it back.</summary>
+    Private Shared Sub Celda(G As DGV, Fila As Integer, Columna As String, Valor As Object, Optional Acepta As Boolean = True)
         G.Focus()
-        G.CurrentCell = G.Rows(Fila).Cells(G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = Columna).ColumnIndex)
+        G.CurrentCell = G.Rows(Fila).Cells(Col(G, Columna))
         G.BeginEdit()
         G.EditorValue = Valor
         Dim Ce As New System.ComponentModel.CancelEventArgs
         Lanza(G, "OnValidating", Ce)
-        Assert.False(Ce.Cancel, Columna & " = " & CStr(Valor))
-        Lanza(G, "OnValidated", EventArgs.Empty)
+        Assert.True(Ce.Cancel = Not Acepta, Columna & " = " & CStr(Valor) & If(Acepta, " no se aceptó", " se aceptó"))
+        If Acepta Then Lanza(G, "OnValidated", EventArgs.Empty)
     End Sub
+
+    Private Shared Function Col(G As DGV, Nombre As String) As Integer
+        Return G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = Nombre).ColumnIndex
+    End Function
+
+    ''' <summary>Brings forward the tab pages that hold the control, as the user does before typing in it.</summary>
+    Private Shared Sub Muestra(C As Control)
+        Dim P = C.Parent
+        While P IsNot Nothing
+            If TypeOf P Is TabPage AndAlso TypeOf P.Parent Is TabControl Then DirectCast(P.Parent, TabControl).SelectedTab = DirectCast(P, TabPage)
+            P = P.Parent
+        End While
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types Valor into a box and leaves it; gives whether the box let it go (its Validating not cancelled).</summary>
+    Private Shared Function Deja(F As Form, Nombre As String, Valor As String) As Boolean
+        Dim C = Ctl(Of Control)(F, Nombre)
+        Muestra(C)
+        C.Focus()
+        ' Typed: a code box's Text setter looks the code up and keeps back one it doesn't find, as typing doesn't.
+        If TypeOf C Is TextBoxBase Then
+            DirectCast(C, TextBoxBase).SelectAll()
+            DirectCast(C, TextBoxBase).SelectedText = Valor
+        Else
+            C.Text = Valor
+        End If
+        Dim Ce As New System.ComponentModel.CancelEventArgs
+        Lanza(C, "OnValidating", Ce)
+        If Not Ce.Cancel Then Lanza(C, "OnValidated", EventArgs.Empty)
+        Return Not Ce.Cancel
+    End Function
+
+    ''' <summary>Towns J23001 and J23002 under postal code J2301, in one province.</summary>
+    Private Shared Sub CreaPoblaciones()
+        Sql("DELETE FROM Main.Poblaciones WHERE ID IN (@p0, @p1)", "J23001", "J23002")
+        Sql("INSERT INTO Main.Poblaciones (ID, CP, Poblacion, Provincia, Pais) VALUES (@p0, @p1, @p2, @p3, @p4)", "J23001", "J2301", "VILLA J UNO", "PROVINCIA J", "ES")
+        Sql("INSERT INTO Main.Poblaciones (ID, CP, Poblacion, Provincia, Pais) VALUES (@p0, @p1, @p2, @p3, @p4)", "J23002", "J2301", "VILLA J DOS", "PROVINCIA J", "ES")
+    End Sub
+
+    ''' <summary>The ledger account Prefijo and Numero, zero-padded to the company's length, made when missing.</summary>
+    Private Shared Function Cuenta(Prefijo As String, Numero As String, Nombre As String) As String
+        Dim Id = Prefijo & Numero.PadLeft(GlobalCompoments.Preferences.CurrentEmpresa.PgcChars - Prefijo.Length, "0"c)
+        Using T As New Maestros.Contabilidad.PGC
+            If Not T.Read(Id) OrElse Not T.Found Then
+                T.Clear()
+                T.ID = Id
+                T.Nombre = Nombre
+                Dim Tr = T.ICONN.NewTransaction
+                Assert.True(T.Update(Tr), T.ICONN.LastErrorMsg?.Message)
+                Tr.Commit()
+            End If
+        End Using
+        Return Id
+    End Function
+
+    ''' <summary>
+    ''' An answer to the program's search window (SearchWindow): the filter named Filtro gets Valor, the search runs
+    ''' and the row whose first column is Clave is chosen.
+    ''' </summary>
+    Private Shared Function EligeEnBusqueda(Filtro As String, Valor As String, Clave As String) As Func(Of Form, Boolean)
+        Return Function(Fo)
+                   If Fo.GetType.Name <> "SearchWindow" Then Return False
+                   Dim Todos = Descendientes(Fo).ToList
+                   Todos.OfType(Of Button).First(Function(B) B.Name = "CmdClear").PerformClick()
+                   Dim Filtros = Todos.OfType(Of DGV).First
+                   Filtros.Rows.Cast(Of DGVRow).First(Function(R) CStr(R.Cells(0).Value) = Filtro).Cells(2).Value = Valor
+                   Todos.OfType(Of Button).First(Function(B) B.Name = "CmdBuscar").PerformClick()
+                   Dim It = Todos.OfType(Of System.Windows.Forms.ListView).First.Items.Cast(Of ListViewItem).FirstOrDefault(Function(I) I.Text.Trim = Clave)
+                   If It Is Nothing Then Return False
+                   It.Selected = True
+                   Todos.OfType(Of Button).First(Function(B) B.Name = "CmdOk").PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>An answer to DlgCuentaBanco: the bank, branch and account typed, the check digits left to it, accepted.</summary>
+    Private Shared Function CuentaBancaria(Fo As Form) As Boolean
+        If Fo.GetType.Name <> "DlgCuentaBanco" Then Return False
+        Ctl(Of Control)(Fo, "TxtBanco").Text = "2100"
+        Ctl(Of Control)(Fo, "TxtSucursal").Text = "0418"
+        Ctl(Of Control)(Fo, "TxtDC").Text = ""
+        Ctl(Of Control)(Fo, "TxtCuenta").Text = "0200051332"
+        Ctl(Of Button)(Fo, "CmdAceptar").PerformClick()
+        Return Fo.DialogResult = DialogResult.OK
+    End Function
 
     ''' <summary>
     ''' Runs an action that shows modal windows: message boxes are answered with their default button, any other
@@ -110,7 +197,9 @@ Public Class HandlersTests
                                        If Fo.AcceptButton IsNot Nothing Then Fo.AcceptButton.PerformClick() Else Fo.Close()
                                    Else
                                        Textos.Add(Fo.GetType.Name)
-                                       If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
+                                       ' Posted, so the tick returns and a message the answer opens is seen by the next tick.
+                                       Dim Esta = Fo
+                                       Fo.BeginInvoke(Sub() If Responde Is Nothing OrElse Not Responde(Esta) Then Esta.Close())
                                    End If
                                Next
                            End Sub
@@ -325,6 +414,111 @@ Public Class HandlersTests
             Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleAsientos WHERE Asiento IN (@p0, @p1) AND Punteado = 1", "J00001", "J00002")))
             Assert.False(CBool(Sql("SELECT Punteado FROM {E}.DetalleAsientos WHERE ID = @p0", "J000000003")))
             Assert.True(G.Rows.Cast(Of DGVRow).All(Function(R) CBool(R.Cells(Cl("ClRevisaB")).Value)))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmNuestrosBancos: the postal code gives the town (txtCP.TextChanged) and its towns on entry (cmbPoblacion.Enter);
+    ''' the town search (CmdSearchPobla, TPoblaciones.SearchEnded); a bank or an account that doesn't exist is shown
+    ''' (ValidationFails) and cleared when mended (Validated); F2 on the IBAN edits it in DlgCuentaBanco (PreviewEditValue).
+    ''' </summary>
+    <Fact>
+    Public Sub NuestrosBancosPoblacionBancoCuentasEIban()
+        CreaMaestros()
+        CreaPoblaciones()
+        Sql("DELETE FROM Main.Bancos WHERE ID = @p0", "J023")
+        Sql("INSERT INTO Main.Bancos (ID, Nombre) VALUES (@p0, @p1)", "J023", "BANCO J")
+        Dim Tesoreria = Cuenta("572", "923", "TESORERIA J")
+        Dim F = AbreVentana("MnuNuestrosBancos")
+        Try
+            Dim Errores = Campo(Of ErrorProvider)(F, "ErrorProvider")
+            Dim Cp = Ctl(Of Control)(F, "txtCP")
+            Dim Poblacion = Ctl(Of System.Windows.Forms.ComboBox)(F, "cmbPoblacion")
+            Cp.Focus()
+            Cp.Text = "J2301"
+            Assert.Contains(Poblacion.Text, {"VILLA J UNO", "VILLA J DOS"})
+            Assert.Equal("PROVINCIA J", Ctl(Of Control)(F, "cmbProvincia").Text)
+            Lanza(Poblacion, "OnEnter", EventArgs.Empty)
+            Assert.Equal({"VILLA J DOS", "VILLA J UNO"}, Poblacion.Items.Cast(Of Object).Select(Function(I) CStr(I).Trim).OrderBy(Function(I) I).ToArray)
+
+            Cp.Text = ""
+            Poblacion.Text = ""
+            Dim Vistos = ConMensajes(Sub() Lanza(Ctl(Of Control)(F, "CmdSearchPobla"), "OnClick", EventArgs.Empty),
+                                     EligeEnBusqueda("Código Postal", "J2301", "J23002"))
+            Assert.Equal({"SearchWindow"}, Vistos.ToArray)
+            Assert.Equal("J2301", Cp.Text)
+            Assert.Equal("VILLA J DOS", Poblacion.Text)
+
+            Assert.False(Deja(F, "txtCodBanco", "J999"))
+            Assert.Equal("El código de banco que ha indicado no existe en la base de datos.", Errores.GetError(Ctl(Of Control)(F, "txtCodBanco")))
+            Assert.True(Deja(F, "txtCodBanco", "J023"))
+            Assert.Equal("", Errores.GetError(Ctl(Of Control)(F, "txtCodBanco")))
+
+            Sql("DELETE FROM {E}.PGC WHERE ID = @p0", Tesoreria.Substring(0, Tesoreria.Length - 3) & "999")
+            Assert.False(Deja(F, "TxtCtaTesoreria", Tesoreria.Substring(0, Tesoreria.Length - 3) & "999"))
+            Assert.Equal("El Código de cuenta que ha indicado no existe en la base de datos.", Errores.GetError(Ctl(Of Control)(F, "TxtCtaTesoreria")))
+            Assert.True(Deja(F, "TxtCtaTesoreria", Tesoreria))
+            Assert.Equal("", Errores.GetError(Ctl(Of Control)(F, "TxtCtaTesoreria")))
+
+            Dim Iban = Ctl(Of Control)(F, "txtIBAN")
+            Muestra(Iban)
+            Iban.Focus()
+            Vistos = ConMensajes(Sub() Lanza(Iban, "OnKeyDown", New KeyEventArgs(Keys.F2)), AddressOf CuentaBancaria)
+            Assert.Equal({"DlgCuentaBanco"}, Vistos.ToArray)
+            Assert.Equal("ES9121000418450200051332", Iban.Text)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmEmpleados: a DNI left empty is shown (TxtDNI.ValidationFails), typed it gets its letter (Validating) and the
+    ''' mark goes (Validated); the postal code gives the town (TextChanged, CmdSearchCodPostal, SearchEnded); the account
+    ''' button edits the IBAN (CmdCuentaIBAN); the birth date gives the age and the pay amounts the net pay.
+    ''' </summary>
+    <Fact>
+    Public Sub UnEmpleadoMuestraSuDniYTomaPoblacionIbanEdadYLiquido()
+        CreaMaestros()
+        CreaPoblaciones()
+        Dim F = AbreVentana("MnuEmpleados")
+        Try
+            Dim Errores = Campo(Of ErrorProvider)(F, "ErrorProvider")
+            Dim Dni = Ctl(Of Control)(F, "TxtDNI")
+            Muestra(Dni)
+            Ctl(Of Control)(F, "TxtNombre").Focus()
+            Dim Ce As New System.ComponentModel.CancelEventArgs
+            Lanza(Dni, "OnValidating", Ce)
+            Assert.True(Ce.Cancel)
+            Assert.Equal("Debe indicar el NIF/DNI del Empleado.", Errores.GetError(Dni))
+            Assert.True(Deja(F, "TxtDNI", "22222223"))
+            Assert.Equal("22222223Z", Dni.Text)
+            Assert.Equal("", Errores.GetError(Dni))
+
+            Dim Poblacion = Ctl(Of Control)(F, "CmbPoblacion")
+            Assert.True(Deja(F, "TxtCodPostal", "J2301"))
+            Assert.Contains(Poblacion.Text, {"VILLA J UNO", "VILLA J DOS"})
+            Assert.Equal("PROVINCIA J", Ctl(Of Control)(F, "CmbProvincia").Text)
+            Dim Vistos = ConMensajes(Sub() Lanza(Ctl(Of Control)(F, "CmdSearchCodPostal"), "OnClick", EventArgs.Empty),
+                                     EligeEnBusqueda("Código Postal", "J2301", "J23002"))
+            Assert.Equal({"SearchWindow"}, Vistos.ToArray)
+            Assert.Equal("VILLA J DOS", Poblacion.Text)
+
+            Dim Iban = Ctl(Of Control)(F, "TxtCuentaIBAN")
+            Muestra(Iban)
+            Vistos = ConMensajes(Sub() Lanza(Ctl(Of Control)(F, "CmdCuentaIBAN"), "OnClick", EventArgs.Empty), AddressOf CuentaBancaria)
+            Assert.Equal({"DlgCuentaBanco"}, Vistos.ToArray)
+            Assert.Equal("ES9121000418450200051332", Iban.Text)
+
+            Dim Nacimiento As Object = Ctl(Of Control)(F, "TxtFechaNacimiento")
+            Nacimiento.DateValue = Today.AddYears(-30).AddDays(1)
+            Assert.Equal(29D, CDec(CObj(Ctl(Of Control)(F, "TxtEdad")).Value))
+            Dim Nomina As Object = Ctl(Of Control)(F, "TxtImporteNomina")
+            Dim Complementos As Object = Ctl(Of Control)(F, "TxtImporteComplementos")
+            Nomina.Value = 1000D
+            Complementos.Value = 250.5D
+            Assert.Equal(1250.5D, CDec(CObj(Ctl(Of Control)(F, "TxtImporteLiquido")).Value))
         Finally
             Cerrar(F)
         End Try
