@@ -524,6 +524,69 @@ Public Class HandlersTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' FrmImpuestos: F3 on an account box lists only the accounts of its group (Searching) and the one chosen is taken;
+    ''' an account that doesn't exist is shown (ValidationFails) and the mark goes when mended (Validated); a rate
+    ''' typed without its date is shown on the date (DgvImpuestos.CellValidationFails) until the date is given
+    ''' (CellValidated); an empty name is shown.
+    ''' </summary>
+    <Fact>
+    Public Sub TiposDeIvaBuscanSusCuentasYMuestranLoQueFalta()
+        CreaMaestros()
+        Dim Repercutido = Cuenta("477", "0923", "IVA REPERCUTIDO J")
+        Dim Otra = Cuenta("700", "0923", "VENTAS J")
+        Dim Falta = "477" & "9923".PadLeft(Repercutido.Length - 3, "0"c)
+        Sql("DELETE FROM {E}.PGC WHERE ID = @p0", Falta)
+        Dim F = AbreVentana("MnuTiposIva")
+        Try
+            Dim Errores = Campo(Of ErrorProvider)(F, "ErrorProvider")
+            Dim Caja = Ctl(Of Control)(F, "TxtCtaIvaVentas")
+            Muestra(Caja)
+            Caja.Focus()
+            Dim Listadas As New List(Of String)
+            Dim Vistos = ConMensajes(Sub() Lanza(Caja, "OnKeyDown", New KeyEventArgs(Keys.F3)),
+                                     Function(Fo)
+                                         If Fo.GetType.Name <> "FrmSmallList" Then Return False
+                                         Dim Lista = Descendientes(Fo).OfType(Of System.Windows.Forms.ListView).First
+                                         Listadas.AddRange(Lista.Items.Cast(Of ListViewItem).Select(Function(I) I.Text.Trim))
+                                         Dim It = Lista.Items.Cast(Of ListViewItem).FirstOrDefault(Function(I) I.Text.Trim = Repercutido)
+                                         If It Is Nothing Then Return False
+                                         It.Selected = True
+                                         Fo.DialogResult = DialogResult.OK
+                                         Return True
+                                     End Function)
+            Assert.Equal({"FrmSmallList"}, Vistos.ToArray)
+            Assert.Contains(Repercutido, Listadas)
+            Assert.DoesNotContain(Otra, Listadas)
+            Assert.True(Listadas.All(Function(C) C.StartsWith("477")), String.Join(", ", Listadas))
+            Assert.Equal(Repercutido, Caja.Text)
+
+            Assert.False(Deja(F, "TxtCtaIvaVentas", Falta))
+            Assert.Equal("La cuenta contable proporcionada no existe en la base de datos.", Errores.GetError(Caja))
+            Assert.True(Deja(F, "TxtCtaIvaVentas", Repercutido))
+            Assert.Equal("", Errores.GetError(Caja))
+
+            Dim G = Ctl(Of DGV)(F, "DgvImpuestos")
+            Muestra(G)
+            Celda(G, 0, "ClIVA", 21D, Acepta:=False)
+            Assert.Equal("Debe indicar la fecha desde la que se aplican los porcentajes o eliminar la fila.", G.Rows(0).Cells(Col(G, "ClFecha")).ErrorText)
+            Celda(G, 0, "ClFecha", Today)
+            Assert.True(String.IsNullOrEmpty(G.Rows(0).Cells(Col(G, "ClFecha")).ErrorText))
+
+            Dim Nombre = Ctl(Of Control)(F, "TxtNombre")
+            Muestra(Nombre)
+            Caja.Focus()
+            Dim Ce As New System.ComponentModel.CancelEventArgs
+            Lanza(Nombre, "OnValidating", Ce)
+            Assert.True(Ce.Cancel)
+            Assert.Equal("Debe indicar un nombre para el tipo de IVA.", Errores.GetError(Nombre))
+            Assert.True(Deja(F, "TxtNombre", "IVA J"))
+            Assert.Equal("", Errores.GetError(Nombre))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
     Private Shared Iterator Function Descendientes(C As Control) As IEnumerable(Of Control)
         For Each H As Control In C.Controls
             Yield H

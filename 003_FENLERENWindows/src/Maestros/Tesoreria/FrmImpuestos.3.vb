@@ -7,6 +7,13 @@ Partial Public Class FrmImpuestos
 
     ' Validation and account search of the tax form, in the way of FrmConfiguracion and FrmCajas.
 
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        ' The designer leaves the account lookup with no code length, which cuts every code typed to nothing: it takes
+        ' the company's, as FrmConciliacionBancaria does.
+        TPgc.MaxIdLenght = CByte(Preferences.CurrentEmpresa.PgcChars)
+        MyBase.OnLoad(e)
+    End Sub
+
     Private Sub ClearErrorText(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNombre.Validated, TxtCtaCompras.Validated, TxtCtaComprasBI.Validated, TxtCtaComprasEx.Validated, TxtCtaIvaCompras.Validated, TxtCtaIvaNoDed.Validated, TxtCtaIvaRepercutidoBI.Validated, TxtCtaIvaSoportadoBI.Validated, TxtCtaIvaSoportadoEx.Validated, TxtCtaIvaVentas.Validated, TxtCtaReqCompras.Validated, TxtCtaReqVentas.Validated, TxtCtaVentas.Validated, TxtCtaVentasBI.Validated, TxtCtaVentasEx.Validated, TxtCtaVentasRectificativas.Validated, TxtCtaVentasUeRectificativas.Validated
         ErrorProvider.SetError(DirectCast(sender, Control), Nothing)
     End Sub
