@@ -90,7 +90,8 @@ Public Class HandlersTests
         Dim Ce As New System.ComponentModel.CancelEventArgs
         Lanza(G, "OnValidating", Ce)
         Assert.True(Ce.Cancel = Not Acepta, Columna & " = " & CStr(Valor) & If(Acepta, " no se aceptó", " se aceptó"))
-        If Acepta Then Lanza(G, "OnValidated", EventArgs.Empty)
+        ' Kept back, it is left as the user leaves it (Escape) to go on with another cell.
+        If Acepta Then Lanza(G, "OnValidated", EventArgs.Empty) Else G.CancelEdit()
     End Sub
 
     Private Shared Function Col(G As DGV, Nombre As String) As Integer
@@ -582,6 +583,49 @@ Public Class HandlersTests
             Assert.Equal("Debe indicar un nombre para el tipo de IVA.", Errores.GetError(Nombre))
             Assert.True(Deja(F, "TxtNombre", "IVA J"))
             Assert.Equal("", Errores.GetError(Nombre))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmFacturasRecibidas: the postal code typed gives the town (TxtCodPostal.TextChanged), the town search fills it
+    ''' (CmdSearchPobla, SearchEnded); a line's base gives its VAT and total and the invoice's total (DgvDetalle
+    ''' CellValueChanged), a surcharge the regime doesn't allow is kept back with its reason (CellValidating), and an
+    ''' unknown VAT code is shown (CellValidationFails).
+    ''' </summary>
+    <Fact>
+    Public Sub UnaFacturaRecibidaTomaPoblacionYCalculaSusLineas()
+        CreaMaestros()
+        CreaPoblaciones()
+        Dim F = AbreVentana("MnuFactRecb")
+        Try
+            Dim Poblacion = Ctl(Of Control)(F, "CmbPoblacion")
+            Assert.True(Deja(F, "TxtCodPostal", "J2301"))
+            Assert.Contains(Poblacion.Text, {"VILLA J UNO", "VILLA J DOS"})
+            Assert.Equal("PROVINCIA J", Ctl(Of Control)(F, "CmbProvincia").Text)
+            Dim Vistos = ConMensajes(Sub() Lanza(Ctl(Of Control)(F, "CmdSearchPobla"), "OnClick", EventArgs.Empty),
+                                     EligeEnBusqueda("Código Postal", "J2301", "J23002"))
+            Assert.Equal({"SearchWindow"}, Vistos.ToArray)
+            Assert.Equal("VILLA J DOS", Poblacion.Text)
+
+            Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbRegimenIva").SelectedIndex = FENLEREN.Data.Maestros.Clientes.RegimenesDeIva.RegimenGeneral
+            Dim G = Ctl(Of DGV)(F, "DgvDetalle")
+            Muestra(G)
+            Celda(G, 0, "ClIVA", "01")
+            Celda(G, 0, "ClBase", 100D)
+            Assert.Equal(21D, CDec(G.Rows(0).Cells(Col(G, "ClImpIVA")).Value))
+            Assert.Equal(0D, CDec(G.Rows(0).Cells(Col(G, "ClImpReq")).Value))
+            Assert.Equal(121D, CDec(G.Rows(0).Cells(Col(G, "ClImpTotal")).Value))
+            Assert.Equal(121D, CDec(CObj(Ctl(Of Control)(F, "TxtTotal")).Value))
+            Celda(G, 0, "ClRetencion", 15D)
+            Assert.Equal(106D, CDec(G.Rows(0).Cells(Col(G, "ClImpTotal")).Value))
+            Assert.Equal(106D, CDec(CObj(Ctl(Of Control)(F, "TxtTotal")).Value))
+
+            Celda(G, 0, "ClImpReq", 5.2D, Acepta:=False)
+            Assert.StartsWith("No se puede indicar un importe para el recargo de equivalencia", G.Rows(0).Cells(Col(G, "ClImpReq")).ErrorText)
+            Celda(G, 0, "ClIVA", "J9", Acepta:=False)
+            Assert.Equal("No se ha encontrado el código de IVA proporcionado.", G.Rows(0).Cells(Col(G, "ClIVA")).ErrorText)
         Finally
             Cerrar(F)
         End Try
