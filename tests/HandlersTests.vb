@@ -347,6 +347,43 @@ Public Class HandlersTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' ChkNoFacturable.CheckedChanged: a note ticked not invoiceable can't be linked to an invoice (CmdVincular off), nor
+    ''' invoiced (TsFacturar says why); saved and read again it stays so, and unticked it can be linked again.
+    ''' </summary>
+    <Fact>
+    Public Sub UnAlbaranNoFacturableNoSeVinculaNiSeFactura()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuAlbaranesVenta")
+        Try
+            Dim DF = DirectCast(F, DataForm)
+            Dim Id = AlbaranGrabado(F)
+            Dim Chk = Ctl(Of System.Windows.Forms.CheckBox)(F, "ChkNoFacturable")
+            Dim Vincular = Campo(Of ToolStripItem)(F, "CmdVincular")
+            Assert.True(Vincular.Enabled)
+            Muestra(Chk)
+            Lanza(Chk, "OnClick", EventArgs.Empty)
+            Assert.True(Chk.Checked)
+            Assert.False(Vincular.Enabled)
+            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "TsFacturar").PerformClick())
+            Assert.True(Vistos.Count = 1 AndAlso Vistos(0).Contains("El albarán está marcado como no facturable."), String.Join(" | ", Vistos))
+            Vistos = ConMensajes(Sub() Assert.True(DF.Save(), DF.DB.ICONN.LastErrorMsg?.Message))
+            Assert.Empty(Vistos)
+            Assert.True(CBool(Sql("SELECT NoFacturable FROM {E}.AlbaranesVenta WHERE ID = @p0", Id)))
+            Assert.True(IsDBNull(Sql("SELECT Factura FROM {E}.AlbaranesVenta WHERE ID = @p0", Id)))
+
+            Escribe(F, DF.IDTextBox.Name, "")
+            Assert.True(Vincular.Enabled)
+            Escribe(F, DF.IDTextBox.Name, Id)
+            Assert.True(Chk.Checked)
+            Assert.False(Vincular.Enabled)
+            Lanza(Chk, "OnClick", EventArgs.Empty)
+            Assert.True(Vincular.Enabled)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub UnExtractoCSB43SeCargaYSePunteaContraElMayor()
         CreaMaestros()

@@ -825,6 +825,12 @@ Namespace Movimientos.Ventas
             If Not IsLoading Then CalculaTotales()
         End Sub
 
+        Private Sub ChkNoFacturable_CheckedChanged(sender As Object, e As EventArgs) Handles ChkNoFacturable.CheckedChanged
+            ' A note marked not invoiceable is kept from an invoice: it can't be linked to one (TsFacturar tells why it
+            ' won't invoice it).
+            CmdVincular.Enabled = Not ChkNoFacturable.Checked
+        End Sub
+
         Protected Overridable Sub CalculaPortes()
             ' Carriage is recalculated only when a carrier is set, as in FrmPedidosClientes.
             If TxtTransportista.Text <> String.Empty Then
