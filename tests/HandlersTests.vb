@@ -514,14 +514,20 @@ Public Class HandlersTests
     ''' <summary>
     ''' FrmEmpleados: a DNI left empty is shown (TxtDNI.ValidationFails), typed it gets its letter (Validating) and the
     ''' mark goes (Validated); the postal code gives the town (TextChanged, CmdSearchCodPostal, SearchEnded); the account
-    ''' button edits the IBAN (CmdCuentaIBAN); the birth date gives the age and the pay amounts the net pay.
+    ''' button edits the IBAN (CmdCuentaIBAN); the birth date gives the age and the pay amounts the net pay; saved, the
+    ''' absences tab brought forward reads the absences again (MainTabControl.SelectedIndexChanged).
     ''' </summary>
     <Fact>
     Public Sub UnEmpleadoMuestraSuDniYTomaPoblacionIbanEdadYLiquido()
         CreaMaestros()
         CreaPoblaciones()
+        Sql("DELETE FROM {E}.Empleados_Ausencias WHERE Empleado = @p0", "J23001")
+        Sql("DELETE FROM {E}.Empleados WHERE ID = @p0", "J23001")
         Dim F = AbreVentana("MnuEmpleados")
         Try
+            Dim DF = DirectCast(F, DataForm)
+            DF.IDTextBox.Text = "J23001"
+            Assert.True(DF.IDTextBox.Validar())
             Dim Errores = Campo(Of ErrorProvider)(F, "ErrorProvider")
             Dim Dni = Ctl(Of Control)(F, "TxtDNI")
             Muestra(Dni)
@@ -557,6 +563,17 @@ Public Class HandlersTests
             Nomina.Value = 1000D
             Complementos.Value = 250.5D
             Assert.Equal(1250.5D, CDec(CObj(Ctl(Of Control)(F, "TxtImporteLiquido")).Value))
+
+            ' Saved, an absence recorded elsewhere shows when the absences tab is brought forward.
+            Ctl(Of Control)(F, "TxtNombre").Text = "EMPLEADO J"
+            Assert.True(DF.Save(), DF.DB.ICONN.LastErrorMsg?.Message)
+            Assert.Equal("22222223Z", CStr(Sql("SELECT DNI FROM {E}.Empleados WHERE ID = @p0", "J23001")).Trim)
+            Sql("INSERT INTO {E}.Empleados_Ausencias (ID, Empleado, Tipo, Ejercicio, DesdeFecha, HastaFecha, ComputoDias, Notas) VALUES (@p0, @p0, 0, @p1, @p2, @p2, 1, @p3)",
+                "J23001", "2026", New Date(2026, 5, 4), "AUSENCIA J")
+            Dim Lista = Ctl(Of System.Windows.Forms.ListView)(F, "LstAusencias")
+            Assert.Equal(0, Lista.Items.Count)
+            Muestra(Lista)
+            Assert.Equal({"AUSENCIA J"}, Lista.Items.Cast(Of ListViewItem).Select(Function(I) I.SubItems(3).Text).ToArray)
         Finally
             Cerrar(F)
         End Try

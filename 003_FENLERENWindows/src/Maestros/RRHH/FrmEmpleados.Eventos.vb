@@ -133,6 +133,12 @@ Partial Public Class FrmEmpleados
         End If
     End Sub
 
+    Private Sub MainTabControl_SelectedIndexChanged(sender As Object, e As EventArgs) Handles MainTabControl.SelectedIndexChanged
+        ' The absences are read again when their tab is brought forward, so they show those recorded elsewhere (as
+        ' FrmFacturasVenta reloads its documents on a tab change).
+        If MainTabControl.SelectedTab Is TbpAusencias Then LoadAusencias()
+    End Sub
+
     Private Sub LstAusencias_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LstAusencias.SelectedIndexChanged
         ' Edit and delete need a selected absence.
         TsEditAusencia.Enabled = LstAusencias.SelectedItems.Count > 0
