@@ -515,13 +515,16 @@ Public Class HandlersTests
     ''' FrmEmpleados: a DNI left empty is shown (TxtDNI.ValidationFails), typed it gets its letter (Validating) and the
     ''' mark goes (Validated); the postal code gives the town (TextChanged, CmdSearchCodPostal, SearchEnded); the account
     ''' button edits the IBAN (CmdCuentaIBAN); the birth date gives the age and the pay amounts the net pay; saved, the
-    ''' absences tab brought forward reads the absences again (MainTabControl.SelectedIndexChanged).
+    ''' absences tab brought forward reads the absences again (MainTabControl.SelectedIndexChanged). A contact's bad e-mail
+    ''' is kept back (DGVContactos.CellValidating) and the contact is saved and read back with the employee; a licence
+    ''' with no type is shown (DgvCarnets.CellValidationFails).
     ''' </summary>
     <Fact>
     Public Sub UnEmpleadoMuestraSuDniYTomaPoblacionIbanEdadYLiquido()
         CreaMaestros()
         CreaPoblaciones()
         Sql("DELETE FROM {E}.Empleados_Ausencias WHERE Empleado = @p0", "J23001")
+        Sql("DELETE FROM {E}.Contactos WHERE Empleado = @p0", "J23001")
         Sql("DELETE FROM {E}.Empleados WHERE ID = @p0", "J23001")
         Dim F = AbreVentana("MnuEmpleados")
         Try
@@ -548,6 +551,17 @@ Public Class HandlersTests
                                      EligeEnBusqueda("Código Postal", "J2301", "J23002"))
             Assert.Equal({"SearchWindow"}, Vistos.ToArray)
             Assert.Equal("VILLA J DOS", Poblacion.Text)
+            Lanza(Poblacion, "OnEnter", EventArgs.Empty)
+            Assert.Equal({"VILLA J DOS", "VILLA J UNO"}, DirectCast(Poblacion, System.Windows.Forms.ComboBox).Items.Cast(Of Object).Select(Function(I) CStr(I).Trim).OrderBy(Function(I) I).ToArray)
+
+            ' A contact's e-mail that is not one is kept back with its reason; a good one clears it.
+            Dim Contactos = Ctl(Of DGV)(F, "DGVContactos")
+            Muestra(Contactos)
+            Celda(Contactos, 0, "CLContactosNombre", "CONTACTO J")
+            Celda(Contactos, 0, "ClContactoMail", "no es correo", Acepta:=False)
+            Assert.StartsWith("El Formato del Correo electrónico no parece correcto", Contactos.Rows(0).Cells(Col(Contactos, "ClContactoMail")).ErrorText)
+            Celda(Contactos, 0, "ClContactoMail", "empleado.j@ejemplo.es")
+            Assert.True(String.IsNullOrEmpty(Contactos.Rows(0).Cells(Col(Contactos, "ClContactoMail")).ErrorText))
 
             Dim Iban = Ctl(Of Control)(F, "TxtCuentaIBAN")
             Muestra(Iban)
@@ -574,6 +588,16 @@ Public Class HandlersTests
             Assert.Equal(0, Lista.Items.Count)
             Muestra(Lista)
             Assert.Equal({"AUSENCIA J"}, Lista.Items.Cast(Of ListViewItem).Select(Function(I) I.SubItems(3).Text).ToArray)
+            Assert.Equal("CONTACTO J", CStr(Sql("SELECT Nombre FROM {E}.Contactos WHERE Empleado = @p0", "J23001")))
+            Escribe(F, DF.IDTextBox.Name, "")
+            Escribe(F, DF.IDTextBox.Name, "J23001")
+            Assert.Equal({"CONTACTO J"}, Contactos.Rows.Cast(Of DGVRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells(Col(Contactos, "CLContactosNombre")).Value)).ToArray)
+
+            ' A licence with no type is shown on its type (DgvCarnets.CellValidationFails).
+            Dim Carnets = Ctl(Of DGV)(F, "DgvCarnets")
+            Muestra(Carnets)
+            Celda(Carnets, 0, "ClValidezCarnet", Today.AddYears(5), Acepta:=False)
+            Assert.Equal("Este campo no puede quedar en blanco. Proporcione un valor o elimine la fila.", Carnets.Rows(0).Cells(Col(Carnets, "ClTipoCarnet")).ErrorText)
         Finally
             Cerrar(F)
         End Try
@@ -662,6 +686,8 @@ Public Class HandlersTests
                                      EligeEnBusqueda("Código Postal", "J2301", "J23002"))
             Assert.Equal({"SearchWindow"}, Vistos.ToArray)
             Assert.Equal("VILLA J DOS", Poblacion.Text)
+            Lanza(Poblacion, "OnEnter", EventArgs.Empty)
+            Assert.Equal({"VILLA J DOS", "VILLA J UNO"}, DirectCast(Poblacion, System.Windows.Forms.ComboBox).Items.Cast(Of Object).Select(Function(I) CStr(I).Trim).OrderBy(Function(I) I).ToArray)
 
             Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbRegimenIva").SelectedIndex = FENLEREN.Data.Maestros.Clientes.RegimenesDeIva.RegimenGeneral
             Dim G = Ctl(Of DGV)(F, "DgvDetalle")
@@ -680,6 +706,8 @@ Public Class HandlersTests
             Assert.StartsWith("No se puede indicar un importe para el recargo de equivalencia", G.Rows(0).Cells(Col(G, "ClImpReq")).ErrorText)
             Celda(G, 0, "ClIVA", "J9", Acepta:=False)
             Assert.Equal("No se ha encontrado el código de IVA proporcionado.", G.Rows(0).Cells(Col(G, "ClIVA")).ErrorText)
+            Celda(G, 0, "ClIVA", "02")
+            Assert.True(String.IsNullOrEmpty(G.Rows(0).Cells(Col(G, "ClIVA")).ErrorText))
         Finally
             Cerrar(F)
         End Try

@@ -12,6 +12,13 @@ Partial Public Class FrmEmpleados
     ' row of TAusencias (Empleados_Ausencias) of the employee shown, edited in DlgAusencias, grouped by year
     ' (Ejercicio) in DCAusencias with its days added up in DCTotales.
 
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        ' The contacts grid holds the contacts of the employee shown (Contactos.Empleado), as FrmClientes' holds the
+        ' customer's: without the link its contacts were saved with no employee and not read back with it.
+        TContactos.FieldCollection("Empleado").IsForeignKey = True
+        MyBase.OnLoad(e)
+    End Sub
+
     Protected Overrides Sub OnDBLoadFields(ByVal e As System.EventArgs)
         LoadAusencias()
         MyBase.OnDBLoadFields(e)
