@@ -461,6 +461,7 @@ Public Class HandlersTests
     ''' FrmNuestrosBancos: the postal code gives the town (txtCP.TextChanged) and its towns on entry (cmbPoblacion.Enter);
     ''' the town search (CmdSearchPobla, TPoblaciones.SearchEnded); a bank or an account that doesn't exist is shown
     ''' (ValidationFails) and cleared when mended (Validated); F2 on the IBAN edits it in DlgCuentaBanco (PreviewEditValue).
+    ''' Saved, the bank's contact belongs to it and is read back with it.
     ''' </summary>
     <Fact>
     Public Sub NuestrosBancosPoblacionBancoCuentasEIban()
@@ -469,8 +470,13 @@ Public Class HandlersTests
         Sql("DELETE FROM Main.Bancos WHERE ID = @p0", "J023")
         Sql("INSERT INTO Main.Bancos (ID, Nombre) VALUES (@p0, @p1)", "J023", "BANCO J")
         Dim Tesoreria = Cuenta("572", "923", "TESORERIA J")
+        Sql("DELETE FROM {E}.Contactos WHERE NuestroBanco = @p0", "J023")
+        Sql("DELETE FROM {E}.Bancos WHERE ID = @p0", "J023")
         Dim F = AbreVentana("MnuNuestrosBancos")
         Try
+            Dim DF = DirectCast(F, DataForm)
+            DF.IDTextBox.Text = "J023"
+            Assert.True(DF.IDTextBox.Validar())
             Dim Errores = Campo(Of ErrorProvider)(F, "ErrorProvider")
             Dim Cp = Ctl(Of Control)(F, "txtCP")
             Dim Poblacion = Ctl(Of System.Windows.Forms.ComboBox)(F, "cmbPoblacion")
@@ -506,6 +512,18 @@ Public Class HandlersTests
             Vistos = ConMensajes(Sub() Lanza(Iban, "OnKeyDown", New KeyEventArgs(Keys.F2)), AddressOf CuentaBancaria)
             Assert.Equal({"DlgCuentaBanco"}, Vistos.ToArray)
             Assert.Equal("ES9121000418450200051332", Iban.Text)
+
+            ' The bank saved with a contact: the contact belongs to it and is read back with it.
+            Dim Contactos = Ctl(Of DGV)(F, "DGVContactos")
+            Muestra(Contactos)
+            Celda(Contactos, 0, "CLContactosNombre", "CONTACTO BANCO J")
+            Vistos = ConMensajes(Sub() Assert.True(DF.Save(), DF.DB.ICONN.LastErrorMsg?.Message))
+            Assert.Empty(Vistos)
+            Assert.Equal("ES9121000418450200051332", CStr(Sql("SELECT IBAN FROM {E}.Bancos WHERE ID = @p0", "J023")))
+            Assert.Equal("CONTACTO BANCO J", CStr(Sql("SELECT Nombre FROM {E}.Contactos WHERE NuestroBanco = @p0", "J023")))
+            Escribe(F, DF.IDTextBox.Name, "")
+            Escribe(F, DF.IDTextBox.Name, "J023")
+            Assert.Equal({"CONTACTO BANCO J"}, Contactos.Rows.Cast(Of DGVRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells(Col(Contactos, "CLContactosNombre")).Value)).ToArray)
         Finally
             Cerrar(F)
         End Try

@@ -6,6 +6,13 @@ Partial Class FrmNuestrosBancos
     ' Handlers of the own-banks form, written after FrmAlmacenes (postal code and town), FrmCajas
     ' (account fields) and FrmRPagos (IBAN dialog).
 
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        ' The contacts grid holds the contacts of the bank shown (Contactos.NuestroBanco), as FrmClientes' holds the
+        ' customer's: without the link its contacts were saved with no bank and not read back with it.
+        TContactos.FieldCollection("NuestroBanco").IsForeignKey = True
+        MyBase.OnLoad(e)
+    End Sub
+
 #Region "Validaciones"
 
     Private Sub ClearErrorText(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodBanco.Validated, TxtCtaComisiones.Validated, TxtCtaCorreo.Validated, TxtCtaDevEfectos.Validated, TxtCtaDtoEfectos.Validated, TxtCtaInteres.Validated, TxtCtaSuplidos.Validated, TxtCtaTesoreria.Validated
