@@ -372,9 +372,9 @@ Public Class HandlersTests
             Assert.True(CBool(Sql("SELECT NoFacturable FROM {E}.AlbaranesVenta WHERE ID = @p0", Id)))
             Assert.True(IsDBNull(Sql("SELECT Factura FROM {E}.AlbaranesVenta WHERE ID = @p0", Id)))
 
-            Escribe(F, DF.IDTextBox.Name, "")
+            Assert.Empty(ConMensajes(Sub() Escribe(F, DF.IDTextBox.Name, "")))
             Assert.True(Vincular.Enabled)
-            Escribe(F, DF.IDTextBox.Name, Id)
+            Assert.Empty(ConMensajes(Sub() Escribe(F, DF.IDTextBox.Name, Id)))
             Assert.True(Chk.Checked)
             Assert.False(Vincular.Enabled)
             Lanza(Chk, "OnClick", EventArgs.Empty)
@@ -521,8 +521,11 @@ Public Class HandlersTests
             Assert.Empty(Vistos)
             Assert.Equal("ES9121000418450200051332", CStr(Sql("SELECT IBAN FROM {E}.Bancos WHERE ID = @p0", "J023")))
             Assert.Equal("CONTACTO BANCO J", CStr(Sql("SELECT Nombre FROM {E}.Contactos WHERE NuestroBanco = @p0", "J023")))
-            Escribe(F, DF.IDTextBox.Name, "")
-            Escribe(F, DF.IDTextBox.Name, "J023")
+            ' Another record and back, as the user moves between them (no message may come up).
+            Assert.Empty(ConMensajes(Sub()
+                                         Escribe(F, DF.IDTextBox.Name, "")
+                                         Escribe(F, DF.IDTextBox.Name, "J023")
+                                     End Sub))
             Assert.Equal({"CONTACTO BANCO J"}, Contactos.Rows.Cast(Of DGVRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells(Col(Contactos, "CLContactosNombre")).Value)).ToArray)
         Finally
             Cerrar(F)
@@ -598,7 +601,7 @@ Public Class HandlersTests
 
             ' Saved, an absence recorded elsewhere shows when the absences tab is brought forward.
             Ctl(Of Control)(F, "TxtNombre").Text = "EMPLEADO J"
-            Assert.True(DF.Save(), DF.DB.ICONN.LastErrorMsg?.Message)
+            Assert.Empty(ConMensajes(Sub() Assert.True(DF.Save(), DF.DB.ICONN.LastErrorMsg?.Message)))
             Assert.Equal("22222223Z", CStr(Sql("SELECT DNI FROM {E}.Empleados WHERE ID = @p0", "J23001")).Trim)
             Sql("INSERT INTO {E}.Empleados_Ausencias (ID, Empleado, Tipo, Ejercicio, DesdeFecha, HastaFecha, ComputoDias, Notas) VALUES (@p0, @p0, 0, @p1, @p2, @p2, 1, @p3)",
                 "J23001", "2026", New Date(2026, 5, 4), "AUSENCIA J")
@@ -607,8 +610,11 @@ Public Class HandlersTests
             Muestra(Lista)
             Assert.Equal({"AUSENCIA J"}, Lista.Items.Cast(Of ListViewItem).Select(Function(I) I.SubItems(3).Text).ToArray)
             Assert.Equal("CONTACTO J", CStr(Sql("SELECT Nombre FROM {E}.Contactos WHERE Empleado = @p0", "J23001")))
-            Escribe(F, DF.IDTextBox.Name, "")
-            Escribe(F, DF.IDTextBox.Name, "J23001")
+            ' Another record and back, as the user moves between them (no message may come up).
+            Assert.Empty(ConMensajes(Sub()
+                                         Escribe(F, DF.IDTextBox.Name, "")
+                                         Escribe(F, DF.IDTextBox.Name, "J23001")
+                                     End Sub))
             Assert.Equal({"CONTACTO J"}, Contactos.Rows.Cast(Of DGVRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells(Col(Contactos, "CLContactosNombre")).Value)).ToArray)
 
             ' A licence with no type is shown on its type (DgvCarnets.CellValidationFails).
