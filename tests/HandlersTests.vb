@@ -52,19 +52,6 @@ Public Class HandlersTests
         VentanaPrincipal()
     End Sub
 
-    Private Shared Function Ctl(Of T As Control)(F As Control, Nombre As String) As T
-        Dim C = F.Controls.Find(Nombre, True)
-        Assert.True(C.Length > 0, "No hay control " & Nombre)
-        Return DirectCast(C(0), T)
-    End Function
-
-    ''' <summary>A designer field of the form (toolbar buttons, which Controls.Find can't reach).</summary>
-    Private Shared Function Campo(Of T)(F As Object, Nombre As String) As T
-        Dim P = F.GetType.GetProperty(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-        Assert.True(P IsNot Nothing, "No hay campo " & Nombre)
-        Return DirectCast(P.GetValue(F), T)
-    End Function
-
     ''' <summary>Raises a control's event as the user's action does (OnEnter, OnValidating...).</summary>
     Private Shared Sub Lanza(C As Control, Metodo As String, Args As EventArgs)
         GetType(Control).GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {Args})
@@ -93,10 +80,6 @@ Public Class HandlersTests
         ' Kept back, it is left as the user leaves it (Escape) to go on with another cell.
         If Acepta Then Lanza(G, "OnValidated", EventArgs.Empty) Else G.CancelEdit()
     End Sub
-
-    Private Shared Function Col(G As DGV, Nombre As String) As Integer
-        Return G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = Nombre).ColumnIndex
-    End Function
 
     ''' <summary>Brings forward the tab pages that hold the control, as the user does before typing in it.</summary>
     Private Shared Sub Muestra(C As Control)
@@ -180,50 +163,6 @@ Public Class HandlersTests
         Return Fo.DialogResult = DialogResult.OK
     End Function
 
-    ''' <summary>
-    ''' Runs an action that shows modal windows: message boxes are answered with their default button, any other
-    ''' dialog is given to Responde (True when it closed it) or else closed. Gives the texts and dialog names seen.
-    ''' </summary>
-    Private Shared Function ConMensajes(Accion As Action, Optional Responde As Func(Of Form, Boolean) = Nothing) As List(Of String)
-        Dim Textos As New List(Of String)
-        Dim T As New Timer With {.Interval = 300}
-        Dim Vistos As New HashSet(Of Form)
-        AddHandler T.Tick, Sub()
-                               For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If Not Fo.Modal OrElse Not Fo.Visible OrElse Vistos.Contains(Fo) Then Continue For
-                                   Vistos.Add(Fo)
-                                   Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
-                                   If Texto IsNot Nothing Then
-                                       Textos.Add(Fo.Text & ": " & CStr(Texto))
-                                       If Fo.AcceptButton IsNot Nothing Then Fo.AcceptButton.PerformClick() Else Fo.Close()
-                                   Else
-                                       Textos.Add(Fo.GetType.Name)
-                                       ' Posted, so the tick returns and a message the answer opens is seen by the next tick.
-                                       Dim Esta = Fo
-                                       Fo.BeginInvoke(Sub() If Responde Is Nothing OrElse Not Responde(Esta) Then Esta.Close())
-                                   End If
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            Accion()
-        Finally
-            T.Stop()
-            T.Dispose()
-        End Try
-        Return Textos
-    End Function
-
-    Private Shared Sub Cerrar(F As Form)
-        If TypeOf F Is DataForm Then DirectCast(F, DataForm).Modified = False
-        ConMensajes(Sub() Cierra(F))
-    End Sub
-
-    Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
-        Dim Ps = Valores.Select(Function(v, i) New System.Data.SqlClient.SqlParameter("@p" & i, v)).ToArray
-        Return GlobalCompoments.Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", GlobalCompoments.Preferences.CurrentSchema), Ps)
-    End Function
-
     ''' <summary>A new delivery note of J00001 with J0001 x 3, saved from its window. Gives its ID.</summary>
     Private Shared Function AlbaranGrabado(F As Form) As String
         Dim DF = DirectCast(F, DataForm)
@@ -296,7 +235,7 @@ Public Class HandlersTests
 
             ' CmdPrintEtiquetas: DlgImprimirEtiquetasArt gets one row per line, with its units.
             Dim Filas As New List(Of String)
-            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "CmdPrintEtiquetas").PerformClick(),
+            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "CmdPrintEtiquetas").PerformClick(), Responde:=
                                      Function(Dlg)
                                          If Dlg.GetType.Name <> "DlgImprimirEtiquetasArt" Then Return False
                                          For Each R As DGVRow In Ctl(Of DGV)(Dlg, "DgvArticulos").Rows
@@ -308,7 +247,7 @@ Public Class HandlersTests
             Assert.Equal({"J0001"}, Filas.ToArray)
 
             ' TsbFirma: FrmSignForm stores the signer and the signature against this note.
-            Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "TsbFirma").PerformClick(),
+            Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "TsbFirma").PerformClick(), Responde:=
                                  Function(Dlg)
                                      If Dlg.GetType.Name <> "FrmSignForm" Then Return False
                                      Ctl(Of Control)(Dlg, "TxtNombre").Text = "FIRMANTE J"
@@ -333,7 +272,7 @@ Public Class HandlersTests
         Try
             AlbaranGrabado(F)
             Dim Plantillas As New List(Of String)
-            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "tsbPrintLabel").PerformClick(),
+            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "tsbPrintLabel").PerformClick(), Responde:=
                                      Function(Dlg)
                                          If Dlg.GetType.Name <> "DlgImprimirEtiquetaEnvio" Then Return False
                                          Plantillas.AddRange(Ctl(Of System.Windows.Forms.ComboBox)(Dlg, "CmbPlantilla").Items.Cast(Of Object).Select(Function(I) I.ToString))
@@ -420,7 +359,7 @@ Public Class HandlersTests
         Dim F = AbreVentana("MnuConciliaciónBancaria")
         Try
             ' The file is chosen in the open dialog (its file name box and its open button).
-            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "TsbCargarFichero").PerformClick(),
+            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "TsbCargarFichero").PerformClick(), Responde:=
                                      Function(Dlg)
                                          Dim Todos = Descendientes(Dlg).ToList
                                          Dim Nombre = Todos.OfType(Of System.Windows.Forms.ComboBox).FirstOrDefault(Function(C) C.DropDownStyle <> ComboBoxStyle.DropDownList)
@@ -489,7 +428,7 @@ Public Class HandlersTests
 
             Cp.Text = ""
             Poblacion.Text = ""
-            Dim Vistos = ConMensajes(Sub() Lanza(Ctl(Of Control)(F, "CmdSearchPobla"), "OnClick", EventArgs.Empty),
+            Dim Vistos = ConMensajes(Sub() Lanza(Ctl(Of Control)(F, "CmdSearchPobla"), "OnClick", EventArgs.Empty), Responde:=
                                      EligeEnBusqueda("Código Postal", "J2301", "J23002"))
             Assert.Equal({"SearchWindow"}, Vistos.ToArray)
             Assert.Equal("J2301", Cp.Text)
@@ -509,7 +448,7 @@ Public Class HandlersTests
             Dim Iban = Ctl(Of Control)(F, "txtIBAN")
             Muestra(Iban)
             Iban.Focus()
-            Vistos = ConMensajes(Sub() Lanza(Iban, "OnKeyDown", New KeyEventArgs(Keys.F2)), AddressOf CuentaBancaria)
+            Vistos = ConMensajes(Sub() Lanza(Iban, "OnKeyDown", New KeyEventArgs(Keys.F2)), Responde:=AddressOf CuentaBancaria)
             Assert.Equal({"DlgCuentaBanco"}, Vistos.ToArray)
             Assert.Equal("ES9121000418450200051332", Iban.Text)
 
@@ -568,7 +507,7 @@ Public Class HandlersTests
             Assert.True(Deja(F, "TxtCodPostal", "J2301"))
             Assert.Contains(Poblacion.Text, {"VILLA J UNO", "VILLA J DOS"})
             Assert.Equal("PROVINCIA J", Ctl(Of Control)(F, "CmbProvincia").Text)
-            Dim Vistos = ConMensajes(Sub() Lanza(Ctl(Of Control)(F, "CmdSearchCodPostal"), "OnClick", EventArgs.Empty),
+            Dim Vistos = ConMensajes(Sub() Lanza(Ctl(Of Control)(F, "CmdSearchCodPostal"), "OnClick", EventArgs.Empty), Responde:=
                                      EligeEnBusqueda("Código Postal", "J2301", "J23002"))
             Assert.Equal({"SearchWindow"}, Vistos.ToArray)
             Assert.Equal("VILLA J DOS", Poblacion.Text)
@@ -586,7 +525,7 @@ Public Class HandlersTests
 
             Dim Iban = Ctl(Of Control)(F, "TxtCuentaIBAN")
             Muestra(Iban)
-            Vistos = ConMensajes(Sub() Lanza(Ctl(Of Control)(F, "CmdCuentaIBAN"), "OnClick", EventArgs.Empty), AddressOf CuentaBancaria)
+            Vistos = ConMensajes(Sub() Lanza(Ctl(Of Control)(F, "CmdCuentaIBAN"), "OnClick", EventArgs.Empty), Responde:=AddressOf CuentaBancaria)
             Assert.Equal({"DlgCuentaBanco"}, Vistos.ToArray)
             Assert.Equal("ES9121000418450200051332", Iban.Text)
 
@@ -647,7 +586,7 @@ Public Class HandlersTests
             Muestra(Caja)
             Caja.Focus()
             Dim Listadas As New List(Of String)
-            Dim Vistos = ConMensajes(Sub() Lanza(Caja, "OnKeyDown", New KeyEventArgs(Keys.F3)),
+            Dim Vistos = ConMensajes(Sub() Lanza(Caja, "OnKeyDown", New KeyEventArgs(Keys.F3)), Responde:=
                                      Function(Fo)
                                          If Fo.GetType.Name <> "FrmSmallList" Then Return False
                                          Dim Lista = Descendientes(Fo).OfType(Of System.Windows.Forms.ListView).First
@@ -706,7 +645,7 @@ Public Class HandlersTests
             Assert.True(Deja(F, "TxtCodPostal", "J2301"))
             Assert.Contains(Poblacion.Text, {"VILLA J UNO", "VILLA J DOS"})
             Assert.Equal("PROVINCIA J", Ctl(Of Control)(F, "CmbProvincia").Text)
-            Dim Vistos = ConMensajes(Sub() Lanza(Ctl(Of Control)(F, "CmdSearchPobla"), "OnClick", EventArgs.Empty),
+            Dim Vistos = ConMensajes(Sub() Lanza(Ctl(Of Control)(F, "CmdSearchPobla"), "OnClick", EventArgs.Empty), Responde:=
                                      EligeEnBusqueda("Código Postal", "J2301", "J23002"))
             Assert.Equal({"SearchWindow"}, Vistos.ToArray)
             Assert.Equal("VILLA J DOS", Poblacion.Text)
