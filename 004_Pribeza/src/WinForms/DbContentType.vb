@@ -16,7 +16,7 @@ Namespace WinForms
         ' (NullForeignKey).
         Text = [String] : Cadena = [String] : Caracter = [String] : CharType = [String] : C = [String] : AlfaNumeric = [String]
         DbString = [String] : DbText = [String] : LongString = [String] : LongText = [String] : MediumText = [String] : ShortString = [String]
-        StringField = [String] : StringType = [String] : StringValue = [String] : TextValue = [String] : Textos = [String] : UnicodeText = [String]
+        StringField = [String] : StringValue = [String] : TextValue = [String] : Textos = [String] : UnicodeText = [String]
         VarChar = [String] : s_string = [String] : StringDb = [String] : FreeText = [String] : Free = [String] : LiteralString = [String]
         ReturnText = [String] : UpperCase = [String] : InitialCap_ON = [String] : InitialCap_OFF = [String] : EmployeeName = [String] : Simple = [String]
         AutoWildCard = [String] : AutoDiccionario = [String] : Filtrado = [String] : SearchString = [String] : Value = [String] : AnyValue = [String]
@@ -34,6 +34,9 @@ Namespace WinForms
         Options = Index : Selection = Index : Discrete = Index : List = Index : Listas = Index
         ListBased = Index : Items = Index : Array = Index : LiteralList = Index : StaticList = Index : StringList = Index
         CustomList = Index : ListItemLabel = Index : Fixed = Index : Moneda = Index
+        ' StringType: a list of plain strings whose position is the value (FrmTraspasosAlmacen's obsolescence
+        ' filter, A.Obsoleto <= position, as Articulos' search has it with Discrete).
+        StringType = Index
         Code = ForeignKey : SqlString = ForeignKey : Sql = ForeignKey : ID = ForeignKey : Key = ForeignKey : PrimaryKey = ForeignKey
         ItemCode = ForeignKey : Lookup = ForeignKey : Relacion = ForeignKey : MasterTable = ForeignKey : Table = ForeignKey : Tabla = ForeignKey
         DataTable = ForeignKey : DbObject = ForeignKey : OjbectRelation = ForeignKey : SearchBox = ForeignKey : DbSearch = ForeignKey : CustomSearch = ForeignKey
