@@ -15,7 +15,7 @@ Public Class HandlersAlmacenTests
 
     Private Shared Maestros As Boolean
 
-    ''' <summary>Articles Q0001, Q0002 and warehouses Q1, Q2 (Q0001: 7 units at 2 in Q1); once per run.</summary>
+    ''' <summary>Articles Q0001, Q0002, supplier Q00001 and warehouses Q1, Q2 (Q0001: 7 units at 2 in Q1); once per run.</summary>
     Private Shared Sub CreaMaestros()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
         If Maestros Then Return
@@ -34,6 +34,18 @@ Public Class HandlersAlmacenTests
                 End If
             End Using
         Next
+        Using Prv As New Maestros.Clientes.Proveedores
+            If Not Prv.Read("Q00001") OrElse Not Prv.Found Then
+                Prv.Clear()
+                Prv.ID = "Q00001"
+                Prv.Item("Nombre") = "PROVEEDOR Q"
+                Prv.Item("NombreFiscal") = "PROVEEDOR Q SL"
+                Prv.Item("NombreComercial") = "PROVEEDOR Q"
+                Prv.Item("NIF") = "B00000230"
+                Prv.Item("FPago") = "001"
+                Assert.True(Prv.Update(), Prv.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
         Sql("DELETE FROM {E}.Existencias WHERE Almacen IN (@p0, @p1)", "Q1", "Q2")
         Sql("DELETE FROM {E}.Almacenes WHERE ID IN (@p0, @p1)", "Q1", "Q2")
         Sql("INSERT INTO {E}.Almacenes (ID, Nombre) VALUES (@p0, @p1)", "Q1", "ALMACEN Q1")
@@ -66,7 +78,16 @@ Public Class HandlersAlmacenTests
     Private Shared Function Acepta(F As Form, Nombre As String, Valor As String) As Boolean
         Dim C = Ctl(Of Control)(F, Nombre)
         C.Focus()
-        If TypeOf C Is Pribeza.WinForms.NumericTextBox Then CType(C, Pribeza.WinForms.NumericTextBox).Value = CDec(Valor) Else C.Text = Valor
+        ' A numeric box takes its figure through Value; a text box is typed over its selection, as the keyboard does (a
+        ' code box's Text setter looks the code up first).
+        If TypeOf C Is Pribeza.WinForms.NumericTextBox Then
+            CType(C, Pribeza.WinForms.NumericTextBox).Value = CDec(Valor)
+        ElseIf TypeOf C Is TextBoxBase Then
+            DirectCast(C, TextBoxBase).SelectAll()
+            DirectCast(C, TextBoxBase).SelectedText = Valor
+        Else
+            C.Text = Valor
+        End If
         Dim Ce As New System.ComponentModel.CancelEventArgs
         Lanza(C, "OnValidating", Ce)
         If Ce.Cancel Then Return False
@@ -89,8 +110,14 @@ Public Class HandlersAlmacenTests
         If Not CBool(GetType(DGV).GetMethod("MoveTo", Privado).Invoke(G, New Object() {Fila, Columna(G, Nombre)})) Then Return False
         G.EditorValue = Valor
         Dim Ok = CBool(GetType(DGV).GetMethod("CommitEdit", Privado).Invoke(G, Nothing))
+        If Not Ok Then Console.WriteLine(Nombre & ": " & G.Rows(Fila).Cells(Columna(G, Nombre)).ErrorText)
         Application.DoEvents()
         Return Ok
+    End Function
+
+    ''' <summary>The index of a grid column held in a designer field of the form.</summary>
+    Private Shared Function Col(F As Form, Nombre As String) As Integer
+        Return Campo(Of DgvColumn)(F, Nombre).ColumnIndex
     End Function
 
     Private Shared Function Valor(G As DGV, Fila As Integer, Nombre As String) As Object
@@ -181,6 +208,166 @@ Public Class HandlersAlmacenTests
             Assert.Equal("Q0001", CStr(Valor(G, 0, "ClArticulo")).Trim)
             Assert.Equal("Q2", CStr(Valor(G, 0, "ClAlmacenDestino")).Trim)
             Assert.Equal(7D, CDec(Valor(G, 0, "ClUds")))
+
+            ' An article typed on the next line gets its name, and the summaries count the lines and show the
+            ' origin's stock of the line entered.
+            Assert.True(Celda(G, 1, "ClArticulo", "Q0002"))
+            Assert.Equal("ARTICULO Q0002", CStr(Valor(G, 1, "ClNombreArticulo")).Trim)
+            Assert.Equal("2 Lineas", CStr(G.Columns(Columna(G, "ClArticulo")).SummaryCell.Value))
+            Assert.True(Celda(G, 0, "ClUds", 7D))
+            Assert.StartsWith("7", CStr(G.Columns(Columna(G, "ClNombreArticulo")).SummaryCell.Value))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmRegularizacionesAlmacen: a warehouse that doesn't exist is refused with its message (TxtAlmacen.ValidationFails),
+    ''' an article typed in the grid takes the header's warehouse and its average price (CellValidating, CellValueChanged),
+    ''' the counted units give the difference and amount, an unknown article is refused on its cell, a new header warehouse
+    ''' moves the lines to it (TxtAlmacen.Validating) and a validity date before the document's is refused (TxtFechaValidez).
+    ''' </summary>
+    <Fact>
+    Public Sub RegularizacionValidaAlmacenFechaYLineas()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuRegularizacionesAlmacén")
+        Try
+            Dim Vistos = ConMensajes(Sub()
+                                         Escribe(F, DirectCast(F, DataForm).IDTextBox.Name, "")
+                                         Escribe(F, "TxtFecha", "10/12/2026")
+                                         Assert.False(Acepta(F, "TxtAlmacen", "Q9"))
+                                         Assert.Equal("El Código de Almacén que ha indicado no existe en la base de datos.", Aviso(F, "TxtAlmacen"))
+                                         Escribe(F, "TxtAlmacen", "Q1")
+                                         Assert.Equal("", Aviso(F, "TxtAlmacen"))
+                                         Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                                         Assert.True(Celda(G, 0, "ClArticulo", "Q0001"))
+                                         Assert.Equal("ARTICULO Q0001", CStr(Valor(G, 0, "ClNombreArticulo")).Trim)
+                                         Assert.Equal("Q1", CStr(Valor(G, 0, "ClAlmacen")).Trim)
+                                         Assert.Equal(2D, CDec(Valor(G, 0, "ClPrecio")))
+                                         Assert.True(Celda(G, 0, "CLStockReal", 5D))
+                                         Assert.Equal(5D, CDec(Valor(G, 0, "ClDiferencia")))
+                                         Assert.Equal(10D, CDec(Valor(G, 0, "ClImporte")))
+                                         Assert.Equal("1 Lineas", CStr(G.Columns(Columna(G, "ClArticulo")).SummaryCell.Value))
+                                         Assert.False(Celda(G, 1, "ClArticulo", "Q9999"))
+                                         Assert.NotEqual("", G.Rows(1).Cells(Columna(G, "ClArticulo")).ErrorText)
+                                         G.EditorValue = ""
+                                         Escribe(F, "TxtAlmacen", "Q2")
+                                         Assert.Equal("Q2", CStr(Valor(G, 0, "ClAlmacen")).Trim)
+                                         Assert.Equal("ALMACEN Q2", CStr(Valor(G, 0, "ClNombreAlmacen")).Trim)
+                                         Assert.False(Acepta(F, "TxtFechaValidez", "09/12/2026"))
+                                         Assert.Equal("La fecha de validez no puede ser anterior a la fecha del documento.", Aviso(F, "TxtFechaValidez"))
+                                         Escribe(F, "TxtFechaValidez", "11/12/2026")
+                                         Assert.Equal("", Aviso(F, "TxtFechaValidez"))
+                                     End Sub)
+            Assert.True(Vistos.Count = 0, String.Join(" | ", Vistos))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmPartesProduccion: a warehouse that doesn't exist is refused with its message and a good one clears it
+    ''' (ValidationFails, Validated); component lines typed in the grid get their name (CellValidating) and total, which
+    ''' the net cost follows (CellValueChanged), a by-product's value is taken off it, and a removed component line
+    ''' (Ctrl+Delete, RowRemoving) takes its total out of the net cost.
+    ''' </summary>
+    <Fact>
+    Public Sub ParteDeProduccionSigueElCosteDeSusLineas()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuPartesProduccion")
+        Try
+            Dim Vistos = ConMensajes(Sub()
+                                         Escribe(F, DirectCast(F, DataForm).IDTextBox.Name, "")
+                                         Assert.False(Acepta(F, "TxtAlmacen", "Q9"))
+                                         Assert.Equal("El código proporcionado no existe en la base de datos", Aviso(F, "TxtAlmacen"))
+                                         Escribe(F, "TxtAlmacen", "Q1")
+                                         Assert.Equal("", Aviso(F, "TxtAlmacen"))
+                                         Dim G = Ctl(Of DGV)(F, "DGVConsumos")
+                                         Dim Neto = Ctl(Of FENLEREN.Windows.BaseControls.NumericTextBox)(F, "TxtCosteNeto")
+                                         For Each L In {({"Q0001", 3D, 2D, 0}), ({"Q0002", 1D, 4D, 1})}
+                                             Dim Fila = CInt(L(3))
+                                             Assert.True(Celda(G, Fila, "ClCoArticulo", L(0)))
+                                             G.Rows(Fila).Cells(Col(F, "ClCoAlmacen")).Value = "Q1"
+                                             G.Rows(Fila).Cells(Col(F, "ClCoOrden")).Value = "Q"
+                                             Assert.True(Celda(G, Fila, "ClCoUnidades", L(1)))
+                                             Assert.True(Celda(G, Fila, "ClCoCoste", L(2)))
+                                         Next
+                                         Assert.Equal("ARTICULO Q0001", CStr(G.Rows(0).Cells(Col(F, "ClCoDescripcionArticulos")).Value).Trim)
+                                         Assert.Equal(6D, CDec(G.Rows(0).Cells(Col(F, "ClCoTotal")).Value))
+                                         Assert.Equal(10D, Neto.Value.GetValueOrDefault)
+                                         Dim S = Ctl(Of DGV)(F, "DGVSubProductos")
+                                         Assert.True(Celda(S, 0, "ClSuArticulos", "Q0002"))
+                                         S.Rows(0).Cells(Col(F, "ClSuAlmacen")).Value = "Q1"
+                                         Assert.True(Celda(S, 0, "ClSuUnidades", 1D))
+                                         ' A by-product's cost is a hidden column the formula fills (LoadLineaSubProducto).
+                                         S.Rows(0).Cells(Col(F, "ClSuCoste")).Value = 1D
+                                         Assert.Equal(9D, Neto.Value.GetValueOrDefault)
+                                         ' The first component line is removed as the user does, with Ctrl+Delete on it.
+                                         Assert.True(Celda(G, 0, "ClCoUnidades", 3D))
+                                         Lanza(G, "OnKeyDown", New KeyEventArgs(Keys.Delete Or Keys.Control))
+                                         Assert.Equal("Q0002", CStr(G.Rows(0).Cells(Col(F, "ClCoArticulo")).Value).Trim)
+                                         Assert.Equal(3D, Neto.Value.GetValueOrDefault)
+                                     End Sub)
+            Assert.True(Vistos.Count = 0, String.Join(" | ", Vistos))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmPasaPedidoCompra: the code box refuses a multiplier that is no number, an unknown code and an article in no
+    ''' order loaded, each with its message (TxtCodBar.Validating); a multiplier given widens its box to show it
+    ''' (TxtMultiplicador.ValueChanged).
+    ''' </summary>
+    <Fact>
+    Public Sub RecibirPedidosAvisaDeCodigosQueNoSirveYEnsanchaElMultiplicador()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuRecibirPedidos")
+        Try
+            Dim Vistos = ConMensajes(Sub()
+                                         Dim Ep = Campo(Of ErrorProvider)(F, "ErrorProvider")
+                                         Dim Cb = Ctl(Of Control)(F, "TxtCodBar")
+                                         Assert.False(Acepta(F, "TxtCodBar", "*x"))
+                                         Assert.Equal("Multiplicador No valido. Revise", Ep.GetError(Cb))
+                                         Assert.False(Acepta(F, "TxtCodBar", "Q9999"))
+                                         Assert.Equal("No se ha encontrado ningún artículo relacionado. Revise", Ep.GetError(Cb))
+                                         Assert.False(Acepta(F, "TxtCodBar", "Q0002"))
+                                         Assert.StartsWith("No se ha encontrado el artículo en los pedidos:", Ep.GetError(Cb))
+                                         Assert.Contains("Artículo Q0002", Ep.GetError(Cb))
+                                         Dim Mult = Ctl(Of FENLEREN.Windows.BaseControls.NumericTextBox)(F, "TxtMultiplicador")
+                                         Dim Ancho = Mult.Width
+                                         Assert.False(Acepta(F, "TxtCodBar", "*999999"))
+                                         Assert.Equal(999999D, Mult.Value.GetValueOrDefault)
+                                         Assert.True(Mult.Width > System.Math.Max(Ancho, 50), Ancho & " -> " & Mult.Width)
+                                     End Sub)
+            Assert.True(Vistos.Count = 0, String.Join(" | ", Vistos))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>FrmPedidosAProveedores: MnuAlternarMarcas turns each line's cancelled mark over.</summary>
+    <Fact>
+    Public Sub PedidoAProveedorAlternaLasMarcasDeCancelado()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuPedProveedor")
+        Try
+            Dim Vistos = ConMensajes(Sub()
+                                         Escribe(F, DirectCast(F, DataForm).IDTextBox.Name, "")
+                                         Escribe(F, "TxtAlmacen", "Q1")
+                                         Escribe(F, "TxtProveedor", "Q00001")
+                                         Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                                         Assert.True(Celda(G, 0, "ClArticulo", "Q0001"))
+                                         Assert.True(Celda(G, 1, "ClArticulo", "Q0002"))
+                                         G.Rows(0).Cells(Col(F, "ClCancelado")).Value = True
+                                         G.Rows(1).Cells(Col(F, "ClCancelado")).Value = False
+                                         Campo(Of ToolStripItem)(F, "MnuAlternarMarcas").PerformClick()
+                                         Application.DoEvents()
+                                         Assert.False(CBool(G.Rows(0).Cells(Col(F, "ClCancelado")).Value))
+                                         Assert.True(CBool(G.Rows(1).Cells(Col(F, "ClCancelado")).Value))
+                                         Assert.Equal(2, G.Rows.Cast(Of DGVRow).Count(Function(R) Not R.IsNewRow))
+                                     End Sub)
+            Assert.True(Vistos.Count = 0, String.Join(" | ", Vistos))
         Finally
             Cerrar(F)
         End Try

@@ -110,6 +110,14 @@ Partial Public Class FrmPartesProduccion
         End If
     End Sub
 
+    ''' <summary>
+    ''' A removed component line no longer costs: its total leaves the net cost (the row is still in the grid while
+    ''' this runs, so RecalculaCosteNeto would count it), as the other documents recompute their totals.
+    ''' </summary>
+    Private Sub DGVConsumos_RowRemoving(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles DGVConsumos.RowRemoving
+        TxtCosteNeto.Value = TxtCosteNeto.Value.GetValueOrDefault() - CDec(DGVConsumos.CurrentRow.Cells(ClCoTotal).Value)
+    End Sub
+
     Private Sub DGVConsumos_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVConsumos.Enter
         ' Variant lookups of the components follow the current row's article.
         TCOVariantes.Articulo = CStr(DGVConsumos.Rows(DGVConsumos.Row).Cells(ClCoArticulo).Value)
