@@ -176,9 +176,10 @@ Public Class HandlersAlmacenTests
 #End Region
 
     ''' <summary>
-    ''' FrmTraspasosAlmacen: the destination warehouse may not be the origin (TxtAlmacenDestino.Validating and its
-    ''' ValidationFails), TsbVaciarAlm turns the origin's stock into lines towards the destination, an article typed
-    ''' in the grid gets its name (CellValidating) and the summary counts the lines (UpdateSummaryCell).
+    ''' FrmTraspasosAlmacen: origin and destination warehouse may not be the same (TxtAlmacenOrigen/Destino.Validating,
+    ''' ValidationFails, Validated), TsbVaciarAlm turns the origin's stock into lines towards the destination, an article
+    ''' typed in the grid gets its name (CellValidating), the summaries count the lines and show the stock
+    ''' (UpdateSummaryCell, RowEnter), a line is removed (RowRemoved) and TsClonaTraspaso copies the saved transfer.
     ''' </summary>
     <Fact>
     Public Sub TraspasoValidaAlmacenesYVaciaElOrigen()
@@ -187,7 +188,14 @@ Public Class HandlersAlmacenTests
         Try
             Dim Vistos = ConMensajes(Sub()
                                          Escribe(F, DirectCast(F, DataForm).IDTextBox.Name, "")
+                                         Escribe(F, "TxtFecha", "10/12/2026")
+                                         Escribe(F, "TxtVendedor", "001")
                                          Escribe(F, "TxtAlmacenOrigen", "Q1")
+                                         Escribe(F, "TxtAlmacenDestino", "Q2")
+                                         Assert.False(Acepta(F, "TxtAlmacenOrigen", "Q2"))
+                                         Assert.Equal("El almacén de origen debe ser distinto del almacén de destino.", Aviso(F, "TxtAlmacenOrigen"))
+                                         Escribe(F, "TxtAlmacenOrigen", "Q1")
+                                         Assert.Equal("", Aviso(F, "TxtAlmacenOrigen"))
                                          Assert.False(Acepta(F, "TxtAlmacenDestino", "Q1"))
                                          Assert.Equal("El almacén de destino debe ser distinto del almacén de origen.", Aviso(F, "TxtAlmacenDestino"))
                                          Assert.False(Acepta(F, "TxtAlmacenDestino", "Q9"))
@@ -216,6 +224,23 @@ Public Class HandlersAlmacenTests
             Assert.Equal("2 Lineas", CStr(G.Columns(Columna(G, "ClArticulo")).SummaryCell.Value))
             Assert.True(Celda(G, 0, "ClUds", 7D))
             Assert.StartsWith("7", CStr(G.Columns(Columna(G, "ClNombreArticulo")).SummaryCell.Value))
+
+            ' The second line removed (Ctrl+Delete, RowRemoved), TsClonaTraspaso saves the transfer when asked and copies it
+            ' under the code given in its input box, which the window then shows.
+            Assert.True(Celda(G, 1, "ClArticulo", "Q0002"))
+            Lanza(G, "OnKeyDown", New KeyEventArgs(Keys.Delete Or Keys.Control))
+            Assert.Equal(1, G.Rows.Cast(Of DGVRow).Count(Function(R) Not R.IsNewRow))
+            Dim Df = DirectCast(F, DataForm)
+            Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "TsClonaTraspaso").PerformClick(),
+                                 Function(Dlg)
+                                     If Dlg.GetType.Name <> "FrmInput" Then Return False
+                                     Campo(Of Control)(Dlg, "TextBox").Text = "QTRA000001"
+                                     Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                     Return True
+                                 End Function)
+            Assert.True(Vistos.Any(Function(M) M.Contains("Proceso de copia completado")), String.Join(" | ", Vistos) & " / " & Df.Modified & " " & Df.DB.ICONN.LastErrorMsg?.Message)
+            Assert.Equal("QTRA000001", Df.IDTextBox.Text.Trim)
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.LineasTraspasosAlmacen WHERE Movimiento = @p0", "QTRA000001")))
         Finally
             Cerrar(F)
         End Try
