@@ -15,12 +15,12 @@ Public Class HandlersAlmacenTests
 
     Private Shared Maestros As Boolean
 
-    ''' <summary>Articles Q0001, Q0002, supplier Q00001 and warehouses Q1, Q2 (Q0001: 7 units at 2 in Q1); once per run.</summary>
+    ''' <summary>Articles Q0001..Q0003, supplier Q00001 and warehouses Q1, Q2 (Q0001: 7 units at 2 in Q1, Q0003: 4 at 2,5 in Q2); once per run.</summary>
     Private Shared Sub CreaMaestros()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
         If Maestros Then Return
         BaseDeDatos.EmpresaDePrueba()
-        For Each Art In {"Q0001", "Q0002"}
+        For Each Art In {"Q0001", "Q0002", "Q0003"}
             Using A As New Maestros.Articulos.Articulos
                 If Not A.Read(Art) OrElse Not A.Found Then
                     A.Clear()
@@ -51,6 +51,7 @@ Public Class HandlersAlmacenTests
         Sql("INSERT INTO {E}.Almacenes (ID, Nombre) VALUES (@p0, @p1)", "Q1", "ALMACEN Q1")
         Sql("INSERT INTO {E}.Almacenes (ID, Nombre) VALUES (@p0, @p1)", "Q2", "ALMACEN Q2")
         Sql("INSERT INTO {E}.Existencias (Articulo, Almacen, Stock, PMP) VALUES (@p0, @p1, 7, 2)", "Q0001", "Q1")
+        Sql("INSERT INTO {E}.Existencias (Articulo, Almacen, Stock, PMP) VALUES (@p0, @p1, 4, 2.5)", "Q0003", "Q2")
         Maestros = True
         VentanaPrincipal()
     End Sub
@@ -262,23 +263,23 @@ Public Class HandlersAlmacenTests
                                          Escribe(F, "TxtFecha", "10/12/2026")
                                          Assert.False(Acepta(F, "TxtAlmacen", "Q9"))
                                          Assert.Equal("El Código de Almacén que ha indicado no existe en la base de datos.", Aviso(F, "TxtAlmacen"))
-                                         Escribe(F, "TxtAlmacen", "Q1")
+                                         Escribe(F, "TxtAlmacen", "Q2")
                                          Assert.Equal("", Aviso(F, "TxtAlmacen"))
                                          Dim G = Ctl(Of DGV)(F, "DgvArticulos")
-                                         Assert.True(Celda(G, 0, "ClArticulo", "Q0001"))
-                                         Assert.Equal("ARTICULO Q0001", CStr(Valor(G, 0, "ClNombreArticulo")).Trim)
-                                         Assert.Equal("Q1", CStr(Valor(G, 0, "ClAlmacen")).Trim)
-                                         Assert.Equal(2D, CDec(Valor(G, 0, "ClPrecio")))
+                                         Assert.True(Celda(G, 0, "ClArticulo", "Q0003"))
+                                         Assert.Equal("ARTICULO Q0003", CStr(Valor(G, 0, "ClNombreArticulo")).Trim)
+                                         Assert.Equal("Q2", CStr(Valor(G, 0, "ClAlmacen")).Trim)
+                                         Assert.Equal(2.5D, CDec(Valor(G, 0, "ClPrecio")))
                                          Assert.True(Celda(G, 0, "CLStockReal", 5D))
                                          Assert.Equal(5D, CDec(Valor(G, 0, "ClDiferencia")))
-                                         Assert.Equal(10D, CDec(Valor(G, 0, "ClImporte")))
+                                         Assert.Equal(12.5D, CDec(Valor(G, 0, "ClImporte")))
                                          Assert.Equal("1 Lineas", CStr(G.Columns(Columna(G, "ClArticulo")).SummaryCell.Value))
                                          Assert.False(Celda(G, 1, "ClArticulo", "Q9999"))
                                          Assert.NotEqual("", G.Rows(1).Cells(Columna(G, "ClArticulo")).ErrorText)
                                          G.EditorValue = ""
-                                         Escribe(F, "TxtAlmacen", "Q2")
-                                         Assert.Equal("Q2", CStr(Valor(G, 0, "ClAlmacen")).Trim)
-                                         Assert.Equal("ALMACEN Q2", CStr(Valor(G, 0, "ClNombreAlmacen")).Trim)
+                                         Escribe(F, "TxtAlmacen", "Q1")
+                                         Assert.Equal("Q1", CStr(Valor(G, 0, "ClAlmacen")).Trim)
+                                         Assert.Equal("ALMACEN Q1", CStr(Valor(G, 0, "ClNombreAlmacen")).Trim)
                                          Assert.False(Acepta(F, "TxtFechaValidez", "09/12/2026"))
                                          Assert.Equal("La fecha de validez no puede ser anterior a la fecha del documento.", Aviso(F, "TxtFechaValidez"))
                                          Escribe(F, "TxtFechaValidez", "11/12/2026")
