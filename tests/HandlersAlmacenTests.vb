@@ -346,7 +346,7 @@ Public Class HandlersAlmacenTests
     ''' (TxtMultiplicador.ValueChanged).
     ''' </summary>
     <Fact>
-    Public Sub RecibirPedidosAvisaDeCodigosQueNoSirveYEnsanchaElMultiplicador()
+    Public Sub RecibirPedidosRechazaCodigosQueNoSirvenYEnsanchaElMultiplicador()
         CreaMaestros()
         Dim F = AbreVentana("MnuRecibirPedidos")
         Try
