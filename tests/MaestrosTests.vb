@@ -139,6 +139,33 @@ Public Class MaestrosTests
         End Try
     End Sub
 
+    ''' <summary>A town keeps the country chosen in its list (the code of Main.Paises) and shows it read back.</summary>
+    <Fact>
+    Public Sub UnaPoblacionGuardaElCodigoDeSuPais()
+        Dim Ventana As BaseWindow = Nothing
+        Dim Vistos = Respondiendo(DialogResult.OK, Sub() Ventana = Abre("MnuPoblaciones"))
+        Assert.True(Vistos.Count = 0, String.Join(" | ", Vistos))
+        Try
+            Assert.True(Codigo(Ventana, "M1"), "M1")
+            Dim Id = Ventana.IDTextBox.Text
+            Campo(Of Control)(Ventana, "TxtPoblacion").Text = "POBLACION M"
+            Campo(Of Control)(Ventana, "TxtCP").Text = "M0001"
+            Dim Pais = Campo(Of ComboBox)(Ventana, "CmbPais")
+            Pais.SelectedItem = Pais.Items.Cast(Of Pribeza.WinForms.ExtendedComboItem).First(Function(I) I.Codigo.Trim = "BE")
+            Dim Guardado As Boolean
+            Vistos = Respondiendo(DialogResult.OK, Sub() Guardado = Ventana.Save())
+            Assert.True(Guardado, String.Join(" | ", Vistos))
+            Ventana.DB.Read(Id)
+            Assert.Equal("BE", CStr(Ventana.DB.Item("Pais")).Trim)
+            Ventana.ClearForm()
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal("Bélgica", Pais.Text)
+            Assert.True(Borra(Ventana))
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
     ''' <summary>The control validated as when the user leaves it (its Validating and Validated handlers run).</summary>
     Private Shared Sub Deja(Ctrl As Control)
         Dim Metodo = Ctrl.GetType.GetMethod("OnValidating", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)

@@ -260,7 +260,7 @@ Partial Class FrmPoblaciones
 		'CmbPais
 		'
 		Me.CmbPais.BackColor = System.Drawing.Color.Empty
-		Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.StringType
+		Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.ForeignKey
 		Me.CmbPais.DataBaseField = "Pais"
 		Me.CmbPais.DataBaseValue = Nothing
 		Me.CmbPais.Dock = System.Windows.Forms.DockStyle.Fill
