@@ -15,12 +15,12 @@ Public Class HandlersAlmacenTests
 
     Private Shared Maestros As Boolean
 
-    ''' <summary>Articles Q0001..Q0003, supplier Q00001 and warehouses Q1, Q2 (Q0001: 7 units at 2 in Q1, Q0003: 4 at 2,5 in Q2); once per run.</summary>
+    ''' <summary>Articles Q0001..Q0004, supplier Q00001 and warehouses Q1, Q2 (Q0001: 7 units at 2 in Q1, Q0003: 4 at 2,5 in Q2, Q0004: 3 of lot QL0001 in Q2); once per run.</summary>
     Private Shared Sub CreaMaestros()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
         If Maestros Then Return
         BaseDeDatos.EmpresaDePrueba()
-        For Each Art In {"Q0001", "Q0002", "Q0003"}
+        For Each Art In {"Q0001", "Q0002", "Q0003", "Q0004"}
             Using A As New Maestros.Articulos.Articulos
                 If Not A.Read(Art) OrElse Not A.Found Then
                     A.Clear()
@@ -52,6 +52,7 @@ Public Class HandlersAlmacenTests
         Sql("INSERT INTO {E}.Almacenes (ID, Nombre) VALUES (@p0, @p1)", "Q2", "ALMACEN Q2")
         Sql("INSERT INTO {E}.Existencias (Articulo, Almacen, Stock, PMP) VALUES (@p0, @p1, 7, 2)", "Q0001", "Q1")
         Sql("INSERT INTO {E}.Existencias (Articulo, Almacen, Stock, PMP) VALUES (@p0, @p1, 4, 2.5)", "Q0003", "Q2")
+        Sql("INSERT INTO {E}.Existencias (Articulo, Almacen, Lote, Stock, PMP) VALUES (@p0, @p1, @p2, 3, 1)", "Q0004", "Q2", "QL0001")
         Maestros = True
         VentanaPrincipal()
     End Sub
@@ -288,6 +289,54 @@ Public Class HandlersAlmacenTests
             Assert.True(Vistos.Count = 0, String.Join(" | ", Vistos))
         Finally
             Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmRegularizacionesAlmacen, the company managing lots: the lot button of a line typed (DgvArticulos.CellButtonClick)
+    ''' lists the article's lots in the line's warehouse, and the lot chosen goes into the cell.
+    ''' </summary>
+    <Fact>
+    Public Sub RegularizacionListaLosLotesDelArticulo()
+        CreaMaestros()
+        Dim Empresa = GlobalCompoments.Preferences.CurrentEmpresa
+        Dim Lotes = Empresa.GestionaLotes
+        Empresa.GestionaLotes = True
+        Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+        Dim F As Form = Nothing
+        Try
+            F = AbreVentana("MnuRegularizacionesAlmacén")
+            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+            Dim Listados As New List(Of String)
+            Dim Vistos = ConMensajes(Sub()
+                                         Escribe(F, DirectCast(F, DataForm).IDTextBox.Name, "")
+                                         Escribe(F, "TxtFecha", "10/12/2026")
+                                         Escribe(F, "TxtAlmacen", "Q2")
+                                         Assert.True(Celda(G, 0, "ClArticulo", "Q0004"))
+                                         ' The lot cell entered, its button is clicked.
+                                         Assert.True(CBool(GetType(DGV).GetMethod("MoveTo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, New Object() {0, Columna(G, "ClLote")})))
+                                         Dim Boton = G.Controls.Cast(Of Control).SelectMany(Function(C) C.Controls.Cast(Of Control)).First(Function(C) C.GetType.Name = "DgvSearchButton")
+                                         Lanza(Boton, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                                     End Sub,
+                                     Function(Dlg)
+                                         If Dlg.GetType.Name <> "FrmSmallList" Then Return False
+                                         Dim Lista = Dlg.Controls.OfType(Of System.Windows.Forms.ListView).First
+                                         Listados.AddRange(Lista.Items.Cast(Of ListViewItem).Select(Function(I) I.Text.Trim & " " & I.SubItems(2).Text))
+                                         Dim It = Lista.Items.Cast(Of ListViewItem).FirstOrDefault(Function(I) I.Text.Trim = "QL0001")
+                                         If It Is Nothing Then Return False
+                                         It.Selected = True
+                                         Lanza(Dlg, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                         Return True
+                                     End Function)
+            Assert.Equal({"FrmSmallList"}, Vistos.ToArray)
+            Assert.Equal({"QL0001 3,00"}, Listados.ToArray)
+            Assert.Equal("QL0001", CStr(G.EditorValue))
+            Assert.True(CBool(GetType(DGV).GetMethod("CommitEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, Nothing)))
+            Assert.Equal("QL0001", CStr(Valor(G, 0, "ClLote")).Trim)
+        Finally
+            Empresa.GestionaLotes = Lotes
+            Empresa.Update()
+            If F IsNot Nothing Then Cerrar(F)
         End Try
     End Sub
 

@@ -434,6 +434,9 @@ Namespace Movimientos.Almacen
                         Return String.Format("[{0}].[LineasTraspasosAlmacen]", Preferences.CurrentSchema)
                     Case TipoDocumento.Movimientos_Almacen
                         Return String.Format("[{0}].[LineasMovimientosAlmacen]", Preferences.CurrentSchema)
+                    Case TipoDocumento.Reg_almacen
+                        ' The counted stock stands for the units the stock queries read from the lines.
+                        Return String.Format("(SELECT *, StockReal AS Unidades FROM [{0}].[LineasRegularizacionesAlmacen])", Preferences.CurrentSchema)
                     Case TipoDocumento.Ticket
                         Return String.Format("[{0}].[LineasTickets]", Preferences.CurrentSchema)
                     Case TipoDocumento.Reserva
@@ -465,6 +468,8 @@ Namespace Movimientos.Almacen
                         Return "Factura"
                     Case TipoDocumento.Traspasos_Almacen, TipoDocumento.Movimientos_Almacen
                         Return "Movimiento"
+                    Case TipoDocumento.Reg_almacen
+                        Return "Regularizacion"
                     Case TipoDocumento.Ticket
                         Return "Ticket"
                     Case TipoDocumento.Reserva

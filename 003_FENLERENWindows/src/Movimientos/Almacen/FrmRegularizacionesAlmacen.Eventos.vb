@@ -60,11 +60,12 @@ Namespace Movimientos.Almacen
             Me.ClLote.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaLotes
             Me.ClCaducidad.Visible = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaCaducidad
 
-            ' A regularization has no units column: the generator reads article, variant, warehouse,
-            ' lot and location of each line.
+            ' The generator reads article, variant, warehouse, lot and location of each line; the
+            ' counted stock stands for its units.
             Dim requeridos As New FENLEREN.Data.Movimientos.Almacen.BasesRequiredValues With {
                 .DGV = Me.DgvArticulos,
                 .ClArticulo = Me.ClArticulo,
+                .ClUnidades = Me.CLStockReal,
                 .ClVariante = Me.ClVariante,
                 .ClUdMedida = Me.ClUndMedida,
                 .ClAlmacen = Me.ClAlmacen,
@@ -85,6 +86,16 @@ Namespace Movimientos.Almacen
         Private Sub ClearErrorText(sender As Object, e As EventArgs) Handles TxtAlmacen.Validated, TxtFecha.Validated, TxtFechaValidez.Validated, TxtOperario.Validated, TxtTarifa.Validated, TxtTipo.Validated
             ' Once a header field passes validation, its earlier error icon is removed.
             ErrorProvider.SetError(sender, Nothing)
+        End Sub
+
+        Private Sub DgvArticulos_CellButtonClick(sender As Object, e As CellButtonClickEventArgs) Handles DgvArticulos.CellButtonClick
+            ' A regularization counts the stock, so the lines on screen neither add nor take (the generator's factor 0).
+            Select Case e.ColumnIndex
+                Case Me.ClUbicacion.ColumnIndex
+                    Me.DialogHelper.ShowUbicaciones(Me, Me.DB.ID, e.RowIndex)
+                Case Me.ClLote.ColumnIndex
+                    Me.DialogHelper.ShowLotes(Me, Me.DB.ID, e.RowIndex)
+            End Select
         End Sub
 
         ' Resetear el error de la columna validada
