@@ -13,7 +13,7 @@ Public Class TpvTests
 
     Private Shared Maestros As Boolean
 
-    ''' <summary>Customer P00001, articles P0001 (21% VAT) and P0002 (10% VAT), made once per run.</summary>
+    ''' <summary>Customer P00001, articles P0001 (21% VAT), P0002 (10% VAT) and P0003 (bar code 8412345000031), made once per run.</summary>
     Private Shared Sub CreaMaestros()
         ' The program runs in Spanish, and each test may run on another thread: its dates are typed and read in es-ES.
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
@@ -32,7 +32,7 @@ Public Class TpvTests
                 Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
             End If
         End Using
-        For Each A In {({"P0001", "ARTICULO TPV 1", "01"}), ({"P0002", "ARTICULO TPV 2", "02"})}
+        For Each A In {({"P0001", "ARTICULO TPV 1", "01", ""}), ({"P0002", "ARTICULO TPV 2", "02", ""}), ({"P0003", "ARTICULO TPV 3", "01", "8412345000031"})}
             Using Art As New Maestros.Articulos.Articulos
                 If Art.Read(A(0)) AndAlso Art.Found Then Continue For
                 Art.Clear()
@@ -42,107 +42,13 @@ Public Class TpvTests
                 Art.Item("UndMedida") = "01"
                 Art.Item("UndMedidaVenta") = "01"
                 Art.Item("UndMedidaCompra") = "01"
+                Art.Item("Referencia") = A(3)
                 Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
             End Using
         Next
         Maestros = True
         ' The main window is opened first: AbreVentana gives the first window that was not open before the click.
         VentanaPrincipal()
-    End Sub
-
-    Private Shared Function Ctl(Of T As Control)(F As Control, Nombre As String) As T
-        Dim C = F.Controls.Find(Nombre, True)
-        Assert.True(C.Length > 0, "No hay control " & Nombre)
-        Return DirectCast(C(0), T)
-    End Function
-
-    ''' <summary>A designer field of the form (toolbar buttons, columns: what Controls.Find can't reach).</summary>
-    Private Shared Function Campo(Of T)(F As Object, Nombre As String) As T
-        Dim P = F.GetType.GetProperty(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-        Assert.True(P IsNot Nothing, "No hay campo " & Nombre)
-        Return DirectCast(P.GetValue(F), T)
-    End Function
-
-    ''' <summary>Clicks a button or toolbar button of the form.</summary>
-    Private Shared Sub Pulsa(F As Object, Nombre As String)
-        Dim B = Campo(Of Object)(F, Nombre)
-        If TypeOf B Is ToolStripItem Then DirectCast(B, ToolStripItem).PerformClick() Else DirectCast(B, IButtonControl).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>Types a value into a box and leaves it, as the user tabs out: its Validating and Validated run.</summary>
-    Private Shared Sub Escribe(F As Form, Nombre As String, Valor As String)
-        Assert.True(Valida(Ctl(Of Control)(F, Nombre), Valor), "No se aceptó " & Nombre & " = " & Valor)
-    End Sub
-
-    Private Shared Function Valida(C As Control, Optional Valor As String = Nothing) As Boolean
-        Const Protegido = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        If Valor IsNot Nothing Then
-            C.Focus()
-            C.Text = Valor
-        End If
-        Dim Ce As New System.ComponentModel.CancelEventArgs
-        GetType(Control).GetMethod("OnValidating", Protegido).Invoke(C, New Object() {Ce})
-        If Ce.Cancel Then Return False
-        GetType(Control).GetMethod("OnValidated", Protegido).Invoke(C, New Object() {EventArgs.Empty})
-        Application.DoEvents()
-        Return True
-    End Function
-
-    ''' <summary>Types a value into a grid cell through its editor and leaves it.</summary>
-    Private Shared Function Celda(F As Form, G As DGV, Fila As Integer, Columna As String, Valor As Object, Optional Exige As Boolean = True) As Boolean
-        G.Focus()
-        G.CurrentCell = G.Rows(Fila).Cells(Col(G, Columna))
-        G.BeginEdit()
-        G.EditorValue = Valor
-        Dim Ok = Valida(G)
-        If Not Ok AndAlso Exige Then
-            Dim Errores = G.Rows.Cast(Of DGVRow).SelectMany(Function(R) R.Cells.Cast(Of DGVCell)).Where(Function(C) Not String.IsNullOrEmpty(C.ErrorText)).Select(Function(C) C.RowIndex & "/" & C.ColumnIndex & ": " & C.ErrorText)
-            Assert.True(Ok, Columna & " = " & CStr(Valor) & " -> " & String.Join("; ", Errores))
-        End If
-        Return Ok
-    End Function
-
-    Private Shared Function Col(G As DGV, Nombre As String) As Integer
-        Return G.Columns.Cast(Of DgvColumn).First(Function(C) C.Name = Nombre).ColumnIndex
-    End Function
-
-    ''' <summary>
-    ''' Runs an action that shows modal windows. Each message box is answered with its default button (Enter) and its
-    ''' text kept in Textos; any other dialog is given to Responde (which fills and accepts it, True) or else closed.
-    ''' </summary>
-    Private Shared Function ConMensajes(Accion As Action, Optional Textos As List(Of String) = Nothing, Optional Responde As Func(Of Form, Boolean) = Nothing) As List(Of String)
-        If Textos Is Nothing Then Textos = New List(Of String)
-        Dim T As New Timer With {.Interval = 300}
-        Dim Vistos As New HashSet(Of Form)
-        AddHandler T.Tick, Sub()
-                               For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If Not Fo.Modal OrElse Not Fo.Visible OrElse Vistos.Contains(Fo) OrElse Fo.GetType.Name.Contains("Progress") Then Continue For
-                                   Vistos.Add(Fo)
-                                   Dim Texto = Fo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Fo)
-                                   If Texto IsNot Nothing Then
-                                       Textos.Add(Fo.Text & ": " & CStr(Texto))
-                                       If Fo.AcceptButton IsNot Nothing Then Fo.AcceptButton.PerformClick() Else Fo.Close()
-                                   Else
-                                       Textos.Add(Fo.GetType.Name)
-                                       If Responde Is Nothing OrElse Not Responde(Fo) Then Fo.Close()
-                                   End If
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            Accion()
-        Finally
-            T.Stop()
-            T.Dispose()
-        End Try
-        Return Textos
-    End Function
-
-    ''' <summary>Closes the window, its unsaved changes dropped (the save prompt is not what the tests look at).</summary>
-    Private Shared Sub Cerrar(F As Form)
-        If TypeOf F Is DataForm Then DirectCast(F, DataForm).Modified = False
-        ConMensajes(Sub() Cierra(F))
     End Sub
 
     Private Shared Function Rechazos(F As Control) As String
@@ -157,9 +63,33 @@ Public Class TpvTests
         Return String.Join(",", R)
     End Function
 
-    Private Shared Function Sql(Texto As String, ParamArray Valores() As Object) As Object
-        Dim Ps = Valores.Select(Function(v, i) New System.Data.SqlClient.SqlParameter("@p" & i, v)).ToArray
-        Return GlobalCompoments.Preferences.CurrentConection.ExecuteScalar(Texto.Replace("{E}", GlobalCompoments.Preferences.CurrentSchema), Ps)
+    ''' <summary>A new ticket's header: customer (P00001 unless named), seller 001, warehouse 01, till 01.</summary>
+    Private Shared Sub Cabecera(F As Form, Optional Cliente As String = "P00001")
+        Escribe(F, DirectCast(F, DataForm).IDTextBox.Name, "")
+        Escribe(F, "TxtCliente", Cliente)
+        Escribe(F, "TxtVendedor", "001")
+        Escribe(F, "TxtAlmacen", "01")
+        Escribe(F, "TxtCaja", "01")
+    End Sub
+
+    ''' <summary>
+    ''' ConMensajes' Responde that keeps what fails in a dialog among the messages and closes it (a failure there
+    ''' would leave the dialog open and the test waiting).
+    ''' </summary>
+    Private Shared Function Atiende(Msgs As List(Of String), Responde As Func(Of Form, Boolean)) As Func(Of Form, Boolean)
+        Return Function(Dlg)
+                   Try
+                       Return Responde(Dlg)
+                   Catch ex As Exception
+                       Msgs.Add(Dlg.GetType.Name & ": " & ex.ToString)
+                       Return False
+                   End Try
+               End Function
+    End Function
+
+    ''' <summary>A private box of a dialog built in code (DlgCobroTicket): what the user types into.</summary>
+    Private Shared Function Caja(Dlg As Form, Nombre As String) As NumericTextBox
+        Return DirectCast(Dlg.GetType.GetField(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Dlg), NumericTextBox)
     End Function
 
 #End Region
@@ -176,25 +106,20 @@ Public Class TpvTests
         Dim DF = DirectCast(F, DataForm)
         Try
             ConMensajes(Sub()
-                            Escribe(F, DF.IDTextBox.Name, "")
-                            Escribe(F, "TxtCliente", "P00001")
-                            Escribe(F, "TxtVendedor", "001")
-                            Escribe(F, "TxtAlmacen", "01")
-                            Escribe(F, "TxtCaja", "01")
+                            Cabecera(F)
                             Dim G = Ctl(Of DGV)(F, "DgvArticulos")
-                            Celda(F, G, 0, "ClArticulo", "P0001")
-                            Celda(F, G, 0, "ClUnidades", 2D)
-                            Celda(F, G, 0, "ClPrecio", 10D)
-                            Celda(F, G, 1, "ClArticulo", "P0002")
-                            Celda(F, G, 1, "ClUnidades", 1D)
-                            Celda(F, G, 1, "ClPrecio", 5D)
+                            Celda(G, 0, "ClArticulo", "P0001")
+                            Celda(G, 0, "ClUnidades", 2D)
+                            Celda(G, 0, "ClPrecio", 10D)
+                            Celda(G, 1, "ClArticulo", "P0002")
+                            Celda(G, 1, "ClUnidades", 1D)
+                            Celda(G, 1, "ClPrecio", 5D)
                             If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
                         End Sub, Msgs,
                         Function(Dlg)
                             If Dlg.GetType.Name <> "DlgCobroTicket" Then Return False
-                            Dim Caja = Function(N As String) DirectCast(Dlg.GetType.GetField(N, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Dlg), NumericTextBox)
-                            Caja("TxtEfectivo").Value = 0D
-                            Caja("TxtTarjeta").Value = 25D
+                            Caja(Dlg, "TxtEfectivo").Value = 0D
+                            Caja(Dlg, "TxtTarjeta").Value = 25D
                             Dlg.AcceptButton.PerformClick()
                             Return True
                         End Function)
@@ -202,6 +127,64 @@ Public Class TpvTests
             Assert.Equal(25D, CDec(Sql("SELECT Total FROM {E}.Tickets WHERE ID = @p0", Id)))
             Assert.Equal(25D, CDec(Sql("SELECT Tarjeta FROM {E}.Tickets WHERE ID = @p0", Id)))
             Assert.Equal(0D, CDec(Sql("SELECT ISNULL(Entrega, 0) + ISNULL(Cambio, 0) FROM {E}.Tickets WHERE ID = @p0", Id)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A ticket of two articles, P0003 scanned by its bar code (10,00) and P0002 (5,55), charged in cash: in
+    ''' DlgCobroTicket's Descuentos (DlgDtoRedondeo) 0,55 is rounded off, and 20,00 handed over gives 5,00 of change.
+    ''' The rounding discount falls on the lines, whose nets add up to the ticket's 15,00.
+    ''' </summary>
+    <Fact>
+    Public Sub UnTicketConCodigoDeBarrasYRedondeoSeCobraEnEfectivo()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuTickets")
+        Dim Msgs As New List(Of String)
+        Dim DF = DirectCast(F, DataForm)
+        Dim Cobro, Cambio As Decimal
+        Try
+            ConMensajes(Sub()
+                            Cabecera(F)
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Celda(G, 0, "ClArticulo", "8412345000031")
+                            Assert.Equal("P0003", CStr(G.Rows(0).Cells(Col(G, "ClArticulo")).Value))
+                            Celda(G, 0, "ClPrecio", 10D)
+                            Celda(G, 1, "ClArticulo", "P0002")
+                            Celda(G, 1, "ClPrecio", 5.55D)
+                            If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
+                        End Sub, Msgs,
+                        Atiende(Msgs, Function(Dlg)
+                            Select Case Dlg.GetType.Name
+                                Case "DlgCobroTicket"
+                                    Pulsa(Dlg, "CmdDescuentos")
+                                    Cobro = Caja(Dlg, "TxtTotal").Value.Value
+                                    Caja(Dlg, "TxtEfectivo").Value = 20D
+                                    Cambio = Caja(Dlg, "TxtCambio").Value.Value
+                                    Dlg.AcceptButton.PerformClick()
+                                Case "DlgDtoRedondeo"
+                                    ' A NumericTextBox ignores Text: what is typed is its Value.
+                                    Dim Redondeo = Campo(Of NumericTextBox)(Dlg, "TxtRedondeo")
+                                    Redondeo.Focus()
+                                    Redondeo.Value = 0.55D
+                                    Assert.True(Valida(Redondeo))
+                                    Pulsa(Dlg, "CmdOk")
+                                Case Else
+                                    Return False
+                            End Select
+                            Return True
+                        End Function))
+            Assert.Equal(15D, Cobro)
+            Assert.Equal(5D, Cambio)
+            Dim Id = DF.DB.ID
+            Assert.Equal(15D, CDec(Sql("SELECT Total FROM {E}.Tickets WHERE ID = @p0", Id)))
+            Assert.Equal(0.55D, CDec(Sql("SELECT DtoRedondeo FROM {E}.Tickets WHERE ID = @p0", Id)))
+            Assert.Equal(20D, CDec(Sql("SELECT Entrega FROM {E}.Tickets WHERE ID = @p0", Id)))
+            Assert.Equal(5D, CDec(Sql("SELECT Cambio FROM {E}.Tickets WHERE ID = @p0", Id)))
+            Assert.Equal(15D, CDec(Sql("SELECT SUM(Neto) FROM {E}.LineasTickets WHERE Ticket = @p0", Id)))
         Catch ex As Exception
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally

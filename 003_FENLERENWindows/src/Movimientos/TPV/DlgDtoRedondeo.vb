@@ -42,7 +42,7 @@ Public Class DlgDtoRedondeo
         End If
     End Sub
     Private Sub TxtResultadoDtos_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TxtResultadoDtos.ValueChanged
-        If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos.HasValue Then
+        If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos.GetValueOrDefault() > 0 Then
             If GbPuntos.Enabled Then
                 If TxtBase.Value < 0 Then
                     TxtEurosAConsumir.Maxvalue = 0
@@ -71,7 +71,7 @@ Public Class DlgDtoRedondeo
         End If
     End Sub
     Private Sub TxtPuntosDisponibles_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TxtPuntosDisponibles.ValueChanged
-        If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos.HasValue Then
+        If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos.GetValueOrDefault() > 0 Then
             TxtEurosDisponibles.Value = TxtPuntosDisponibles.Value / CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos.Value)
             If GbPuntos.Enabled Then
                 If TxtBase.Value < 0 Then
@@ -95,7 +95,7 @@ Public Class DlgDtoRedondeo
         TxtTotalTicket.Value = TxtResultadoDtos.Value - TxtEurosAConsumir.Value
     End Sub
     Private Sub TxtPuntosAConsumir_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TxtPuntosAConsumir.ValueChanged
-        TxtEurosAConsumir.Value = TxtPuntosAConsumir.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos
+        If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos.GetValueOrDefault() > 0 Then TxtEurosAConsumir.Value = TxtPuntosAConsumir.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos
         TxtTotalTicket.Value = TxtResultadoDtos.Value - TxtEurosAConsumir.Value
     End Sub
     Private Sub CmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancel.Click
