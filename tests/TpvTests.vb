@@ -192,4 +192,57 @@ Public Class TpvTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A discount card P01 of 10% made in FrmTarjetasDto and given on a ticket (TxtTjDto): its line of 2 x 10,00 takes
+    ''' the 10% and the ticket, charged by card, comes to 18,00 with the card kept.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaTarjetaDeDescuentoSeAplicaEnElTicket()
+        CreaMaestros()
+        Dim Msgs As New List(Of String)
+        Dim T = AbreVentana("MnuTjDtos")
+        Try
+            ConMensajes(Sub()
+                            Escribe(T, DirectCast(T, DataForm).IDTextBox.Name, "P01")
+                            Escribe(T, "TxtNombre", "TARJETA TPV")
+                            Dim Dto = Ctl(Of NumericTextBox)(T, "TxtDto")
+                            Dto.Focus()
+                            Dto.Value = 10D
+                            Assert.True(Valida(Dto))
+                            If Not DirectCast(T, DataForm).Save() Then Throw New Exception("No se grabó la tarjeta: " & Rechazos(T))
+                        End Sub, Msgs, Boton:="Sí|Yes")
+        Finally
+            Cerrar(T)
+        End Try
+        Dim F = AbreVentana("MnuTickets")
+        Dim DF = DirectCast(F, DataForm)
+        Try
+            ConMensajes(Sub()
+                            Cabecera(F)
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Celda(G, 0, "ClArticulo", "P0001")
+                            Celda(G, 0, "ClUnidades", 2D)
+                            Celda(G, 0, "ClPrecio", 10D)
+                            Escribe(F, "TxtTjDto", "P01")
+                            If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
+                        End Sub, Msgs,
+                        Atiende(Msgs, Function(Dlg)
+                                          If Dlg.GetType.Name <> "DlgCobroTicket" Then Return False
+                                          Caja(Dlg, "TxtEfectivo").Value = 0D
+                                          Caja(Dlg, "TxtTarjeta").Value = Caja(Dlg, "TxtTotal").Value
+                                          Dlg.AcceptButton.PerformClick()
+                                          Return True
+                                      End Function))
+            Dim Id = DF.DB.ID
+            Assert.Equal("P01", CStr(Sql("SELECT TarjetaDto FROM {E}.Tickets WHERE ID = @p0", Id)))
+            Assert.Equal(10D, CDec(Sql("SELECT Dto FROM {E}.LineasTickets WHERE Ticket = @p0", Id)))
+            Assert.Equal(18D, CDec(Sql("SELECT Importe FROM {E}.LineasTickets WHERE Ticket = @p0", Id)))
+            Assert.Equal(18D, CDec(Sql("SELECT Total FROM {E}.Tickets WHERE ID = @p0", Id)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
 End Class

@@ -316,8 +316,9 @@ Namespace Movimientos.TPV
 				For Each Dr As DGVRow In Me.DgvArticulos.Rows
 					If Dr.IsNewRow = False Then
 						' Every real line gets the card's percentage, replacing any discount it
-						' had.
+						' had, and its amount again (the recalculation is off here).
 						Dr.Cells(ColDtoIndex).Value = Me.TTjDto.DtoPorcentaje
+						Dr.Cells(ClImporte.ColumnIndex).Value = FENLEREN.Data.Math.Math.GetImporteLinea(Dr.Cells(ClUnidades.ColumnIndex).Value, Dr.Cells(ClPrecio.ColumnIndex).Value, Dr.Cells(ColDtoIndex).Value)
 					End If
 				Next
 				Me.DisableAutoRecal = False
