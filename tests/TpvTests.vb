@@ -245,4 +245,60 @@ Public Class TpvTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A reservation of 30,00 made in FrmReservas is paid on account (CmdCobrar: 10,00 in cash) and then collected (the
+    ''' 20,00 left): its Pagado follows each payment, and a third charge is refused as the reservation is paid.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaReservaSePagaACuentaYSeCobra()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuReservas")
+        Dim Msgs As New List(Of String)
+        Dim DF = DirectCast(F, DataForm)
+        Dim Cobra = Function(Importe As Decimal) Atiende(Msgs, Function(Dlg)
+                                                                   Select Case Dlg.GetType.Name
+                                                                       Case "DlgCobroAlbaran"
+                                                                           Ctl(Of Control)(Dlg, "TxtCaja").Text = "01"
+                                                                           Ctl(Of Control)(Dlg, "TxtVendedor").Text = "001"
+                                                                           Ctl(Of Button)(Dlg, "CmdCobrar").PerformClick()
+                                                                       Case "DlgCobroTicket"
+                                                                           Caja(Dlg, "TxtEfectivo").Value = Importe
+                                                                           Dlg.AcceptButton.PerformClick()
+                                                                       Case Else
+                                                                           Return False
+                                                                   End Select
+                                                                   Return True
+                                                               End Function)
+        Try
+            ConMensajes(Sub()
+                            Escribe(F, DF.IDTextBox.Name, "")
+                            Escribe(F, "TxtCliente", "P00001")
+                            Escribe(F, "TxtVendedor", "001")
+                            Escribe(F, "TxtAlmacen", "01")
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Celda(G, 0, "ClArticulo", "P0001")
+                            Celda(G, 0, "ClPrecio", 30D)
+                            If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
+                        End Sub, Msgs)
+            Dim Id = DF.DB.ID
+            Assert.Equal(30D, CDec(Sql("SELECT Total FROM {E}.Reservas WHERE ID = @p0", Id)))
+
+            ConMensajes(Sub() Pulsa(F, "CmdCobrar"), Msgs, Cobra(10D), Boton:="No")
+            Assert.Contains(Msgs, Function(M) M.Contains("Pago de Reserva insertado correctamente"))
+            Assert.Equal(10D, CDec(Sql("SELECT Pagado FROM {E}.Reservas WHERE ID = @p0", Id)))
+
+            ConMensajes(Sub() Pulsa(F, "CmdCobrar"), Msgs, Cobra(20D), Boton:="No")
+            Assert.Equal(30D, CDec(Sql("SELECT Pagado FROM {E}.Reservas WHERE ID = @p0", Id)))
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleEntregas WHERE Reserva = @p0", Id)))
+
+            Dim Antes = Msgs.Count
+            ConMensajes(Sub() Pulsa(F, "CmdCobrar"), Msgs, Cobra(1D), Boton:="No")
+            Assert.Contains(Msgs.Skip(Antes), Function(M) M.Contains("ya se ha cobrado por completo"))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
 End Class

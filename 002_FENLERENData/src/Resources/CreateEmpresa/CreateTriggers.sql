@@ -485,7 +485,7 @@ BEGIN
 	WHERE D.ID IN (SELECT Devolucion FROM inserted WHERE Devolucion IS NOT NULL UNION SELECT Devolucion FROM deleted WHERE Devolucion IS NOT NULL)
 END
 GO
--- What has been collected of each receipt, delivery note and invoice is the sum of its collection lines
+-- What has been collected of each receipt, delivery note, invoice and reservation is the sum of its collection lines
 -- (DetalleEntregas: a collection, a remittance, a grouping of receipts); Pendiente follows from it. The
 -- program reads Pendiente to decide what is still to collect (Contabilizador, RecibosCobro.Agrupar).
 CREATE TRIGGER CODEMP.TR_DetalleEntregas_Pagado ON CODEMP.DetalleEntregas
@@ -502,6 +502,21 @@ BEGIN
 	UPDATE F SET Pagado = ISNULL((SELECT SUM(E.Importe) FROM CODEMP.DetalleEntregas E WHERE E.Factura = F.ID), 0)
 		FROM CODEMP.FacturasVenta F
 		WHERE F.ID IN (SELECT Factura FROM inserted UNION SELECT Factura FROM deleted)
+	UPDATE R SET Pagado = ISNULL((SELECT SUM(E.Importe) FROM CODEMP.DetalleEntregas E WHERE E.Reserva = R.ID), 0)
+		FROM CODEMP.Reservas R
+		WHERE R.ID IN (SELECT Reserva FROM inserted UNION SELECT Reserva FROM deleted)
+END
+GO
+-- What has been spent of each credit voucher is the sum of its uses on tickets (ValesUso); FrmTickets reads
+-- its Pendiente (Importe - Pagado) to refuse a voucher already spent.
+CREATE TRIGGER CODEMP.TR_ValesUso_Pagado ON CODEMP.ValesUso
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	UPDATE V SET Pagado = ISNULL((SELECT SUM(U.Importe) FROM CODEMP.ValesUso U WHERE U.Vale = V.ID), 0)
+		FROM CODEMP.ValesAbono V
+		WHERE V.ID IN (SELECT Vale FROM inserted UNION SELECT Vale FROM deleted)
 END
 GO
 -- A receipt put in a remittance is collected by it: each remittance line (DetalleRemesas) has its collection
