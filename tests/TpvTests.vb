@@ -301,4 +301,64 @@ Public Class TpvTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Two tickets of 10,00, charged by card, passed to the issued invoices through FrmTraspasaTickets
+    ''' (Contabilización de Tickets): its search lists the tickets not yet passed, all checked, and TsResumido makes an
+    ''' invoice of each (their customer has a NIF) with the ticket's total, marking the ticket with it.
+    ''' </summary>
+    <Fact>
+    Public Sub LosTicketsSeTraspasanAFacturasConFrmTraspasaTickets()
+        CreaMaestros()
+        Dim Msgs As New List(Of String)
+        Dim Tickets As New List(Of String)
+        Dim F = AbreVentana("MnuTickets")
+        Dim DF = DirectCast(F, DataForm)
+        Try
+            For Each Linea In {({"P0001", 10D}), ({"P0002", 10D})}
+                ConMensajes(Sub()
+                                Cabecera(F)
+                                Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                                Celda(G, 0, "ClArticulo", Linea(0))
+                                Celda(G, 0, "ClPrecio", Linea(1))
+                                If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
+                            End Sub, Msgs,
+                            Atiende(Msgs, Function(Dlg)
+                                              If Dlg.GetType.Name <> "DlgCobroTicket" Then Return False
+                                              Caja(Dlg, "TxtEfectivo").Value = 0D
+                                              Caja(Dlg, "TxtTarjeta").Value = Caja(Dlg, "TxtTotal").Value
+                                              Dlg.AcceptButton.PerformClick()
+                                              Return True
+                                          End Function))
+                Tickets.Add(DF.DB.ID)
+            Next
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
+        Dim T = AbreVentana("MnuContabilizarTickets")
+        Try
+            ConMensajes(Sub() Pulsa(T, "CmdSearchTickets"), Msgs,
+                        Atiende(Msgs, Function(Dlg)
+                                          If Dlg.GetType.Name <> "FindWindow" Then Return False
+                                          Campo(Of Button)(Dlg, "CmdBuscar").PerformClick()
+                                          Return True
+                                      End Function))
+            Dim Lista = Ctl(Of Pribeza.WinForms.ListView)(T, "LstTickets")
+            Assert.True(Lista.VirtualListSize >= 2, String.Join(" | ", Msgs))
+            ConMensajes(Sub() Pulsa(T, "TsResumido"), Msgs, Boton:="Sí|Yes")
+            Assert.Contains(Msgs, Function(M) M.Contains("Proceso completado con éxito"))
+            For Each Id In Tickets
+                Dim Factura = Sql("SELECT FacturaEmitida FROM {E}.Tickets WHERE ID = @p0", Id)
+                Assert.False(IsDBNull(Factura), Id & ": " & String.Join(" | ", Msgs))
+                Assert.Equal(CDec(Sql("SELECT Total FROM {E}.Tickets WHERE ID = @p0", Id)),
+                             CDec(Sql("SELECT ImporteTotal FROM {E}.FacturasEmitidas WHERE ID = @p0 AND Ejercicio = @p1", Factura, Sql("SELECT Ejercicio FROM {E}.Tickets WHERE ID = @p0", Id))))
+            Next
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(T)
+        End Try
+    End Sub
+
 End Class
