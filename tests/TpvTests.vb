@@ -73,13 +73,15 @@ Public Class TpvTests
     End Sub
 
     ''' <summary>
-    ''' ConMensajes' Responde that keeps what fails in a dialog among the messages and closes it (a failure there
-    ''' would leave the dialog open and the test waiting).
+    ''' ConMensajes' Responde that keeps what fails in a dialog among the messages and closes it: a failure there, or
+    ''' a dialog that refused what it was given, would leave it open and the test waiting.
     ''' </summary>
     Private Shared Function Atiende(Msgs As List(Of String), Responde As Func(Of Form, Boolean)) As Func(Of Form, Boolean)
         Return Function(Dlg)
                    Try
-                       Return Responde(Dlg)
+                       If Not Responde(Dlg) Then Return False
+                       If Dlg.DialogResult = DialogResult.None Then Msgs.Add(Dlg.GetType.Name & " no se aceptó")
+                       Return Dlg.DialogResult <> DialogResult.None
                    Catch ex As Exception
                        Msgs.Add(Dlg.GetType.Name & ": " & ex.ToString)
                        Return False
@@ -358,6 +360,72 @@ Public Class TpvTests
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally
             Cerrar(T)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A return ticket (-1 x 10,00) is given back as a credit voucher (DlgCobroTicket's Vales): saving it issues a
+    ''' voucher of 10,00 for its customer. A later ticket of 25,00 of that customer takes it in DlgCobroVales and the
+    ''' rest, 15,00, in cash: the voucher is then spent (Pagado 10,00) and its use is kept with the ticket.
+    ''' </summary>
+    <Fact>
+    Public Sub UnValeDeAbonoSeEmiteYSeCanjeaEnOtroTicket()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuTickets")
+        Dim Msgs As New List(Of String)
+        Dim DF = DirectCast(F, DataForm)
+        Dim Vale As String = Nothing
+        Dim Ticket = Sub(Articulo As String, Unidades As Decimal, Precio As Decimal, Responde As Func(Of Form, Boolean))
+                         ConMensajes(Sub()
+                                         Cabecera(F)
+                                         Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                                         Celda(G, 0, "ClArticulo", Articulo)
+                                         Celda(G, 0, "ClUnidades", Unidades)
+                                         Celda(G, 0, "ClPrecio", Precio)
+                                         If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
+                                     End Sub, Msgs, Atiende(Msgs, Responde), Boton:="No")
+                     End Sub
+        Try
+            Ticket("P0001", -1D, 10D, Function(Dlg)
+                                          If Dlg.GetType.Name <> "DlgCobroTicket" Then Return False
+                                          Caja(Dlg, "TxtEfectivo").Value = 0D
+                                          Pulsa(Dlg, "CmdVales")
+                                          Dlg.AcceptButton.PerformClick()
+                                          Return True
+                                      End Function)
+            Dim Devolucion = DF.DB.ID
+            Assert.Equal(-10D, CDec(Sql("SELECT Vales FROM {E}.Tickets WHERE ID = @p0", Devolucion)))
+            Vale = CStr(Sql("SELECT ID FROM {E}.ValesAbono WHERE TicketOrigen = @p0", Devolucion))
+            Assert.False(String.IsNullOrEmpty(Vale), String.Join(" | ", Msgs))
+            Assert.Equal(10D, CDec(Sql("SELECT Importe FROM {E}.ValesAbono WHERE ID = @p0", Vale)))
+            Assert.Equal("P00001", CStr(Sql("SELECT Cliente FROM {E}.ValesAbono WHERE ID = @p0", Vale)))
+            Assert.Contains(Msgs, Function(M) M.Contains("El Ticket tiene un vale asignado"))
+
+            Ticket("P0002", 1D, 25D, Function(Dlg)
+                                         Select Case Dlg.GetType.Name
+                                             Case "DlgCobroTicket"
+                                                 Caja(Dlg, "TxtEfectivo").Value = 0D
+                                                 Pulsa(Dlg, "CmdVales")
+                                                 Caja(Dlg, "TxtEfectivo").Value = 15D
+                                                 Dlg.AcceptButton.PerformClick()
+                                             Case "DlgCobroVales"
+                                                 Celda(Ctl(Of DGV)(Dlg, "DgvVales"), 0, "CLVale", Vale)
+                                                 Pulsa(Dlg, "CmdAceptar")
+                                             Case Else
+                                                 Return False
+                                         End Select
+                                         Return True
+                                     End Function)
+            Dim Id = DF.DB.ID
+            Assert.DoesNotContain(Msgs, Function(M) M.Contains("Cliente incorrecto"))
+            Assert.Equal(10D, CDec(Sql("SELECT Vales FROM {E}.Tickets WHERE ID = @p0", Id)))
+            Assert.Equal(15D, CDec(Sql("SELECT Entrega FROM {E}.Tickets WHERE ID = @p0", Id)))
+            Assert.Equal(10D, CDec(Sql("SELECT Importe FROM {E}.ValesUso WHERE Ticket = @p0 AND Vale = @p1", Id, Vale)))
+            Assert.Equal(10D, CDec(Sql("SELECT Pagado FROM {E}.ValesAbono WHERE ID = @p0", Vale)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
         End Try
     End Sub
 

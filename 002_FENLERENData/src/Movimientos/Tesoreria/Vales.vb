@@ -67,17 +67,17 @@ Public Class Vales
     End Property
 
     ''' <summary>
-    ''' Loads the voucher issued by the given ticket. Returns False when the read fails; with no
+    ''' Loads the voucher issued by the given ticket (within TRS when given). Returns False when the read fails; with no
     ''' voucher for that ticket the record is cleared and Found is False.
     ''' </summary>
-    Public Function ReadByTicket(ByVal Ticket As String) As Boolean
+    Public Function ReadByTicket(ByVal Ticket As String, Optional ByVal TRS As System.Data.Common.DbTransaction = Nothing) As Boolean
         Dim SQL As String = String.Format("SELECT TOP(1) ID FROM {0} WHERE TicketOrigen = @Ticket ORDER BY ID", SQLTableName)
-        Dim Vale As Object = ICONN.ExecuteScalar(SQL, New SqlClient.SqlParameter("@Ticket", Ticket))
+        Dim Vale As Object = ICONN.ExecuteScalar(SQL, TRS, New SqlClient.SqlParameter("@Ticket", Ticket))
         If Vale Is Nothing OrElse IsDBNull(Vale) Then
             Clear()
             Return True
         End If
-        Return Read(CStr(Vale))
+        Return Read(CStr(Vale), TRS)
     End Function
 
     ''' <summary>

@@ -129,6 +129,8 @@ Public Class DlgCobroTicket
         Tabla.RowCount += 1
         Tabla.Controls.Add(New System.Windows.Forms.Label With {.Text = Titulo, .AutoSize = True, .Anchor = AnchorStyles.Left}, 0, Row)
         Txt.Decimals = 2
+        ' A return is charged in negative amounts: a box starts with no lower limit of 0.
+        Txt.MinValue = -99999999D
         Txt.Value = 0
         Txt.ReadOnly = SoloLectura
         Txt.Width = 120
@@ -235,6 +237,12 @@ Public Class DlgCobroTicket
     End Sub
 
     Private Sub CmdVales_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdVales.Click
+        ' On a return, what is still to give back is given as a credit voucher (FrmTickets issues it on saving).
+        If ImporteACobrar < 0 Then
+            TxtVale.Value = ImporteACobrar - (Pagado - Vale)
+            CalculaImportes()
+            Exit Sub
+        End If
         Using Dlg As New DlgCobroVales(Documento, Cliente, ImporteACobrar - (Pagado - Vale))
             If Dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
             _Vales = New Dictionary(Of String, Decimal)

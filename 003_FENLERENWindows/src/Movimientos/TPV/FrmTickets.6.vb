@@ -254,7 +254,7 @@ Partial Public Class FrmTickets
                     TxtDtoRedondeo.Value, _
                     TxtDtoPuntos.Value, _
                     CInt(TxtPuntosDisponibles.Value + TTickets.PuntosConsumidos), _
-                    TTickets.Cliente)
+                    TxtCliente.Text)
                     If dlgCobro.ShowDialog(Me) = System.Windows.Forms.DialogResult.Cancel Then
                         If xEditing Then DgvArticulos.BeginEdit()
                         e.Cancel = True
@@ -367,6 +367,22 @@ Partial Public Class FrmTickets
                     End If
                 End If
             Next oVale
+            ' A return given back as a credit voucher issues it, or updates the one this ticket issued before.
+            If TTickets.Vales < 0 Then
+                Dim Emitido As Boolean = TVales.ReadByTicket(TTickets.ID, e.Transaction)
+                If Emitido Then
+                    TVales.Item("TicketOrigen") = TTickets.ID
+                    TVales.Item("Vendedor") = TTickets.Vendedor
+                    TVales.Cliente = TTickets.Cliente
+                    TVales.Importe = -TTickets.Vales
+                    Emitido = TVales.Update(e.Transaction)
+                End If
+                If Not Emitido Then
+                    e.Cancel = True
+                    Tools.Tools.ShowDbErrorMessage()
+                    Exit Sub
+                End If
+            End If
         End If
         MyBase.OnDBAfterSave(e)
     End Sub
