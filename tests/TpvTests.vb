@@ -63,10 +63,10 @@ Public Class TpvTests
         Return String.Join(",", R)
     End Function
 
-    ''' <summary>A new ticket's header: customer (P00001 unless named), seller 001, warehouse 01, till 01.</summary>
-    Private Shared Sub Cabecera(F As Form, Optional Cliente As String = "P00001")
+    ''' <summary>A new ticket's header: customer P00001, seller 001, warehouse 01, till 01.</summary>
+    Private Shared Sub Cabecera(F As Form)
         Escribe(F, DirectCast(F, DataForm).IDTextBox.Name, "")
-        Escribe(F, "TxtCliente", Cliente)
+        Escribe(F, "TxtCliente", "P00001")
         Escribe(F, "TxtVendedor", "001")
         Escribe(F, "TxtAlmacen", "01")
         Escribe(F, "TxtCaja", "01")
@@ -118,13 +118,13 @@ Public Class TpvTests
                             Celda(G, 1, "ClPrecio", 5D)
                             If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
                         End Sub, Msgs,
-                        Function(Dlg)
-                            If Dlg.GetType.Name <> "DlgCobroTicket" Then Return False
-                            Caja(Dlg, "TxtEfectivo").Value = 0D
-                            Caja(Dlg, "TxtTarjeta").Value = 25D
-                            Dlg.AcceptButton.PerformClick()
-                            Return True
-                        End Function)
+                        Atiende(Msgs, Function(Dlg)
+                                          If Dlg.GetType.Name <> "DlgCobroTicket" Then Return False
+                                          Caja(Dlg, "TxtEfectivo").Value = 0D
+                                          Caja(Dlg, "TxtTarjeta").Value = 25D
+                                          Dlg.AcceptButton.PerformClick()
+                                          Return True
+                                      End Function))
             Dim Id = DF.DB.ID
             Assert.Equal(25D, CDec(Sql("SELECT Total FROM {E}.Tickets WHERE ID = @p0", Id)))
             Assert.Equal(25D, CDec(Sql("SELECT Tarjeta FROM {E}.Tickets WHERE ID = @p0", Id)))
