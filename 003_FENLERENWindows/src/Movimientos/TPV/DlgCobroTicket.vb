@@ -174,7 +174,7 @@ Public Class DlgCobroTicket
             Return TxtCredito.Value.GetValueOrDefault()
         End Get
     End Property
-    ''' <summary>Total taken from credit vouchers.</summary>
+    ''' <summary>Total taken from credit vouchers; on a return, negative: what is given back as a voucher.</summary>
     Public ReadOnly Property Vale As Decimal
         Get
             Return TxtVale.Value.GetValueOrDefault()
