@@ -63,6 +63,7 @@ Public Class VentasTests
             Pre.Item("Almacen") = "01"
             Pre.Item("Cliente") = "V00001"
             Pre.Item("ClNombre") = "CLIENTE VENTAS"
+            Pre.Item("DiaVcto1") = 20
             Assert.True(Pre.Update(), Pre.ICONN.LastErrorMsg?.Message)
             Dim N = 0
             For Each L In {({"V0001", 2D, 10D, "01"}), ({"V0002", 3D, 5D, "02"})}
@@ -164,6 +165,8 @@ Public Class VentasTests
             Dim Alb = CStr(Sql("SELECT MAX(Albaran) FROM {E}.LineasAlbaranesVenta WHERE NumPedido = @p0", Pedido))
             Assert.False(String.IsNullOrEmpty(Alb), String.Join(" | ", Msgs))
             Assert.Equal(4D, CDec(Sql("SELECT SUM(Unidades) FROM {E}.LineasAlbaranesVenta WHERE Albaran = @p0", Alb)))
+            ' The order's paying day goes to the note (FrmPasaPedidoVenta reads it as a Byte).
+            Assert.Equal(20, CInt(Sql("SELECT DiaVcto1 FROM {E}.AlbaranesVenta WHERE ID = @p0", Alb)))
             ' What is left of the first line stays pending on the order; stock leaves the warehouse.
             Assert.Equal(1D, CDec(Sql("SELECT SUM(Unidades - Servidas) FROM {E}.LineasPedCli WHERE Pedido = @p0", Pedido)))
             Using Art As New Maestros.Articulos.Articulos
