@@ -262,6 +262,8 @@ Public Class ComprasTests
         Assert.Equal(Antes1 + 2D, Stock("C0001", "C1"))
         Assert.Equal(Antes2 + 2D, Stock("C0002", "C1"))
         Assert.Equal(4D, CDec(Valor("SELECT SUM(Unidades) FROM {0}.LineasAlbaranesCompra WHERE Albaran = '" & Id & "'")))
+        ' The order's lines are served by what was received (TR_LineasAlbaranesCompra_Servidas).
+        Assert.Equal(4D, CDec(Valor("SELECT SUM(Servidas) FROM {0}.LineasPedidosAProveedor WHERE Pedido = 'CPED000002'")))
     End Sub
 
     ''' <summary>

@@ -267,3 +267,39 @@ Public Class ProcedimientosTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The company's foreign keys on masters in use, met through the forms: a family that an article names is not
+''' deleted from FrmFamilias, which explains the refusal (error 547) with the table and the restriction.
+''' </summary>
+Public Class ClavesAjenasTests
+
+    <Fact>
+    Public Sub DT_UnaFamiliaEnUsoNoSeBorra()
+        BaseDeDatos.EmpresaDePrueba()
+        Using Fam As New Maestros.Articulos.Familias, Art As New Maestros.Articulos.Articulos
+            Fam.Clear()
+            Fam.ID = "DTF001"
+            Fam.Item("Nombre") = "FAMILIA EN USO"
+            Assert.True(Fam.Update(), Fam.ICONN.LastErrorMsg?.Message)
+            Art.Clear()
+            Art.ID = "DTF01"
+            Art.Item("Nombre") = "ARTICULO DE FAMILIA"
+            Art.Item("Familia") = "DTF001"
+            Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+        End Using
+        Programa.VentanaPrincipal()
+        Dim F = DirectCast(Programa.AbreVentana("MnuFamilias"), BaseWindow)
+        Try
+            F.IDTextBox.Text = "DTF001"
+            Assert.True(F.IDTextBox.Validar())
+            Dim Vistos = ConMensajes(Sub() Pulsa(F, "CmdDelete"), Boton:="Sí|Yes")
+            Dim Esquema = GlobalCompoments.Preferences.CurrentSchema
+            Assert.Contains("Error en la base de datos: No se puede completar la operación: los datos están relacionados con la tabla " & Esquema & ".Articulos (restricción FK_Articulos_Familias).", Vistos)
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.Familias WHERE ID = @p0", "DTF001")))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+End Class

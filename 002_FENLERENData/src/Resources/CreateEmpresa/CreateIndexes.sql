@@ -1,5 +1,5 @@
 -- Company schema CODEMP: foreign keys of lines and per-document tables (deleted with their
--- header), and indexes for the lookups the program makes. Run last by Empresas.OnInsertNew.
+-- header) and of masters in use, and indexes for the lookups the program makes. Run last by Empresas.OnInsertNew.
 ALTER TABLE CODEMP.[LineasPresupuestos] ADD CONSTRAINT FK_LineasPresupuestos_Presupuestos FOREIGN KEY ([Presupuesto]) REFERENCES CODEMP.[Presupuestos] (ID) ON DELETE CASCADE ON UPDATE CASCADE
 GO
 ALTER TABLE CODEMP.[LineasPedCli] ADD CONSTRAINT FK_LineasPedCli_PedidosCliente FOREIGN KEY ([Pedido]) REFERENCES CODEMP.[PedidosCliente] (ID) ON DELETE CASCADE ON UPDATE CASCADE
@@ -133,6 +133,16 @@ GO
 ALTER TABLE CODEMP.[PedidosCliente] ADD CONSTRAINT FK_PedidosCliente_FacturaVinculada FOREIGN KEY ([FacturaVinculada]) REFERENCES CODEMP.[FacturasVenta] (ID) ON DELETE SET NULL
 GO
 ALTER TABLE CODEMP.[DetalleEntregas] ADD CONSTRAINT FK_DetalleEntregas_Entregas FOREIGN KEY ([Entrega]) REFERENCES CODEMP.[Entregas] (ID) ON DELETE CASCADE ON UPDATE CASCADE
+GO
+-- Masters in use: a family, business line or machine that an article, a customer discount or a production
+-- report names is not deleted (error 547, which Tools.ShowDbErrorMessage explains through FKErrorParser).
+ALTER TABLE CODEMP.[Articulos] ADD CONSTRAINT FK_Articulos_Familias FOREIGN KEY ([Familia]) REFERENCES CODEMP.[Familias] (ID)
+GO
+ALTER TABLE CODEMP.[DtosCliente] ADD CONSTRAINT FK_DtosCliente_Familias FOREIGN KEY ([Familia]) REFERENCES CODEMP.[Familias] (ID)
+GO
+ALTER TABLE CODEMP.[Articulos] ADD CONSTRAINT FK_Articulos_LineasNegocio FOREIGN KEY ([LineaNegocio]) REFERENCES CODEMP.[LineasNegocio] (ID)
+GO
+ALTER TABLE CODEMP.[PartesProduccion] ADD CONSTRAINT FK_PartesProduccion_Maquinas FOREIGN KEY ([Maquina]) REFERENCES CODEMP.[Maquinas] (ID)
 GO
 CREATE INDEX IX_LineasPresupuestos_Presupuesto ON CODEMP.[LineasPresupuestos] ([Presupuesto])
 GO

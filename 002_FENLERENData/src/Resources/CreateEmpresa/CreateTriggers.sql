@@ -121,6 +121,21 @@ BEGIN
 		WHERE NOT EXISTS (SELECT 1 FROM CODEMP.Existencias E WHERE S.Articulo = E.Articulo AND S.Variante = ISNULL(E.Variante, N'') AND S.Almacen = E.Almacen AND S.Ubicacion = E.Ubicacion AND S.Lote = E.Lote)
 END
 GO
+-- Units received on purchase order lines: each receipt line tied to an order line (LinPedido) adds its units
+-- to that line's Servidas, and takes them back when it changes or goes.
+CREATE TRIGGER CODEMP.TR_LineasAlbaranesCompra_Servidas ON CODEMP.LineasAlbaranesCompra
+AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	UPDATE P SET Servidas = P.Servidas + M.Unidades
+	FROM CODEMP.LineasPedidosAProveedor P
+	INNER JOIN (SELECT X.LinPedido, SUM(X.Unidades) AS Unidades
+		FROM (SELECT LinPedido, Unidades FROM inserted WHERE LinPedido IS NOT NULL
+			UNION ALL SELECT LinPedido, -Unidades FROM deleted WHERE LinPedido IS NOT NULL) X
+		GROUP BY X.LinPedido) M ON M.LinPedido = P.ID
+END
+GO
 CREATE TRIGGER CODEMP.TR_LineasDevolucionesCompra_Stock ON CODEMP.LineasDevolucionesCompra
 AFTER INSERT, UPDATE, DELETE
 AS
