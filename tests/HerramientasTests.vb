@@ -570,6 +570,152 @@ Public Class HerramientasTests
 
 #End Region
 
+#Region " Edición masiva de tarifas e importación de precios "
+
+    ''' <summary>An item of the main menu by name, plain ones too (Programa.Opcion lists only AutomatedMenuItem).</summary>
+    Private Shared Function ItemDeMenu(Nombre As String) As ToolStripMenuItem
+        Dim Pendientes As New Queue(Of ToolStripItem)(Programa.VentanaPrincipal().MainMenuStrip.Items.Cast(Of ToolStripItem))
+        While Pendientes.Count > 0
+            Dim Item = TryCast(Pendientes.Dequeue, ToolStripMenuItem)
+            If Item Is Nothing Then Continue While
+            If Item.Name = Nombre Then Return Item
+            For Each Hijo As ToolStripItem In Item.DropDownItems
+                Pendientes.Enqueue(Hijo)
+            Next
+        End While
+        Throw New Xunit.Sdk.XunitException("No hay opción de menú " & Nombre)
+    End Function
+
+    ''' <summary>The tariff, the unit and the articles, made if missing.</summary>
+    Private Shared Sub MaestrosDeTarifa(Tarifa As String, Unidad As String, ParamArray Articulos() As String)
+        Using T As New Maestros.Articulos.Tarifas
+            Assert.True(T.Read(Tarifa))
+            If Not T.Found Then
+                T.Clear()
+                T.ID = Tarifa
+                T.Nombre = "Tarifa " & Tarifa
+                Assert.True(T.Update(), T.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Using U As New Maestros.Articulos.UnidMedidas
+            Assert.True(U.Read(Unidad))
+            If Not U.Found Then
+                U.Clear()
+                U.ID = Unidad
+                U.Nombre = "Unidad " & Unidad
+                Assert.True(U.Update(), U.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        For Each Id In Articulos
+            Using A As New Maestros.Articulos.Articulos
+                Assert.True(A.Read(Id))
+                If A.Found Then Continue For
+                A.Clear()
+                A.ID = Id
+                A.Item("Nombre") = "Artículo " & Id
+                Assert.True(A.Update(), A.ICONN.LastErrorMsg?.Message)
+            End Using
+        Next
+    End Sub
+
+    ''' <summary>Answers the program's search window (SearchWindow): searches and chooses the row with that code.</summary>
+    Private Shared Function EligeEnBusqueda(Busqueda As Form, Clave As String) As Boolean
+        If Busqueda.GetType.Name <> "SearchWindow" Then Return False
+        Campo(Of Button)(Busqueda, "CmdBuscar").PerformClick()
+        Dim Fila = Campo(Of ListView)(Busqueda, "Lista").Items.Cast(Of ListViewItem).FirstOrDefault(Function(I) I.Text.Trim = Clave)
+        If Fila Is Nothing Then Return False
+        Fila.Selected = True
+        Campo(Of Button)(Busqueda, "CmdOk").PerformClick()
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub H14_LosPreciosDeUnExcelEntranEnLaTarifaHastaElCodigoVacio()
+        Programa.VentanaPrincipal()
+        MaestrosDeTarifa("H1", "HU", "HA001", "HA002", "HA003")
+        ' The sheet: headings, two rows, an empty code (where the import ends) and a row after it.
+        Dim Fichero = IO.Path.Combine(IO.Path.GetTempPath, "HPrecios" & Guid.NewGuid.ToString("N").Substring(0, 6) & ".xlsx")
+        Using Libro As New OfficeOpenXml.ExcelPackage(New IO.FileInfo(Fichero))
+            Dim Hoja = Libro.Workbook.Worksheets.Add("Precios")
+            Hoja.Cells("A1").Value = "Código"
+            Hoja.Cells("B1").Value = "PVP"
+            Hoja.Cells("A2").Value = "HA001"
+            Hoja.Cells("B2").Value = 12.5
+            Hoja.Cells("A3").Value = "HA002"
+            Hoja.Cells("B3").Value = 7.25
+            Hoja.Cells("B4").Value = 99
+            Hoja.Cells("A5").Value = "HA003"
+            Hoja.Cells("B5").Value = 1
+            Libro.Save()
+        End Using
+        Try
+            ' Herramientas > Edición masiva > Importar Artículos: the file, a new profile with the code in column A
+            ' and the price in B; then the tariff and the unit are chosen in their search windows.
+            Dim Vistos = ConMensajes(Sub() ItemDeMenu("ImportarArtículosToolStripMenuItem").PerformClick(), Responde:=
+                                     Function(Dlg)
+                                         If TypeOf Dlg Is Herramientas.Dialogos.DlgConfigExcelImport Then
+                                             Escribe(Dlg, "CmbPerfil", "H Precios")
+                                             Escribe(Dlg, "TxtArchivo", Fichero)
+                                             Dim Rejilla = Campo(Of Pribeza.WinForms.DGV)(Dlg, "DgvRelacion")
+                                             For Each Fila As Pribeza.WinForms.DGVRow In Rejilla.Rows
+                                                 Select Case CStr(Fila.Cells(0).Value)
+                                                     Case "Articulo" : Fila.Cells(1).Value = "A"
+                                                     Case "PVP" : Fila.Cells(1).Value = "B"
+                                                 End Select
+                                             Next
+                                             Campo(Of Button)(Dlg, "BtnAceptar").PerformClick()
+                                             Return True
+                                         End If
+                                         Return EligeEnBusqueda(Dlg, If(Dlg.Text.Contains("tarifa"), "H1", "HU"))
+                                     End Function)
+            Assert.Equal({"DlgConfigExcelImport", "SearchWindow", "SearchWindow", "Importación completada: Importación completada sin errores"}, Vistos.ToArray)
+        Finally
+            IO.File.Delete(Fichero)
+        End Try
+        Assert.Equal(12.5D, CDec(Sql("SELECT PVP FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1 AND UdMedida = @p2", "H1", "HA001", "HU")))
+        Assert.Equal(7.25D, CDec(Sql("SELECT PVP FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1 AND UdMedida = @p2", "H1", "HA002", "HU")))
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1", "H1", "HA003")))
+    End Sub
+
+    <Fact>
+    Public Sub H15_LosPreciosDeUnaTarifaSubenUnPorcentaje()
+        Programa.VentanaPrincipal()
+        MaestrosDeTarifa("H2", "HU", "HA004")
+        ' The article's price in the tariff, 10.00 (set back on a re-run).
+        Dim Id As String
+        Using T As New Maestros.Articulos.TarifasArt
+            Id = CStr(Sql("SELECT ID FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1", "H2", "HA004"))
+            Assert.True(T.Read(If(Id, "")))
+            If Not T.Found Then T.Clear()
+            T.Articulo = "HA004"
+            T.Tarifa = "H2"
+            T.UdMedida = "HU"
+            T.PVP = 10D
+            Assert.True(T.Update(), T.ICONN.LastErrorMsg?.Message)
+            Id = T.ID
+        End Using
+        ' Herramientas > Edición masiva > Tarifas: the tariff, every family, 12.5 % up; Cargar lists the new price,
+        ' Aplicar writes it once the user agrees.
+        Dim F = Programa.AbreVentana("MnuEdicionTarifasArticulos")
+        Try
+            Dim Tarifa = Campo(Of ComboBox)(F, "CmbTarifa")
+            Tarifa.SelectedItem = Tarifa.Items.Cast(Of Pribeza.WinForms.ExtendedComboItem).Single(Function(I) I.Codigo = "H2")
+            Pulsa(F, "CmdCargar")
+            Campo(Of NumericUpDown)(F, "TxtPorcentaje").Value = 12.5D
+            Dim Fila = Campo(Of ListView)(F, "LstPrecios").Items.Cast(Of ListViewItem).Single
+            Assert.Equal({"HA004", "10,00", "11,25"}, {Fila.Text, Fila.SubItems(4).Text, Fila.SubItems(5).Text})
+            Dim Vistos = ConMensajes(Sub() Pulsa(F, "CmdAplicar"), Boton:="Sí|Yes")
+            Assert.Equal(2, Vistos.Count)
+            Assert.StartsWith("¿Modificar la tarifa?: Se modificarán 1 precios de la tarifa H2 un 12,5", Vistos(0))
+            Assert.Equal("Tarifa modificada: Se han modificado 1 precios.", Vistos(1))
+        Finally
+            Cierra(F)
+        End Try
+        Assert.Equal(11.25D, CDec(Sql("SELECT PVP FROM {E}.TarifasArt WHERE ID = @p0", Id)))
+    End Sub
+
+#End Region
+
 #Region " Recursos de los formularios "
 
     Private ReadOnly Salida As Abstractions.ITestOutputHelper
