@@ -714,6 +714,64 @@ Public Class HerramientasTests
         Assert.Equal(11.25D, CDec(Sql("SELECT PVP FROM {E}.TarifasArt WHERE ID = @p0", Id)))
     End Sub
 
+    <Fact>
+    Public Sub H16_LaAuditoriaDeCambiosListaElCambioDeUnaZona()
+        Programa.VentanaPrincipal()
+        Dim Esquema = GlobalCompoments.Preferences.CurrentSchema
+        Dim Cnn = GlobalCompoments.Preferences.CurrentConection
+        ' Updates of the zones' name recorded, as DlgConfigAudit writes it; a zone renamed.
+        Using Tr = CType(Cnn.NewTransaction, System.Data.SqlClient.SqlTransaction)
+            Assert.True(Common.AuditTrail.AuditTrail.UpdateColumns(Tr, Esquema, "Zonas", "Nombre"), Cnn.LastErrorMsg?.Message)
+            Assert.True(Common.AuditTrail.AuditTrail.CreateTrigger(Tr, Esquema, "Zonas", Common.AuditTrail.AuditTrail.TriggerTypes.Update, "Nombre"), Cnn.LastErrorMsg?.Message)
+            Tr.Commit()
+        End Using
+        Dim Nuevo = "H" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Try
+            Using Zona As New Maestros.Clientes.Zonas
+                Assert.True(Zona.Read("HZ1"))
+                If Not Zona.Found Then
+                    Zona.Clear()
+                    Zona.ID = "HZ1"
+                End If
+                Zona.Item("Nombre") = "H ZONA"
+                Assert.True(Zona.Update(), Zona.ICONN.LastErrorMsg?.Message)
+                Assert.True(Zona.Read("HZ1"))
+                Zona.Item("Nombre") = Nuevo
+                Assert.True(Zona.Update(), Zona.ICONN.LastErrorMsg?.Message)
+            End Using
+        Finally
+            Using Tr = CType(Cnn.NewTransaction, System.Data.SqlClient.SqlTransaction)
+                Assert.True(Common.AuditTrail.AuditTrail.DropTrigger(Tr, Esquema, "Zonas", Common.AuditTrail.AuditTrail.TriggerTypes.Update), Cnn.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+        End Try
+        ' Herramientas > Administrador > Auditoría de cambios: Buscar, filtered by table and new value.
+        Dim F = Programa.AbreVentana("MnuAuditTrail")
+        Try
+            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripButton)(F, "TsBuscar").PerformClick(), Responde:=
+                                     Function(Dlg)
+                                         If TypeOf Dlg IsNot Pribeza.Data.IFindWindow Then Return False
+                                         For Each Fila As Pribeza.WinForms.DGVRow In CType(Dlg, Pribeza.Data.IFindWindow).DgvFiltros.Rows
+                                             Select Case CStr(Fila.Cells(0).Value)
+                                                 Case "Tabla" : Fila.Cells(2).Value = "Zonas"
+                                                 Case "Valor Posterior" : Fila.Cells(2).Value = Nuevo
+                                             End Select
+                                         Next
+                                         Campo(Of Button)(Dlg, "CmdBuscar").PerformClick()
+                                         Return True
+                                     End Function)
+            Assert.Equal({"FindWindow"}, Vistos.ToArray)
+            Dim Lista = Campo(Of Pribeza.WinForms.ListView)(F, "LstBusqueda")
+            Assert.Equal(1, Lista.VirtualListSize)
+            Dim Fila0 = Lista.GetVirtualItem(0)
+            Assert.Equal("Zonas", Fila0.SubItems(Campo(Of ColumnHeader)(F, "ClTabla").Index).Text.Trim)
+            Assert.Equal("Modificación", Fila0.SubItems(Campo(Of ColumnHeader)(F, "ClTipo").Index).Text)
+            Assert.EndsWith("HZ1", Fila0.SubItems(Campo(Of ColumnHeader)(F, "ClIDRegistro").Index).Text.Trim)
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Recursos de los formularios "
