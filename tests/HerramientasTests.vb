@@ -772,6 +772,35 @@ Public Class HerramientasTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub H17_LaConfiguracionDeLaEmpresaSeGuardaYSeLeeDeNuevo()
+        Programa.VentanaPrincipal()
+        Dim Telefono = "9" & (Date.Now.Ticks Mod 100000000).ToString("00000000")
+        ' Herramientas > Administrador > Configuración de empresa: the phone and web typed, Aceptar.
+        Dim Vistos = ConMensajes(Sub() Programa.Opcion("MnuConfig").PerformClick(), Responde:=
+                                 Function(Dlg)
+                                     If TypeOf Dlg IsNot Herramientas.FrmConfiguracion Then Return False
+                                     Valida(Ctl(Of Control)(Dlg, "TxtTelefono"), Telefono)
+                                     Valida(Ctl(Of Control)(Dlg, "TxtPaginaWeb"), "www.h-prueba.es")
+                                     Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                     Return True
+                                 End Function)
+        Assert.Equal({"FrmConfiguracion"}, Vistos.ToArray)
+        Assert.Equal(Telefono, CStr(Sql("SELECT Tlf FROM Main.Empresas WHERE ID = @p0", BaseDeDatos.EmpresaDePrueba())).Trim)
+        Assert.Equal(Telefono, CStr(GlobalCompoments.Preferences.CurrentEmpresa("Tlf")).Trim)
+        ' Opened again, it shows what was saved.
+        Dim Leidos As String() = Nothing
+        Vistos = ConMensajes(Sub() Programa.Opcion("MnuConfig").PerformClick(), Responde:=
+                             Function(Dlg)
+                                 If TypeOf Dlg IsNot Herramientas.FrmConfiguracion Then Return False
+                                 Leidos = {Ctl(Of Control)(Dlg, "TxtTelefono").Text, Ctl(Of Control)(Dlg, "TxtPaginaWeb").Text}
+                                 Campo(Of Button)(Dlg, "CmdCancel").PerformClick()
+                                 Return True
+                             End Function)
+        Assert.Equal({"FrmConfiguracion"}, Vistos.ToArray)
+        Assert.Equal({Telefono, "www.h-prueba.es"}, Leidos)
+    End Sub
+
 #End Region
 
 #Region " Recursos de los formularios "
