@@ -801,6 +801,60 @@ Public Class HerramientasTests
         Assert.Equal({Telefono, "www.h-prueba.es"}, Leidos)
     End Sub
 
+    <Fact>
+    Public Sub H18_ElMenuVentanasOrdenaLasVentanasAbiertas()
+        ' The user chooses to work with windows, not tabs (Herramientas > Preferencias, Modo de navegación): the
+        ' main window built for him then holds its windows inside and keeps the Ventanas menu.
+        Dim Anterior = Programa.VentanaPrincipal()
+        Dim Pestanas = GlobalCompoments.Preferences.CurrentUser.TabNavigation
+        Contestando(Sub() Programa.Opcion("MnuPreferencias").PerformClick(),
+                    Sub(Dlg)
+                        Campo(Of ComboBox)(Dlg, "CmbModoNavegacion").SelectedIndex = 0
+                        Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                    End Sub)
+        Assert.False(GlobalCompoments.Preferences.CurrentUser.TabNavigation)
+        Programa.Cierra(Anterior)
+        Dim Principal = Programa.VentanaPrincipal()
+        Dim A As Form = Nothing, B As Form = Nothing
+        Try
+            ' Two windows opened from the menu, inside the main window, one over the other.
+            A = Programa.AbreVentana("MnuDefineGrupos")
+            B = Programa.AbreVentana("MnuSeries")
+            Assert.Same(Principal, A.MdiParent)
+            Assert.Same(Principal, B.MdiParent)
+            For Each V In {A, B}
+                V.WindowState = FormWindowState.Normal
+                V.Bounds = New Drawing.Rectangle(0, 0, 300, 200)
+            Next
+            Application.DoEvents()
+            ' Ventanas > Cascada: each window below and right of the one before, as LayoutMdi(Cascade) leaves them.
+            ItemDeMenu("MnuCascade").PerformClick()
+            Application.DoEvents()
+            Dim Primera = If(A.Top <= B.Top, A, B)
+            Dim Segunda = If(Primera Is A, B, A)
+            Assert.True(Segunda.Top > Primera.Top AndAlso Segunda.Left > Primera.Left, A.Bounds.ToString & " " & B.Bounds.ToString)
+            ' Ventanas > Mosaico vertical: side by side, filling the main window's client area.
+            ItemDeMenu("MnuVerticalMosaic").PerformClick()
+            Application.DoEvents()
+            Dim Izquierda = If(A.Left <= B.Left, A, B)
+            Dim Derecha = If(Izquierda Is A, B, A)
+            Assert.Equal(Izquierda.Top, Derecha.Top)
+            Assert.True(Derecha.Left >= Izquierda.Right - 1, A.Bounds.ToString & " " & B.Bounds.ToString)
+            Assert.True(A.Height > 200 AndAlso B.Height > 200, A.Bounds.ToString & " " & B.Bounds.ToString)
+        Finally
+            If A IsNot Nothing Then Cierra(A)
+            If B IsNot Nothing Then Cierra(B)
+            ' The preference as it was, and a main window built for it for the tests that follow.
+            Using U As New MainTables.Usuarios
+                Assert.True(U.Read(GlobalCompoments.Preferences.CurrentUser.ID))
+                U.TabNavigation = Pestanas
+                Assert.True(U.Update(), U.ICONN.LastErrorMsg?.Message)
+            End Using
+            GlobalCompoments.Preferences.CurrentUser.Read(GlobalCompoments.Preferences.CurrentUser.ID)
+            Programa.Cierra(Principal)
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Recursos de los formularios "
