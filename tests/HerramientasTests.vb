@@ -855,6 +855,25 @@ Public Class HerramientasTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub H19_DesconectarUsuariosSinServidorDeLicenciasNoListaANadie()
+        Programa.VentanaPrincipal()
+        ' Herramientas > Desconectar Usuarios: the program runs on no licence server (not in service mode), so the
+        ' server's list is refused (ListServiceStatus gives Nothing) and the window lists nobody, as its code does.
+        Dim F = Programa.AbreVentana("MnuDesconectarUsuarios")
+        Try
+            Dim Vistos = ConMensajes(Sub()
+                                         Pulsa(F, "TsRefresh")
+                                         Pulsa(F, "TsDisconnect")
+                                     End Sub)
+            Assert.Empty(Vistos)
+            Assert.Equal(0, Campo(Of ListView)(F, "LstUsuarios").Items.Count)
+            Assert.Equal("0 usuarios en la lista", Campo(Of ToolStripItem)(F, "LbLUsuarios").Text)
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Recursos de los formularios "
