@@ -703,10 +703,10 @@ Public Class HerramientasTests
             Pulsa(F, "CmdCargar")
             Campo(Of NumericUpDown)(F, "TxtPorcentaje").Value = 12.5D
             Dim Fila = Campo(Of ListView)(F, "LstPrecios").Items.Cast(Of ListViewItem).Single
-            Assert.Equal({"HA004", "10,00", "11,25"}, {Fila.Text, Fila.SubItems(4).Text, Fila.SubItems(5).Text})
+            Assert.Equal({"HA004", 10D.ToString("N2"), 11.25D.ToString("N2")}, {Fila.Text, Fila.SubItems(4).Text, Fila.SubItems(5).Text})
             Dim Vistos = ConMensajes(Sub() Pulsa(F, "CmdAplicar"), Boton:="Sí|Yes")
             Assert.Equal(2, Vistos.Count)
-            Assert.StartsWith("¿Modificar la tarifa?: Se modificarán 1 precios de la tarifa H2 un 12,5", Vistos(0))
+            Assert.StartsWith("¿Modificar la tarifa?: Se modificarán 1 precios de la tarifa H2 un " & 12.5D.ToString, Vistos(0))
             Assert.Equal("Tarifa modificada: Se han modificado 1 precios.", Vistos(1))
         Finally
             Cierra(F)
@@ -776,15 +776,23 @@ Public Class HerramientasTests
     Public Sub H17_LaConfiguracionDeLaEmpresaSeGuardaYSeLeeDeNuevo()
         Programa.VentanaPrincipal()
         Dim Telefono = "9" & (Date.Now.Ticks Mod 100000000).ToString("00000000")
+        Dim Fallo As Exception = Nothing
         ' Herramientas > Administrador > Configuración de empresa: the phone and web typed, Aceptar.
         Dim Vistos = ConMensajes(Sub() Programa.Opcion("MnuConfig").PerformClick(), Responde:=
                                  Function(Dlg)
                                      If TypeOf Dlg IsNot Herramientas.FrmConfiguracion Then Return False
-                                     Valida(Ctl(Of Control)(Dlg, "TxtTelefono"), Telefono)
-                                     Valida(Ctl(Of Control)(Dlg, "TxtPaginaWeb"), "www.h-prueba.es")
-                                     Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                     Try
+                                         Valida(Ctl(Of Control)(Dlg, "TxtTelefono"), Telefono)
+                                         Valida(Ctl(Of Control)(Dlg, "TxtPaginaWeb"), "www.h-prueba.es")
+                                         Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                     Catch Ex As Exception
+                                         Fallo = Ex
+                                     End Try
+                                     ' Not saved: dropped (a refused field would keep it from closing), for the asserts below to tell.
+                                     If Dlg.Visible Then Dlg.Dispose()
                                      Return True
                                  End Function)
+        Assert.True(Fallo Is Nothing, Fallo?.ToString)
         Assert.Equal({"FrmConfiguracion"}, Vistos.ToArray)
         Assert.Equal(Telefono, CStr(Sql("SELECT Tlf FROM Main.Empresas WHERE ID = @p0", BaseDeDatos.EmpresaDePrueba())).Trim)
         Assert.Equal(Telefono, CStr(GlobalCompoments.Preferences.CurrentEmpresa("Tlf")).Trim)
@@ -882,6 +890,8 @@ Public Class HerramientasTests
 
     Public Sub New(Salida As Abstractions.ITestOutputHelper)
         Me.Salida = Salida
+        ' The program runs in Spanish; each test may run on another thread of the runner.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
     End Sub
 
     ''' <summary>
