@@ -651,6 +651,7 @@ Public Class HerramientasTests
         Try
             ' Herramientas > Edición masiva > Importar Artículos: the file, a new profile with the code in column A
             ' and the price in B; then the tariff and the unit are chosen in their search windows.
+            GlobalCompoments.Preferences.CurrentConection.LastErrorMsg = Nothing
             Dim Vistos = ConMensajes(Sub() ItemDeMenu("ImportarArtículosToolStripMenuItem").PerformClick(), Responde:=
                                      Function(Dlg)
                                          If TypeOf Dlg Is Herramientas.Dialogos.DlgConfigExcelImport Then
@@ -669,6 +670,8 @@ Public Class HerramientasTests
                                          Return EligeEnBusqueda(Dlg, If(Dlg.Text.Contains("tarifa"), "H1", "HU"))
                                      End Function)
             Assert.Equal({"DlgConfigExcelImport", "SearchWindow", "SearchWindow", "Importación completada: Importación completada sin errores"}, Vistos.ToArray)
+            ' Each row's existing price was looked up without an SQL error.
+            Assert.Null(GlobalCompoments.Preferences.CurrentConection.LastErrorMsg)
         Finally
             IO.File.Delete(Fichero)
         End Try

@@ -216,7 +216,7 @@ Public Module ImportarArticulos
 
             ' Values go in as parameters; only the schema name is formatted into the text. An
             ' empty variant matches NULL rather than an empty string.
-            Dim strsql As String = String.Format(" SELECT ID FROM {0}.TarifasArt WHERE Tarifa={1} AND Articulo={2} AND UnMedida={3}  AND Variante {4} and UdsMin={5}",
+            Dim strsql As String = String.Format(" SELECT ID FROM {0}.TarifasArt WHERE Tarifa={1} AND Articulo={2} AND UdMedida={3}  AND Variante {4} and UdsMin={5}",
                 Preferences.CurrentSchema, TarifaDatas(0).ParameterName, TarifaDatas(1).ParameterName, TarifaDatas(2).ParameterName,
                 IIf(Variante = String.Empty, " is null", "=@Variante"), TarifaDatas(3).ParameterName)
 
