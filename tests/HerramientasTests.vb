@@ -5,9 +5,10 @@ Imports FENLEREN.Data
 Imports FENLEREN.Windows
 
 ''' <summary>
-''' The Herramientas menu (users, groups and their permissions, series, templates, queries) and the start (login,
-''' company, main window, idle lock), through the program's own windows, behind the licence, against the SQL Server
-''' stand-in. Codes begin with "H".
+''' The Herramientas menu (users, groups and their permissions, series, templates, queries, mass edit and import of
+''' prices, configuration, audit trail, disconnecting users), the Ventanas menu and the start (login, company, main
+''' window, idle lock), through the program's own windows, behind the licence, against the SQL Server stand-in.
+''' Codes begin with "H".
 ''' </summary>
 Public Class HerramientasTests
 
