@@ -5,9 +5,10 @@ Imports FENLEREN.Data
 Imports FENLEREN.Windows
 
 ''' <summary>
-''' The Herramientas menu (users, groups and their permissions, series, templates, queries) and the start (login,
-''' company, main window, idle lock), through the program's own windows, behind the licence, against the SQL Server
-''' stand-in. Codes begin with "H".
+''' The Herramientas menu (users, groups and their permissions, series, templates, queries, mass edit and import of
+''' prices, configuration, audit trail, disconnecting users), the Ventanas menu and the start (login, company, main
+''' window, idle lock), through the program's own windows, behind the licence, against the SQL Server stand-in.
+''' Codes begin with "H".
 ''' </summary>
 Public Class HerramientasTests
 
@@ -570,12 +571,331 @@ Public Class HerramientasTests
 
 #End Region
 
+#Region " Edición masiva de tarifas e importación de precios "
+
+    ''' <summary>An item of the main menu by name, plain ones too (Programa.Opcion lists only AutomatedMenuItem).</summary>
+    Private Shared Function ItemDeMenu(Nombre As String) As ToolStripMenuItem
+        Dim Pendientes As New Queue(Of ToolStripItem)(Programa.VentanaPrincipal().MainMenuStrip.Items.Cast(Of ToolStripItem))
+        While Pendientes.Count > 0
+            Dim Item = TryCast(Pendientes.Dequeue, ToolStripMenuItem)
+            If Item Is Nothing Then Continue While
+            If Item.Name = Nombre Then Return Item
+            For Each Hijo As ToolStripItem In Item.DropDownItems
+                Pendientes.Enqueue(Hijo)
+            Next
+        End While
+        Throw New Xunit.Sdk.XunitException("No hay opción de menú " & Nombre)
+    End Function
+
+    ''' <summary>The tariff, the unit and the articles, made if missing.</summary>
+    Private Shared Sub MaestrosDeTarifa(Tarifa As String, Unidad As String, ParamArray Articulos() As String)
+        Using T As New Maestros.Articulos.Tarifas
+            Assert.True(T.Read(Tarifa))
+            If Not T.Found Then
+                T.Clear()
+                T.ID = Tarifa
+                T.Nombre = "Tarifa " & Tarifa
+                Assert.True(T.Update(), T.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Using U As New Maestros.Articulos.UnidMedidas
+            Assert.True(U.Read(Unidad))
+            If Not U.Found Then
+                U.Clear()
+                U.ID = Unidad
+                U.Nombre = "Unidad " & Unidad
+                Assert.True(U.Update(), U.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        For Each Id In Articulos
+            Using A As New Maestros.Articulos.Articulos
+                Assert.True(A.Read(Id))
+                If A.Found Then Continue For
+                A.Clear()
+                A.ID = Id
+                A.Item("Nombre") = "Artículo " & Id
+                Assert.True(A.Update(), A.ICONN.LastErrorMsg?.Message)
+            End Using
+        Next
+    End Sub
+
+    ''' <summary>Answers the program's search window (SearchWindow): searches and chooses the row with that code.</summary>
+    Private Shared Function EligeEnBusqueda(Busqueda As Form, Clave As String) As Boolean
+        If Busqueda.GetType.Name <> "SearchWindow" Then Return False
+        Campo(Of Button)(Busqueda, "CmdBuscar").PerformClick()
+        Dim Fila = Campo(Of ListView)(Busqueda, "Lista").Items.Cast(Of ListViewItem).FirstOrDefault(Function(I) I.Text.Trim = Clave)
+        If Fila Is Nothing Then Return False
+        Fila.Selected = True
+        Campo(Of Button)(Busqueda, "CmdOk").PerformClick()
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub H14_LosPreciosDeUnExcelEntranEnLaTarifaHastaElCodigoVacio()
+        Programa.VentanaPrincipal()
+        MaestrosDeTarifa("H1", "HU", "HA001", "HA002", "HA003")
+        ' The sheet: headings, two rows, an empty code (where the import ends) and a row after it.
+        Dim Fichero = IO.Path.Combine(IO.Path.GetTempPath, "HPrecios" & Guid.NewGuid.ToString("N").Substring(0, 6) & ".xlsx")
+        Using Libro As New OfficeOpenXml.ExcelPackage(New IO.FileInfo(Fichero))
+            Dim Hoja = Libro.Workbook.Worksheets.Add("Precios")
+            Hoja.Cells("A1").Value = "Código"
+            Hoja.Cells("B1").Value = "PVP"
+            Hoja.Cells("A2").Value = "HA001"
+            Hoja.Cells("B2").Value = 12.5
+            Hoja.Cells("A3").Value = "HA002"
+            Hoja.Cells("B3").Value = 7.25
+            Hoja.Cells("B4").Value = 99
+            Hoja.Cells("A5").Value = "HA003"
+            Hoja.Cells("B5").Value = 1
+            Libro.Save()
+        End Using
+        Try
+            ' Herramientas > Edición masiva > Importar Artículos: the file, a new profile with the code in column A
+            ' and the price in B; then the tariff and the unit are chosen in their search windows.
+            GlobalCompoments.Preferences.CurrentConection.LastErrorMsg = Nothing
+            Dim Vistos = ConMensajes(Sub() ItemDeMenu("ImportarArtículosToolStripMenuItem").PerformClick(), Responde:=
+                                     Function(Dlg)
+                                         If TypeOf Dlg Is Herramientas.Dialogos.DlgConfigExcelImport Then
+                                             Escribe(Dlg, "CmbPerfil", "H Precios")
+                                             Escribe(Dlg, "TxtArchivo", Fichero)
+                                             Dim Rejilla = Campo(Of Pribeza.WinForms.DGV)(Dlg, "DgvRelacion")
+                                             For Each Fila As Pribeza.WinForms.DGVRow In Rejilla.Rows
+                                                 Select Case CStr(Fila.Cells(0).Value)
+                                                     Case "Articulo" : Fila.Cells(1).Value = "A"
+                                                     Case "PVP" : Fila.Cells(1).Value = "B"
+                                                 End Select
+                                             Next
+                                             Campo(Of Button)(Dlg, "BtnAceptar").PerformClick()
+                                             Return True
+                                         End If
+                                         Return EligeEnBusqueda(Dlg, If(Dlg.Text.Contains("tarifa"), "H1", "HU"))
+                                     End Function)
+            Assert.Equal({"DlgConfigExcelImport", "SearchWindow", "SearchWindow", "Importación completada: Importación completada sin errores"}, Vistos.ToArray)
+            ' Each row's existing price was looked up without an SQL error.
+            Assert.Null(GlobalCompoments.Preferences.CurrentConection.LastErrorMsg)
+        Finally
+            IO.File.Delete(Fichero)
+        End Try
+        Assert.Equal(12.5D, CDec(Sql("SELECT PVP FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1 AND UdMedida = @p2", "H1", "HA001", "HU")))
+        Assert.Equal(7.25D, CDec(Sql("SELECT PVP FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1 AND UdMedida = @p2", "H1", "HA002", "HU")))
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1", "H1", "HA003")))
+    End Sub
+
+    <Fact>
+    Public Sub H15_LosPreciosDeUnaTarifaSubenUnPorcentaje()
+        Programa.VentanaPrincipal()
+        MaestrosDeTarifa("H2", "HU", "HA004")
+        ' The article's price in the tariff, 10.00 (set back on a re-run).
+        Dim Id As String
+        Using T As New Maestros.Articulos.TarifasArt
+            Id = CStr(Sql("SELECT ID FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1", "H2", "HA004"))
+            Assert.True(T.Read(If(Id, "")))
+            If Not T.Found Then T.Clear()
+            T.Articulo = "HA004"
+            T.Tarifa = "H2"
+            T.UdMedida = "HU"
+            T.PVP = 10D
+            Assert.True(T.Update(), T.ICONN.LastErrorMsg?.Message)
+            Id = T.ID
+        End Using
+        ' Herramientas > Edición masiva > Tarifas: the tariff, every family, 12.5 % up; Cargar lists the new price,
+        ' Aplicar writes it once the user agrees.
+        Dim F = Programa.AbreVentana("MnuEdicionTarifasArticulos")
+        Try
+            Dim Tarifa = Campo(Of ComboBox)(F, "CmbTarifa")
+            Tarifa.SelectedItem = Tarifa.Items.Cast(Of Pribeza.WinForms.ExtendedComboItem).Single(Function(I) I.Codigo = "H2")
+            Pulsa(F, "CmdCargar")
+            Campo(Of NumericUpDown)(F, "TxtPorcentaje").Value = 12.5D
+            Dim Fila = Campo(Of ListView)(F, "LstPrecios").Items.Cast(Of ListViewItem).Single
+            Assert.Equal({"HA004", 10D.ToString("N2"), 11.25D.ToString("N2")}, {Fila.Text, Fila.SubItems(4).Text, Fila.SubItems(5).Text})
+            Dim Vistos = ConMensajes(Sub() Pulsa(F, "CmdAplicar"), Boton:="Sí|Yes")
+            Assert.Equal(2, Vistos.Count)
+            Assert.StartsWith("¿Modificar la tarifa?: Se modificarán 1 precios de la tarifa H2 un " & 12.5D.ToString, Vistos(0))
+            Assert.Equal("Tarifa modificada: Se han modificado 1 precios.", Vistos(1))
+        Finally
+            Cierra(F)
+        End Try
+        Assert.Equal(11.25D, CDec(Sql("SELECT PVP FROM {E}.TarifasArt WHERE ID = @p0", Id)))
+    End Sub
+
+    <Fact>
+    Public Sub H16_LaAuditoriaDeCambiosListaElCambioDeUnaZona()
+        Programa.VentanaPrincipal()
+        Dim Esquema = GlobalCompoments.Preferences.CurrentSchema
+        Dim Cnn = GlobalCompoments.Preferences.CurrentConection
+        ' Updates of the zones' name recorded, as DlgConfigAudit writes it; a zone renamed.
+        Using Tr = CType(Cnn.NewTransaction, System.Data.SqlClient.SqlTransaction)
+            Assert.True(Common.AuditTrail.AuditTrail.UpdateColumns(Tr, Esquema, "Zonas", "Nombre"), Cnn.LastErrorMsg?.Message)
+            Assert.True(Common.AuditTrail.AuditTrail.CreateTrigger(Tr, Esquema, "Zonas", Common.AuditTrail.AuditTrail.TriggerTypes.Update, "Nombre"), Cnn.LastErrorMsg?.Message)
+            Tr.Commit()
+        End Using
+        Dim Nuevo = "H" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Try
+            Using Zona As New Maestros.Clientes.Zonas
+                Assert.True(Zona.Read("HZ1"))
+                If Not Zona.Found Then
+                    Zona.Clear()
+                    Zona.ID = "HZ1"
+                End If
+                Zona.Item("Nombre") = "H ZONA"
+                Assert.True(Zona.Update(), Zona.ICONN.LastErrorMsg?.Message)
+                Assert.True(Zona.Read("HZ1"))
+                Zona.Item("Nombre") = Nuevo
+                Assert.True(Zona.Update(), Zona.ICONN.LastErrorMsg?.Message)
+            End Using
+        Finally
+            Using Tr = CType(Cnn.NewTransaction, System.Data.SqlClient.SqlTransaction)
+                Assert.True(Common.AuditTrail.AuditTrail.DropTrigger(Tr, Esquema, "Zonas", Common.AuditTrail.AuditTrail.TriggerTypes.Update), Cnn.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+        End Try
+        ' Herramientas > Administrador > Auditoría de cambios: Buscar, filtered by table and new value.
+        Dim F = Programa.AbreVentana("MnuAuditTrail")
+        Try
+            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripButton)(F, "TsBuscar").PerformClick(), Responde:=
+                                     Function(Dlg)
+                                         If TypeOf Dlg IsNot Pribeza.Data.IFindWindow Then Return False
+                                         For Each Fila As Pribeza.WinForms.DGVRow In CType(Dlg, Pribeza.Data.IFindWindow).DgvFiltros.Rows
+                                             Select Case CStr(Fila.Cells(0).Value)
+                                                 Case "Tabla" : Fila.Cells(2).Value = "Zonas"
+                                                 Case "Valor Posterior" : Fila.Cells(2).Value = Nuevo
+                                             End Select
+                                         Next
+                                         Campo(Of Button)(Dlg, "CmdBuscar").PerformClick()
+                                         Return True
+                                     End Function)
+            Assert.Equal({"FindWindow"}, Vistos.ToArray)
+            Dim Lista = Campo(Of Pribeza.WinForms.ListView)(F, "LstBusqueda")
+            Assert.Equal(1, Lista.VirtualListSize)
+            Dim Fila0 = Lista.GetVirtualItem(0)
+            Assert.Equal("Zonas", Fila0.SubItems(Campo(Of ColumnHeader)(F, "ClTabla").Index).Text.Trim)
+            Assert.Equal("Modificación", Fila0.SubItems(Campo(Of ColumnHeader)(F, "ClTipo").Index).Text)
+            Assert.EndsWith("HZ1", Fila0.SubItems(Campo(Of ColumnHeader)(F, "ClIDRegistro").Index).Text.Trim)
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub H17_LaConfiguracionDeLaEmpresaSeGuardaYSeLeeDeNuevo()
+        Programa.VentanaPrincipal()
+        Dim Telefono = "9" & (Date.Now.Ticks Mod 100000000).ToString("00000000")
+        Dim Fallo As Exception = Nothing
+        ' Herramientas > Administrador > Configuración de empresa: the phone and web typed, Aceptar.
+        Dim Vistos = ConMensajes(Sub() Programa.Opcion("MnuConfig").PerformClick(), Responde:=
+                                 Function(Dlg)
+                                     If TypeOf Dlg IsNot Herramientas.FrmConfiguracion Then Return False
+                                     Try
+                                         Valida(Ctl(Of Control)(Dlg, "TxtTelefono"), Telefono)
+                                         Valida(Ctl(Of Control)(Dlg, "TxtPaginaWeb"), "www.h-prueba.es")
+                                         Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                     Catch Ex As Exception
+                                         Fallo = Ex
+                                     End Try
+                                     ' Not saved: dropped (a refused field would keep it from closing), for the asserts below to tell.
+                                     If Dlg.Visible Then Dlg.Dispose()
+                                     Return True
+                                 End Function)
+        Assert.True(Fallo Is Nothing, Fallo?.ToString)
+        Assert.Equal({"FrmConfiguracion"}, Vistos.ToArray)
+        Assert.Equal(Telefono, CStr(Sql("SELECT Tlf FROM Main.Empresas WHERE ID = @p0", BaseDeDatos.EmpresaDePrueba())).Trim)
+        Assert.Equal(Telefono, CStr(GlobalCompoments.Preferences.CurrentEmpresa("Tlf")).Trim)
+        ' Opened again, it shows what was saved.
+        Dim Leidos As String() = Nothing
+        Vistos = ConMensajes(Sub() Programa.Opcion("MnuConfig").PerformClick(), Responde:=
+                             Function(Dlg)
+                                 If TypeOf Dlg IsNot Herramientas.FrmConfiguracion Then Return False
+                                 Leidos = {Ctl(Of Control)(Dlg, "TxtTelefono").Text, Ctl(Of Control)(Dlg, "TxtPaginaWeb").Text}
+                                 Campo(Of Button)(Dlg, "CmdCancel").PerformClick()
+                                 Return True
+                             End Function)
+        Assert.Equal({"FrmConfiguracion"}, Vistos.ToArray)
+        Assert.Equal({Telefono, "www.h-prueba.es"}, Leidos)
+    End Sub
+
+    <Fact>
+    Public Sub H18_ElMenuVentanasOrdenaLasVentanasAbiertas()
+        ' The user chooses to work with windows, not tabs (Herramientas > Preferencias, Modo de navegación): the
+        ' main window built for him then holds its windows inside and keeps the Ventanas menu.
+        Dim Anterior = Programa.VentanaPrincipal()
+        Dim Pestanas = GlobalCompoments.Preferences.CurrentUser.TabNavigation
+        Contestando(Sub() Programa.Opcion("MnuPreferencias").PerformClick(),
+                    Sub(Dlg)
+                        Campo(Of ComboBox)(Dlg, "CmbModoNavegacion").SelectedIndex = 0
+                        Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                    End Sub)
+        Assert.False(GlobalCompoments.Preferences.CurrentUser.TabNavigation)
+        Programa.Cierra(Anterior)
+        Dim Principal = Programa.VentanaPrincipal()
+        Dim A As Form = Nothing, B As Form = Nothing
+        Try
+            ' Two windows opened from the menu, inside the main window, one over the other.
+            A = Programa.AbreVentana("MnuDefineGrupos")
+            B = Programa.AbreVentana("MnuSeries")
+            Assert.Same(Principal, A.MdiParent)
+            Assert.Same(Principal, B.MdiParent)
+            For Each V In {A, B}
+                V.WindowState = FormWindowState.Normal
+                V.Bounds = New Drawing.Rectangle(0, 0, 300, 200)
+            Next
+            Application.DoEvents()
+            ' Ventanas > Cascada: each window below and right of the one before, as LayoutMdi(Cascade) leaves them.
+            ItemDeMenu("MnuCascade").PerformClick()
+            Application.DoEvents()
+            Dim Primera = If(A.Top <= B.Top, A, B)
+            Dim Segunda = If(Primera Is A, B, A)
+            Assert.True(Segunda.Top > Primera.Top AndAlso Segunda.Left > Primera.Left, A.Bounds.ToString & " " & B.Bounds.ToString)
+            ' Ventanas > Mosaico vertical: side by side, filling the main window's client area.
+            ItemDeMenu("MnuVerticalMosaic").PerformClick()
+            Application.DoEvents()
+            Dim Izquierda = If(A.Left <= B.Left, A, B)
+            Dim Derecha = If(Izquierda Is A, B, A)
+            Assert.Equal(Izquierda.Top, Derecha.Top)
+            Assert.True(Derecha.Left >= Izquierda.Right - 1, A.Bounds.ToString & " " & B.Bounds.ToString)
+            Assert.True(A.Height > 200 AndAlso B.Height > 200, A.Bounds.ToString & " " & B.Bounds.ToString)
+        Finally
+            If A IsNot Nothing Then Cierra(A)
+            If B IsNot Nothing Then Cierra(B)
+            ' The preference as it was, and a main window built for it for the tests that follow.
+            Using U As New MainTables.Usuarios
+                Assert.True(U.Read(GlobalCompoments.Preferences.CurrentUser.ID))
+                U.TabNavigation = Pestanas
+                Assert.True(U.Update(), U.ICONN.LastErrorMsg?.Message)
+            End Using
+            GlobalCompoments.Preferences.CurrentUser.Read(GlobalCompoments.Preferences.CurrentUser.ID)
+            Programa.Cierra(Principal)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub H19_DesconectarUsuariosSinServidorDeLicenciasNoListaANadie()
+        Programa.VentanaPrincipal()
+        ' Herramientas > Desconectar Usuarios: the program runs on no licence server (not in service mode), so the
+        ' server's list is refused (ListServiceStatus gives Nothing) and the window lists nobody, as its code does.
+        Dim F = Programa.AbreVentana("MnuDesconectarUsuarios")
+        Try
+            Dim Vistos = ConMensajes(Sub()
+                                         Pulsa(F, "TsRefresh")
+                                         Pulsa(F, "TsDisconnect")
+                                     End Sub)
+            Assert.Empty(Vistos)
+            Assert.Equal(0, Campo(Of ListView)(F, "LstUsuarios").Items.Count)
+            Assert.Equal("0 usuarios en la lista", Campo(Of ToolStripItem)(F, "LbLUsuarios").Text)
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
+#End Region
+
 #Region " Recursos de los formularios "
 
     Private ReadOnly Salida As Abstractions.ITestOutputHelper
 
     Public Sub New(Salida As Abstractions.ITestOutputHelper)
         Me.Salida = Salida
+        ' The program runs in Spanish; each test may run on another thread of the runner.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
     End Sub
 
     ''' <summary>
