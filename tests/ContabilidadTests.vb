@@ -295,4 +295,35 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>A journal entry of one line on the account, stored as the journal keeps it, if it isn't there yet.</summary>
+    Private Shared Sub ApunteGuardado(Asiento As String, Fecha As Date, Cta As String, Comentario As String, Debe As Decimal, Haber As Decimal)
+        Sql("IF NOT EXISTS (SELECT 1 FROM {E}.Asientos WHERE Ejercicio = @p0 AND ID = @p1)" &
+            " BEGIN INSERT INTO {E}.Asientos (ID, Ejercicio, Fecha, FechaValor, Debe, Haber) VALUES (@p1, @p0, @p2, @p2, @p4, @p5);" &
+            " INSERT INTO {E}.DetalleAsientos (ID, Ejercicio, Asiento, Fecha, Cuenta, Comentario, Debe, Haber) VALUES (@p1 + '0001', @p0, @p1, @p2, @p3, @p6, @p4, @p5) END",
+            Preferences.CurrentEjercicio, Asiento, Fecha, Cta, Debe, Haber, Comentario)
+    End Sub
+
+    ''' <summary>
+    ''' FrmExtracto (Contabilidad > Extracto): the account typed in lists its entries in date order, each with the
+    ''' balance carried to that line.
+    ''' </summary>
+    <Fact>
+    Public Sub ElExtractoMuestraLosApuntesDeLaCuentaConSuSaldo()
+        Inicio()
+        Const CtaBanco As String = "572009901"
+        Cuenta(CtaBanco, "BANCO T")
+        Dim Ej = Preferences.CurrentEjercicio
+        ApunteGuardado("TX9902", New Date(Ej, 2, 15), CtaBanco, "Pago T", 0D, 30D)
+        ApunteGuardado("TX9901", New Date(Ej, 1, 15), CtaBanco, "Ingreso T", 100D, 0D)
+        Dim F As Form = AbreVentana("MnuExtracto")
+        Try
+            Escribe(F, "TxtCuenta", CtaBanco)
+            Dim G = Ctl(Of DGV)(F, "DgvApuntes")
+            Dim Filas = G.Rows.Cast(Of DGVRow).Select(Function(R) (CStr(R.Cells(Col(G, "ClComentario")).Value), CDec(R.Cells(Col(G, "ClSaldo")).Value))).ToArray
+            Assert.Equal({("Ingreso T", 100D), ("Pago T", 70D)}, Filas)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
 End Class
