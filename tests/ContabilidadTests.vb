@@ -326,4 +326,92 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>Our bank T901 (its BIC bank TB99), with the IBAN and SWIFT a tax return's payment names.</summary>
+    Private Shared Sub BancoT()
+        Cuenta("572009901", "BANCO T")
+        Using Bic As New FENLEREN.Data.Maestros.Tesoreria.Bancos
+            If Not Bic.Read("TB99") OrElse Not Bic.Found Then
+                Bic.Clear()
+                Bic.ID = "TB99"
+                Bic.Item("Nombre") = "BANCO BIC T"
+                Bic.Item("SWIFT") = "CAIXESBBXXX"
+                Assert.True(Bic.Update(), Bic.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Using B As New FENLEREN.Data.Maestros.Tesoreria.NuestrosBancos
+            If B.Read("T901") AndAlso B.Found Then Return
+            B.Clear()
+            B.ID = "T901"
+            B.Item("Nombre") = "BANCO T"
+            B.Item("IBAN") = "ES7921000813610123456789"
+            B.Item("Banco") = "TB99"
+            B.Item("Sufijo") = "1"
+            B.Item("CuentaTesoreria") = "572009901"
+            Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>A private field of a window or dialog built in code (its controls have no names).</summary>
+    Private Shared Function Miembro(Of T)(F As Object, Nombre As String) As T
+        Dim Fi = F.GetType.GetField(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If Fi Is Nothing Then Fi = F.GetType.GetField("_" & Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Assert.True(Fi IsNot Nothing, "No hay campo " & Nombre)
+        Return DirectCast(Fi.GetValue(F), T)
+    End Function
+
+    ''' <summary>Answers Mono's file dialog: the file name typed in its box, then its Save/Open button.</summary>
+    Private Shared Function Fichero(Dlg As Form, Ruta As String) As Boolean
+        Const Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim Dueño = Dlg.GetType.GetField("owner", Privado)?.GetValue(Dlg)
+        If TypeOf Dueño IsNot FileDialog Then Return False
+        DirectCast(GetType(FileDialog).GetField("fileNameComboBox", Privado).GetValue(Dueño), System.Windows.Forms.ComboBox).Text = Ruta
+        DirectCast(GetType(FileDialog).GetField("openSaveButton", Privado).GetValue(Dueño), Button).PerformClick()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' FrmMod303's "Exportar fichero para AEAT": the return of the first quarter is saved, its declaration data asked
+    ''' (DlgDatos303, with the bank) and the AEAT file written where the user says, with the result of box 71.
+    ''' </summary>
+    <Fact>
+    Public Sub ElModelo303EscribeSuFicheroParaLaAEAT()
+        Inicio()
+        BancoT()
+        Dim Ruta = IO.Path.Combine(IO.Path.GetTempPath, "T303-" & Guid.NewGuid.ToString("N") & ".txt")
+        Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbPeriodo").SelectedIndex = 0
+            Dim Casilla = Function(N As String) Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCasilla" & N)
+            For Each N In {"03", "06", "09", "11", "13", "15", "18", "21", "24", "26", "29", "31", "33", "35", "37", "39", "41", "42", "43", "44", "68", "70", "76", "77", "78"}
+                Casilla(N).Value = 0D
+            Next
+            Casilla("65").Value = 100D
+            Casilla("03").Value = 210D
+            Casilla("29").Value = 42D
+            Assert.Equal(168D, CDec(Casilla("71").Value))
+            Dim Exportar = Campo(Of ToolStrip)(F, "MainStrip").Items.OfType(Of ToolStripButton).First(Function(B) B.Text = "Exportar fichero para AEAT")
+            Dim Vistos = ConMensajes(Sub() Exportar.PerformClick(), Boton:="Sí|Yes", Responde:=
+                Function(Dlg)
+                    If TypeOf Dlg Is FENLEREN.Windows.Movimientos.Contabilidad.DlgDatos303 Then
+                        Miembro(Of System.Windows.Forms.TextBox)(Dlg, "TxtBanco").Text = "T901"
+                        Miembro(Of Button)(Dlg, "CmdAceptar").PerformClick()
+                        Return True
+                    End If
+                    Return Fichero(Dlg, Ruta)
+                End Function)
+            Assert.True(IO.File.Exists(Ruta), String.Join(" / ", Vistos))
+            Dim Texto = IO.File.ReadAllText(Ruta)
+            Dim Ej = Preferences.CurrentEjercicio
+            Assert.StartsWith("<T3030" & Ej & "1T0000>", Texto)
+            Assert.EndsWith("</T3030" & Ej & "1T0000>", Texto)
+            ' The result, 168.00, in box 71 of the last page (15 integer digits and 2 decimals).
+            Assert.Contains("000000000000168" & "00 ", Texto.Substring(Texto.IndexOf("<T30303000>")))
+        Finally
+            Cerrar(F)
+            IO.File.Delete(Ruta)
+        End Try
+    End Sub
+
 End Class

@@ -23,7 +23,7 @@ Namespace WinForms
         All = [String] : None = [String] : Ninguno = [String] : NoContent = [String] : Undefined = [String] : Otro = [String]
         Self = [String] : Separator = [String] : Tabulator = [String] : CustomContent = [String] : ExtendedCustomContent = [String] : Predefined = [String]
         StaticData = [String] : DatosInternos = [String] : SystemTranslationTable = [String] : Combinado = [String] : Combo = [String] : ComboBox = [String]
-        ConstantComboBox = [String] : ConstantEditableCombo = [String] : EditableCombo = [String] : CreateAndSearch = [String] : FechaHora = [String]
+        ConstantComboBox = [String] : ConstantEditableCombo = [String] : EditableCombo = [String] : FechaHora = [String]
         Date_ON = [String] : Image = [String]
         [Integer] = Index : Int = Index : Int16 = Index : Int32 = Index : Entero = Index : Enteros = Index
         EnteroSimple = Index : CTInteger = Index : dctInteger = Index : DbInt = Index : DbIntop = Index : IntegerData = Index
@@ -34,6 +34,8 @@ Namespace WinForms
         Options = Index : Selection = Index : Discrete = Index : List = Index : Listas = Index
         ListBased = Index : Items = Index : Array = Index : LiteralList = Index : StaticList = Index : StringList = Index
         CustomList = Index : ListItemLabel = Index : Fixed = Index : Moneda = Index
+        ' CreateAndSearch: FrmMod303's period, stored as its position (Periodos303).
+        CreateAndSearch = Index
         ' StringType: a list of plain strings whose position is the value (FrmTraspasosAlmacen's obsolescence
         ' filter, A.Obsoleto <= position, as Articulos' search has it with Discrete).
         StringType = Index
