@@ -414,4 +414,46 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' FrmLiquidaIVA (Contabilidad > Liquidación de IVA): the period's balances of output VAT (477) and input VAT (472)
+    ''' are listed with the result, and the settlement entry posted cancels them against Hacienda acreedora (4750).
+    ''' </summary>
+    <Fact>
+    Public Sub LaLiquidacionDeIVAContabilizaElResultadoDelPeriodo()
+        Inicio()
+        Dim Dia As New Date(Preferences.CurrentEjercicio, 11, 29)
+        Dim Hacienda = "4750".PadRight(Preferences.CurrentEmpresa.PgcChars, "0"c)
+        Cuenta("477009901", "IVA REPERCUTIDO T")
+        Cuenta("472009901", "IVA SOPORTADO T")
+        Cuenta(Hacienda, "HP ACREEDORA POR IVA")
+        ' The settlement of an earlier run goes, so the period's VAT is to settle again.
+        Dim Comentario = String.Format("Liquidación IVA {0:dd/MM/yyyy} - {0:dd/MM/yyyy}", Dia)
+        Sql("DELETE FROM {E}.Asientos WHERE Ejercicio = @p0 AND ID IN (SELECT Asiento FROM {E}.DetalleAsientos WHERE Ejercicio = @p0 AND Comentario = @p1);" &
+            " DELETE FROM {E}.DetalleAsientos WHERE Ejercicio = @p0 AND Comentario = @p1", Preferences.CurrentEjercicio, Comentario)
+        ApunteGuardado("TL9901", Dia, "477009901", "IVA T", 0D, 210D)
+        ApunteGuardado("TL9902", Dia, "472009901", "IVA T", 42D, 0D)
+
+        Dim F As Form = AbreVentana("MnuLiquidacionIVA")
+        Try
+            Miembro(Of Pribeza.WinForms.DatePicker)(F, "TxtDesde").DateValue = Dia
+            Miembro(Of Pribeza.WinForms.DatePicker)(F, "TxtHasta").DateValue = Dia
+            Miembro(Of Button)(F, "CmdCalcular").PerformClick()
+            Assert.Equal(2, Miembro(Of System.Windows.Forms.ListView)(F, "LstCuentas").Items.Count)
+            Assert.Equal(210D, CDec(Miembro(Of Pribeza.WinForms.NumericTextBox)(F, "TxtRepercutido").Value))
+            Assert.Equal(42D, CDec(Miembro(Of Pribeza.WinForms.NumericTextBox)(F, "TxtSoportado").Value))
+            Assert.Equal(168D, CDec(Miembro(Of Pribeza.WinForms.NumericTextBox)(F, "TxtResultado").Value))
+
+            Dim Vistos = ConMensajes(Sub() Miembro(Of Button)(F, "CmdContabilizar").PerformClick())
+            Assert.Contains(Vistos, Function(V) V.Contains("Se ha generado el asiento"))
+            Dim Linea = Function(Cta As String) CDec(Sql("SELECT SUM(Debe - Haber) FROM {E}.DetalleAsientos WHERE Ejercicio = @p0 AND Comentario = @p1 AND Cuenta = @p2", Preferences.CurrentEjercicio, Comentario, Cta))
+            Assert.Equal(210D, Linea("477009901"))
+            Assert.Equal(-42D, Linea("472009901"))
+            Assert.Equal(-168D, Linea(Hacienda))
+            ' Settled, the period has no VAT balance left to list.
+            Assert.Equal(0, Miembro(Of System.Windows.Forms.ListView)(F, "LstCuentas").Items.Count)
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
 End Class
