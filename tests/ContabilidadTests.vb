@@ -456,4 +456,45 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>An issued invoice of the accounting book of that total (its base and 21% VAT), if it isn't there yet.</summary>
+    Private Shared Sub FacturaEmitidaDe(ID As String, Fecha As Date, Nif As String, Nombre As String, Total As Decimal, Optional TipoIva As Integer = 0)
+        Sql("IF NOT EXISTS (SELECT 1 FROM {E}.FacturasEmitidas WHERE ID = @p0)" &
+            " BEGIN INSERT INTO {E}.FacturasEmitidas (ID, Ejercicio, Fecha, FechaOperacion, Nfra, Comentario, ImporteTotal, ImporteBase, ImporteIVA, ClNif, ClNombreFiscal, TipoIva, Contabilizable)" &
+            " VALUES (@p0, @p1, @p2, @p2, @p0, N'Venta T', @p5, @p6, @p5 - @p6, @p3, @p4, @p7, 1);" &
+            " INSERT INTO {E}.DetalleFacturasEmitidas (ID, Ejercicio, FacturaEmitida, IDIva, BaseImponible, ImpIVA) VALUES (@p0, @p1, @p0, '01', @p6, @p5 - @p6) END",
+            ID, Fecha.Year, Fecha, Nif, Nombre, Total, Math.Round(Total / 1.21D, 2), TipoIva)
+    End Sub
+
+    ''' <summary>
+    ''' FrmMod347 (Contabilidad > Modelo 347): a new declaration searches the year's invoices and lists each operator
+    ''' over 3.005,06 with its yearly amount; one below the threshold is left out.
+    ''' </summary>
+    <Fact>
+    Public Sub ElModelo347ListaSusOperadores()
+        Inicio()
+        Dim Ej = Preferences.CurrentEjercicio
+        FacturaEmitidaDe("T99347", New Date(Ej, 5, 10), "B99347001", "OPERADOR 347 T", 5000D)
+        FacturaEmitidaDe("T99348", New Date(Ej, 5, 10), "B99347002", "MENOR 347 T", 300D)
+        ' The year's declaration of an earlier run goes: a normal one is refused while another exists.
+        Sql("DELETE FROM {E}.DetalleOperadores347 WHERE Ejercicio = @p0; DELETE FROM {E}.Modelo347 WHERE Ejercicio = @p0", Ej)
+        Dim F As Form = AbreVentana("MnuMod347")
+        Try
+            Dim Vistos = ConMensajes(Sub() Pulsa(F, "BtnNuevoModelo"), Responde:=
+                Function(Dlg)
+                    If Dlg.GetType.Name <> "FindWindow" Then Return False
+                    Pulsa(Dlg, "CmdBuscar")
+                    Return True
+                End Function)
+            Dim G = Ctl(Of DGV)(F, "DgvOperadores")
+            Dim Nifs = G.Rows.Cast(Of DGVRow).Select(Function(R) CStr(R.Cells(Col(G, "ClNumero")).Value)).ToList
+            Assert.True(Nifs.Contains("B99347001"), String.Join(" / ", Vistos) & " | " & String.Join(", ", Nifs))
+            Assert.DoesNotContain("B99347002", Nifs)
+            Dim Fila = G.Rows.Cast(Of DGVRow).First(Function(R) CStr(R.Cells(Col(G, "ClNumero")).Value) = "B99347001")
+            Assert.Equal(5000D, CDec(Fila.Cells(Col(G, "ClImporte")).Value))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleOperadores347 WHERE Ejercicio = @p0 AND Numero = 'B99347001'", Ej)))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
 End Class

@@ -866,6 +866,29 @@ class Translator : TSqlFragmentVisitor
         }
     }
 
+    // A bare integer in one branch of a UNION where another branch has a column (SELECT 0 AS EsAcreedor … UNION ALL SELECT
+    // FR.EsAcreedor, a bit): PostgreSQL can't match integer with boolean, so the number goes as an untyped literal that
+    // takes the other branch's type.
+    public override void ExplicitVisit(BinaryQueryExpression node)
+    {
+        base.ExplicitVisit(node);
+        var leaves = new List<QuerySpecification>();
+        void Leaves(QueryExpression q)
+        {
+            while (q is QueryParenthesisExpression p) q = p.QueryExpression;
+            if (q is BinaryQueryExpression b) { Leaves(b.FirstQueryExpression); Leaves(b.SecondQueryExpression); }
+            else if (q is QuerySpecification s) leaves.Add(s);
+        }
+        Leaves(node);
+        ScalarExpression At(QuerySpecification s, int i) => i < s.SelectElements.Count && s.SelectElements[i] is SelectScalarExpression e ? e.Expression : null;
+        for (int i = 0; leaves.Count > 1 && i < leaves[0].SelectElements.Count; i++)
+        {
+            if (!leaves.Any(s => At(s, i) is ColumnReferenceExpression)) continue;
+            foreach (var s in leaves)
+                if (At(s, i) is IntegerLiteral n) { string v = n.Value; Replace(n, () => "'" + v + "'"); }
+        }
+    }
+
     public override void ExplicitVisit(BinaryExpression node)
     {
         base.ExplicitVisit(node);

@@ -180,7 +180,7 @@ Partial Public Class FrmMod347
                 If Not DgvOperadores.Rows(e.RowIndex).IsNewRow Then
                     ' Clave and tipo are checked together whenever either cell changes. Cancelling
                     ' keeps the user in the cell until the pair is valid.
-                    Dim Clave As ClaveOperacionMod347 = CType(DgvOperadores.Rows(e.RowIndex).Cells(ClClave.ColumnIndex).DataValue, Short)
+                    Dim Clave As ClaveOperacionMod347 = CType(ClClave.Items.IndexOf(DgvOperadores.Rows(e.RowIndex).Cells(ClClave.ColumnIndex).Value), Short)
                     Dim TipoTercero As TipoTerceroMod347 = CType(DgvOperadores.Rows(e.RowIndex).Cells(ClEsAcreedor.ColumnIndex).DataValue, Short)
                     If Not CheckTipoSegunClave(Clave, TipoTercero) Then
                         DgvOperadores.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = String.Format("No puede Elegir el tipo {0} para la clave {1}.", TipoTercero.ToString, Clave.ToString)
@@ -194,7 +194,7 @@ Partial Public Class FrmMod347
         If Not DgvOperadores.Rows(e.RowIndex).IsNewRow Then
             ' The same check is repeated at row level, because a row can be left without editing
             ' either cell. Here the error is shown on the tipo column.
-            Dim Clave As ClaveOperacionMod347 = CType(DgvOperadores.Rows(e.RowIndex).Cells(ClClave.ColumnIndex).DataValue, Short)
+            Dim Clave As ClaveOperacionMod347 = CType(ClClave.Items.IndexOf(DgvOperadores.Rows(e.RowIndex).Cells(ClClave.ColumnIndex).Value), Short)
             Dim TipoTercero As TipoTerceroMod347 = CType(DgvOperadores.Rows(e.RowIndex).Cells(ClEsAcreedor.ColumnIndex).DataValue, Short)
             If Not CheckTipoSegunClave(Clave, TipoTercero) Then
                 DgvOperadores.Rows(e.RowIndex).Cells(ClEsAcreedor.ColumnIndex).ErrorText = String.Format("No puede Elegir el tipo {0} para la clave {1}.", TipoTercero.ToString, Clave.ToString)
@@ -206,7 +206,7 @@ Partial Public Class FrmMod347
     Private Sub DgvOperadores_CellValueChanged(sender As Object, e As DGVCellEventArgs) Handles DgvOperadores.CellValueChanged
         ' The clave is read once, before the switch, because both the clave and tercero branches
         ' depend on it.
-        Dim Clave As ClaveOperacionMod347 = CType(DgvOperadores.Rows(e.RowIndex).Cells(ClClave.ColumnIndex).DataValue, Short)
+        Dim Clave As ClaveOperacionMod347 = CType(ClClave.Items.IndexOf(DgvOperadores.Rows(e.RowIndex).Cells(ClClave.ColumnIndex).Value), Short)
         Select Case e.ColumnIndex
             Case ClClave.ColumnIndex
                 If Not DgvOperadores.Rows(e.RowIndex).IsNewRow Then
@@ -272,7 +272,7 @@ Partial Public Class FrmMod347
             Select Case e.ColumnIndex
                 Case ClTercero.ColumnIndex
                     If e.ColumnIndex = ClTercero.ColumnIndex Then
-                        Dim Clave As ClaveOperacionMod347 = CType(DgvOperadores.Rows(e.RowIndex).Cells(ClClave.ColumnIndex).DataValue, Short)
+                        Dim Clave As ClaveOperacionMod347 = CType(ClClave.Items.IndexOf(DgvOperadores.Rows(e.RowIndex).Cells(ClClave.ColumnIndex).Value), Short)
                         Dim TipoTercero As TipoTerceroMod347 = CType(DgvOperadores.Rows(e.RowIndex).Cells(ClEsAcreedor.ColumnIndex).DataValue, Short)
                         Select Case TipoTercero
                             Case TipoTerceroMod347.Proveedor, TipoTerceroMod347.Acreedor
