@@ -457,12 +457,12 @@ Public Class ContabilidadTests
     End Sub
 
     ''' <summary>An issued invoice of the accounting book of that total (its base and 21% VAT), if it isn't there yet.</summary>
-    Private Shared Sub FacturaEmitidaDe(ID As String, Fecha As Date, Nif As String, Nombre As String, Total As Decimal, Optional TipoIva As Integer = 0)
+    Private Shared Sub FacturaEmitidaDe(ID As String, Fecha As Date, Nif As String, Nombre As String, Total As Decimal, Optional TipoIva As Integer = 0, Optional Pais As String = "ES")
         Sql("IF NOT EXISTS (SELECT 1 FROM {E}.FacturasEmitidas WHERE ID = @p0)" &
-            " BEGIN INSERT INTO {E}.FacturasEmitidas (ID, Ejercicio, Fecha, FechaOperacion, Nfra, Comentario, ImporteTotal, ImporteBase, ImporteIVA, ClNif, ClNombreFiscal, TipoIva, Contabilizable)" &
-            " VALUES (@p0, @p1, @p2, @p2, @p0, N'Venta T', @p5, @p6, @p5 - @p6, @p3, @p4, @p7, 1);" &
+            " BEGIN INSERT INTO {E}.FacturasEmitidas (ID, Ejercicio, Fecha, FechaOperacion, Nfra, Comentario, ImporteTotal, ImporteBase, ImporteIVA, ClNif, ClNombreFiscal, TipoIva, Pais, Contabilizable)" &
+            " VALUES (@p0, @p1, @p2, @p2, @p0, N'Venta T', @p5, @p6, @p5 - @p6, @p3, @p4, @p7, @p8, 1);" &
             " INSERT INTO {E}.DetalleFacturasEmitidas (ID, Ejercicio, FacturaEmitida, IDIva, BaseImponible, ImpIVA) VALUES (@p0, @p1, @p0, '01', @p6, @p5 - @p6) END",
-            ID, Fecha.Year, Fecha, Nif, Nombre, Total, Math.Round(Total / 1.21D, 2), TipoIva)
+            ID, Fecha.Year, Fecha, Nif, Nombre, Total, Math.Round(Total / 1.21D, 2), TipoIva, Pais)
     End Sub
 
     ''' <summary>
@@ -492,6 +492,37 @@ Public Class ContabilidadTests
             Dim Fila = G.Rows.Cast(Of DGVRow).First(Function(R) CStr(R.Cells(Col(G, "ClNumero")).Value) = "B99347001")
             Assert.Equal(5000D, CDec(Fila.Cells(Col(G, "ClImporte")).Value))
             Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleOperadores347 WHERE Ejercicio = @p0 AND Numero = 'B99347001'", Ej)))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmMod349 (Contabilidad > Modelo 349): a new declaration of the first quarter searches the intra-community
+    ''' invoices (VAT regime 3) and lists each operator with its country and taxable base.
+    ''' </summary>
+    <Fact>
+    Public Sub ElModelo349ListaSusOperadores()
+        Inicio()
+        Dim Ej = Preferences.CurrentEjercicio
+        FacturaEmitidaDe("T99349", New Date(Ej, 2, 10), "FR12345678901", "OPERADOR 349 T", 1210D, 3, "FR")
+        ' The quarter's declaration of an earlier run goes: a normal one is refused while another exists.
+        Sql("DELETE FROM {E}.DetalleOperadores349 WHERE Ejercicio = @p0; DELETE FROM {E}.Modelo349 WHERE Ejercicio = @p0 AND Periodo = 0", Ej)
+        Dim F As Form = AbreVentana("MnuMod349")
+        Try
+            Dim Nuevo = Campo(Of ToolStrip)(F, "MainStrip").Items.Find("BtnNuevoModelo", False).First
+            Dim Vistos = ConMensajes(Sub() Nuevo.PerformClick(), Responde:=
+                Function(Dlg)
+                    If Dlg.GetType.Name <> "FindWindow" Then Return False
+                    Pulsa(Dlg, "CmdBuscar")
+                    Return True
+                End Function)
+            Dim G = Ctl(Of DGV)(F, "DgvOperadores")
+            Dim Fila = G.Rows.Cast(Of DGVRow).FirstOrDefault(Function(R) CStr(R.Cells(Col(G, "ClNumero")).Value) = "FR12345678901")
+            Assert.True(Fila IsNot Nothing, String.Join(" / ", Vistos) & " | " & String.Join(", ", G.Rows.Cast(Of DGVRow).Select(Function(R) CStr(R.Cells(Col(G, "ClNumero")).Value))))
+            Assert.Equal("FR", CStr(Fila.Cells(Col(G, "ClCdPais")).Value))
+            Assert.Equal(1000D, CDec(Fila.Cells(Col(G, "ClImporte")).Value))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleOperadores349 WHERE Ejercicio = @p0 AND Numero = 'FR12345678901'", Ej)))
         Finally
             Cerrar(F)
         End Try

@@ -27,6 +27,8 @@ Namespace Movimientos.Contabilidad
                 .AddText("Numero", 17)
                 .AddText("CodigoPais", 2, True)
                 .AddText("Nombre", 200)
+                ' Apellidos and ApellidosEF: columns of FrmMod349's operator grid.
+                .AddText("Apellidos", 200)
                 .AddNumeric("BaseImponible", 2, True)
                 .AddNumeric("BaseImponibleAnt", 2, True)
                 .AddNumeric("EjercicioRec", True)
@@ -34,6 +36,7 @@ Namespace Movimientos.Contabilidad
                 .AddText("CodigoPaisEF", 2)
                 .AddText("NumeroEF", 15)
                 .AddText("NombreEF", 40)
+                .AddText("ApellidosEF", 40)
             End With
         End Sub
 
@@ -188,7 +191,8 @@ Namespace Movimientos.Contabilidad
         End Property
 
         ''' <summary>
-        ''' Stored as the letter of the key, the code the AEAT file takes.
+        ''' Stored as the key's position (E = 0, M = 1 ...), as FrmMod349's key column (NumericContent) keeps it;
+        ''' its name (ToString) is the letter the AEAT file takes.
         ''' </summary>
         <System.ComponentModel.Browsable(False), System.ComponentModel.ReadOnly(True)>
         Public Property Clave As ClaveOperacionMod349
@@ -198,7 +202,7 @@ Namespace Movimientos.Contabilidad
                 Return CType([Enum].Parse(GetType(ClaveOperacionMod349), Letra.Trim), ClaveOperacionMod349)
             End Get
             Set(ByVal value As ClaveOperacionMod349)
-                Me.Item("Clave") = If(value = ClaveOperacionMod349.None, String.Empty, value.ToString)
+                Me.Item("Clave") = If(value = ClaveOperacionMod349.None, String.Empty, CShort(value).ToString)
             End Set
         End Property
 

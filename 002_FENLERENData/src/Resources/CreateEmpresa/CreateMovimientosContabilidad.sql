@@ -440,6 +440,7 @@ CREATE TABLE CODEMP.[DetalleOperadores349] (
 	[Numero] nvarchar(17) NOT NULL DEFAULT (N''),
 	[CodigoPais] nvarchar(2) NULL,
 	[Nombre] nvarchar(200) NOT NULL DEFAULT (N''),
+	[Apellidos] nvarchar(200) NOT NULL DEFAULT (N''),
 	[BaseImponible] numeric(18,2) NULL,
 	[BaseImponibleAnt] numeric(18,2) NULL,
 	[EjercicioRec] int NULL,
@@ -447,12 +448,14 @@ CREATE TABLE CODEMP.[DetalleOperadores349] (
 	[CodigoPaisEF] nvarchar(2) NOT NULL DEFAULT (N''),
 	[NumeroEF] nvarchar(15) NOT NULL DEFAULT (N''),
 	[NombreEF] nvarchar(40) NOT NULL DEFAULT (N''),
+	[ApellidosEF] nvarchar(40) NOT NULL DEFAULT (N''),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_DetalleOperadores349 PRIMARY KEY (ID)
 )
 GO
+-- FrmMod349 inserts the invoices of a declaration without an ID: the table gives one.
 CREATE TABLE CODEMP.[DetalleFacturas349] (
-	ID nchar(10) NOT NULL,
+	ID nchar(10) NOT NULL DEFAULT (LEFT(REPLACE(CONVERT(nvarchar(36), NEWID()), N'-', N''), 10)),
 	[DetMod349] nvarchar(10) NOT NULL DEFAULT (N''),
 	[EjercicioFE] int NULL,
 	[IDFE] nvarchar(6) NULL,
