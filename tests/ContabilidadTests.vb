@@ -528,4 +528,39 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>A payment receipt issued that day, paid in full by a journal entry of the other date.</summary>
+    Private Shared Sub ReciboPagado(ID As String, Emision As Date, Pago As Date, Importe As Decimal)
+        Dim Asiento = "TP" & ID.Substring(ID.Length - 4)
+        Sql("IF NOT EXISTS (SELECT 1 FROM {E}.RecibosPago WHERE ID = @p0)" &
+            " BEGIN INSERT INTO {E}.RecibosPago (ID, Ejercicio, FechaEmision, FechaVcto, NumeroVcto, Proveedor, Importe) VALUES (@p0, @p4, @p1, @p1, 1, N'T99001', @p3);" &
+            " INSERT INTO {E}.Asientos (ID, Ejercicio, Fecha, FechaValor, Debe, Haber) VALUES (@p5, @p4, @p2, @p2, @p3, @p3);" &
+            " INSERT INTO {E}.DetallePagos (ID, Recibo, Importe, Ejercicio, Asiento) VALUES (@p0, @p0, @p3, @p4, @p5) END",
+            ID, Emision, Pago, Importe, Pago.Year, Asiento)
+    End Sub
+
+    ''' <summary>
+    ''' DlgPeriodoMedioPago (Contabilidad > Periodo Medio de Pago Proveedores): for the year typed in, the payments made
+    ''' are listed with their days from issue to payment, and the average payment period is the mean of those days
+    ''' weighted by amount. The year 2001 holds only this test's receipts.
+    ''' </summary>
+    <Fact>
+    Public Sub ElPeriodoMedioDePagoSeCalculaDeLosPagosDelEjercicio()
+        Inicio()
+        ReciboPagado("T990000001", New Date(2001, 3, 1), New Date(2001, 4, 30), 1000D)
+        ReciboPagado("T990000002", New Date(2001, 6, 1), New Date(2001, 6, 16), 500D)
+        Dim F As Form = AbreVentana("MnuPeriodoMedioPagoProv")
+        Try
+            Ctl(Of Control)(F, "TxtEjercicio").Text = "2001"
+            Pulsa(F, "CmdGenerar")
+            Dim G = Ctl(Of DGV)(F, "DgvPagadoAct")
+            Dim Dias = G.Rows.Cast(Of DGVRow).Select(Function(R) (CStr(R.Cells(0).Value).Trim, CDec(R.Cells(1).Value))).ToArray
+            Assert.Equal({("T990000001", 60D), ("T990000002", 15D)}, Dias)
+            ' (1.000 × 60 + 500 × 15) / 1.500 = 45 days.
+            Assert.Equal("45,00", Ctl(Of Control)(F, "LblRatioAAct").Text)
+            Assert.Equal("45,00 Días", Ctl(Of Control)(F, "LblPeriodoAct").Text)
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
 End Class

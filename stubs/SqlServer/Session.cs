@@ -191,7 +191,9 @@ class Session
 
     void Connect(string sqlDb)
     {
-        var cs = new NpgsqlConnectionStringBuilder(Program.PgConn) { Database = PgDbName(sqlDb), Pooling = false, Enlist = false, CommandTimeout = 0, NoResetOnClose = true, IncludeErrorDetail = true };
+        // Dates written as text are read day first, as a Spanish server's language (DATEFORMAT dmy) reads them:
+        // DlgPeriodoMedioPago puts '14/12/2026 0:00:00' in its SQL.
+        var cs = new NpgsqlConnectionStringBuilder(Program.PgConn) { Database = PgDbName(sqlDb), Pooling = false, Enlist = false, CommandTimeout = 0, NoResetOnClose = true, IncludeErrorDetail = true, Options = "-c DateStyle=ISO,DMY" };
         NpgsqlConnection c;
         try { c = new NpgsqlConnection(cs.ToString()); c.Open(); }
         catch (PostgresException e) when (e.SqlState == "3D000") { throw new SqlError(911, 1, 16, $"Database '{sqlDb}' does not exist. Make sure that the name is entered correctly."); }
