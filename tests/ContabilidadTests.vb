@@ -563,4 +563,63 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>A new record typed into a master window and saved; gives its code.</summary>
+    Private Shared Function NuevoRegistro(Menu As String, Campos As Action(Of DataForm)) As String
+        Dim F As DataForm = CType(AbreVentana(Menu), DataForm)
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Campos(F)
+            Dim Vistos As New List(Of String)
+            Dim Ok As Boolean
+            ConMensajes(Sub() Ok = F.Save(), Vistos)
+            Assert.True(Ok, Menu & ": " & String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Return F.IDTextBox.Text
+        Finally
+            Cerrar(F)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Inmovilizado: a group (FrmGruposInmovilizado) and a depreciation table of 10% (FrmTablasAmortizacion) are
+    ''' created, and a fixed asset recorded with them (FrmFichaInmovilizado) takes the table's coefficient and shows
+    ''' its depreciation: the yearly charge on the base, what is depreciated from its month of entry to the year's
+    ''' close, and the net book value.
+    ''' </summary>
+    <Fact>
+    Public Sub UnInmovilizadoSeRegistraYSeCalculaSuAmortizacion()
+        Inicio()
+        Dim Grupo = NuevoRegistro("MnuGruposInmovilizado", Sub(F) Escribe(F, "TxtNombre", "GRUPO T"))
+        Dim Tabla = NuevoRegistro("MnuTablasAmortizacion", Sub(F)
+                                                                Escribe(F, "TxtNombre", "TABLA T")
+                                                                Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCoeficiente").Value = 10D
+                                                                Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtPeriodoMax").Value = 20D
+                                                            End Sub)
+        Dim Ej = Preferences.CurrentEjercicio
+        Dim F2 As DataForm = CType(AbreVentana("MnuInmovilizado"), DataForm)
+        Try
+            F2.IDTextBox.Text = ""
+            Assert.True(F2.IDTextBox.Validar())
+            Escribe(F2, "TxtNombre", "FURGONETA T")
+            Escribe(F2, "TxtGrupo", Grupo)
+            Escribe(F2, "TxtTablaAmortizacion", Tabla)
+            Dim Importe = Function(N As String) Ctl(Of Pribeza.WinForms.NumericTextBox)(F2, N)
+            Assert.Equal(10D, CDec(Importe("TxtCoeficiente").Value))
+            Ctl(Of Pribeza.WinForms.DatePicker)(F2, "TxtFechaAlta").DateValue = New Date(Ej - 1, 7, 1)
+            Importe("TxtValorAdquisicion").Value = 12000D
+            Importe("TxtValorResidual").Value = 2000D
+            ' 10% of 10.000 a year; July of last year to December of this one is 18 months: 1.500.
+            Assert.Equal(1000D, CDec(Importe("TxtAmortizacionAnual").Value))
+            Assert.Equal(1500D, CDec(Importe("TxtAmortizacionAcumulada").Value))
+            Assert.Equal(10500D, CDec(Importe("TxtValorNeto").Value))
+            Dim Vistos As New List(Of String)
+            Dim Ok As Boolean
+            ConMensajes(Sub() Ok = F2.Save(), Vistos)
+            Assert.True(Ok, String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.Inmovilizado WHERE ID = @p0 AND Grupo = @p1 AND TablaAmortizacion = @p2 AND Coeficiente = 10 AND ImporteCompra = 12000", F2.IDTextBox.Text, Grupo, Tabla)))
+        Finally
+            Cerrar(F2)
+        End Try
+    End Sub
+
 End Class
