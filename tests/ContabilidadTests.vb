@@ -622,4 +622,51 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' FrmFacturasEmitidas (Contabilidad > Facturas emitidas): an issued invoice typed in with one line of base 100
+    ''' at VAT code 01 (21%) for a customer gets its VAT and total worked out and is saved in the issued-invoice book
+    ''' with them and the customer's tax data.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaFacturaEmitidaSeRegistraConSuIVA()
+        Inicio()
+        Dim Nfra = "TE" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Cuenta("430T99E01", "CLIENTE EMITIDA T")
+        Using Cli As New FENLEREN.Data.Maestros.Clientes.Clientes
+            If Not Cli.Read("T99E01") OrElse Not Cli.Found Then
+                Cli.Clear()
+                Cli.ID = "T99E01"
+                Cli.Item("Nombre") = "CLIENTE EMITIDA T"
+                Cli.Item("NombreFiscal") = "CLIENTE EMITIDA T SL"
+                Cli.Item("NIF") = "B99000001"
+                Cli.Item("FPago") = "001"
+                Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Dim F As DataForm = CType(AbreVentana("MnuFactEmi"), DataForm)
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Escribe(F, "TxtFactura", Nfra)
+            Escribe(F, "TxtFecha", New Date(Preferences.CurrentEjercicio, 5, 20).ToString("dd/MM/yyyy"))
+            ' The customer's code brings its tax data.
+            Escribe(F, "TxtCliente", "T99E01")
+            Assert.Equal("B99000001", Ctl(Of Control)(F, "TxtNif").Text)
+            Dim G = Ctl(Of DGV)(F, "DgvDetalle")
+            Celda(G, 0, "ClIVA", "01")
+            Celda(G, 0, "ClBase", 100D)
+            Assert.Equal(21D, CDec(G.Rows(0).Cells(Col(G, "ClImpIVA")).Value))
+            Assert.Equal(121D, CDec(G.Rows(0).Cells(Col(G, "ClImpTotal")).Value))
+            Assert.Equal(121D, CDec(Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtTotal").Value))
+            Dim Vistos As New List(Of String)
+            Dim Ok As Boolean
+            ConMensajes(Sub() Ok = F.Save(), Vistos)
+            Assert.True(Ok, String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.FacturasEmitidas WHERE Nfra = @p0 AND ImporteBase = 100 AND ImporteIVA = 21 AND ImporteTotal = 121 AND ClNif = 'B99000001'", Nfra)))
+            Assert.Equal(21D, CDec(Sql("SELECT SUM(D.ImpIVA) FROM {E}.DetalleFacturasEmitidas D JOIN {E}.FacturasEmitidas E ON E.ID = D.FacturaEmitida AND E.Ejercicio = D.Ejercicio WHERE E.Nfra = @p0 AND D.IDIva = '01'", Nfra)))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
 End Class

@@ -188,7 +188,9 @@ Partial Public Class DGV
         Next
         If ParentDataTable IsNot Nothing Then
             For Each Clave As Pribeza.Data.DbField In DataTable.FieldCollection.GetForeignKeyList()
-                Clave.After = ParentDataTable.ID
+                ' As LoadData: a foreign key named as a key field of the parent (Ejercicio) takes that field's value.
+                Dim DelPadre As Pribeza.Data.DbField = ParentDataTable.FieldCollection.GetKeyList().FirstOrDefault(Function(K) K.FieldName = Clave.FieldName)
+                Clave.After = If(DelPadre IsNot Nothing, DelPadre.After, ParentDataTable.ID)
             Next
         End If
         If DataTable.FieldCollection.ContainsKey("SortIndex") Then DataTable("SortIndex") = Posicion
@@ -255,7 +257,8 @@ Partial Public Class DGV
             End If
             If ParentDataTable IsNot Nothing Then
                 For Each Clave As Pribeza.Data.DbField In DataTable.FieldCollection.GetForeignKeyList()
-                    Clave.After = ParentDataTable.ID
+                    Dim DelPadre As Pribeza.Data.DbField = ParentDataTable.FieldCollection.GetKeyList().FirstOrDefault(Function(K) K.FieldName = Clave.FieldName)
+                    Clave.After = If(DelPadre IsNot Nothing, DelPadre.After, ParentDataTable.ID)
                 Next
             End If
             If Not DataTable.Update(Transaction) Then Return False
