@@ -505,7 +505,7 @@ Public Class ContabilidadTests
     Public Sub ElModelo349ListaSusOperadores()
         Inicio()
         Dim Ej = Preferences.CurrentEjercicio
-        FacturaEmitidaDe("T99349", New Date(Ej, 2, 10), "FR12345678901", "OPERADOR 349 T", 1210D, 3, "FR")
+        FacturaEmitidaDe("T99390", New Date(Ej, 2, 10), "FR12345678901", "OPERADOR 349 T", 1210D, 3, "FR")
         ' The quarter's declaration of an earlier run goes: a normal one is refused while another exists.
         Sql("DELETE FROM {E}.DetalleOperadores349 WHERE Ejercicio = @p0; DELETE FROM {E}.Modelo349 WHERE Ejercicio = @p0 AND Periodo = 0", Ej)
         Dim F As Form = AbreVentana("MnuMod349")
@@ -664,6 +664,64 @@ Public Class ContabilidadTests
             Assert.True(Ok, String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
             Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.FacturasEmitidas WHERE Nfra = @p0 AND ImporteBase = 100 AND ImporteIVA = 21 AND ImporteTotal = 121 AND ClNif = 'B99000001'", Nfra)))
             Assert.Equal(21D, CDec(Sql("SELECT SUM(D.ImpIVA) FROM {E}.DetalleFacturasEmitidas D JOIN {E}.FacturasEmitidas E ON E.ID = D.FacturaEmitida AND E.Ejercicio = D.Ejercicio WHERE E.Nfra = @p0 AND D.IDIva = '01'", Nfra)))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmFacturasRecibidas (Contabilidad > Facturas recibidas): a supplier's invoice with a line of base 200 at VAT code
+    ''' 01 gets its VAT (42) and total (242) and is saved with them; its due dates, typed in the receipts dialog that the
+    ''' list's menu opens (DlgModificaPagos), are saved as two payment receipts of 121.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaFacturaRecibidaSeRegistraConSuIVAYSusVencimientos()
+        Inicio()
+        Sql("IF NOT EXISTS (SELECT 1 FROM {E}.Proveedores WHERE ID = @p0) INSERT INTO {E}.Proveedores (ID, EsAcreedor, Nombre, NombreFiscal, NIF, FPago) VALUES (@p0, 0, N'PROVEEDOR T', N'PROVEEDOR T SL', N'B99000002', N'001')", "T99R01")
+        Dim Nfra = "TR" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Dim Fecha As New Date(Preferences.CurrentEjercicio, 4, 10)
+        Dim F As DataForm = CType(AbreVentana("MnuFactRecb"), DataForm)
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Escribe(F, "TxtFactura", Nfra)
+            For Each N In {"TxtFechaFactura", "TxtFechaValor", "TxtFechaContable"}
+                Escribe(F, N, Fecha.ToString("dd/MM/yyyy"))
+            Next
+            ' Not posted here: the invoice's entry is the posting's own job.
+            Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbContabilizar").SelectedIndex = 0
+            Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbRegimenIva").SelectedIndex = FENLEREN.Data.Maestros.Clientes.RegimenesDeIva.RegimenGeneral
+            Dim G = Ctl(Of DGV)(F, "DgvDetalle")
+            Celda(G, 0, "ClIVA", "01")
+            Celda(G, 0, "ClBase", 200D)
+            Assert.Equal(42D, CDec(G.Rows(0).Cells(Col(G, "ClImpIVA")).Value))
+            Assert.Equal(242D, CDec(G.Rows(0).Cells(Col(G, "ClImpTotal")).Value))
+            Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbTipoTercero").SelectedIndex = 0
+            Escribe(F, "TxtProveedor", "T99R01")
+            Assert.Equal("T99R01", Ctl(Of Control)(F, "TxtProveedor").Text)
+            Dim Vistos As New List(Of String)
+            Dim Ok As Boolean
+            ConMensajes(Sub() Ok = F.Save(), Vistos)
+            Assert.True(Ok, String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Dim Id = CStr(Sql("SELECT ID FROM {E}.FacturasRecibidas WHERE Nfra = @p0 AND Proveedor = 'T99R01' AND ImporteBase = 200 AND ImporteIVA = 42 AND ImporteTotal = 242", Nfra))
+            Assert.False(String.IsNullOrEmpty(Id))
+            Assert.Equal(42D, CDec(Sql("SELECT SUM(ImpIVA) FROM {E}.DetalleFacturasRecibidas WHERE FacturaRecibida = @p0 AND Ejercicio = @p1 AND IDIva = '01'", Id, Preferences.CurrentEjercicio)))
+
+            Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "MnuModificaVctos").PerformClick(), Responde:=
+                Function(Dlg)
+                    If Dlg.GetType.Name <> "DlgModificaPagos" Then Return False
+                    Dim P = Ctl(Of DGV)(Dlg, "DgvPagos")
+                    For Each Vto In {(0, Fecha.AddDays(30)), (1, Fecha.AddDays(60))}
+                        Celda(P, Vto.Item1, "ClFechaVcto", Vto.Item2)
+                        Celda(P, Vto.Item1, "ClImporte", 121D)
+                        Celda(P, Vto.Item1, "ClFPago", "001")
+                    Next
+                    Ctl(Of Button)(Dlg, "CmdAccept").PerformClick()
+                    Return True
+                End Function)
+            Assert.Contains("DlgModificaPagos", Vistos)
+            Dim Recibos = Enumerable.Range(0, 2).Select(Function(i) CDate(Sql("SELECT FechaVcto FROM {E}.RecibosPago WHERE Factura = @p0 AND Ejercicio = @p1 AND NumeroVcto = @p2 AND Importe = 121 AND Proveedor = 'T99R01'", Id, Preferences.CurrentEjercicio, i))).ToArray
+            Assert.Equal({Fecha.AddDays(30), Fecha.AddDays(60)}, Recibos)
         Finally
             Cerrar(F)
         End Try

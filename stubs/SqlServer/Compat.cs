@@ -142,6 +142,9 @@ CREATE OR REPLACE FUNCTION tds_meta.trunc0(double precision) RETURNS double prec
 CREATE OR REPLACE FUNCTION tds_meta.trunc0(text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1';
 CREATE OR REPLACE FUNCTION tds_meta.trunc0(bigint) RETURNS bigint LANGUAGE sql IMMUTABLE AS 'SELECT $1';
 CREATE OR REPLACE FUNCTION tds_meta.trunc0(boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1';
+-- a column beside an integer in a UNION (Translator): a bit gives 0/1 as SQL Server's int, any other type stays
+CREATE OR REPLACE FUNCTION tds_meta.b2i(boolean) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT $1::int';
+CREATE OR REPLACE FUNCTION tds_meta.b2i(anyelement) RETURNS anyelement LANGUAGE sql IMMUTABLE AS 'SELECT $1';
 -- a value converted to a string type: bit gives '1'/'0'
 CREATE OR REPLACE FUNCTION tds_meta.tostr(boolean) RETURNS text LANGUAGE sql IMMUTABLE AS $f$SELECT CASE WHEN $1 THEN '1' WHEN NOT $1 THEN '0' END$f$;
 CREATE OR REPLACE FUNCTION tds_meta.tostr(anyelement) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1::text';

@@ -867,8 +867,8 @@ class Translator : TSqlFragmentVisitor
     }
 
     // A bare integer in one branch of a UNION where another branch has a column (SELECT 0 AS EsAcreedor … UNION ALL SELECT
-    // FR.EsAcreedor, a bit): PostgreSQL can't match integer with boolean, so the number goes as an untyped literal that
-    // takes the other branch's type.
+    // FR.EsAcreedor, a bit): SQL Server gives the column int, PostgreSQL can't match integer with boolean, so the
+    // column goes through tds_meta.b2i (a boolean as 0/1, any other type as it is).
     public override void ExplicitVisit(BinaryQueryExpression node)
     {
         base.ExplicitVisit(node);
@@ -880,12 +880,17 @@ class Translator : TSqlFragmentVisitor
             else if (q is QuerySpecification s) leaves.Add(s);
         }
         Leaves(node);
-        ScalarExpression At(QuerySpecification s, int i) => i < s.SelectElements.Count && s.SelectElements[i] is SelectScalarExpression e ? e.Expression : null;
+        SelectScalarExpression At(QuerySpecification s, int i) => i < s.SelectElements.Count ? s.SelectElements[i] as SelectScalarExpression : null;
         for (int i = 0; leaves.Count > 1 && i < leaves[0].SelectElements.Count; i++)
         {
-            if (!leaves.Any(s => At(s, i) is ColumnReferenceExpression)) continue;
+            if (!leaves.Any(s => At(s, i)?.Expression is IntegerLiteral)) continue;
             foreach (var s in leaves)
-                if (At(s, i) is IntegerLiteral n) { string v = n.Value; Replace(n, () => "'" + v + "'"); }
+                // the first branch names the column: there only an aliased one is wrapped
+                if (At(s, i) is { Expression: ColumnReferenceExpression c } e && (s != leaves[0] || e.ColumnName != null))
+                {
+                    Before(c.FirstTokenIndex, "tds_meta.b2i(");
+                    After(c.LastTokenIndex, ")");
+                }
         }
     }
 

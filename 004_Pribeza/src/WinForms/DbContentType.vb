@@ -36,14 +36,14 @@ Namespace WinForms
         CustomList = Index : ListItemLabel = Index : Fixed = Index : Moneda = Index
         ' CreateAndSearch: FrmMod303's period, stored as its position (Periodos303).
         CreateAndSearch = Index
-        ' SortKey_ID: FrmFacturasEmitidas' NIF type, a list whose position is the value or nothing (ClTipoNIF), as the
-        ' NIF type combos of the other documents keep it (NullableIndex).
-        SortKey_ID = NullableIndex
+        ' SortKey_ID and ItemCode: the NIF type of FrmFacturasEmitidas and FrmFacturasRecibidas, a list whose position is
+        ' the value or nothing (ClTipoNIF, PrTipoNIF), as the NIF type combos of the other documents keep it (NullableIndex).
+        SortKey_ID = NullableIndex : ItemCode = NullableIndex
         ' StringType: a list of plain strings whose position is the value (FrmTraspasosAlmacen's obsolescence
         ' filter, A.Obsoleto <= position, as Articulos' search has it with Discrete).
         StringType = Index
         Code = ForeignKey : SqlString = ForeignKey : Sql = ForeignKey : ID = ForeignKey : Key = ForeignKey : PrimaryKey = ForeignKey
-        ItemCode = ForeignKey : Lookup = ForeignKey : Relacion = ForeignKey : MasterTable = ForeignKey : Table = ForeignKey : Tabla = ForeignKey
+        Lookup = ForeignKey : Relacion = ForeignKey : MasterTable = ForeignKey : Table = ForeignKey : Tabla = ForeignKey
         DataTable = ForeignKey : DbObject = ForeignKey : OjbectRelation = ForeignKey : SearchBox = ForeignKey : DbSearch = ForeignKey : CustomSearch = ForeignKey
         Numerical_ID = ForeignKey : String_IdString = ForeignKey : NameID = ForeignKey : CuentaContable = ForeignKey : Iva = ForeignKey
         Paises = ForeignKey : TipoNif = ForeignKey : SIITipoNif = ForeignKey : UnidadMedida = ForeignKey : Viasdato = ForeignKey : StringContent = ForeignKey
