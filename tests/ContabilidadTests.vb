@@ -366,6 +366,8 @@ Public Class ContabilidadTests
         If TypeOf Dueño IsNot FileDialog Then Return False
         DirectCast(GetType(FileDialog).GetField("fileNameComboBox", Privado).GetValue(Dueño), System.Windows.Forms.ComboBox).Text = Ruta
         DirectCast(GetType(FileDialog).GetField("openSaveButton", Privado).GetValue(Dueño), Button).PerformClick()
+        ' A dialog that didn't take the name is closed, so the test fails instead of waiting.
+        If Dlg.Visible Then Dlg.Close()
         Return True
     End Function
 
@@ -377,7 +379,9 @@ Public Class ContabilidadTests
     Public Sub ElModelo303EscribeSuFicheroParaLaAEAT()
         Inicio()
         BancoT()
-        Dim Ruta = IO.Path.Combine(IO.Path.GetTempPath, "T303-" & Guid.NewGuid.ToString("N") & ".txt")
+        ' A folder of its own: the file dialog lists it, and later dialogs start there.
+        Dim Carpeta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "T303-" & Guid.NewGuid.ToString("N"))).FullName
+        Dim Ruta = IO.Path.Combine(Carpeta, "modelo303.txt")
         Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
         Try
             F.IDTextBox.Text = ""
@@ -410,7 +414,7 @@ Public Class ContabilidadTests
             Assert.Contains("000000000000168" & "00 ", Texto.Substring(Texto.IndexOf("<T30303000>")))
         Finally
             Cerrar(F)
-            IO.File.Delete(Ruta)
+            IO.Directory.Delete(Carpeta, True)
         End Try
     End Sub
 
