@@ -382,6 +382,8 @@ Public Class ContabilidadTests
         ' A folder of its own: the file dialog lists it, and later dialogs start there.
         Dim Carpeta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "T303-" & Guid.NewGuid.ToString("N"))).FullName
         Dim Ruta = IO.Path.Combine(Carpeta, "modelo303.txt")
+        ' The folder the program offers for tax files (its setting): the dialog opens there, an existing folder.
+        FENLEREN.Windows.Config.Config.PathExportacionModelosFiscales = Carpeta
         Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
         Try
             F.IDTextBox.Text = ""
