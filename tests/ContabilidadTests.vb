@@ -295,4 +295,442 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>A journal entry of one line on the account, stored as the journal keeps it, if it isn't there yet.</summary>
+    Private Shared Sub ApunteGuardado(Asiento As String, Fecha As Date, Cta As String, Comentario As String, Debe As Decimal, Haber As Decimal)
+        Sql("IF NOT EXISTS (SELECT 1 FROM {E}.Asientos WHERE Ejercicio = @p0 AND ID = @p1)" &
+            " BEGIN INSERT INTO {E}.Asientos (ID, Ejercicio, Fecha, FechaValor, Debe, Haber) VALUES (@p1, @p0, @p2, @p2, @p4, @p5);" &
+            " INSERT INTO {E}.DetalleAsientos (ID, Ejercicio, Asiento, Fecha, Cuenta, Comentario, Debe, Haber) VALUES (@p1 + '0001', @p0, @p1, @p2, @p3, @p6, @p4, @p5) END",
+            Preferences.CurrentEjercicio, Asiento, Fecha, Cta, Debe, Haber, Comentario)
+    End Sub
+
+    ''' <summary>
+    ''' FrmExtracto (Contabilidad > Extracto): the account typed in lists its entries in date order, each with the
+    ''' balance carried to that line.
+    ''' </summary>
+    <Fact>
+    Public Sub ElExtractoMuestraLosApuntesDeLaCuentaConSuSaldo()
+        Inicio()
+        Const CtaBanco As String = "572009901"
+        Cuenta(CtaBanco, "BANCO T")
+        Dim Ej = Preferences.CurrentEjercicio
+        ApunteGuardado("TX9902", New Date(Ej, 2, 15), CtaBanco, "Pago T", 0D, 30D)
+        ApunteGuardado("TX9901", New Date(Ej, 1, 15), CtaBanco, "Ingreso T", 100D, 0D)
+        Dim F As Form = AbreVentana("MnuExtracto")
+        Try
+            Escribe(F, "TxtCuenta", CtaBanco)
+            Dim G = Ctl(Of DGV)(F, "DgvApuntes")
+            Dim Filas = G.Rows.Cast(Of DGVRow).Select(Function(R) (CStr(R.Cells(Col(G, "ClComentario")).Value), CDec(R.Cells(Col(G, "ClSaldo")).Value))).ToArray
+            Assert.Equal({("Ingreso T", 100D), ("Pago T", 70D)}, Filas)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>Our bank T901 (its BIC bank TB99), with the IBAN and SWIFT a tax return's payment names.</summary>
+    Private Shared Sub BancoT()
+        Cuenta("572009901", "BANCO T")
+        Using Bic As New FENLEREN.Data.Maestros.Tesoreria.Bancos
+            If Not Bic.Read("TB99") OrElse Not Bic.Found Then
+                Bic.Clear()
+                Bic.ID = "TB99"
+                Bic.Item("Nombre") = "BANCO BIC T"
+                Bic.Item("SWIFT") = "CAIXESBBXXX"
+                Assert.True(Bic.Update(), Bic.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Using B As New FENLEREN.Data.Maestros.Tesoreria.NuestrosBancos
+            If B.Read("T901") AndAlso B.Found Then Return
+            B.Clear()
+            B.ID = "T901"
+            B.Item("Nombre") = "BANCO T"
+            B.Item("IBAN") = "ES7921000813610123456789"
+            B.Item("Banco") = "TB99"
+            B.Item("Sufijo") = "1"
+            B.Item("CuentaTesoreria") = "572009901"
+            Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>A private field of a window or dialog built in code (its controls have no names).</summary>
+    Private Shared Function Miembro(Of T)(F As Object, Nombre As String) As T
+        Dim Fi = F.GetType.GetField(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If Fi Is Nothing Then Fi = F.GetType.GetField("_" & Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Assert.True(Fi IsNot Nothing, "No hay campo " & Nombre)
+        Return DirectCast(Fi.GetValue(F), T)
+    End Function
+
+    ''' <summary>Answers Mono's file dialog: the file name typed in its box, then its Save/Open button.</summary>
+    Private Shared Function Fichero(Dlg As Form, Ruta As String) As Boolean
+        Const Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim Dueño = Dlg.GetType.GetField("owner", Privado)?.GetValue(Dlg)
+        If TypeOf Dueño IsNot FileDialog Then Return False
+        DirectCast(GetType(FileDialog).GetField("fileNameComboBox", Privado).GetValue(Dueño), System.Windows.Forms.ComboBox).Text = Ruta
+        DirectCast(GetType(FileDialog).GetField("openSaveButton", Privado).GetValue(Dueño), Button).PerformClick()
+        ' A dialog that didn't take the name is closed, so the test fails instead of waiting.
+        If Dlg.Visible Then Dlg.Close()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' FrmMod303's "Exportar fichero para AEAT": the return of the first quarter is saved, its declaration data asked
+    ''' (DlgDatos303, with the bank) and the AEAT file written where the user says, with the result of box 71.
+    ''' </summary>
+    <Fact>
+    Public Sub ElModelo303EscribeSuFicheroParaLaAEAT()
+        Inicio()
+        BancoT()
+        ' A folder of its own: the file dialog lists it, and later dialogs start there.
+        Dim Carpeta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "T303-" & Guid.NewGuid.ToString("N"))).FullName
+        Dim Ruta = IO.Path.Combine(Carpeta, "modelo303.txt")
+        ' The folder the program offers for tax files (its setting): the dialog opens there, an existing folder.
+        FENLEREN.Windows.Config.Config.PathExportacionModelosFiscales = Carpeta
+        Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbPeriodo").SelectedIndex = 0
+            Dim Casilla = Function(N As String) Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCasilla" & N)
+            For Each N In {"03", "06", "09", "11", "13", "15", "18", "21", "24", "26", "29", "31", "33", "35", "37", "39", "41", "42", "43", "44", "68", "70", "76", "77", "78"}
+                Casilla(N).Value = 0D
+            Next
+            Casilla("65").Value = 100D
+            Casilla("03").Value = 210D
+            Casilla("29").Value = 42D
+            Assert.Equal(168D, CDec(Casilla("71").Value))
+            Dim Exportar = Campo(Of ToolStrip)(F, "MainStrip").Items.OfType(Of ToolStripButton).First(Function(B) B.Text = "Exportar fichero para AEAT")
+            Dim Vistos = ConMensajes(Sub() Exportar.PerformClick(), Boton:="Sí|Yes", Responde:=
+                Function(Dlg)
+                    If TypeOf Dlg Is FENLEREN.Windows.Movimientos.Contabilidad.DlgDatos303 Then
+                        Miembro(Of System.Windows.Forms.TextBox)(Dlg, "TxtBanco").Text = "T901"
+                        Miembro(Of Button)(Dlg, "CmdAceptar").PerformClick()
+                        Return True
+                    End If
+                    Return Fichero(Dlg, Ruta)
+                End Function)
+            Assert.True(IO.File.Exists(Ruta), String.Join(" / ", Vistos))
+            Dim Texto = IO.File.ReadAllText(Ruta)
+            Dim Ej = Preferences.CurrentEjercicio
+            Assert.StartsWith("<T3030" & Ej & "1T0000>", Texto)
+            Assert.EndsWith("</T3030" & Ej & "1T0000>", Texto)
+            ' The result, 168.00, in box 71 of the last page (15 integer digits and 2 decimals).
+            Assert.Contains("000000000000168" & "00 ", Texto.Substring(Texto.IndexOf("<T30303000>")))
+        Finally
+            Cerrar(F)
+            IO.Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmLiquidaIVA (Contabilidad > Liquidación de IVA): the period's balances of output VAT (477) and input VAT (472)
+    ''' are listed with the result, and the settlement entry posted cancels them against Hacienda acreedora (4750).
+    ''' </summary>
+    <Fact>
+    Public Sub LaLiquidacionDeIVAContabilizaElResultadoDelPeriodo()
+        Inicio()
+        Dim Dia As New Date(Preferences.CurrentEjercicio, 11, 29)
+        Dim Hacienda = "4750".PadRight(Preferences.CurrentEmpresa.PgcChars, "0"c)
+        Cuenta("477009901", "IVA REPERCUTIDO T")
+        Cuenta("472009901", "IVA SOPORTADO T")
+        Cuenta(Hacienda, "HP ACREEDORA POR IVA")
+        ' The settlement of an earlier run goes, so the period's VAT is to settle again.
+        Dim Comentario = String.Format("Liquidación IVA {0:dd/MM/yyyy} - {0:dd/MM/yyyy}", Dia)
+        Sql("DELETE FROM {E}.Asientos WHERE Ejercicio = @p0 AND ID IN (SELECT Asiento FROM {E}.DetalleAsientos WHERE Ejercicio = @p0 AND Comentario = @p1);" &
+            " DELETE FROM {E}.DetalleAsientos WHERE Ejercicio = @p0 AND Comentario = @p1", Preferences.CurrentEjercicio, Comentario)
+        ApunteGuardado("TL9901", Dia, "477009901", "IVA T", 0D, 210D)
+        ApunteGuardado("TL9902", Dia, "472009901", "IVA T", 42D, 0D)
+
+        Dim F As Form = AbreVentana("MnuLiquidacionIVA")
+        Try
+            Miembro(Of Pribeza.WinForms.DatePicker)(F, "TxtDesde").DateValue = Dia
+            Miembro(Of Pribeza.WinForms.DatePicker)(F, "TxtHasta").DateValue = Dia
+            Miembro(Of Button)(F, "CmdCalcular").PerformClick()
+            Assert.Equal(2, Miembro(Of System.Windows.Forms.ListView)(F, "LstCuentas").Items.Count)
+            Assert.Equal(210D, CDec(Miembro(Of Pribeza.WinForms.NumericTextBox)(F, "TxtRepercutido").Value))
+            Assert.Equal(42D, CDec(Miembro(Of Pribeza.WinForms.NumericTextBox)(F, "TxtSoportado").Value))
+            Assert.Equal(168D, CDec(Miembro(Of Pribeza.WinForms.NumericTextBox)(F, "TxtResultado").Value))
+
+            Dim Vistos = ConMensajes(Sub() Miembro(Of Button)(F, "CmdContabilizar").PerformClick())
+            Assert.Contains(Vistos, Function(V) V.Contains("Se ha generado el asiento"))
+            Dim Linea = Function(Cta As String) CDec(Sql("SELECT SUM(Debe - Haber) FROM {E}.DetalleAsientos WHERE Ejercicio = @p0 AND Comentario = @p1 AND Cuenta = @p2", Preferences.CurrentEjercicio, Comentario, Cta))
+            Assert.Equal(210D, Linea("477009901"))
+            Assert.Equal(-42D, Linea("472009901"))
+            Assert.Equal(-168D, Linea(Hacienda))
+            ' Settled, the period has no VAT balance left to list.
+            Assert.Equal(0, Miembro(Of System.Windows.Forms.ListView)(F, "LstCuentas").Items.Count)
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
+    ''' <summary>An issued invoice of the accounting book of that total (its base and 21% VAT), if it isn't there yet.</summary>
+    Private Shared Sub FacturaEmitidaDe(ID As String, Fecha As Date, Nif As String, Nombre As String, Total As Decimal, Optional TipoIva As Integer = 0, Optional Pais As String = "ES")
+        Sql("IF NOT EXISTS (SELECT 1 FROM {E}.FacturasEmitidas WHERE ID = @p0)" &
+            " BEGIN INSERT INTO {E}.FacturasEmitidas (ID, Ejercicio, Fecha, FechaOperacion, Nfra, Comentario, ImporteTotal, ImporteBase, ImporteIVA, ClNif, ClNombreFiscal, TipoIva, Pais, Contabilizable)" &
+            " VALUES (@p0, @p1, @p2, @p2, @p0, N'Venta T', @p5, @p6, @p5 - @p6, @p3, @p4, @p7, @p8, 1);" &
+            " INSERT INTO {E}.DetalleFacturasEmitidas (ID, Ejercicio, FacturaEmitida, IDIva, BaseImponible, ImpIVA) VALUES (@p0, @p1, @p0, '01', @p6, @p5 - @p6) END",
+            ID, Fecha.Year, Fecha, Nif, Nombre, Total, Math.Round(Total / 1.21D, 2), TipoIva, Pais)
+    End Sub
+
+    ''' <summary>
+    ''' FrmMod347 (Contabilidad > Modelo 347): a new declaration searches the year's invoices and lists each operator
+    ''' over 3.005,06 with its yearly amount; one below the threshold is left out.
+    ''' </summary>
+    <Fact>
+    Public Sub ElModelo347ListaSusOperadores()
+        Inicio()
+        Dim Ej = Preferences.CurrentEjercicio
+        FacturaEmitidaDe("T99347", New Date(Ej, 5, 10), "B99347001", "OPERADOR 347 T", 5000D)
+        FacturaEmitidaDe("T99348", New Date(Ej, 5, 10), "B99347002", "MENOR 347 T", 300D)
+        ' The year's declaration of an earlier run goes: a normal one is refused while another exists.
+        Sql("DELETE FROM {E}.DetalleOperadores347 WHERE Ejercicio = @p0; DELETE FROM {E}.Modelo347 WHERE Ejercicio = @p0", Ej)
+        Dim F As Form = AbreVentana("MnuMod347")
+        Try
+            Dim Vistos = ConMensajes(Sub() Pulsa(F, "BtnNuevoModelo"), Responde:=
+                Function(Dlg)
+                    If Dlg.GetType.Name <> "FindWindow" Then Return False
+                    Pulsa(Dlg, "CmdBuscar")
+                    Return True
+                End Function)
+            Dim G = Ctl(Of DGV)(F, "DgvOperadores")
+            Dim Nifs = G.Rows.Cast(Of DGVRow).Select(Function(R) CStr(R.Cells(Col(G, "ClNumero")).Value)).ToList
+            Assert.True(Nifs.Contains("B99347001"), String.Join(" / ", Vistos) & " | " & String.Join(", ", Nifs))
+            Assert.DoesNotContain("B99347002", Nifs)
+            Dim Fila = G.Rows.Cast(Of DGVRow).First(Function(R) CStr(R.Cells(Col(G, "ClNumero")).Value) = "B99347001")
+            Assert.Equal(5000D, CDec(Fila.Cells(Col(G, "ClImporte")).Value))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleOperadores347 WHERE Ejercicio = @p0 AND Numero = 'B99347001'", Ej)))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmMod349 (Contabilidad > Modelo 349): a new declaration of the first quarter searches the intra-community
+    ''' invoices (VAT regime 3) and lists each operator with its country and taxable base.
+    ''' </summary>
+    <Fact>
+    Public Sub ElModelo349ListaSusOperadores()
+        Inicio()
+        Dim Ej = Preferences.CurrentEjercicio
+        FacturaEmitidaDe("T99390", New Date(Ej, 2, 10), "FR12345678901", "OPERADOR 349 T", 1210D, 3, "FR")
+        ' The quarter's declaration of an earlier run goes: a normal one is refused while another exists.
+        Sql("DELETE FROM {E}.DetalleOperadores349 WHERE Ejercicio = @p0; DELETE FROM {E}.Modelo349 WHERE Ejercicio = @p0 AND Periodo = 0", Ej)
+        Dim F As Form = AbreVentana("MnuMod349")
+        Try
+            Dim Nuevo = Campo(Of ToolStrip)(F, "MainStrip").Items.Find("BtnNuevoModelo", False).First
+            Dim Vistos = ConMensajes(Sub() Nuevo.PerformClick(), Responde:=
+                Function(Dlg)
+                    If Dlg.GetType.Name <> "FindWindow" Then Return False
+                    Pulsa(Dlg, "CmdBuscar")
+                    Return True
+                End Function)
+            Dim G = Ctl(Of DGV)(F, "DgvOperadores")
+            Dim Fila = G.Rows.Cast(Of DGVRow).FirstOrDefault(Function(R) CStr(R.Cells(Col(G, "ClNumero")).Value) = "FR12345678901")
+            Assert.True(Fila IsNot Nothing, String.Join(" / ", Vistos) & " | " & String.Join(", ", G.Rows.Cast(Of DGVRow).Select(Function(R) CStr(R.Cells(Col(G, "ClNumero")).Value))))
+            Assert.Equal("FR", CStr(Fila.Cells(Col(G, "ClCdPais")).Value))
+            Assert.Equal(1000D, CDec(Fila.Cells(Col(G, "ClImporte")).Value))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleOperadores349 WHERE Ejercicio = @p0 AND Numero = 'FR12345678901'", Ej)))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>A payment receipt issued that day, paid in full by a journal entry of the other date.</summary>
+    Private Shared Sub ReciboPagado(ID As String, Emision As Date, Pago As Date, Importe As Decimal)
+        Dim Asiento = "TP" & ID.Substring(ID.Length - 4)
+        Sql("IF NOT EXISTS (SELECT 1 FROM {E}.RecibosPago WHERE ID = @p0)" &
+            " BEGIN INSERT INTO {E}.RecibosPago (ID, Ejercicio, FechaEmision, FechaVcto, NumeroVcto, Proveedor, Importe) VALUES (@p0, @p4, @p1, @p1, 1, N'T99001', @p3);" &
+            " INSERT INTO {E}.Asientos (ID, Ejercicio, Fecha, FechaValor, Debe, Haber) VALUES (@p5, @p4, @p2, @p2, @p3, @p3);" &
+            " INSERT INTO {E}.DetallePagos (ID, Recibo, Importe, Ejercicio, Asiento) VALUES (@p0, @p0, @p3, @p4, @p5) END",
+            ID, Emision, Pago, Importe, Pago.Year, Asiento)
+    End Sub
+
+    ''' <summary>
+    ''' DlgPeriodoMedioPago (Contabilidad > Periodo Medio de Pago Proveedores): for the year typed in, the payments made
+    ''' are listed with their days from issue to payment, and the average payment period is the mean of those days
+    ''' weighted by amount. The year 2001 holds only this test's receipts.
+    ''' </summary>
+    <Fact>
+    Public Sub ElPeriodoMedioDePagoSeCalculaDeLosPagosDelEjercicio()
+        Inicio()
+        ReciboPagado("T990000001", New Date(2001, 3, 1), New Date(2001, 4, 30), 1000D)
+        ReciboPagado("T990000002", New Date(2001, 6, 1), New Date(2001, 6, 16), 500D)
+        Dim F As Form = AbreVentana("MnuPeriodoMedioPagoProv")
+        Try
+            Ctl(Of Control)(F, "TxtEjercicio").Text = "2001"
+            Pulsa(F, "CmdGenerar")
+            Dim G = Ctl(Of DGV)(F, "DgvPagadoAct")
+            Dim Dias = G.Rows.Cast(Of DGVRow).Select(Function(R) (CStr(R.Cells(0).Value).Trim, CDec(R.Cells(1).Value))).ToArray
+            Assert.Equal({("T990000001", 60D), ("T990000002", 15D)}, Dias)
+            ' (1.000 × 60 + 500 × 15) / 1.500 = 45 days.
+            Assert.Equal("45,00", Ctl(Of Control)(F, "LblRatioAAct").Text)
+            Assert.Equal("45,00 Días", Ctl(Of Control)(F, "LblPeriodoAct").Text)
+        Finally
+            Cierra(F)
+        End Try
+    End Sub
+
+    ''' <summary>A new record typed into a master window and saved; gives its code.</summary>
+    Private Shared Function NuevoRegistro(Menu As String, Campos As Action(Of DataForm)) As String
+        Dim F As DataForm = CType(AbreVentana(Menu), DataForm)
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Campos(F)
+            Dim Vistos As New List(Of String)
+            Dim Ok As Boolean
+            ConMensajes(Sub() Ok = F.Save(), Vistos)
+            Assert.True(Ok, Menu & ": " & String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Return F.IDTextBox.Text
+        Finally
+            Cerrar(F)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Inmovilizado: a group (FrmGruposInmovilizado) and a depreciation table of 10% (FrmTablasAmortizacion) are
+    ''' created, and a fixed asset recorded with them (FrmFichaInmovilizado) takes the table's coefficient and shows
+    ''' its depreciation: the yearly charge on the base, what is depreciated from its month of entry to the year's
+    ''' close, and the net book value.
+    ''' </summary>
+    <Fact>
+    Public Sub UnInmovilizadoSeRegistraYSeCalculaSuAmortizacion()
+        Inicio()
+        Dim Grupo = NuevoRegistro("MnuGruposInmovilizado", Sub(F) Escribe(F, "TxtNombre", "GRUPO T"))
+        Dim Tabla = NuevoRegistro("MnuTablasAmortizacion", Sub(F)
+                                                                Escribe(F, "TxtNombre", "TABLA T")
+                                                                Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCoeficiente").Value = 10D
+                                                                Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtPeriodoMax").Value = 20D
+                                                            End Sub)
+        Dim Ej = Preferences.CurrentEjercicio
+        Dim F2 As DataForm = CType(AbreVentana("MnuInmovilizado"), DataForm)
+        Try
+            F2.IDTextBox.Text = ""
+            Assert.True(F2.IDTextBox.Validar())
+            Escribe(F2, "TxtNombre", "FURGONETA T")
+            Escribe(F2, "TxtGrupo", Grupo)
+            Escribe(F2, "TxtTablaAmortizacion", Tabla)
+            Dim Importe = Function(N As String) Ctl(Of Pribeza.WinForms.NumericTextBox)(F2, N)
+            Assert.Equal(10D, CDec(Importe("TxtCoeficiente").Value))
+            Ctl(Of Pribeza.WinForms.DatePicker)(F2, "TxtFechaAlta").DateValue = New Date(Ej - 1, 7, 1)
+            Importe("TxtValorAdquisicion").Value = 12000D
+            Importe("TxtValorResidual").Value = 2000D
+            ' 10% of 10.000 a year; July of last year to December of this one is 18 months: 1.500.
+            Assert.Equal(1000D, CDec(Importe("TxtAmortizacionAnual").Value))
+            Assert.Equal(1500D, CDec(Importe("TxtAmortizacionAcumulada").Value))
+            Assert.Equal(10500D, CDec(Importe("TxtValorNeto").Value))
+            Dim Vistos As New List(Of String)
+            Dim Ok As Boolean
+            ConMensajes(Sub() Ok = F2.Save(), Vistos)
+            Assert.True(Ok, String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.Inmovilizado WHERE ID = @p0 AND Grupo = @p1 AND TablaAmortizacion = @p2 AND Coeficiente = 10 AND ImporteCompra = 12000", F2.IDTextBox.Text, Grupo, Tabla)))
+        Finally
+            Cerrar(F2)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmFacturasEmitidas (Contabilidad > Facturas emitidas): an issued invoice typed in with one line of base 100
+    ''' at VAT code 01 (21%) for a customer gets its VAT and total worked out and is saved in the issued-invoice book
+    ''' with them and the customer's tax data.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaFacturaEmitidaSeRegistraConSuIVA()
+        Inicio()
+        Dim Nfra = "TE" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Cuenta("430T99E01", "CLIENTE EMITIDA T")
+        Using Cli As New FENLEREN.Data.Maestros.Clientes.Clientes
+            If Not Cli.Read("T99E01") OrElse Not Cli.Found Then
+                Cli.Clear()
+                Cli.ID = "T99E01"
+                Cli.Item("Nombre") = "CLIENTE EMITIDA T"
+                Cli.Item("NombreFiscal") = "CLIENTE EMITIDA T SL"
+                Cli.Item("NIF") = "B99000001"
+                Cli.Item("FPago") = "001"
+                Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Dim F As DataForm = CType(AbreVentana("MnuFactEmi"), DataForm)
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Escribe(F, "TxtFactura", Nfra)
+            Escribe(F, "TxtFecha", New Date(Preferences.CurrentEjercicio, 5, 20).ToString("dd/MM/yyyy"))
+            ' The customer's code brings its tax data.
+            Escribe(F, "TxtCliente", "T99E01")
+            Assert.Equal("B99000001", Ctl(Of Control)(F, "TxtNif").Text)
+            Dim G = Ctl(Of DGV)(F, "DgvDetalle")
+            Celda(G, 0, "ClIVA", "01")
+            Celda(G, 0, "ClBase", 100D)
+            Assert.Equal(21D, CDec(G.Rows(0).Cells(Col(G, "ClImpIVA")).Value))
+            Assert.Equal(121D, CDec(G.Rows(0).Cells(Col(G, "ClImpTotal")).Value))
+            Assert.Equal(121D, CDec(Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtTotal").Value))
+            Dim Vistos As New List(Of String)
+            Dim Ok As Boolean
+            ConMensajes(Sub() Ok = F.Save(), Vistos)
+            Assert.True(Ok, String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.FacturasEmitidas WHERE Nfra = @p0 AND ImporteBase = 100 AND ImporteIVA = 21 AND ImporteTotal = 121 AND ClNif = 'B99000001'", Nfra)))
+            Assert.Equal(21D, CDec(Sql("SELECT SUM(D.ImpIVA) FROM {E}.DetalleFacturasEmitidas D JOIN {E}.FacturasEmitidas E ON E.ID = D.FacturaEmitida AND E.Ejercicio = D.Ejercicio WHERE E.Nfra = @p0 AND D.IDIva = '01'", Nfra)))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmFacturasRecibidas (Contabilidad > Facturas recibidas): a supplier's invoice with a line of base 200 at VAT code
+    ''' 01 gets its VAT (42) and total (242) and is saved with them; its due dates, typed in the receipts dialog that the
+    ''' list's menu opens (DlgModificaPagos), are saved as two payment receipts of 121.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaFacturaRecibidaSeRegistraConSuIVAYSusVencimientos()
+        Inicio()
+        Sql("IF NOT EXISTS (SELECT 1 FROM {E}.Proveedores WHERE ID = @p0) INSERT INTO {E}.Proveedores (ID, EsAcreedor, Nombre, NombreFiscal, NIF, FPago) VALUES (@p0, 0, N'PROVEEDOR T', N'PROVEEDOR T SL', N'B99000002', N'001')", "T99R01")
+        Dim Nfra = "TR" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Dim Fecha As New Date(Preferences.CurrentEjercicio, 4, 10)
+        Dim F As DataForm = CType(AbreVentana("MnuFactRecb"), DataForm)
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Escribe(F, "TxtFactura", Nfra)
+            For Each N In {"TxtFechaFactura", "TxtFechaValor", "TxtFechaContable"}
+                Escribe(F, N, Fecha.ToString("dd/MM/yyyy"))
+            Next
+            ' Not posted here: the invoice's entry is the posting's own job.
+            Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbContabilizar").SelectedIndex = 0
+            Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbRegimenIva").SelectedIndex = FENLEREN.Data.Maestros.Clientes.RegimenesDeIva.RegimenGeneral
+            Dim G = Ctl(Of DGV)(F, "DgvDetalle")
+            Celda(G, 0, "ClIVA", "01")
+            Celda(G, 0, "ClBase", 200D)
+            Assert.Equal(42D, CDec(G.Rows(0).Cells(Col(G, "ClImpIVA")).Value))
+            Assert.Equal(242D, CDec(G.Rows(0).Cells(Col(G, "ClImpTotal")).Value))
+            Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbTipoTercero").SelectedIndex = 0
+            Escribe(F, "TxtProveedor", "T99R01")
+            Assert.Equal("T99R01", Ctl(Of Control)(F, "TxtProveedor").Text)
+            Dim Vistos As New List(Of String)
+            Dim Ok As Boolean
+            ConMensajes(Sub() Ok = F.Save(), Vistos)
+            Assert.True(Ok, String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Dim Id = CStr(Sql("SELECT ID FROM {E}.FacturasRecibidas WHERE Nfra = @p0 AND Proveedor = 'T99R01' AND ImporteBase = 200 AND ImporteIVA = 42 AND ImporteTotal = 242", Nfra))
+            Assert.False(String.IsNullOrEmpty(Id))
+            Assert.Equal(42D, CDec(Sql("SELECT SUM(ImpIVA) FROM {E}.DetalleFacturasRecibidas WHERE FacturaRecibida = @p0 AND Ejercicio = @p1 AND IDIva = '01'", Id, Preferences.CurrentEjercicio)))
+
+            Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "MnuModificaVctos").PerformClick(), Responde:=
+                Function(Dlg)
+                    If Dlg.GetType.Name <> "DlgModificaPagos" Then Return False
+                    Dim P = Ctl(Of DGV)(Dlg, "DgvPagos")
+                    For Each Vto In {(0, Fecha.AddDays(30)), (1, Fecha.AddDays(60))}
+                        Celda(P, Vto.Item1, "ClFechaVcto", Vto.Item2)
+                        Celda(P, Vto.Item1, "ClImporte", 121D)
+                        Celda(P, Vto.Item1, "ClFPago", "001")
+                    Next
+                    Ctl(Of Button)(Dlg, "CmdAccept").PerformClick()
+                    Return True
+                End Function)
+            Assert.Contains("DlgModificaPagos", Vistos)
+            Dim Recibos = Enumerable.Range(0, 2).Select(Function(i) CDate(Sql("SELECT FechaVcto FROM {E}.RecibosPago WHERE Factura = @p0 AND Ejercicio = @p1 AND NumeroVcto = @p2 AND Importe = 121 AND Proveedor = 'T99R01'", Id, Preferences.CurrentEjercicio, i))).ToArray
+            Assert.Equal({Fecha.AddDays(30), Fecha.AddDays(60)}, Recibos)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
 End Class

@@ -866,6 +866,34 @@ class Translator : TSqlFragmentVisitor
         }
     }
 
+    // A bare integer in one branch of a UNION where another branch has a column (SELECT 0 AS EsAcreedor … UNION ALL SELECT
+    // FR.EsAcreedor, a bit): SQL Server gives the column int, PostgreSQL can't match integer with boolean, so the
+    // column goes through tds_meta.b2i (a boolean as 0/1, any other type as it is).
+    public override void ExplicitVisit(BinaryQueryExpression node)
+    {
+        base.ExplicitVisit(node);
+        var leaves = new List<QuerySpecification>();
+        void Leaves(QueryExpression q)
+        {
+            while (q is QueryParenthesisExpression p) q = p.QueryExpression;
+            if (q is BinaryQueryExpression b) { Leaves(b.FirstQueryExpression); Leaves(b.SecondQueryExpression); }
+            else if (q is QuerySpecification s) leaves.Add(s);
+        }
+        Leaves(node);
+        SelectScalarExpression At(QuerySpecification s, int i) => i < s.SelectElements.Count ? s.SelectElements[i] as SelectScalarExpression : null;
+        for (int i = 0; leaves.Count > 1 && i < leaves[0].SelectElements.Count; i++)
+        {
+            if (!leaves.Any(s => At(s, i)?.Expression is IntegerLiteral)) continue;
+            foreach (var s in leaves)
+                // the first branch names the column: there only an aliased one is wrapped
+                if (At(s, i) is { Expression: ColumnReferenceExpression c } e && (s != leaves[0] || e.ColumnName != null))
+                {
+                    Before(c.FirstTokenIndex, "tds_meta.b2i(");
+                    After(c.LastTokenIndex, ")");
+                }
+        }
+    }
+
     public override void ExplicitVisit(BinaryExpression node)
     {
         base.ExplicitVisit(node);

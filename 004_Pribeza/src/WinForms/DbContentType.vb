@@ -23,7 +23,7 @@ Namespace WinForms
         All = [String] : None = [String] : Ninguno = [String] : NoContent = [String] : Undefined = [String] : Otro = [String]
         Self = [String] : Separator = [String] : Tabulator = [String] : CustomContent = [String] : ExtendedCustomContent = [String] : Predefined = [String]
         StaticData = [String] : DatosInternos = [String] : SystemTranslationTable = [String] : Combinado = [String] : Combo = [String] : ComboBox = [String]
-        ConstantComboBox = [String] : ConstantEditableCombo = [String] : EditableCombo = [String] : CreateAndSearch = [String] : FechaHora = [String]
+        ConstantComboBox = [String] : ConstantEditableCombo = [String] : EditableCombo = [String] : FechaHora = [String]
         Date_ON = [String] : Image = [String]
         [Integer] = Index : Int = Index : Int16 = Index : Int32 = Index : Entero = Index : Enteros = Index
         EnteroSimple = Index : CTInteger = Index : dctInteger = Index : DbInt = Index : DbIntop = Index : IntegerData = Index
@@ -34,13 +34,18 @@ Namespace WinForms
         Options = Index : Selection = Index : Discrete = Index : List = Index : Listas = Index
         ListBased = Index : Items = Index : Array = Index : LiteralList = Index : StaticList = Index : StringList = Index
         CustomList = Index : ListItemLabel = Index : Fixed = Index : Moneda = Index
+        ' CreateAndSearch: FrmMod303's period, stored as its position (Periodos303).
+        CreateAndSearch = Index
+        ' SortKey_ID and ItemCode: the NIF type of FrmFacturasEmitidas and FrmFacturasRecibidas, a list whose position is
+        ' the value or nothing (ClTipoNIF, PrTipoNIF), as the NIF type combos of the other documents keep it (NullableIndex).
+        SortKey_ID = NullableIndex : ItemCode = NullableIndex
         ' StringType: a list of plain strings whose position is the value (FrmTraspasosAlmacen's obsolescence
         ' filter, A.Obsoleto <= position, as Articulos' search has it with Discrete).
         StringType = Index
         Code = ForeignKey : SqlString = ForeignKey : Sql = ForeignKey : ID = ForeignKey : Key = ForeignKey : PrimaryKey = ForeignKey
-        ItemCode = ForeignKey : Lookup = ForeignKey : Relacion = ForeignKey : MasterTable = ForeignKey : Table = ForeignKey : Tabla = ForeignKey
+        Lookup = ForeignKey : Relacion = ForeignKey : MasterTable = ForeignKey : Table = ForeignKey : Tabla = ForeignKey
         DataTable = ForeignKey : DbObject = ForeignKey : OjbectRelation = ForeignKey : SearchBox = ForeignKey : DbSearch = ForeignKey : CustomSearch = ForeignKey
-        Numerical_ID = ForeignKey : String_IdString = ForeignKey : NameID = ForeignKey : SortKey_ID = ForeignKey : CuentaContable = ForeignKey : Iva = ForeignKey
+        Numerical_ID = ForeignKey : String_IdString = ForeignKey : NameID = ForeignKey : CuentaContable = ForeignKey : Iva = ForeignKey
         Paises = ForeignKey : TipoNif = ForeignKey : SIITipoNif = ForeignKey : UnidadMedida = ForeignKey : Viasdato = ForeignKey : StringContent = ForeignKey
         Main = ForeignKey : Sequence = ForeignKey
         IsNull = NullForeignKey
