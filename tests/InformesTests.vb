@@ -611,6 +611,89 @@ Public Class InformesTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Every item of the Informes menu (each one whose Report names a ReportFunctions method) asks for its filters and,
+    ''' accepted with their defaults, computes its data over the customers and delivery notes made here and opens its
+    ''' report window. The items that raise an error, show a message, ask for nothing or open no window are listed.
+    ''' </summary>
+    <Fact>
+    Public Sub CadaInformeDelMenuPideSusFiltrosYAbreSuVentana()
+        Assert.True(ClientesCreados.Value)
+        Albaran("IALB000001", "IARTICULO UNO")
+        Albaran("IALB000003", "IARTICULO CUATRO", "IC0002")
+        Dim Items = Programa.Opciones(Programa.VentanaPrincipal().MainMenuStrip.Items).Where(Function(I) Not String.IsNullOrEmpty(I.Report)).ToList
+        Assert.True(Items.Count >= 158, Items.Count & " informes en el menú")
+        Dim Fallos As New List(Of String)
+        For Each Item In Items
+            Dim Notas As New List(Of String)
+            Dim Filtros = False
+            Dim Ventana As FrmReportWindow = Nothing
+            ' A window closed by another test's closer of modal windows before it was answered leaves no trace: tried again.
+            For Intento = 1 To 3
+                Ventana = Lanza(Item, Notas, Filtros)
+                If Ventana IsNot Nothing OrElse Notas.Count > 0 Then Exit For
+            Next
+            If Not Filtros Then Notas.Add("no pidió sus filtros")
+            If Ventana Is Nothing Then Notas.Add("no abrió su ventana") Else Programa.Cierra(Ventana)
+            If Notas.Count > 0 Then Fallos.Add(Item.Name & " (" & Item.Report & "): " & String.Join("; ", Notas))
+        Next
+        Assert.True(Fallos.Count = 0, String.Join(vbLf, Fallos))
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the item; its filter window is accepted after the tick has returned (a required date left empty takes
+    ''' the widest range), any other modal window is noted and closed, an error is noted. Gives the report window opened.
+    ''' </summary>
+    Private Shared Function Lanza(Item As FENLEREN.Windows.Components.AutomatedMenuItem, Notas As List(Of String), ByRef Filtros As Boolean) As FrmReportWindow
+        Dim Vistos As New HashSet(Of Form)
+        Dim Pedidos = False
+        Dim Errores As Threading.ThreadExceptionEventHandler = Sub(s, e) Notas.Add(e.Exception.GetBaseException.Message)
+        Dim Reloj As New Timer With {.Interval = 50}
+        AddHandler Reloj.Tick,
+            Sub()
+                For Each Modal In Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal AndAlso F.Visible AndAlso Not Vistos.Contains(F)).ToList
+                    Vistos.Add(Modal)
+                    Dim Busqueda = TryCast(Modal, FENLEREN.Windows.Components.FindWindow)
+                    If Busqueda Is Nothing Then
+                        Notas.Add(Modal.Text & ": " & TextoDe(Modal))
+                        Modal.Close()
+                        Continue For
+                    End If
+                    Pedidos = True
+                    Busqueda.BeginInvoke(New Action(
+                        Sub()
+                            If Busqueda.IsDisposed OrElse Not Busqueda.Visible Then Return
+                            For Each Fila As Pribeza.WinForms.DGVRow In Busqueda.DgvFiltros.Rows
+                                Dim Fecha = TryCast(Fila.Cells(2), Pribeza.WinForms.DGVDatePickerCell)
+                                If Fecha IsNot Nothing AndAlso Fecha.IsRequired AndAlso String.IsNullOrEmpty(Fecha.Value?.ToString) Then
+                                    Fecha.Value = If(CStr(Fila.Cells(0).Value).StartsWith("Hasta"), New Date(2099, 12, 31), New Date(2000, 1, 1))
+                                End If
+                            Next
+                            Miembro(Of ToolStripButton)(Busqueda, "CmdBuscar").PerformClick()
+                            If Busqueda.Visible Then
+                                Notas.Add("no aceptó sus filtros")
+                                Busqueda.Close()
+                            End If
+                        End Sub))
+                Next
+            End Sub
+        Dim Antes = Application.OpenForms.OfType(Of FrmReportWindow).ToList
+        AddHandler Application.ThreadException, Errores
+        Reloj.Start()
+        Try
+            Item.PerformClick()
+            Application.DoEvents()
+        Catch ex As Exception
+            Notas.Add(ex.GetBaseException.Message)
+        Finally
+            Reloj.Stop()
+            Reloj.Dispose()
+            RemoveHandler Application.ThreadException, Errores
+        End Try
+        Filtros = Filtros OrElse Pedidos
+        Return Application.OpenForms.OfType(Of FrmReportWindow).Except(Antes).FirstOrDefault
+    End Function
+
     ''' <summary>Without a template of the document's kind nothing is made, and the user is told so.</summary>
     <Fact>
     Public Sub SinPlantillaNoSeExporta()
