@@ -325,6 +325,14 @@ Namespace Data
             End If
             Return sResultText
         End Function
+        ''' <summary>
+        ''' An item whose code is NULL or Not NULL (¿Facturado?, ¿Contabilizadas?) tests its columns with IS, whatever
+        ''' the field's condition and content type.
+        ''' </summary>
+        Public Overrides Function ToSQLClausule(iConn As IConn, DcTablas As Dictionary(Of String, String), Params As List(Of System.Data.Common.DbParameter)) As String
+            If Result Is Nothing OrElse Not Regex.IsMatch(If(Result.Codigo, ""), "^\s*(not\s+)?null\s*$", RegexOptions.IgnoreCase) OrElse Fields.Count = 0 Then Return MyBase.ToSQLClausule(iConn, DcTablas, Params)
+            Return "(" & String.Join(" OR ", Fields.Select(Function(Campo) Campo & " IS " & Result.Codigo)) & ")"
+        End Function
     End Class
     ''' <summary>Define una comparación con una cadena de caracteres, haciendo referencia a columnas de MainGrid.</summary>
     Public NotInheritable Class SearchTextField

@@ -269,7 +269,7 @@ Public Module Reports
             .SortBy.Add(New SortField("Ordenar por....", True, SortField.SortType.Dual))
             .SortBy(0).Items.Add(New ExtendedComboItem("Nombre", "I.Nombre"))
             .SortBy(0).Items.Add(New ExtendedComboItem("FCompra"))
-            .SortBy(0).Items.Add(New ExtendedComboItem("Naturaleza", "NombNatu"))
+            .SortBy(0).Items.Add(New ExtendedComboItem("Naturaleza", "I.Naturaleza"))
             .SortBy(0).Items.Add(New ExtendedComboItem("Imp. Compra", "ImporteCompra"))
             .SortBy(0).DefaultIndex = 0
             ' The handler runs at preview time, when all filters and columns below already exist.

@@ -42,7 +42,7 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             rDef.AddTextFilter("Hasta Nº Documento", SearchCondition.LessThanOrEqual, True, 10, "C.NumDocumento")
 
             Dim tipoFra As SearchComboBoxField = rDef.AddComboBoxFilter("Tipo Factura", SearchCondition.Equal, New String() {"Regimen General", "Recargo", "Canarias", "Intracomunitario", "Importación", "Exento_Otros"}, "B.TipoIva")
-            tipoFra.ResultType = DbContentType.String
+            tipoFra.ResultType = DbContentType.Index
             tipoFra.CanDelete = True
 
             Dim Contabilizadas As SearchComboBoxField = rDef.AddComboBoxFilter("¿Contabilizadas?", SearchCondition.Distinct, New ExtendedComboItem() {New ExtendedComboItem("SI", "Not NULL"), New ExtendedComboItem("NO", "NULL")}, "B.NumeroAsiento")
@@ -51,7 +51,7 @@ Namespace Movimientos.Contabilidad.ReportFunctions
 
             With rDef.SortBy
                 .Add(New SortField("Ordenar por....", True))
-                .Item(0).Items.Add(New ExtendedComboItem("Nº Emisión", "B.ID"))
+                .Item(0).Items.Add(New ExtendedComboItem("Nº Emisión", "A.FacturaEmitida"))
                 .Item(0).Items.Add(New ExtendedComboItem("Nº Factura", "B.NFra"))
                 .Item(0).Items.Add(New ExtendedComboItem("Fecha Factura", "B.Fecha"))
                 .Item(0).Items.Add(New ExtendedComboItem("Nº Documento", "C.NumDocumento"))
@@ -118,7 +118,7 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             rDef.AddTextFilter("Desde Cliente", SearchCondition.GreaterThanOrEqual, True, 6, "B.Cliente").RelatedTable = tClientes
             rDef.AddTextFilter("Hasta Cliente", SearchCondition.LessThanOrEqual, True, 6, "B.Cliente").RelatedTable = tClientes
             Dim tipoFra As SearchComboBoxField = rDef.AddComboBoxFilter("Tipo Factura", SearchCondition.Equal, New String() {"Regimen General", "Recargo", "Canarias", "Intracomunitario", "Importación", "Exento_Otros"}, "B.TipoIva")
-            tipoFra.ResultType = DbContentType.String
+            tipoFra.ResultType = DbContentType.Index
             tipoFra.CanDelete = True
 
             With rDef.SortBy
@@ -186,7 +186,7 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             rDef.AddTextFilter("Hasta Cliente", SearchCondition.LessThanOrEqual, True, 6, "FE.Cliente").RelatedTable = tClientes
 
             Dim tipoFra As SearchComboBoxField = rDef.AddComboBoxFilter("Tipo Factura", SearchCondition.Equal, New String() {"Regimen General", "Recargo", "Canarias", "Intracomunitario", "Importación", "Exento_Otros"}, "FE.TipoIva")
-            tipoFra.ResultType = DbContentType.String
+            tipoFra.ResultType = DbContentType.Index
             tipoFra.CanDelete = True
 
             With rDef.SortBy
@@ -285,7 +285,7 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             rDef.AddTextFilter("Desde Cliente", SearchCondition.GreaterThanOrEqual, True, 6, "B.Cliente").RelatedTable = tClientes
             rDef.AddTextFilter("Hasta Cliente", SearchCondition.LessThanOrEqual, True, 6, "B.Cliente").RelatedTable = tClientes
             Dim tipoFra As SearchComboBoxField = rDef.AddComboBoxFilter("Tipo Factura", SearchCondition.Equal, New String() {"Regimen General", "Recargo", "Canarias", "Intracomunitario", "Importación", "Exento_Otros"}, "B.TipoIva")
-            tipoFra.ResultType = DbContentType.String
+            tipoFra.ResultType = DbContentType.Index
             tipoFra.CanDelete = True
 
             Dim Contabilizadas As SearchComboBoxField = rDef.AddComboBoxFilter("¿Contabilizadas?", SearchCondition.Distinct, New ExtendedComboItem() {New ExtendedComboItem("SI", "Not NULL"), New ExtendedComboItem("NO", "NULL")}, "B.NumeroAsiento")

@@ -434,7 +434,7 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             ' adding it to this list makes the grouped query invalid.
             ReportDefinition.GroupBy.AddRange({"A.FacturaEmitida",
                                                "B.Fecha",
-                                               "B.NFra",
+                                               "B.NFra", "B.Cliente",
                                                "B.ClNif",
                                                "B.ClNombreFiscal",
                                                "C.NumDocumento",

@@ -55,9 +55,9 @@ Partial Public Module Reports
         RP.AddTextFilter("Hasta Vendedor", SearchCondition.SmallerEqualThan, True, 3, "P.Vendedor").RelatedTable = BV
         RP.AddTextFilter("Desde Almacen", SearchCondition.GreaterEqualThan, True, 2, "L.Almacen").RelatedTable = BA
         RP.AddTextFilter("Hasta Almacen", SearchCondition.SmallerEqualThan, True, 2, "L.Almacen").RelatedTable = BA
-        ' The selected status text is compared as a string against P.Estado.
+        ' The selected status's position (EstadoPedidos) is compared with P.Estado.
         Dim CB As SearchComboBoxField = RP.AddComboBoxFilter("Estado Pedido", SearchCondition.Equal, New String() {"Pendiente", "En Curso", "Finalizado"}, "P.Estado")
-        CB.ResultType = Pribeza.WinForms.DbContentType.String
+        CB.ResultType = Pribeza.WinForms.DbContentType.Index
         CB.CanDelete = True
 
         ' SortBy(0) below is only valid because this is the first sort field added. Each item's
@@ -131,9 +131,9 @@ Partial Public Module Reports
         RP.AddTextFilter("Hasta Vendedor", SearchCondition.SmallerEqualThan, True, 3, "P.Vendedor").RelatedTable = BV
         RP.AddTextFilter("Desde Almacen", SearchCondition.GreaterEqualThan, True, 2, "Almacen").RelatedTable = BA
         RP.AddTextFilter("Hasta Almacen", SearchCondition.SmallerEqualThan, True, 2, "Almacen").RelatedTable = BA
-        ' These status texts are compared as strings against the estado column.
+        ' The status's position (EstadoPresupuestos) is compared with the estado column.
         Dim CB As SearchComboBoxField = RP.AddComboBoxFilter("Estado", SearchCondition.Equal, New String() {"Creado", "Aceptado", "Rechazado"}, "estado")
-        CB.ResultType = Pribeza.WinForms.DbContentType.String
+        CB.ResultType = Pribeza.WinForms.DbContentType.Index
         CB.CanDelete = True
 
         RP.SortBy.Add(New SortField("Ordenar por....", True, SortField.SortType.ComboBox))
@@ -205,7 +205,7 @@ Partial Public Module Reports
         RP.AddTextFilter("Desde Almacen", SearchCondition.GreaterEqualThan, True, 2, "Almacen").RelatedTable = BA
         RP.AddTextFilter("Hasta Almacen", SearchCondition.SmallerEqualThan, True, 2, "Almacen").RelatedTable = BA
         Dim CB As SearchComboBoxField = RP.AddComboBoxFilter("Estado", SearchCondition.Equal, New String() {"Creado", "Aceptado", "Rechazado"}, "estado")
-        CB.ResultType = Pribeza.WinForms.DbContentType.String
+        CB.ResultType = Pribeza.WinForms.DbContentType.Index
         CB.CanDelete = True
 
         RP.SortBy.Add(New SortField("Ordenar por....", True, SortField.SortType.ComboBox))

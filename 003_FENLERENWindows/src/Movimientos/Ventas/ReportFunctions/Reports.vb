@@ -243,8 +243,8 @@ Namespace Movimientos.Ventas.ReportFunctions
             rd.SortBy.Add(New SortField("Ordenar por....", True))
             rd.SortBy(0).Items.Add(New ExtendedComboItem("Nombre"))
             rd.SortBy(0).Items.Add(New ExtendedComboItem("Codigo", "Articulo"))
-            rd.SortBy(0).Items.Add(New ExtendedComboItem("Cantidad", "SUM(Cantidad)"))
-            rd.SortBy(0).Items.Add(New ExtendedComboItem("Descuento", "SUM(Cantidad * Precio) - SUM(Importe)"))
+            rd.SortBy(0).Items.Add(New ExtendedComboItem("Cantidad", "SUM(Unidades)"))
+            rd.SortBy(0).Items.Add(New ExtendedComboItem("Descuento", "SUM(Unidades * Precio) - SUM(Importe)"))
             rd.SortBy(0).Items.Add(New ExtendedComboItem("Importe", "SUM(Importe)"))
             rd.SortBy(0).DefaultIndex = 0
 
