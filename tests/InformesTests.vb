@@ -613,8 +613,9 @@ Public Class InformesTests
 
     ''' <summary>
     ''' Every item of the Informes menu (each one whose Report names a ReportFunctions method) asks for its filters and,
-    ''' accepted with their defaults, computes its data over the customers and delivery notes made here and opens its
-    ''' report window. The items that raise an error, show a message, ask for nothing or open no window are listed.
+    ''' accepted with their defaults and then with each choice of each of its lists (sorting, state, kind…) in turn,
+    ''' computes its data over the customers and delivery notes made here and opens its report window. The items that
+    ''' raise an error, show a message, ask for nothing or open no window are listed with the choice made.
     ''' </summary>
     <Fact>
     Public Sub CadaInformeDelMenuPideSusFiltrosYAbreSuVentana()
@@ -625,26 +626,42 @@ Public Class InformesTests
         Assert.True(Items.Count >= 158, Items.Count & " informes en el menú")
         Dim Fallos As New List(Of String)
         For Each Item In Items
-            Dim Notas As New List(Of String)
-            Dim Filtros = False
-            Dim Ventana As FrmReportWindow = Nothing
-            ' A window closed by another test's closer of modal windows before it was answered leaves no trace: tried again.
-            For Intento = 1 To 3
-                Ventana = Lanza(Item, Notas, Filtros)
-                If Ventana IsNot Nothing OrElse Notas.Count > 0 Then Exit For
-            Next
-            If Not Filtros Then Notas.Add("no pidió sus filtros")
-            If Ventana Is Nothing Then Notas.Add("no abrió su ventana") Else Programa.Cierra(Ventana)
-            If Notas.Count > 0 Then Fallos.Add(Item.Name & " (" & Item.Report & "): " & String.Join("; ", Notas))
+            ' The lists of its filter window (row, number of choices, name), seen with the defaults.
+            Dim Listas As New List(Of Tuple(Of Integer, Integer, String))
+            Dim Casos As New Queue(Of Tuple(Of Integer, Integer))
+            Casos.Enqueue(Nothing)
+            While Casos.Count > 0
+                Dim Caso = Casos.Dequeue
+                Dim Notas As New List(Of String)
+                Dim Filtros = False
+                Dim Ventana As FrmReportWindow = Nothing
+                ' A window closed by another test's closer of modal windows before it was answered leaves no trace: tried again.
+                For Intento = 1 To 3
+                    Ventana = Lanza(Item, Caso, Listas, Notas, Filtros)
+                    If Ventana IsNot Nothing OrElse Notas.Count > 0 Then Exit For
+                Next
+                If Not Filtros Then Notas.Add("no pidió sus filtros")
+                If Ventana Is Nothing Then Notas.Add("no abrió su ventana") Else Programa.Cierra(Ventana)
+                If Caso Is Nothing Then
+                    For Each Lista In Listas
+                        For Eleccion = 0 To Lista.Item2 - 1
+                            Casos.Enqueue(Tuple.Create(Lista.Item1, Eleccion))
+                        Next
+                    Next
+                End If
+                Dim Eligio = If(Caso Is Nothing, "", " [" & Listas.First(Function(L) L.Item1 = Caso.Item1).Item3 & " #" & Caso.Item2 & "]")
+                If Notas.Count > 0 Then Fallos.Add(Item.Name & Eligio & " (" & Item.Report & "): " & String.Join("; ", Notas))
+            End While
         Next
         Assert.True(Fallos.Count = 0, String.Join(vbLf, Fallos))
     End Sub
 
     ''' <summary>
-    ''' Clicks the item; its filter window is accepted after the tick has returned (a required date left empty takes
-    ''' the widest range), any other modal window is noted and closed, an error is noted. Gives the report window opened.
+    ''' Clicks the item; its filter window is accepted after the tick has returned (with the list's choice given in
+    ''' Caso, a required date left empty taking the widest range), any other modal window is noted and closed, an
+    ''' error is noted. Without a Caso the window's lists are given in Listas. Gives the report window opened.
     ''' </summary>
-    Private Shared Function Lanza(Item As FENLEREN.Windows.Components.AutomatedMenuItem, Notas As List(Of String), ByRef Filtros As Boolean) As FrmReportWindow
+    Private Shared Function Lanza(Item As FENLEREN.Windows.Components.AutomatedMenuItem, Caso As Tuple(Of Integer, Integer), Listas As List(Of Tuple(Of Integer, Integer, String)), Notas As List(Of String), ByRef Filtros As Boolean) As FrmReportWindow
         Dim Vistos As New HashSet(Of Form)
         Dim Pedidos = False
         Dim Errores As Threading.ThreadExceptionEventHandler = Sub(s, e) Notas.Add(e.Exception.GetBaseException.Message)
@@ -663,7 +680,11 @@ Public Class InformesTests
                     Busqueda.BeginInvoke(New Action(
                         Sub()
                             If Busqueda.IsDisposed OrElse Not Busqueda.Visible Then Return
+                            If Caso Is Nothing Then Listas.Clear()
                             For Each Fila As Pribeza.WinForms.DGVRow In Busqueda.DgvFiltros.Rows
+                                Dim Lista = TryCast(Fila.Cells(2), Pribeza.WinForms.DGVComboBoxCell)
+                                If Lista IsNot Nothing AndAlso Caso Is Nothing Then Listas.Add(Tuple.Create(Fila.RowIndex, Lista.Items.Count, CStr(Fila.Cells(0).Value)))
+                                If Lista IsNot Nothing AndAlso Caso IsNot Nothing AndAlso Caso.Item1 = Fila.RowIndex Then Lista.Value = Lista.Items(Caso.Item2)
                                 Dim Fecha = TryCast(Fila.Cells(2), Pribeza.WinForms.DGVDatePickerCell)
                                 If Fecha IsNot Nothing AndAlso Fecha.IsRequired AndAlso String.IsNullOrEmpty(Fecha.Value?.ToString) Then
                                     Fecha.Value = If(CStr(Fila.Cells(0).Value).StartsWith("Hasta"), New Date(2099, 12, 31), New Date(2000, 1, 1))
