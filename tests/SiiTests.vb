@@ -40,8 +40,8 @@ Public Class SiiTests
         Repetida.NifCliente = "A87654321" : Repetida.NombreCliente = "CLIENTE SA"
         Repetida.Descripcion = "Venta" : Repetida.ImporteTotal = 121D
         Repetida.AddIva(100D, 21D, 21D)
-        Otra.Send(Cert)
-        Assert.Equal("3000", Repetida.ErrNumber)
+        Dim R2 As Respuesta = Otra.Send(Cert)
+        Assert.True(Repetida.ErrNumber = "3000", R2.EstadoEnvio.ToString & ": " & R2.MensajeError)
     End Sub
 
 End Class

@@ -161,7 +161,9 @@ public static class Program
         if (headers.TryGetValue("Expect", out var expect) && expect.Equals("100-continue", StringComparison.OrdinalIgnoreCase))
             await Write(s, "HTTP/1.1 100 Continue\r\n\r\n");
         byte[] body = await ReadBody(s, headers);
-        bool close = headers.TryGetValue("Connection", out var conn) && conn.Equals("close", StringComparison.OrdinalIgnoreCase);
+        // Each answer closes its connection: the program makes a client for each send and never closes it, and Mono
+        // may abort such a client's pooled connection while the next send is using it (seen as a reset in a full run).
+        bool close = true;
 
         int status = 200;
         string reply;
