@@ -209,6 +209,18 @@ Public Class InformesTests
         Return PdfSharp.Pdf.IO.PdfReader.Open(Archivo, PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import)
     End Function
 
+    ''' <summary>Exports the report window to PDF and to Excel; the PDF must bear that title. Gives the workbook's rows.</summary>
+    Private Shared Function Exporta(Ventana As FrmReportWindow, Titulo As String) As List(Of String)
+        Dim Dir = Carpeta()
+        Ventana.LocalReport.ExportToDisk(ExportFormatType.PortableDocFormat, IO.Path.Combine(Dir, "informe.pdf"))
+        Ventana.LocalReport.ExportToDisk(ExportFormatType.Excel, IO.Path.Combine(Dir, "informe.xls"))
+        Using Pdf = PaginasPdf(IO.Path.Combine(Dir, "informe.pdf"))
+            Assert.True(Pdf.PageCount >= 1)
+            Assert.Equal(Titulo, Pdf.Info.Title)
+        End Using
+        Return Celdas(IO.Path.Combine(Dir, "informe.xls"))
+    End Function
+
 #End Region
 
 #Region " Informes "
@@ -260,6 +272,7 @@ Public Class InformesTests
     ''' <summary>
     ''' A sales report joined over the document tables (Listado general de albaranes): the customer range gives the
     ''' notes of that customer only, with the customer's name kept on each note; another customer's note is left out.
+    ''' The listing exports them to PDF and Excel.
     ''' </summary>
     <Fact>
     Public Sub ListadoDeAlbaranesDeUnCliente()
@@ -272,6 +285,10 @@ Public Class InformesTests
             Dim Tabla = Datos(Ventana.LocalReport).Tables(0)
             Assert.Equal({"IALB000001", "IALB000002"}, Columna(Tabla, "ID"))
             Assert.Equal({"ZAPATERIA IRUN", "ZAPATERIA IRUN"}, Columna(Tabla, "ClNombreFiscal"))
+            Dim Filas = Exporta(Ventana, "Listado general de albaranes de venta")
+            Assert.Contains(Filas, Function(F) F.StartsWith("IALB000001|"))
+            Assert.Contains(Filas, Function(F) F.StartsWith("IALB000002|"))
+            Assert.DoesNotContain(Filas, Function(F) F.Contains("IALB000003"))
         Finally
             Programa.Cierra(Ventana)
         End Try
@@ -279,7 +296,7 @@ Public Class InformesTests
 
     ''' <summary>
     ''' The other areas' listings from the menu, each over its own table: article families (Artículos) in a code range,
-    ''' and purchase delivery notes (Compras) in a number range sorted by the supplier's name.
+    ''' and purchase delivery notes (Compras) in a number range sorted by the supplier's name; each exports to PDF and Excel.
     ''' </summary>
     <Fact>
     Public Sub ListadosDeFamiliasYDeAlbaranesDeCompra()
@@ -309,6 +326,10 @@ Public Class InformesTests
         Dim Ventana = Informe("MnuListadoFamilias", New Dictionary(Of String, Object) From {{"Desde Código", "IF0001"}, {"Hasta Código", "IF0002"}})
         Try
             Assert.Equal({"IF0001", "IF0002"}, Columna(Datos(Ventana.LocalReport).Tables(0), "ID").OrderBy(Function(I) I))
+            Dim Filas = Exporta(Ventana, "Listado de Familias")
+            Assert.Contains(Filas, Function(F) F.StartsWith("IF0001|CALZADO"))
+            Assert.Contains(Filas, Function(F) F.StartsWith("IF0002|BOLSOS"))
+            Assert.DoesNotContain(Filas, Function(F) F.Contains("IF0003"))
         Finally
             Programa.Cierra(Ventana)
         End Try
@@ -317,9 +338,10 @@ Public Class InformesTests
             Dim Tabla = Datos(Ventana.LocalReport).Tables(0)
             Assert.Equal({"IALC000002", "IALC000003", "IALC000001"}, Columna(Tabla, "ID"))
             Assert.Equal({"IP0002", "IP0003", "IP0001"}, Columna(Tabla, "Proveedor"))
-            Dim Archivo = IO.Path.Combine(Carpeta(), "compras.xls")
-            Ventana.LocalReport.ExportToDisk(ExportFormatType.Excel, Archivo)
-            Assert.Contains(Celdas(Archivo), Function(F) F.StartsWith("IALC000002|"))
+            Dim Filas = Exporta(Ventana, "Listado general de albaranes de compra")
+            For Each Id In {"IALC000001", "IALC000002", "IALC000003"}
+                Assert.Contains(Filas, Function(F) F.StartsWith(Id & "|"))
+            Next
         Finally
             Programa.Cierra(Ventana)
         End Try
@@ -555,7 +577,8 @@ Public Class InformesTests
 
     ''' <summary>
     ''' The fixed-asset listings read each asset's purchase date and amount, its state, account and cost centre: an
-    ''' asset kept with the data class is listed with them, and the listing grouped by cost centre runs.
+    ''' asset kept with the data class is listed with them (and exported to PDF and Excel), and the listing grouped by cost
+    ''' centre runs.
     ''' </summary>
     <Fact>
     Public Sub ListadosDeInmovilizado()
@@ -576,6 +599,7 @@ Public Class InformesTests
             Assert.Equal({"IIN001"}, Columna(Tabla, "ID"))
             Assert.Equal({"Alta"}, Columna(Tabla, "Estado"))
             Assert.Equal(18000D, CDec(Tabla.Rows(0)("ImporteCompra")))
+            Assert.Contains(Exporta(Ventana, "Listado de inmovilizado"), Function(F) F.StartsWith("IIN001|FURGONETA DE REPARTO"))
         Finally
             Programa.Cierra(Ventana)
         End Try
