@@ -636,6 +636,63 @@ Public Class InformesTests
     End Sub
 
     ''' <summary>
+    ''' A treasury listing (Recibos Pagos por Proveedor) over two payment receipts of a supplier made with the data
+    ''' classes: the supplier range gives them, with the supplier's name, and they export to PDF and Excel.
+    ''' </summary>
+    <Fact>
+    Public Sub ListadoDeRecibosDePagoDeUnProveedor()
+        BaseDeDatos.EmpresaDePrueba()
+        ' The listing joins the receipt's bank to ours (the company's Bancos).
+        Using B As New Maestros.Tesoreria.NuestrosBancos
+            If Not (B.Read("IB01") AndAlso B.Found) Then
+                B.Clear()
+                B.ID = "IB01"
+                B.Item("Nombre") = "BANCO INFORMES"
+                Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Using P As New Maestros.Clientes.Proveedores
+            P.EsAcreedor = False
+            If Not (P.Read("IPT001") AndAlso P.Found) Then
+                P.Clear()
+                P.EsAcreedor = False
+                P.ID = "IPT001"
+                P.Item("Nombre") = "CURTIDOS IGUELDO"
+                P.Item("NombreFiscal") = "CURTIDOS IGUELDO"
+                Assert.True(P.Update(), P.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Using R As New Movimientos.Tesoreria.RecibosPago
+            For Each Par In {({"IRP0000001", "IFP-1"}), ({"IRP0000002", "IFP-2"})}
+                If R.Read(Par(0)) AndAlso R.Found Then Continue For
+                R.Clear()
+                R.ID = Par(0)
+                R.Item("Proveedor") = "IPT001"
+                R.Item("EsAcreedor") = False
+                R.Item("SuFactura") = Par(1)
+                R.Item("FechaEmision") = New Date(2026, 11, 1)
+                R.Item("FechaVcto") = New Date(2026, 12, 1)
+                R.Item("NumeroVcto") = 1
+                R.Item("FPago") = "001"
+                R.Item("Banco") = "IB01"
+                R.Item("Importe") = 150D
+                Assert.True(R.Update(), R.ICONN.LastErrorMsg?.Message)
+            Next
+        End Using
+        Dim Ventana = Informe("MnuRecibosPagosPorProveedor", New Dictionary(Of String, Object) From {{"Desde Proveedor", "IPT001"}, {"Hasta Proveedor", "IPT001"}})
+        Try
+            Dim Tabla = Datos(Ventana.LocalReport).Tables(0)
+            Assert.Equal({"IRP0000001", "IRP0000002"}, Columna(Tabla, "ID").OrderBy(Function(I) I))
+            Assert.Equal({"CURTIDOS IGUELDO", "CURTIDOS IGUELDO"}, Columna(Tabla, "NombProveedor"))
+            Dim Filas = Exporta(Ventana, "Listado de Previsión de Pagos por Proveedores")
+            Assert.Contains(Filas, Function(F) F.StartsWith("IRP0000001|") AndAlso F.Contains("|IFP-1|CURTIDOS IGUELDO|"))
+            Assert.Contains(Filas, Function(F) F.StartsWith("IRP0000002|") AndAlso F.Contains("|IFP-2|CURTIDOS IGUELDO|"))
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Every item of the Informes menu (each one whose Report names a ReportFunctions method) asks for its filters and,
     ''' accepted with their defaults and then with each choice of each of its lists (sorting, state, kind…) in turn,
     ''' computes its data over the customers and delivery notes made here and opens its report window. The items that
