@@ -693,6 +693,41 @@ Public Class InformesTests
     End Sub
 
     ''' <summary>
+    ''' CRM's listing (Listado de Oportunidades Comerciales) over two opportunities of a customer made with the data
+    ''' class: the description filter gives them, sorted by code and with the customer's name, and they export to
+    ''' PDF and Excel.
+    ''' </summary>
+    <Fact>
+    Public Sub ListadoDeOportunidadesComerciales()
+        Assert.True(ClientesCreados.Value)
+        Using O As New Maestros.CRM.Oportunidades
+            For Each Par In {({"IOP00001", "IOPORTUNIDAD ZAPATOS"}), ({"IOP00002", "IOPORTUNIDAD BOTAS"})}
+                If O.Read(Par(0)) AndAlso O.Found Then Continue For
+                O.Clear()
+                O.ID = Par(0)
+                O.Item("Fecha") = New Date(2026, 11, 10)
+                O.Item("Descripcion") = Par(1)
+                O.Item("TipoCliente") = 0
+                O.Item("Cliente") = "IC0001"
+                O.Item("Probabilidad") = 50
+                O.Item("Importe") = 1200D
+                Assert.True(O.Update(), O.ICONN.LastErrorMsg?.Message)
+            Next
+        End Using
+        Dim Ventana = Informe("MnuInformeOportunidadesComerciales", New Dictionary(Of String, Object) From {{"Descripción Oportunidad", "IOPORTUNIDAD"}}, "Código")
+        Try
+            Dim Tabla = Datos(Ventana.LocalReport).Tables(0)
+            Assert.Equal({"IOP00001", "IOP00002"}, Columna(Tabla, "ID"))
+            Assert.Equal({"ZAPATERIA IRUN", "ZAPATERIA IRUN"}, Columna(Tabla, "NombreFiscal"))
+            Dim Filas = Exporta(Ventana, "Listado de Oportunidades Comerciales")
+            Assert.Contains(Filas, Function(F) F.Contains("|IOP00001|IOPORTUNIDAD ZAPATOS|||ZAPATERIA IRUN|"))
+            Assert.Contains(Filas, Function(F) F.Contains("|IOP00002|IOPORTUNIDAD BOTAS|||ZAPATERIA IRUN|"))
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Every item of the Informes menu (each one whose Report names a ReportFunctions method) asks for its filters and,
     ''' accepted with their defaults and then with each choice of each of its lists (sorting, state, kind…) in turn,
     ''' computes its data over the customers and delivery notes made here and opens its report window. The items that

@@ -15,6 +15,8 @@ Namespace Movimientos.CRM.ReportFiles
 
         Public Sub New()
             MyBase.New()
+            ' The title the layout carried (the .rpt is not shipped), as the caller names the listing.
+            Me.SummaryInfo.ReportTitle = "Listado de Oportunidades Comerciales"
         End Sub
 
         ''' <summary>
