@@ -93,12 +93,19 @@ Partial Public Class DGV
     Public Sub LoadData(ParentDataTable As Pribeza.Data.DataTable) Implements IDbGrid.LoadData
         If DataTable Is Nothing Then Exit Sub
         For Each Campo As Pribeza.Data.DbField In DataTable.FieldCollection.GetForeignKeyList()
-            ' A foreign key named as a key field of the parent (Ejercicio beside the parent's ID) takes that field's value.
-            Dim Clave As Pribeza.Data.DbField = ParentDataTable?.FieldCollection.GetKeyList().FirstOrDefault(Function(K) K.FieldName = Campo.FieldName)
-            Campo.After = If(ParentDataTable Is Nothing, Nothing, If(Clave IsNot Nothing, Clave.After, ParentDataTable.ID))
+            Campo.After = If(ParentDataTable Is Nothing, Nothing, DelPadre(ParentDataTable, Campo))
         Next
         LoadData()
     End Sub
+
+    ''' <summary>
+    ''' The value a line's foreign key takes from its parent: a key named as a key field of the parent (Ejercicio
+    ''' beside the parent's ID) takes that field's value, any other the parent's ID.
+    ''' </summary>
+    Private Shared Function DelPadre(Padre As Pribeza.Data.DataTable, Campo As Pribeza.Data.DbField) As Object
+        Dim Clave As Pribeza.Data.DbField = Padre.FieldCollection.GetKeyList().FirstOrDefault(Function(K) K.FieldName = Campo.FieldName)
+        Return If(Clave IsNot Nothing, Clave.After, Padre.ID)
+    End Function
 
     ''' <summary>
     ''' Carga las filas de DataTable con el valor actual de sus claves foráneas, claves y filtros,
@@ -188,9 +195,7 @@ Partial Public Class DGV
         Next
         If ParentDataTable IsNot Nothing Then
             For Each Clave As Pribeza.Data.DbField In DataTable.FieldCollection.GetForeignKeyList()
-                ' As LoadData: a foreign key named as a key field of the parent (Ejercicio) takes that field's value.
-                Dim DelPadre As Pribeza.Data.DbField = ParentDataTable.FieldCollection.GetKeyList().FirstOrDefault(Function(K) K.FieldName = Clave.FieldName)
-                Clave.After = If(DelPadre IsNot Nothing, DelPadre.After, ParentDataTable.ID)
+                Clave.After = DelPadre(ParentDataTable, Clave)
             Next
         End If
         If DataTable.FieldCollection.ContainsKey("SortIndex") Then DataTable("SortIndex") = Posicion
@@ -257,8 +262,7 @@ Partial Public Class DGV
             End If
             If ParentDataTable IsNot Nothing Then
                 For Each Clave As Pribeza.Data.DbField In DataTable.FieldCollection.GetForeignKeyList()
-                    Dim DelPadre As Pribeza.Data.DbField = ParentDataTable.FieldCollection.GetKeyList().FirstOrDefault(Function(K) K.FieldName = Clave.FieldName)
-                    Clave.After = If(DelPadre IsNot Nothing, DelPadre.After, ParentDataTable.ID)
+                    Clave.After = DelPadre(ParentDataTable, Clave)
                 Next
             End If
             If Not DataTable.Update(Transaction) Then Return False
