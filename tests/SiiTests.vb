@@ -26,6 +26,9 @@ Public Class SiiTests
         SinNif.Descripcion = "Venta" : SinNif.ImporteTotal = 121D
         SinNif.AddIva(100D, 21D, 21D)
 
+        ' The clients of earlier sends, which the program leaves open, are finalized first: Mono may abort their
+        ' connections, and with them one a send is using (seen at the stand-in as a reset or an end of stream).
+        GC.Collect() : GC.WaitForPendingFinalizers()
         Dim R As Respuesta = Envio.Send(Cert)
         Assert.Equal(Respuesta.Estados.Parcial, R.EstadoEnvio)
         Assert.False(String.IsNullOrEmpty(R.CSV))
@@ -40,6 +43,7 @@ Public Class SiiTests
         Repetida.NifCliente = "A87654321" : Repetida.NombreCliente = "CLIENTE SA"
         Repetida.Descripcion = "Venta" : Repetida.ImporteTotal = 121D
         Repetida.AddIva(100D, 21D, 21D)
+        GC.Collect() : GC.WaitForPendingFinalizers()
         Dim R2 As Respuesta = Otra.Send(Cert)
         Assert.True(Repetida.ErrNumber = "3000", R2.EstadoEnvio.ToString & ": " & R2.MensajeError)
     End Sub
