@@ -728,6 +728,64 @@ Public Class InformesTests
     End Sub
 
     ''' <summary>
+    ''' The three listings of articles pending to serve (by customer, by customer and variant, by variant) over an order
+    ''' of two lines made with the data classes: the line with 5 of its 8 units served is listed with 3 pending, the
+    ''' line served in full is left out.
+    ''' </summary>
+    <Fact>
+    Public Sub ArticulosPendientesDeServir()
+        Assert.True(ClientesCreados.Value)
+        Using Ped As New Movimientos.Almacen.PedidosCliente, Lin As New Movimientos.Almacen.LPedidosCliente
+            If Not (Ped.Read("IPED000001") AndAlso Ped.Found) Then
+                Ped.Clear()
+                Ped.ID = "IPED000001"
+                Ped.Item("Fecha") = New Date(2026, 11, 20)
+                Ped.Item("Almacen") = "01"
+                Ped.Item("Cliente") = "IC0001"
+                Ped.Item("ClNombreFiscal") = "ZAPATERIA IRUN"
+                Assert.True(Ped.Update(), Ped.ICONN.LastErrorMsg?.Message)
+                For Each Par In {({"IPED000101", "IA1", 8, 5}), ({"IPED000102", "IA2", 4, 4})}
+                    Lin.Clear()
+                    Lin.ID = CStr(Par(0))
+                    Lin.Item("Pedido") = "IPED000001"
+                    Lin.Item("Articulo") = Par(1)
+                    Lin.Item("Almacen") = "01"
+                    Lin.Item("Unidades") = Par(2)
+                    Lin.Item("Servidas") = Par(3)
+                    Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+                Next
+            End If
+        End Using
+        For Each Menu In {"MnuInformeArtículosPendientesServir", "MnuInformeArtículosPendientesServir_Cliente_Variante", "MnuInformeArtículosPendientesServir_Variante"}
+            Dim Ventana = Informe(Menu, New Dictionary(Of String, Object) From {{"Desde Nº Pedido", "IPED000001"}, {"Hasta Nº Pedido", "IPED000001"}})
+            Try
+                Dim Tabla = Datos(Ventana.LocalReport).Tables(0)
+                Assert.Equal({"IA1"}, Columna(Tabla, "Articulo"))
+                Assert.Equal(3D, CDec(Tabla.Rows(0)("Pendientes")))
+            Finally
+                Programa.Cierra(Ventana)
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Listado de formas de pago from the menu: the code range 002 to 003 gives the two seeded methods, and the window
+    ''' and the PDF bear the listing's title.
+    ''' </summary>
+    <Fact>
+    Public Sub ListadoDeFormasDePagoEnUnRango()
+        BaseDeDatos.EmpresaDePrueba()
+        Dim Ventana = Informe("MnuListadoFormasdePago", New Dictionary(Of String, Object) From {{"Desde Codigo", "002"}, {"Hasta Codigo", "003"}}, "Codigo")
+        Try
+            Assert.Equal({"002", "003"}, Columna(Datos(Ventana.LocalReport).Tables(0), "ID"))
+            Assert.Equal("Listado de formas de pago", Ventana.Text)
+            Assert.Contains(Exporta(Ventana, "Listado de formas de pago"), Function(F) F.StartsWith("003|Transferencia a 30 días"))
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Every item of the Informes menu (each one whose Report names a ReportFunctions method) asks for its filters and,
     ''' accepted with their defaults and then with each choice of each of its lists (sorting, state, kind…) in turn,
     ''' computes its data over the customers and delivery notes made here and opens its report window. The items that

@@ -20,11 +20,12 @@ Public Enum SearchCondition As Integer
     NoCondition = [Like]
     Equals = Equal : EqualTo = Equal : EqualThan = Equal : EquealTo = Equal : IsEqual = Equal
     Igual = Equal : IsIgual = Equal : CreateEqual = Equal : Exacto = Equal : Exactly = Equal
-    EqualString = Equal : Constant = Equal : Rellen = Equal : Any = Equal : IsOk = Equal
+    EqualString = Equal : Rellen = Equal : Any = Equal : IsOk = Equal
     BitOperation = Equal
     Menor = Less : LessThan = Less : SmallerThan = Less : LowerThat = Less
     Mayor = More : Greater = More : GreaterThan = More : GreaterThat = More : Bigger = More
-    BiggerThan = More
+    ' Constant: the hidden filter of the pending-to-serve listings, whose rows have units above its value.
+    BiggerThan = More : Constant = More
     LessEqual = LessOrEqual : LessOrEquals = LessOrEqual : LessOrEqualThan = LessOrEqual
     LessOrEqualsThan = LessOrEqual : LessEqualThan = LessOrEqual : LessEqualsThan = LessOrEqual
     LessThanEqual = LessOrEqual : LessThanOrEqual = LessOrEqual : LessThanOrEqualTo = LessOrEqual

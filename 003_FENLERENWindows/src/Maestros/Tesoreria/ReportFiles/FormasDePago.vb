@@ -16,6 +16,7 @@ Namespace Maestros.Tesoreria.ReportFiles
 #Region "Constructors"
 
         Public Sub New()
+            Me.SummaryInfo.ReportTitle = "Listado de formas de pago"
         End Sub
 
 #End Region

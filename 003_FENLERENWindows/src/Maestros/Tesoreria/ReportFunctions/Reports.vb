@@ -22,8 +22,8 @@ Namespace Maestros.Tesoreria.ReportFunctions
 
             RD.Title = "Listado de formas de pago"
             RD.AddTextFilter("Descripción", SearchCondition.Like, "FPagos.Nombre")
-            RD.AddTextFilter("Desde Codigo", SearchCondition.MinorEqual, True, 3, "FPagos.ID")
-            RD.AddTextFilter("Hasta Codigo", SearchCondition.GreatherEqual, True, 3, "FPagos.ID")
+            RD.AddTextFilter("Desde Codigo", SearchCondition.GreatherEqual, True, 3, "FPagos.ID")
+            RD.AddTextFilter("Hasta Codigo", SearchCondition.MinorEqual, True, 3, "FPagos.ID")
             RD.AddComboBoxFilter("Tipo de pago", SearchCondition.Equal, Preferences.CurrentSchema & ".TipoPago", "Nombre", "TipoPago")
             ' The alias "A" is what the type-name column below refers to, so renaming it here
             ' means changing that column too. An inner relation leaves out payment methods with no
