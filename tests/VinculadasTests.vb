@@ -13,13 +13,8 @@ Public Class VinculadasTests
         Return {C}.Concat(C.Controls.Cast(Of Control).SelectMany(Function(x) Todos(x)))
     End Function
 
-    ''' <summary>
-    ''' A linked invoice typed in FrmFacturasVinculadas for customer K00001 (K0001 x 2 at 10, 21% VAT) and saved with
-    ''' the form's own Save: the invoice keeps its line and totals (20 + 4,20 = 24,20).
-    ''' </summary>
-    <Fact>
-    Public Sub UnaFacturaVinculadaSeGrabaDesdeSuVentana()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+    ''' <summary>Customer K00001 and article K0001 of these tests, made with the data classes.</summary>
+    Private Shared Sub ClienteYArticulo()
         BaseDeDatos.EmpresaDePrueba()
         Using Cli As New Maestros.Clientes.Clientes
             If Not Cli.Read("K00001") OrElse Not Cli.Found Then
@@ -46,6 +41,16 @@ Public Class VinculadasTests
                 Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
             End If
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' A linked invoice typed in FrmFacturasVinculadas for customer K00001 (K0001 x 2 at 10, 21% VAT) and saved with
+    ''' the form's own Save: the invoice keeps its line and totals (20 + 4,20 = 24,20).
+    ''' </summary>
+    <Fact>
+    Public Sub UnaFacturaVinculadaSeGrabaDesdeSuVentana()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        ClienteYArticulo()
         VentanaPrincipal()
         Dim F = AbreVentana("MnuFacturasVinculadas")
         Dim DF = DirectCast(F, DataForm)
@@ -117,6 +122,39 @@ Public Class VinculadasTests
             Assert.Equal(12.5D, Ligado)
             ConMensajes(Sub() Assert.True(Valida(DF.IDTextBox, Id)))
             Assert.Equal(Ligado, CDec(Ctl(Of Control)(F, "TxtPedVinculado").GetType.GetProperty("Value").GetValue(Ctl(Of Control)(F, "TxtPedVinculado"))))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            DF.Modified = False
+            ConMensajes(Sub() Cierra(F))
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Two linked invoices saved one after the other in FrmFacturasVinculadas (K0001 x 2 and x 3 at 10, 21% VAT): each
+    ''' keeps its own total in the issued-invoice register (24,20 and 36,30); the second's save leaves the first's row.
+    ''' </summary>
+    <Fact>
+    Public Sub DosFacturasVinculadasGuardanCadaUnaSuTotalEnElRegistroDeEmitidas()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        ClienteYArticulo()
+        Dim F = AbreVentana("MnuFacturasVinculadas")
+        Dim DF = DirectCast(F, DataForm)
+        Dim Msgs As New List(Of String)
+        Try
+            Dim Ids = {2D, 3D}.Select(Function(Uds)
+                                          ConMensajes(Sub()
+                                                          Assert.True(Valida(DF.IDTextBox, ""))
+                                                          Assert.True(Valida(Ctl(Of Control)(F, "TxtCliente"), "K00001"))
+                                                          Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                                                          Celda(G, 0, "ClArticulo", "K0001")
+                                                          Celda(G, 0, "ClUds", Uds)
+                                                          Celda(G, 0, "ClPrecio", 10D)
+                                                          If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message)
+                                                      End Sub, Msgs)
+                                          Return DF.DB.ID
+                                      End Function).ToList
+            Assert.Equal({24.2D, 36.3D}, Ids.Select(Function(Id) CDec(Sql("SELECT ImporteTotal FROM {E}.FacturasEmitidas WHERE Factura = @p0", Id))))
         Catch ex As Exception
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally

@@ -481,6 +481,9 @@ class Translator : TSqlFragmentVisitor
         {
             string alias = nt.SchemaObject.BaseIdentifier.Value;
             var refs = node.FromClause.TableReferences;
+            // UPDATE t … FROM t AS a: SQL Server binds the target to the FROM clause's one reference to that table
+            var same = FindNamed(refs, alias) == null ? Named(refs).Where(n => ObjName(n.SchemaObject) == ObjName(nt.SchemaObject)).ToList() : null;
+            if (same?.Count == 1 && same[0].Alias != null) alias = same[0].Alias.Value;
             QualifiedJoin qj0 = refs.Count == 1 ? refs[0] as QualifiedJoin : null;
             var leftmostJoin = qj0; while (leftmostJoin?.FirstTableReference is QualifiedJoin inner) leftmostJoin = inner;
             if (leftmostJoin != null && leftmostJoin.QualifiedJoinType == QualifiedJoinType.LeftOuter || node.TopRowFilter != null || node.OutputClause != null) { }
@@ -535,21 +538,17 @@ class Translator : TSqlFragmentVisitor
         }
     }
 
-    static NamedTableReference FindNamed(IEnumerable<TableReference> refs, string alias)
+    static NamedTableReference FindNamed(IEnumerable<TableReference> refs, string alias) =>
+        Named(refs).FirstOrDefault(n => (n.Alias?.Value ?? n.SchemaObject.BaseIdentifier.Value).Equals(alias, StringComparison.OrdinalIgnoreCase));
+
+    // the tables of a FROM clause, through its joins (not inside subqueries)
+    static IEnumerable<NamedTableReference> Named(IEnumerable<TableReference> refs) => refs.SelectMany(r => r switch
     {
-        foreach (var r in refs)
-        {
-            var found = r switch
-            {
-                NamedTableReference n when (n.Alias?.Value ?? n.SchemaObject.BaseIdentifier.Value).Equals(alias, StringComparison.OrdinalIgnoreCase) => n,
-                JoinTableReference j => FindNamed(new[] { j.FirstTableReference, j.SecondTableReference }, alias),
-                JoinParenthesisTableReference p => FindNamed(new[] { p.Join }, alias),
-                _ => null
-            };
-            if (found != null) return found;
-        }
-        return null;
-    }
+        NamedTableReference n => new[] { n },
+        JoinTableReference j => Named(new[] { j.FirstTableReference, j.SecondTableReference }),
+        JoinParenthesisTableReference p => Named(new[] { p.Join }),
+        _ => Enumerable.Empty<NamedTableReference>()
+    });
 
     public override void ExplicitVisit(DeleteSpecification node)
     {
