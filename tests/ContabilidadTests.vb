@@ -736,4 +736,46 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The year-end closing and opening (FrmAsientos, Herramientas > Crear asientos cierre/apertura) of the working year
+    ''' 2011, set in the main window's status bar, with two entries posted in the form: cash 570 +1.300, supplier 400 -300
+    ''' and sales 700 -1.000. The closing entry of 31/12 cancels the balances of groups 1 to 5 (570 credit 1.300, 400 debit
+    ''' 300; 700 left out) and the opening entry of 01/01/2012 brings them back.
+    ''' </summary>
+    <Fact>
+    Public Sub ElCierreYAperturaDelEjercicioLlevaLosSaldosDeLasCuentas()
+        Inicio()
+        Cuenta(CtaCaja, "CAJA T")
+        Cuenta("400009901", "PROVEEDOR T")
+        Cuenta("700009901", "VENTAS T")
+        Dim FechaTrabajo = Campo(Of FENLEREN.Windows.Components.NumericTextBoxMenuItem)(VentanaPrincipal(), "TxtFechaTrabajo")
+        FechaTrabajo.DateValue = New Date(2011, 6, 30)
+        Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+        Dim F As DataForm = CType(AbreVentana("MnuAsientosContables"), DataForm)
+        Dim Vistos As New List(Of String)
+        Try
+            For Each Par In {("700009901", 1000D), ("400009901", 300D)}
+                F.IDTextBox.Text = ""
+                Assert.True(F.IDTextBox.Validar())
+                Control(Of Pribeza.WinForms.DatePicker)(F, "TxtFecha").DateValue = New Date(2011, 6, 30)
+                Apunte(Control(Of DGV)(F, "DgvDetalle"), CtaCaja, "Cierre T", Par.Item2, 0D)
+                Apunte(Control(Of DGV)(F, "DgvDetalle"), Par.Item1, "Cierre T", 0D, Par.Item2)
+                Assert.True(F.Save(), Preferences.CurrentConection.LastErrorMsg?.Message)
+            Next
+            ConMensajes(Sub() Pulsa(F, "TsbCierreApertura"), Vistos, Boton:="Sí|Yes")
+            Dim Lineas = Function(Ej As Integer, Tipo As FENLEREN.Data.Movimientos.Contabilidad.TiposAsiento) String.Join(" ",
+                Preferences.CurrentConection.ExecuteReadToTable(String.Format("SELECT Cuenta, Debe, Haber FROM {0}.DetalleAsientos WHERE Ejercicio = {1} AND Tipo = {2} ORDER BY Cuenta", Preferences.CurrentSchema, Ej, CInt(Tipo))).
+                Rows.Cast(Of DataRow).Select(Function(R) R(0) & ":" & CInt(R(1)) & "/" & CInt(R(2))))
+            Assert.Equal("400009901:300/0 570009901:0/1300", Lineas(2011, FENLEREN.Data.Movimientos.Contabilidad.TiposAsiento.Cierre))
+            Assert.Equal("400009901:0/300 570009901:1300/0", Lineas(2012, FENLEREN.Data.Movimientos.Contabilidad.TiposAsiento.Apertura))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Vistos), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Antes).ToList
+                Cerrar(Fo)
+            Next
+            FechaTrabajo.DateValue = Today
+        End Try
+    End Sub
+
 End Class

@@ -11,7 +11,7 @@ static class Compat
     public static readonly ConcurrentDictionary<string, string> DbNames = new();
     static readonly ConcurrentDictionary<string, bool> ready = new();
     static readonly object installLock = new();
-    const string Version = "22";
+    const string Version = "23";
 
     public static void Ensure(NpgsqlConnection c)
     {
@@ -206,15 +206,17 @@ DO $d$ BEGIN
   CREATE OPERATOR public.= (LEFTARG = boolean, RIGHTARG = numeric, FUNCTION = public.tds_booleqn);
   CREATE OPERATOR public.<> (LEFTARG = boolean, RIGHTARG = numeric, FUNCTION = public.tds_boolnen);
 EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $d$;
--- numbers compared with string parameters: SQL Server converts the string
-DO $d$ DECLARE t text; BEGIN
+-- numbers compared with strings (parameters, LEFT(Cuenta, 1) <= 5): SQL Server converts the string to the number's type
+DO $d$ DECLARE t text; o text[]; BEGIN
   FOREACH t IN ARRAY ARRAY['integer','smallint','bigint','numeric'] LOOP
-    EXECUTE format('CREATE OR REPLACE FUNCTION public.tds_eq_%1$s_text(%1$s, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS ''SELECT $1 = $2::%1$s''', t);
-    EXECUTE format('CREATE OR REPLACE FUNCTION public.tds_ne_%1$s_text(%1$s, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS ''SELECT $1 <> $2::%1$s''', t);
-    BEGIN
-      EXECUTE format('CREATE OPERATOR public.= (LEFTARG = %1$s, RIGHTARG = text, FUNCTION = public.tds_eq_%1$s_text)', t);
-      EXECUTE format('CREATE OPERATOR public.<> (LEFTARG = %1$s, RIGHTARG = text, FUNCTION = public.tds_ne_%1$s_text)', t);
-    EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END;
+    FOREACH o SLICE 1 IN ARRAY ARRAY[['=','eq'],['<>','ne'],['<','lt'],['<=','le'],['>','gt'],['>=','ge']] LOOP
+      EXECUTE format('CREATE OR REPLACE FUNCTION public.tds_%2$s_%1$s_text(%1$s, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS ''SELECT $1 %3$s $2::%1$s''', t, o[2], o[1]);
+      EXECUTE format('CREATE OR REPLACE FUNCTION public.tds_%2$s_text_%1$s(text, %1$s) RETURNS boolean LANGUAGE sql IMMUTABLE AS ''SELECT $1::%1$s %3$s $2''', t, o[2], o[1]);
+      BEGIN EXECUTE format('CREATE OPERATOR public.%2$s (LEFTARG = %1$s, RIGHTARG = text, FUNCTION = public.tds_%3$s_%1$s_text)', t, o[1], o[2]);
+      EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END;
+      BEGIN EXECUTE format('CREATE OPERATOR public.%2$s (LEFTARG = text, RIGHTARG = %1$s, FUNCTION = public.tds_%3$s_text_%1$s)', t, o[1], o[2]);
+      EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END;
+    END LOOP;
   END LOOP;
 END $d$;
 -- functions
