@@ -483,7 +483,7 @@ class Translator : TSqlFragmentVisitor
             var refs = node.FromClause.TableReferences;
             // UPDATE t … FROM t AS a: SQL Server binds the target to the FROM clause's one reference to that table
             var same = FindNamed(refs, alias) == null ? Named(refs).Where(n => ObjName(n.SchemaObject) == ObjName(nt.SchemaObject)).ToList() : null;
-            if (same?.Count == 1 && same[0].Alias != null) alias = same[0].Alias.Value;
+            if (same?.Count == 1) alias = same[0].Alias.Value;
             QualifiedJoin qj0 = refs.Count == 1 ? refs[0] as QualifiedJoin : null;
             var leftmostJoin = qj0; while (leftmostJoin?.FirstTableReference is QualifiedJoin inner) leftmostJoin = inner;
             if (leftmostJoin != null && leftmostJoin.QualifiedJoinType == QualifiedJoinType.LeftOuter || node.TopRowFilter != null || node.OutputClause != null) { }
