@@ -251,8 +251,9 @@ Public Class HandlersAlmacenTests
     ''' <summary>
     ''' FrmRegularizacionesAlmacen: a warehouse that doesn't exist is refused with its message (TxtAlmacen.ValidationFails),
     ''' an article typed in the grid takes the header's warehouse and its average price (CellValidating, CellValueChanged),
-    ''' the counted units give the difference and amount, an unknown article is refused on its cell, a new header warehouse
-    ''' moves the lines to it (TxtAlmacen.Validating) and a validity date before the document's is refused (TxtFechaValidez).
+    ''' the counted units less its 4 in stock give the difference and amount, an unknown article is refused on its cell, a
+    ''' new header warehouse moves the lines to it (TxtAlmacen.Validating) and a validity date before the document's is
+    ''' refused (TxtFechaValidez).
     ''' </summary>
     <Fact>
     Public Sub RegularizacionValidaAlmacenFechaYLineas()
@@ -272,8 +273,8 @@ Public Class HandlersAlmacenTests
                                          Assert.Equal("Q2", CStr(Valor(G, 0, "ClAlmacen")).Trim)
                                          Assert.Equal(2.5D, CDec(Valor(G, 0, "ClPrecio")))
                                          Assert.True(Celda(G, 0, "CLStockReal", 5D))
-                                         Assert.Equal(5D, CDec(Valor(G, 0, "ClDiferencia")))
-                                         Assert.Equal(12.5D, CDec(Valor(G, 0, "ClImporte")))
+                                         Assert.Equal(1D, CDec(Valor(G, 0, "ClDiferencia")))
+                                         Assert.Equal(2.5D, CDec(Valor(G, 0, "ClImporte")))
                                          Assert.Equal("1 Lineas", CStr(G.Columns(Columna(G, "ClArticulo")).SummaryCell.Value))
                                          Assert.False(Celda(G, 1, "ClArticulo", "Q9999"))
                                          Assert.NotEqual("", G.Rows(1).Cells(Columna(G, "ClArticulo")).ErrorText)
@@ -333,6 +334,47 @@ Public Class HandlersAlmacenTests
             Assert.Equal("QL0001", CStr(G.EditorValue))
             Assert.True(CBool(GetType(DGV).GetMethod("CommitEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, Nothing)))
             Assert.Equal("QL0001", CStr(Valor(G, 0, "ClLote")).Trim)
+        Finally
+            Empresa.GestionaLotes = Lotes
+            Empresa.Update()
+            If F IsNot Nothing Then Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' FrmRegularizacionesAlmacen, the company managing lots: a line's recorded stock is what the article holds in its
+    ''' warehouse and lot (50 without lot, 9 in lot QL0002), so the counts saved (25 and 7) replace the stock.
+    ''' </summary>
+    <Fact>
+    Public Sub RegularizacionSustituyeElStockPorElContado()
+        CreaMaestros()
+        Sql("DELETE FROM {E}.Existencias WHERE Articulo = @p0", "Q0002")
+        Sql("INSERT INTO {E}.Existencias (Articulo, Almacen, Stock, PMP) VALUES (@p0, @p1, 50, 1)", "Q0002", "Q2")
+        Sql("INSERT INTO {E}.Existencias (Articulo, Almacen, Lote, Stock, PMP) VALUES (@p0, @p1, @p2, 9, 1)", "Q0002", "Q2", "QL0002")
+        Dim Empresa = GlobalCompoments.Preferences.CurrentEmpresa
+        Dim Lotes = Empresa.GestionaLotes
+        Empresa.GestionaLotes = True
+        Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+        Dim F As Form = Nothing
+        Try
+            F = AbreVentana("MnuRegularizacionesAlmacén")
+            Dim Vistos = ConMensajes(Sub()
+                                         Escribe(F, DirectCast(F, DataForm).IDTextBox.Name, "QREG01")
+                                         Escribe(F, "TxtFecha", "10/12/2026")
+                                         Escribe(F, "TxtAlmacen", "Q2")
+                                         Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                                         Assert.True(Celda(G, 0, "ClArticulo", "Q0002"))
+                                         Assert.Equal(50D, CDec(Valor(G, 0, "ClStockOrd")))
+                                         Assert.True(Celda(G, 0, "CLStockReal", 25D))
+                                         Assert.True(Celda(G, 1, "ClArticulo", "Q0002"))
+                                         Assert.True(Celda(G, 1, "ClLote", "QL0002"))
+                                         Assert.Equal(9D, CDec(Valor(G, 1, "ClStockOrd")))
+                                         Assert.True(Celda(G, 1, "CLStockReal", 7D))
+                                         Assert.True(DirectCast(F, DataForm).Save(), DirectCast(F, DataForm).DB.ICONN.LastErrorMsg?.Message)
+                                     End Sub)
+            Assert.True(Vistos.Count = 0, String.Join(" | ", Vistos))
+            Assert.Equal(25D, CDec(Sql("SELECT Stock FROM {E}.Existencias WHERE Articulo = @p0 AND Almacen = @p1 AND Lote = @p2", "Q0002", "Q2", "")))
+            Assert.Equal(7D, CDec(Sql("SELECT Stock FROM {E}.Existencias WHERE Articulo = @p0 AND Almacen = @p1 AND Lote = @p2", "Q0002", "Q2", "QL0002")))
         Finally
             Empresa.GestionaLotes = Lotes
             Empresa.Update()

@@ -241,22 +241,28 @@ Namespace Movimientos.Almacen
                                                               .Item(ClLote).Value)
                 End If
 
-                ' This runs after the price block, so a new article or variant gets its amount from
-                ' the price just set above.
-                ' As in LRegularizacionesAlmacen: Diferencia is counted minus recorded stock, and
-                ' Importe is Diferencia at Precio (StockOrd 10, StockReal 7, Precio 2.5 give -3 and -7.5).
-                If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, CLStockReal.ColumnIndex, ClStockOrd.ColumnIndex, ClVariante.ColumnIndex, ClUndMedida.ColumnIndex, ClPrecio.ColumnIndex) Then
-                    .Item(ClDiferencia.ColumnIndex).Value = .Item(CLStockReal.ColumnIndex).Value - .Item(ClStockOrd.ColumnIndex).Value
-                    .Item(ClImporte.ColumnIndex).Value = GetImporteLinea(
-                            .Item(ClDiferencia.ColumnIndex).Value,
-                            .Item(ClPrecio.ColumnIndex).Value)
-                End If
-
                 ' Location is filled only while its column is shown, but the stock summary is
                 ' refreshed either way.
                 If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, ClAlmacen.ColumnIndex, ClVariante.ColumnIndex) Then
                     If ClUbicacion.Visible Then .Item(ClUbicacion).Value = FENLEREN.Data.Cache.Cache.Articulos.Ubicacion(.Item(ClArticulo).DataValue, .Item(ClAlmacen).DataValue)
                     UdpateStockInfo(e.RowIndex)
+                End If
+
+                ' The recorded stock is what the line's article holds for its warehouse, variant, location and
+                ' lot (after the location above), so that the count replaces it.
+                If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, ClAlmacen.ColumnIndex, ClVariante.ColumnIndex, ClUbicacion.ColumnIndex, ClLote.ColumnIndex) Then
+                    .Item(ClStockOrd).Value = TArticulos.GetStock(.Item(ClArticulo).Value, .Item(ClAlmacen).Value, .Item(ClVariante).Value, .Item(ClUbicacion).Value, .Item(ClLote).Value)
+                End If
+
+                ' This runs after the price block, so a new article or variant gets its amount from
+                ' the price just set above.
+                ' As in LRegularizacionesAlmacen: Diferencia is counted minus recorded stock, and
+                ' Importe is Diferencia at Precio (StockOrd 10, StockReal 7, Precio 2.5 give -3 and -7.5).
+                If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, ClAlmacen.ColumnIndex, ClUbicacion.ColumnIndex, ClLote.ColumnIndex, CLStockReal.ColumnIndex, ClStockOrd.ColumnIndex, ClVariante.ColumnIndex, ClUndMedida.ColumnIndex, ClPrecio.ColumnIndex) Then
+                    .Item(ClDiferencia.ColumnIndex).Value = .Item(CLStockReal.ColumnIndex).Value - .Item(ClStockOrd.ColumnIndex).Value
+                    .Item(ClImporte.ColumnIndex).Value = GetImporteLinea(
+                            .Item(ClDiferencia.ColumnIndex).Value,
+                            .Item(ClPrecio.ColumnIndex).Value)
                 End If
 
                 ' A new lot always replaces the expiry with the one held in the cache for article and
