@@ -267,6 +267,42 @@ Public Class ComprasTests
     End Sub
 
     ''' <summary>
+    ''' Two orders received from Recibir Pedidos (FrmPasaPedidoCompra): the one received in full (CmdAll) is Servido and no
+    ''' longer offered as pending; the one of which a single C0001 came is ParcialmenteServido and still offered.
+    ''' </summary>
+    <Fact>
+    Public Sub UnPedidoRecibidoPasaAServidoOParcialmenteServido()
+        Pedido("CPED000003")
+        Pedido("CPED000004")
+        Dim Ofrecidos = Function()
+                            Dim V = Programa.AbreVentana("MnuRecibirPedidos")
+                            Dim L = Campo(Of Pribeza.WinForms.ListView)(V, "LstPedidos")
+                            Dim Ids = Enumerable.Range(0, L.VirtualListSize).Select(Function(i) L.GetVirtualItem(i).Text.Trim).ToList
+                            Programa.Cierra(V)
+                            Return Ids
+                        End Function
+        Dim Antes = Ofrecidos()
+        Assert.Contains("CPED000003", Antes)
+        Assert.Contains("CPED000004", Antes)
+        For Each Id In {"CPED000003", "CPED000004"}
+            Avisos.Clear()
+            Dim F = Programa.AbreVentana("MnuRecibirPedidos")
+            Assert.True(CBool(F.GetType.GetMethod("LoadPedidos").Invoke(F, New Object() {New String() {Id}})), String.Join(" | ", Avisos))
+            If Id = "CPED000003" Then Boton(F, "CmdAll").PerformClick() Else Acepta(F, "TxtCodBar", "C0001")
+            Boton(F, "CmdFinalizar").PerformClick()
+            Application.DoEvents()
+            Assert.True(Avisos.Count = 0, String.Join(" | ", Avisos))
+            Programa.Cierra(Application.OpenForms.OfType(Of FENLEREN.Windows.Movimientos.Compras.FrmAlbaranesCompra).Last)
+        Next
+        Dim Estado = Function(Id As String) CType(CInt(Valor("SELECT Estado FROM {0}.PedidosAProveedor WHERE ID = '" & Id & "'")), Movimientos.Almacen.EstadoPedidos)
+        Assert.Equal(Movimientos.Almacen.EstadoPedidos.Servido, Estado("CPED000003"))
+        Assert.Equal(Movimientos.Almacen.EstadoPedidos.ParcialmenteServido, Estado("CPED000004"))
+        Dim Despues = Ofrecidos()
+        Assert.DoesNotContain("CPED000003", Despues)
+        Assert.Contains("CPED000004", Despues)
+    End Sub
+
+    ''' <summary>
     ''' A document filled in the window the menu item opens: its code, the header fields in order, then each line's
     ''' cells; saved with the window's Save. Gives the program's messages shown on the way.
     ''' </summary>

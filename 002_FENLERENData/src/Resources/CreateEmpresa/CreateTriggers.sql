@@ -49,6 +49,12 @@ BEGIN
 		FROM (SELECT LinPedido, Unidades FROM inserted WHERE LinPedido IS NOT NULL
 			UNION ALL SELECT LinPedido, -Unidades FROM deleted WHERE LinPedido IS NOT NULL) X
 		GROUP BY X.LinPedido) M ON M.LinPedido = P.ID
+	-- Their orders' state follows the lines as FrmPedidosClientes works it out: nothing pending on any line is Servido (2),
+	-- every line pending all its units Pendiente (0), any other mix ParcialmenteServido (1).
+	UPDATE O SET Estado = CASE WHEN NOT EXISTS (SELECT 1 FROM CODEMP.LineasPedCli L WHERE L.Pedido = O.ID AND L.Pendientes <> 0) THEN 2
+		WHEN NOT EXISTS (SELECT 1 FROM CODEMP.LineasPedCli L WHERE L.Pedido = O.ID AND (L.Pendientes = 0 OR L.Pendientes <> L.Unidades)) THEN 0 ELSE 1 END
+	FROM CODEMP.PedidosCliente O
+	WHERE O.ID IN (SELECT P.Pedido FROM CODEMP.LineasPedCli P WHERE P.ID IN (SELECT LinPedido FROM inserted UNION SELECT LinPedido FROM deleted))
 END
 GO
 CREATE TRIGGER CODEMP.TR_LineasTickets_Stock ON CODEMP.LineasTickets
@@ -134,6 +140,12 @@ BEGIN
 		FROM (SELECT LinPedido, Unidades FROM inserted WHERE LinPedido IS NOT NULL
 			UNION ALL SELECT LinPedido, -Unidades FROM deleted WHERE LinPedido IS NOT NULL) X
 		GROUP BY X.LinPedido) M ON M.LinPedido = P.ID
+	-- Their orders' state follows the lines as FrmPedidosAProveedores works it out: nothing pending on any line is Servido (2),
+	-- every line pending all its units Pendiente (0), any other mix ParcialmenteServido (1).
+	UPDATE O SET Estado = CASE WHEN NOT EXISTS (SELECT 1 FROM CODEMP.LineasPedidosAProveedor L WHERE L.Pedido = O.ID AND L.Pendientes <> 0) THEN 2
+		WHEN NOT EXISTS (SELECT 1 FROM CODEMP.LineasPedidosAProveedor L WHERE L.Pedido = O.ID AND (L.Pendientes = 0 OR L.Pendientes <> L.Unidades)) THEN 0 ELSE 1 END
+	FROM CODEMP.PedidosAProveedor O
+	WHERE O.ID IN (SELECT P.Pedido FROM CODEMP.LineasPedidosAProveedor P WHERE P.ID IN (SELECT LinPedido FROM inserted UNION SELECT LinPedido FROM deleted))
 END
 GO
 CREATE TRIGGER CODEMP.TR_LineasDevolucionesCompra_Stock ON CODEMP.LineasDevolucionesCompra

@@ -198,8 +198,9 @@ Partial Public Class FrmPasaPedidoCompra
 
     Protected Overrides Sub OnShown(ByVal e As System.EventArgs)
         ' The first search runs only while the order selection panel is showing. The search button
-        ' passes True instead.
-        If Me.PnSelecciona.Visible Then
+        ' passes True instead. It asks whether the lines panel is hidden: Mono raises Shown inside Show,
+        ' before the window's tab is visible, so neither panel counts as visible yet.
+        If Not Me.PnCreaAlbaran.Visible Then
             Busca(False)
         End If
     End Sub
