@@ -169,6 +169,8 @@ Public Class VentasTests
             Assert.Equal(20, CInt(Sql("SELECT DiaVcto1 FROM {E}.AlbaranesVenta WHERE ID = @p0", Alb)))
             ' What is left of the first line stays pending on the order; stock leaves the warehouse.
             Assert.Equal(1D, CDec(Sql("SELECT SUM(Unidades - Servidas) FROM {E}.LineasPedCli WHERE Pedido = @p0", Pedido)))
+            ' Served in part: the order is ParcialmenteServido (TR_LineasAlbaranesVenta_Servidas).
+            Assert.Equal(1, CInt(Sql("SELECT Estado FROM {E}.PedidosCliente WHERE ID = @p0", Pedido)))
             Using Art As New Maestros.Articulos.Articulos
                 Assert.True(Art.Read("V0002"))
                 Assert.True(Art.GetStock("01") <= -3D)
