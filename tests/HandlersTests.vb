@@ -397,6 +397,37 @@ Public Class HandlersTests
     End Sub
 
     ''' <summary>
+    ''' FrmConciliacionBancaria: F6 on the coloured ledger line ticks it, stored as the punching stores it, and a second F6
+    ''' unticks it; each state is read back when the lists are refreshed.
+    ''' </summary>
+    <Fact>
+    Public Sub F6MarcaYDesmarcaElApunteConciliado()
+        CreaMaestros()
+        Dim Ejercicio = GlobalCompoments.Preferences.CurrentEjercicio
+        Dim Cta = "572" & "30".PadLeft(GlobalCompoments.Preferences.CurrentEmpresa.PgcChars - 3, "0"c)
+        Sql("IF NOT EXISTS (SELECT 1 FROM {E}.PGC WHERE ID = @p0) INSERT INTO {E}.PGC (ID, Nombre) VALUES (@p0, N'BANCO J30')", Cta)
+        Sql("DELETE FROM {E}.DetalleAsientos WHERE Asiento = @p0; DELETE FROM {E}.Asientos WHERE ID = @p0;" &
+            " INSERT INTO {E}.Asientos (ID, Ejercicio, Fecha, FechaValor) VALUES (@p0, @p1, @p2, @p2);" &
+            " INSERT INTO {E}.DetalleAsientos (ID, Ejercicio, Asiento, Fecha, Cuenta, Comentario, Debe, Haber) VALUES (@p3, @p1, @p0, @p2, @p4, N'APUNTE J30', 75, 0)",
+            "J00030", Ejercicio, New Date(Ejercicio, 1, 20), "J000000030", Cta)
+        Dim F = AbreVentana("MnuConciliaciónBancaria")
+        Try
+            Escribe(F, "TxtCuenta", Cta)
+            Dim G = Ctl(Of DGV)(F, "DgvDetalles")
+            For Each Marcado In {True, False}
+                Lanza(G, "OnKeyDown", New KeyEventArgs(Keys.Down))
+                Lanza(G, "OnKeyDown", New KeyEventArgs(Keys.F6))
+                Assert.Equal(Marcado, CBool(G.Rows(0).Cells(Col(G, "ClRevisado")).Value))
+                Assert.Equal(Marcado, CBool(Sql("SELECT Punteado FROM {E}.DetalleAsientos WHERE ID = @p0", "J000000030")))
+                Campo(Of ToolStripItem)(F, "TsbActualizar").PerformClick()
+                Assert.Equal(Marcado, CBool(G.Rows(0).Cells(Col(G, "ClRevisado")).Value))
+            Next
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' FrmNuestrosBancos: the postal code gives the town (txtCP.TextChanged) and its towns on entry (cmbPoblacion.Enter);
     ''' the town search (CmdSearchPobla, TPoblaciones.SearchEnded); a bank or an account that doesn't exist is shown
     ''' (ValidationFails) and cleared when mended (Validated); F2 on the IBAN edits it in DlgCuentaBanco (PreviewEditValue).

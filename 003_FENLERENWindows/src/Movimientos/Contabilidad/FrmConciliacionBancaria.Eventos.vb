@@ -165,6 +165,18 @@ Partial Public Class FrmConciliacionBancaria
             e.Handled = True
             e.SuppressKeyPress = True
             DgvDetalles_CellDoubleClick(DgvDetalles, New DGVCellEventArgs(LastRowDetalle, 0))
+        ElseIf (e.KeyCode = Keys.F6 OrElse e.KeyCode = Keys.Space) AndAlso LastRowDetalle >= 0 Then
+            ' F6 or the space bar toggle the coloured row's tick, stored as PunteaBanco stores it.
+            e.Handled = True
+            e.SuppressKeyPress = True
+            Dim R As DGVRow = DgvDetalles.Rows(LastRowDetalle)
+            Dim Punteado As Boolean = Not CBool(R.Cells(ClRevisado).Value)
+            If Not Preferences.CurrentConection.ExecuteNonQuery(String.Format("UPDATE {0}.DetalleAsientos SET Punteado = @Punteado WHERE ID = @ID", Preferences.CurrentSchema),
+                                                                New SqlParameter("@Punteado", Punteado), New SqlParameter("@ID", R.Cells(ClIDApunte).Value)) Then
+                ShowDbErrorMessage()
+                Exit Sub
+            End If
+            R.Cells(ClRevisado).Value = Punteado
         End If
     End Sub
 
