@@ -232,7 +232,9 @@ Namespace Movimientos.Contabilidad
         <System.ComponentModel.Browsable(False), System.ComponentModel.ReadOnly(True)>
         Public Property EjercicioMetalico As Short?
             Get
-                Return Me.Item("EjercicioMetalico")
+                ' A numeric field holds no Short, which Short? can't unbox: converted as FacturasRecibidas.EjModelo303.
+                If Me.Item("EjercicioMetalico") Is Nothing Then Return Nothing
+                Return CShort(Me.Item("EjercicioMetalico"))
             End Get
             Set(ByVal value As Short?)
                 Me.Item("EjercicioMetalico") = value

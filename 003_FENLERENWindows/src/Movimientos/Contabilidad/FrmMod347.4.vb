@@ -425,7 +425,7 @@ Partial Public Class FrmMod347
             Operador.ImporteInmueble3T = Ope.ImporteInmueble3T
             Operador.ImporteInmueble4T = Ope.ImporteInmueble4T
             Operador.ImporteMetalico = Metalico
-            If Metalico <> 0 Then Operador.EjercicioMetalico = TModelo347.Ejercicio
+            Operador.EjercicioMetalico = TModelo347.Ejercicio
             Operador.OperacionSeguro = Key.OperacionSeguro <> 0
             Operador.ArrendamientoLocalNegocio = Key.ArrendamientoLocalNegocio <> 0
             Operador.OpCriterioCaja = Key.OpCriterioCaja <> 0
