@@ -736,4 +736,84 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' FrmMod303: a new return of the third quarter takes the quarter's issued invoice (base 1.000 at 21%) and received
+    ''' one (base 400 at 21%): its boxes show them, accrued in 01-03 and deductible in 28-29, with the result 126 in 71;
+    ''' it lists both, and each invoice, now in the return, opens read-only.
+    ''' </summary>
+    <Fact>
+    Public Sub ElModelo303TomaLasFacturasDeSuTrimestre()
+        Inicio()
+        Dim Ej = Preferences.CurrentEjercicio
+        FacturaEmitidaDe("T99303", New Date(Ej, 8, 10), "B99303001", "CLIENTE 303 T", 1210D)
+        Sql("INSERT INTO {E}.FacturasRecibidas (ID, Ejercicio, FechaFactura, FechaValor, FechaContable, Nfra, ImporteBase, ImporteIVA, ImporteTotal) VALUES (@p0, @p1, @p2, @p2, @p2, @p0, 400, 84, 484);" &
+            " INSERT INTO {E}.DetalleFacturasRecibidas (ID, Ejercicio, FacturaRecibida, IDIva, BaseImponible, ImpIVA) VALUES (@p0, @p1, @p0, '01', 400, 84)", "T99304", Ej, New Date(Ej, 9, 20))
+        Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
+        Try
+            F.IDTextBox.Text = ""
+            Assert.True(F.IDTextBox.Validar())
+            Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbPeriodo").SelectedIndex = 2
+            Dim Ok As Boolean
+            Dim Vistos = ConMensajes(Sub() Ok = F.Save())
+            Assert.True(Ok, String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Dim Casilla = Function(N As String) CDec(Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCasilla" & N).Value)
+            Assert.Equal({1000D, 21D, 210D, 210D, 400D, 84D, 84D, 126D}, {"01", "02", "03", "27", "28", "29", "45", "71"}.Select(Casilla))
+            For Each Lista In {("LstEmitidas", "T99303"), ("LstRecibidas", "T99304")}
+                Dim L = Ctl(Of Pribeza.WinForms.ListView)(F, Lista.Item1)
+                Assert.Equal({Lista.Item2}, Enumerable.Range(0, L.VirtualListSize).Select(Function(i) L.GetVirtualItem(i).Text.Trim))
+            Next
+        Finally
+            Cerrar(F)
+        End Try
+        For Each Factura In {("MnuFactEmi", "T99303"), ("MnuFactRecb", "T99304")}
+            Dim Fa As DataForm = CType(AbreVentana(Factura.Item1), DataForm)
+            Try
+                Escribe(Fa, Fa.IDTextBox.Name, Factura.Item2)
+                Assert.True(Ctl(Of System.Windows.Forms.TextBox)(Fa, "TxtFactura").ReadOnly, Factura.Item2)
+            Finally
+                Cerrar(Fa)
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' FrmMod347's "Exportar": the new declaration's operator over 3.005,06 (no cash amounts) is written to the AEAT
+    ''' file, after the declarant's data asked in DlgDatos347, with "0000" as its cash year.
+    ''' </summary>
+    <Fact>
+    Public Sub ElModelo347EscribeSuFicheroParaLaAEAT()
+        Inicio()
+        Dim Ej = Preferences.CurrentEjercicio
+        FacturaEmitidaDe("T99347", New Date(Ej, 5, 10), "B99347001", "OPERADOR 347 T", 5000D)
+        Sql("DELETE FROM {E}.DetalleOperadores347 WHERE Ejercicio = @p0; DELETE FROM {E}.Modelo347 WHERE Ejercicio = @p0", Ej)
+        Dim Carpeta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "T347-" & Guid.NewGuid.ToString("N"))).FullName
+        Dim Ruta = IO.Path.Combine(Carpeta, "modelo347.txt")
+        FENLEREN.Windows.Config.Config.PathExportacionModelosFiscales = Carpeta
+        Dim F As Form = AbreVentana("MnuMod347")
+        Try
+            ConMensajes(Sub() Pulsa(F, "BtnNuevoModelo"), Responde:=Function(Dlg)
+                                                                       If Dlg.GetType.Name <> "FindWindow" Then Return False
+                                                                       Pulsa(Dlg, "CmdBuscar")
+                                                                       Return True
+                                                                   End Function)
+            Dim Vistos = ConMensajes(Sub() Pulsa(F, "BtnExport"), Boton:="Sí|Yes", Responde:=
+                Function(Dlg)
+                    If TypeOf Dlg Is FENLEREN.Windows.Movimientos.Contabilidad.DlgDatos347 Then
+                        For Each Dato In {("TxtNif", "B99999347"), ("TxtApellidos", "DECLARANTE T"), ("TxtApellidosContacto", "CONTACTO T"), ("TxtTelefonoContacto", "600000347")}
+                            Ctl(Of Control)(Dlg, Dato.Item1).Text = Dato.Item2
+                        Next
+                        Pulsa(Dlg, "CmdAccept")
+                        Return True
+                    End If
+                    Return Fichero(Dlg, Ruta)
+                End Function)
+            Assert.True(IO.File.Exists(Ruta), String.Join(" / ", Vistos))
+            Dim Operador = IO.File.ReadAllLines(Ruta).Single(Function(L) L.StartsWith("2347" & Ej & "B99999347B99347001"))
+            Assert.Equal("0000", Operador.Substring(131, 4))
+        Finally
+            Cerrar(F)
+            IO.Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
 End Class

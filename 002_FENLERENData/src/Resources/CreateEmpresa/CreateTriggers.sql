@@ -588,3 +588,66 @@ BEGIN
 		INNER JOIN @Quitadas Q ON Q.Ejercicio = DF.Ejercicio AND Q.ID = DF.FacturaRecibida
 END
 GO
+-- A new VAT return (Modelo303) takes the issued and received invoices of its period not yet in another return (issued
+-- by operation date, received by value date; Periodo 0-3 is a quarter, 4-15 a month), and fills its boxes from their
+-- lines, each at its tax's rate on that date as FrmMod303 lists them: base, rate and VAT of the issued lines by rate in
+-- the rows of 01-09, their surcharge in those of 16-24, lowest rate first; base and deductible VAT of the received
+-- lines in 28 and 29. A return whose period has no such lines keeps the boxes it was given.
+CREATE TRIGGER CODEMP.TR_Modelo303_Facturas ON CODEMP.Modelo303
+AFTER INSERT
+AS
+BEGIN
+	SET NOCOUNT ON
+	UPDATE F SET EjModelo303 = I.Ejercicio, IdModelo303 = I.ID
+		FROM CODEMP.FacturasEmitidas F
+		INNER JOIN inserted I ON I.Ejercicio = YEAR(F.FechaOperacion)
+			AND I.Periodo = CASE WHEN I.Periodo < 4 THEN (MONTH(F.FechaOperacion) - 1) / 3 ELSE MONTH(F.FechaOperacion) + 3 END
+		WHERE F.IdModelo303 IS NULL
+	UPDATE F SET EjModelo303 = I.Ejercicio, IdModelo303 = I.ID
+		FROM CODEMP.FacturasRecibidas F
+		INNER JOIN inserted I ON I.Ejercicio = YEAR(F.FechaValor)
+			AND I.Periodo = CASE WHEN I.Periodo < 4 THEN (MONTH(F.FechaValor) - 1) / 3 ELSE MONTH(F.FechaValor) + 3 END
+		WHERE F.IdModelo303 IS NULL
+	-- Each row of boxes: its first box (base), the rate and the tax.
+	DECLARE @Filas TABLE (Ejercicio int NOT NULL, ID nvarchar(4) NOT NULL, Casilla int NOT NULL, Base numeric(18,2) NOT NULL, Tipo numeric(18,2) NOT NULL, Cuota numeric(18,2) NOT NULL)
+	INSERT INTO @Filas (Ejercicio, ID, Casilla, Base, Tipo, Cuota)
+		SELECT B.EjModelo303, B.IdModelo303, 3 * ROW_NUMBER() OVER (PARTITION BY B.EjModelo303, B.IdModelo303 ORDER BY C.IVA) - 2, SUM(A.BaseImponible), C.IVA, SUM(A.ImpIVA)
+		FROM CODEMP.DetalleFacturasEmitidas A
+		INNER JOIN CODEMP.FacturasEmitidas B ON B.Ejercicio = A.Ejercicio AND B.ID = A.FacturaEmitida
+		INNER JOIN inserted I ON I.Ejercicio = B.EjModelo303 AND I.ID = B.IdModelo303
+		CROSS APPLY (SELECT TOP(1) IVA FROM CODEMP.DetalleImpuestos WHERE Impuesto = A.IDIva AND Fecha < B.FechaOperacion ORDER BY Fecha DESC) C
+		WHERE C.IVA <> 0
+		GROUP BY B.EjModelo303, B.IdModelo303, C.IVA
+	INSERT INTO @Filas (Ejercicio, ID, Casilla, Base, Tipo, Cuota)
+		SELECT B.EjModelo303, B.IdModelo303, 3 * ROW_NUMBER() OVER (PARTITION BY B.EjModelo303, B.IdModelo303 ORDER BY C.Req) + 13, SUM(A.BaseImponible), C.Req, SUM(A.ImpReq)
+		FROM CODEMP.DetalleFacturasEmitidas A
+		INNER JOIN CODEMP.FacturasEmitidas B ON B.Ejercicio = A.Ejercicio AND B.ID = A.FacturaEmitida
+		INNER JOIN inserted I ON I.Ejercicio = B.EjModelo303 AND I.ID = B.IdModelo303
+		CROSS APPLY (SELECT TOP(1) Req FROM CODEMP.DetalleImpuestos WHERE Impuesto = A.IDIva AND Fecha < B.FechaOperacion ORDER BY Fecha DESC) C
+		WHERE A.ImpReq <> 0
+		GROUP BY B.EjModelo303, B.IdModelo303, C.Req
+	INSERT INTO @Filas (Ejercicio, ID, Casilla, Base, Tipo, Cuota)
+		SELECT B.EjModelo303, B.IdModelo303, 28, SUM(A.BaseImponible), 0, SUM(A.ImpIVA + A.ImpReq - A.NoDeducible)
+		FROM CODEMP.DetalleFacturasRecibidas A
+		INNER JOIN CODEMP.FacturasRecibidas B ON B.Ejercicio = A.Ejercicio AND B.ID = A.FacturaRecibida
+		INNER JOIN inserted I ON I.Ejercicio = B.EjModelo303 AND I.ID = B.IdModelo303
+		WHERE A.ImpIVA <> 0
+		GROUP BY B.EjModelo303, B.IdModelo303
+	UPDATE M SET Casilla01 = ISNULL(R1.Base, 0), Casilla02 = ISNULL(R1.Tipo, 0), Casilla03 = ISNULL(R1.Cuota, 0),
+		Casilla04 = ISNULL(R4.Base, 0), Casilla05 = ISNULL(R4.Tipo, 0), Casilla06 = ISNULL(R4.Cuota, 0),
+		Casilla07 = ISNULL(R7.Base, 0), Casilla08 = ISNULL(R7.Tipo, 0), Casilla09 = ISNULL(R7.Cuota, 0),
+		Casilla16 = ISNULL(R16.Base, 0), Casilla17 = ISNULL(R16.Tipo, 0), Casilla18 = ISNULL(R16.Cuota, 0),
+		Casilla19 = ISNULL(R19.Base, 0), Casilla20 = ISNULL(R19.Tipo, 0), Casilla21 = ISNULL(R19.Cuota, 0),
+		Casilla22 = ISNULL(R22.Base, 0), Casilla23 = ISNULL(R22.Tipo, 0), Casilla24 = ISNULL(R22.Cuota, 0),
+		Casilla28 = ISNULL(R28.Base, 0), Casilla29 = ISNULL(R28.Cuota, 0)
+		FROM CODEMP.Modelo303 M
+		LEFT JOIN @Filas R1 ON R1.Ejercicio = M.Ejercicio AND R1.ID = M.ID AND R1.Casilla = 1
+		LEFT JOIN @Filas R4 ON R4.Ejercicio = M.Ejercicio AND R4.ID = M.ID AND R4.Casilla = 4
+		LEFT JOIN @Filas R7 ON R7.Ejercicio = M.Ejercicio AND R7.ID = M.ID AND R7.Casilla = 7
+		LEFT JOIN @Filas R16 ON R16.Ejercicio = M.Ejercicio AND R16.ID = M.ID AND R16.Casilla = 16
+		LEFT JOIN @Filas R19 ON R19.Ejercicio = M.Ejercicio AND R19.ID = M.ID AND R19.Casilla = 19
+		LEFT JOIN @Filas R22 ON R22.Ejercicio = M.Ejercicio AND R22.ID = M.ID AND R22.Casilla = 22
+		LEFT JOIN @Filas R28 ON R28.Ejercicio = M.Ejercicio AND R28.ID = M.ID AND R28.Casilla = 28
+		WHERE EXISTS (SELECT 1 FROM @Filas F WHERE F.Ejercicio = M.Ejercicio AND F.ID = M.ID)
+END
+GO

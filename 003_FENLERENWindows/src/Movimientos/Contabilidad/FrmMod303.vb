@@ -126,6 +126,14 @@ Partial Public Class FrmMod303
         MyBase.OnDBLoadFields(e)
     End Sub
 
+    Protected Overrides Sub OnDBSaveCompleted(e As EventArgs)
+        ' A new return takes its period's invoices and fills its boxes from them in the database
+        ' (TR_Modelo303_Facturas), so the return is shown again as stored.
+        TModelo303.Read(TModelo303.ID)
+        LoadDBRow()
+        MyBase.OnDBSaveCompleted(e)
+    End Sub
+
 
     Protected Overrides Sub OnDBBeforeSave(e As DBSaveEventArgs)
         ' Equal values pass; for example 78 = 400 and 110 = 400 is accepted, but 78 = 500 and 110
