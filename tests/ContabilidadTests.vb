@@ -758,6 +758,7 @@ Public Class ContabilidadTests
             Assert.True(Ok, String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
             Dim Casilla = Function(N As String) CDec(Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCasilla" & N).Value)
             Assert.Equal({1000D, 21D, 210D, 210D, 400D, 84D, 84D, 126D}, {"01", "02", "03", "27", "28", "29", "45", "71"}.Select(Casilla))
+            Assert.Equal(CInt(FENLEREN.Data.Movimientos.Contabilidad.TiposDeclaracionMod303.Ingreso), CInt(Sql("SELECT TipoDeclaracion FROM {E}.Modelo303 WHERE Ejercicio = @p0 AND ID = @p1", Ej, F.IDTextBox.Text)))
             For Each Lista In {("LstEmitidas", "T99303"), ("LstRecibidas", "T99304")}
                 Dim L = Ctl(Of Pribeza.WinForms.ListView)(F, Lista.Item1)
                 Assert.Equal({Lista.Item2}, Enumerable.Range(0, L.VirtualListSize).Select(Function(i) L.GetVirtualItem(i).Text.Trim))

@@ -128,9 +128,15 @@ Partial Public Class FrmMod303
 
     Protected Overrides Sub OnDBSaveCompleted(e As EventArgs)
         ' A new return takes its period's invoices and fills its boxes from them in the database
-        ' (TR_Modelo303_Facturas), so the return is shown again as stored.
+        ' (TR_Modelo303_Facturas), so the return is shown again as stored; a result changed so sets
+        ' the declaration's type, as typing the boxes does, and is stored with it.
+        Dim Resultado As Decimal? = TxtCasilla71.Value
         TModelo303.Read(TModelo303.ID)
         LoadDBRow()
+        If Not Equals(TxtCasilla71.Value, Resultado) Then
+            SetTipoDeclaracion()
+            Save()
+        End If
         MyBase.OnDBSaveCompleted(e)
     End Sub
 
