@@ -634,50 +634,55 @@ Public Class HerramientasTests
     Public Sub H14_LosPreciosDeUnExcelEntranEnLaTarifaHastaElCodigoVacio()
         Programa.VentanaPrincipal()
         MaestrosDeTarifa("H1", "HU", "HA001", "HA002", "HA003")
-        ' The sheet: headings, two rows, an empty code (where the import ends) and a row after it.
-        Dim Fichero = IO.Path.Combine(IO.Path.GetTempPath, "HPrecios" & Guid.NewGuid.ToString("N").Substring(0, 6) & ".xlsx")
-        Using Libro As New OfficeOpenXml.ExcelPackage(New IO.FileInfo(Fichero))
-            Dim Hoja = Libro.Workbook.Worksheets.Add("Precios")
-            Hoja.Cells("A1").Value = "Código"
-            Hoja.Cells("B1").Value = "PVP"
-            Hoja.Cells("A2").Value = "HA001"
-            Hoja.Cells("B2").Value = 12.5
-            Hoja.Cells("A3").Value = "HA002"
-            Hoja.Cells("B3").Value = 7.25
-            Hoja.Cells("B4").Value = 99
-            Hoja.Cells("A5").Value = "HA003"
-            Hoja.Cells("B5").Value = 1
-            Libro.Save()
-        End Using
-        Try
-            ' Herramientas > Edición masiva > Importar Artículos: the file, a new profile with the code in column A
-            ' and the price in B; then the tariff and the unit are chosen in their search windows.
-            GlobalCompoments.Preferences.CurrentConection.LastErrorMsg = Nothing
-            Dim Vistos = ConMensajes(Sub() ItemDeMenu("ImportarArtículosToolStripMenuItem").PerformClick(), Responde:=
-                                     Function(Dlg)
-                                         If TypeOf Dlg Is Herramientas.Dialogos.DlgConfigExcelImport Then
-                                             Escribe(Dlg, "CmbPerfil", "H Precios")
-                                             Escribe(Dlg, "TxtArchivo", Fichero)
-                                             Dim Rejilla = Campo(Of Pribeza.WinForms.DGV)(Dlg, "DgvRelacion")
-                                             For Each Fila As Pribeza.WinForms.DGVRow In Rejilla.Rows
-                                                 Select Case CStr(Fila.Cells(0).Value)
-                                                     Case "Articulo" : Fila.Cells(1).Value = "A"
-                                                     Case "PVP" : Fila.Cells(1).Value = "B"
-                                                 End Select
-                                             Next
-                                             Campo(Of Button)(Dlg, "BtnAceptar").PerformClick()
-                                             Return True
-                                         End If
-                                         Return EligeEnBusqueda(Dlg, If(Dlg.Text.Contains("tarifa"), "H1", "HU"))
-                                     End Function)
-            Assert.Equal({"DlgConfigExcelImport", "SearchWindow", "SearchWindow", "Importación completada: Importación completada sin errores"}, Vistos.ToArray)
-            ' Each row's existing price was looked up without an SQL error.
-            Assert.Null(GlobalCompoments.Preferences.CurrentConection.LastErrorMsg)
-        Finally
-            IO.File.Delete(Fichero)
-        End Try
-        Assert.Equal(12.5D, CDec(Sql("SELECT PVP FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1 AND UdMedida = @p2", "H1", "HA001", "HU")))
-        Assert.Equal(7.25D, CDec(Sql("SELECT PVP FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1 AND UdMedida = @p2", "H1", "HA002", "HU")))
+        ' Imported twice, the sheet without a unit column: the second sheet's prices replace the first's.
+        For Each Precios In {New Decimal() {12.5D, 7.25D}, New Decimal() {13D, 8.5D}}
+            ' The sheet: headings, two rows, an empty code (where the import ends) and a row after it.
+            Dim Fichero = IO.Path.Combine(IO.Path.GetTempPath, "HPrecios" & Guid.NewGuid.ToString("N").Substring(0, 6) & ".xlsx")
+            Using Libro As New OfficeOpenXml.ExcelPackage(New IO.FileInfo(Fichero))
+                Dim Hoja = Libro.Workbook.Worksheets.Add("Precios")
+                Hoja.Cells("A1").Value = "Código"
+                Hoja.Cells("B1").Value = "PVP"
+                Hoja.Cells("A2").Value = "HA001"
+                Hoja.Cells("B2").Value = Precios(0)
+                Hoja.Cells("A3").Value = "HA002"
+                Hoja.Cells("B3").Value = Precios(1)
+                Hoja.Cells("B4").Value = 99
+                Hoja.Cells("A5").Value = "HA003"
+                Hoja.Cells("B5").Value = 1
+                Libro.Save()
+            End Using
+            Try
+                ' Herramientas > Edición masiva > Importar Artículos: the file, a profile with the code in column A
+                ' and the price in B; then the tariff and the unit are chosen in their search windows.
+                GlobalCompoments.Preferences.CurrentConection.LastErrorMsg = Nothing
+                Dim Vistos = ConMensajes(Sub() ItemDeMenu("ImportarArtículosToolStripMenuItem").PerformClick(), Responde:=
+                                         Function(Dlg)
+                                             If TypeOf Dlg Is Herramientas.Dialogos.DlgConfigExcelImport Then
+                                                 Escribe(Dlg, "CmbPerfil", "H Precios")
+                                                 Escribe(Dlg, "TxtArchivo", Fichero)
+                                                 Dim Rejilla = Campo(Of Pribeza.WinForms.DGV)(Dlg, "DgvRelacion")
+                                                 For Each Fila As Pribeza.WinForms.DGVRow In Rejilla.Rows
+                                                     Select Case CStr(Fila.Cells(0).Value)
+                                                         Case "Articulo" : Fila.Cells(1).Value = "A"
+                                                         Case "PVP" : Fila.Cells(1).Value = "B"
+                                                     End Select
+                                                 Next
+                                                 Campo(Of Button)(Dlg, "BtnAceptar").PerformClick()
+                                                 Return True
+                                             End If
+                                             Return EligeEnBusqueda(Dlg, If(Dlg.Text.Contains("tarifa"), "H1", "HU"))
+                                         End Function)
+                Assert.Equal({"DlgConfigExcelImport", "SearchWindow", "SearchWindow", "Importación completada: Importación completada sin errores"}, Vistos.ToArray)
+                ' Each row's existing price was looked up without an SQL error.
+                Assert.Null(GlobalCompoments.Preferences.CurrentConection.LastErrorMsg)
+            Finally
+                IO.File.Delete(Fichero)
+            End Try
+        Next
+        For Each Fila In {("HA001", 13D), ("HA002", 8.5D)}
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1", "H1", Fila.Item1)))
+            Assert.Equal(Fila.Item2, CDec(Sql("SELECT PVP FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1 AND UdMedida = @p2", "H1", Fila.Item1, "HU")))
+        Next
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM {E}.TarifasArt WHERE Tarifa = @p0 AND Articulo = @p1", "H1", "HA003")))
     End Sub
 

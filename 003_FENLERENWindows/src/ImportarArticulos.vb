@@ -208,7 +208,7 @@ Public Module ImportarArticulos
 
             TarifaDatas.Add(New SqlParameter("@TarifaOrigen", TarifaSeleccionada))
             TarifaDatas.Add(New SqlParameter("@Articulo", Articulo.ID))
-            TarifaDatas.Add(New SqlParameter("@UndMedida", UdMedida))
+            TarifaDatas.Add(New SqlParameter("@UndMedida", IIf(UdMedida = String.Empty, UdMedidaSeleccionada, UdMedida)))
             TarifaDatas.Add(New SqlParameter("@UdsMin", UdsMin))
             If Variante <> String.Empty Then
                 TarifaDatas.Add(New SqlParameter("@Variante", Variante))
