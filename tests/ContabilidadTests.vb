@@ -363,7 +363,7 @@ Public Class ContabilidadTests
     End Function
 
     ''' <summary>Answers Mono's file dialog: the file name typed in its box, then its Save/Open button.</summary>
-    Private Shared Function Fichero(Dlg As Form, Ruta As String) As Boolean
+    Friend Shared Function Fichero(Dlg As Form, Ruta As String) As Boolean
         Const Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         Dim Dueño = Dlg.GetType.GetField("owner", Privado)?.GetValue(Dlg)
         If TypeOf Dueño IsNot FileDialog Then Return False

@@ -207,6 +207,36 @@ Public Class HerramientasTests
         Cierra(Zonas)
     End Sub
 
+    <Fact>
+    Public Sub H20_LaClaveCambiadaEnCambiarContrasenaEsLaUnicaQueEntra()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        CreaUsuario("HU7", "vieja")
+        Try
+            Dim Entra As Boolean
+            Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU7", "vieja"), AddressOf EligeEmpresa)
+            Assert.True(Entra)
+            ' Archivo > Cambiar Contraseña: the current password, the new one twice, Aceptar.
+            Dim Vistos = ConMensajes(Sub() Programa.Opcion("MnuChangePassword").PerformClick(), Responde:=
+                                     Function(Dlg)
+                                         Escribe(Dlg, "TxtActual", "vieja")
+                                         Escribe(Dlg, "TxtNueva", "nueva")
+                                         Escribe(Dlg, "TxtConfirmar", "nueva")
+                                         Campo(Of Button)(Dlg, "CmdAceptar").PerformClick()
+                                         Return True
+                                     End Function)
+            Assert.Equal({"DlgChangePassword", "Cambiar contraseña: La contraseña se ha cambiado correctamente."}, Vistos.ToArray)
+            Vistos = Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU7", "vieja"))
+            Assert.False(Entra)
+            Assert.Contains("Contraseña incorrecta", Vistos)
+            Contestando(Sub() Entra = Tools.Tools.ConnectDb(Cfg, "HU7", "nueva"), AddressOf EligeEmpresa)
+            Assert.True(Entra)
+            Assert.Equal("HU7", GlobalCompoments.Preferences.CurrentUser.ID)
+        Finally
+            VuelveAdmin(Cfg)
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Valores de impresión: plantillas, series y querys "
@@ -533,6 +563,38 @@ Public Class HerramientasTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub H22_ElAlmacenDeLaLineaDeComandosSigueTrasCambiarDeUsuario()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        VuelveAdmin(Cfg)
+        Dim Anterior = (Windows.Config.LastConfigID, Windows.Config.LastUserName)
+        Windows.Config.DbConfigList.Add(Cfg.ID, Cfg)
+        ' As MyApplication's Startup after the login: the warehouse given on the command line.
+        GlobalCompoments.Preferences.SetCommandLineArgs("/A:02")
+        Try
+            ' Archivo > Cambiar de Usuario: the login dialog, the profile, Admin and Aceptar.
+            Dim Vistos = Contestando(Sub() ItemDeMenu("MnuSelectUsuario").PerformClick(),
+                                     Sub(Ventana)
+                                         Dim L = CType(Ventana, CommonDialogs.DlgLogin)
+                                         L.CmbConfig.IdValue = Cfg.ID
+                                         L.TXTNomUsu.Text = "Admin"
+                                         L.TXTPass.Text = ""
+                                         L.BtnAceptar.PerformClick()
+                                     End Sub)
+            Assert.Equal(1, Vistos.Count)
+            Assert.True(GlobalCompoments.Preferences.IsCompanySelected)
+            Assert.Equal("02", GlobalCompoments.Preferences.CurrentAlmacen)
+        Finally
+            ' No warehouse on the command line any more (a value over two characters is dropped).
+            GlobalCompoments.Preferences.SetCommandLineArgs("/A:000")
+            Windows.Config.DbConfigList.Remove(Cfg.ID)
+            Windows.Config.LastConfigID = Anterior.LastConfigID
+            Windows.Config.LastUserName = Anterior.LastUserName
+            Windows.Config.Save()
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Copia de seguridad "
@@ -786,36 +848,52 @@ Public Class HerramientasTests
         Programa.VentanaPrincipal()
         Dim Telefono = "9" & (Date.Now.Ticks Mod 100000000).ToString("00000000")
         Dim Fallo As Exception = Nothing
-        ' Herramientas > Administrador > Configuración de empresa: the phone and web typed, Aceptar.
-        Dim Vistos = ConMensajes(Sub() Programa.Opcion("MnuConfig").PerformClick(), Responde:=
+        Dim Empresa = GlobalCompoments.Preferences.CurrentEmpresa
+        Try
+            ' Herramientas > Administrador > Configuración de empresa: the phone and web typed, the company's
+            ' certificate opened from its file with its password ("x", asked for), Aceptar.
+            Dim Vistos = ConMensajes(Sub() Programa.Opcion("MnuConfig").PerformClick(), Responde:=
+                                     Function(Dlg)
+                                         If ContabilidadTests.Fichero(Dlg, Environment.GetEnvironmentVariable("SII_CERTIFICADO")) Then Return True
+                                         If Dlg.GetType.Name = "FrmInput" Then
+                                             Escribe(Dlg, "TextBox", "x")
+                                             Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                             Return True
+                                         End If
+                                         If TypeOf Dlg IsNot Herramientas.FrmConfiguracion Then Return False
+                                         Try
+                                             Valida(Ctl(Of Control)(Dlg, "TxtTelefono"), Telefono)
+                                             Valida(Ctl(Of Control)(Dlg, "TxtPaginaWeb"), "www.h-prueba.es")
+                                             Campo(Of ToolStripItem)(Dlg, "TsOpenCert").PerformClick()
+                                             Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                         Catch Ex As Exception
+                                             Fallo = Ex
+                                         End Try
+                                         ' Not saved: dropped (a refused field would keep it from closing), for the asserts below to tell.
+                                         If Dlg.Visible Then Dlg.Dispose()
+                                         Return True
+                                     End Function)
+            Assert.True(Fallo Is Nothing, Fallo?.ToString)
+            Assert.Equal({"FrmConfiguracion", "DialogForm", "FrmInput"}, Vistos.ToArray)
+            Assert.Equal(Telefono, CStr(Sql("SELECT Tlf FROM Main.Empresas WHERE ID = @p0", BaseDeDatos.EmpresaDePrueba())).Trim)
+            Assert.Equal(Telefono, CStr(Empresa("Tlf")).Trim)
+            Assert.Equal("x", Empresa.CertPassword)
+            ' Opened again, it shows what was saved: the certificate opens with the password kept.
+            Dim Leidos As String() = Nothing
+            Vistos = ConMensajes(Sub() Programa.Opcion("MnuConfig").PerformClick(), Responde:=
                                  Function(Dlg)
                                      If TypeOf Dlg IsNot Herramientas.FrmConfiguracion Then Return False
-                                     Try
-                                         Valida(Ctl(Of Control)(Dlg, "TxtTelefono"), Telefono)
-                                         Valida(Ctl(Of Control)(Dlg, "TxtPaginaWeb"), "www.h-prueba.es")
-                                         Campo(Of Button)(Dlg, "CmdOk").PerformClick()
-                                     Catch Ex As Exception
-                                         Fallo = Ex
-                                     End Try
-                                     ' Not saved: dropped (a refused field would keep it from closing), for the asserts below to tell.
-                                     If Dlg.Visible Then Dlg.Dispose()
+                                     Leidos = {Ctl(Of Control)(Dlg, "TxtTelefono").Text, Ctl(Of Control)(Dlg, "TxtPaginaWeb").Text, Ctl(Of Control)(Dlg, "TxtNombreCert").Text}
+                                     Campo(Of Button)(Dlg, "CmdCancel").PerformClick()
                                      Return True
                                  End Function)
-        Assert.True(Fallo Is Nothing, Fallo?.ToString)
-        Assert.Equal({"FrmConfiguracion"}, Vistos.ToArray)
-        Assert.Equal(Telefono, CStr(Sql("SELECT Tlf FROM Main.Empresas WHERE ID = @p0", BaseDeDatos.EmpresaDePrueba())).Trim)
-        Assert.Equal(Telefono, CStr(GlobalCompoments.Preferences.CurrentEmpresa("Tlf")).Trim)
-        ' Opened again, it shows what was saved.
-        Dim Leidos As String() = Nothing
-        Vistos = ConMensajes(Sub() Programa.Opcion("MnuConfig").PerformClick(), Responde:=
-                             Function(Dlg)
-                                 If TypeOf Dlg IsNot Herramientas.FrmConfiguracion Then Return False
-                                 Leidos = {Ctl(Of Control)(Dlg, "TxtTelefono").Text, Ctl(Of Control)(Dlg, "TxtPaginaWeb").Text}
-                                 Campo(Of Button)(Dlg, "CmdCancel").PerformClick()
-                                 Return True
-                             End Function)
-        Assert.Equal({"FrmConfiguracion"}, Vistos.ToArray)
-        Assert.Equal({Telefono, "www.h-prueba.es"}, Leidos)
+            Assert.Equal({"FrmConfiguracion"}, Vistos.ToArray)
+            Assert.Equal({Telefono, "www.h-prueba.es", "CN=B12345678"}, Leidos)
+        Finally
+            Empresa.Certificado = Nothing
+            Empresa.CertPassword = Nothing
+            Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+        End Try
     End Sub
 
     <Fact>
@@ -980,6 +1058,49 @@ Public Class HerramientasTests
         End Try
         Assert.Equal(Bandas, Windows.Config.VisibleBandsCount)
         Assert.Equal(Plegado, Windows.Config.NavBarCollapsed)
+    End Sub
+
+    ''' <summary>The node of a navigation tree that stands for that menu item.</summary>
+    Private Shared Function Nodo(Nodos As TreeNodeCollection, Item As ToolStripItem) As TreeNode
+        For Each N As TreeNode In Nodos
+            Dim Hallado = If(N.Tag Is Item, N, Nodo(N.Nodes, Item))
+            If Hallado IsNot Nothing Then Return Hallado
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub H21_LosFavoritosVuelvenTrasOrdenarlosYEnOtraVentanaPrincipal()
+        Dim F = Programa.VentanaPrincipal()
+        Dim Arbol = Campo(Of TreeView)(F, "TreeMaestros")
+        Dim Lista = Campo(Of ListView)(F, "LstFavoritos")
+        Dim Titulos = Function(L As ListView) L.Items.Cast(Of ListViewItem).Select(Function(I) I.Text).Where(Function(T) T.StartsWith("HF ")).ToArray
+        ' Two menu items of the Maestros band (in submenus), each added with "Añadir a favoritos" and a title.
+        For Each Item In {("MnuZonas", "HF Zonas"), ("MnuSectores", "HF Sectores")}
+            Arbol.SelectedNode = Nodo(Arbol.Nodes, Programa.Opcion(Item.Item1))
+            ' The context menu key over the tree (WM_CONTEXTMENU), which opens the navigation pane's menu.
+            GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Arbol, {Message.Create(Arbol.Handle, &H7B, Arbol.Handle, New IntPtr(-1))})
+            Dim Vistos = ConMensajes(Sub() Campo(Of ToolStripItem)(F, "MnuAddToFavorites").PerformClick(), Responde:=
+                                     Function(Dlg)
+                                         Escribe(Dlg, "TxtNombre", Item.Item2)
+                                         Campo(Of ListView)(Dlg, "LstIconos").Items(0).Selected = True
+                                         Campo(Of Button)(Dlg, "CmdOk").PerformClick()
+                                         Return True
+                                     End Function)
+            Campo(Of ContextMenuStrip)(F, "NaviBarContextMenu").Close()
+            Assert.Equal({"DlgFavoritos"}, Vistos.ToArray)
+        Next
+        Assert.Equal({"HF Zonas", "HF Sectores"}, Titulos(Lista))
+        ' Orden Alfabético reloads the list from the table, sorted.
+        Campo(Of ToolStripItem)(F, "MnuSortAlphabetic").PerformClick()
+        Assert.Equal({"HF Sectores", "HF Zonas"}, Titulos(Lista))
+        ' A main window opened afterwards lists them too.
+        Using Otra As New FrmInicio
+            Otra.Show()
+            Application.DoEvents()
+            Assert.Equal({"HF Sectores", "HF Zonas"}, Titulos(Campo(Of ListView)(Otra, "LstFavoritos")))
+            Otra.Close()
+        End Using
     End Sub
 
 #End Region

@@ -261,9 +261,8 @@ Public Class NegocioTests
             Assert.True(Alb.Facturar(Factura, New Date(2026, 10, 21), "", False), Alb.ICONN.LastErrorMsg?.Message)
         End Using
 
-        ' The company keeps its certificate password encrypted with the program's key, a placeholder in this copy
-        ' that encrypts nothing: the company here keeps none, and its certificate has an empty password.
-        Dim Pfx = Certificado(Carpeta, "")
+        ' The company keeps its certificate's password, encrypted (Empresas.CertPassword).
+        Dim Pfx = Certificado(Carpeta, "clave")
         Dim Empresa = GlobalCompoments.Preferences.CurrentEmpresa
         Try
             Dim Ventana = Programa.AbreVentana("MnuExportFactVenta")
@@ -288,6 +287,7 @@ Public Class NegocioTests
 
                 ' As the company's configuration keeps it (FrmConfiguracion): the certificate saved with the company.
                 Empresa.Certificado = Pfx
+                Empresa.CertPassword = "clave"
                 Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
                 Dim Avisos = ConModales(Sub() Campo(Of System.Windows.Forms.Button)(F, "CmdExportar").PerformClick())
                 Assert.Contains("Exportación de facturas", Avisos)
@@ -300,7 +300,7 @@ Public Class NegocioTests
                 Assert.NotNull(Firma)
                 Dim Comprobador As New Security.Cryptography.Xml.SignedXml(Xml)
                 Comprobador.LoadXml(Firma)
-                Dim Cert As New Security.Cryptography.X509Certificates.X509Certificate2(Pfx, "")
+                Dim Cert As New Security.Cryptography.X509Certificates.X509Certificate2(Pfx, "clave")
                 Assert.True(Comprobador.CheckSignature(Cert, True))
                 ' XAdES-BES with the Facturae policy: signed properties naming the signing certificate and the policy.
                 Const Xades As String = "http://uri.etsi.org/01903/v1.3.2#"
@@ -323,6 +323,7 @@ Public Class NegocioTests
             End Try
         Finally
             Empresa.Certificado = Nothing
+            Empresa.CertPassword = Nothing
             Empresa.Update()
         End Try
     End Sub

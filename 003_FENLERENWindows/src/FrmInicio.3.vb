@@ -495,7 +495,7 @@ Partial Public Class FrmInicio
             While Reader.Read
                 ' Favourites are matched to menu items by name, searching submenus too. A row
                 ' whose name finds no item, or more than one, is skipped and stays in the table.
-                Dim Item As System.Windows.Forms.ToolStripItem() = MainMenu.Items.Find(CStr(Reader("MenuItem")), True)
+                Dim Item As System.Windows.Forms.ToolStripItem() = FindMenuItems(MainMenu.Items, CStr(Reader("MenuItem")))
                 If Item.Length = 1 Then
                     Dim Favorito As New ItemFavorito(CStr(Reader("ID")), CStr(Reader("Titulo")))
                     Favorito.MenuItem = Item(0)
@@ -515,5 +515,10 @@ Partial Public Class FrmInicio
         End Using
 
     End Sub
+
+    ''' <summary>The items of that name in the menu and its submenus (Mono's Items.Find(Name, True) searches no submenus).</summary>
+    Private Shared Function FindMenuItems(Items As ToolStripItemCollection, Name As String) As ToolStripItem()
+        Return Items.Find(Name, False).Concat(Items.OfType(Of ToolStripDropDownItem).SelectMany(Function(M) FindMenuItems(M.DropDownItems, Name))).ToArray
+    End Function
 
 End Class

@@ -1431,7 +1431,7 @@ Public Class Empresas
 				' The password is stored encrypted with the Rijndael helper. The getter and setter
 				' must use the same passphrase and salt, or stored passwords can no longer be
 				' decrypted.
-				Return DecryptBytes(Me("CertPassword"), "PASSPHRASE_PLACEHOLDER", "SALT_PLACEHOLDER")
+				Return DecryptBytes(Me("CertPassword"), "PASSPHRASE_PLACEHOLDER__________", "SALT_PLACEHOLDER")
 			End If
 		End Get
 		Set(value As String)
@@ -1440,7 +1440,7 @@ Public Class Empresas
 			If String.IsNullOrEmpty(value) Then
 				Me("CertPassword") = Nothing
 			Else
-				Me("CertPassword") = EncryptToBytes(value, "PASSPHRASE_PLACEHOLDER", "SALT_PLACEHOLDER")
+				Me("CertPassword") = EncryptToBytes(value, "PASSPHRASE_PLACEHOLDER__________", "SALT_PLACEHOLDER")
 			End If
 		End Set
 	End Property

@@ -96,13 +96,13 @@ Namespace MainTables
                 Else
                     ' The key and salt must be identical to those in the setter. Changing either
                     ' makes every stored password undecryptable.
-                    Return Pribeza.IO.Encription.Rijndael.Rijndael.DecryptBytes(EncryptedPassword, "ENCRYPTION_PASSWORD_PLACEHOLDER", "ENCRYPTION_SALT_PLACEHOLDER")
+                    Return Pribeza.IO.Encription.Rijndael.Rijndael.DecryptBytes(EncryptedPassword, "ENCRYPTION_PASSWORD_PLACEHOLDER_", "ENCRYPTION_SALT_PLACEHOLDER")
                 End If
             End Get
             Set(ByVal value As String)
                 ' Nothing and "" both store a zero-length array rather than encrypting. The getter
                 ' maps that back to String.Empty, so both round-trip to an empty string.
-                EncryptedPassword = If(String.IsNullOrEmpty(value), New Byte() {}, Pribeza.IO.Encription.Rijndael.Rijndael.EncryptToBytes(value, "ENCRYPTION_PASSWORD_PLACEHOLDER", "ENCRYPTION_SALT_PLACEHOLDER"))
+                EncryptedPassword = If(String.IsNullOrEmpty(value), New Byte() {}, Pribeza.IO.Encription.Rijndael.Rijndael.EncryptToBytes(value, "ENCRYPTION_PASSWORD_PLACEHOLDER_", "ENCRYPTION_SALT_PLACEHOLDER"))
             End Set
         End Property
         Private Property EncryptedPassword() As Byte()

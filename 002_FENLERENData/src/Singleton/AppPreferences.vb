@@ -26,18 +26,18 @@ Public Class AppPreferences
 	 ''' la llamada a la aplicación</summary>
 	 ''' <remarks>La alternativa sería tener la preferencia a nivel de Empresa - Almacen para cada usuario
 	 '''no sería mala idea; se mantine el método pero de forma provisional</remarks>
-	Private Almacen As String = String.Empty
+	Private Shared Almacen As String = String.Empty ' Shared with Caja and Vendedor: the command line outlives a change of user.
 
 	 ''' <summary>Caja por la que se esta trabajando, se registra en el usuario de SI y se genera pasandolo como parámetro en 
 	 ''' la llamada a la aplicación. Se usa para el punto de venta</summary>
 	 ''' <remarks>La alternativa sería tener la preferencia a nivel de Usuario - Almacen - Caja,
 	 '''no sería mala idea; se mantiene el método pero de forma provisional</remarks>
-	Private Caja As String = String.Empty
+	Private Shared Caja As String = String.Empty
 
 	 ''' <summary>Código de vendedor que se está usando</summary>
 	 ''' <remarks>La alternativa sería tener la preferencia a nivel de Usuario - Almacen - Vendedor,
 	 '''no sería mala idea; se mantiene el método pero de forma provisional</remarks>
-	Private Vendedor As String = String.Empty
+	Private Shared Vendedor As String = String.Empty
 
 	''' <summary>Servidor con el que se está trabajando</summary>
 	Private _CurrentServer As String
