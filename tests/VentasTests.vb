@@ -13,7 +13,10 @@ Public Class VentasTests
 
     Private Shared Maestros As Boolean
 
-    ''' <summary>Customer V00001, articles V0001 (21% VAT) and V0002 (10% VAT), made once per run.</summary>
+    ''' <summary>
+    ''' Customer V00001 (account 430000091), articles V0001 (21% VAT) and V0002 (10% VAT), and the accounts the two VAT
+    ''' codes post sales and VAT to (as NegocioTests sets them), made once per run.
+    ''' </summary>
     Private Shared Sub CreaMaestros()
         ' The program runs in Spanish, and each test may run on another thread: its dates are typed and read in es-ES.
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
@@ -29,9 +32,27 @@ Public Class VentasTests
                 Cli.Item("FPago") = "001"
                 Cli.Item("Vendedor") = "001"
                 Cli.Item("Tarifa") = "01"
+                Cli.Item("CuentaCliente") = "430000091"
                 Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
             End If
         End Using
+        For Each C In {"430000091", "700000000", "477000021", "477000010"}
+            Using Pgc As New Maestros.Contabilidad.PGC
+                If Pgc.Read(C) AndAlso Pgc.Found Then Continue For
+                Pgc.Clear()
+                Pgc.ID = C
+                Pgc.Item("Nombre") = "CUENTA " & C
+                Assert.True(Pgc.Update(), Pgc.ICONN.LastErrorMsg?.Message)
+            End Using
+        Next
+        For Each Iva In {({"01", "477000021"}), ({"02", "477000010"})}
+            Using Imp As New Maestros.Tesoreria.Impuestos
+                Assert.True(Imp.Read(Iva(0)))
+                Imp.Item("CtaVentas") = "700000000"
+                Imp.Item("CtaIvaVentas") = Iva(1)
+                Assert.True(Imp.Update(), Imp.ICONN.LastErrorMsg?.Message)
+            End Using
+        Next
         For Each A In {({"V0001", "ARTICULO VENTAS 1", "01"}), ({"V0002", "ARTICULO VENTAS 2", "02"})}
             Using Art As New Maestros.Articulos.Articulos
                 If Art.Read(A(0)) AndAlso Art.Found Then Continue For
@@ -186,7 +207,8 @@ Public Class VentasTests
     ''' <summary>
     ''' A delivery note typed in FrmAlbaranesVenta (V0001 x 2 at 10, 21% VAT; V0002 x 3 at 5, 10% VAT) and invoiced from
     ''' the form (TsFacturar, DlgDatosFactura): stock leaves the warehouse, the note is charged in cash (CmdCobrar), the invoice takes the note's totals
-    ''' (35 + 4,20 + 1,50 = 40,70) and opens in FrmFacturasVenta.
+    ''' (35 + 4,20 + 1,50 = 40,70) and opens in FrmFacturasVenta. The invoice is in the issued-invoice register (issue 28):
+    ''' Contabilidad > Facturas Emitidas shows its bases, VAT and total and posts it, and FrmSII lists it.
     ''' </summary>
     <Fact>
     Public Sub UnAlbaranSeGrabaYSeFacturaDesdeSuVentana()
@@ -251,6 +273,35 @@ Public Class VentasTests
             Dim FF = Application.OpenForms.Cast(Of Form).Except(Abiertas).OfType(Of DataForm).Single
             Assert.Equal("FrmFacturasVenta", FF.GetType.Name)
             Assert.Equal(Factura.Trim, FF.IDTextBox.Text.Trim)
+
+            Dim FE = DirectCast(AbreVentana("MnuFactEmi"), DataForm)
+            Dim FactEmi = CStr(Sql("SELECT FactEmi FROM {E}.FacturasVenta WHERE ID = @p0", Factura))
+            Escribe(FE, FE.IDTextBox.Name, FactEmi)
+            Dim D = Ctl(Of DGV)(FE, "DgvDetalle")
+            Dim Bases = D.Rows.Cast(Of DGVRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) (CStr(R.Cells(Col(D, "ClIVA")).Value).Trim, CDec(R.Cells(Col(D, "ClBase")).Value), CDec(R.Cells(Col(D, "ClImpIVA")).Value)))
+            Assert.Equal({("01", 20D, 4.2D), ("02", 15D, 1.5D)}, Bases.OrderBy(Function(B) B.Item1))
+            Assert.Equal(40.7D, CDec(Ctl(Of NumericTextBox)(FE, "TxtTotal").Value))
+            ' Posted from there (TsContabilizar, its number of issue chosen in the filter window): the customer's account
+            ' is charged with the total in an entry that balances.
+            ConMensajes(Sub() Pulsa(FE, "TsContabilizar"), Msgs,
+                        Function(Dlg)
+                            Dim Filtros = TryCast(Dlg, Pribeza.Data.IFindWindow)
+                            If Filtros Is Nothing Then Return False
+                            For Each Fila As DGVRow In Filtros.DgvFiltros.Rows
+                                If CStr(Fila.Cells(0).Value).EndsWith("Número de Emisión") Then Fila.Cells(2).Value = FactEmi
+                            Next
+                            Pulsa(Filtros, "CmdBuscar")
+                            Return True
+                        End Function)
+            Dim Saldo = Function(Cuenta As String) Sql("SELECT SUM(D.Debe - D.Haber) FROM {E}.DetalleAsientos D JOIN {E}.FacturasEmitidas E ON E.NumeroAsiento = D.Asiento AND E.EjercicioAsiento = D.Ejercicio WHERE E.Factura = @p0 AND D.Cuenta LIKE @p1", Factura, Cuenta)
+            Assert.True(TypeOf Saldo("%") Is Decimal, String.Join(" | ", Msgs))
+            Assert.Equal(0D, CDec(Saldo("%")))
+            Assert.Equal(40.7D, CDec(Saldo("430000091")))
+
+            Dim S = AbreVentana("MnuSII")
+            S.GetType.GetMethod("DoSearch", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(S, New Object() {False})
+            Dim L = Ctl(Of Pribeza.WinForms.ListView)(S, "LstFacturasEmitidas")
+            Assert.Contains(Factura.Trim, Enumerable.Range(0, L.VirtualListSize).Select(Function(I) CStr(L.GetVirtualValue(I, "NFra")).Trim))
         Catch ex As Exception
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally
@@ -364,15 +415,15 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>
-    ''' Two delivery notes of customer V00001 (made with the data classes, as FacturacionTests makes one) invoiced at once
-    ''' in FrmFacturacionMultiple: both are checked in its list and CmdFacturar makes one invoice of that customer for both.
+    ''' Delivery notes of customer V00001 (made with the data classes, as FacturacionTests makes one: one line of V0001 at
+    ''' the price given, and its base at 21%) invoiced at once in FrmFacturacionMultiple with the grouping given
+    ''' (RbgTipoGrupo): all are checked in its list and CmdFacturar makes the invoices. Gives each note's invoice.
     ''' </summary>
-    <Fact>
-    Public Sub DosAlbaranesDeUnClienteSeFacturanJuntos()
+    Private Shared Function FacturaAlbaranes(Grupo As Integer, Albaranes As String(), Precios As Decimal()) As List(Of String)
         CreaMaestros()
-        Dim Albaranes = {"VA00000201", "VA00000202"}
         Using Alb As New Movimientos.Almacen.AlbaranesVenta, Lin As New Movimientos.Almacen.LineasAlbaranesVenta
-            For Each A In Albaranes
+            For I = 0 To Albaranes.Length - 1
+                Dim A = Albaranes(I)
                 Alb.Clear()
                 Alb.ID = A
                 Alb.Item("Fecha") = Today
@@ -390,9 +441,10 @@ Public Class VentasTests
                 Lin.Item("Almacen") = "01"
                 Lin.Item("UndMedida") = "01"
                 Lin.Item("Unidades") = 1
-                Lin.Item("Precio") = 10
+                Lin.Item("Precio") = Precios(I)
                 Lin.Item("IVA") = "01"
                 Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+                Sql("INSERT INTO {E}.BasesAlbaranesVenta (Albaran, IDIVA, Bruto, Neto, Iva, ImpIva) VALUES (@p0, '01', @p1, @p1, 21, @p1 * 0.21)", A, Precios(I))
             Next
         End Using
 
@@ -401,18 +453,18 @@ Public Class VentasTests
         Dim Msgs As New List(Of String)
         Try
             ConMensajes(Sub()
+                            Campo(Of RadioBoxGroup)(F, "RbgTipoGrupo").SelectedIndex = Grupo
                             F.GetType.GetMethod("Busca", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, New Object() {False})
                             Dim L = Campo(Of Pribeza.WinForms.ListView)(F, "LstAlbaranes")
                             For I = 0 To L.VirtualListSize - 1
                                 If Albaranes.Contains(CStr(L.GetVirtualValue(I, "ID")).Trim) Then L.SetVirtualItemCheck(I, True)
                             Next
-                            Assert.Equal(2, L.VirtualCheckedIndices.Count)
+                            Assert.Equal(Albaranes.Length, L.VirtualCheckedIndices.Count)
                             Pulsa(F, "CmdFacturar")
                         End Sub, Msgs)
             Dim Facturas = Albaranes.Select(Function(A) CStr(Sql("SELECT Factura FROM {E}.AlbaranesVenta WHERE ID = @p0", A))).ToList
-            Assert.False(String.IsNullOrWhiteSpace(Facturas(0)), String.Join(" | ", Msgs))
-            Assert.Equal(Facturas(0), Facturas(1))
-            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.FacturasVenta WHERE ID = @p0 AND Cliente = 'V00001'", Facturas(0))))
+            Assert.False(Facturas.Any(Function(Fa) String.IsNullOrWhiteSpace(Fa)), String.Join(" | ", Msgs))
+            Return Facturas
         Catch ex As Exception
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally
@@ -421,6 +473,27 @@ Public Class VentasTests
             Next
             Cerrar(F)
         End Try
+    End Function
+
+    ''' <summary>Two notes of one customer invoiced in one go ("Por cliente y delegación") make one invoice of that customer.</summary>
+    <Fact>
+    Public Sub DosAlbaranesDeUnClienteSeFacturanJuntos()
+        Dim Facturas = FacturaAlbaranes(0, {"VA00000201", "VA00000202"}, {10D, 10D})
+        Assert.Equal(Facturas(0), Facturas(1))
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.FacturasVenta WHERE ID = @p0 AND Cliente = 'V00001'", Facturas(0))))
+    End Sub
+
+    ''' <summary>
+    ''' Two notes invoiced in one go with "Una factura por albarán" (issue 28): each invoice gets its own row in the
+    ''' issued-invoice register (FacturasVenta.FactEmi), with its own total (10 and 20 plus 21% VAT).
+    ''' </summary>
+    <Fact>
+    Public Sub DosAlbaranesFacturadosUnoAUnoTienenCadaUnoSuFacturaEmitida()
+        Dim Facturas = FacturaAlbaranes(2, {"VA00000101", "VA00000102"}, {10D, 20D})
+        Dim Registro = Facturas.Select(Function(Fa) CStr(Sql("SELECT E.ID FROM {E}.FacturasEmitidas E JOIN {E}.FacturasVenta F ON F.FactEmi = E.ID AND F.Ejercicio = E.Ejercicio WHERE F.ID = @p0 AND E.Factura = F.ID", Fa))).ToList
+        Assert.DoesNotContain(Nothing, Registro)
+        Assert.Equal(2, Registro.Distinct.Count)
+        Assert.Equal({12.1D, 24.2D}, Facturas.Select(Function(Fa) CDec(Sql("SELECT ImporteTotal FROM {E}.FacturasEmitidas WHERE Factura = @p0", Fa))))
     End Sub
 
 End Class

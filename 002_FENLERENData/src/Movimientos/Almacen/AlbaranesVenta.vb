@@ -1151,11 +1151,11 @@ LEFT JOIN {0}.Delegaciones B ON B.Cliente = A.Cliente AND B.ID = A.Delegacion LE
         ' by the procedure comes back in its Value. Reordering the Add calls breaks this.
         ListaParam(0).Direction = ParameterDirection.InputOutput
         ' This runs in its own transaction, and the invoice is committed only when the procedure
-        ' reports success. On False, or on an exception, the Using block disposes the uncommitted
-        ' transaction, which rolls it back.
+        ' and its register row succeed. On False, or on an exception, the Using block disposes the
+        ' uncommitted transaction, which rolls it back.
         Using TRS As SqlClient.SqlTransaction = CType(MyBase.ICONN.NewTransaction, SqlClient.SqlTransaction)
             AuditTrail.EnsureAuditID(TRS, "Facturación de un único albarán")
-            If ICONN.ExecuteNonQuery(MyBase.Schema & ".Facturacion", TRS, CommandType.StoredProcedure, ListaParam.ToArray) Then
+            If ICONN.ExecuteNonQuery(MyBase.Schema & ".Facturacion", TRS, CommandType.StoredProcedure, ListaParam.ToArray) AndAlso RegistraFactura(CStr(ListaParam(0).Value), TRS) Then
                 ' Factura is ByRef and is overwritten only when the procedure succeeds. On failure
                 ' the caller's value is left as it was.
                 Factura = CStr(ListaParam(0).Value)
@@ -1192,11 +1192,21 @@ LEFT JOIN {0}.Delegaciones B ON B.Cliente = A.Cliente AND B.ID = A.Delegacion LE
             .Item(0).Direction = ParameterDirection.InputOutput
         End With
 
-        If ICONN.ExecuteNonQuery(MyBase.Schema & ".Facturacion", TRS, CommandType.StoredProcedure, ListaParam.ToArray) Then
+        If ICONN.ExecuteNonQuery(MyBase.Schema & ".Facturacion", TRS, CommandType.StoredProcedure, ListaParam.ToArray) AndAlso RegistraFactura(CStr(ListaParam(0).Value), TRS) Then
             Factura = CStr(ListaParam(0).Value)
             Return True
         End If
         Return False
+    End Function
+
+    ''' <summary>
+    ''' Gives the invoice just made its row in the issued-invoice register (FacturasEmitidas and its detail) in the
+    ''' same transaction, as FrmFacturasVinculadas does on saving: the register is what is posted, declared and sent.
+    ''' </summary>
+    Private Shared Function RegistraFactura(Factura As String, TRS As SqlClient.SqlTransaction) As Boolean
+        Using Fra As New FacturasVenta
+            Return Fra.Read(Factura, TRS) AndAlso Fra.UpdateFactEmi(TRS)
+        End Using
     End Function
 
     ''' <summary>

@@ -535,7 +535,7 @@ Partial Class FrmAlbaranesVenta
         'CmbTipoNif
         '
         Me.CmbTipoNif.BackColor = System.Drawing.Color.Empty
-        Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.List
+        Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.NullableIndex ' the position in its list or none (ClTipoNIF is a nullable number), as its Nothing value says
         Me.CmbTipoNif.DataBaseField = "ClTipoNIF"
         Me.CmbTipoNif.DataBaseValue = Nothing
         Me.CmbTipoNif.Dock = System.Windows.Forms.DockStyle.Fill

@@ -523,7 +523,7 @@ Partial Class FrmPedidosClientes
         'CmbTipoNif
         '
         Me.CmbTipoNif.BackColor = System.Drawing.Color.Empty
-        Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.ListIndex
+        Me.CmbTipoNif.ContentType = Pribeza.WinForms.DbContentType.NullableIndex ' the position in its list or none (ClTipoNIF is a nullable number), as its Nothing value says
         Me.CmbTipoNif.DataBaseField = "ClTipoNIF"
         Me.CmbTipoNif.DataBaseValue = Nothing
         Me.CmbTipoNif.Dock = System.Windows.Forms.DockStyle.Fill
