@@ -171,6 +171,8 @@ Public Class FacturacionTests
             Lin.Item("Unidades") = 2
             Lin.Item("Precio") = 10
             Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+            ' Its base, as the note's form saves it: the invoice's row in the issued-invoice register is made from it.
+            Sql("INSERT INTO {E}.BasesAlbaranesVenta (Albaran, IDIVA, Bruto, Neto) VALUES ('DTA0000001', '01', 20, 20)")
 
             Assert.True(Alb.Read("DTA0000001"))
             Dim Factura As String = ""

@@ -435,6 +435,8 @@ Public Class InformesTests
         Using Alb As New Movimientos.Almacen.AlbaranesVenta
             Assert.True(Alb.Read("IALB000002"))
             If IsDBNull(Alb.Item("Factura")) OrElse String.IsNullOrEmpty(CStr(Alb.Item("Factura"))) Then
+                ' Its base, as the note's form saves it: the invoice's row in the issued-invoice register is made from it.
+                Sql("INSERT INTO {E}.BasesAlbaranesVenta (Albaran, IDIVA, Bruto, Neto) VALUES ('IALB000002', '01', 60, 60)")
                 Assert.True(Alb.Facturar(Factura, New Date(2026, 11, 30), "", False), Alb.ICONN.LastErrorMsg?.Message)
             Else
                 Factura = CStr(Alb.Item("Factura"))

@@ -253,6 +253,8 @@ Public Class NegocioTests
         Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath, "dfacturae" & Guid.NewGuid.ToString("N").Substring(0, 6))
         IO.Directory.CreateDirectory(Carpeta)
         Albaran("DAL0000E01", New Date(2026, 10, 20), "D00002", "DFAE1", 3, "01")
+        ' Its base, as the note's form saves it: the invoice's row in the issued-invoice register is made from it.
+        Sql("INSERT INTO {E}.BasesAlbaranesVenta (Albaran, IDIVA, Bruto, Neto) VALUES ('DAL0000E01', '01', 30, 30)")
         Using Alb As New Movimientos.Almacen.AlbaranesVenta
             Assert.True(Alb.Read("DAL0000E01"))
             Alb.Item("ClNif") = "12345678Z"
