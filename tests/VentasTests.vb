@@ -274,6 +274,7 @@ Public Class VentasTests
             Assert.Equal("FrmFacturasVenta", FF.GetType.Name)
             Assert.Equal(Factura.Trim, FF.IDTextBox.Text.Trim)
 
+            ' Its row in the issued-invoice register, shown in Contabilidad > Facturas Emitidas with its bases, VAT and total.
             Dim FE = DirectCast(AbreVentana("MnuFactEmi"), DataForm)
             Dim FactEmi = CStr(Sql("SELECT FactEmi FROM {E}.FacturasVenta WHERE ID = @p0", Factura))
             Escribe(FE, FE.IDTextBox.Name, FactEmi)
@@ -298,6 +299,7 @@ Public Class VentasTests
             Assert.Equal(0D, CDec(Saldo("%")))
             Assert.Equal(40.7D, CDec(Saldo("430000091")))
 
+            ' And listed in FrmSII, to be sent.
             Dim S = AbreVentana("MnuSII")
             S.GetType.GetMethod("DoSearch", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(S, New Object() {False})
             Dim L = Ctl(Of Pribeza.WinForms.ListView)(S, "LstFacturasEmitidas")
@@ -489,10 +491,12 @@ Public Class VentasTests
     ''' </summary>
     <Fact>
     Public Sub DosAlbaranesFacturadosUnoAUnoTienenCadaUnoSuFacturaEmitida()
+        ' Numbered below the other notes: the one typed in FrmAlbaranesVenta takes the number after the highest.
         Dim Facturas = FacturaAlbaranes(2, {"VA00000101", "VA00000102"}, {10D, 20D})
         Dim Registro = Facturas.Select(Function(Fa) CStr(Sql("SELECT E.ID FROM {E}.FacturasEmitidas E JOIN {E}.FacturasVenta F ON F.FactEmi = E.ID AND F.Ejercicio = E.Ejercicio WHERE F.ID = @p0 AND E.Factura = F.ID", Fa))).ToList
         Assert.DoesNotContain(Nothing, Registro)
         Assert.Equal(2, Registro.Distinct.Count)
+        ' Each its own total: it needs the SQL Server stand-in to update only the invoice's row (issue 27).
         Assert.Equal({12.1D, 24.2D}, Facturas.Select(Function(Fa) CDec(Sql("SELECT ImporteTotal FROM {E}.FacturasEmitidas WHERE Factura = @p0", Fa))))
     End Sub
 
