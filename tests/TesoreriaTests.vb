@@ -521,6 +521,27 @@ Public Class TesoreriaTests
     End Sub
 
     ''' <summary>
+    ''' Those payment receipts checked in FrmGestionPagos go into one transfer batch of our bank (TsRemesarAgrupados,
+    ''' DlgTransferencias): gives its ID and the FrmGestionTransferencias that shows it.
+    ''' </summary>
+    Private Shared Function Transferencia(Msgs As List(Of String), ParamArray Ids() As String) As (ID As String, Ventana As Pribeza.WinForms.DataForm)
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuGestionPagos")
+        Marca(Ctl(Of Pribeza.WinForms.ListView)(F, "LstRecibos"), Ids)
+        ConMensajes(Sub() Pulsa(F, "TsRemesarAgrupados"), Msgs,
+                    Function(Dlg)
+                        If Dlg.GetType.Name <> "DlgTransferencias" Then Return False
+                        CallByName(Dlg, "TxtDescripcion", CallType.Get).Text = "TRANSFERENCIA W"
+                        CallByName(Dlg, "TxtBanco", CallType.Get).Text = "W001"
+                        Dlg.AcceptButton.PerformClick()
+                        Return True
+                    End Function)
+        Dim Transf = CStr(Sql("SELECT MAX(T.ID) FROM {E}.Transferencias T WHERE T.Descripcion = @p0", "TRANSFERENCIA W"))
+        Assert.False(String.IsNullOrEmpty(Transf), String.Join(" | ", Msgs))
+        Return (Transf, Application.OpenForms.Cast(Of Form).Except(Abiertas).OfType(Of Pribeza.WinForms.DataForm).Single(Function(X) X.GetType.Name = "FrmGestionTransferencias"))
+    End Function
+
+    ''' <summary>
     ''' Two payment receipts of one supplier checked in FrmGestionPagos go into one transfer batch (TsRemesarAgrupados,
     ''' DlgTransferencias with our bank): one line for their total, the receipts paid by it; FrmGestionTransferencias
     ''' shows the batch and writes its SEPA file (TsSEPA) where the save dialog is told.
@@ -532,27 +553,15 @@ Public Class TesoreriaTests
         ReciboPago("W000000102", Today.AddDays(11), 100D)
         ReciboPago("W000000103", Today.AddDays(12), 50.5D)
         Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
-        Dim F = AbreVentana("MnuGestionPagos")
         Dim Msgs As New List(Of String)
         Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath, "W-transf-" & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(Carpeta)
         Try
-            Dim Lst = Ctl(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
-            Marca(Lst, "W000000102", "W000000103")
-            ConMensajes(Sub() Pulsa(F, "TsRemesarAgrupados"), Msgs,
-                        Function(Dlg)
-                            If Dlg.GetType.Name <> "DlgTransferencias" Then Return False
-                            CallByName(Dlg, "TxtDescripcion", CallType.Get).Text = "TRANSFERENCIA W"
-                            CallByName(Dlg, "TxtBanco", CallType.Get).Text = "W001"
-                            Dlg.AcceptButton.PerformClick()
-                            Return True
-                        End Function)
-            Dim Transf = CStr(Sql("SELECT MAX(T.ID) FROM {E}.Transferencias T WHERE T.Descripcion = @p0", "TRANSFERENCIA W"))
-            Assert.False(String.IsNullOrEmpty(Transf), String.Join(" | ", Msgs))
+            Dim Lote = Transferencia(Msgs, "W000000102", "W000000103")
+            Dim Transf = Lote.ID, T = Lote.Ventana
             Assert.Equal(150.5D, CDec(Sql("SELECT Importe FROM {E}.Transferencias WHERE ID = @p0", Transf)))
             Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleTransferencias WHERE Transferencia = @p0", Transf)))
             Assert.Equal(0D, CDec(Sql("SELECT SUM(Pendiente) FROM {E}.RecibosPago WHERE ID IN ('W000000102', 'W000000103')")))
-            Dim T = Application.OpenForms.Cast(Of Form).Except(Abiertas).OfType(Of Pribeza.WinForms.DataForm).Single(Function(X) X.GetType.Name = "FrmGestionTransferencias")
             Assert.Equal(Transf.Trim, T.IDTextBox.Text.Trim)
             ' Its SEPA file.
             FENLEREN.Windows.Config.PathExportacionRemesas = Carpeta
@@ -639,6 +648,151 @@ Public Class TesoreriaTests
                 Cerrar(F)
             End Try
         Next
+    End Sub
+
+    ''' <summary>
+    ''' A batch of two payment receipts, given in FrmGestionTransferencias a type, expenses and concept, is saved with them and
+    ''' its file flag (NO) and shows them when read back (issue 29: the combos kept their text, "", in numeric fields).
+    ''' </summary>
+    <Fact>
+    Public Sub UnaTransferenciaGuardaYMuestraSuTipoGastosConceptoYFichero()
+        Inicio()
+        NuestroBanco()
+        ReciboPago("W000000107", Today.AddDays(13), 70D)
+        ReciboPago("W000000108", Today.AddDays(14), 30D)
+        Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim Msgs As New List(Of String)
+        Dim Combos = {"CmbTipo", "CmbGastos", "CmbConcepto", "CmbFichero"}
+        Try
+            Dim Lote = Transferencia(Msgs, "W000000107", "W000000108")
+            Dim T = Lote.Ventana
+            Ctl(Of ComboBox)(T, "CmbTipo").SelectedIndex = 1
+            Ctl(Of ComboBox)(T, "CmbGastos").SelectedIndex = 1
+            Ctl(Of ComboBox)(T, "CmbConcepto").SelectedIndex = 2
+            Assert.True(T.Save(), String.Join(" | ", Msgs) & Preferences.CurrentConection.LastErrorMsg?.Message)
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.Transferencias WHERE ID = @p0 AND TipoOperacion = 1 AND Gastos = 1 AND Concepto = 2 AND Fichero = 0", Lote.ID)))
+            Cerrar(T)
+            Dim L = DirectCast(AbreVentana("MnuEmisionTransferencias"), Pribeza.WinForms.DataForm)
+            L.IDTextBox.Text = Lote.ID.Trim
+            Assert.True(L.IDTextBox.Validar())
+            Assert.Equal({1, 1, 2, 0}, Combos.Select(Function(N) Ctl(Of ComboBox)(L, N).SelectedIndex).ToArray)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Abiertas).ToList
+                Cerrar(Fo)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>Till Id with its cash account, made if missing.</summary>
+    Private Shared Sub CajaW(Id As String)
+        Cuenta("570009919", "CAJA TESORERIA")
+        Using C As New FENLEREN.Data.Maestros.Tesoreria.Cajas
+            If C.Read(Id) AndAlso C.Found Then Return
+            C.Clear()
+            C.ID = Id
+            C.Item("Nombre") = "CAJA TESORERIA " & Id
+            C.Item("CuentaEfectivo") = "570009919"
+            Assert.True(C.Update(), C.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
+    ''' <summary>A cash payment on account of client W00001 at that till, for an order, written through its data class; gives its ID.</summary>
+    Private Shared Function Entrega(Caja As String, Fecha As Date, Importe As Decimal) As String
+        Using E As New FENLEREN.Data.Movimientos.Tesoreria.Entregas
+            E.Clear()
+            E.Caja = Caja
+            E.Fecha = Fecha
+            E.Cliente = "W00001"
+            E.Importe = Importe
+            E.TipoPago = FENLEREN.Data.Movimientos.Tesoreria.EnumTiposPago.Efectivo
+            Dim Tr = Preferences.CurrentConection.NewTransaction
+            Assert.True(E.UpdateWithPedido("WPED", Tr), E.ICONN.LastErrorMsg?.Message)
+            Tr.Commit()
+            Return E.ID
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Two cash payments on account of one day at till W8, not yet posted, are posted with FrmEntregas' Contabilizar (the
+    ''' filter window limited to that till) into one entry: the till's cash account is debited with both.
+    ''' </summary>
+    <Fact>
+    Public Sub DosEntregasACuentaSeContabilizanEnUnAsiento()
+        Inicio()
+        CajaW("W8")
+        Dim Dia = New Date(Preferences.CurrentEjercicio, 3, 17)
+        Dim Ids = {Entrega("W8", Dia, 30D), Entrega("W8", Dia, 12.5D)}
+        Dim F = AbreVentana("MnuEntregasCuenta")
+        Dim Msgs As New List(Of String)
+        Try
+            ConMensajes(Sub() Pulsa(F, "TsContabilizar"), Msgs,
+                        Function(Dlg)
+                            If TypeOf Dlg IsNot Pribeza.Data.IFindWindow Then Return False
+                            For Each Fila As Pribeza.WinForms.DGVRow In CType(Dlg, Pribeza.Data.IFindWindow).DgvFiltros.Rows
+                                If CStr(Fila.Cells(0).Value).EndsWith(" Caja") Then Fila.Cells(2).Value = "W8"
+                            Next
+                            Pulsa(Dlg, "CmdBuscar")
+                            Return True
+                        End Function)
+            Dim Asiento = Sql("SELECT MAX(Asiento) FROM {E}.Entregas WHERE ID = @p0", Ids(0))
+            Assert.False(IsDBNull(Asiento), String.Join(" | ", Msgs))
+            Assert.Equal(Asiento, Sql("SELECT Asiento FROM {E}.Entregas WHERE ID = @p0", Ids(1)))
+            Assert.Equal(42.5D, CDec(Sql("SELECT SUM(Debe) FROM {E}.DetalleAsientos WHERE Asiento = @p0 AND Cuenta = '570009919'", Asiento)))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>A ticket of client W00001 at that till paid in cash (handed over, change), written through its data class; gives its ID.</summary>
+    Private Shared Function Ticket(Caja As String, Entregado As Decimal, Cambio As Decimal) As String
+        Using T As New FENLEREN.Data.Movimientos.Almacen.Tickets
+            T.Clear()
+            T.Item("Cliente") = "W00001"
+            T.Item("Almacen") = "01"
+            T.Caja = Caja
+            T.Item("Total") = Entregado - Cambio
+            T.Item("Pagado") = Entregado - Cambio
+            T.Entrega = Entregado
+            T.Cambio = Cambio
+            Assert.True(T.Update(), T.ICONN.LastErrorMsg?.Message)
+            Return T.ID
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' The close of till W9 (FrmCierreCaja) counts its two cash tickets (15 and 8), its cash payment on account (30) and
+    ''' its expense (4), and marks the tickets with the close.
+    ''' </summary>
+    <Fact>
+    Public Sub ElCierreDeCajaCuentaYMarcaLosTickets()
+        Inicio()
+        CajaW("W9")
+        Dim Tickets = {Ticket("W9", 20D, 5D), Ticket("W9", 10D, 2D)}
+        Entrega("W9", Today, 30D)
+        Using M As New FENLEREN.Data.Movimientos.Tesoreria.MovsCaja
+            M.Clear()
+            M.Item("Fecha") = Today
+            M.Item("Caja") = "W9"
+            M.Item("TipoMovimiento") = FENLEREN.Data.Movimientos.Tesoreria.MovsCaja.TiposDeMovimiento.Gasto
+            M.Item("Importe") = 4D
+            Assert.True(M.Update(), M.ICONN.LastErrorMsg?.Message)
+        End Using
+        Dim C = AbreVentana("MnuCierreCaja")
+        Dim Msgs As New List(Of String)
+        Try
+            Dim Caja = Function(Nombre As String) CDec(DirectCast(C.GetType.GetField(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(C), Pribeza.WinForms.NumericTextBox).Value)
+            Campo(Of TextBox)(C, "TxtCaja").Text = "W9"
+            Pulsa(C, "CmdCargar")
+            Assert.Equal(53D, Caja("TxtEfectivo"))
+            Assert.Equal(-4D, Caja("TxtMovimientos"))
+            ConMensajes(Sub() Pulsa(C, "CmdCerrar"), Msgs, Boton:="Sí|Yes")
+            Dim Cierre = Sql("SELECT MAX(ID) FROM {E}.CierresCaja WHERE Caja = 'W9'")
+            Assert.False(IsDBNull(Cierre), String.Join(" | ", Msgs))
+            Assert.Equal(49D, CDec(Sql("SELECT TotalEfectivo FROM {E}.CierresCaja WHERE ID = @p0", Cierre)))
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.Tickets WHERE ID IN (@p0, @p1) AND CierreCaja = @p2", Tickets(0), Tickets(1), Cierre)))
+        Finally
+            Cerrar(C)
+        End Try
     End Sub
 
 End Class

@@ -19,7 +19,7 @@ Namespace WinForms
         StringField = [String] : StringValue = [String] : TextValue = [String] : Textos = [String] : UnicodeText = [String]
         VarChar = [String] : s_string = [String] : StringDb = [String] : FreeText = [String] : Free = [String] : LiteralString = [String]
         ReturnText = [String] : UpperCase = [String] : InitialCap_ON = [String] : InitialCap_OFF = [String] : EmployeeName = [String] : Simple = [String]
-        AutoWildCard = [String] : AutoDiccionario = [String] : Filtrado = [String] : SearchString = [String] : Value = [String] : AnyValue = [String]
+        AutoWildCard = [String] : AutoDiccionario = [String] : SearchString = [String] : Value = [String] : AnyValue = [String]
         All = [String] : None = [String] : Ninguno = [String] : NoContent = [String] : Undefined = [String] : Otro = [String]
         Self = [String] : Separator = [String] : Tabulator = [String] : CustomContent = [String] : ExtendedCustomContent = [String] : Predefined = [String]
         StaticData = [String] : DatosInternos = [String] : SystemTranslationTable = [String] : Combinado = [String] : Combo = [String] : ComboBox = [String]
@@ -36,6 +36,9 @@ Namespace WinForms
         CustomList = Index : ListItemLabel = Index : Fixed = Index : Moneda = Index
         ' CreateAndSearch: FrmMod303's period, stored as its position (Periodos303).
         CreateAndSearch = Index
+        ' Filtrado: FrmGestionTransferencias' type, expenses, concept and file combos, stored as their position
+        ' (TipoOperacion, Gastos, Concepto, Fichero).
+        Filtrado = Index
         ' SortKey_ID and ItemCode: the NIF type of FrmFacturasEmitidas and FrmFacturasRecibidas, a list whose position is
         ' the value or nothing (ClTipoNIF, PrTipoNIF), as the NIF type combos of the other documents keep it (NullableIndex).
         SortKey_ID = NullableIndex : ItemCode = NullableIndex

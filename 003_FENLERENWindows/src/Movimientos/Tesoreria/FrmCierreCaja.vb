@@ -7,9 +7,10 @@ Namespace Movimientos.Tesoreria
 ''' <summary>
 ''' The day's cash closing of a register (TPV > Cierre de caja), written after FrmMovCaja: it lists
 ''' the payments (CierresCaja.LoadEntregas) and the cash movements (MovsCaja) of the register that
-''' no closing has claimed yet. The cash expected is the opening float plus the payments in cash
-''' plus the incomes less the expenses of the register; the cash counted is entered. Closing saves
-''' a CierresCaja record and marks those payments and movements with it, in one transaction.
+''' no closing has claimed yet. The cash expected is the opening float plus the payments in cash and
+''' the cash of its tickets plus the incomes less the expenses of the register; the cash counted is
+''' entered. Closing saves a CierresCaja record and marks those payments, movements and tickets with
+''' it, in one transaction.
 ''' </summary>
 <BlockableForm("TPV", "Cierre de Caja")>
 Public Class FrmCierreCaja
@@ -106,6 +107,13 @@ Public Class FrmCierreCaja
                 End While
             End Using
         End Using
+        ' The register's tickets no closing has claimed bring their own cash (Efectivo: handed over less change).
+        Dim Tickets As Object = Preferences.CurrentConection.ExecuteScalar(String.Format("SELECT ISNULL(SUM(Efectivo), 0) FROM {0}.Tickets WHERE Caja = @Caja AND CierreCaja IS NULL", Preferences.CurrentSchema), New SqlParameter("@Caja", TxtCaja.Text.Trim))
+        If Tickets Is Nothing Then
+            Tools.Tools.ShowDbErrorMessage()
+            Exit Sub
+        End If
+        Efectivo += CDec(Tickets)
 
         Dim Movimientos As Decimal = 0
         Dim SQL As String = String.Format("SELECT ID, Fecha, TipoMovimiento, Importe, Observaciones FROM {0}.MovsCaja WHERE Caja = @Caja AND CierreCaja IS NULL ORDER BY Fecha, ID", Preferences.CurrentSchema)
@@ -164,9 +172,9 @@ Public Class FrmCierreCaja
                     Exit Sub
                 End If
 
-                ' The payments and movements claimed are those listed: the register's ones that no
-                ' closing had claimed.
-                For Each Destino As String In {"Entregas", "MovsCaja"}
+                ' The payments, movements and tickets claimed are those counted: the register's ones that
+                ' no closing had claimed.
+                For Each Destino As String In {"Entregas", "MovsCaja", "Tickets"}
                     Dim SQL As String = String.Format("UPDATE {0}.{1} SET CierreCaja = @Cierre WHERE Caja = @Caja AND CierreCaja IS NULL", Preferences.CurrentSchema, Destino)
                     If Not Preferences.CurrentConection.ExecuteNonQuery(SQL, T, New IDataParameter() {New SqlParameter("@Cierre", TCierres.ID), New SqlParameter("@Caja", CajaCargada)}) Then
                         Tools.Tools.ShowDbErrorMessage()
