@@ -584,9 +584,9 @@ Namespace Data
         Public Overrides Function ToSQLClausule(iConn As IConn, DcTablas As Dictionary(Of String, String), Params As List(Of System.Data.Common.DbParameter)) As String
             ' An empty value adds no clause at all.
             If Resultado = String.Empty Then Return String.Empty
-            ' A value NULL or Not NULL (FrmEntregas' hidden "NO Contabilizado") tests the columns with IS whatever the
-            ' condition, as SearchComboBoxField does.
-            If Regex.IsMatch(CStr(Resultado), "^\s*(not\s+)?null\s*$", RegexOptions.IgnoreCase) AndAlso Fields.Count > 0 Then Return "(" & String.Join(" OR ", Fields.Select(Function(Campo) Campo & " IS " & CStr(Resultado).Trim)) & ")"
+            ' A value NULL or Not NULL tests the columns with IS under the other conditions too (FrmEntregas' hidden "NO
+            ' Contabilizado", Distinct), as SearchComboBoxField does.
+            If Condition <> SearchCondition.IS AndAlso Regex.IsMatch(CStr(Resultado), "^\s*(not\s+)?null\s*$", RegexOptions.IgnoreCase) AndAlso Fields.Count > 0 Then Return "(" & String.Join(" OR ", Fields.Select(Function(Campo) Campo & " IS " & CStr(Resultado).Trim)) & ")"
             'Primero se separan los elementos opcionales (OR)
             Dim dcFiltroExc As New List(Of String)
             ' '?' separates OR groups and '&' separates AND terms, so neither character can be
