@@ -743,31 +743,61 @@ Public Class TesoreriaTests
         End Try
     End Sub
 
-    ''' <summary>A ticket of client W00001 at that till paid in cash (handed over, change), written through its data class; gives its ID.</summary>
-    Private Shared Function Ticket(Caja As String, Entregado As Decimal, Cambio As Decimal) As String
-        Using T As New FENLEREN.Data.Movimientos.Almacen.Tickets
-            T.Clear()
-            T.Item("Cliente") = "W00001"
-            T.Item("Almacen") = "01"
-            T.Caja = Caja
-            T.Item("Total") = Entregado - Cambio
-            T.Item("Pagado") = Entregado - Cambio
-            T.Entrega = Entregado
-            T.Cambio = Cambio
-            Assert.True(T.Update(), T.ICONN.LastErrorMsg?.Message)
-            Return T.ID
+    ''' <summary>
+    ''' A ticket of client W00001 at that till made in FrmTickets (one line of article W0001 at that price, 21% VAT) and paid
+    ''' in cash in DlgCobroTicket with what is handed over; gives its ID.
+    ''' </summary>
+    Private Shared Function Ticket(Caja As String, Precio As Decimal, Entregado As Decimal) As String
+        Using Art As New FENLEREN.Data.Maestros.Articulos.Articulos
+            If Not Art.Read("W0001") OrElse Not Art.Found Then
+                Art.Clear()
+                Art.ID = "W0001"
+                Art.Item("Nombre") = "ARTICULO TESORERIA"
+                Art.Item("IVA") = "01"
+                Art.Item("UndMedida") = "01"
+                Art.Item("UndMedidaVenta") = "01"
+                Art.Item("UndMedidaCompra") = "01"
+                Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+            End If
         End Using
+        Dim F = DirectCast(AbreVentana("MnuTickets"), Pribeza.WinForms.DataForm)
+        Dim Msgs As New List(Of String)
+        Try
+            ConMensajes(Sub()
+                            Escribe(F, F.IDTextBox.Name, "")
+                            Escribe(F, "TxtCliente", "W00001")
+                            Escribe(F, "TxtVendedor", "001")
+                            Escribe(F, "TxtAlmacen", "01")
+                            Escribe(F, "TxtCaja", Caja)
+                            Dim G = Ctl(Of Pribeza.WinForms.DGV)(F, "DgvArticulos")
+                            Celda(G, 0, "ClArticulo", "W0001")
+                            Celda(G, 0, "ClPrecio", Precio)
+                            Assert.True(F.Save(), F.DB.ICONN.LastErrorMsg?.Message)
+                        End Sub, Msgs,
+                        Function(Dlg)
+                            If Dlg.GetType.Name <> "DlgCobroTicket" Then Return False
+                            DirectCast(Dlg.GetType.GetField("TxtEfectivo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Dlg), Pribeza.WinForms.NumericTextBox).Value = Entregado
+                            Dlg.AcceptButton.PerformClick()
+                            Return True
+                        End Function)
+            Assert.Equal(Entregado, CDec(Sql("SELECT Entrega FROM {E}.Tickets WHERE ID = @p0", F.DB.ID)))
+            Return F.DB.ID
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            Cerrar(F)
+        End Try
     End Function
 
     ''' <summary>
-    ''' The close of till W9 (FrmCierreCaja) counts its two cash tickets (15 and 8), its cash payment on account (30) and
-    ''' its expense (4), and marks the tickets with the close.
+    ''' The close of till W9 (FrmCierreCaja) counts its two cash tickets (15 and 8, from 20 and 10 handed over), its cash
+    ''' payment on account (30) and its expense (4), and marks the tickets with the close.
     ''' </summary>
     <Fact>
     Public Sub ElCierreDeCajaCuentaYMarcaLosTickets()
         Inicio()
         CajaW("W9")
-        Dim Tickets = {Ticket("W9", 20D, 5D), Ticket("W9", 10D, 2D)}
+        Dim Tickets = {Ticket("W9", 15D, 20D), Ticket("W9", 8D, 10D)}
         Entrega("W9", Today, 30D)
         Using M As New FENLEREN.Data.Movimientos.Tesoreria.MovsCaja
             M.Clear()
