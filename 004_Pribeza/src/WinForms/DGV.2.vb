@@ -93,19 +93,30 @@ Partial Public Class DGV
     Public Sub LoadData(ParentDataTable As Pribeza.Data.DataTable) Implements IDbGrid.LoadData
         If DataTable Is Nothing Then Exit Sub
         For Each Campo As Pribeza.Data.DbField In DataTable.FieldCollection.GetForeignKeyList()
-            Campo.After = If(ParentDataTable Is Nothing, Nothing, DelPadre(ParentDataTable, Campo))
+            Campo.After = Nothing
         Next
+        If ParentDataTable IsNot Nothing Then DelPadre(ParentDataTable)
         LoadData()
     End Sub
 
     ''' <summary>
-    ''' The value a line's foreign key takes from its parent: a key named as a key field of the parent (Ejercicio
-    ''' beside the parent's ID) takes that field's value, any other the parent's ID.
+    ''' The line's foreign keys that hold the parent's key take it: a key named as a key field of the parent
+    ''' (Ejercicio beside the parent's ID, Cliente beside a branch's ID) takes that field's value, the first of the
+    ''' others the parent's ID; any further one (Variante beside an article's Articulo, Delegacion beside a
+    ''' customer's Cliente) holds another record's key and keeps its own value.
     ''' </summary>
-    Private Shared Function DelPadre(Padre As Pribeza.Data.DataTable, Campo As Pribeza.Data.DbField) As Object
-        Dim Clave As Pribeza.Data.DbField = Padre.FieldCollection.GetKeyList().FirstOrDefault(Function(K) K.FieldName = Campo.FieldName)
-        Return If(Clave IsNot Nothing, Clave.After, Padre.ID)
-    End Function
+    Private Sub DelPadre(Padre As Pribeza.Data.DataTable)
+        Dim ConID As Boolean = False
+        For Each Campo As Pribeza.Data.DbField In DataTable.FieldCollection.GetForeignKeyList()
+            Dim Clave As Pribeza.Data.DbField = Padre.FieldCollection.GetKeyList().FirstOrDefault(Function(K) K.FieldName = Campo.FieldName)
+            If Clave IsNot Nothing Then
+                Campo.After = Clave.After
+            ElseIf Not ConID Then
+                Campo.After = Padre.ID
+                ConID = True
+            End If
+        Next
+    End Sub
 
     ''' <summary>
     ''' Carga las filas de DataTable con el valor actual de sus claves foráneas, claves y filtros,
@@ -193,11 +204,7 @@ Partial Public Class DGV
             If String.IsNullOrEmpty(Campo) Then Continue For
             DataTable(Campo) = Fila.Cells(c).DataValue
         Next
-        If ParentDataTable IsNot Nothing Then
-            For Each Clave As Pribeza.Data.DbField In DataTable.FieldCollection.GetForeignKeyList()
-                Clave.After = DelPadre(ParentDataTable, Clave)
-            Next
-        End If
+        If ParentDataTable IsNot Nothing Then DelPadre(ParentDataTable)
         If DataTable.FieldCollection.ContainsKey("SortIndex") Then DataTable("SortIndex") = Posicion
     End Sub
 
@@ -260,11 +267,7 @@ Partial Public Class DGV
             If DataTable.Found Then
                 If Not DataTable.CopyTo(String.Empty, Transaction, False, Nothing) Then Return False
             End If
-            If ParentDataTable IsNot Nothing Then
-                For Each Clave As Pribeza.Data.DbField In DataTable.FieldCollection.GetForeignKeyList()
-                    Clave.After = DelPadre(ParentDataTable, Clave)
-                Next
-            End If
+            If ParentDataTable IsNot Nothing Then DelPadre(ParentDataTable)
             If Not DataTable.Update(Transaction) Then Return False
         Next
         Return True
