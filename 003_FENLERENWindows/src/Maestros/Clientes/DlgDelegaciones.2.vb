@@ -273,7 +273,7 @@ Namespace Maestros.Clientes
             Me.LblTipoPortes.Text = "Tipo de portes"
             Me.LblTipoPortes.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
             Me.CmbTipoPortes.BackColor = System.Drawing.Color.Empty
-            Me.CmbTipoPortes.ContentType = Pribeza.WinForms.DbContentType.String
+            Me.CmbTipoPortes.ContentType = Pribeza.WinForms.DbContentType.Index
             Me.CmbTipoPortes.DataBaseField = "TipoPortes"
             Me.CmbTipoPortes.DataBaseValue = -1
             Me.CmbTipoPortes.Dock = System.Windows.Forms.DockStyle.Fill

@@ -582,7 +582,7 @@ Partial Public Class DlgDelegaciones
         'CmbPlantillaPresupuesto
         '
         Me.CmbPlantillaPresupuesto.BackColor = System.Drawing.Color.Empty
-        Me.CmbPlantillaPresupuesto.ContentType = Pribeza.WinForms.DbContentType.Numeric
+        Me.CmbPlantillaPresupuesto.ContentType = Pribeza.WinForms.DbContentType.NullForeignKey
         Me.CmbPlantillaPresupuesto.DataBaseField = "PlantillaPresupuesto"
         Me.CmbPlantillaPresupuesto.DataBaseValue = Nothing
         Me.CmbPlantillaPresupuesto.Dock = System.Windows.Forms.DockStyle.Fill
@@ -604,7 +604,7 @@ Partial Public Class DlgDelegaciones
         'CmbPlantillaPedido
         '
         Me.CmbPlantillaPedido.BackColor = System.Drawing.Color.Empty
-        Me.CmbPlantillaPedido.ContentType = Pribeza.WinForms.DbContentType.Numeric
+        Me.CmbPlantillaPedido.ContentType = Pribeza.WinForms.DbContentType.NullForeignKey
         Me.CmbPlantillaPedido.DataBaseField = "PlantillaPedido"
         Me.CmbPlantillaPedido.DataBaseValue = Nothing
         Me.CmbPlantillaPedido.Dock = System.Windows.Forms.DockStyle.Fill
@@ -626,7 +626,7 @@ Partial Public Class DlgDelegaciones
         'CmbPlantillaAlbaran
         '
         Me.CmbPlantillaAlbaran.BackColor = System.Drawing.Color.Empty
-        Me.CmbPlantillaAlbaran.ContentType = Pribeza.WinForms.DbContentType.Numeric
+        Me.CmbPlantillaAlbaran.ContentType = Pribeza.WinForms.DbContentType.NullForeignKey
         Me.CmbPlantillaAlbaran.DataBaseField = "PlantillaAlbaran"
         Me.CmbPlantillaAlbaran.DataBaseValue = Nothing
         Me.CmbPlantillaAlbaran.Dock = System.Windows.Forms.DockStyle.Fill
@@ -648,7 +648,7 @@ Partial Public Class DlgDelegaciones
         'CmbPlantillaFactura
         '
         Me.CmbPlantillaFactura.BackColor = System.Drawing.Color.Empty
-        Me.CmbPlantillaFactura.ContentType = Pribeza.WinForms.DbContentType.Numeric
+        Me.CmbPlantillaFactura.ContentType = Pribeza.WinForms.DbContentType.NullForeignKey
         Me.CmbPlantillaFactura.DataBaseField = "PlantillaFactura"
         Me.CmbPlantillaFactura.DataBaseValue = Nothing
         Me.CmbPlantillaFactura.Dock = System.Windows.Forms.DockStyle.Fill
