@@ -15,10 +15,10 @@ Namespace WinForms
         ' (String), the position (Index), the item's code (ForeignKey) or the code or Nothing
         ' (NullForeignKey).
         Text = [String] : Cadena = [String] : Caracter = [String] : CharType = [String] : C = [String] : AlfaNumeric = [String]
-        DbString = [String] : DbText = [String] : LongString = [String] : LongText = [String] : MediumText = [String] : ShortString = [String]
+        DbString = [String] : DbText = [String] : LongString = [String] : MediumText = [String] : ShortString = [String]
         StringField = [String] : StringValue = [String] : TextValue = [String] : Textos = [String] : UnicodeText = [String]
         VarChar = [String] : s_string = [String] : StringDb = [String] : FreeText = [String] : Free = [String] : LiteralString = [String]
-        ReturnText = [String] : UpperCase = [String] : InitialCap_ON = [String] : InitialCap_OFF = [String] : EmployeeName = [String] : Simple = [String]
+        ReturnText = [String] : UpperCase = [String] : InitialCap_ON = [String] : InitialCap_OFF = [String] : Simple = [String]
         AutoWildCard = [String] : AutoDiccionario = [String] : Filtrado = [String] : SearchString = [String] : Value = [String] : AnyValue = [String]
         All = [String] : None = [String] : Ninguno = [String] : NoContent = [String] : Undefined = [String] : Otro = [String]
         Self = [String] : Separator = [String] : Tabulator = [String] : CustomContent = [String] : ExtendedCustomContent = [String] : Predefined = [String]
@@ -42,12 +42,17 @@ Namespace WinForms
         ' StringType: a list of plain strings whose position is the value (FrmTraspasosAlmacen's obsolescence
         ' filter, A.Obsoleto <= position, as Articulos' search has it with Discrete).
         StringType = Index
+        ' LongText: FrmEmpleados' driving licence types, a list of fixed items over the number Empleados_Carnet.Tipo, and
+        ' FrmExtracto's filters (read by their position).
+        LongText = Index
         Code = ForeignKey : SqlString = ForeignKey : Sql = ForeignKey : ID = ForeignKey : Key = ForeignKey : PrimaryKey = ForeignKey
         Lookup = ForeignKey : Relacion = ForeignKey : MasterTable = ForeignKey : Table = ForeignKey : Tabla = ForeignKey
         DataTable = ForeignKey : DbObject = ForeignKey : OjbectRelation = ForeignKey : SearchBox = ForeignKey : DbSearch = ForeignKey : CustomSearch = ForeignKey
         Numerical_ID = ForeignKey : String_IdString = ForeignKey : NameID = ForeignKey : CuentaContable = ForeignKey : Iva = ForeignKey
         Paises = ForeignKey : TipoNif = ForeignKey : SIITipoNif = ForeignKey : UnidadMedida = ForeignKey : Viasdato = ForeignKey : StringContent = ForeignKey
         Main = ForeignKey : Sequence = ForeignKey
+        ' EmployeeName: FrmEmpleados' lists over other tables' records (contract type, nationality, bank), each item's code.
+        EmployeeName = ForeignKey
         IsNull = NullForeignKey
         [Byte] = Index : Características = Index : [JOIN] = ForeignKey
     End Enum

@@ -16,6 +16,10 @@ Partial Public Class FrmEmpleados
         ' The contacts grid holds the contacts of the employee shown (Contactos.Empleado), as FrmClientes' holds the
         ' customer's: without the link its contacts were saved with no employee and not read back with it.
         TContactos.FieldCollection("Empleado").IsForeignKey = True
+        ' The lists over other tables' records are filled from them (contract types, countries, banks).
+        ClTipoContrato.LoadTable("Main", "TiposContratosLaborales", "Nombre")
+        CmbNacionalidad.LoadTable("Main", "Paises", "Nombre")
+        CmbBancoSwift.LoadTable("Main", "Bancos", "Nombre")
         MyBase.OnLoad(e)
     End Sub
 

@@ -816,7 +816,7 @@ Partial Class FrmExtracto
         Me.CmbRevisados.BackColor = System.Drawing.Color.Empty
         Me.CmbRevisados.ContentType = Pribeza.WinForms.DbContentType.LongText
         Me.CmbRevisados.DataBaseField = Nothing
-        Me.CmbRevisados.DataBaseValue = ""
+        Me.CmbRevisados.DataBaseValue = -1
         Me.CmbRevisados.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbRevisados.FocusedBackColor = System.Drawing.Color.Azure
         Me.CmbRevisados.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -835,7 +835,7 @@ Partial Class FrmExtracto
         Me.CmbPartidas.BackColor = System.Drawing.Color.Empty
         Me.CmbPartidas.ContentType = Pribeza.WinForms.DbContentType.LongText
         Me.CmbPartidas.DataBaseField = Nothing
-        Me.CmbPartidas.DataBaseValue = ""
+        Me.CmbPartidas.DataBaseValue = -1
         Me.CmbPartidas.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbPartidas.FocusedBackColor = System.Drawing.Color.Azure
         Me.CmbPartidas.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
