@@ -394,7 +394,7 @@ Partial Class FrmPictureViewer
         'CmbFormato
         '
         Me.CmbFormato.BackColor = System.Drawing.Color.Empty
-        Me.CmbFormato.ContentType = Pribeza.WinForms.DbContentType.Textos
+        Me.CmbFormato.ContentType = Pribeza.WinForms.DbContentType.Index
         Me.CmbFormato.DataBaseField = "ImageFormat"
         Me.CmbFormato.DataBaseValue = -1
         Me.CmbFormato.Dock = System.Windows.Forms.DockStyle.Fill

@@ -269,9 +269,9 @@ Public Class FrmPictureViewer
     End Sub
 
     Private Sub CmbFormato_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbFormato.SelectedIndexChanged
-        ' Skip while a record is loading so the stored bytes are not re-encoded, and skip index -1
-        ' when no format is selected.
-        If IsLoading OrElse CmbFormato.SelectedIndex < 0 Then Return
+        ' Skip while a record is loading so the stored bytes are not re-encoded, skip index -1
+        ' when no format is selected, and a format chosen before any picture.
+        If IsLoading OrElse CmbFormato.SelectedIndex < 0 OrElse PictureBox.Image Is Nothing Then Return
         ' Changing the format re-encodes the displayed image, so ImageData and the shown size
         ' follow the new choice before saving.
         ImageData = Imagenes.ProcessImage(CType(PictureBox.Image, Bitmap), CType(CByte(CmbFormato.SelectedIndex), ImageFormat))
