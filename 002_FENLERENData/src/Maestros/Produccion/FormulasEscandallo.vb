@@ -319,8 +319,8 @@ Namespace Maestros.Produccion
             e.AddRelation(Schema, "Articulos", "Articulo", "ID", Pribeza.Data.RelationType.Inner, "AR")
             Dim rel As SearchRelation
             ' Variantes is matched on two columns at once: Articulo to Articulo and Variante to
-            ' ID.
-            rel = e.AddRelation(Schema, "Variantes", RelationType.Inner, "VA")
+            ' ID; a formula of an article without variants is listed too (LeftJoin).
+            rel = e.AddRelation(Schema, "Variantes", RelationType.LeftJoin, "VA")
             rel.LeftFields.Add(New SearchRelationField("Articulo"))
             rel.LeftFields.Add(New SearchRelationField("Variante"))
             rel.RightFields.Add(New SearchRelationField("Articulo"))
