@@ -416,4 +416,191 @@ Public Class MaestrosTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Issue 33: an article with a price in its tariffs grid and a bar code is saved with the form's "Cambios
+    ''' guardados", and its lines are stored as the article's own (Variante NULL, as the form reads them back).
+    ''' </summary>
+    <Fact>
+    Public Sub UnArticuloConPrecioYCodigoDeBarrasSeGuardaSinVariante()
+        Dim Ventana = Abre("MnuArticulos")
+        Try
+            Assert.True(Codigo(Ventana, "MAR02"))
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "TUERCA"
+            Campo(Of Pribeza.WinForms.ComboBox)(Ventana, "CmbIVA").IdValue = "01"
+            Campo(Of Pribeza.WinForms.ComboBox)(Ventana, "CmbUdMedida").IdValue = "01"
+            Dim T = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DGVTarifas"), B = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DgvCodBarras")
+            Celda(T, 0, "CLTarifa", "01")
+            Celda(T, 0, "ClTarifaPrecio", 12.5D)
+            Celda(B, 0, "ClCodBarras", "8412345678905")
+            Dim Vistos = ConMensajes(Sub() Pulsa(Ventana, "CmdSave"))
+            Assert.Equal({"Cambios guardados: Los cambios se han guardado con éxito."}, Vistos)
+            For Each Tabla In {"TarifasArt WHERE PVP = 12.5", "CodBarras WHERE CodBarras = '8412345678905'"}
+                Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}." & Tabla & " AND Articulo = @p0 AND Variante IS NULL", Ventana.IDTextBox.Text)))
+            Next
+            Assert.True(Borra(Ventana))
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Issue 33: a customer's branches, each added from the Delegaciones toolbar (TsAddObra) in the branch window with
+    ''' its name, address and postal code, are stored under the customer and listed in LstObras.
+    ''' </summary>
+    <Fact>
+    Public Sub UnClienteAnadeYListaDosDelegaciones()
+        Dim Ventana = Abre("MnuClientes")
+        Try
+            Assert.True(Codigo(Ventana, "MC4"))
+            Dim Id = Ventana.IDTextBox.Text
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "ROSA"
+            Assert.True(Ventana.Save(), "El cliente no se guardó")
+            For Each Nombre In {"NORTE", "SUR"}
+                Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+                Dim Vistos = ConMensajes(Sub() Pulsa(Ventana, "TsAddObra"))
+                Dim Dlg = CType(Application.OpenForms.Cast(Of Form).Except(Antes).Single, BaseWindow)
+                Assert.Equal(Id, Campo(Of Control)(Dlg, "TxtCliente").Text)
+                Campo(Of Control)(Dlg, "TxtNombre").Text = Nombre
+                Campo(Of Control)(Dlg, "TxtDomicilio").Text = "CALLE " & Nombre
+                Campo(Of Control)(Dlg, "TxtCP").Text = "28001"
+                ConMensajes(Sub() Assert.True(Dlg.Save(), Dlg.DB.ICONN.LastErrorMsg?.Message), Vistos)
+                Assert.Empty(Vistos)
+                Programa.Cierra(Dlg)
+            Next
+            Assert.Equal({"NORTE", "SUR"}, Campo(Of ListView)(Ventana, "LstObras").Items.Cast(Of ListViewItem).Select(Function(I) I.SubItems(1).Text).OrderBy(Function(N) N))
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.Delegaciones WHERE Cliente = @p0 AND CP = '28001'", Id)))
+            Assert.True(Borra(Ventana))
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Issue 33: a contract type made in Recursos Humanos > Tipos de contrato is listed in an employee's contracts grid;
+    ''' the employee saved with a type B driving licence (stored as its position in the list) and such a contract shows
+    ''' both when read back.
+    ''' </summary>
+    <Fact>
+    Public Sub UnEmpleadoGuardaSuCarnetYUnContratoDeUnTipoCreado()
+        Dim Tipos = Abre("AutomatedMenuItem5")
+        Try
+            Assert.True(Codigo(Tipos, "M2"))
+            Campo(Of Control)(Tipos, "TxtDescripcion").Text = "OBRA Y SERVICIO"
+            Assert.True(Tipos.Save(), "El tipo de contrato no se guardó")
+        Finally
+            Cierra(Tipos)
+        End Try
+        Dim Ventana = Abre("MnuEmpleados")
+        Try
+            Assert.True(Codigo(Ventana, "ME2"))
+            Dim Id = Ventana.IDTextBox.Text
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "EVA"
+            Campo(Of Control)(Ventana, "TxtDNI").Text = "33333333"
+            Dim Carnets = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DgvCarnets"), Contratos = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DgvContratos")
+            Celda(Carnets, 0, "ClTipoCarnet", "B")
+            ' The row asks for both cells: the first one typed is left with the other still blank.
+            Celda(Contratos, 0, "ClContratoAlta", New Date(2026, 1, 15), False)
+            Celda(Contratos, 0, "ClTipoContrato", "OBRA Y SERVICIO")
+            Dim Vistos As New List(Of String), Ok As Boolean
+            ConMensajes(Sub() Ok = Ventana.Save(), Vistos)
+            Assert.True(Ok, String.Join(" | ", Vistos))
+            Assert.Equal(4, CInt(Sql("SELECT Tipo FROM {E}.Empleados_Carnet WHERE Empleado = @p0", Id)))
+            Ventana.ClearForm()
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal("B", CStr(Carnets.Rows(0).Cells(0).Value))
+            Assert.Equal("OBRA Y SERVICIO", Contratos.Rows(0).Cells(0).Value?.ToString)
+            Assert.True(Borra(Ventana))
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Issue 33: a PNG loaded into Editar imágenes de Artículo (TsReplaceImage, through Mono's file dialog) with the
+    ''' format list as it opens is shown, stored for the article and shown again when its code is typed back; a
+    ''' format chosen with no picture waits for one.
+    ''' </summary>
+    <Fact>
+    Public Sub LaImagenDeUnArticuloSeCargaSeGuardaYSeVuelveAVer()
+        Programa.VentanaPrincipal()
+        Articulo("MAR03", "ARANDELA")
+        Dim Ruta = IO.Path.Combine(IO.Path.GetTempPath, "M" & Guid.NewGuid.ToString("N") & ".png")
+        Using Bmp As New Drawing.Bitmap(8, 6)
+            Bmp.Save(Ruta, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim Fichero = Function(Dlg As Form) As Boolean
+                          Const Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                          Dim Dueño = Dlg.GetType.GetField("owner", Privado)?.GetValue(Dlg)
+                          DirectCast(GetType(FileDialog).GetField("fileNameComboBox", Privado).GetValue(Dueño), ComboBox).Text = Ruta
+                          DirectCast(GetType(FileDialog).GetField("openSaveButton", Privado).GetValue(Dueño), Button).PerformClick()
+                          Return True
+                      End Function
+        Dim Ventana = Abre("MnuImagenesArticulos")
+        Try
+            Assert.True(Codigo(Ventana, ""))
+            Escribe(Ventana, "TxtArticulo", "MAR03")
+            Dim Vistos = ConMensajes(Sub() Pulsa(Ventana, "TsReplaceImage"), Responde:=Fichero)
+            Dim Imagen = Campo(Of PictureBox)(Ventana, "PictureBox")
+            ' The file dialog and no message.
+            Assert.Equal({"DialogForm"}, Vistos)
+            Assert.NotNull(Imagen.Image)
+            ConMensajes(Sub() Assert.True(Ventana.Save(), Ventana.DB.ICONN.LastErrorMsg?.Message), Vistos)
+            Dim Id = Ventana.IDTextBox.Text
+            Assert.True(CInt(Sql("SELECT DATALENGTH(Imagen) FROM {E}.Imagenes WHERE ID = @p0 AND Articulo = 'MAR03'", Id)) > 0)
+            Ventana.ClearForm()
+            Assert.Null(Imagen.Image)
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal(New Drawing.Size(8, 6), Imagen.Image.Size)
+            Assert.True(Borra(Ventana))
+            ' A format chosen with no picture loaded waits for one.
+            Campo(Of ComboBox)(Ventana, "CmbFormato").SelectedIndex = 1
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Issue 33: the toolbar search of Fórmulas de Escandallo lists the formulas of articles without variants.
+    ''' </summary>
+    <Fact>
+    Public Sub LaBusquedaDeFormulasListaLasDeArticulosSinVariantes()
+        Programa.VentanaPrincipal()
+        For Each N In {"4", "5"}
+            Articulo("MAR0" & N, "PERNO " & N)
+            Using F As New FENLEREN.Data.Maestros.Produccion.FormulasEscandallo
+                F.Read("MF000" & N)
+                F.ID = "MF000" & N
+                F.Item("Articulo") = "MAR0" & N
+                F.Item("UndMedida") = "01"
+                F.Item("Nombre") = "FORMULA M" & N
+                Assert.True(F.Update(), F.ICONN.LastErrorMsg?.Message)
+            End Using
+        Next
+        Dim Ventana = Abre("MnuFormulasEscandallo")
+        Try
+            Dim Textos As New List(Of String)
+            ConMensajes(Sub() Pulsa(Ventana, "CmdSearch"), Responde:=Function(B)
+                                                                         Ctl(Of Button)(B, "CmdBuscar").PerformClick()
+                                                                         Textos.AddRange(Ctl(Of ListView)(B, "Lista").Items.Cast(Of ListViewItem).SelectMany(Function(I) I.SubItems.Cast(Of ListViewItem.ListViewSubItem)).Select(Function(S) S.Text))
+                                                                         Return False
+                                                                     End Function)
+            Assert.Contains("FORMULA M4", Textos)
+            Assert.Contains("FORMULA M5", Textos)
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>An article of the company (without variants), made through its data class.</summary>
+    Private Shared Sub Articulo(Id As String, Nombre As String)
+        Using Art As New FENLEREN.Data.Maestros.Articulos.Articulos
+            Art.Read(Id)
+            Art.ID = Id
+            Art.Item("Nombre") = Nombre
+            Art.Item("IVA") = "01"
+            Art.Item("UndMedida") = "01"
+            Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+        End Using
+    End Sub
+
 End Class
