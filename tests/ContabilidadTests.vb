@@ -381,45 +381,52 @@ Public Class ContabilidadTests
     <Fact>
     Public Sub ElModelo303EscribeSuFicheroParaLaAEAT()
         Inicio()
-        BancoT()
-        ' A folder of its own: the file dialog lists it, and later dialogs start there.
-        Dim Carpeta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "T303-" & Guid.NewGuid.ToString("N"))).FullName
-        Dim Ruta = IO.Path.Combine(Carpeta, "modelo303.txt")
-        ' The folder the program offers for tax files (its setting): the dialog opens there, an existing folder.
-        FENLEREN.Windows.Config.Config.PathExportacionModelosFiscales = Carpeta
-        Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
+        ' A year no other test uses (the working date in the status bar): no invoice fills the boxes typed here.
+        Dim FechaTrabajo = Campo(Of FENLEREN.Windows.Components.NumericTextBoxMenuItem)(VentanaPrincipal(), "TxtFechaTrabajo")
+        FechaTrabajo.DateValue = New Date(2023, 2, 10)
         Try
-            F.IDTextBox.Text = ""
-            Assert.True(F.IDTextBox.Validar())
-            Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbPeriodo").SelectedIndex = 0
-            Dim Casilla = Function(N As String) Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCasilla" & N)
-            For Each N In {"03", "06", "09", "11", "13", "15", "18", "21", "24", "26", "29", "31", "33", "35", "37", "39", "41", "42", "43", "44", "68", "70", "76", "77", "78"}
-                Casilla(N).Value = 0D
-            Next
-            Casilla("65").Value = 100D
-            Casilla("03").Value = 210D
-            Casilla("29").Value = 42D
-            Assert.Equal(168D, CDec(Casilla("71").Value))
-            Dim Exportar = Campo(Of ToolStrip)(F, "MainStrip").Items.OfType(Of ToolStripButton).First(Function(B) B.Text = "Exportar fichero para AEAT")
-            Dim Vistos = ConMensajes(Sub() Exportar.PerformClick(), Boton:="Sí|Yes", Responde:=
-                Function(Dlg)
-                    If TypeOf Dlg Is FENLEREN.Windows.Movimientos.Contabilidad.DlgDatos303 Then
-                        Miembro(Of System.Windows.Forms.TextBox)(Dlg, "TxtBanco").Text = "T901"
-                        Miembro(Of Button)(Dlg, "CmdAceptar").PerformClick()
-                        Return True
-                    End If
-                    Return Fichero(Dlg, Ruta)
-                End Function)
-            Assert.True(IO.File.Exists(Ruta), String.Join(" / ", Vistos))
-            Dim Texto = IO.File.ReadAllText(Ruta)
-            Dim Ej = Preferences.CurrentEjercicio
-            Assert.StartsWith("<T3030" & Ej & "1T0000>", Texto)
-            Assert.EndsWith("</T3030" & Ej & "1T0000>", Texto)
-            ' The result, 168.00, in box 71 of the last page (15 integer digits and 2 decimals).
-            Assert.Contains("000000000000168" & "00 ", Texto.Substring(Texto.IndexOf("<T30303000>")))
+            BancoT()
+            ' A folder of its own: the file dialog lists it, and later dialogs start there.
+            Dim Carpeta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "T303-" & Guid.NewGuid.ToString("N"))).FullName
+            Dim Ruta = IO.Path.Combine(Carpeta, "modelo303.txt")
+            ' The folder the program offers for tax files (its setting): the dialog opens there, an existing folder.
+            FENLEREN.Windows.Config.Config.PathExportacionModelosFiscales = Carpeta
+            Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
+            Try
+                F.IDTextBox.Text = ""
+                Assert.True(F.IDTextBox.Validar())
+                Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbPeriodo").SelectedIndex = 0
+                Dim Casilla = Function(N As String) Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCasilla" & N)
+                For Each N In {"03", "06", "09", "11", "13", "15", "18", "21", "24", "26", "29", "31", "33", "35", "37", "39", "41", "42", "43", "44", "68", "70", "76", "77", "78"}
+                    Casilla(N).Value = 0D
+                Next
+                Casilla("65").Value = 100D
+                Casilla("03").Value = 210D
+                Casilla("29").Value = 42D
+                Assert.Equal(168D, CDec(Casilla("71").Value))
+                Dim Exportar = Campo(Of ToolStrip)(F, "MainStrip").Items.OfType(Of ToolStripButton).First(Function(B) B.Text = "Exportar fichero para AEAT")
+                Dim Vistos = ConMensajes(Sub() Exportar.PerformClick(), Boton:="Sí|Yes", Responde:=
+                    Function(Dlg)
+                        If TypeOf Dlg Is FENLEREN.Windows.Movimientos.Contabilidad.DlgDatos303 Then
+                            Miembro(Of System.Windows.Forms.TextBox)(Dlg, "TxtBanco").Text = "T901"
+                            Miembro(Of Button)(Dlg, "CmdAceptar").PerformClick()
+                            Return True
+                        End If
+                        Return Fichero(Dlg, Ruta)
+                    End Function)
+                Assert.True(IO.File.Exists(Ruta), String.Join(" / ", Vistos))
+                Dim Texto = IO.File.ReadAllText(Ruta)
+                Dim Ej = Preferences.CurrentEjercicio
+                Assert.StartsWith("<T3030" & Ej & "1T0000>", Texto)
+                Assert.EndsWith("</T3030" & Ej & "1T0000>", Texto)
+                ' The result, 168.00, in box 71 of the last page (15 integer digits and 2 decimals).
+                Assert.Contains("000000000000168" & "00 ", Texto.Substring(Texto.IndexOf("<T30303000>")))
+            Finally
+                Cerrar(F)
+                IO.Directory.Delete(Carpeta, True)
+            End Try
         Finally
-            Cerrar(F)
-            IO.Directory.Delete(Carpeta, True)
+            FechaTrabajo.DateValue = Today
         End Try
     End Sub
 
@@ -786,37 +793,44 @@ Public Class ContabilidadTests
     <Fact>
     Public Sub ElModelo303TomaLasFacturasDeSuTrimestre()
         Inicio()
-        Dim Ej = Preferences.CurrentEjercicio
-        FacturaEmitidaDe("T99303", New Date(Ej, 8, 10), "B99303001", "CLIENTE 303 T", 1210D)
-        Sql("INSERT INTO {E}.FacturasRecibidas (ID, Ejercicio, FechaFactura, FechaValor, FechaContable, Nfra, ImporteBase, ImporteIVA, ImporteTotal) VALUES (@p0, @p1, @p2, @p2, @p2, @p0, 400, 84, 484);" &
-            " INSERT INTO {E}.DetalleFacturasRecibidas (ID, Ejercicio, FacturaRecibida, IDIva, BaseImponible, ImpIVA) VALUES (@p0, @p1, @p0, '01', 400, 84)", "T99304", Ej, New Date(Ej, 9, 20))
-        Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
+        ' A year no other test uses, set as the working date in the status bar: the quarter holds only these invoices.
+        Dim FechaTrabajo = Campo(Of FENLEREN.Windows.Components.NumericTextBoxMenuItem)(VentanaPrincipal(), "TxtFechaTrabajo")
+        FechaTrabajo.DateValue = New Date(2024, 8, 10)
         Try
-            F.IDTextBox.Text = ""
-            Assert.True(F.IDTextBox.Validar())
-            Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbPeriodo").SelectedIndex = 2
-            Dim Ok As Boolean
-            Dim Vistos = ConMensajes(Sub() Ok = F.Save())
-            Assert.True(Ok, String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
-            Dim Casilla = Function(N As String) CDec(Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCasilla" & N).Value)
-            Assert.Equal({1000D, 21D, 210D, 210D, 400D, 84D, 84D, 126D}, {"01", "02", "03", "27", "28", "29", "45", "71"}.Select(Casilla))
-            Assert.Equal(CInt(FENLEREN.Data.Movimientos.Contabilidad.TiposDeclaracionMod303.Ingreso), CInt(Sql("SELECT TipoDeclaracion FROM {E}.Modelo303 WHERE Ejercicio = @p0 AND ID = @p1", Ej, F.IDTextBox.Text)))
-            For Each Lista In {("LstEmitidas", "T99303"), ("LstRecibidas", "T99304")}
-                Dim L = Ctl(Of Pribeza.WinForms.ListView)(F, Lista.Item1)
-                Assert.Equal({Lista.Item2}, Enumerable.Range(0, L.VirtualListSize).Select(Function(i) L.GetVirtualItem(i).Text.Trim))
+            Dim Ej = Preferences.CurrentEjercicio
+            FacturaEmitidaDe("T99303", New Date(Ej, 8, 10), "B99303001", "CLIENTE 303 T", 1210D)
+            Sql("INSERT INTO {E}.FacturasRecibidas (ID, Ejercicio, FechaFactura, FechaValor, FechaContable, Nfra, ImporteBase, ImporteIVA, ImporteTotal) VALUES (@p0, @p1, @p2, @p2, @p2, @p0, 400, 84, 484);" &
+                " INSERT INTO {E}.DetalleFacturasRecibidas (ID, Ejercicio, FacturaRecibida, IDIva, BaseImponible, ImpIVA) VALUES (@p0, @p1, @p0, '01', 400, 84)", "T99304", Ej, New Date(Ej, 9, 20))
+            Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
+            Try
+                F.IDTextBox.Text = ""
+                Assert.True(F.IDTextBox.Validar())
+                Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbPeriodo").SelectedIndex = 2
+                Dim Ok As Boolean
+                Dim Vistos = ConMensajes(Sub() Ok = F.Save())
+                Assert.True(Ok, String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+                Dim Casilla = Function(N As String) CDec(Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCasilla" & N).Value)
+                Assert.Equal({1000D, 21D, 210D, 210D, 400D, 84D, 84D, 126D}, {"01", "02", "03", "27", "28", "29", "45", "71"}.Select(Casilla))
+                Assert.Equal(CInt(FENLEREN.Data.Movimientos.Contabilidad.TiposDeclaracionMod303.Ingreso), CInt(Sql("SELECT TipoDeclaracion FROM {E}.Modelo303 WHERE Ejercicio = @p0 AND ID = @p1", Ej, F.IDTextBox.Text)))
+                For Each Lista In {("LstEmitidas", "T99303"), ("LstRecibidas", "T99304")}
+                    Dim L = Ctl(Of Pribeza.WinForms.ListView)(F, Lista.Item1)
+                    Assert.Equal({Lista.Item2}, Enumerable.Range(0, L.VirtualListSize).Select(Function(i) L.GetVirtualItem(i).Text.Trim))
+                Next
+            Finally
+                Cerrar(F)
+            End Try
+            For Each Factura In {("MnuFactEmi", "T99303"), ("MnuFactRecb", "T99304")}
+                Dim Fa As DataForm = CType(AbreVentana(Factura.Item1), DataForm)
+                Try
+                    Escribe(Fa, Fa.IDTextBox.Name, Factura.Item2)
+                    Assert.True(Ctl(Of System.Windows.Forms.TextBox)(Fa, "TxtFactura").ReadOnly, Factura.Item2)
+                Finally
+                    Cerrar(Fa)
+                End Try
             Next
         Finally
-            Cerrar(F)
+            FechaTrabajo.DateValue = Today
         End Try
-        For Each Factura In {("MnuFactEmi", "T99303"), ("MnuFactRecb", "T99304")}
-            Dim Fa As DataForm = CType(AbreVentana(Factura.Item1), DataForm)
-            Try
-                Escribe(Fa, Fa.IDTextBox.Name, Factura.Item2)
-                Assert.True(Ctl(Of System.Windows.Forms.TextBox)(Fa, "TxtFactura").ReadOnly, Factura.Item2)
-            Finally
-                Cerrar(Fa)
-            End Try
-        Next
     End Sub
 
     ''' <summary>
