@@ -1,4 +1,4 @@
-Imports Xunit
+﻿Imports Xunit
 Imports System.Windows.Forms
 Imports Pribeza.WinForms
 Imports FENLEREN.Data.GlobalCompoments
@@ -142,28 +142,34 @@ Public Class ContabilidadTests
         Dim Tr = Preferences.CurrentConection.NewTransaction
         Assert.True(Preferences.CurrentEmpresa.Update(Tr), Preferences.CurrentConection.LastErrorMsg?.Message)
         Tr.Commit()
-        Dim Serie As String = "TS" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
-        FacturaEmitida("T99101", Serie & "-1", "A87654321", "CLIENTE T SA", "Venta T")
-        ' No description of the operation: the agency refuses the record.
-        FacturaEmitida("T99102", Serie & "-2", "A87654321", "CLIENTE T SA", "")
-
+        Dim Serie As String = ""
         Dim F As Form = AbreVentana("MnuSII")
         Dim R As New Respuesta("Aceptar")
         Dim Buscar = Sub() F.GetType.GetMethod("DoSearch", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, New Object() {False})
+        Dim Estado = Function(N As String) Escalar("SELECT Estado FROM {0}.SII WHERE TipoRegistro = 0 AND Nfra = '" & N & "'")
         Try
-            Buscar()
             Dim L = Control(Of Pribeza.WinForms.ListView)(F, "LstFacturasEmitidas")
-            For i As Integer = 0 To L.VirtualListSize - 1
-                If CStr(L.GetVirtualValue(i, "NFra")).StartsWith(Serie) Then L.SetVirtualItemCheck(i, True)
+            ' Mono's TLS client now and then loses a send in a full run (the stand-in sees the handshake cut, or
+            ' answers and the client waits till its time-out): the program then stores and shows nothing, and the
+            ' user sends again. Sent again as two new invoices, as the agency may have taken the first two.
+            For Intento As Integer = 1 To 2
+                Serie = "TS" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+                FacturaEmitida("T9910" & (2 * Intento - 1), Serie & "-1", "A87654321", "CLIENTE T SA", "Venta T")
+                ' No description of the operation: the agency refuses the record.
+                FacturaEmitida("T9910" & (2 * Intento), Serie & "-2", "A87654321", "CLIENTE T SA", "")
+                Buscar()
+                For i As Integer = 0 To L.VirtualListSize - 1
+                    If CStr(L.GetVirtualValue(i, "NFra")).StartsWith(Serie) Then L.SetVirtualItemCheck(i, True)
+                Next
+                Assert.Equal(2, L.VirtualCheckedIndices.Count)
+                ' The clients of earlier sends, which the program leaves open, are finalized first: Mono may abort their
+                ' connections, and with them one a send is using (seen at the stand-in as a reset or an end of stream).
+                GC.Collect() : GC.WaitForPendingFinalizers()
+                Control(Of ToolStrip)(F, "MainToolStrip").Items.Find("TsEnviarDatos", True).First.PerformClick()
+                Application.DoEvents()
+                If Estado(Serie & "-1") IsNot Nothing Then Exit For
             Next
-            Assert.Equal(2, L.VirtualCheckedIndices.Count)
-            ' The clients of earlier sends, which the program leaves open, are finalized first: Mono may abort their
-            ' connections, and with them one a send is using (seen at the stand-in as a reset or an end of stream).
-            GC.Collect() : GC.WaitForPendingFinalizers()
-            Control(Of ToolStrip)(F, "MainToolStrip").Items.Find("TsEnviarDatos", True).First.PerformClick()
-            Application.DoEvents()
 
-            Dim Estado = Function(N As String) Escalar("SELECT Estado FROM {0}.SII WHERE TipoRegistro = 0 AND Nfra = '" & N & "'")
             Assert.True(Estado(Serie & "-1") IsNot Nothing, String.Join(" / ", R.Todos))
             Assert.Equal(CInt(FENLEREN.Data.Movimientos.Contabilidad.EstadosSII.Aceptada), CInt(Estado(Serie & "-1")))
             Assert.Equal(CInt(FENLEREN.Data.Movimientos.Contabilidad.EstadosSII.Rechazada), CInt(Estado(Serie & "-2")))

@@ -1,4 +1,4 @@
-Imports Xunit
+﻿Imports Xunit
 Imports System.Security.Cryptography.X509Certificates
 Imports FENLEREN.SII
 Imports FENLEREN.SII.Emitidas
@@ -12,24 +12,30 @@ Public Class SiiTests
     <Fact>
     Public Sub EnviaFacturasEmitidasYLeeElEstadoDeCadaRegistro()
         Dim Cert As New X509Certificate2(Environment.GetEnvironmentVariable("SII_CERTIFICADO"), "x")
-        Dim Numero As String = "T-" & Guid.NewGuid.ToString("N").Substring(0, 8)
-        Dim Envio As New SiiEmitidas With {.NifTitular = "B12345678", .NombreTitular = "EMPRESA DE PRUEBA"}
+        ' Mono's TLS client now and then loses a send in a full run (the stand-in sees the handshake cut, or answers and
+        ' the client waits till its time-out, SinRespuesta): sent again, as new invoices, as the agency may have taken them.
+        Dim Numero As String = "", Envio As SiiEmitidas = Nothing, Completa As FactEmi = Nothing, SinNif As FactEmi = Nothing, R As Respuesta = Nothing
+        For Intento As Integer = 1 To 2
+            Numero = "T-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+            Envio = New SiiEmitidas With {.NifTitular = "B12345678", .NombreTitular = "EMPRESA DE PRUEBA"}
 
-        Dim Completa As FactEmi = Envio.CreateFactura(2026, 12)
-        Completa.Numero = Numero & "-1" : Completa.Fecha = New Date(2026, 12, 1)
-        Completa.NifCliente = "A87654321" : Completa.NombreCliente = "CLIENTE SA"
-        Completa.Descripcion = "Venta" : Completa.ImporteTotal = 121D
-        Completa.AddIva(100D, 21D, 21D)
+            Completa = Envio.CreateFactura(2026, 12)
+            Completa.Numero = Numero & "-1" : Completa.Fecha = New Date(2026, 12, 1)
+            Completa.NifCliente = "A87654321" : Completa.NombreCliente = "CLIENTE SA"
+            Completa.Descripcion = "Venta" : Completa.ImporteTotal = 121D
+            Completa.AddIva(100D, 21D, 21D)
 
-        Dim SinNif As FactEmi = Envio.CreateFactura(2026, 12)
-        SinNif.Numero = Numero & "-2" : SinNif.Fecha = New Date(2026, 12, 1)
-        SinNif.Descripcion = "Venta" : SinNif.ImporteTotal = 121D
-        SinNif.AddIva(100D, 21D, 21D)
+            SinNif = Envio.CreateFactura(2026, 12)
+            SinNif.Numero = Numero & "-2" : SinNif.Fecha = New Date(2026, 12, 1)
+            SinNif.Descripcion = "Venta" : SinNif.ImporteTotal = 121D
+            SinNif.AddIva(100D, 21D, 21D)
 
-        ' The clients of earlier sends, which the program leaves open, are finalized first: Mono may abort their
-        ' connections, and with them one a send is using (seen at the stand-in as a reset or an end of stream).
-        GC.Collect() : GC.WaitForPendingFinalizers()
-        Dim R As Respuesta = Envio.Send(Cert)
+            ' The clients of earlier sends, which the program leaves open, are finalized first: Mono may abort their
+            ' connections, and with them one a send is using (seen at the stand-in as a reset or an end of stream).
+            GC.Collect() : GC.WaitForPendingFinalizers()
+            R = Envio.Send(Cert)
+            If R.EstadoEnvio <> Respuesta.Estados.SinRespuesta Then Exit For
+        Next
         Assert.Equal(Respuesta.Estados.Parcial, R.EstadoEnvio)
         Assert.False(String.IsNullOrEmpty(R.CSV))
         Assert.Equal(SumFactEmi.EstadoRegistroType.Correcto, Completa.Estado)
@@ -43,8 +49,12 @@ Public Class SiiTests
         Repetida.NifCliente = "A87654321" : Repetida.NombreCliente = "CLIENTE SA"
         Repetida.Descripcion = "Venta" : Repetida.ImporteTotal = 121D
         Repetida.AddIva(100D, 21D, 21D)
-        GC.Collect() : GC.WaitForPendingFinalizers()
-        Dim R2 As Respuesta = Otra.Send(Cert)
+        Dim R2 As Respuesta = Nothing
+        For Intento As Integer = 1 To 2
+            GC.Collect() : GC.WaitForPendingFinalizers()
+            R2 = Otra.Send(Cert)
+            If R2.EstadoEnvio <> Respuesta.Estados.SinRespuesta Then Exit For
+        Next
         Assert.True(Repetida.ErrNumber = "3000", R2.EstadoEnvio.ToString & ": " & R2.MensajeError)
     End Sub
 

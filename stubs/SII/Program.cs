@@ -158,8 +158,8 @@ public static class Program
             if (c > 0) headers[line[..c].Trim()] = line[(c + 1)..].Trim();
         }
         string[] parts = requestLine.Split(' ');
-        if (headers.TryGetValue("Expect", out var expect) && expect.Equals("100-continue", StringComparison.OrdinalIgnoreCase))
-            await Write(s, "HTTP/1.1 100 Continue\r\n\r\n");
+        // No interim "100 Continue" for an Expect: 100-continue (a server may leave it out): Mono's client sends its body
+        // without waiting for it, and then has only the one answer to read.
         byte[] body = await ReadBody(s, headers);
         // Each answer closes its connection: the program makes a client for each send and never closes it, and Mono
         // may abort such a client's pooled connection while the next send is using it (seen as a reset in a full run).
