@@ -807,6 +807,7 @@ Public Class ContabilidadTests
             FacturaEmitidaDe("T99303", New Date(Ej, 8, 10), "B99303001", "CLIENTE 303 T", 1210D)
             Sql("INSERT INTO {E}.FacturasRecibidas (ID, Ejercicio, FechaFactura, FechaValor, FechaContable, Nfra, ImporteBase, ImporteIVA, ImporteTotal) VALUES (@p0, @p1, @p2, @p2, @p2, @p0, 400, 84, 484);" &
                 " INSERT INTO {E}.DetalleFacturasRecibidas (ID, Ejercicio, FacturaRecibida, IDIva, BaseImponible, ImpIVA) VALUES (@p0, @p1, @p0, '01', 400, 84)", "T99304", Ej, New Date(Ej, 9, 20))
+            Dim Id303 As String = ""
             Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
             Try
                 F.IDTextBox.Text = ""
@@ -815,6 +816,7 @@ Public Class ContabilidadTests
                 Dim Ok As Boolean
                 Dim Vistos = ConMensajes(Sub() Ok = F.Save())
                 Assert.True(Ok, String.Join(" / ", Vistos) & Preferences.CurrentConection.LastErrorMsg?.Message)
+                Id303 = F.IDTextBox.Text
                 Dim Casilla = Function(N As String) CDec(Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCasilla" & N).Value)
                 Assert.Equal({1000D, 21D, 210D, 210D, 400D, 84D, 84D, 126D}, {"01", "02", "03", "27", "28", "29", "45", "71"}.Select(Casilla))
                 Assert.Equal(CInt(FENLEREN.Data.Movimientos.Contabilidad.TiposDeclaracionMod303.Ingreso), CInt(Sql("SELECT TipoDeclaracion FROM {E}.Modelo303 WHERE Ejercicio = @p0 AND ID = @p1", Ej, F.IDTextBox.Text)))
@@ -834,6 +836,17 @@ Public Class ContabilidadTests
                     Cerrar(Fa)
                 End Try
             Next
+            ' Deleted, the return lets its invoices go, for the return made again.
+            F = CType(AbreVentana("MnuMod303Actual"), DataForm)
+            Try
+                Escribe(F, F.IDTextBox.Name, Id303)
+                Using R As New Respuesta("Yes|Sí")
+                    Assert.True(F.Delete(), Preferences.CurrentConection.LastErrorMsg?.Message)
+                End Using
+            Finally
+                Cerrar(F)
+            End Try
+            Assert.Equal(2, CInt(Sql("SELECT (SELECT COUNT(*) FROM {E}.FacturasEmitidas WHERE ID = 'T99303' AND IdModelo303 IS NULL) + (SELECT COUNT(*) FROM {E}.FacturasRecibidas WHERE ID = 'T99304' AND IdModelo303 IS NULL)")))
         Finally
             FechaTrabajo.DateValue = Today
         End Try

@@ -663,3 +663,15 @@ BEGIN
 		WHERE EXISTS (SELECT 1 FROM @Filas F WHERE F.Ejercicio = M.Ejercicio AND F.ID = M.ID)
 END
 GO
+-- A return deleted lets its invoices go, for another return of their period.
+CREATE TRIGGER CODEMP.TR_Modelo303_Borrado ON CODEMP.Modelo303
+AFTER DELETE
+AS
+BEGIN
+	SET NOCOUNT ON
+	UPDATE F SET EjModelo303 = NULL, IdModelo303 = NULL
+		FROM CODEMP.FacturasEmitidas F INNER JOIN deleted D ON D.Ejercicio = F.EjModelo303 AND D.ID = F.IdModelo303
+	UPDATE F SET EjModelo303 = NULL, IdModelo303 = NULL
+		FROM CODEMP.FacturasRecibidas F INNER JOIN deleted D ON D.Ejercicio = F.EjModelo303 AND D.ID = F.IdModelo303
+END
+GO
