@@ -383,6 +383,40 @@ Public Class HandlersAlmacenTests
     End Sub
 
     ''' <summary>
+    ''' FrmRegularizacionesAlmacen, the company not keeping a warehouse per line: a line counted at 25 in the header's Q1
+    ''' (50 in stock) follows a new header warehouse Q2 (10 in stock) without a question (TxtAlmacen.Validating) and takes
+    ''' Q2's stock, so the count saved leaves Q2 with 25 and Q1 with its 50.
+    ''' </summary>
+    <Fact>
+    Public Sub RegularizacionSigueAlNuevoAlmacenConSuStock()
+        CreaMaestros()
+        Sql("DELETE FROM {E}.Existencias WHERE Articulo = @p0", "Q0002")
+        Sql("INSERT INTO {E}.Existencias (Articulo, Almacen, Stock, PMP) VALUES (@p0, @p1, 50, 1)", "Q0002", "Q1")
+        Sql("INSERT INTO {E}.Existencias (Articulo, Almacen, Stock, PMP) VALUES (@p0, @p1, 10, 1)", "Q0002", "Q2")
+        Dim F = AbreVentana("MnuRegularizacionesAlmacén")
+        Try
+            Dim Vistos = ConMensajes(Sub()
+                                         Escribe(F, DirectCast(F, DataForm).IDTextBox.Name, "QREG02")
+                                         Escribe(F, "TxtFecha", "10/12/2026")
+                                         Escribe(F, "TxtAlmacen", "Q1")
+                                         Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                                         Assert.True(Celda(G, 0, "ClArticulo", "Q0002"))
+                                         Assert.True(Celda(G, 0, "CLStockReal", 25D))
+                                         Escribe(F, "TxtAlmacen", "Q2")
+                                         Assert.Equal("Q2", CStr(Valor(G, 0, "ClAlmacen")).Trim)
+                                         Assert.Equal(10D, CDec(Valor(G, 0, "ClStockOrd")))
+                                         Assert.Equal(15D, CDec(Valor(G, 0, "ClDiferencia")))
+                                         Assert.True(DirectCast(F, DataForm).Save(), DirectCast(F, DataForm).DB.ICONN.LastErrorMsg?.Message)
+                                     End Sub)
+            Assert.True(Vistos.Count = 0, String.Join(" | ", Vistos))
+            Assert.Equal(25D, CDec(Sql("SELECT Stock FROM {E}.Existencias WHERE Articulo = @p0 AND Almacen = @p1", "Q0002", "Q2")))
+            Assert.Equal(50D, CDec(Sql("SELECT Stock FROM {E}.Existencias WHERE Articulo = @p0 AND Almacen = @p1", "Q0002", "Q1")))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' FrmPartesProduccion: a warehouse that doesn't exist is refused with its message and a good one clears it
     ''' (ValidationFails, Validated); component lines typed in the grid get their name (CellValidating) and total, which
     ''' the net cost follows (CellValueChanged), a by-product's value is taken off it, and a removed component line

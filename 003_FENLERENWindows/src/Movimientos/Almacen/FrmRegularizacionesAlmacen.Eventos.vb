@@ -340,6 +340,10 @@ Namespace Movimientos.Almacen
                                 ' The location is looked up again for the line's article in the new
                                 ' warehouse.
                                 .Cells(i_Ubicacion).Value = FENLEREN.Data.Cache.Cache.Articulos.Ubicacion(CStr(.Cells(i_Articulo).Value), Me.TAlmacenes.ID)
+
+                                ' The recorded stock and the difference follow the new warehouse, as in CellValueChanged.
+                                .Cells(ClStockOrd).Value = TArticulos.GetStock(.Cells(i_Articulo).Value, .Cells(i_IdAlmacen).Value, .Cells(i_Variante).Value, .Cells(i_Ubicacion).Value, .Cells(i_Lote).Value)
+                                .Cells(ClDiferencia).Value = .Cells(CLStockReal).Value - .Cells(ClStockOrd).Value
                             End If
                         End With
                     Next
