@@ -444,6 +444,62 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>
+    ''' Issue 33: in a company that manages variants, a variant's tariff line made in the variants dialog
+    ''' (TsAddVariante) is not shown in the article's tariffs grid; the article's own price changed there saves with
+    ''' "Cambios guardados", and the variant's line is left as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub LaTarifaDeUnaVarianteNoSeMezclaConLasDelArticulo()
+        Programa.VentanaPrincipal()
+        Dim Empresa = FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa
+        Empresa.GestionaVariantes = True
+        Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+        Dim Ventana = Abre("MnuArticulos")
+        Try
+            Assert.True(Codigo(Ventana, "MAR06"))
+            Dim Id = Ventana.IDTextBox.Text
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "BISAGRA"
+            Campo(Of Pribeza.WinForms.ComboBox)(Ventana, "CmbIVA").IdValue = "01"
+            Campo(Of Pribeza.WinForms.ComboBox)(Ventana, "CmbUdMedida").IdValue = "01"
+            Dim T = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DGVTarifas")
+            Celda(T, 0, "CLTarifa", "01")
+            Celda(T, 0, "ClTarifaPrecio", 10D)
+            Assert.True(Ventana.Save(), "El artículo no se guardó")
+            Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+            Pulsa(Ventana, "TsAddVariante")
+            Dim Dlg = CType(Application.OpenForms.Cast(Of Form).Except(Antes).Single, BaseWindow)
+            Campo(Of Control)(Dlg, "TxtVariante").Text = "ROJO"
+            Dim V = Campo(Of Pribeza.WinForms.DGV)(Dlg, "DgvTarifas")
+            Celda(V, 0, "ClTarifa", "01")
+            Celda(V, 0, "ClPrecio", 20D)
+            ConMensajes(Sub() Assert.True(Dlg.Save(), Dlg.DB.ICONN.LastErrorMsg?.Message))
+            Programa.Cierra(Dlg)
+
+            Ventana.ClearForm()
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal({10D}, T.Rows.Cast(Of Pribeza.WinForms.DGVRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CDec(R.Cells(Col(T, "ClTarifaPrecio")).DataValue)))
+            Celda(T, 0, "ClTarifaPrecio", 11D)
+            Assert.Equal({"Cambios guardados: Los cambios se han guardado con éxito."}, ConMensajes(Sub() Pulsa(Ventana, "CmdSave")))
+            Assert.Equal(11D, CDec(Sql("SELECT PVP FROM {E}.TarifasArt WHERE Articulo = @p0 AND Variante IS NULL", Id)))
+            Assert.Equal(20D, CDec(Sql("SELECT PVP FROM {E}.TarifasArt WHERE Articulo = @p0 AND Variante IS NOT NULL", Id)))
+            ' The variant, opened again from its tab's list (TsEditVariante), shows its own line.
+            Dim Pestaña = Campo(Of TabPage)(Ventana, "TbConfAdicional")
+            CType(Pestaña.Parent, TabControl).SelectedTab = Pestaña
+            Campo(Of ListView)(Ventana, "LstVariantes").Items(0).Selected = True
+            Antes = Application.OpenForms.Cast(Of Form).ToList
+            Pulsa(Ventana, "TsEditVariante")
+            Dlg = CType(Application.OpenForms.Cast(Of Form).Except(Antes).Single, BaseWindow)
+            V = Campo(Of Pribeza.WinForms.DGV)(Dlg, "DgvTarifas")
+            Assert.Equal(20D, CDec(V.Rows(0).Cells(Col(V, "ClPrecio")).DataValue))
+            Programa.Cierra(Dlg)
+        Finally
+            Empresa.GestionaVariantes = False
+            Empresa.Update()
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Issue 33: a customer's branches, each added from the Delegaciones toolbar (TsAddObra) in the branch window with
     ''' its name, address and postal code, are stored under the customer and listed in LstObras.
     ''' </summary>

@@ -134,7 +134,10 @@ Partial Public Class DGV
             For Each Campo As Pribeza.Data.DbField In Lista
                 If Usados.Contains(Campo) Then Continue For
                 Usados.Add(Campo)
-                Filtros.Add(Campo.ToSearchField(DataTable.TableName))
+                Dim Filtro As Pribeza.Data.SearchField = Campo.ToSearchField(DataTable.TableName)
+                ' A nullable filter field left empty keeps to the rows without it (an article's own lines, not its variants').
+                If Campo.IsFilter AndAlso Campo.Nullable AndAlso String.IsNullOrEmpty(CStr(Filtro.Resultado)) Then Filtro.Resultado = "NULL"
+                Filtros.Add(Filtro)
             Next
         Next
         Dim CampoOrden As String = If(DataTable.FieldCollection.ContainsKey("SortIndex"), DataTable.FieldCollection("SortIndex").FieldName, "ID")

@@ -128,6 +128,9 @@ Partial Public Class FrmArticulos
 
             'Habilito el botón de gestión de variantes
             TsAddVariante.Enabled = GlobalCompoments.Preferences.CurrentEmpresa.GestionaVariantes
+            ' The tariff and bar code grids hold the article's own lines (Variante NULL), not its variants' (DlgVariantes).
+            TTarifasArt.FieldCollection("Variante").IsFilter = True
+            TCodBarras.FieldCollection("Variante").IsFilter = True
 
             'Si no se gestiona precio por cantidad en tarifas el campo es de solo lectura
             ClTarifaUds.ReadOnly = Not GlobalCompoments.Preferences.CurrentEmpresa.PrecioPorCantidad
