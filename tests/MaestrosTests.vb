@@ -1,4 +1,4 @@
-Imports System.Windows.Forms
+﻿Imports System.Windows.Forms
 Imports Xunit
 Imports FENLEREN.Windows.Components
 
@@ -432,11 +432,21 @@ Public Class MaestrosTests
             Celda(T, 0, "CLTarifa", "01")
             Celda(T, 0, "ClTarifaPrecio", 12.5D)
             Celda(B, 0, "ClCodBarras", "8412345678905")
+            ' A supplier's reference, shown again with the supplier's name (the grid joins Proveedores by its key).
+            Sql("IF NOT EXISTS (SELECT 1 FROM {E}.Proveedores WHERE ID = @p0) INSERT INTO {E}.Proveedores (ID, EsAcreedor, Nombre, NombreFiscal, NIF, FPago) VALUES (@p0, 0, N'PROVEEDOR M', N'PROVEEDOR M SL', N'B99000033', N'001')", "M33P01")
+            Dim P = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DgvProvArt")
+            Celda(P, 0, "ClProvProveedor", "M33P01")
+            Celda(P, 0, "ClProvReferencia", "REF-M33")
             Dim Vistos = ConMensajes(Sub() Pulsa(Ventana, "CmdSave"))
             Assert.Equal({"Cambios guardados: Los cambios se han guardado con éxito."}, Vistos)
             For Each Tabla In {"TarifasArt WHERE PVP = 12.5", "CodBarras WHERE CodBarras = '8412345678905'"}
                 Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}." & Tabla & " AND Articulo = @p0 AND Variante IS NULL", Ventana.IDTextBox.Text)))
             Next
+            Cierra(Ventana)
+            Ventana = Abre("MnuArticulos")
+            Assert.True(Codigo(Ventana, "MAR02"))
+            P = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DgvProvArt")
+            Assert.Equal({"M33P01", "PROVEEDOR M SL", "REF-M33"}, {"ClProvProveedor", "ClProvNombreFiscal", "ClProvReferencia"}.Select(Function(C) CStr(P.Rows(0).Cells(Col(P, C)).Value).Trim))
             Assert.True(Borra(Ventana))
         Finally
             Cierra(Ventana)

@@ -53,6 +53,7 @@ CREATE TABLE CODEMP.[ArticulosProveedor] (
 	[Articulo] nvarchar(50) NOT NULL DEFAULT (N''),
 	[SortIndex] int NOT NULL DEFAULT (0),
 	[Proveedor] nvarchar(6) NOT NULL DEFAULT (N''),
+	[EsAcreedor] bit NOT NULL DEFAULT (0),
 	[Referencia] nvarchar(20) NOT NULL DEFAULT (N''),
 	[Nombre] nvarchar(200) NOT NULL DEFAULT (N''),
 	[Version] rowversion NOT NULL,
