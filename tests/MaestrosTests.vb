@@ -511,7 +511,9 @@ Public Class MaestrosTests
 
     ''' <summary>
     ''' Issue 33: a customer's branches, each added from the Delegaciones toolbar (TsAddObra) in the branch window with
-    ''' its name, address and postal code, are stored under the customer and listed in LstObras.
+    ''' its name, address and postal code, are stored under the customer and listed in LstObras. A branch's own contact
+    ''' is not shown among the customer's; the customer's own contact changed there is saved, and the branch keeps and
+    ''' shows its contact.
     ''' </summary>
     <Fact>
     Public Sub UnClienteAnadeYListaDosDelegaciones()
@@ -520,7 +522,10 @@ Public Class MaestrosTests
             Assert.True(Codigo(Ventana, "MC4"))
             Dim Id = Ventana.IDTextBox.Text
             Campo(Of Control)(Ventana, "TxtNombre").Text = "ROSA"
+            Dim C = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DGVContactos")
+            Celda(C, 0, "CLContactosNombre", "ANA")
             Assert.True(Ventana.Save(), "El cliente no se guardó")
+            Dim Nombres = Function(G As Pribeza.WinForms.DGV) G.Rows.Cast(Of Pribeza.WinForms.DGVRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells(Col(G, "CLContactosNombre")).DataValue).Trim).ToArray
             For Each Nombre In {"NORTE", "SUR"}
                 Dim Antes = Application.OpenForms.Cast(Of Form).ToList
                 Dim Vistos = ConMensajes(Sub() Pulsa(Ventana, "TsAddObra"))
@@ -529,12 +534,25 @@ Public Class MaestrosTests
                 Campo(Of Control)(Dlg, "TxtNombre").Text = Nombre
                 Campo(Of Control)(Dlg, "TxtDomicilio").Text = "CALLE " & Nombre
                 Campo(Of Control)(Dlg, "TxtCP").Text = "28001"
+                If Nombre = "NORTE" Then Celda(Campo(Of Pribeza.WinForms.DGV)(Dlg, "DGVContactos"), 0, "CLContactosNombre", "LUIS")
                 ConMensajes(Sub() Assert.True(Dlg.Save(), Dlg.DB.ICONN.LastErrorMsg?.Message), Vistos)
                 Assert.Empty(Vistos)
                 Programa.Cierra(Dlg)
             Next
             Assert.Equal({"NORTE", "SUR"}, Campo(Of ListView)(Ventana, "LstObras").Items.Cast(Of ListViewItem).Select(Function(I) I.SubItems(1).Text).OrderBy(Function(N) N))
             Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.Delegaciones WHERE Cliente = @p0 AND CP = '28001'", Id)))
+            Ventana.ClearForm()
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal({"ANA"}, Nombres(C))
+            Celda(C, 0, "CLContactosNombre", "ANA MARIA")
+            Assert.Equal({"Cambios guardados: Los cambios se han guardado con éxito."}, ConMensajes(Sub() Pulsa(Ventana, "CmdSave")))
+            Assert.Equal({"ANA MARIA", "LUIS"}, {"IS NULL", "IS NOT NULL"}.Select(Function(D) CStr(Sql("SELECT Nombre FROM {E}.Contactos WHERE Cliente = @p0 AND Delegacion " & D, Id)).Trim))
+            Campo(Of ListView)(Ventana, "LstObras").Items.Cast(Of ListViewItem).First(Function(I) I.SubItems(1).Text = "NORTE").Selected = True
+            Dim Abiertas = Application.OpenForms.Cast(Of Form).ToList
+            Pulsa(Ventana, "TsEditObra")
+            Dim Norte = CType(Application.OpenForms.Cast(Of Form).Except(Abiertas).Single, BaseWindow)
+            Assert.Equal({"LUIS"}, Nombres(Campo(Of Pribeza.WinForms.DGV)(Norte, "DGVContactos")))
+            Programa.Cierra(Norte)
             Assert.True(Borra(Ventana))
         Finally
             Cierra(Ventana)

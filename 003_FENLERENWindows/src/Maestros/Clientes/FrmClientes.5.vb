@@ -62,7 +62,13 @@ Namespace Maestros.Clientes
                 With TContactos
                     .FieldCollection("Cliente").IsForeignKey = True
                     .FieldCollection("Delegacion").IsForeignKey = True
+                    ' This grid and the four below hold the customer's own lines (Delegacion NULL), not its branches' (DlgDelegaciones).
+                    .FieldCollection("Delegacion").IsFilter = True
                 End With
+                TTarifasCliente.FieldCollection("Delegacion").IsFilter = True
+                TDtosCliente.FieldCollection("Delegacion").IsFilter = True
+                TVacaciones.FieldCollection("Delegacion").IsFilter = True
+                THorarios.FieldCollection("Delegacion").IsFilter = True
 
                 'ClArtículosArticulo
                 ClArtículosArticulo.AutoFill = Preferences.CurrentEmpresa.CdArFixed
