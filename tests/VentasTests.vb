@@ -36,6 +36,15 @@ Public Class VentasTests
                 Assert.True(Cli.Update(), Cli.ICONN.LastErrorMsg?.Message)
             End If
         End Using
+        If CInt(Sql("SELECT COUNT(*) FROM {E}.Delegaciones WHERE Cliente = 'V00001'")) = 0 Then
+            Using D As New Maestros.Clientes.Delegaciones
+                D.Clear()
+                D.Item("Cliente") = "V00001"
+                D.ID = "V001"
+                D.Item("Nombre") = "TIENDA VENTAS"
+                Assert.True(D.Update(), D.ICONN.LastErrorMsg?.Message)
+            End Using
+        End If
         For Each C In {"430000091", "700000000", "477000021", "477000010"}
             Using Pgc As New Maestros.Contabilidad.PGC
                 If Pgc.Read(C) AndAlso Pgc.Found Then Continue For
@@ -73,9 +82,10 @@ Public Class VentasTests
 
     ''' <summary>
     ''' An order of customer V00001 with V0001 x 2 at 10 and V0002 x 3 at 5, made as the program makes it from a quote
-    ''' (Presupuestos.CreatePedido). Returns the order's ID.
+    ''' (Presupuestos.CreatePedido), with no salesperson, and no branch unless given one (then with salesperson 001).
+    ''' Returns the order's ID.
     ''' </summary>
-    Private Shared Function PedidoDePrueba(Presupuesto As String) As String
+    Private Shared Function PedidoDePrueba(Presupuesto As String, Optional Delegacion As String = Nothing) As String
         CreaMaestros()
         Using Pre As New Movimientos.Almacen.Presupuestos, Lin As New Movimientos.Almacen.LPresupuestos
             Pre.Clear()
@@ -84,6 +94,11 @@ Public Class VentasTests
             Pre.Item("Almacen") = "01"
             Pre.Item("Cliente") = "V00001"
             Pre.Item("ClNombre") = "CLIENTE VENTAS"
+            Pre.Item("FPago") = "001"
+            If Delegacion IsNot Nothing Then
+                Pre.Item("Delegacion") = Delegacion
+                Pre.Item("Vendedor") = "001"
+            End If
             Pre.Item("DiaVcto1") = 20
             Assert.True(Pre.Update(), Pre.ICONN.LastErrorMsg?.Message)
             Dim N = 0
@@ -167,15 +182,27 @@ Public Class VentasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Issue 38: Servir Pedidos opens listing the pending orders, the one with no branch nor salesperson among them; that
+    ''' one, checked in the list (Siguiente), is served in part.
+    ''' </summary>
     <Fact>
     Public Sub UnPedidoSeSirveEnAlbaranYLoPendienteQueda()
         Dim Pedido = PedidoDePrueba("0000090002")
+        Dim ConDelegacion = PedidoDePrueba("0000090003", "V001")
         Dim F = AbreVentana("MnuServirPedidos")
         Dim Msgs As New List(Of String)
         Dim Antes = Application.OpenForms.Cast(Of Form).ToList
         Try
             ConMensajes(Sub()
-                            Assert.True(CBool(F.GetType.GetMethod("LoadPedidos").Invoke(F, New Object() {New String() {Pedido}})))
+                            Dim L = Campo(Of Pribeza.WinForms.ListView)(F, "LstPedidos")
+                            Dim Ids = Enumerable.Range(0, L.VirtualListSize).Select(Function(i) L.GetVirtualItem(i).Text.Trim).ToList
+                            Assert.Contains(Pedido, Ids)
+                            Assert.Contains(ConDelegacion, Ids)
+                            Assert.Equal("TIENDA VENTAS", CStr(L.GetVirtualValue(Ids.IndexOf(ConDelegacion), "NombreDelegacion")).Trim)
+                            Assert.True(L.SetVirtualItemCheck(Ids.IndexOf(Pedido), True))
+                            L.OnVirtualCheckChanged(EventArgs.Empty)
+                            Pulsa(F, "CmdSiguiente")
                             Dim G = Ctl(Of DGV)(F, "DgvArticulos")
                             Assert.Equal(2, G.Rows.Cast(Of DGVRow).Count(Function(R) Not R.IsNewRow))
                             ' The first line is served in part (1 of 2), the second in full.

@@ -183,8 +183,10 @@ Partial Public Class FrmPasaPedidoVenta
     Protected Overrides Sub OnShown(e As EventArgs)
         If Not DesignMode Then
             ' Shows the order search as soon as the dialog opens. This automatic search passes
-            ' False, while the search button passes True.
-            If PnSelecciona.Visible Then Busca(False)
+            ' False, while the search button passes True. It asks whether the lines panel is hidden:
+            ' Mono raises Shown inside Show, before the window is visible, so neither panel counts as
+            ' visible yet.
+            If Not PnCreaAlbaran.Visible Then Busca(False)
         End If
 
     End Sub

@@ -137,8 +137,8 @@ Namespace Movimientos.Ventas
             Dim tVendedores As New Vendedores
             Dim TblArticulos As New Articulos
             RD.AddRelation(Preferences.CurrentSchema, "Almacenes", "Almacen", "ID", RelationType.Inner, "A")
-            RD.AddRelation(Preferences.CurrentSchema, "Delegaciones", {"Cliente", "Delegacion"}, {"Cliente", "ID"}, RelationType.Inner, "D")
-            RD.AddRelation(Preferences.CurrentSchema, "Vendedores", "Vendedor", "ID", RelationType.Inner, "V")
+            RD.AddRelation(Preferences.CurrentSchema, "Delegaciones", {"Cliente", "Delegacion"}, {"Cliente", "ID"}, RelationType.LeftJoin, "D")
+            RD.AddRelation(Preferences.CurrentSchema, "Vendedores", "Vendedor", "ID", RelationType.LeftJoin, "V")
             RD.AddRelation(Preferences.CurrentSchema, "FPagos", "FPago", "ID", RelationType.Inner, "F")
             RD.AddRelation(Preferences.CurrentSchema, "LineasPedCli", "ID", "Pedido", RelationType.Inner, "L")
 
