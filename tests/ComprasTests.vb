@@ -431,7 +431,8 @@ Public Class ComprasTests
 
     ''' <summary>
     ''' What the windows' own checks refuse: the order window a supplier and an article that are not in the database,
-    ''' each with its message; the transfer window the origin warehouse as destination.
+    ''' each with its message; the delivery note window a supplier not in the database and an empty one, each with its
+    ''' message; the transfer window the origin warehouse as destination.
     ''' </summary>
     <Fact>
     Public Sub UnProveedorOArticuloInexistenteOUnTraspasoAlMismoAlmacenSeRechazan()
@@ -447,6 +448,18 @@ Public Class ComprasTests
         Assert.NotEqual("C9999", CStr(G.Rows(0).Cells(0).Value))
         DirectCast(F, FENLEREN.Windows.Components.BaseWindow).Modified = False
         Programa.Cierra(F)
+
+        Dim A = Programa.AbreVentana("MnuAlbcompra")
+        Escribe(A, "IdTxt", "CALB000099")
+        Assert.False(Acepta(A, "TxtProveedor", "C99999"))
+        Assert.Equal("El Código de Proveedor que ha indicado no existe en la base de datos.", Aviso(A, "TxtProveedor"))
+        ' Emptied and left for the warehouse box: the focus stays on it.
+        Campo(Of Control)(A, "TxtProveedor").Text = ""
+        Campo(Of Control)(A, "TxtAlmacen").Focus()
+        Assert.Equal("TxtProveedor", A.ActiveControl.Name)
+        Assert.Equal("El Código de Proveedor es un campo obligatorio.", Aviso(A, "TxtProveedor"))
+        DirectCast(A, FENLEREN.Windows.Components.BaseWindow).Modified = False
+        Programa.Cierra(A)
 
         Dim T = Programa.AbreVentana("MnuTraspasosAlmacen")
         Escribe(T, "IdTxt", "CTRA000099")

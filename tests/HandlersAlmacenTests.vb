@@ -277,7 +277,7 @@ Public Class HandlersAlmacenTests
                                          Assert.Equal(2.5D, CDec(Valor(G, 0, "ClImporte")))
                                          Assert.Equal("1 Lineas", CStr(G.Columns(Columna(G, "ClArticulo")).SummaryCell.Value))
                                          Assert.False(Celda(G, 1, "ClArticulo", "Q9999"))
-                                         Assert.NotEqual("", G.Rows(1).Cells(Columna(G, "ClArticulo")).ErrorText)
+                                         Assert.Equal("El Código Artículo que ha indicado no existe en la base de datos.", G.Rows(1).Cells(Columna(G, "ClArticulo")).ErrorText)
                                          G.EditorValue = ""
                                          Escribe(F, "TxtAlmacen", "Q1")
                                          Assert.Equal("Q1", CStr(Valor(G, 0, "ClAlmacen")).Trim)

@@ -395,7 +395,7 @@ Public Class VentasTests
         End Try
     End Sub
 
-    ''' <summary>An unknown code scanned on a till line is refused, with the ticket's own message on the cell.</summary>
+    ''' <summary>An unknown code scanned on a till line is refused: the ticket opens its wrong-code dialog.</summary>
     <Fact>
     Public Sub UnCodigoDesconocidoEnElTicketSeRechaza()
         CreaMaestros()
@@ -407,10 +407,10 @@ Public Class VentasTests
                             Escribe(F, DF.IDTextBox.Name, "")
                             Dim G = Ctl(Of DGV)(F, "DgvArticulos")
                             Assert.False(Celda(G, 0, "ClArticulo", "8400000000000", False))
-                            Assert.Equal("El Código de Artículo es un campo obligatorio.", G.Rows(0).Cells(Col(G, "ClArticulo")).ErrorText)
                             Assert.NotEqual("8400000000000", CStr(G.Rows(0).Cells(Col(G, "ClArticulo")).Value))
                             G.CancelEdit()
                         End Sub, Msgs)
+            Assert.Equal("DlgCodigoErroneo", String.Join(" | ", Msgs))
         Catch ex As Exception
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally

@@ -27,9 +27,9 @@ Namespace WinForms
         Not_Exists = RelatedFieldNotFound : NotExist = RelatedFieldNotFound : CodeNotFound = RelatedFieldNotFound : FkNotFound = RelatedFieldNotFound : ParentForeignKeyNotFound = RelatedFieldNotFound
         NonExistentValue = RelatedFieldNotFound : NotMatchRelation = RelatedFieldNotFound : ForeignKey = RelatedFieldNotFound : RelationFail = RelatedFieldNotFound : ReferenceDoesntExist = RelatedFieldNotFound
         BadCode = RelatedFieldNotFound : RelationFailed = RelatedFieldNotFound : ForeignKeyNotFound = RelatedFieldNotFound : NoData = RelatedFieldNotFound : Custom1 = RelatedFieldNotFound
-        Advice = RelatedFieldNotFound : AutoNumber = RelatedFieldNotFound : ChangesNotAllowed = RelatedFieldNotFound : Invalid = ArgumentException : ValueNotValid = ArgumentException
-        InvalidValue = ArgumentException : InvalidValueRequested = ArgumentException : InvalidData = ArgumentException : NotValid = ArgumentException : DataError = ArgumentException
-        ValueOutOfBounds = ArgumentException : InvalidContent = ArgumentException : WrongValue = ArgumentException : NonNumericChars = ArgumentException : InvalidDate = DateError
+        Advice = RelatedFieldNotFound : AutoNumber = RelatedFieldNotFound : ChangesNotAllowed = RelatedFieldNotFound : Invalid = RelatedFieldNotFound : ValueNotValid = RelatedFieldNotFound
+        InvalidValue = RelatedFieldNotFound : InvalidValueRequested = RelatedFieldNotFound : InvalidData = RelatedFieldNotFound : NotValid = RelatedFieldNotFound : DataError = IsRequired
+        ValueOutOfBounds = RelatedFieldNotFound : InvalidContent = IsRequired : WrongValue = RelatedFieldNotFound : NonNumericChars = ArgumentException : InvalidDate = DateError
         MinValue = DateError
     End Enum
 End Namespace

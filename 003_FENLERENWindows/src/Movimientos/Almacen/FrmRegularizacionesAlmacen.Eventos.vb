@@ -466,7 +466,7 @@ Namespace Movimientos.Almacen
                     If TArticulos.ReadByBarcode(.NewValue, UnidadMedida, Variante, Cantidad) _
                     OrElse TArticulos.Read(FindCode) Then
                         If Not TArticulos.Found Then
-                            CType(DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex), Pribeza.WinForms.DGVTextBoxCell).ErrorText = "El Código de Artículo es un campo obligatorio."
+                            CType(DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex), Pribeza.WinForms.DGVTextBoxCell).ErrorText = "El Código Artículo que ha indicado no existe en la base de datos."
                             .Cancel = True
                             .Handled = True
                             Exit Sub

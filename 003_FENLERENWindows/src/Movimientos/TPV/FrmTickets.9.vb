@@ -40,9 +40,8 @@ Partial Public Class FrmTickets
                 ' and quantity. The padded code is tried only if no barcode matches.
                 If TArticulos.ReadByBarcode(e.NewValue, sUDVenta, sVariante, dCantidad) OrElse TArticulos.Read(sCodigoArticulo) Then
                     If Not TArticulos.Found Then
-                        DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El Código de Artículo es un campo obligatorio."
-                        e.Cancel = True
-                        e.Handled = True
+                        ' An unknown code is left to the column's own lookup, which refuses it with
+                        ' RelatedFieldNotFound: DgvArticulos_CellValidationFails opens DlgCodigoErroneo.
                     Else
                         ' Barcodes and padded codes are stored as the item's ID.
                         e.NewValue = TArticulos.ID
