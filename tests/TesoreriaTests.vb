@@ -683,6 +683,34 @@ Public Class TesoreriaTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A new batch typed in FrmGestionTransferencias, its line's bank code still in edit when Guardar is pressed, saves
+    ''' with "Cambios guardados" and its line and bank (issue 37: the code's lookup ran inside the save's transaction and
+    ''' failed, "ExecuteReader requires the command to have a transaction", and nothing was saved).
+    ''' </summary>
+    <Fact>
+    Public Sub UnaTransferenciaTecleadaSeGuardaConElBancoAunEnEdicion()
+        Inicio()
+        NuestroBanco()
+        Dim T = DirectCast(AbreVentana("MnuEmisionTransferencias"), Pribeza.WinForms.DataForm)
+        Try
+            Escribe(T, T.IDTextBox.Name, "")
+            Escribe(T, "TxtDescripcion", "TRANSFERENCIA EN EDICION")
+            Escribe(T, "TxtBanco", "W001")
+            Dim G = Ctl(Of Pribeza.WinForms.DGV)(T, "DGVBenef")
+            For Each C In {("ClReferencia", CObj("1")), ("ClNombre", "PROVEEDOR W"), ("ClNif", "B00000019"), ("ClConcepto", "PAGO W"), ("ClImporte", 12.5D), ("ClIban", "ES9121000418450200051332")}
+                Celda(G, 0, C.Item1, C.Item2, False)
+            Next
+            G.CurrentCell = G.Rows(0).Cells(Col(G, "ClBanco"))
+            G.BeginEdit()
+            G.EditorValue = "WB01"
+            Assert.Equal({"Cambios guardados: Los cambios se han guardado con éxito."}, ConMensajes(Sub() Pulsa(T, "CmdSave")))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleTransferencias WHERE Transferencia = @p0 AND Banco = 'WB01' AND Importe = 12.5", T.DB.ID)))
+        Finally
+            Cerrar(T)
+        End Try
+    End Sub
+
     ''' <summary>Till Id with its cash account, made if missing.</summary>
     Private Shared Sub CajaW(Id As String)
         Cuenta("570009919", "CAJA TESORERIA")

@@ -167,6 +167,37 @@ Public Class VentasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A delivery note typed in FrmAlbaranesVenta whose last typed cell is the second line's article code, still in edit
+    ''' when Guardar is pressed, saves with "Cambios guardados" and both lines (issue 37: the code's lookup ran inside the
+    ''' save's transaction and failed, and nothing was saved).
+    ''' </summary>
+    <Fact>
+    Public Sub UnAlbaranSeGuardaConElCodigoDeArticuloAunEnEdicion()
+        CreaMaestros()
+        Dim F = AbreVentana("MnuAlbaranesVenta")
+        Dim DF = DirectCast(F, DataForm)
+        Dim Msgs As New List(Of String)
+        Try
+            ConMensajes(Sub()
+                            Escribe(F, DF.IDTextBox.Name, "")
+                            Escribe(F, "TxtCliente", "V00001")
+                            Escribe(F, "TxtAlmacen", "01")
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Celda(G, 0, "ClArticulo", "V0001")
+                            Celda(G, 0, "ClUds", 2D)
+                            G.CurrentCell = G.Rows(1).Cells(Col(G, "ClArticulo"))
+                            G.BeginEdit()
+                            G.EditorValue = "V0002"
+                            Pulsa(F, "CmdSave")
+                        End Sub, Msgs)
+            Assert.Contains("Cambios guardados: Los cambios se han guardado con éxito.", Msgs)
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.LineasAlbaranesVenta WHERE Albaran = @p0 AND Articulo IN ('V0001', 'V0002')", DF.DB.ID)))
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub UnPedidoSeSirveEnAlbaranYLoPendienteQueda()
         Dim Pedido = PedidoDePrueba("0000090002")

@@ -214,13 +214,13 @@ Partial Public Class DGV
     ''' <summary>
     ''' Graba las filas dentro de la transacción del registro padre: primero borra las que se
     ''' quitaron y después inserta las nuevas y actualiza las modificadas. Lo grabado no pasa a
-    ''' DATA hasta FinalizeData.
+    ''' DATA hasta FinalizeData. La celda en edición la valida antes el formulario (ValidateChildren), fuera de la
+    ''' transacción.
     ''' </summary>
     Public Function SaveData(ParentDataTable As Pribeza.Data.DataTable, Transaction As System.Data.Common.DbTransaction) As Boolean Implements IDbGrid.SaveData
         Pendientes.Clear()
         BorradasPendientes.Clear()
         If DataTable Is Nothing Then Return True
-        If IsOnEdit AndAlso Not CommitEdit() Then Return False
 
         For Each DR As System.Data.DataRow In FilasABorrar()
             DataTable.SetData(DR)
@@ -245,6 +245,7 @@ Partial Public Class DGV
     ''' </summary>
     Public Function SaveData() As Boolean Implements IDbGrid.SaveData
         If DataTable Is Nothing Then Return True
+        If IsOnEdit AndAlso Not CommitEdit() Then Return False
         Using Transaccion As System.Data.Common.DbTransaction = DataTable.ICONN.NewTransaction()
             If Not SaveData(Nothing, Transaccion) Then
                 If Transaccion.Connection IsNot Nothing Then Transaccion.Rollback()

@@ -178,6 +178,7 @@ Public Class DataForm
     Recorrer(Controls, True)
 
     If Not DB.Update(TRS, AddressOf UpdateGrids) Then
+      If TRS.Connection IsNot Nothing Then TRS.Rollback()
       OnDBError(New DBErrorEventArgs(DB.ICONN.LastErrorMsg))
       IDTextBox.TabStop = True
       Grabando = False
