@@ -304,6 +304,62 @@ Public Class TpvTests
     End Sub
 
     ''' <summary>
+    ''' A ticket made from a reservation (FrmReservas, CmdGeneraTicket) whose reservation got another ticket meanwhile
+    ''' fails when saved ("ya tiene asignado otro ticket"), and a later document still saves: a new ticket of 10,00 is
+    ''' saved (issue 37: the failed save left its transaction open and every later save was refused).
+    ''' </summary>
+    <Fact>
+    Public Sub UnTicketQueFallaAlGuardarNoImpideGuardarDespues()
+        CreaMaestros()
+        Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuReservas")
+        Dim DF = DirectCast(F, DataForm)
+        Dim Msgs As New List(Of String)
+        Dim Cobra = Function(Importe As Decimal) Atiende(Msgs, Function(Dlg)
+                                                                   If Dlg.GetType.Name <> "DlgCobroTicket" Then Return False
+                                                                   Caja(Dlg, "TxtEfectivo").Value = Importe
+                                                                   Dlg.AcceptButton.PerformClick()
+                                                                   Return True
+                                                               End Function)
+        Try
+            ConMensajes(Sub()
+                            Escribe(F, DF.IDTextBox.Name, "")
+                            Escribe(F, "TxtCliente", "P00001")
+                            Escribe(F, "TxtVendedor", "001")
+                            Escribe(F, "TxtAlmacen", "01")
+                            Celda(Ctl(Of DGV)(F, "DgvArticulos"), 0, "ClArticulo", "P0001")
+                            Celda(Ctl(Of DGV)(F, "DgvArticulos"), 0, "ClPrecio", 30D)
+                            Assert.True(DF.Save(), DF.DB.ICONN.LastErrorMsg?.Message)
+                            Pulsa(F, "CmdGeneraTicket")
+                        End Sub, Msgs)
+            Dim T = Application.OpenForms.Cast(Of Form).Except(Antes).OfType(Of DataForm).Single(Function(X) X.GetType.Name = "FrmTickets")
+            Sql("UPDATE {E}.Reservas SET Ticket = 'OTRO' WHERE ID = @p0", DF.DB.ID)
+            ConMensajes(Sub()
+                            Escribe(T, "TxtVendedor", "001")
+                            Escribe(T, "TxtAlmacen", "01")
+                            Escribe(T, "TxtCaja", "01")
+                            Pulsa(T, "CmdSave")
+                        End Sub, Msgs, Cobra(30D))
+            Assert.Contains(Msgs, Function(M) M.Contains("ya tiene asignado otro ticket"))
+            Cerrar(T)
+            Dim T2 = DirectCast(AbreVentana("MnuTickets"), DataForm)
+            ConMensajes(Sub()
+                            Cabecera(T2)
+                            Celda(Ctl(Of DGV)(T2, "DgvArticulos"), 0, "ClArticulo", "P0001")
+                            Celda(Ctl(Of DGV)(T2, "DgvArticulos"), 0, "ClPrecio", 10D)
+                            Pulsa(T2, "CmdSave")
+                        End Sub, Msgs, Cobra(10D))
+            Assert.Equal(10D, CDec(Sql("SELECT Total FROM {E}.Tickets WHERE ID = @p0", T2.DB.ID)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Antes).ToList
+                Cerrar(Fo)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Two tickets of 10,00, charged by card, passed to the issued invoices through FrmTraspasaTickets
     ''' (Contabilización de Tickets): its search lists the tickets not yet passed, all checked, and TsResumido makes an
     ''' invoice of each (their customer has a NIF) with the ticket's total, marking the ticket with it.
