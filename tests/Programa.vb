@@ -47,6 +47,10 @@ Friend Module Programa
         Dim Fallo As Exception = Nothing
         Dim H As Threading.ThreadExceptionEventHandler = Sub(s, e) If Fallo Is Nothing Then Fallo = e.Exception
         AddHandler Application.ThreadException, H
+        ' The windows earlier tests closed are finalized before a new one opens, while this thread waits: Mono's
+        ' finalizer thread disposes their controls and fonts through libgdiplus, and beside the fonts a new window
+        ' makes it crashed now and then (glibc "double free" in GdipDeleteFont on that thread).
+        GC.Collect() : GC.WaitForPendingFinalizers()
         Try
             Opcion(Nombre).PerformClick()
             Application.DoEvents()

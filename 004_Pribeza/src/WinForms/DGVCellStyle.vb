@@ -157,7 +157,7 @@ Public Class DGVCellStyle
 
     ''' <summary>
     ''' Overlays the other style's set values onto this one. The font is cloned so each style
-    ''' disposes only its own.
+    ''' disposes only its own; the one it replaces is this style's own and is disposed.
     ''' </summary>
     Friend Sub InheritFrom(ByVal Other As DGVCellStyle)
         If Other Is Nothing Then Exit Sub
@@ -165,7 +165,7 @@ Public Class DGVCellStyle
         If Other.BackColor <> System.Drawing.Color.Empty Then BackColor = Other.BackColor
         If Other.ReadonlyBackColor <> System.Drawing.Color.Empty Then ReadonlyBackColor = Other.ReadonlyBackColor
         If Other.ForeColor <> System.Drawing.Color.Empty Then ForeColor = Other.ForeColor
-        If Other.Font IsNot Nothing Then Font = CType(Other.Font.Clone, System.Drawing.Font)
+        If Other.Font IsNot Nothing Then Font?.Dispose() : Font = CType(Other.Font.Clone, System.Drawing.Font)
         If Other.BorderStyle <> BorderStyles.Inherit Then BorderStyle = Other.BorderStyle
     End Sub
 #End Region
