@@ -686,7 +686,9 @@ Public Class TesoreriaTests
     ''' <summary>
     ''' A new batch typed in FrmGestionTransferencias, its line's bank code still in edit when Guardar is pressed, saves
     ''' with "Cambios guardados" and its line and bank (issue 37: the code's lookup ran inside the save's transaction and
-    ''' failed, "ExecuteReader requires the command to have a transaction", and nothing was saved).
+    ''' failed, "ExecuteReader requires the command to have a transaction", and nothing was saved). An amount of 0 keeps
+    ''' its warning once left; an unknown bank is marked "no existe", and the right code typed over it clears the mark
+    ''' (issue 42: no error of that grid was ever cleared).
     ''' </summary>
     <Fact>
     Public Sub UnaTransferenciaTecleadaSeGuardaConElBancoAunEnEdicion()
@@ -698,14 +700,19 @@ Public Class TesoreriaTests
             Escribe(T, "TxtDescripcion", "TRANSFERENCIA EN EDICION")
             Escribe(T, "TxtBanco", "W001")
             Dim G = Ctl(Of Pribeza.WinForms.DGV)(T, "DGVBenef")
+            Celda(G, 0, "ClImporte", 0D, False)
+            Assert.StartsWith("No podrá emitir el fichero", G.Rows(0).Cells(Col(G, "ClImporte")).ErrorText)
             For Each C In {("ClReferencia", CObj("1")), ("ClNombre", "PROVEEDOR W"), ("ClNif", "B00000019"), ("ClConcepto", "PAGO W"), ("ClImporte", 12.5D), ("ClIban", "ES9121000418450200051332")}
                 Celda(G, 0, C.Item1, C.Item2, False)
             Next
+            Celda(G, 0, "ClBanco", "WB99", False)
+            Assert.Equal("El banco que ha indicado no existe.", G.Rows(0).Cells(Col(G, "ClBanco")).ErrorText)
             G.CurrentCell = G.Rows(0).Cells(Col(G, "ClBanco"))
             G.BeginEdit()
             G.EditorValue = "WB01"
             Assert.Equal({"Cambios guardados: Los cambios se han guardado con éxito."}, ConMensajes(Sub() Pulsa(T, "CmdSave")))
             Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleTransferencias WHERE Transferencia = @p0 AND Banco = 'WB01' AND Importe = 12.5", T.DB.ID)))
+            Assert.Equal("", G.Rows(0).Cells(Col(G, "ClBanco")).ErrorText)
         Finally
             Cerrar(T)
         End Try

@@ -6,6 +6,6 @@ Namespace WinForms
         Info
         Warning
         [Error]
-        ErrMsg = [Error]
+        ErrMsg = Warning
     End Enum
 End Namespace
