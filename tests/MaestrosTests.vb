@@ -1,4 +1,4 @@
-﻿Imports System.Windows.Forms
+Imports System.Windows.Forms
 Imports Xunit
 Imports FENLEREN.Windows.Components
 
