@@ -170,6 +170,7 @@ Namespace Common
                     Dim ItemsList As New List(Of System.Windows.Forms.ListViewItem)
                     Dim Types As New List(Of Type)
 
+                    Try
                     Using Reader As SqlDataReader = Command.EndExecuteReader(Result)
 
                         Dim MaxFields As Integer = Reader.FieldCount - 1
@@ -210,6 +211,10 @@ Namespace Common
                         End While
 
                     End Using
+                    Catch ex As SqlException
+                        ' A failed query ends the search silently, without calling the callback.
+                        Return
+                    End Try
 
                     SyncLock SyncQuickQueryObject
                         If Not (Thread.CurrentThread Is CurrentQuickThread) Then
@@ -225,7 +230,13 @@ Namespace Common
 
                     ' Runs the callback on the control's UI thread. This worker waits until the
                     ' callback returns.
-                    Control.Invoke(CallBack, ItemsList, Types)
+                    Try
+                        Control.Invoke(CallBack, ItemsList, Types)
+                    Catch ex As ObjectDisposedException
+                        Return
+                    Catch ex As InvalidOperationException When Control.IsDisposed OrElse Not Control.IsHandleCreated
+                        Return
+                    End Try
 
                 End Using
 
