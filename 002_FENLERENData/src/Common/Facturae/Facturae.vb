@@ -61,7 +61,7 @@ Public Module Facturae
         Dim cert As java.security.cert.X509Certificate
         cert = Nothing
         'por simplicidad, cogemos el primero
-        If aliases.size() = 1 Then
+        If aliases.size() > 0 Then
             cert = CType(aliases.get(0), java.security.cert.X509Certificate)
             privateKey = pksm.getPrivateKey(cert)
             'Set the security provider
@@ -142,7 +142,7 @@ Public Module Facturae
     Private Sub SignXmlFile(ByVal InputFile As String, ByVal OutputFile As String, ByVal CertFile() As Byte, ByVal Password As String)
         'Clave privada del certificado.
         Dim PrivateKey As java.security.PrivateKey
-        ' These start as Nothing because LoadCertificate assigns them only when it finds one
+        ' These start as Nothing because LoadCertificate assigns them only when it finds a
         ' certificate.
         PrivateKey = Nothing
 
@@ -152,7 +152,7 @@ Public Module Facturae
 
         'antes de firmar, cargamos el certificado y su clave privada
         Dim SignCertificate As java.security.cert.X509Certificate
-        ' LoadCertificate returns Nothing unless the keystore holds exactly one signing
+        ' LoadCertificate returns Nothing when the keystore holds no signing
         ' certificate. In that case this method returns without writing OutputFile and without
         ' raising an error.
         SignCertificate = LoadCertificate(CertFile, Password, PrivateKey, Provider)
@@ -290,9 +290,8 @@ Public Module Facturae
                             FileInfo.AppendChild(xml.CreateElement("InvoicesCount")).InnerText = "1"
                             FileInfo.AppendChild(xml.CreateElement("TotalInvoicesAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(Factura.Liquido, 2)
                             FileInfo.AppendChild(xml.CreateElement("TotalOutstandingAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(Factura.Liquido, 2)
-                            ' Executable amount is Liquido minus IRPF. For example, 1210.00 -
-                            ' 150.00 gives "1060.00".
-                            FileInfo.AppendChild(xml.CreateElement("TotalExecutableAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(Factura.Liquido - Factura.IRPF, 2)
+                            ' Liquido already has the IRPF withheld taken off, so it is the executable amount.
+                            FileInfo.AppendChild(xml.CreateElement("TotalExecutableAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(Factura.Liquido, 2)
                             FileInfo.AppendChild(xml.CreateElement("InvoiceCurrencyCode")).InnerText = "EUR"
 
                             'Creamos el nodo con los datos de la empresa
@@ -465,7 +464,7 @@ Public Module Facturae
                             End If
                             FTot.AppendChild(xml.CreateElement("TotalGrossAmountBeforeTaxes")).InnerText = XmlFormatNumber(Factura.Neto, 2)
                             FTot.AppendChild(xml.CreateElement("TotalTaxOutputs")).InnerText = XmlFormatNumber(Factura.Impuestos, 2)
-                            FTot.AppendChild(xml.CreateElement("TotalTaxesWithheld")).InnerText = "0.00"
+                            FTot.AppendChild(xml.CreateElement("TotalTaxesWithheld")).InnerText = XmlFormatNumber(Factura.TotalIRPF, 2)
                             FTot.AppendChild(xml.CreateElement("InvoiceTotal")).InnerText = XmlFormatNumber(Factura.Liquido, 2)
                             FTot.AppendChild(xml.CreateElement("TotalOutstandingAmount")).InnerText = XmlFormatNumber(Factura.Liquido, 2)
                             FTot.AppendChild(xml.CreateElement("TotalExecutableAmount")).InnerText = XmlFormatNumber(Factura.Liquido, 2)
@@ -611,11 +610,11 @@ Public Module Facturae
                                     ' The payment type is left-padded to two digits, so 4 becomes
                                     ' "04".
                                     vt.AppendChild(xml.CreateElement("PaymentMeans")).InnerText = Reg("TipoFacturae").ToString.PadLeft(2, "0")
-                                    ' Type 4 writes the account as AccountToBeCredited. Every
-                                    ' other type writes it as AccountToBeDebited.
+                                    ' Type 4 writes the account as AccountToBeCredited. Other
+                                    ' types write it as AccountToBeDebited when the receipt has an IBAN.
                                     If Reg("TipoFacturae") = 4 Then
                                         Credito = vt.AppendChild(xml.CreateElement("AccountToBeCredited"))
-                                    Else
+                                    ElseIf Reg("IBAN").ToString.Trim <> "" Then
                                         Credito = vt.AppendChild(xml.CreateElement("AccountToBeDebited"))
                                     End If
                                     If Credito IsNot Nothing Then
