@@ -99,10 +99,15 @@ Namespace Common
             Dim Key = $"{FormName}:{Field}:{[Property]}"
 
             Dim Parent As PermissionInfo = Nothing
-            If Data.ContainsKey(Key) Then Parent = Data(Key).Parent
+            Dim Old As PermissionInfo = Nothing
+            If Data.ContainsKey(Key) Then Parent = Data(Key).Parent : Old = Data(Key)
 
             Data(Key) = New PermissionInfo(ID, TiposDeAcceso.Heredado, String.Empty, Field, [Property], Value)
             Data(Key).Parent = Parent
+
+            If Not FormList.ContainsKey(FormName) Then FormList(FormName) = New List(Of PermissionInfo)
+            Dim Idx = If(Old Is Nothing, -1, FormList(FormName).IndexOf(Old))
+            If Idx >= 0 Then FormList(FormName)(Idx) = Data(Key) Else FormList(FormName).Add(Data(Key))
         End Sub
 
         Public Function GetParentValue(FormName As String, Field As String, [Property] As String, [Default] As String) As String
@@ -174,7 +179,7 @@ Namespace Common
             Dim Pars As New List(Of SqlParameter)
             Pars.Add(New SqlParameter("@Usuario", Usuario))
             Pars.Add(New SqlParameter("@Grupo", Grupo))
-            Pars.Add(New SqlParameter("@Empresa", Empresa))
+            Pars.Add(New SqlParameter("@Empresa", If(Empresa Is Nothing, CObj(DBNull.Value), Empresa)))
             If Not String.IsNullOrEmpty(ObjectName) Then Pars.Add(New SqlParameter("@ObjectName", ObjectName))
 
             Using DR = CType(Cnn.ExecuteRead(SQLText, TRS, Pars.ToArray), SqlDataReader)
