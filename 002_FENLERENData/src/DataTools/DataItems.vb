@@ -50,7 +50,7 @@ Namespace DataTools
             ' repeats until the handler stops asking or the upgrade fails.
             If Upgrade AndAlso Result = Common.DbConnectResult.UpgradeDb Then
                 If Not UpgradeDB(Connection, DbName, Version) Then Return Result
-                Return OnConnectingToDb(Connection, Upgrade, DbName, Version)
+                Return OnConnectingToDb(Connection, Upgrade, DbName, SupportedDBVersion)
             End If
             Return Result
         End Function
@@ -91,7 +91,7 @@ Namespace DataTools
                 Case Is < SupportedDBVersion
                     '¡Por favor, actualize la base de datos!
                     If Upgrade AndAlso UpgradeDB(SQLConnection, Connection.DbName, DbVersion) Then
-                        DbResult = OnConnectingToDb(SQLConnection, Upgrade, Connection.DbName, DbVersion)
+                        DbResult = OnConnectingToDb(SQLConnection, Upgrade, Connection.DbName, SupportedDBVersion)
                         Return DbResult
                     Else
                         SQLConnection.Dispose()
@@ -308,7 +308,7 @@ Namespace DataTools
                 End If
 
                 If UpgradeDB Then
-                    CMD.CommandText = "UPDATE Main.DBV SET Version = " & DbFieldNumeric.ToSqlString(SupportedDBVersion, 3) & ", Revision = '" & Revision & "' WHERE AppID = '" & AikoID & "'"
+                    CMD.CommandText = "UPDATE Main.DBV SET Version = " & DbFieldNumeric.ToSqlString(SupportedDBVersion, 3) & ", Revision = '" & Revision & "' WHERE AppID IN ('02', '" & AikoID & "')"
                     CMD.ExecuteNonQuery()
                     CMD.Transaction.Commit()
                 End If
@@ -324,6 +324,7 @@ Namespace DataTools
                 CMD.CommandText = "ALTER DATABASE " & QuoteDbName(DbName) & " SET MULTI_USER"
                 CMD.ExecuteNonQuery()
             Catch ex As Exception
+                CMD.Dispose()
                 Throw New Exception("No se ha podido reestablecer la base de datos como Multi-Usuario. Contacte con un administrador de bases de datos!", ex)
             End Try
 
@@ -421,7 +422,7 @@ Namespace DataTools
                             CMD.ExecuteNonQuery()
                             ' A transaction already ended on the server has no Connection, and
                             ' committing it would throw.
-                            If CMD.Transaction IsNot Nothing AndAlso CMD.Transaction.Connection IsNot Nothing Then
+                            If PA.Result Is Nothing AndAlso CMD.Transaction IsNot Nothing AndAlso CMD.Transaction.Connection IsNot Nothing Then
                                 CMD.Transaction.Commit()
                             End If
                         End Using
