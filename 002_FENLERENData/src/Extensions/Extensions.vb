@@ -166,7 +166,9 @@ Partial Public Module Extensions
         If DotChar IsNot Nothing Then
             Ret &= DotChar.Value
         End If
-        Ret &= Decimales.ToString.PadLeft(DecimalPlaces, "0"c)
+        If DecimalPlaces > 0 Then
+            Ret &= Decimales.ToString.PadLeft(DecimalPlaces, "0"c)
+        End If
         ' A value that does not fit fills the whole field with asterisks instead of being cut.
         If Ret.Length > Lenght Then
             Return StrDup(Lenght, "*")
