@@ -87,7 +87,7 @@ Public Module FKErrorParser
                 End If
                 ' Whichever placeholder appears first gets the next number, so the numbers follow
                 ' the text order. The offsets 3 and 5 are the lengths of "%ls" and "%.*ls".
-                If ix > 0 AndAlso (ix < ix2 OrElse ix2 < 0) Then
+                If ix >= 0 AndAlso (ix < ix2 OrElse ix2 < 0) Then
                     SystemMessage = SystemMessage.Substring(0, ix) & "%" & i.ToString & "!" & SystemMessage.Substring(ix + 3)
                 Else
                     SystemMessage = SystemMessage.Substring(0, ix2) & "%" & i.ToString & "!" & SystemMessage.Substring(ix2 + 5)
