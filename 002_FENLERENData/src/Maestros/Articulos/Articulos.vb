@@ -761,7 +761,8 @@ Public Class Articulos
         Dim Almacen_param As New SqlParameter("@Almacen", Almacen)
         Dim Lote_param As New SqlParameter("@Lote", Lote)
 
-        Return CType(Me.ICONN.ExecuteScalar(Cmd, Articulo_param, Almacen_param, Lote_param), Nullable(Of Date))
+        Dim Resultado As Object = Me.ICONN.ExecuteScalar(Cmd, Articulo_param, Almacen_param, Lote_param)
+        Return If(IsDBNull(Resultado), Nothing, CType(Resultado, Nullable(Of Date)))
     End Function
 
     Public Function GetPMP() As Decimal
