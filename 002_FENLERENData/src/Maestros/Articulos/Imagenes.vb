@@ -85,6 +85,7 @@ Public Class Imagenes
     <Browsable(False)> _
     Public Property ThumbNail() As Bitmap
         Get
+            If ThumbNailArray Is Nothing OrElse ThumbNailArray.Length = 0 Then Return Nothing
             Return Bitmap.FromStream(New System.IO.MemoryStream(ThumbNailArray))
         End Get
         Private Set(ByVal value As Bitmap)
@@ -139,8 +140,10 @@ Public Class Imagenes
             Using bmp As Bitmap = System.Drawing.Image.FromStream(MS)
                 Select Case Format
                     Case ImageFormat.Jpg
-                        Dim th As System.Drawing.Bitmap = Pribeza.Drawing.Drawing.GetThumbnail(bmp)
-                        Me.ThumbNail = th
+                        Using th As System.Drawing.Bitmap = Pribeza.Drawing.Drawing.GetThumbnail(bmp)
+                            Me.ThumbNail = th
+                        End Using
+                        Me.ImageFormat = Format
                         MyBase.Item("Imagen") = Value
                         Return Value.Length
                     Case Else
@@ -183,7 +186,9 @@ Public Class Imagenes
             Me.Item("imagen") = byteArr
         End Using
         'THUMBNAIL
-        Me.ThumbNail = Pribeza.Drawing.Drawing.GetThumbnail(value)
+        Using th As System.Drawing.Bitmap = Pribeza.Drawing.Drawing.GetThumbnail(value)
+            Me.ThumbNail = th
+        End Using
         Return byteArr.Length
     End Function
 
