@@ -736,7 +736,7 @@ Public Class Clientes
             Return Rijndael.DecryptBytes(CType(MyBase.Item("TarjetaCVC"), Byte()), "PRIBEZA Gestion", "Password Save")
         End Get
         Set(ByVal value As String)
-            MyBase.Item("TarjetaCVC") = If(String.IsNullOrEmpty(value), Nothing, Rijndael.EncryptToBytes(value, "PRIBEZA Gestion", "Password Save"))
+            MyBase.Item("TarjetaCVC") = Nothing
         End Set
     End Property
     <System.ComponentModel.ReadOnly(True), System.ComponentModel.Browsable(False)>
