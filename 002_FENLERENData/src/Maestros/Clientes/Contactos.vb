@@ -116,10 +116,10 @@ Public Class Contactos
     <Browsable(False), ComponentModel.ReadOnly(True)>
     Public Shadows Property Banco As String
         Get
-            Return Me("Banco")
+            Return Me("NuestroBanco")
         End Get
         Set(value As String)
-            Me("Banco") = value
+            Me("NuestroBanco") = value
         End Set
     End Property
     <Browsable(False), ComponentModel.ReadOnly(True)>
