@@ -45,9 +45,10 @@ Namespace Maestros.Clientes
             e.Title = "Búsqueda de países"
 
             e.AddTextFilter("Nombre", SearchCondition.Equals, {"Nombre"})
-            ' The EU filter offers the texts "NO" and "SI" and starts with no value selected.
-            With e.AddComboBoxFilter("Union europea", SearchCondition.NotEquals, {"NO", "SI"}, {"Europa"})
-                .ResultType = DbContentType.ReturnText
+            ' The EU filter offers the texts "NO" and "SI" and starts with no value selected. Its
+            ' position, 0 or 1, is compared with the bit Europa.
+            With e.AddComboBoxFilter("Union europea", SearchCondition.Equals, {"NO", "SI"}, {"Europa"})
+                .ResultType = DbContentType.Index
                 .CanDelete = True
                 .Result = Nothing
             End With
