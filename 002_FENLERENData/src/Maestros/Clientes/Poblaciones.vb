@@ -156,7 +156,7 @@ Namespace Maestros.Clientes
 
             ' The country column is qualified with this table's name. The filter value is at most
             ' 2 characters, the length of a Paises ID.
-            e.AddTextFilter("País", SearchCondition.NotEquals, True, 2, {Me.TableName & ".Pais"}).RelatedTable = Paises
+            e.AddTextFilter("País", SearchCondition.Equals, True, 2, {Me.TableName & ".Pais"}).RelatedTable = Paises
 
             e.AddColumn("Código Postal", "CP")
             e.AddColumn("Población", "Poblacion")
