@@ -31,7 +31,7 @@ Public Class AdminAEAT
     ''' </summary>
     Protected Overrides Sub OnSearchBegin(ByVal e As Pribeza.Data.SearchEventArgs)
         e.Title = "Búsqueda de administraciones de Hacienda"
-        e.AddTextFilter("Nombre", Pribeza.Data.SearchCondition.EqualTo, "Nombre")
+        e.AddTextFilter("Nombre", Pribeza.Data.SearchCondition.Contains, "Nombre")
         e.AddColumn("Nombre")
         MyBase.OnSearchBegin(e)
     End Sub
