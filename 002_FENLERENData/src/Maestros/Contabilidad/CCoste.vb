@@ -109,9 +109,9 @@ Namespace Maestros.Contabilidad
             Dim Parameters As SqlClient.SqlParameter = New SqlClient.SqlParameter("@CCoste", ID)
             Dim SQL As String = String.Format("SELECT A.Cuenta, B.Nombre, SUM(A.Debe) AS Debe, SUM(A.Haber) AS Haber, SUM(A.Saldo) AS Saldo
 	                                FROM {0}.Saldos A LEFT JOIN {1}.PGC B ON B.ID = A.Cuenta
-	                                WHERE CCoste = @CCoste GROUP BY Cuenta, B.Nombre ORDER BY A.Cuenta ASC", Schema, Schema)
+	                                WHERE CCoste = @CCoste AND A.Ejercicio = @Ejercicio GROUP BY Cuenta, B.Nombre ORDER BY A.Cuenta ASC", Schema, Schema)
 
-            Using oReader As SqlClient.SqlDataReader = CType(Preferences.CurrentConection, Pribeza.Data.IConn).ExecuteRead(SQL, Parameters)
+            Using oReader As SqlClient.SqlDataReader = CType(Preferences.CurrentConection, Pribeza.Data.IConn).ExecuteRead(SQL, Parameters, New SqlClient.SqlParameter("@Ejercicio", Ejercicio))
                 ' The early exit happens before BeginUpdate, so no update stays open.
                 If oReader Is Nothing Then Exit Sub
                 Lista.BeginUpdate()
