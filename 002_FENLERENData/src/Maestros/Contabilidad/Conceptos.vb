@@ -28,7 +28,7 @@ Public Class Conceptos
     End Property
     Protected Overrides Sub OnSearchBegin(ByVal e As Pribeza.Data.SearchEventArgs)
         e.Title = "Búsqueda de conceptos"
-        e.AddTextFilter("Descripcion", Pribeza.Data.SearchCondition.EqualTo, "Descripcion")
+        e.AddTextFilter("Descripcion", Pribeza.Data.SearchCondition.Contains, "Descripcion")
         e.AddColumn("Descripcion")
         MyBase.OnSearchBegin(e)
     End Sub
