@@ -44,11 +44,11 @@ Public Class PGC
         e.AddTextFilter("Observaciones", SearchCondition.EqualTo, "Observaciones")
         e.AddTextFilter("Desde Número de Cuenta", SearchCondition.GreaterOrEqual, False, GlobalCompoments.Preferences.CurrentEmpresa.PgcChars, "PGC.ID")
         e.AddTextFilter("Hasta Número de Cuenta", SearchCondition.LessOrEqual, False, GlobalCompoments.Preferences.CurrentEmpresa.PgcChars, "PGC.ID")
-        e.AddNumericFilter("Desde Saldo", SearchCondition.GreaterOrEqual, 2, "RD.Saldo")
-        e.AddNumericFilter("Hasta Saldo", SearchCondition.LessOrEqual, 2, "RD.Saldo")
+        e.AddNumericFilter("Desde Saldo", SearchCondition.GreaterOrEqual, 2, "SD.Saldo")
+        e.AddNumericFilter("Hasta Saldo", SearchCondition.LessOrEqual, 2, "SD.Saldo")
         ' Digit-count filter on LEN(PGC.ID). It starts at the full account length PgcChars and is
         ' limited to the range 1..PgcChars.
-        Dim lenField As SearchNumericField = e.AddNumericFilter("Dígitos", SearchCondition.NotEqualTo, 0, "LEN(PGC.ID)")
+        Dim lenField As SearchNumericField = e.AddNumericFilter("Dígitos", SearchCondition.EqualTo, 0, "LEN(PGC.ID)")
         lenField.Result = GlobalCompoments.Preferences.CurrentEmpresa.PgcChars
         lenField.MinValue = 1
         lenField.MaxValue = GlobalCompoments.Preferences.CurrentEmpresa.PgcChars
@@ -92,8 +92,8 @@ Public Class PGC
         Dim sqlParam As New SqlClient.SqlParameter("@Cuenta", ID)
         Dim sql As String = String.Format("SELECT A.CCoste, B.Nombre, SUM(A.Debe) AS Debe, SUM(A.Haber) AS Haber, SUM(A.Saldo) AS Saldo
 	                                FROM {0}.Saldos A LEFT JOIN {1}.CCoste B ON B.ID = A.CCoste
-	                                WHERE Cuenta = @Cuenta GROUP BY CCoste, B.Nombre ORDER BY A.CCoste ASC", Schema, Schema)
-        Using sdr As SqlClient.SqlDataReader = GlobalCompoments.Preferences.CurrentConection.ExecuteRead(sql, sqlParam)
+	                                WHERE Cuenta = @Cuenta AND A.Ejercicio = @Ejercicio GROUP BY CCoste, B.Nombre ORDER BY A.CCoste ASC", Schema, Schema)
+        Using sdr As SqlClient.SqlDataReader = GlobalCompoments.Preferences.CurrentConection.ExecuteRead(sql, sqlParam, New SqlClient.SqlParameter("@Ejercicio", Ejercicio))
             If sdr Is Nothing Then Exit Sub
             Lista.BeginUpdate()
 
