@@ -245,12 +245,15 @@ Namespace Maestros.Otros
         Public Function LoadFiltersToReport(ByRef IdFiltro As String, ByRef Report As ReportDefinition) As Boolean
             Try
 
-                Dim DCF As New DetalleFiltrosComboBox
-                ' The option lists for every combo of the profile are read first and keyed by
-                ' detail ID. A combo row without an entry in its dictionary is skipped and adds no
-                ' filter.
-                Dim DCFStrings As Dictionary(Of String, String()) = DCF.LoadDCFiltroString(IdFiltro)
-                Dim DCFECI As Dictionary(Of String, ExtendedComboItem()) = DCF.LoadDCFiltroExtendedComboItem(IdFiltro)
+                Dim DCFStrings As Dictionary(Of String, String())
+                Dim DCFECI As Dictionary(Of String, ExtendedComboItem())
+                Using DCF As New DetalleFiltrosComboBox
+                    ' The option lists for every combo of the profile are read first and keyed by
+                    ' detail ID. A combo row without an entry in its dictionary is skipped and adds no
+                    ' filter.
+                    DCFStrings = DCF.LoadDCFiltroString(IdFiltro)
+                    DCFECI = DCF.LoadDCFiltroExtendedComboItem(IdFiltro)
+                End Using
 
                 Using RDR = LoadFilters(IdFiltro)
                     If RDR IsNot Nothing Then
@@ -409,7 +412,11 @@ Namespace Maestros.Otros
                                                     C1.ResultType = RDR("TipoContenido")
 
                                                     If RDR("ValorDefecto") IsNot DBNull.Value AndAlso Not String.IsNullOrEmpty(RDR("ValorDefecto")) Then
-                                                        C1.SelectedIndex = RDR("ValorDefecto")
+                                                        ' ValorDefecto holds the Codigo of the item that was
+                                                        ' selected when the profile was saved.
+                                                        Dim CodigoDefecto As String = RDR("ValorDefecto").ToString
+                                                        Dim Pos As Integer = Array.FindIndex(Items, Function(x) Convert.ToString(x.Codigo) = CodigoDefecto)
+                                                        If Pos >= 0 Then C1.SelectedIndex = Pos
                                                     End If
 
                                                     C1.Skip = RDR("Skip")
