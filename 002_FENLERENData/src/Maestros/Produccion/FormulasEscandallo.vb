@@ -205,7 +205,7 @@ Namespace Maestros.Produccion
 	                                E.Articulo AS Articulo,
                                     A.Nombre AS NombreArticulo,
 	                                IIF(E.CopiaVariante = 1, @Variante, E.variante) AS Variante, --Calculamos la Variante que le tocaría
-	                                IIF(V.Nombre = NULL,'', V.Nombre) AS NombreVariante,
+	                                ISNULL(V.Nombre, '') AS NombreVariante,
                                     @AlmMatPrim AS Almacen,
                                     AL.Nombre AS NombreAlmacen,
 	                                E.UndMedida AS UndMedida,
@@ -243,7 +243,7 @@ Namespace Maestros.Produccion
 	                                E.Articulo AS Articulo,
                                     A.Nombre AS NombreArticulo,
 	                                IIF(E.CopiaVariante = 1, @Variante, E.variante) AS Variante, --Calculamos la Variante que le tocaría
-	                                IIF(V.Nombre = NULL,'', V.Nombre) AS NombreVariante,
+	                                ISNULL(V.Nombre, '') AS NombreVariante,
                                     @AlmMatPrim AS Almacen,
                                     AL.Nombre AS NombreAlmacen,
 	                                E.UndMedida AS UndMedida,
@@ -281,7 +281,7 @@ Namespace Maestros.Produccion
 	                                E.Articulo AS Articulo,
                                     A.Nombre AS NombreArticulo,
 	                                IIF(E.CopiaVariante = 1, @Variante, E.variante) AS Variante, --Calculamos la Variante que le tocaría
-	                                IIF(V.Nombre = NULL,'', V.Nombre) AS NombreVariante,
+	                                ISNULL(V.Nombre, '') AS NombreVariante,
                                     IIF(E.Reciclaje = 1, @AlmReciclaje, @AlmSubProducto) AS Almacen,
                                     IIF(E.Reciclaje = 1, ALRC.Nombre, ALSP.Nombre) AS NombreAlmacen,
 	                                E.UndMedida AS UndMedida,
