@@ -299,7 +299,7 @@ Where Usuario = @UserID"
 SELECT @UserID = Usuario, @Orden1 = Orden FROM Main.Favoritos WHERE ID = '{0}'
 SELECT TOP(1) @ElOtro = ID, @Orden2 = Orden FROM Main.Favoritos
 WHERE Usuario = @UserID AND Orden < @orden1 ORDER BY Orden DESC
-UPDATE Main.Favoritos SET Orden = @Orden2 WHERE ID = '{0}'
+UPDATE Main.Favoritos SET Orden = @Orden2 WHERE ID = '{0}' AND @ElOtro IS NOT NULL
 UPDATE Main.Favoritos SET Orden = @Orden1 WHERE ID = @ElOtro"
         Using Tran As DbTransaction = GlobalCompoments.Preferences.CurrentConection.NewTransaction
             If Not GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(String.Format(sql, If(ID, "").Replace("'", "''")), Tran) Then Return False
@@ -315,7 +315,7 @@ UPDATE Main.Favoritos SET Orden = @Orden1 WHERE ID = @ElOtro"
 SELECT @UserID = Usuario, @Orden1 = Orden FROM Main.Favoritos WHERE ID = '{0}'
 SELECT TOP(1) @ElOtro = ID, @Orden2 = Orden FROM Main.Favoritos
 WHERE Usuario = @UserID AND Orden > @orden1 ORDER BY Orden ASC
-UPDATE Main.Favoritos SET Orden = @Orden2 WHERE ID = '{0}'
+UPDATE Main.Favoritos SET Orden = @Orden2 WHERE ID = '{0}' AND @ElOtro IS NOT NULL
 UPDATE Main.Favoritos SET Orden = @Orden1 WHERE ID = @ElOtro"
         Using Tran As DbTransaction = GlobalCompoments.Preferences.CurrentConection.NewTransaction
             If Not GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(String.Format(sql, If(ID, "").Replace("'", "''")), Tran) Then Return False
