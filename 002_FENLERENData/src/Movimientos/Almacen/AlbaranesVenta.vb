@@ -204,7 +204,7 @@ Public Class AlbaranesVenta
     <Browsable(False), [ReadOnly](True)>
     Public Property FechaFraAnterior As Date?
         Get
-            If MyBase.Item("FechaFraAnterior") Is Nothing Then Return Today
+            If MyBase.Item("FechaFraAnterior") Is Nothing Then Return Nothing
             Return MyBase.Item("FechaFraAnterior")
         End Get
         Set(value As Date?)
@@ -886,7 +886,7 @@ Public Class AlbaranesVenta
 
     Public ReadOnly Property BeneficioBruto As Decimal
         Get
-            Return Me.Coste - Me.TotalSinDtos
+            Return Me.TotalSinDtos - Me.Coste
         End Get
     End Property
 
@@ -1137,7 +1137,7 @@ LEFT JOIN {0}.Delegaciones B ON B.Cliente = A.Cliente AND B.ID = A.Delegacion LE
         ' empty and both flags are True.
         If String.IsNullOrEmpty(Cliente) Then
             ListaParam.Add(New SqlClient.SqlParameter("@Cliente", Me.Cliente))
-            ListaParam.Add(New SqlClient.SqlParameter("@Delegacion", Me.Delegacion))
+            ListaParam.Add(New SqlClient.SqlParameter("@Delegacion", If(Me.Delegacion, DBNull.Value)))
             ListaParam.Add(New SqlClient.SqlParameter("@DatosFiscalesClienteDestino", False))
             ListaParam.Add(New SqlClient.SqlParameter("@CondicionesClienteDestino", False))
         Else
@@ -1149,6 +1149,7 @@ LEFT JOIN {0}.Delegaciones B ON B.Cliente = A.Cliente AND B.ID = A.Delegacion LE
         ListaParam.Add(Lista.ToSqlParameter("@Albaranes"))
         ' Index 0 is @Factura because it was added first. It is InputOutput so the number assigned
         ' by the procedure comes back in its Value. Reordering the Add calls breaks this.
+        ListaParam(0).Size = 10
         ListaParam(0).Direction = ParameterDirection.InputOutput
         ' This runs in its own transaction, and the invoice is committed only when the procedure
         ' and its register row succeed. On False, or on an exception, the Using block disposes the
