@@ -779,6 +779,7 @@ Namespace Movimientos.Almacen
                                                                       "Estudie la pila de llamadas para localizar la llamada recurrente a esta función y corrijala.")
                 Computing = True
             End SyncLock
+            Try
 
             ' Every call rebuilds all totals from the grid, so nothing from a previous run or from
             ' InvestTotals survives.
@@ -951,7 +952,7 @@ Namespace Movimientos.Almacen
                     ' The backward steps undo financing, then rappel, then prompt payment, then
                     ' the general discount. This is the reverse of the order they were applied in,
                     ' dividing by (100 + rate) or (100 - rate). These quotients are not rounded.
-                    LN = Math.Math.Round(Linea.Neto * 100 / (100 + RequiredValues.GasFin), 2)
+                    LN = Math.Math.Round(Linea.Bruto * 100 / (100 + RequiredValues.GasFin), 2)
                     Linea.ImpGasFinan = Linea.Bruto - LN
                     Linea.Bruto = LN
                     ' A discount, prompt-payment or rappel rate of exactly 100 makes this division
@@ -1005,7 +1006,9 @@ Namespace Movimientos.Almacen
                 _TotalPuntos += CacheArticulos.GetPuntos(PArt.Value1, RequiredValues.Fecha, PArt.Value2, Puntos(PArt))
             Next
 
-            Computing = False
+            Finally
+                Computing = False
+            End Try
 
         End Sub
 
@@ -1349,6 +1352,7 @@ Namespace Movimientos.Almacen
                                                     "                                     GROUP BY B.Articulo, B.Almacen, B.Variante" & vbNewLine & _
                                                     "                                 SELECT A.Articulo, A.UndMedida, ISNULL(NULLIF(B.Factor, 0), 1) AS Factor FROM @Lineas A" & vbNewLine & _
                                                     vbTab & "                                 LEFT JOIN {1}.ArticulosUdMedida B ON B.Articulo = A.Articulo AND B.UdMedida = A.UndMedida", Preferences.CurrentSchema, Preferences.CurrentSchema)
+            Using LosEnPantalla
             Using DR As SqlClient.SqlDataReader = CType(Preferences.CurrentConection.ExecuteRead(TempQuery, LosEnPantalla.ToSqlParameter("@Lineas")), SqlClient.SqlDataReader)
                 If DR Is Nothing Then Return False
                 Do While DR.Read
@@ -1362,10 +1366,11 @@ Namespace Movimientos.Almacen
                     Factores(New Common.Tuple(Of String, String)(CStr(DR.Item("Articulo")), CStr(DR.Item("UndMedida")))) = CDec(DR.Item("Factor"))
                 Loop
             End Using
+            End Using
 
             For Each LaFila As DGVRow In RequiredValues.DGV.Rows
                 If Not CBool(LaFila.Cells(RequiredValues.ClCancelado).Value) Then
-                    Dim TKey As New Common.Tuple(Of String, String, String)(CStr(LaFila.Cells(ClArticulo).Value), CStr(LaFila.Cells(ClVariante).Value), CStr(LaFila.Cells(ClAlmacen).Value))
+                    Dim TKey As New Common.Tuple(Of String, String, String)(CStr(LaFila.Cells(ClArticulo).Value), Convert.ToString(LaFila.Cells(ClVariante).Value).Trim, CStr(LaFila.Cells(ClAlmacen).Value))
                     Dim FactorConversion As Decimal = Factores(New Common.Tuple(Of String, String)(CStr(LaFila.Cells(ClArticulo).Value), CStr(LaFila.Cells(ClUdMedida).DataValue)))
                     If Not Existencias.ContainsKey(TKey) Then Existencias(TKey) = New Tuple(Of Decimal, Decimal)(0, 0)
                     ' Rows are filled in grid order from a shared running stock, so earlier rows
