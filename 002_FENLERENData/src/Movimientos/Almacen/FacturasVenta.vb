@@ -901,7 +901,7 @@ Namespace Movimientos.Almacen
             ListView.Items.Clear()
 
             Dim SQL As String = _
-                "SELECT A.ID, Fecha, Referencia, A.Cliente, ClNombre, ClTelfs, ISNULL(B.Nombre, ''), C.Nombre, Liquido, Pendiente" & vbNewLine & _
+                "SELECT A.ID, Fecha, Referencia, A.Cliente, ClNombre, ClTelfs, ISNULL(B.Nombre, ''), ISNULL(C.Nombre, ''), Liquido, Pendiente" & vbNewLine & _
                 "FROM {0}.AlbaranesVenta A LEFT JOIN {0}.Delegaciones B ON A.Cliente = B.Cliente AND A.Delegacion = B.ID" & vbNewLine & _
                 "LEFT JOIN {0}.Vendedores C ON A.Vendedor = C.ID WHERE A.Factura = {1}"
 
@@ -1024,8 +1024,8 @@ Namespace Movimientos.Almacen
                 Dim SQL As String = String.Format("UPDATE {0}.FacturasEmitidas SET ImporteTotal = Neto + IVA + REQ - IRPF, ImporteBase = Neto, ImporteIVA = IVA, ImporteReq = REQ
 	                                    FROM {1}.FacturasEmitidas A
 	                                    OUTER APPLY ( SELECT SUM(Neto) AS Neto, SUM(ImpIva) AS IVA, SUM(ImpReq) AS REQ, SUM(ImpIRPF) AS IRPF
-				                                    FROM {2}.BasesFacturasVenta WHERE Albaran = @ID) B WHERE A.Factura = @ID", Schema, Schema, Schema)
-                If Not ICONN.ExecuteNonQuery(SQL, TRS, New SqlClient.SqlParameter("@ID", ID)) Then
+				                                    FROM {2}.BasesFacturasVenta WHERE Albaran = @ID) B WHERE A.Ejercicio = @EjercicioFE AND A.ID = @IdFactEmi", Schema, Schema, Schema)
+                If Not ICONN.ExecuteNonQuery(SQL, TRS, New SqlClient.SqlParameter() {New SqlClient.SqlParameter("@ID", ID), New SqlClient.SqlParameter("@EjercicioFE", FactEmi.Ejercicio), New SqlClient.SqlParameter("@IdFactEmi", FactEmi.ID)}) Then
                     Return False
                 End If
 
