@@ -700,7 +700,7 @@ Namespace Movimientos.Almacen
     End Property
     Public ReadOnly Property BeneficioBruto As Decimal
       Get
-        Return Coste - TotalSinDtos
+        Return TotalSinDtos - Coste
       End Get
     End Property
     Protected Overrides Sub OnSearchBegin(e As SearchEventArgs)
