@@ -148,8 +148,8 @@ Namespace Movimientos.Almacen
             Dim dtAlmacenes As New Maestros.Articulos.Almacenes
 
             ' Lines are joined as L, their articles as A, and under each article its variants (V)
-            ' and barcodes (CB). The filters below use these aliases. All are inner joins, so a
-            ' transfer is found only when every joined table has a matching row.
+            ' and barcodes (CB). The filters below use these aliases. Variants and barcodes are left
+            ' joins, so a transfer is found even when its articles have none of them.
             e.AddRelation(Schema, "LineasTraspasosAlmacen", "ID", "Movimiento", RelationType.InnerJoin, "L",
                           New SearchRelation(Schema,
                                              "Articulos",
@@ -161,13 +161,13 @@ Namespace Movimientos.Almacen
                                                              "Variantes",
                                                              "ID",
                                                              "Articulo",
-                                                             RelationType.InnerJoin,
+                                                             RelationType.LeftJoin,
                                                              "V"),
                                           New SearchRelation(Schema,
                                                              "CodBarras",
                                                              "ID",
                                                              "Articulo",
-                                                             RelationType.InnerJoin,
+                                                             RelationType.LeftJoin,
                                                              "CB")
                                             )
                          )
