@@ -107,12 +107,16 @@ Namespace Movimientos.Contabilidad
                     Me.Remove(Clave)
                 Else
 
+                    Dim Importe As Decimal = Me(Clave)
+
                     'Si hay negativos corrige el sentido cambiando el apunte
                     If Me(Clave) < 0 AndAlso Not GlobalCompoments.Preferences.CurrentEmpresa.ApuntesNegativos Then
 
                         ' For example, Debe -50 with no matching Haber key becomes Haber 50.
                         Dim NewTipo As DebeHaber = If(Clave.Tipo = DebeHaber.Debe, DebeHaber.Haber, DebeHaber.Debe)
                         Dim NewClave As New BookEntryKey(Clave.Cuenta, Clave.Comentario, Clave.CCoste, NewTipo, Clave.SortPriority)
+                        ' A key that is still ahead in Keys is counted when the loop reaches it.
+                        Dim Pendiente As Boolean = Me.ContainsKey(NewClave) AndAlso Me.Comparer.Compare(NewClave, Clave) > 0
 
                         If Not Me.ContainsKey(NewClave) Then
                             Me(NewClave) = 0
@@ -122,12 +126,13 @@ Namespace Movimientos.Contabilidad
                         Me.Remove(Clave)
                         ' The total below is then counted on the new side.
                         Clave = NewClave
+                        Importe = If(Pendiente, Decimal.Zero, -Importe)
 
                     End If
                     If Clave.Tipo = DebeHaber.Debe Then
-                        TotalDebe += Me(Clave)
+                        TotalDebe += Importe
                     Else
-                        TotalHaber += Me(Clave)
+                        TotalHaber += Importe
                     End If
                 End If
             Next
