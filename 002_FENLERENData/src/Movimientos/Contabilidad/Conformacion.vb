@@ -112,6 +112,9 @@ Namespace Movimientos.Contabilidad
                 DirectCast(Control, ListView).BeginUpdate()
 
                 While RDR.Read
+                    ' A link whose invoice row is not found comes back with null invoice columns
+                    ' and names no invoice, so it is not listed.
+                    If IsDBNull(RDR("ID")) Then Continue While
 
                     Dim Item As ListViewItem = New ListViewItem(Format(RDR("FechaFactura"), "dd/MM/yyyy"))
                     Item.SubItems.Add(RDR("Nfra"))
