@@ -683,6 +683,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                                 Cuenta = ResuelveCuentaIVAVentas(Tiva, TRecibida.TipoIva, TRecibida.TipoFactura)
                                 If String.IsNullOrEmpty(Cuenta) Then
                                     TRecibida.ICONN.LastErrorMsg = New System.InvalidOperationException(String.Format("No se ha definido una cuenta para el IVA ISP {0} en compras.", Tiva.ID))
+                                    TRS.Rollback()
                                     Return ResultadoContabilizacion.Fail
                                 End If
                                 Comentario = String.Format("IVA (ISP) Factura {0} {1}", TRecibida.Nfra, TProveedor.NombreFiscal)
@@ -814,6 +815,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         TRS.Rollback()
                         Return ResultadoContabilizacion.Fail
                     End If
+                    TAsiento.ID = Asiento
                 End If
 
                 Dim FacturasVinculadas As New List(Of SqlParameter)
@@ -1822,6 +1824,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         AsientoEntries.Item(EID) += BLinea.Item("Importe")
                     Next
 
+                    TAsiento.Ejercicio = CShort(Fecha.Year)
                     If Not String.IsNullOrEmpty(Asiento) Then
                         ' A number ending in "." is taken as the ID without a lookup. Any other
                         ' number must not exist yet.
