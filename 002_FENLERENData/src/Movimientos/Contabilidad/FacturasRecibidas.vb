@@ -453,14 +453,14 @@ Namespace Movimientos.Contabilidad
                 .Relations.Add(New SearchRelation(Schema, "Conformacion", "ID", "DetalleFactura", RelationType.Inner, "CF"))
             End With
 
-            ' Every "Desde" filter uses Greater, so the lower bound is exclusive, while "Hasta" is
-            ' inclusive. For example, Desde 01/03 and Hasta 31/03 return invoices dated 02/03
+            ' Every "Desde" filter uses GreaterOrEqual, so the lower bound is inclusive, as is
+            ' "Hasta". For example, Desde 01/03 and Hasta 31/03 return invoices dated 01/03
             ' through 31/03. The supplier, entry-number and amount ranges below follow the same
             ' rule.
-            e.AddDatePickerFilter("Desde Fecha Factura", SearchCondition.Greater, String.Format("{0}.FechaFactura", TableName))
+            e.AddDatePickerFilter("Desde Fecha Factura", SearchCondition.GreaterOrEqual, String.Format("{0}.FechaFactura", TableName))
             e.AddDatePickerFilter("Hasta Fecha Factura", SearchCondition.LessOrEqual, String.Format("{0}.FechaFactura", TableName))
 
-            e.AddDatePickerFilter("Desde Fecha Valor", SearchCondition.Greater, String.Format("{0}.FechaValor", TableName))
+            e.AddDatePickerFilter("Desde Fecha Valor", SearchCondition.GreaterOrEqual, String.Format("{0}.FechaValor", TableName))
             e.AddDatePickerFilter("Hasta Fecha Valor", SearchCondition.LessOrEqual, String.Format("{0}.FechaValor", TableName))
 
             e.AddTextFilter("Número Factura", SearchCondition.Like, False, 40, String.Format("{0}.NFra", TableName))
@@ -477,11 +477,11 @@ Namespace Movimientos.Contabilidad
             scbfl1.CanDelete = True
             scbfl1.ResultType = DbContentType.BooleanValue
 
-            e.AddTextFilter("Desde Nº Proveedor / Acreedor", SearchCondition.Greater, True, 6, String.Format("{0}.Proveedor", TableName))
+            e.AddTextFilter("Desde Nº Proveedor / Acreedor", SearchCondition.GreaterOrEqual, True, 6, String.Format("{0}.Proveedor", TableName))
             e.AddTextFilter("Hasta Nº Proveedor / Acreedor", SearchCondition.LessOrEqual, True, 6, String.Format("{0}.Proveedor", TableName))
-            e.AddTextFilter("Desde Número Asiento", SearchCondition.Greater, True, 6, String.Format("{0}.NumeroAsiento", TableName))
+            e.AddTextFilter("Desde Número Asiento", SearchCondition.GreaterOrEqual, True, 6, String.Format("{0}.NumeroAsiento", TableName))
             e.AddTextFilter("Hasta Número Asiento", SearchCondition.LessOrEqual, True, 6, String.Format("{0}.NumeroAsiento", TableName))
-            e.AddNumericFilter("Desde Importe", SearchCondition.Greater, 2, String.Format("{0}.ImporteTotal", TableName))
+            e.AddNumericFilter("Desde Importe", SearchCondition.GreaterOrEqual, 2, String.Format("{0}.ImporteTotal", TableName))
             e.AddNumericFilter("Hasta Importe", SearchCondition.LessOrEqual, 2, String.Format("{0}.ImporteTotal", TableName))
 
             ' Each choice carries the NULL or NOT NULL text that is tested against CF.Albaran.
