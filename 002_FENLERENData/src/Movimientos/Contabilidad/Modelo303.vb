@@ -339,14 +339,14 @@ Namespace Movimientos.Contabilidad
     Private _Ejercicio As Short
 
     ''' <summary>
-    ''' The getter returns the cached field, not the stored item. The two match only when the value
-    ''' was assigned through this setter.
+    ''' A return loaded from the database gives its stored year. Otherwise the getter returns the
+    ''' value last set, since the item reads back its stored value until the row is saved.
     ''' </summary>
     <Browsable(False)>
     <[ReadOnly](True)>
     Public Property Ejercicio As Short
       Get
-        Return _Ejercicio
+        Return If(Found(), CShort(Item(NameOf(Ejercicio))), _Ejercicio)
       End Get
       Set(value As Short)
         Item(NameOf(Ejercicio)) = value
