@@ -105,14 +105,14 @@ Namespace Movimientos.Contabilidad
 
 #Region "Propiedades"
         ''' <summary>
-        ''' The getter returns this cached field, not the row value. A value written straight to
-        ''' Me("Ejercicio") is not seen here, so the setter writes both.
+        ''' A record loaded from the database gives its row value. Otherwise the getter returns this
+        ''' field, the value last set, since the row reads back its stored value until it is saved.
         ''' </summary>
         Private _Ejercicio As Short
         <Browsable(False), [ReadOnly](True)> _
         Public Property Ejercicio() As Short
             Get
-                Return _Ejercicio
+                Return If(Found(), CShort(Me("Ejercicio")), _Ejercicio)
             End Get
             Set(ByVal Value As Short)
                 Me("Ejercicio") = Value
