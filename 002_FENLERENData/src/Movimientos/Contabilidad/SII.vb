@@ -289,10 +289,10 @@ Namespace Movimientos.Contabilidad
 
             Else
 
-                ' If the read fails, the transaction is rolled back to the savepoint
-                ' SavedTransactionName before returning False.
+                ' If the read fails and a transaction and savepoint name are given, the
+                ' transaction is rolled back to the savepoint SavedTransactionName before returning False.
                 If Me.Read(ID, TRS) = False Then
-                    TRS.Rollback(SavedTransactionName)
+                    If TRS IsNot Nothing AndAlso Not String.IsNullOrEmpty(SavedTransactionName) Then TRS.Rollback(SavedTransactionName)
                     Return False
                 Else
                     Return True
