@@ -434,10 +434,10 @@ Namespace Movimientos.Produccion
             ' Renaming an alias means updating those strings too.
             e.AddRelation(Schema, "FormulasEscandallo", "Formula", "ID", RelationType.Inner, "FR")
             e.AddRelation(Schema, "Articulos", "Articulo", "ID", RelationType.Inner, "AR")
-            e.AddRelation(Schema, "Clientes", "Cliente", "ID", RelationType.Inner, "CL")
+            e.AddRelation(Schema, "Clientes", "Cliente", "ID", RelationType.Left, "CL")
             ' Variants are matched on the article and the variant ID together, so VA rows of other
             ' articles with the same variant ID are not joined.
-            With e.AddRelation(Schema, "Variantes", RelationType.Inner, "VA")
+            With e.AddRelation(Schema, "Variantes", RelationType.Left, "VA")
                 .LeftFields.Add(New SearchRelationField("Articulo"))
                 .LeftFields.Add(New SearchRelationField("Variante"))
                 .RightFields.Add(New SearchRelationField("Articulo"))
@@ -446,7 +446,7 @@ Namespace Movimientos.Produccion
 
             ' Branches are matched on the client and the branch ID together, in the same way as
             ' variants.
-            With e.AddRelation(Schema, "Delegaciones", RelationType.Inner, "DL")
+            With e.AddRelation(Schema, "Delegaciones", RelationType.Left, "DL")
                 .LeftFields.Add(New SearchRelationField("Cliente"))
                 .LeftFields.Add(New SearchRelationField("Delegacion"))
                 .RightFields.Add(New SearchRelationField("Cliente"))
