@@ -189,7 +189,7 @@ Namespace Movimientos.Tesoreria
             ' Item order matters: index 0 is Remesado, index 1 is pending.
             Dim fRemesado As New Pribeza.Data.SearchComboBoxField("Filtro Remesado", 7, New Pribeza.WinForms.ExtendedComboItem() {New Pribeza.WinForms.ExtendedComboItem("Remesado", "NOT NULL"), New Pribeza.WinForms.ExtendedComboItem("Pendientes de Remesar", "NULL")}, MyBase.TableName & ".Remesa")
             fRemesado.ResultType = 2
-            Using sfRem = fRemesado
+            Dim sfRem = fRemesado
                 ' Under the "DevolucionRecibos" search key the screen opens on lines already
                 ' remitted (index 0, Remesa NOT NULL) and not yet returned (index 1 of the other
                 ' combo, DevolucionReciboCobro NULL).
@@ -197,17 +197,15 @@ Namespace Movimientos.Tesoreria
                     sfRem.SelectedIndex = 0
                 End If
                 e.SearchFields.Add(sfRem)
-            End Using
 
             ' Item order matters: index 0 is returned (NOT NULL), index 1 is not returned (NULL).
             Dim fDevuelto As New Pribeza.Data.SearchComboBoxField("Filtro Devuelto", 7, New Pribeza.WinForms.ExtendedComboItem() {New Pribeza.WinForms.ExtendedComboItem("Devuelto", "NOT NULL"), New Pribeza.WinForms.ExtendedComboItem("NO Devuelto", "NULL")}, MyBase.TableName & ".DevolucionReciboCobro")
             fDevuelto.ResultType = 2
-            Using sfDev = fDevuelto
+            Dim sfDev = fDevuelto
                 If MyBase.SearchKey = "DevolucionRecibos" Then
                     sfDev.SelectedIndex = 1
                 End If
                 e.SearchFields.Add(sfDev)
-            End Using
 
             e.AddDatePickerFilter("Desde Fecha Emisión", 5, "R.FechaEmision")
             e.AddDatePickerFilter("Hasta Fecha Emisión", 4, "R.FechaEmision")
