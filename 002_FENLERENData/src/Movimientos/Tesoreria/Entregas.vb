@@ -427,6 +427,8 @@ Namespace Movimientos.Tesoreria
         End If
 
         Using Reader = CType(ICONN.ExecuteRead(sqls, TRS, lparams), SqlClient.SqlDataReader)
+            If (Reader Is Nothing) Then Return False
+
             While Reader.Read
                 ' IDs are dictionary keys, so a repeated ID keeps only its last pending amount.
                 TFVta(Reader("ID")) = Reader("Pendiente")
@@ -436,6 +438,8 @@ Namespace Movimientos.Tesoreria
         sqlr = String.Format("SELECT ID, Pendiente FROM {0}.RecibosCobro WHERE Factura = @Factura AND Pendiente <> 0 ORDER BY FechaVcto ASC, NumeroVcto ASC", Schema)
 
         Using Reader = CType(ICONN.ExecuteRead(sqlr, TRS, lparams), SqlClient.SqlDataReader)
+            If (Reader Is Nothing) Then Return False
+
             While Reader.Read
                 TRecCob(Reader("ID")) = Reader("Pendiente")
             End While
