@@ -461,12 +461,18 @@ Public Class RecibosCobro
                 If Not rpt.Delete(LineaRemesa, TRS) Then Throw rpt.ICONN.LastErrorMsg
                 ' Every row comes from the same remittance line, so the first row's Original is
                 ' the grouped receipt to remove.
+                ' The delivery links go back from the grouped receipt to the remittance.
+                qry = String.Format("UPDATE {0}.DetalleEntregas SET RAgrupado = NULL, Remesa = @Remesa WHERE RAgrupado = @Origen", GlobalCompoments.Preferences.CurrentSchema)
+                Dim pmsRE = New SqlClient.SqlParameter("@Remesa", dtb.Rows(0)("Remesa"))
+                Dim pmsOR = New SqlClient.SqlParameter("@Origen", dtb.Rows(0)("Original"))
+                If Not GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(qry, TRS, New SqlClient.SqlParameter() {pmsRE, pmsOR}) Then Throw GlobalCompoments.Preferences.CurrentConection.LastErrorMsg
                 If Not rcb.Delete(dtb.Rows(0)("Original"), TRS) Then Throw rcb.ICONN.LastErrorMsg
 
                 ' Each linked receipt goes back onto the remittance with the link's amount, and
                 ' all of them share the grouped line's SortIndex.
                 For Each row As DataRow In dtb.Rows
                     'Remesamos los recibos del agrupado
+                    If row.IsNull("Recibo") Then Continue For
                     rpt.Clear()
                     rpt.Remesa = row("Remesa")
                     rpt.Recibo = row("Recibo")
