@@ -274,7 +274,7 @@ Namespace Movimientos.Tesoreria
         ''' parameter. The returned reader stays open until the caller closes or disposes it.
         ''' </summary>
         Public Shared Function ListRecibos(Factura As String) As SqlClient.SqlDataReader
-            Dim SQL As String = "SELECT ID, NumeroVcto, FechaVcto, Importe, Pendiente, Observaciones FROM {0}.RecibosCobro WHERE Factura = @Value"
+            Dim SQL As String = "SELECT ID, NumeroVcto, FechaVcto, Importe, Pendiente, Observaciones FROM {0}.RecibosPago WHERE Factura = @Value"
             Dim Parameter As New SqlClient.SqlParameter("@Value", Factura)
             Return GlobalCompoments.Preferences.CurrentConection.ExecuteRead(String.Format(SQL, GlobalCompoments.Preferences.CurrentSchema), Parameter)
         End Function
