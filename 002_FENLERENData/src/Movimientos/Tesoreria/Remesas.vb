@@ -130,7 +130,8 @@ Namespace Movimientos.Tesoreria
 
         ''' <summary>
         ''' The LEFT JOINs keep a detail line even when its receipt or customer is missing. Such
-        ''' lines come back with null columns, and the IBAN check then rejects them. ISNULL turns a
+        ''' lines come back with null columns. A missing receipt fails the IBAN check, and a null
+        ''' B2B flag counts as not set. ISNULL turns a
         ''' missing SWIFT into "" and a missing country into "ES", so later comparisons never meet
         ''' DBNull.
         ''' </summary>
@@ -280,7 +281,7 @@ Namespace Movimientos.Tesoreria
                                             ErrMessage = $"El recibo {dwRec("Recibo")} del cliente ""{dwRec("NombreFiscal")}"" tiene asignado un importe negativo"
                                             ErrTitle = "Faltan datos"
                                             Return Nothing
-                                        ElseIf Not dwRec("FirmaB2B") AndAlso (FileType And TipoFichero.B2B) = TipoFichero.B2B Then
+                                        ElseIf (FileType And TipoFichero.B2B) = TipoFichero.B2B AndAlso (IsDBNull(dwRec("FirmaB2B")) OrElse Not CBool(dwRec("FirmaB2B"))) Then
                                             ErrMessage = $"El cliente {dwRec("Cliente")}: ""{dwRec("NombreFiscal")}"" no tiene activada la opción B2B en su ficha."
                                             ErrTitle = "Cliente sin B2B"
                                             Return Nothing
@@ -369,7 +370,7 @@ Namespace Movimientos.Tesoreria
                                         ' used as the group key.
                                         NC.AppendChild(Doc.CreateElement("ReqdColltnDt")).InnerText = Format(fVcto, "yyyy-MM-dd")
                                         ND = NC.AppendChild(Doc.CreateElement("Cdtr"))
-                                        ND.AppendChild(Doc.CreateElement("Nm")).InnerText = Preferences.CurrentEmpresa.NombreFiscal
+                                        ND.AppendChild(Doc.CreateElement("Nm")).InnerText = If(NombreFiscal.Length > 70, NombreFiscal.Substring(0, 70), NombreFiscal)
                                         ND = ND.AppendChild(Doc.CreateElement("PstlAdr"))                      'Dirección
                                         ' The creditor country is always ES, whatever the company
                                         ' address.
