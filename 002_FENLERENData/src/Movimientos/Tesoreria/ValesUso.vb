@@ -79,12 +79,17 @@ Public Class ValesUso
         Reader = Report.CreateReader(False, Nothing)
 
         If Not (Reader Is Nothing) Then
+            Try
             While Reader.Read
                 OneItem = New ListViewItem
                 If Not IsDBNull(Reader("Ticket")) Then
                     OneItem.Text = Reader("Ticket")
                 End If
-                OneItem.SubItems.Add(FormatDateTime(CDate(Reader("Fecha")), DateFormat.ShortDate))
+                If Not IsDBNull(Reader("Fecha")) Then
+                    OneItem.SubItems.Add(FormatDateTime(CDate(Reader("Fecha")), DateFormat.ShortDate))
+                Else
+                    OneItem.SubItems.Add("")
+                End If
                 OneItem.SubItems.Add(Reader("Vendedor").ToString)
                 OneItem.SubItems.Add(Reader("Nombre").ToString)
                 ' Shows two decimals with digit grouping. A value below one keeps its leading zero
@@ -92,9 +97,10 @@ Public Class ValesUso
                 OneItem.SubItems.Add(FormatNumber(Reader("Importe"), 2, TriState.True, TriState.False, TriState.True))
                 Control.Items.Add(OneItem)
             End While
-
+            Finally
             Reader.Close()
             Reader = Nothing
+            End Try
 
             Control.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
             ' The header pass runs after the content pass, so its widths are the ones that stay.
