@@ -35,7 +35,7 @@ Public Class ListaEtiquetas
 
   Public Sub AddRow(ByVal Articulo As String, ByVal Variante As String, ByVal UndMedida As String, ByVal Lote As String, ByVal Caducidad As Date, ByVal Copias As Integer)
     Dim _Caducidad As Object = Caducidad
-    If _Caducidad Is Nothing Then _Caducidad = DBNull.Value
+    If Caducidad = Nothing Then _Caducidad = DBNull.Value
     ' A Nothing Variante is stored as DBNull.
     If Variante Is Nothing Then
       MyBase.Rows.Add(Articulo, DBNull.Value, UndMedida, Lote, _Caducidad, Copias)
