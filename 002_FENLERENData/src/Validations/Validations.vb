@@ -310,9 +310,9 @@ Public Module Validations
 
 #Region " Validate Varia Functions"
   ''' <summary>
-  ''' Inside the class, /-? is a range, so / 0-9 : ; &lt; = &gt; ? are kept as well.
+  ''' Inside the class, the hyphen is escaped, so it is kept as a character and not read as a range.
   ''' </summary>
-  Private Const SepaPattern As String = "[^a-zA-Z0-9 /-?:().,'+]"
+  Private Const SepaPattern As String = "[^a-zA-Z0-9 /\-?:().,'+]"
 
 #Region " NombreFiscal"
   ''' <summary>
