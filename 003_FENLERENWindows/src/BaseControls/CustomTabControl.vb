@@ -32,6 +32,7 @@ Public Class CustomTabControl
         SF.LineAlignment = StringAlignment.Center
         SF.Trimming = StringTrimming.EllipsisWord
         e.Graphics.DrawString(Me.TabPages(e.Index).Text, Me.Font, Brushes.Black, R, SF)
+        SF.Dispose()
         MyBase.OnDrawItem(e)
     End Sub
 
