@@ -140,6 +140,10 @@ Public Class DataGridView
         End If
     End Sub
 
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        If disposing Then RemoveHandler ColorTheme.PropertyChanged, AddressOf Me.PropertyChanged
+        MyBase.Dispose(disposing)
+    End Sub
 
 End Class
 End Namespace
