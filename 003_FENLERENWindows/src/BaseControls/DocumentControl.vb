@@ -358,7 +358,7 @@ Public Class DocumentControl
                     TDocumentos.Fecha = Today
                     TDocumentos.Descripcion = IO.Path.GetFileNameWithoutExtension(OFD.FileName)
                     ' Stored without the dot, in the same form as the drag and paste uploads.
-                    TDocumentos.Ext = IO.Path.GetExtension(OFD.FileName).Substring(1)
+                    TDocumentos.Ext = IO.Path.GetExtension(OFD.FileName).TrimStart("."c)
 
                     Dim FileSize As Long
                     Try
@@ -373,7 +373,7 @@ Public Class DocumentControl
                     IlDocumentos.Images.Add(Pribeza.IO.File.File.GetSmallIconFromFilename(OFD.FileName))
                     Dim DocumentItem As New DocumentItem( _
                         IO.Path.GetFileNameWithoutExtension(OFD.FileName), _
-                        IO.Path.GetExtension(OFD.FileName).Substring(1), _
+                        IO.Path.GetExtension(OFD.FileName).TrimStart("."c), _
                         Today, _
                         FileSize, _
                         IlDocumentos.Images.Count - 1)
@@ -716,12 +716,12 @@ Public Class DocumentControl
 
         Public Sub New(ByVal TDocumentos As FENLEREN.Data.Maestros.Otros.Documentos, ByVal ImageIndex As Integer)
             MyBase.New(TDocumentos.Descripcion)
+            Me.Extension = TDocumentos.Ext
             Me.SubItems.Add(Pribeza.IO.File.File.GetFileTypeFromFileName(FileName, "Desconocido"))
             Me.SubItems.Add(TDocumentos.Fecha.ToShortDateString)
             Me.SubItems.Add(SizeToString(TDocumentos.Documento.Length))
             Me.SubItems.Add(TDocumentos.Notas)
             Me.ID = TDocumentos.ID
-            Me.Extension = TDocumentos.Ext
             Me.ImageIndex = ImageIndex
         End Sub
 
@@ -729,11 +729,11 @@ Public Class DocumentControl
                        ByVal Fecha As Date, ByVal FileSize As Long, _
                        ByVal ImageIndex As Integer)
             MyBase.New(Descripcion)
+            Me.Extension = Extension
             Me.SubItems.Add(Pribeza.IO.File.File.GetFileTypeFromFileName(Me.FileName, "Desconocido"))
             Me.SubItems.Add(Fecha.ToShortDateString)
             Me.SubItems.Add(SizeToString(FileSize))
             Me.SubItems.Add(String.Empty)
-            Me.Extension = Extension
             Me.ImageIndex = ImageIndex
         End Sub
 
@@ -796,7 +796,7 @@ Public Class DocumentControl
                 ' Unlike SaveOne, a stale or unreadable document is skipped here and the list is
                 ' not reloaded, so the other selected files are still saved.
                 If Not TDocumentos.Found OrElse TDocumentos(DataBaseField) <> DataForm.IDTextBox.Text Then
-                    MessageBox.Show(String.Format("No se ha encontrado el documento {0}. Quizás lo haya eliminado otro usuario.", DocumentItem.Name), "No se encuentra el documento.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    MessageBox.Show(String.Format("No se ha encontrado el documento {0}. Quizás lo haya eliminado otro usuario.", DocumentItem.FileName), "No se encuentra el documento.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Continue For
                 End If
 
@@ -882,10 +882,9 @@ Public Class DocumentControl
                 TDocumentos(DataBaseField) = Me.DataForm.DB.ID
                 TDocumentos.Fecha = Today
                 TDocumentos.Descripcion = IO.Path.GetFileNameWithoutExtension(FileNames(Index))
-                ' GetExtension keeps the leading dot, and Substring(1) removes it: "informe.pdf"
-                ' gives ".pdf", which gives "pdf". A name with no extension gives an empty string,
-                ' and Substring(1) then throws.
-                TDocumentos.Ext = IO.Path.GetExtension(FileNames(Index)).Substring(1)
+                ' GetExtension keeps the leading dot, and TrimStart removes it: "informe.pdf"
+                ' gives ".pdf", which gives "pdf". A name with no extension gives an empty string.
+                TDocumentos.Ext = IO.Path.GetExtension(FileNames(Index)).TrimStart("."c)
 
                 Dim finalFileData As Byte()
                 Try
@@ -946,7 +945,7 @@ Public Class DocumentControl
                 TDocumentos.Descripcion = IO.Path.GetFileNameWithoutExtension(FileName)
                 ' Extension is stored without its dot, for example "pdf". DocumentItem.FileName
                 ' and the save filter put the dot back.
-                TDocumentos.Ext = IO.Path.GetExtension(FileName).Substring(1)
+                TDocumentos.Ext = IO.Path.GetExtension(FileName).TrimStart("."c)
 
                 Try
                     TDocumentos.Documento = IO.File.ReadAllBytes(FileName)
