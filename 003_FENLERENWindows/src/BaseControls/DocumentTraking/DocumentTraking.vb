@@ -103,16 +103,26 @@ Module DocumentTraking
         SyncLock DCP
             ' Starting inside the lock means ProcessExited cannot run before both maps hold the
             ' entry.
-            P.Start()
+            Dim Started As Boolean
+            Try
+                Started = P.Start()
+            Catch
+                WF.Dispose()
+                P.Dispose()
+                Throw
+            End Try
             DCP(P) = D
             DCF(WF) = D
+            ' A shell start that reuses a running instance starts no process, so tracking moves
+            ' to that instance at once.
+            If Not Started Then ProcessExited(P, System.EventArgs.Empty)
         End SyncLock
     End Sub
 
     ''' <summary>
     ''' The started process may hand the document to an already running instance and exit, so
     ''' tracking moves to the first process with the same executable name. The watcher is dropped
-    ''' only when none is found.
+    ''' when none is found or tracking cannot move to it.
     ''' </summary>
     Private Sub ProcessExited(ByVal sender As Object, ByVal e As System.EventArgs)
         SyncLock DCP
@@ -127,7 +137,8 @@ Module DocumentTraking
                     DCP(P2) = DCP(CType(sender, System.Diagnostics.Process))
                     DCP(P2).Process = P2
                 Catch ex As Exception
-
+                    DCF.Remove(DCP(CType(sender, System.Diagnostics.Process)).FileWatcher)
+                    DCP(CType(sender, System.Diagnostics.Process)).FileWatcher.Dispose()
                 End Try
             Else
                 DCF.Remove(DCP(CType(sender, System.Diagnostics.Process)).FileWatcher)
