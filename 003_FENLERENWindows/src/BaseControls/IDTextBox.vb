@@ -116,6 +116,7 @@ Public Class IDTextBox
     ''' </summary>
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            RemoveHandler ColorTheme.PropertyChanged, AddressOf Me.PropertyChanged
             Me.Timer.Stop()
             If DLG IsNot Nothing Then
                 DLG.Dispose()
