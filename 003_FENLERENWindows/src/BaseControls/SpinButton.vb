@@ -182,6 +182,11 @@ Public Class SpinButton
 #End Region
 
     Private Sub UpdateButtonState(ByVal Lc As Point)
+        If Not Enabled Then
+            State1 = States.Disabled
+            State2 = States.Disabled
+            Return
+        End If
         ' A half is Disabled whenever one more step would leave the range, e.g. MaxValue 100,
         ' Increment 10 and Value 95 disable the up half.
         If Value + Increment > MaxValue Then
