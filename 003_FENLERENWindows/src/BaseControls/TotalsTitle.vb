@@ -96,6 +96,13 @@ Namespace BaseControls
             End Set
         End Property
 
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then
+                RemoveHandler Config.Config.ColorTheme.PropertyChanged, AddressOf PropertyChanged
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
         Private Sub PropertyChanged(sender As Object, e As PropertyChangedEventArgs)
             If ThemeEnabled Then
                 Select Case e.PropertyName
