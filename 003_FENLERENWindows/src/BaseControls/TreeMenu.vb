@@ -283,6 +283,9 @@ Public Class TreeMenu
 
     Public Sub LoadMenu(ByVal MenuItem As ToolStripMenuItem)
         Nodes.Clear()
+        While Imagenes.Images.Count > 1
+            Imagenes.Images.RemoveAt(Imagenes.Images.Count - 1)
+        End While
         LoadMenu(Nodes, MenuItem)
     End Sub
 
