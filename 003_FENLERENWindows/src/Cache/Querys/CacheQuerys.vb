@@ -40,8 +40,10 @@ Namespace Cache.Querys
             LoadDataQuery(Preferences, ID)
             ' Nothing is returned for a null ID or for an ID that is not in the database. Such IDs
             ' are not cached and are read again on every call.
-            If ID Is Nothing OrElse Not DATA.ContainsKey(ID) Then Return Nothing
-            Return DATA(ID).SqlQuery
+            SyncLock DATA
+                If ID Is Nothing OrElse Not DATA.ContainsKey(ID) Then Return Nothing
+                Return DATA(ID).SqlQuery
+            End SyncLock
         End Function
 
         Public Function GetDataSet(ByVal ID As String) As String
@@ -50,8 +52,10 @@ Namespace Cache.Querys
 
         Public Function GetDataSet(ByVal Preferences As AppPreferences, ByVal ID As String) As String
             LoadDataQuery(Preferences, ID)
-            If ID Is Nothing OrElse Not DATA.ContainsKey(ID) Then Return Nothing
-            Return DATA(ID).DataSet
+            SyncLock DATA
+                If ID Is Nothing OrElse Not DATA.ContainsKey(ID) Then Return Nothing
+                Return DATA(ID).DataSet
+            End SyncLock
         End Function
 
         Public Function GetNombre(ByVal ID As String) As String
@@ -60,8 +64,10 @@ Namespace Cache.Querys
 
         Public Function GetNombre(ByVal Preferences As AppPreferences, ByVal ID As String) As String
             LoadDataQuery(Preferences, ID)
-            If ID Is Nothing OrElse Not DATA.ContainsKey(ID) Then Return Nothing
-            Return DATA(ID).Nombre
+            SyncLock DATA
+                If ID Is Nothing OrElse Not DATA.ContainsKey(ID) Then Return Nothing
+                Return DATA(ID).Nombre
+            End SyncLock
         End Function
 
         Public Function GetTipoDocumento(ByVal ID As String) As TipoPlantillas
@@ -72,8 +78,10 @@ Namespace Cache.Querys
             LoadDataQuery(Preferences, ID)
             ' Nothing converts to the enumeration's zero value, so a missing query cannot be told
             ' apart from that value.
-            If ID Is Nothing OrElse Not DATA.ContainsKey(ID) Then Return Nothing
-            Return DATA(ID).TipoDocumento
+            SyncLock DATA
+                If ID Is Nothing OrElse Not DATA.ContainsKey(ID) Then Return Nothing
+                Return DATA(ID).TipoDocumento
+            End SyncLock
         End Function
 
         Public Function GetDeshabilitado(ByVal ID As String) As Integer
@@ -86,8 +94,10 @@ Namespace Cache.Querys
         ''' </summary>
         Public Function GetDeshabilitado(ByVal Preferences As AppPreferences, ByVal ID As String) As Integer
             LoadDataQuery(Preferences, ID)
-            If ID Is Nothing OrElse Not DATA.ContainsKey(ID) Then Return Nothing
-            Return CInt(DATA(ID).Deshabilitado)
+            SyncLock DATA
+                If ID Is Nothing OrElse Not DATA.ContainsKey(ID) Then Return Nothing
+                Return CInt(DATA(ID).Deshabilitado)
+            End SyncLock
 
         End Function
 
@@ -111,7 +121,9 @@ Namespace Cache.Querys
         End Sub
 
         Private Sub LoadDataQuery(ByVal Preferences As AppPreferences, ByVal ID As String)
-            If ID Is Nothing OrElse DATA.ContainsKey(ID) Then Exit Sub
+            SyncLock DATA
+                If ID Is Nothing OrElse DATA.ContainsKey(ID) Then Exit Sub
+            End SyncLock
             Using qr As New FENLEREN.Data.Maestros.Otros.Querys(Preferences)
                 If Not qr.Read(ID) OrElse Not qr.Found Then
                     Exit Sub
@@ -119,15 +131,17 @@ Namespace Cache.Querys
 
                 ' The entry is added before its fields are copied. Any exception is swallowed,
                 ' which leaves that partly filled entry cached.
-                Try
-                    DATA(ID) = New Query()
-                    DATA(ID).Nombre = qr.Nombre
-                    DATA(ID).DataSet = qr.DataSet
-                    DATA(ID).Deshabilitado = qr.Deshabilitado
-                    DATA(ID).SqlQuery = qr.Query
-                    DATA(ID).TipoDocumento = qr.TipoDocumento
-                Catch ex As Exception
-                End Try
+                SyncLock DATA
+                    Try
+                        DATA(ID) = New Query()
+                        DATA(ID).Nombre = qr.Nombre
+                        DATA(ID).DataSet = qr.DataSet
+                        DATA(ID).Deshabilitado = qr.Deshabilitado
+                        DATA(ID).SqlQuery = qr.Query
+                        DATA(ID).TipoDocumento = qr.TipoDocumento
+                    Catch ex As Exception
+                    End Try
+                End SyncLock
             End Using
 
         End Sub
