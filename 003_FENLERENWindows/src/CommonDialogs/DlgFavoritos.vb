@@ -112,7 +112,9 @@ Public Class DlgFavoritos
                 Exit Sub
             End Try
             ' Scaled to match the 48x48 image size of the list.
+            Dim iOriginal As Bitmap = iFoto
             iFoto = Pribeza.Drawing.Drawing.GetThumbnail(iFoto, 48, 48)
+            If iFoto IsNot iOriginal Then iOriginal.Dispose()
             ImgIconos.Images.Add(iFoto)
             ' The new image is last in the list, so its index is at or above the built-in count
             ' and it is treated as custom.
