@@ -54,6 +54,9 @@ Public Class DlgLockOnIdle
             Exit Sub
         End If
 
+        ' Guardar el usuario actual para restaurarlo si no se completa el cambio...
+        Dim N_UsuarioAnterior As String = CStr(Data.GlobalCompoments.Preferences.CurrentUser.ID)
+
         ' Actualizar control de SessionVars...
         Data.MainTables.SessionVars.Initialize(CStr(N_Usuario), Data.GlobalCompoments.Preferences.CurrentConection)
 
@@ -71,10 +74,14 @@ Public Class DlgLockOnIdle
             Using DlgEmpresa As CommonDialogs.DlgSelectEmpresa = Pribeza.Injection.Injection.Resolve(Of CommonDialogs.DlgSelectEmpresa)()
                 ' Seleccionamos la empresa por defecto...
                 If Not DlgEmpresa.SelectEmpresa(Data.GlobalCompoments.Preferences.CurrentUser.Empresa) Then
+                    Data.MainTables.SessionVars.Initialize(N_UsuarioAnterior, Data.GlobalCompoments.Preferences.CurrentConection)
+                    Data.GlobalCompoments.Preferences.SetUser(N_UsuarioAnterior, False, False)
                     Exit Sub
                 End If
 
                 If Not Data.GlobalCompoments.Preferences.CurrentUser.Update() Then
+                    Data.MainTables.SessionVars.Initialize(N_UsuarioAnterior, Data.GlobalCompoments.Preferences.CurrentConection)
+                    Data.GlobalCompoments.Preferences.SetUser(N_UsuarioAnterior, False, False)
                     Exit Sub
                 End If
             End Using
