@@ -22,7 +22,7 @@ Friend Class DlgQuickSearch
 
         ' Width is capped to the working area right of X, so the pop-up never runs past the screen
         ' edge; a 1920-pixel area and X = 1500 allow 420 pixels.
-        lngMaxWidth = Screen.GetWorkingArea(New Point(X, Y)).Width - X
+        lngMaxWidth = Screen.GetWorkingArea(New Point(X, Y)).Right - X
 
         For Each col In Me.LstData.Columns
             lngColumnWidth += col.Width
