@@ -139,8 +139,8 @@ Public Class DlgSelectEMail
                             If Not String.IsNullOrEmpty(D) Then
                                 If Reader.Item("Email") = D Then
                                     MyItem.Checked = True
+                                    Exit For
                                 End If
-                                Exit For
                             End If
                         Next
                     End If
