@@ -152,6 +152,8 @@ Public Class FrmReportWindow
 				' Callers must check IsDisposed after the first RefreshReport.
 				If Not Me.Visible Then
 					e.Handled = True
+					ReportDefinition.Dispose()
+					ReportDefinition = Nothing
 					Me.Dispose()
 					Exit Sub
 				End If
@@ -301,7 +303,7 @@ Public Class FrmReportWindow
 			If Form Is Nothing Then Exit Sub
 			Form.DockPanel.TabPages.Add(Me)
 		Else
-			Me.MdiParent = MdiParent
+			Me.MdiParent = TryCast(Application.OpenForms(0), FrmInicio)
 		End If
 		Me.Show()
 	End Sub
