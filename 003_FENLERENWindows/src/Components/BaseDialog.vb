@@ -36,7 +36,7 @@ Public Class BaseDialog
                     Case "Visible"
                         CheckVisibility(CTR)
                         ' A hidden TabPage still shows its tab, so it is removed instead.
-                        If GetType(TabPage).IsAssignableFrom(CTR.GetType) AndAlso CTR.Visible = False Then
+                        If GetType(TabPage).IsAssignableFrom(CTR.GetType) AndAlso Not CBool(item.ValorAplicable) Then
                             CType(CTR.Parent, TabControl).TabPages.Remove(CTR)
                         End If
                         Continue For
