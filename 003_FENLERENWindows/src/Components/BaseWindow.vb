@@ -68,7 +68,7 @@ Public Class BaseWindow
                   CheckVisibility(y)
                   ' Setting Visible on a TabPage does not hide its tab, so a hidden page is
                   ' removed from its TabControl instead.
-                  If GetType(TabPage).IsAssignableFrom(y.GetType) AndAlso y.Visible = False Then
+                  If GetType(TabPage).IsAssignableFrom(y.GetType) AndAlso CBool(Permiso.ValorAplicable) = False Then
                     ' Quitar la pestaña del control TabControl.
                     CType(y.Parent, TabControl).TabPages.Remove(CType(y, TabPage))
                   End If
