@@ -171,12 +171,13 @@ Public Class FindWindow
         End If
 
         Using Dlg As New DlgFiltrosPersonalizados(FiltroId, DetalleId, GrFiltros, Me.Report.TableName, Me.Report.Schema, Me.Report.Alias)
-            ' Any exception from the dialog is swallowed and treated as a cancel.
+            ' Any exception from the dialog is reported and treated as a cancel.
             Try
                 If Dlg.ShowDialog <> DialogResult.OK Then
                     Exit Sub
                 End If
-            Catch
+            Catch ex As Exception
+                MessageBox.Show("Se ha producido un error al editar el filtro:" & ex.Message, "Error de Filtro", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End Try
 
@@ -197,9 +198,13 @@ Public Class FindWindow
             Exit Sub
         End If
 
-        ' This counts every grid row, sort rows included, and refuses to delete when only one is
-        ' left.
-        If GrFiltros.Rows.Count <= 1 Then
+        ' This counts the grid rows that hold a stored filter, sort rows excluded, and refuses to
+        ' delete when only one is left.
+        Dim StoredCount As Integer = 0
+        For Each FilterRow In GrFiltros.Rows
+            If Not String.IsNullOrEmpty(CStr(FilterRow.Cells.Item(ClIdDetalleFiltro.ColumnIndex).Value)) Then StoredCount += 1
+        Next
+        If StoredCount <= 1 Then
             MessageBox.Show("No se pueden borrar todos los filtros, debe contener al menos uno.", "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
