@@ -167,6 +167,8 @@ Public Class SearchWindow
             Try
                 If dlg.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             Catch ex As Exception
+                MessageBox.Show("Se ha producido un error al editar el filtro:" & ex.Message, "Error de Filtro", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                CargaFiltrosDePerfil(IdPerfil)
                 Exit Sub
             End Try
 
