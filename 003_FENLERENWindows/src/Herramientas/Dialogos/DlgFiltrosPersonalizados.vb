@@ -241,7 +241,10 @@ Public Class DlgFiltrosPersonalizados
                             End If
                             DetFiltroItems.Nombre = itm.Nombre
                             DetFiltroItems.Codigo = itm.Codigo
-                            DetFiltroItems.Update(Tx)
+                            If Not DetFiltroItems.Update(Tx) Then
+                                MessageBox.Show("Se ha producido un error tratando de escribir en la base de datos:" & vbCrLf & DetFiltroItems.ICONN.LastErrorMsg.Message, "Error de escritura", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                Return
+                            End If
                         Next
 
                     End If
@@ -262,8 +265,8 @@ Public Class DlgFiltrosPersonalizados
         Dim cb As Pribeza.WinForms.ComboBox = CType(sender, Pribeza.WinForms.ComboBox)
         If DCDatosTabla.ContainsKey(cb.IdValue) Then
             ClearCampos()
-            ' Column data by index: 0 is the type name, 1 the length, 2 the decimals, 3 the
-            ' integer digits, 4 the related table.
+            ' Column data by index: 0 is the type name, 1 the length, 2 the numeric precision,
+            ' 3 the numeric scale (the decimals), 4 the related table.
             Dim Tipo As String = DCDatosTabla(cb.IdValue)(0)
 
             Dim TipoFiltro As TipoFiltros = TDetalleFiltros.GetTipoFiltro(Tipo)
