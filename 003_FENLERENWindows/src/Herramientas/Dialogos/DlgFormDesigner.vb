@@ -288,7 +288,9 @@ Namespace Herramientas.Dialogos
             RecursivePaint(HiddenForm, MyBitmap, Coordinates)
 
             ' Guardamos la imágen en la picturebox
+            Dim OldImage As Image = PcbWindow.BackgroundImage
             PcbWindow.BackgroundImage = MyBitmap
+            If OldImage IsNot Nothing Then OldImage.Dispose()
         End Sub
 
 #End Region
@@ -601,8 +603,11 @@ Namespace Herramientas.Dialogos
 
             ' Forzamos la visibilidad del control
             Dim SelectedControl As ControlItem = CmbSelectedItem.SelectedItem
-            ' With nothing selected, the property rows are left as they were.
-            If SelectedControl Is Nothing Then Exit Sub
+            ' With nothing selected, the property rows are cleared.
+            If SelectedControl Is Nothing Then
+                DgvPropiedades.Rows.Clear()
+                Exit Sub
+            End If
             ' Tool strip items and grid columns are not controls, so their owning strip or grid is
             ' passed to EnsureVisible.
             If GetType(ToolStripItem).IsAssignableFrom(SelectedControl.Item.GetType) Then
