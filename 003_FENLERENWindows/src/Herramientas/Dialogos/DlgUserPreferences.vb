@@ -100,7 +100,7 @@ Public Class DlgUserPreferences
     Private Sub CmdAceptar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdAceptar.Click
         ' Edits to other companies were copied into Data when the selection moved away. Only the
         ' company on screen still has to be copied back before saving.
-        Recorrer(Me, Data(CurrentID), False)
+        If CurrentID IsNot Nothing Then Recorrer(Me, Data(CurrentID), False)
         ' Every company is updated inside one transaction, so either all of them are saved or none
         ' are.
         Using Transaction As System.Data.Common.DbTransaction = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.NewTransaction()
