@@ -163,9 +163,9 @@ Partial Public Class FrmConfiguracion
                             Dim scale As Single = CType(System.Math.Min(400 / Img.Width, 200 / Img.Height), Single)
                             ImgLogotipo.Image = Pribeza.Drawing.Drawing.GetThumbnail(CType(Img, System.Drawing.Bitmap), CInt(Img.Width * scale), CInt(Img.Height * scale))
                         Else
-                            ' The file is loaded a second time rather than assigning Img, because
-                            ' Img is disposed when the Using block ends.
-                            ImgLogotipo.Image = Image.FromFile(Dlg.FileName)
+                            ' A copy of Img is assigned rather than Img itself, because Img is
+                            ' disposed when the Using block ends.
+                            ImgLogotipo.Image = New Bitmap(Img)
                         End If
                     End Using
                 Catch Ex As IOException
