@@ -247,6 +247,7 @@ Public Class FrmPlantillas
         If Not TPlantillas.Read(Item.Text) OrElse Not TPlantillas.Found() Then
 
             MessageBox.Show("Ha ocurrido un error guardando la nueva plantilla en el servidor: " & vbCrLf & TPlantillas.ICONN.LastErrorMsg.Message, "Error en la BD", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Response.Close()
             Exit Sub
         End If
 
@@ -317,12 +318,14 @@ Public Class FrmPlantillas
         Catch ex As Exception
             MessageBox.Show("Error al cargar la plantilla: " & vbCrLf & ex.Message, "Error al cargar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Report.Dispose()
+            File.Delete(ReportFile)
             Exit Sub
         End Try
 
         If Not Report.HasSavedData Then
             MessageBox.Show("La plantilla seleccionada no contiene datos de muestra.", "Plantilla sin previsualización", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Report.Dispose()
+            File.Delete(ReportFile)
             Exit Sub
         End If
 
@@ -330,6 +333,10 @@ Public Class FrmPlantillas
             .LocalReport = Report
             .ShowDocument("Documento de proba para mostrar na pantalla", True)
         End With
+        Try
+            File.Delete(ReportFile)
+        Catch ex As IOException
+        End Try
     End Sub
 
     Private Sub TsRefreshFtp_Click(sender As Object, e As EventArgs) Handles TsRefreshFtp.Click
