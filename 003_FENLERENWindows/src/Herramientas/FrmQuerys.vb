@@ -85,6 +85,7 @@ Public Class FrmQuerys
         ' Every Exit Sub below leaves this Using without reaching Commit, so SqlTransaction rolls
         ' back and no query in the selection keeps its change.
         Using Sqlt As SqlTransaction = CType(Preferences.CurrentConection.NewTransaction, SqlTransaction)
+            Dim Cambios As New Generic.Dictionary(Of Integer, String)
             For Each Item As Object In Me.LstQuerys.SelectedIndices
                 Dim CodeItem As String = Me.LstQuerys.Items(CType(Item, Integer)).Text
                 ' This is a toggle: a row showing "X" is re-enabled (0), and any other row is
@@ -112,12 +113,16 @@ Public Class FrmQuerys
                     Exit Sub
                 End Try
 
-                ' The row is changed only after its Update returned True.
-                Me.LstQuerys.Items.Item(CType(Item, Integer)).SubItems(Me.ClDeshabilitado.Index).Text = If(Deshabilitado = 0, "", "X")
+                ' The row's new text is recorded only after its Update returned True.
+                Cambios.Add(CType(Item, Integer), If(Deshabilitado = 0, "", "X"))
             Next
 
             ' The commit is reached only when every selected query was read and updated.
             Sqlt.Commit()
+
+            For Each Cambio As Generic.KeyValuePair(Of Integer, String) In Cambios
+                Me.LstQuerys.Items.Item(Cambio.Key).SubItems(Me.ClDeshabilitado.Index).Text = Cambio.Value
+            Next
         End Using
     End Sub
 
