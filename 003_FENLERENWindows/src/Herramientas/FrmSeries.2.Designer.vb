@@ -1503,7 +1503,7 @@ Partial Class FrmSeries
         Me.CmbPrinterCierreA4.ForeColor = System.Drawing.SystemColors.ControlText
         Me.CmbPrinterCierreA4.FormattingEnabled = True
         Me.CmbPrinterCierreA4.Location = New System.Drawing.Point(9, 38)
-        Me.CmbPrinterCierreA4.MaxLength = 3
+        Me.CmbPrinterCierreA4.MaxLength = 200
         Me.CmbPrinterCierreA4.Name = "CmbPrinterCierreA4"
         Me.CmbPrinterCierreA4.RelatedForm = Nothing
         Me.CmbPrinterCierreA4.Size = New System.Drawing.Size(257, 21)
