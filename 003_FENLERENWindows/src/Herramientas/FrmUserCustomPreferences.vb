@@ -102,6 +102,8 @@ Public Class FrmUserCustomPreferences
             MessageBox.Show("Error al grabar en la base de datos!" & vbNewLine & _
                             GlobalCompoments.Preferences.CurrentConection.LastErrorMsg.Message, "Error al grabar!", _
                             MessageBoxButtons.OK, MessageBoxIcon.Error)
+            GlobalCompoments.Preferences.CurrentUser.Read( _
+                    GlobalCompoments.Preferences.CurrentUser.ID())
         Else
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
