@@ -23,6 +23,7 @@ Public Class DlgCambioMovArticulo
             TArticulos.FixedLenght = Preferences.CurrentEmpresa.CdArFixed
             TArticulos.MaxIdLenght = Preferences.CurrentEmpresa.CdArChars
         End If
+        MyBase.OnLoad(e)
     End Sub
 
     ''' <summary>
