@@ -133,9 +133,11 @@ Public Class DlgImprimirEtiquetasArt
                     ' template was removed after the combo was loaded.
                     If Not Plantilla.Read(Me.CmbPlantilla.IdValue) Then
                         Tools.Tools.ShowDbErrorMessage()
+                        Report.Dispose()
                         Exit Sub
                     ElseIf Not Plantilla.Found Then
                         MessageBox.Show("La plantilla seleccionada ya no exite. Por favor, reinicie la aplicación!", "Error de lectura de la Base de datos", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        Report.Dispose()
                         Exit Sub
                     End If
                     ' ReportDocument.Load takes a file path, so the template bytes stored in the
@@ -146,7 +148,13 @@ Public Class DlgImprimirEtiquetasArt
                         Report.Load(FTemp)
                     Catch ex As Exception
                         MessageBox.Show("Error de lectura/escritura en disco: " & vbCrLf & ex.Message, "Error de acceso a disco", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        Report.Dispose()
                         Exit Sub
+                    Finally
+                        Try
+                            IO.File.Delete(FTemp)
+                        Catch ex As IO.IOException
+                        End Try
                     End Try
                 End Using
 
@@ -230,6 +238,8 @@ Public Class DlgImprimirEtiquetasArt
                     Viewer.BringToFront()
                 Catch ex As Exception
                     MessageBox.Show("Error de impresión: " & ex.Message, "Error de impresión", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Finally
+                    Viewer.Dispose()
                 End Try
 
 
@@ -446,10 +456,15 @@ Public Class DlgImprimirEtiquetasArt
         Dim Printer As PrinterSettings = DirectCast(Data(1), PrinterSettings)
         Dim PageSettings As PageSettings = DirectCast(Data(2), PageSettings)
 
-        Report.PrintToPrinter(Printer, PageSettings, False)
-        ' The report is disposed here because this worker is the report's last user once
-        ' CmdPrint_Click has queued it.
-        Report.Dispose()
+        Try
+            Report.PrintToPrinter(Printer, PageSettings, False)
+        Catch ex As Exception
+            MessageBox.Show("Error de impresión: " & ex.Message, "Error de impresión", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            ' The report is disposed here because this worker is the report's last user once
+            ' CmdPrint_Click has queued it.
+            Report.Dispose()
+        End Try
     End Sub
 
     'END OF STATIC SUBS
