@@ -559,8 +559,8 @@ Partial Class FrmArticulos
         Me.TlpObservaciones.ColumnCount = 2
         Me.TlpObservaciones.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.TlpObservaciones.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
-        Me.TlpObservaciones.Controls.Add(Me.TxtDescripcionWeb, 0, 1)
-        Me.TlpObservaciones.Controls.Add(Me.LblDescripcionWeb, 0, 0)
+        Me.TlpObservaciones.Controls.Add(Me.TxtDescripcionWeb, 1, 1)
+        Me.TlpObservaciones.Controls.Add(Me.LblDescripcionWeb, 1, 0)
         Me.TlpObservaciones.Controls.Add(Me.RtbObservaciones, 0, 3)
         Me.TlpObservaciones.Controls.Add(Me.TxtDescripcion, 0, 1)
         Me.TlpObservaciones.Controls.Add(Me.LblDescripcion, 0, 0)
