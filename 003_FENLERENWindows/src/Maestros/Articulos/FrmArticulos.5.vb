@@ -156,7 +156,7 @@ Partial Public Class FrmArticulos
             Dim cell As DGVComboBoxCell = DgvCodBarras.Rows(e.RowIndex).Cells(ClCodBarrasUdMedida)
             'Si no hay ningún valor, pondremos el de ventas por defecto
             If cell.Value Is Nothing AndAlso cell.Items.Count > 0 Then
-                cell.DataValue = CmbUdMedida.IdValue
+                cell.DataValue = CmbUdMedidaVenta.DataBaseValue
             End If
         End If
     End Sub
