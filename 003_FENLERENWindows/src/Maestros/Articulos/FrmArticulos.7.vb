@@ -69,6 +69,7 @@ Partial Public Class FrmArticulos
             End Try
 
             If Not TImagenes.Update(Tran) Then
+                Tran.Rollback()
                 ShowDbErrorMessage(TImagenes.ICONN.LastErrorMsg)
                 Return
             End If
@@ -335,17 +336,17 @@ Partial Public Class FrmArticulos
                 MessageBox.Show("La imágen seleccionada ya no existe en la base de datos." & vbCrLf &
                                 "Se actualizará el contenido de la lista.")
 
-                LoadDocuments()
+                BeginInvoke(New MethodInvoker(AddressOf LoadDocuments))
                 Return
             End If
             ' A clash gets a four-digit suffix. If Logo.png exists, Logo0001.png is tried, then
             ' Logo0002.png, and so on. The search stops after 9999.
-            Dim FileName As String = System.IO.Path.Combine(BasePath, TImagenes.Titulo & ".png")
+            Dim FileName As String = System.IO.Path.Combine(BasePath, Pribeza.IO.Path.Path.ClearPath(TImagenes.Titulo & ".png"))
             Dim intI As Integer = 0
             Do While Exists(FileName)
                 intI += 1
                 If intI > 9999 Then Exit Do
-                FileName = System.IO.Path.Combine(BasePath, TImagenes.Titulo & intI.ToString.PadLeft(4, "0"c) & ".png")
+                FileName = System.IO.Path.Combine(BasePath, Pribeza.IO.Path.Path.ClearPath(TImagenes.Titulo & intI.ToString.PadLeft(4, "0"c) & ".png"))
             Loop
             Try
                 Dim bmp As Bitmap = TImagenes.Image
