@@ -366,7 +366,7 @@ Partial Class FrmFamilias
         Me.CmdSearchCtaCompras.Name = "CmdSearchCtaCompras"
         Me.CmdSearchCtaCompras.Size = New System.Drawing.Size(21, 21)
         Me.CmdSearchCtaCompras.TabIndex = 13
-        Me.CmdSearchCtaCompras.TextBox = Nothing
+        Me.CmdSearchCtaCompras.TextBox = Me.TxtCtaCompras
         '
         'TxtNombreCtaCompras
         '
