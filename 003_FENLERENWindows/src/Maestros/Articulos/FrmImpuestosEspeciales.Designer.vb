@@ -42,11 +42,11 @@ Partial Class FrmImpuestosEspeciales
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 30.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 70.0!))
         Me.TableLayoutPanel1.Controls.Add(Me.LblTextoLegal, 2, 0)
-        Me.TableLayoutPanel1.Controls.Add(Me.TxtDescripcion, 0, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.TxtDescripcion, 1, 1)
         Me.TableLayoutPanel1.Controls.Add(Me.LblCodigo, 0, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.LblDescripcion, 1, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.TxtCodigo, 0, 1)
-        Me.TableLayoutPanel1.Controls.Add(Me.TxtTextoLegal, 1, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.TxtTextoLegal, 2, 1)
         Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(0, 31)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
