@@ -88,7 +88,7 @@ Public Class FrmPictureViewer
     Protected Overrides Sub OnDBSaveFields(ByRef e As Pribeza.Data.DBSaveEventArgs)
         ' The combo's item order must match the ImageFormat values, because SelectedIndex is cast
         ' straight to that enum. Index 0 is "No especificado", then PNG, JPEG, GIF and TIFF.
-        TImagenes.SetImage(ImageData, CType(CByte(CmbFormato.SelectedIndex), ImageFormat))
+        TImagenes.SetImage(ImageData, CType(CByte(Math.Max(0, CmbFormato.SelectedIndex)), ImageFormat))
         MyBase.OnDBSaveFields(e)
     End Sub
 
@@ -150,12 +150,14 @@ Public Class FrmPictureViewer
                     ' The raw bytes are read separately so they can be stored unchanged when no
                     ' format is chosen.
                     Dim FileBytes As Byte() = File.ReadAllBytes(DlgOpenFile.FileName)
-                    PictureBox.Image = System.Drawing.Image.FromFile(DlgOpenFile.FileName)
+                    Dim OldImage As System.Drawing.Image = PictureBox.Image
+                    PictureBox.Image = System.Drawing.Image.FromStream(New MemoryStream(FileBytes))
+                    If OldImage IsNot Nothing Then OldImage.Dispose()
                     TxtTitulo.Text = Path.GetFileNameWithoutExtension(DlgOpenFile.FileName)
 
                     ' Si el formato de imágen está sin definir (CmbFormato.SelectedIndex = 0)
                     ' entonces no cambiamos el formato actual de la imágen
-                    ImageData = If(CmbFormato.SelectedIndex = 0, FileBytes, Imagenes.ProcessImage(CType(PictureBox.Image, Bitmap), CType(CByte(CmbFormato.SelectedIndex), ImageFormat)))
+                    ImageData = If(CmbFormato.SelectedIndex <= 0, FileBytes, Imagenes.ProcessImage(CType(PictureBox.Image, Bitmap), CType(CByte(CmbFormato.SelectedIndex), ImageFormat)))
                     TxtTamaño.Value = Math.Round(ImageData.Length / 1024, 2, MidpointRounding.AwayFromZero)
                     Modified = True
                 Catch ex As Exception
@@ -192,7 +194,7 @@ Public Class FrmPictureViewer
             PictureBox.Image = PictureBox.Image 'Con esto refrescamos su interior
             ' After rotating, the stored bytes come from the rotated bitmap. The original file
             ' bytes are no longer kept, even when the format is "No especificado".
-            ImageData = Imagenes.ProcessImage(CType(PictureBox.Image, Bitmap), CType(CByte(CmbFormato.SelectedIndex), ImageFormat))
+            ImageData = Imagenes.ProcessImage(CType(PictureBox.Image, Bitmap), CType(CByte(Math.Max(0, CmbFormato.SelectedIndex)), ImageFormat))
             TxtTamaño.Value = Math.Round(ImageData.Length / 1024, 2, MidpointRounding.AwayFromZero)
             Modified = True
         End If
@@ -202,7 +204,7 @@ Public Class FrmPictureViewer
         If PictureBox.Image IsNot Nothing Then
             PictureBox.Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
             PictureBox.Image = PictureBox.Image 'Con esto refrescamos su interior
-            ImageData = Imagenes.ProcessImage(CType(PictureBox.Image, Bitmap), CType(CByte(CmbFormato.SelectedIndex), ImageFormat))
+            ImageData = Imagenes.ProcessImage(CType(PictureBox.Image, Bitmap), CType(CByte(Math.Max(0, CmbFormato.SelectedIndex)), ImageFormat))
             TxtTamaño.Value = Math.Round(ImageData.Length / 1024, 2, MidpointRounding.AwayFromZero)
             Modified = True
         End If
@@ -256,9 +258,18 @@ Public Class FrmPictureViewer
 
             Try
                 Using img As Bitmap = TImagenes.Image
-                    ' Save without an explicit format encodes from the bitmap itself, not from the
-                    ' extension picked in the dialog.
-                    img.Save(Dlg.FileName)
+                    ' The encoder follows the type picked in the dialog; "Todos los archivos"
+                    ' encodes from the bitmap itself.
+                    Select Case Dlg.FilterIndex
+                        Case 1
+                            img.Save(Dlg.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                        Case 2
+                            img.Save(Dlg.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+                        Case 3
+                            img.Save(Dlg.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+                        Case Else
+                            img.Save(Dlg.FileName)
+                    End Select
                 End Using
 
             Catch ex As Exception
