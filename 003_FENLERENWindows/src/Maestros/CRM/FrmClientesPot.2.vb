@@ -105,8 +105,10 @@ Partial Public Class FrmClientesPot
                     ' exists.
                     TRS.Commit()
                     Dim Nuevo As Clientes.FrmClientes = Tools.ShowForm(GetType(Clientes.FrmClientes))
-                    Nuevo.IDTextBox.Text = TClientes.ID
-                    Nuevo.IDTextBox.Validar()
+                    If Not Nuevo Is Nothing Then
+                        Nuevo.IDTextBox.Text = TClientes.ID
+                        Nuevo.IDTextBox.Validar()
+                    End If
                     ClearForm()
                 End Using
             End Using
