@@ -197,13 +197,17 @@ Public Class FrmTareas
                         TT.Descripcion = CStr(row.Cells(ClDescripcion).Value)
                         TT.Prioridad = CShort(row.Cells(ClPrioridad).Value)
                         TT.FechaCreacion = CDate(row.Cells(ClFCreacion).Value)
-                        ' The date is only assigned when the cell has a value.
+                        ' A cell without a value clears the date.
                         If Not IsNothing(row.Cells(ClFVto).Value) Then
                             TT.FechaVencimiento = CDate(row.Cells(ClFVto).Value)
+                        Else
+                            TT.Item("FechaVencimiento") = Nothing
                         End If
                         TT.CrmTipoActividad = CStr(row.Cells(ClTipoActividad).DataValue)
                         If Not IsNothing(row.Cells(ClFRealizacion).Value) Then
                             TT.FechaRealizacion = CDate(row.Cells(ClFRealizacion).Value)
+                        Else
+                            TT.Item("FechaRealizacion") = Nothing
                         End If
                         TT.Duracion = CInt(row.Cells(ClDuracion).Value)
                         TT.Progreso = CShort(row.Cells(ClProgreso).Value)
@@ -313,7 +317,7 @@ Public Class FrmTareas
     ''' </summary>
     Private Function StringToByteArray(hex As String) As Byte()
         Dim NumberChars As Integer = hex.Length
-        Dim bytes(NumberChars / 2) As Byte
+        Dim bytes(NumberChars \ 2 - 1) As Byte
         For i As Integer = 0 To NumberChars - 1 Step 2
             bytes(i / 2) = Convert.ToByte(hex.Substring(i, 2), 16)
         Next
@@ -329,10 +333,10 @@ Public Class FrmTareas
                                               "CrmTareas", GlobalCompoments.Preferences.CurrentSchema, "T")
         RDTareas.Title = "Búsqueda de Tareas para rellenar la pantalla"
 
-        Dim RelCliente = New SearchRelation(GlobalCompoments.Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.InnerJoin, "C")
-        Dim RelPotencial = New SearchRelation(GlobalCompoments.Preferences.CurrentSchema, "ClientesPotenciales", "ClientePotencial", "ID", RelationType.InnerJoin, "CP")
+        Dim RelCliente = New SearchRelation(GlobalCompoments.Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.LeftJoin, "C")
+        Dim RelPotencial = New SearchRelation(GlobalCompoments.Preferences.CurrentSchema, "ClientesPotenciales", "ClientePotencial", "ID", RelationType.LeftJoin, "CP")
         ' Delegations are keyed by client plus ID, so the join matches on both columns.
-        Dim RelDeleg = New SearchRelation(GlobalCompoments.Preferences.CurrentSchema, "Delegaciones", {"Cliente", "Delegacion"}, {"Cliente", "ID"}, RelationType.InnerJoin, "D")
+        Dim RelDeleg = New SearchRelation(GlobalCompoments.Preferences.CurrentSchema, "Delegaciones", {"Cliente", "Delegacion"}, {"Cliente", "ID"}, RelationType.LeftJoin, "D")
         RDTareas.AddRelation(GlobalCompoments.Preferences.CurrentSchema, "CrmOportunidades", "CrmOportunidad", "ID", RelationType.InnerJoin, "O",
                           RelCliente, RelPotencial, RelDeleg)
 
