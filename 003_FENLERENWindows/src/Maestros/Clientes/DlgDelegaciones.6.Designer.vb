@@ -150,7 +150,7 @@ Namespace Maestros.Clientes
                     "a cuenta de ventas predeterminada.")
             Me.TxtCuentaEfectos.BackColor = System.Drawing.Color.Empty
             Me.TxtCuentaEfectos.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-            Me.TxtCuentaEfectos.DataBaseField = "ComentCtaEfectos"
+            Me.TxtCuentaEfectos.DataBaseField = "CuentaEfectos"
             Me.TxtCuentaEfectos.DataBaseValue = ""
             Me.TxtCuentaEfectos.Dock = System.Windows.Forms.DockStyle.Fill
             Me.TxtCuentaEfectos.FillCharacter = Global.Microsoft.VisualBasic.ChrW(48)
