@@ -568,10 +568,10 @@ Partial Public Class FrmAcreedores
         Me.Row05.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 180.0!))
         Me.Row05.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.Row05.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
-        Me.Row05.Controls.Add(Me.lblISO9001, 0, 0)
+        Me.Row05.Controls.Add(Me.lblISO9001, 1, 0)
         Me.Row05.Controls.Add(Me.LblRegimenIva, 0, 0)
         Me.Row05.Controls.Add(Me.CmbRegimenIva, 0, 1)
-        Me.Row05.Controls.Add(Me.TxtISO9001, 0, 1)
+        Me.Row05.Controls.Add(Me.TxtISO9001, 1, 1)
         Me.Row05.Controls.Add(Me.TextBox1, 2, 1)
         Me.Row05.Controls.Add(Me.TxtRegSanitario, 2, 0)
         Me.Row05.Dock = System.Windows.Forms.DockStyle.Fill
