@@ -134,7 +134,7 @@ Namespace Maestros.Clientes
             Me.TxtNuCopiaFact.ForeColor = System.Drawing.SystemColors.ControlText
             Me.TxtNuCopiaFact.ForeColorSpecial = System.Drawing.SystemColors.ControlText
             Me.TxtNuCopiaFact.Location = New System.Drawing.Point(877, 20)
-            Me.TxtNuCopiaFact.MaxLength = 1
+            Me.TxtNuCopiaFact.MaxLength = 2
             Me.TxtNuCopiaFact.MaxRecommendedValue = New Decimal(New Integer() {1000000, 0, 0, 0})
             Me.TxtNuCopiaFact.Maxvalue = New Decimal(New Integer() {99, 0, 0, 0})
             Me.TxtNuCopiaFact.MinRecommendedValue = New Decimal(New Integer() {0, 0, 0, 0})
