@@ -263,8 +263,8 @@ Namespace Maestros.Clientes
             ErrorProvider.SetIconPadding(DirectCast(sender, Control), -20)
             ErrorProvider.SetError(DirectCast(sender, Control), "El Código de Grupo de Facturación que ha indicado no existe en la base de datos.")
         End Sub
-        Private Sub TxtFormaPago_Validating(sender As Object, e As ComponentModel.CancelEventArgs) _
-            Handles TxtFormaPago.Validating
+        Private Sub TxtFormaPago_ValidationFails(sender As Object, e As ValidationFailsEventArgs) _
+            Handles TxtFormaPago.ValidationFails
 
             ErrorProvider.SetIconPadding(DirectCast(sender, Control), -20)
             ErrorProvider.SetError(DirectCast(sender, Control), "El Código de la forma de pago que ha indicado no existe en la base de datos.")
