@@ -39,7 +39,7 @@ Partial Public Class FrmClientes
     End Sub
 
     Protected Overrides Sub OnDBSaveFields(ByRef e As DBSaveEventArgs)
-        TClientes.TarjetaCVC = TxtTarjetaCVC.Text
+        TClientes.TarjetaCVC = String.Empty
         TClientes.TarjetaNumero = TxtTarjetaNumero.Text
         TClientes.PasswordWeb = TxtPasswordWeb.Text
 
