@@ -784,7 +784,7 @@ Partial Public Class FrmClientes
         Me.LoDiagramaArticulos.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.LoDiagramaArticulos.Controls.Add(Me.MainChart, 0, 0)
         Me.LoDiagramaArticulos.Controls.Add(Me.Panel1, 1, 0)
-        Me.LoDiagramaArticulos.Controls.Add(Me.LstDiagramaVentas, 2, 0)
+        Me.LoDiagramaArticulos.Controls.Add(Me.LstDiagramaVentas, 0, 1)
         Me.LoDiagramaArticulos.Controls.Add(Me.LstVentasAnuales, 2, 0)
         Me.LoDiagramaArticulos.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LoDiagramaArticulos.Location = New System.Drawing.Point(3, 3)
