@@ -244,6 +244,7 @@ Partial Class FrmProveedores
         '
         Me.LstDevoluciones.SetHeaderToolTip(Me.ClCpsSuDev, "Número del albarán de devolución del proveedor")
         Me.LstDevoluciones.SetSortDataType(Me.ClCpsSuDev, "String")
+        Me.ClCpsSuDev.Text = "Su Albarán"
         '
         'ClCpsFechaDev
         '
@@ -1111,7 +1112,7 @@ Partial Class FrmProveedores
         Me.LoDiagramaArticulos.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.LoDiagramaArticulos.Controls.Add(Me.MainChart, 0, 0)
         Me.LoDiagramaArticulos.Controls.Add(Me.Panel1, 1, 0)
-        Me.LoDiagramaArticulos.Controls.Add(Me.LstDiagramaCompras, 2, 0)
+        Me.LoDiagramaArticulos.Controls.Add(Me.LstDiagramaCompras, 0, 1)
         Me.LoDiagramaArticulos.Controls.Add(Me.LstComprasAnuales, 2, 0)
         Me.LoDiagramaArticulos.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LoDiagramaArticulos.Location = New System.Drawing.Point(3, 3)
