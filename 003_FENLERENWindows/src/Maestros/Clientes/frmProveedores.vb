@@ -274,8 +274,8 @@ Partial Public Class FrmProveedores
             ' Pixels of drag per degree. A 720-pixel-wide chart gives 2, so a 7-pixel horizontal
             ' move turns Truncate(3.5) = 3 degrees. Height is divided by 180 the same way for
             ' inclination.
-            Dim MouseSensitivity_X As Decimal = Math.Floor(MainChart.Size.Width / 360.0)
-            Dim MouseSensitivity_Y As Decimal = Math.Floor(MainChart.Size.Height / 180.0)
+            Dim MouseSensitivity_X As Decimal = Math.Max(1.0, Math.Floor(MainChart.Size.Width / 360.0))
+            Dim MouseSensitivity_Y As Decimal = Math.Max(1.0, Math.Floor(MainChart.Size.Height / 180.0))
             Dim Rotation As Decimal = MainChart.ChartAreas(0).Area3DStyle.Rotation + _
                 Math.Truncate((e.Location.X - ChartMouseLocation.Value.X) / MouseSensitivity_X)
 
