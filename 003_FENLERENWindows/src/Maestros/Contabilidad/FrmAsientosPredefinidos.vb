@@ -58,11 +58,11 @@ Public Class FrmAsientosPredefinidos
     Private Sub DgvLAsientoPredefinido_CellValidating(ByVal sender As Object, ByVal e As Pribeza.WinForms.DGVCellValidatingEventArgs) Handles DgvLAsientoPredefinido.CellValidating
         Select Case e.ColumnIndex
             Case Me.ClIdl.ColumnIndex
-                Me.DgvLAsientoPredefinido.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Me.DgvLAsientoPredefinido.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString.ToString.ToUpper
+                Me.DgvLAsientoPredefinido.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Convert.ToString(e.NewValue).ToUpper
                 For Each Fila In Me.DgvLAsientoPredefinido.Rows
                     ' Compares against the pending value and skips the new row and the row being
                     ' edited.
-                    If Not Fila.IsNewRow AndAlso Fila.RowIndex <> e.RowIndex AndAlso Fila.Cells(e.ColumnIndex).DataValue = e.NewValue Then
+                    If Not Fila.IsNewRow AndAlso Fila.RowIndex <> e.RowIndex AndAlso String.Equals(Convert.ToString(Fila.Cells(e.ColumnIndex).DataValue), Convert.ToString(e.NewValue), StringComparison.OrdinalIgnoreCase) Then
                         Me.DgvLAsientoPredefinido.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El código seleccionado se encuentra repetido."
                         DirectCast(e, ComponentModel.CancelEventArgs).Cancel = True
                     End If
