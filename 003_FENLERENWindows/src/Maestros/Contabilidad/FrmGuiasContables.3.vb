@@ -333,6 +333,7 @@ Partial Public Class FrmGuiasContables
         If Me.PnNodoSeleccionado.Enabled AndAlso TxtTitulo.Text.Trim = String.Empty Then
             ErrorProvider.SetIconPadding(sender, -20)
             Me.ErrorProvider.SetError(sender, "Debe indicar un título para el nodo")
+            e.Cancel = True
         End If
     End Sub
 
