@@ -81,7 +81,7 @@ Namespace Maestros.Contabilidad
             Dim SQL As String = String.Format("SELECT * FROM {0}.DetalleGuiaBalances WHERE Guia = @Guia ORDER BY Nivel ASC, SortIndex ASC", GlobalCompoments.Preferences.CurrentSchema)
             Dim P As New SqlClient.SqlParameter("@Guia", Me.TGuiaBalances.ID)
             Using dtDetalle As System.Data.DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(SQL, New System.Data.Common.DbParameter() {P})
-                If dtDetalle Is Nothing Then FENLEREN.Windows.Tools.ShowDbErrorMessage()
+                If dtDetalle Is Nothing Then FENLEREN.Windows.Tools.ShowDbErrorMessage() : Exit Sub
                 Me.TrvNodos.BeginUpdate()
                 For Each R As DataRow In dtDetalle.Rows
                     Dim Node As TreeNode
@@ -119,7 +119,7 @@ Namespace Maestros.Contabilidad
                                 WHERE B.Guia = @Guia ORDER BY A.Parent ASC, A.SortIndex ASC", _
                                 GlobalCompoments.Preferences.CurrentSchema, GlobalCompoments.Preferences.CurrentSchema, GlobalCompoments.Preferences.CurrentSchema)
             Using dtFormulas As System.Data.DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(SQL, New System.Data.Common.DbParameter() {P})
-                If dtFormulas Is Nothing Then FENLEREN.Windows.Tools.ShowDbErrorMessage()
+                If dtFormulas Is Nothing Then FENLEREN.Windows.Tools.ShowDbErrorMessage() : Exit Sub
                 For Each R As DataRow In dtFormulas.Rows
                     Dim Node As TreeNode = IdTreeNode(R("Parent"))
                     If Not Me.CachedDGV.ContainsKey(Node) Then
