@@ -461,7 +461,7 @@ Partial Class FrmTransportistas
         Me.TxtWeb.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TxtWeb.ForeColor = System.Drawing.SystemColors.ControlText
         Me.TxtWeb.Location = New System.Drawing.Point(625, 21)
-        Me.TxtWeb.MaxLength = 6
+        Me.TxtWeb.MaxLength = 200
         Me.TxtWeb.Name = "TxtWeb"
         Me.TxtWeb.ReadOnlyBackColor = System.Drawing.Color.Empty
         Me.TxtWeb.RelatedForm = Nothing
@@ -604,7 +604,7 @@ Partial Class FrmTransportistas
         Me.TxtMovil.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TxtMovil.ForeColor = System.Drawing.SystemColors.ControlText
         Me.TxtMovil.Location = New System.Drawing.Point(331, 21)
-        Me.TxtMovil.MaxLength = 6
+        Me.TxtMovil.MaxLength = 25
         Me.TxtMovil.Name = "TxtMovil"
         Me.TxtMovil.ReadOnlyBackColor = System.Drawing.Color.Empty
         Me.TxtMovil.RelatedForm = Nothing
