@@ -2272,14 +2272,14 @@ Partial Class FrmEmpleados
         '
         Me.LstAusencias.SetHeaderToolTip(Me.ClAusencias_DesdeFecha, "")
         Me.LstAusencias.SetSortDataType(Me.ClAusencias_DesdeFecha, "String")
-        Me.ClAusencias_DesdeFecha.Text = "Hasta Fecha"
+        Me.ClAusencias_DesdeFecha.Text = "Desde Fecha"
         Me.ClAusencias_DesdeFecha.Width = 96
         '
         'ClAusencias_HastaFecha
         '
         Me.LstAusencias.SetHeaderToolTip(Me.ClAusencias_HastaFecha, "")
         Me.LstAusencias.SetSortDataType(Me.ClAusencias_HastaFecha, "String")
-        Me.ClAusencias_HastaFecha.Text = "Desde Fecha"
+        Me.ClAusencias_HastaFecha.Text = "Hasta Fecha"
         Me.ClAusencias_HastaFecha.Width = 90
         '
         'ClAusencias_Dias
