@@ -1198,7 +1198,7 @@ Partial Class FrmNuestrosBancos
         Me.CmbPais.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
         Me.CmbPais.BackColor = System.Drawing.Color.Empty
         Me.CmbPais.ContentType = Pribeza.WinForms.DbContentType.Text
-        Me.CmbPais.DataBaseField = "Provincia"
+        Me.CmbPais.DataBaseField = "Pais"
         Me.CmbPais.DataBaseValue = ""
         Me.CmbPais.Dock = System.Windows.Forms.DockStyle.Fill
         Me.CmbPais.FocusedBackColor = System.Drawing.Color.Azure
