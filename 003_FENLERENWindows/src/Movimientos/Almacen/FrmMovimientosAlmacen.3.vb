@@ -62,7 +62,7 @@ Partial Public Class FrmMovimientosAlmacen
 
             ' This runs after the price block, so a new article or variant gets its amount from
             ' the price just set above.
-            If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, ClUds.ColumnIndex, ClVariante.ColumnIndex, ClUndMedida.ColumnIndex, ClPrecio.ColumnIndex) Then
+            If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, ClAlmacen.ColumnIndex, ClUds.ColumnIndex, ClVariante.ColumnIndex, ClUndMedida.ColumnIndex, ClPrecio.ColumnIndex) Then
                 .Item(ClImporte.ColumnIndex).Value = GetImporteLinea(
                         .Item(ClUds.ColumnIndex).Value,
                         .Item(ClPrecio.ColumnIndex).Value)
