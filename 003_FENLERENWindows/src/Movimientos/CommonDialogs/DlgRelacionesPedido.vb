@@ -45,14 +45,14 @@ CType(Data.GlobalCompoments.Preferences.CurrentConection.ExecuteRead(SQL, New Sq
 						lvw = New ListViewItem(dtr("ID").ToString)
 						' The date is shown as dd/MM/yyyy, and the column sorts it as DateTime.
 						lvw.SubItems.Add(Format(dtr("Fecha"), "dd/MM/yyyy"))
-						lvw.SubItems.Add(dtr("Nx"))
-						lvw.SubItems.Add(dtr("NombreFiscal"))
+						lvw.SubItems.Add(dtr("Nx").ToString)
+						lvw.SubItems.Add(dtr("NombreFiscal").ToString)
 						' Two decimals, leading zero, minus sign rather than parentheses, digit
 						' grouping: 1234.5 shows as 1,234.50 with the current culture's
 						' separators.
 						lvw.SubItems.Add(FormatNumber(dtr("Neto"), 2, TriState.True, TriState.False, TriState.True))
 						lvw.SubItems.Add(FormatNumber(dtr("Liquido"), 2, TriState.True, TriState.False, TriState.True))
-						lvw.SubItems.Add(dtr("Referencia"))
+						lvw.SubItems.Add(dtr("Referencia").ToString)
 						.Items.Add(lvw)
 					Loop
 					.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
