@@ -6,6 +6,7 @@ Public Class DlgDatosConforma
     Private Bases As FENLEREN.Data.Movimientos.Almacen.BasesGenerator
     Private TDocumento As FENLEREN.Data.Common.DataTable
     Private Version() As Byte
+    Private RegimenBases As Object
 
     Public Sub New(Bases As FENLEREN.Data.Movimientos.Almacen.BasesGenerator, TDocumento As FENLEREN.Data.Common.DataTable)
 
@@ -14,6 +15,7 @@ Public Class DlgDatosConforma
 
         Me.Bases = Bases
         Me.TDocumento = TDocumento
+        Me.RegimenBases = Bases.RequiredValues.Regimen
 
         ' The row version is taken when the dialog opens. Conforma compares it after re-reading
         ' the document, so any change made to the document since then cancels the save.
@@ -129,11 +131,14 @@ Public Class DlgDatosConforma
     Private Function Conforma() As Boolean
 
         ' For intra-community or reverse-charge invoices, totals are recomputed with Regimen 0
-        ' before any amount is copied below. Bases stays changed even if this method then returns
-        ' False.
+        ' before any amount is copied below. Other types put back the regime the dialog opened
+        ' with, in case an earlier attempt that returned False left it at 0.
         If TDocumento("RegimenIVA") = Data.Maestros.Clientes.RegimenesDeIva.IntraComunitario _
             OrElse Me.CmbTipoFactura.SelectedIndex = FENLEREN.Data.Movimientos.Contabilidad.TiposFacturasRecibidas.ISP Then
             Me.Bases.RequiredValues.Regimen = 0
+            Me.Bases.ComputeTotals()
+        ElseIf Not Object.Equals(Me.Bases.RequiredValues.Regimen, Me.RegimenBases) Then
+            Me.Bases.RequiredValues.Regimen = Me.RegimenBases
             Me.Bases.ComputeTotals()
         End If
 
