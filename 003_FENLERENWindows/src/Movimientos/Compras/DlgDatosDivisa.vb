@@ -21,6 +21,11 @@ Public Class DlgDatosDivisa
             Exit Sub
         End If
 
+        If Not TxtTipoCambio.Value.HasValue Then
+            MessageBox.Show("Debe indicar el tipo de cambio.", "Falta tipo de cambio", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+
         ' Re-reads the selected currency before writing, so the rate lands on that record and not
         ' on whatever TDivisas last held.
         TDivisas.Read(CmbDivisa.IdValue)
