@@ -15,6 +15,8 @@ Namespace Movimientos.Compras
 ''' </summary>
 Public Class DlgHistoricoProveedorArticulo
 
+    Private NoEncontrado As Boolean
+
     Public Sub New(ByVal CodigoProveedor As String, ByVal CodigoArticulo As String)
         Me.InitializeComponent()
         Dim DtProveedor As New Data.Maestros.Clientes.Proveedores
@@ -25,15 +27,22 @@ Public Class DlgHistoricoProveedorArticulo
 
         If DtProveedor.Found = False Then
             System.Windows.Forms.MessageBox.Show("El Proveedor Seleccionado no existe.", "Error", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
-            Me.Close()
+            Me.NoEncontrado = True
         End If
         If DtArticulo.Found = False Then
             System.Windows.Forms.MessageBox.Show("El Articulo Seleccionado no existe.", "Error", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
-            Me.Close()
+            Me.NoEncontrado = True
         End If
         Me.Text = String.Format("HISTÓRICO PROVEEDOR: {0}        ARTÍCULO: {1}", DtProveedor.NombreFiscal, DtArticulo.Nombre)
         ' Fills the list with this supplier's purchases of the given item code.
         DtProveedor.FillHistCompras(Me.LstDetalleCompras, CodigoArticulo)
+    End Sub
+
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        MyBase.OnLoad(e)
+        If Me.NoEncontrado Then
+            Me.Close()
+        End If
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
