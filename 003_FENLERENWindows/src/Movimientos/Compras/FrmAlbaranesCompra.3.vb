@@ -227,7 +227,8 @@ Namespace Movimientos.Compras
 
                 ' Only fields that enter the line amount trigger a recalculation of the line and
                 ' then of the document totals.
-                If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, ClUds.ColumnIndex, ClPrecio.ColumnIndex,
+                If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, ClVariante.ColumnIndex, ClUndMedida.ColumnIndex,
+                                         ClUds.ColumnIndex, ClPrecio.ColumnIndex,
                                          ClDto1.ColumnIndex, ClDto2.ColumnIndex, ClDto3.ColumnIndex) Then
 
                     .Item(ClImporte.ColumnIndex).Value = CalculaImporteLinea(DgvArticulos.Rows(e.RowIndex).Cells)
