@@ -428,7 +428,7 @@ Partial Public Class FrmAlbaranesCompra
 
   Private Sub RecalculaPrecios(ByVal Message As String)
 
-    If IsLoading = False AndAlso DgvArticulos.Rows.Count > 0 Then
+    If IsLoading = False AndAlso DgvArticulos.Rows.Count > 1 Then
 
       ' The default button is No, so pressing Enter leaves prices untouched.
       Dim Result As DialogResult = MessageBox.Show(Message, "¿Recalcular Precios?", _
@@ -439,6 +439,8 @@ Partial Public Class FrmAlbaranesCompra
       If Result = DialogResult.No Then Return
 
       For Each Row As DGVRow In DgvArticulos.Rows
+
+        If Row.IsNewRow Then Continue For
 
         ' The article is read again only when it differs from the last one read.
         If TArticulos.ID <> Row.Cells(ClArticulo).DataValue Then TArticulos.Read(Row.Cells(ClArticulo).Value)
