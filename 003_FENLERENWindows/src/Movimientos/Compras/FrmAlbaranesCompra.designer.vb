@@ -841,7 +841,7 @@ Partial Class FrmAlbaranesCompra
         'TxtVto1
         '
         Me.TxtVto1.BackColor = System.Drawing.Color.Empty
-        Me.TxtVto1.DataBaseField = "DiaVcto3"
+        Me.TxtVto1.DataBaseField = "DiaVcto1"
         Me.TxtVto1.DataBaseValue = Nothing
         Me.TxtVto1.Decimals = CType(0, Byte)
         Me.TxtVto1.Dock = System.Windows.Forms.DockStyle.Fill
