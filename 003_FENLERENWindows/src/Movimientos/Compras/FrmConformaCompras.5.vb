@@ -114,7 +114,7 @@ Partial Public Class FrmConformaCompras
                         ' Optimistic concurrency check. Each checked document carries the row
                         ' version read when the list was loaded, and any count above zero means
                         ' another user changed it since.
-                        Sql = String.Format("SELECT COUNT(*) FROM @Data A LEFT JOIN {0}.AlbaranesCompra B ON B.ID = A.ID WHERE A.Version <> B.Version", Data.GlobalCompoments.Preferences.CurrentSchema)
+                        Sql = String.Format("SELECT COUNT(*) FROM @Data A LEFT JOIN {0}.AlbaranesCompra B ON B.ID = A.ID WHERE B.ID IS NULL OR A.Version <> B.Version", Data.GlobalCompoments.Preferences.CurrentSchema)
 
                         If Data.GlobalCompoments.Preferences.CurrentConection.ExecuteScalar(Sql, Tn, TmpA.ToSqlParameter("@Data")) > 0 Then
                             ' Nothing has been written yet apart from the trigger switch, so
@@ -129,7 +129,7 @@ Partial Public Class FrmConformaCompras
                     End If
 
                     If TmpD.Rows.Count > 0 Then
-                        Sql = String.Format("SELECT COUNT(*) FROM @Data A LEFT JOIN {0}.DevolucionesCompra B ON B.ID = A.ID WHERE A.Version <> B.Version", Data.GlobalCompoments.Preferences.CurrentSchema)
+                        Sql = String.Format("SELECT COUNT(*) FROM @Data A LEFT JOIN {0}.DevolucionesCompra B ON B.ID = A.ID WHERE B.ID IS NULL OR A.Version <> B.Version", Data.GlobalCompoments.Preferences.CurrentSchema)
 
                         If Data.GlobalCompoments.Preferences.CurrentConection.ExecuteScalar(Sql, Tn, TmpD.ToSqlParameter("@Data")) > 0 Then
                             Tn.Rollback()
