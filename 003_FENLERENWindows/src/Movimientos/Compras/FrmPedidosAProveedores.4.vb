@@ -440,7 +440,7 @@ Partial Public Class FrmPedidosAProveedores
 							MessageBoxButtons.OK, MessageBoxIcon.Information)
 			Return
 		End If
-		If Preferences.CurrentEmpresa.AlmacenPorLinea AndAlso Me.TxtAlmacen.Text = String.Empty Then
+		If Not Preferences.CurrentEmpresa.AlmacenPorLinea AndAlso Me.TxtAlmacen.Text = String.Empty Then
 			MessageBox.Show("Debe indicar el almacén antes de continuar", _
 							"Imposible continuar", _
 							MessageBoxButtons.OK, MessageBoxIcon.Information)
