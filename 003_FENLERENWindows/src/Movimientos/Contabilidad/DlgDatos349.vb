@@ -42,7 +42,7 @@ Public Class DlgDatos349
         ' Runs every Validating handler, including the nine-character NIF check. Nothing reaches
         ' TMod349 unless all pass.
         If (Me.ValidateChildren() = True) Then
-            Me.TMod349.NIF = Me.TxtNif.Text
+            Me.TMod349.NIF = Me.TxtNif.Text.Trim()
             Me.TMod349.Nombre = Me.TxtNombre.Text
             Me.TMod349.Apellidos = Me.TxtApellidos.Text
 
