@@ -98,7 +98,7 @@ Partial Public Class DlgPeriodoMedioPago
                                         LEFT JOIN {7}.Asientos  A ON A.Ejercicio  =p.Ejercicio  and A.ID  =p.Asiento 
                                         WHERE YEAR(R.fechaemision)={8}  
                                         GROUP BY R.id, R.Importe, r.FechaEmision, f.fechafactura,f.id,r.FechaVcto ,nombrefiscal
-                                        HAVING r.importe - sum( case when year(a.fecha)<{9} then isnull(P.importe,0) else 0 end )  > 0 
+                                        HAVING r.importe - sum( case when year(a.fecha)<={9} then isnull(P.importe,0) else 0 end )  > 0 
                                         ORDER BY Recibo", FFin, FFin, CInt(TxtEjercicio.Text), GlobalCompoments.Preferences.CurrentSchema, GlobalCompoments.Preferences.CurrentSchema,
                                 GlobalCompoments.Preferences.CurrentSchema,
                                 GlobalCompoments.Preferences.CurrentSchema, GlobalCompoments.Preferences.CurrentSchema, CInt(TxtEjercicio.Text), CInt(TxtEjercicio.Text))
@@ -122,7 +122,7 @@ Partial Public Class DlgPeriodoMedioPago
                                         LEFT JOIN {7}.Asientos  A ON A.Ejercicio  =p.Ejercicio  and A.ID  =p.Asiento 
                                         WHERE YEAR(R.fechaEmision)={8}  
                                         GROUP BY R.id, R.Importe, r.FechaEmision, f.fechafactura,f.id,r.FechaVcto ,nombrefiscal
-                                        HAVING r.importe - sum( case when year(a.fecha)<{9} then isnull(P.importe,0) else 0 end )  > 0 
+                                        HAVING r.importe - sum( case when year(a.fecha)<={9} then isnull(P.importe,0) else 0 end )  > 0 
                                         ORDER BY Recibo", FFin, FFin, (CDbl(TxtEjercicio.Text) - 1).ToString, GlobalCompoments.Preferences.CurrentSchema,
                                 GlobalCompoments.Preferences.CurrentSchema, GlobalCompoments.Preferences.CurrentSchema,
                                 GlobalCompoments.Preferences.CurrentSchema, GlobalCompoments.Preferences.CurrentSchema, (CDbl(TxtEjercicio.Text) - 1).ToString, (CDbl(TxtEjercicio.Text) - 1).ToString)
@@ -229,7 +229,7 @@ Partial Public Class DlgPeriodoMedioPago
                     If Dias < 0 Then Dias = 0
                     RatioA += (oDr("ImpPago") * Dias)
 
-                Else
+                ElseIf oDr("Asiento").ToString = String.Empty Then
                     TotalPendientes += oDr("ImpRecibo")
                     ' Pending amounts age up to the cutoff passed in, not up to the end of
                     ' pEjercicio.
@@ -246,14 +246,14 @@ Partial Public Class DlgPeriodoMedioPago
         ' Year(a.Fecha) is NULL for receipts with no payment rows, so the WHERE drops them here.
         ' Those receipts are counted only by the first loop. The balance subtracts every payment
         ' posted up to pEjercicio.
-        sSql = String.Format("SELECT  R.id As Recibo,R.importe As ImpRecibo,r.importe - sum(isnull(P.importe,0)) As ImpPendiente,Case When f.FechaFactura Is null Then r.FechaEmision Else f.FechaFactura End As fecha
+        sSql = String.Format("SELECT  R.id As Recibo,R.importe As ImpRecibo,r.importe - sum(case when Year(a.Fecha) <= {5} then isnull(P.importe,0) else 0 end) As ImpPendiente,Case When f.FechaFactura Is null Then r.FechaEmision Else f.FechaFactura End As fecha
                     FROM {0}.RecibosPago R 
                         LEFT JOIN {1}.detallepagos P ON r.id=P.recibo 
                         LEFT JOIN {2}.FacturasRecibidas F ON R.Factura =f.id and r.Ejercicio =f.Ejercicio
                         LEFT JOIN {3}.Asientos  A ON A.Ejercicio  =p.Ejercicio  and A.ID =p.Asiento 
-                    WHERE Year(fechaEmision) = {4} And Year(a.Fecha) <= {5}
+                    WHERE Year(fechaEmision) = {4} And a.Fecha Is Not Null
                     GROUP BY R.id, R.Importe, r.FechaEmision, f.fechafactura
-                    HAVING r.importe - sum(isnull(P.importe, 0)) > 0 
+                    HAVING r.importe - sum(case when Year(a.Fecha) <= {5} then isnull(P.importe, 0) else 0 end) > 0 
                     ORDER BY Recibo ", GlobalCompoments.Preferences.CurrentSchema,
                                 GlobalCompoments.Preferences.CurrentSchema,
                                 GlobalCompoments.Preferences.CurrentSchema,
