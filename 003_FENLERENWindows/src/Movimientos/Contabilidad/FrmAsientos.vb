@@ -422,6 +422,11 @@ Partial Public Class FrmAsientos
                     End If
                 End Using
 
+                If CuentaPyG = String.Empty Then
+                    MessageBox.Show("No se pueden realizar la regularización. No se encuentra la cuenta de PyG", "Faltan datos", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Return
+                End If
+
                 ' Every Return inside this block leaves the transaction uncommitted. Disposing an
                 ' uncommitted SqlTransaction rolls it back, so the header and any lines already
                 ' written are discarded.
@@ -705,6 +710,7 @@ Partial Public Class FrmAsientos
 
                                         Asiento.Cuenta = CStr(SaldoCuenta("Cuenta"))
                                         Asiento.Comentario = TAsientosApertura.Observaciones
+                                        Asiento.CCoste = SaldoCuenta("CCoste").ToString
                                         If SaldoCuenta("Saldo") > 0 Then
                                             Asiento.Debe = CDec(SaldoCuenta("Saldo"))
                                             DebeAsiento += SaldoCuenta("SAldo")
