@@ -78,9 +78,9 @@ Partial Public Class FrmConciliacionBancaria
         ' Filtros del listado
         Cuenta = RP.AddTextFilter("Nº Cuenta", SearchCondition.Equal, "A.Cuenta")
         Revisados = RP.AddNumericFilter("Apuntes Revisados", SearchCondition.Equal, 0, "A.Punteado")
-        ' Greater here and LessOrEqual on the end date mean entries dated exactly on the start
-        ' date are left out, while those on the end date are listed.
-        DesdeFecha = RP.AddDatePickerFilter("Desde Fecha", SearchCondition.Greater, "B.Fecha")
+        ' GreaterOrEqual here and LessOrEqual on the end date mean entries dated exactly on the
+        ' start date and on the end date are both listed.
+        DesdeFecha = RP.AddDatePickerFilter("Desde Fecha", SearchCondition.GreaterOrEqual, "B.Fecha")
         HastaFecha = RP.AddDatePickerFilter("Hasta Fecha ", SearchCondition.LessOrEqual, "B.Fecha")
         Ejercicio = RP.AddNumericFilter("Ejercicio", SearchCondition.Equal, 0, "A.Ejercicio")
     End Sub
