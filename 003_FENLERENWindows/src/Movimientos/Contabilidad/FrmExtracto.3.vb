@@ -65,6 +65,7 @@ Partial Public Class FrmExtracto
 
 		TxtDebePunteado.Value = _Debe
 		TxtHaberPunteado.Value = _Haber
+		TxtSaldoPunteado.Value = _Debe - _Haber
 	End Sub
 
 	#Region "Punteo por rango"
@@ -210,7 +211,7 @@ Partial Public Class FrmExtracto
 	Private Sub DgvApuntes_CellClick(sender As Object, e As DGVCellEventArgs) Handles DgvApuntes.CellClick
 		DgvApuntes.Select()
 
-		If e.RowIndex < DgvApuntes.Rows.Count Then
+		If e.RowIndex >= 0 AndAlso e.RowIndex < DgvApuntes.Rows.Count Then
 			If e.RowIndex <> LastRow Then
 				If LastRow >= 0 Then DgvApuntes.Rows(LastRow).DefaultCellStyle.BackColor = Color.Empty
 				DgvApuntes.Rows(e.RowIndex).DefaultCellStyle.BackColor = Color.LightBlue
