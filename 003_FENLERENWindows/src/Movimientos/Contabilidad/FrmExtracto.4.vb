@@ -91,7 +91,7 @@ Partial Public Class FrmExtracto
         RP.AddColumn("A.Haber")
         ' The running balance is computed inside the inner query, before the outer date split. A
         ' shown line's Saldo therefore includes every earlier line the inner query returns.
-        RP.AddColumn("ISNULL(SUM(A.Debe-A.Haber) OVER (ORDER BY A.Ejercicio ASC, B.Fecha ASC, A.Asiento ASC, A.ID ASC), 0)", "Saldo")
+        RP.AddColumn("ISNULL(SUM(A.Debe-A.Haber) OVER (ORDER BY A.Ejercicio ASC, " & If(CmbTipoFecha.SelectedIndex = 0, "B.Fecha", "B.FechaValor") & " ASC, A.Asiento ASC, A.ID ASC), 0)", "Saldo")
         RP.AddColumn("A.Punteado")
 
         RP.AddTextFilter("Nº Cuenta", Pribeza.Data.SearchCondition.Equals, "A.Cuenta").Result = TxtCuenta.Text
