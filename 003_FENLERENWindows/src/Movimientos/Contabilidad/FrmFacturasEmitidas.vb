@@ -360,11 +360,12 @@ Partial Public Class FrmFacturasEmitidas
 #Region "ListView Apuntes"
 
     Private Sub LstApuntes_ItemActivate(ByVal sender As Object, ByVal e As EventArgs) Handles LstApuntes.ItemActivate
+        If LstApuntes.SelectedIndices.Count = 0 Then Return
         Dim strID As String = LstApuntes.GetVirtualItem(LstApuntes.SelectedIndices(0)).Text
 
         ' Cancelling the save prompt leaves the current record on screen. After that, Modified is
         ' cleared so loading the new ID does not ask again.
-        If LstApuntes.SelectedIndices.Count = 0 OrElse Not AskForSave(SaveReasons.YesNoCancel) Then Return
+        If Not AskForSave(SaveReasons.YesNoCancel) Then Return
         Modified = False
 
         ' Validar loads the record for the chosen ID.
