@@ -360,7 +360,8 @@ Partial Public Class FrmFacturasRecibidas
     End Sub
 
     Private Sub LstApuntes_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstApuntes.ItemActivate
-        ' The selected item is read before the count is tested below.
+        ' The count is tested before the selected item is read.
+        If LstApuntes.SelectedIndices.Count = 0 Then Exit Sub
         Dim ID As String = LstApuntes.GetVirtualItem(LstApuntes.SelectedIndices(0)).Text
         If LstApuntes.SelectedIndices.Count AndAlso AskForSave(BaseWindow.SaveReasons.YesNoCancel) Then
             ' Cleared after the user has answered AskForSave, so loading the selected record does
