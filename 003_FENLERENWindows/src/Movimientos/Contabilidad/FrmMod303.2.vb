@@ -29,9 +29,13 @@ Namespace Movimientos.Contabilidad
         End Sub
 
         Private Sub UpdateCasilla66(sender As Object, e As EventArgs) Handles TxtCasilla64.ValueChanged, TxtCasilla65.ValueChanged
-            ' Both boxes must hold a value here, unlike the sums around it, which just stay empty.
+            ' If either box is empty, 66 stays empty, like the sums around it.
             ' Rounds half away from zero to cents, e.g. 100.01 × 50 / 100 = 50.005 gives 50.01.
-            TxtCasilla66.Value = Math.Round(TxtCasilla64.Value.Value * TxtCasilla65.Value.Value / 100, 2, MidpointRounding.AwayFromZero)
+            If TxtCasilla64.Value.HasValue AndAlso TxtCasilla65.Value.HasValue Then
+                TxtCasilla66.Value = Math.Round(TxtCasilla64.Value.Value * TxtCasilla65.Value.Value / 100, 2, MidpointRounding.AwayFromZero)
+            Else
+                TxtCasilla66.Value = Nothing
+            End If
         End Sub
 
         Private Sub UpdateCasilla69(sender As Object, e As EventArgs) Handles TxtCasilla68.ValueChanged, TxtCasilla77.ValueChanged, TxtCasilla66.ValueChanged, TxtCasilla78.ValueChanged
