@@ -240,9 +240,9 @@ Partial Public Class FrmMod303
         S.Append("</T30303000>")
         S.Append($"</T3030{TModelo303.Ejercicio.ToString}{TModelo303.PeriodoMod303}0000>")
         Try
-            ' WriteAllText without an encoding writes UTF-8 without a BOM. Characters such as Ñ
-            ' take two bytes, so byte offsets can differ from character counts.
-            IO.File.WriteAllText(NombreFichero, S.ToString)
+            ' The file is written in ISO-8859-1, so characters such as Ñ take one byte and byte
+            ' offsets match character counts.
+            IO.File.WriteAllText(NombreFichero, S.ToString, Encoding.GetEncoding("ISO-8859-1"))
             MessageBox.Show("El fichero se ha generado correctamente.", "Error al escribir a disco.", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
 
