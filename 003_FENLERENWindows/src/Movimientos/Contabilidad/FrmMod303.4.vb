@@ -88,10 +88,9 @@ Partial Public Class FrmMod303
         StrFichero.Append(TModelo303.TipoDeclaracionAEAT)
         StrFichero.Append(TModelo303.NIF)
 
-        ' Surname and name are trimmed so a missing part leaves no stray space. PadRight never
-        ' truncates, so a name over 80 characters lengthens the record and shifts every later
-        ' field.
-        Dim Nombre As String = String.Format("{0} {1}", TModelo303.Apellidos, TModelo303.Nombre).Trim.PadRight(80)
+        ' Surname and name are trimmed so a missing part leaves no stray space. The result is
+        ' padded and cut to exactly 80 characters so every later field keeps its position.
+        Dim Nombre As String = String.Format("{0} {1}", TModelo303.Apellidos, TModelo303.Nombre).Trim.PadRight(80).Substring(0, 80)
 
         StrFichero.Append(Nombre)
         StrFichero.Append(TModelo303.Ejercicio.ToString)
@@ -256,9 +255,9 @@ Partial Public Class FrmMod303
 
         Try
 
-            ' WriteAllText without an encoding writes UTF-8, so an accented character takes two
-            ' bytes and shifts byte positions after it.
-            System.IO.File.WriteAllText(Fichero, StrFichero.ToString)
+            ' Written with a single-byte encoding so an accented character takes one byte and
+            ' keeps byte positions after it.
+            System.IO.File.WriteAllText(Fichero, StrFichero.ToString, Encoding.GetEncoding("ISO-8859-1"))
 
             MessageBox.Show("El fichero se ha generado correctamente.", "Exportar modelo 303", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -279,13 +278,13 @@ Partial Public Class FrmMod303
     ''' </summary>
     Private Sub LoadFras()
 
-        ' CROSS APPLY takes the latest rate dated strictly before the operation date. A line with
-        ' no earlier rate is left out of the list entirely.
+        ' CROSS APPLY takes the latest rate dated on or before the operation date. A line with
+        ' no such rate is left out of the list entirely.
         Dim SqlStr As String = String.Format("SELECT A.FacturaEmitida, B.Nfra, B.Fecha, B.FechaOperacion, B.Cliente, B.ClNombreFiscal, Main.GetRegimenName(B.TipoIva),
                                 Main.GetEmitidaName(B.Tipo340), A.BaseImponible, C.IVA, A.ImpIVA
 	                    FROM {0}.DetalleFacturasEmitidas A
 	                    LEFT JOIN {1}.FacturasEmitidas B ON B.ID = A.FacturaEmitida
-	                    CROSS APPLY (SELECT TOP(1) IVA, Req FROM {2}.DetalleImpuestos WHERE Impuesto = A.IDIVA AND Fecha < B.FechaOperacion ORDER BY Fecha DESC) C
+	                    CROSS APPLY (SELECT TOP(1) IVA, Req FROM {2}.DetalleImpuestos WHERE Impuesto = A.IDIVA AND Fecha <= B.FechaOperacion ORDER BY Fecha DESC) C
 	                    WHERE B.EjModelo303 = @Ej AND B.IdModelo303 = @ID", Data.GlobalCompoments.Preferences.CurrentSchema,
                                                                        Data.GlobalCompoments.Preferences.CurrentSchema, Data.GlobalCompoments.Preferences.CurrentSchema)
 
@@ -306,7 +305,7 @@ Partial Public Class FrmMod303
 		                B.Proveedor, B.PrNombreFiscal, Main.GetRegimenName(B.TipoIva), Main.GetRecibidaName(B.TipoFactura), A.BaseImponible, C.IVA, A.ImpIVA, A.NoDeducible
 	                    FROM {0}.DetalleFacturasRecibidas A
 	                    LEFT JOIN {1}.FacturasRecibidas B ON B.ID = A.FacturaRecibida
-	                    CROSS APPLY (SELECT TOP(1) IVA, Req FROM {2}.DetalleImpuestos WHERE Impuesto = A.IDIVA AND Fecha < B.FechaValor ORDER BY Fecha DESC) C
+	                    CROSS APPLY (SELECT TOP(1) IVA, Req FROM {2}.DetalleImpuestos WHERE Impuesto = A.IDIVA AND Fecha <= B.FechaValor ORDER BY Fecha DESC) C
 	                    WHERE B.EjModelo303 = @Ej AND B.IdModelo303 = @ID", Data.GlobalCompoments.Preferences.CurrentSchema,
                                                                        Data.GlobalCompoments.Preferences.CurrentSchema, Data.GlobalCompoments.Preferences.CurrentSchema)
 
