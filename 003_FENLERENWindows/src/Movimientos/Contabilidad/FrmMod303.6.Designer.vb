@@ -628,7 +628,7 @@ Partial Class FrmMod303
         Me.TlpAdicional.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 30.0!))
         Me.TlpAdicional.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 45.0!))
         Me.TlpAdicional.Controls.Add(Me.LblTitulo60, 0, 3)
-        Me.TlpAdicional.Controls.Add(Me.LblCuotaAdicional, 5, 9)
+        Me.TlpAdicional.Controls.Add(Me.LblCuotaAdicional, 4, 9)
         Me.TlpAdicional.Controls.Add(Me.LblAdicional, 0, 0)
         Me.TlpAdicional.Controls.Add(Me.TxtCasilla63, 4, 11)
         Me.TlpAdicional.Controls.Add(Me.TxtCasilla46, 4, 1)
