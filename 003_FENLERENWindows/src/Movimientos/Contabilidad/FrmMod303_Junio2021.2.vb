@@ -44,7 +44,7 @@ Partial Public Class FrmMod303_Junio2021
 		TxtCasilla71.Value = TxtCasilla69.Value - TxtCasilla70.Value
 	End Sub
 
-	Private Sub UpdateCasilla77(sender As Object, e As EventArgs) Handles TxtCasilla35.ValueChanged, TxtCasilla37.ValueChanged
+	Private Sub UpdateCasilla77(sender As Object, e As EventArgs) Handles TxtCasilla33.ValueChanged, TxtCasilla35.ValueChanged
 		' Skipped while loading, so a stored 77 isn't overwritten when a saved return is opened,
 		' and only applies to companies with IvaDiferido set.
 		If Not IsLoading AndAlso Data.GlobalCompoments.Preferences.CurrentEmpresa.IvaDiferido Then
@@ -168,9 +168,9 @@ Partial Public Class FrmMod303_Junio2021
 			sb.Append("<T30301000> ")
 			sb.Append(TModelo303.TipoDeclaracionAEAT)
 			sb.Append(TModelo303.NIF)
-			' PadRight never truncates, so a name over 80 characters pushes every later field
+			' Padded and cut to exactly 80 characters, so a longer name doesn't push later fields
 			' along.
-			sb.Append(String.Format("{0} {1}", TModelo303.Apellidos, TModelo303.Nombre).PadRight(80))
+			sb.Append(String.Format("{0} {1}", TModelo303.Apellidos, TModelo303.Nombre).PadRight(80).Substring(0, 80))
 			sb.Append(TModelo303.Ejercicio.ToString)
 			sb.Append(TModelo303.PeriodoMod303)
 			sb.Append("2")
@@ -296,9 +296,9 @@ Partial Public Class FrmMod303_Junio2021
 			sb.Append(String.Format("</T3030{0}{1}0000>", TModelo303.Ejercicio.ToString, TModelo303.PeriodoMod303))
 
 			Try
-				' WriteAllText writes UTF-8, so a non-ASCII character takes two bytes and
-				' lengthens the line.
-				System.IO.File.WriteAllText(File, sb.ToString)
+				' Written as ISO-8859-1, so every character takes one byte and the fixed
+				' positions hold.
+				System.IO.File.WriteAllText(File, sb.ToString, System.Text.Encoding.GetEncoding("ISO-8859-1"))
 				MessageBox.Show("El fichero se ha generado correctamente.", "Exportar modelo 303", MessageBoxButtons.OK, MessageBoxIcon.Information)
 			Catch ex As Exception
 				MessageBox.Show("Ha ocurrido un error tratando de exportar el fichero:" & vbCrLf & ex.Message, "Error al escribir a disco.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -315,14 +315,14 @@ Partial Public Class FrmMod303_Junio2021
 		Dim prEjercicio = New System.Data.SqlClient.SqlParameter("@Ejercicio", CObj(TxtEjercicio.Value))
 
 		' Only the schema is formatted into the text. Values go through parameters. The CROSS
-		' APPLY takes the latest rate dated strictly before FechaOperacion, and a detail line with
-		' no earlier rate row is left out. The WHERE on B also drops detail lines without a
+		' APPLY takes the latest rate dated on or before FechaOperacion, and a detail line with
+		' no rate row up to that date is left out. The WHERE on B also drops detail lines without a
 		' header.
 		sql = String.Format("SELECT A.FacturaEmitida, B.Nfra, B.Fecha, B.FechaOperacion, B.Cliente, B.ClNombreFiscal, Main.GetRegimenName(B.TipoIva),
                                 Main.GetEmitidaName(B.Tipo340), A.BaseImponible, C.IVA, A.ImpIVA
 	                    FROM {0}.DetalleFacturasEmitidas A
 	                    LEFT JOIN {1}.FacturasEmitidas B ON B.ID = A.FacturaEmitida
-	                    CROSS APPLY (SELECT TOP(1) IVA, Req FROM {2}.DetalleImpuestos WHERE Impuesto = A.IDIVA AND Fecha < B.FechaOperacion ORDER BY Fecha DESC) C
+	                    CROSS APPLY (SELECT TOP(1) IVA, Req FROM {2}.DetalleImpuestos WHERE Impuesto = A.IDIVA AND Fecha <= B.FechaOperacion ORDER BY Fecha DESC) C
 	                    WHERE B.EjModelo303 = @Ejercicio AND B.IdModelo303 = @ID",
 	                  Data.GlobalCompoments.Preferences.CurrentSchema,
 	                  Data.GlobalCompoments.Preferences.CurrentSchema,
@@ -341,7 +341,7 @@ Partial Public Class FrmMod303_Junio2021
 		                B.Proveedor, B.PrNombreFiscal, Main.GetRegimenName(B.TipoIva), Main.GetRecibidaName(B.TipoFactura), A.BaseImponible, C.IVA, A.ImpIVA, A.NoDeducible
 	                    FROM {0}.DetalleFacturasRecibidas A
 	                    LEFT JOIN {1}.FacturasRecibidas B ON B.ID = A.FacturaRecibida
-	                    CROSS APPLY (SELECT TOP(1) IVA, Req FROM {2}.DetalleImpuestos WHERE Impuesto = A.IDIVA AND Fecha < B.FechaValor ORDER BY Fecha DESC) C
+	                    CROSS APPLY (SELECT TOP(1) IVA, Req FROM {2}.DetalleImpuestos WHERE Impuesto = A.IDIVA AND Fecha <= B.FechaValor ORDER BY Fecha DESC) C
 	                    WHERE B.EjModelo303 = @Ejercicio AND B.IdModelo303 = @ID",
 	                  Data.GlobalCompoments.Preferences.CurrentSchema,
 	                  Data.GlobalCompoments.Preferences.CurrentSchema,
