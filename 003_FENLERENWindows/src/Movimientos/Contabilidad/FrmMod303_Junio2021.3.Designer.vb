@@ -268,7 +268,7 @@ Partial Class FrmMod303_Junio2021
         Me.TlpDevengado.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 25.0!))
         Me.TlpDevengado.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 45.0!))
         Me.TlpDevengado.Controls.Add(Me.LblLlave2, 1, 7)
-        Me.TlpDevengado.Controls.Add(Me.LblCuotaDevengado, 8, 0)
+        Me.TlpDevengado.Controls.Add(Me.LblCuotaDevengado, 7, 0)
         Me.TlpDevengado.Controls.Add(Me.LbltipoDevengado, 4, 0)
         Me.TlpDevengado.Controls.Add(Me.LblDevengado, 0, 0)
         Me.TlpDevengado.Controls.Add(Me.LblCasilla01, 2, 1)
