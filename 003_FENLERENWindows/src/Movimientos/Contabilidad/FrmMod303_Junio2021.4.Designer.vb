@@ -775,7 +775,7 @@ Partial Public Class FrmMod303_Junio2021
         Me.TlpDeducible.Controls.Add(Me.LblTitulo43, 0, 9)
         Me.TlpDeducible.Controls.Add(Me.LblTitulo32, 0, 3)
         Me.TlpDeducible.Controls.Add(Me.LblTitulo30, 0, 2)
-        Me.TlpDeducible.Controls.Add(Me.LblCuotaDeducible, 5, 0)
+        Me.TlpDeducible.Controls.Add(Me.LblCuotaDeducible, 4, 0)
         Me.TlpDeducible.Controls.Add(Me.LblDeducible, 0, 0)
         Me.TlpDeducible.Controls.Add(Me.LblCasilla28, 1, 1)
         Me.TlpDeducible.Controls.Add(Me.TxtCasilla44, 4, 10)
