@@ -98,6 +98,7 @@ Partial Public Class FrmMod303_Junio2021
     Protected Overrides Sub OnDBBeforeSave(e As Pribeza.Data.DBSaveEventArgs)
         If TxtCasilla78.Value > TxtCasilla110.Value Then
             MessageBox.Show("El valor de la casilla 78 no puede ser superior al de la casilla 110.", "Datos no válidos", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+            e.Cancel = True
             Return
         End If
 
