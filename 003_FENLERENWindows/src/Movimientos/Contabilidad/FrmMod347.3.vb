@@ -80,7 +80,7 @@ Partial Public Class FrmMod347
                                 SELECT 'CM' AS Tipo, ISNULL(FV.Ejercicio,{6}) AS Ejercicio, EN.ID AS ID, EN.Fecha, '' AS Nfra, EN.Importe AS ImporteTotal, 0 AS TipoIva, EN.Cliente AS CdTercero, CL.NIF AS Nif, CL.NombreFiscal AS NombreFiscal, ISNULL(CL.Pais,'') AS PAIS, 0 AS EsAcreedor, '' as Inmueble, 0 as TipoFactura , CL.RegimenIVA AS RegimenIVA, CL.CP AS CP
                                 FROM {7}.Entregas EN
                                 LEFT JOIN {8}.Clientes CL ON EN.Cliente = CL.ID
-								LEFT JOIN {9}.DetalleEntregas DE ON DE.Entrega = EN.ID
+								LEFT JOIN (SELECT Entrega, MIN(Factura) AS Factura FROM {9}.DetalleEntregas GROUP BY Entrega) DE ON DE.Entrega = EN.ID
 								LEFT JOIN {10}.FacturasVenta FV ON FV.ID = DE.Factura
                                 WHERE TipoPago = 1 --Efectivo
                                ", Preferences.CurrentSchema, Preferences.CurrentSchema, Preferences.CurrentSchema, Preferences.CurrentSchema, Preferences.CurrentSchema, Preferences.CurrentSchema, Preferences.CurrentEjercicio, Preferences.CurrentSchema, Preferences.CurrentSchema, Preferences.CurrentSchema, Preferences.CurrentSchema)
