@@ -188,7 +188,7 @@ Partial Public Class FrmMod347
     End Sub
 
     Private Sub BtnCartasEMAILOnlyOneToOne_DropDownItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles BtnCartasEMailOnlyOneToOne.DropDownItemClicked
-        Me.BtnCartasEMailOnlyOne.DropDown.Close()
+        Me.BtnCartasEMailOnlyOneToOne.DropDown.Close()
         Me.BtnCartasMail.DropDown.Close()
         If Me.DgvOperadores.Rows.Count <> 0 AndAlso Me.AskForSave(BaseWindow.SaveReasons.SendEmail) Then
             Me.PrintHelper.FiltroEspecial = CStr(Me.DgvOperadores.Rows(Me.DgvOperadores.Row).Cells(Me.ClNumero.ColumnIndex).DataValue)
