@@ -115,10 +115,10 @@ Partial Public Class FrmMod347
 
          Dim EjerMet As String
 
-         EjerMet = CStr(TDetalleOperadores347.EjercicioMetalico.Value)
+         EjerMet = "0000"
          ' The cash-payment year is written only when there is a positive cash amount. A zero or
          ' negative amount gives "0000".
-         If TDetalleOperadores347.ImporteMetalico <= 0 Then EjerMet = "0000"
+         If TDetalleOperadores347.ImporteMetalico > 0 Then EjerMet = CStr(TDetalleOperadores347.EjercicioMetalico.Value)
 
          ' An empty or "00" province is replaced by "99" on the loaded object before the province
          ' field is written.
@@ -220,9 +220,9 @@ Partial Public Class FrmMod347
 
       Try
 
-         ' File.WriteAllText without an encoding argument writes UTF-8 with no byte-order mark.
-         ' Any character outside ASCII therefore takes more than one byte in the file.
-         System.IO.File.WriteAllText(FilExp, Stx.ToString)
+         ' The file is written as ISO-8859-1, so every character takes exactly one byte and the
+         ' fixed-width positions hold.
+         System.IO.File.WriteAllText(FilExp, Stx.ToString, Encoding.GetEncoding("ISO-8859-1"))
          MessageBox.Show("El fichero se ha generado correctamente.", "Error al escribir a disco.", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
       Catch ex As Exception
@@ -389,7 +389,7 @@ Partial Public Class FrmMod347
    End Function
 
    Private Sub PintaFilaDGV(ByRef RowIndex As Integer)
-      Using DgRow As DGVRow = DgvOperadores.Rows(RowIndex)
+      Dim DgRow As DGVRow = DgvOperadores.Rows(RowIndex)
          Dim Color As Color
 
          ' Client rows are shown in DarkSeaGreen and every other type in Thistle. Only the five
@@ -406,7 +406,6 @@ Partial Public Class FrmMod347
          DgRow.Cells(ClNombre.ColumnIndex).Style.BackColor = Color
          DgRow.Cells(ClCdPais.ColumnIndex).Style.BackColor = Color
          DgRow.Cells(ClImporte.ColumnIndex).Style.BackColor = Color
-      End Using
    End Sub
 
    Private Sub RepintaDGV()
