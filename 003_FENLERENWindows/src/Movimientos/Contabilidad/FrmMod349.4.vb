@@ -134,9 +134,9 @@ Partial Public Class FrmMod349
         Next
 
         Try
-            ' The no-encoding overload writes UTF-8 without a byte-order mark, so a non-ASCII
-            ' character such as an accented letter takes more than one byte.
-            IO.File.WriteAllText(sPath, sExportacion.ToString)
+            ' Written in a single-byte encoding, so an accented letter takes exactly one byte and
+            ' every fixed-width field keeps its position.
+            IO.File.WriteAllText(sPath, sExportacion.ToString, Encoding.GetEncoding("ISO-8859-1"))
             MessageBox.Show("El fichero se ha generado correctamente.", "Exportar modelo 349", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             ' Write errors are reported here and never rethrown.
@@ -301,7 +301,7 @@ Partial Public Class FrmMod349
         End Select
     End Function
     Private Sub PintaFilaDGV(ByRef RowIndex As Integer)
-        Using row As DGVRow = DgvOperadores.Rows.Item(RowIndex)
+            Dim row As DGVRow = DgvOperadores.Rows.Item(RowIndex)
             Dim cTercero As DGVCell = row.Cells.Item(ClTercero.ColumnIndex)
             Dim cNumero As DGVCell = row.Cells.Item(ClNumero.ColumnIndex)
             Dim cNombre As DGVCell = row.Cells.Item(ClNombre.ColumnIndex)
@@ -326,7 +326,6 @@ Partial Public Class FrmMod349
             cNombre.Style.BackColor = NewColor
             cCdPais.Style.BackColor = NewColor
             cImporte.Style.BackColor = NewColor
-        End Using
     End Sub
     Private Sub RepintaDGV()
         For Each row As DGVRow In DgvOperadores.Rows
