@@ -80,7 +80,7 @@ Namespace Movimientos.Produccion
 #Region "Edição de campos ocultos"
 
         Private Sub Field_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
-                TxtCliente.Validated, TxtArticulo.Validated, TxtCentro.Validated, TxtFormula.Validated
+                TxtCliente.Validated, TxtArticulo.Validated, TxtCentro.Validated, TxtFormula.Validated, TxtVariante.Validated
 
             ' Clears the error icon once the field validates.
             ErrorProvider.SetError(CType(sender, Control), Nothing)
@@ -365,6 +365,8 @@ Namespace Movimientos.Produccion
                 ErrorProvider.SetIconPadding(TxtUnidades, ErrorProvider.Icon.Width * (-1) - 2)
                 ErrorProvider.SetError(TxtUnidades, Msg)
                 TxtUnidades.SelectAll()
+            Else
+                ErrorProvider.SetError(TxtUnidades, Nothing)
             End If
         End Sub
 
