@@ -77,7 +77,7 @@ Partial Public Class FrmPartesProduccion
             Me.ClCoUnidades.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades
             CType(ClCoUnidades.SummaryCell, Pribeza.WinForms.DgvNumericCell).Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades
             Me.ClCoTotal.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesCompra
-            CType(ClCoTotal.SummaryCell, Pribeza.WinForms.DgvNumericCell).Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta
+            CType(ClCoTotal.SummaryCell, Pribeza.WinForms.DgvNumericCell).Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesCompra
             Me.ClCoCoste.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesCompra
             Me.TxtCosteNeto.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesCompra
             Me.ClSuUndMedida.Visible = GlobalCompoments.Preferences.CurrentEmpresa.GestionaUdMedida
@@ -92,7 +92,7 @@ Partial Public Class FrmPartesProduccion
             CType(ClSuUnidades.SummaryCell, Pribeza.WinForms.DgvNumericCell).Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesUnidades
             'Establecemos los decimales que tiene que tener el campo de subproducto
             Me.ClSuTotal.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta
-            CType(ClSuTotal.SummaryCell, Pribeza.WinForms.DgvNumericCell).Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesCompra
+            CType(ClSuTotal.SummaryCell, Pribeza.WinForms.DgvNumericCell).Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta
             Me.ClSuCoste.Decimals = GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta
             'Cargamos los ComboBox de unidades de medida
             CmbUndMedida.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "UnidMedidas", "Nombre")
