@@ -34,12 +34,12 @@ Partial Public Class FrmReservas
                     Dim Item As New ListViewItem()
                     Item.Tag = Reader("ID")
                     Item.Text = FormatDateTime(CDate(Reader("Fecha")), DateFormat.ShortDate)
-                    Item.SubItems.Add(Reader("NombreCaja"))
-                    Item.SubItems.Add(Reader("NombreVendedor"))
+                    Item.SubItems.Add(Reader("NombreCaja").ToString())
+                    Item.SubItems.Add(Reader("NombreVendedor").ToString())
                     ' The stored value must fit in a Byte. A value with no enum member shows as
                     ' its number.
                     Item.SubItems.Add(CType(CByte(Reader("TipoPago")), Data.Movimientos.Tesoreria.EnumTiposPago).ToString())
-                    Item.SubItems.Add(Reader("Comentario"))
+                    Item.SubItems.Add(Reader("Comentario").ToString())
                     ' This blank sub-item keeps the slot at index 5 (after date, till, seller,
                     ' type and comment) for CierreCaja. Without it the amount would move into that
                     ' column.
@@ -129,6 +129,7 @@ Partial Public Class FrmReservas
                                 ' Each payment line becomes its own delivery row, for example one
                                 ' for cash and one for card. The date, till, seller and comment
                                 ' come from the first dialog.
+                                Dim EntregaIDs As New System.Collections.Generic.List(Of String)
                                 For Each PaymentData As DlgCobroTicket.InformacionPago In Payment
                                     ' Clear stops values from the previous line carrying over.
                                     NewEntrega.Clear()
@@ -145,6 +146,7 @@ Partial Public Class FrmReservas
                                         Windows.Tools.Tools.ShowDbErrorMessage(NewEntrega.ICONN.LastErrorMsg)
                                         Return False
                                     End If
+                                    EntregaIDs.Add(NewEntrega.ID)
                                 Next
 
                                 ' Commit comes before the drawer and the printing, so a failure in
@@ -159,7 +161,7 @@ Partial Public Class FrmReservas
                                         ' With no printer template configured, nothing is printed
                                         ' and nothing is shown.
                                         If Not Printer Is Nothing Then
-                                            Tesoreria.FrmEntregas.PrintPayReceipt(Printer, New String() {NewEntrega.ID})
+                                            Tesoreria.FrmEntregas.PrintPayReceipt(Printer, EntregaIDs.ToArray())
                                         End If
                                     End If
                                 End If
