@@ -203,7 +203,13 @@ Partial Public Class FrmTickets
 
 					' The parked ticket is deleted only after its header and lines are in the
 					' form. Any earlier exit leaves it stored and listed.
-					Parkings.Delete()
+					If Not Parkings.Delete() Then
+						MessageBox.Show("No se ha podido eliminar el ticket aparcado" & ControlChars.NewLine & GlobalCompoments.Preferences.CurrentConection.LastErrorMsg.Message, "Error en la base de datos", MessageBoxButtons.OK, MessageBoxIcon.Error)
+						Me.Modified = False
+						Me.ClearForm()
+						Me.IDTextBox.Validar()
+						Exit Sub
+					End If
 
 					' The caret goes to the first column of the last row so item entry continues
 					' straight away.
