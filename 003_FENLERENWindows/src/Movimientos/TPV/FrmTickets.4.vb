@@ -217,7 +217,7 @@ Partial Public Class FrmTickets : Inherits BaseWindow
 
       'Insertamos los márgenes
 
-      If GlobalCompoments.Preferences.CurrentEmpresa.MostrarMargenesMovimientos Then
+      If GlobalCompoments.Preferences.CurrentEmpresa.MostrarMargenesMovimientos AndAlso TxtFecha.DateValue IsNot Nothing Then
         ' Average unit sale price after discount. Zero units gives 0 instead of dividing by zero.
         Dim PVPMedioUnitario = If(r(ClUnidades.ColumnIndex).Value = 0, 0, r(ClImporte.ColumnIndex).Value / r(ClUnidades.ColumnIndex).Value)
         ' Removes VAT from the unit price, using the rate valid at the ticket date; for example,
