@@ -170,6 +170,7 @@ Partial Public Class FrmTickets
                         "Error de lectura en BBDD",
                         System.Windows.Forms.MessageBoxButtons.OK,
                         System.Windows.Forms.MessageBoxIcon.Error)
+                    e.Cancel = True
                     Exit Sub
                 End If
                 ' Each offending row asks separately; the first No cancels the save, and Yes moves
@@ -228,8 +229,8 @@ Partial Public Class FrmTickets
         DisableAutoRecal = True
         Dim oFound As Boolean = False
         e.Cancel = Not Bases.ValidaLoteYCaducidad(e.Transaction, False, oFound, TipoMovimientos.CargoAbono)
-        If e.Cancel Then Exit Sub
         DisableAutoRecal = False
+        If e.Cancel Then Exit Sub
         If oFound Then CalculaTotales()
         ' Vales stays Nothing unless payment is collected again. Then OnDBSaveFields leaves
         ' existing voucher use untouched and OnDBAfterSave writes none.
@@ -312,6 +313,7 @@ Partial Public Class FrmTickets
                String.Format("DELETE FROM {0}.ValesUso WHERE Ticket = @ID", TTickets.Schema),
                e.Transaction, New IDataParameter() {New SqlParameter("@ID", TTickets.ID)}) Then
             Tools.Tools.ShowDbErrorMessage()
+            e.Cancel = True
             Exit Sub
         End If
         MyBase.OnDBSaveFields(e)
