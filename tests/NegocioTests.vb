@@ -261,6 +261,8 @@ Public Class NegocioTests
             Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
             Dim Factura As String = ""
             Assert.True(Alb.Facturar(Factura, New Date(2026, 10, 21), "", False), Alb.ICONN.LastErrorMsg?.Message)
+            ' A 15 % withholding (IRPF) on its 30.00, kept as the invoice's totals keep it: 4.50 off its Liquido.
+            Sql("UPDATE {E}.FacturasVenta SET IRPF = 15, TotalIRPF = 4.5, Liquido = Liquido - 4.5 WHERE ID = @p0", Factura)
         End Using
 
         ' The company keeps its certificate's password, encrypted (Empresas.CertPassword).
@@ -285,6 +287,10 @@ Public Class NegocioTests
                 Dim SinFirma As New Xml.XmlDocument
                 SinFirma.Load(Fichero)
                 Assert.Equal(0, SinFirma.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#").Count)
+                ' The withholding is the withheld tax, and the batch and the invoice give its total as executable.
+                Assert.Equal("4.50", SinFirma.GetElementsByTagName("TotalTaxesWithheld")(0).InnerText)
+                Dim Total = SinFirma.GetElementsByTagName("InvoiceTotal")(0).InnerText
+                Assert.Equal({Total, Total}, SinFirma.GetElementsByTagName("TotalExecutableAmount").Cast(Of Xml.XmlNode).Select(Function(N) N.InnerText).ToArray)
                 IO.File.Delete(Fichero)
 
                 ' As the company's configuration keeps it (FrmConfiguracion): the certificate saved with the company.
