@@ -160,6 +160,24 @@ Public Class MaestrosTests
             Ventana.ClearForm()
             Assert.True(Codigo(Ventana, Id))
             Assert.Equal("Bélgica", Pais.Text)
+            ' Found again through the window's search by its country.
+            Ventana.ClearForm()
+            Dim Busca = ConMensajes(Sub() Ventana.Search(), Responde:=
+                Function(Dlg)
+                    If Dlg.GetType.Name <> "SearchWindow" Then Return False
+                    ' The search window is kept between searches of the table: an earlier search's values are cleared.
+                    Dim Filtros = Ctl(Of Pribeza.WinForms.DGV)(Dlg, "GrFiltros").Rows.Cast(Of Pribeza.WinForms.DGVRow).ToList
+                    Filtros.ForEach(Sub(R) R.Cells(2).Value = Nothing)
+                    Filtros.First(Function(R) CStr(R.Cells(0).Value) = "País").Cells(2).Value = "BE"
+                    Pulsa(Dlg, "CmdBuscar")
+                    Dim Fila = Ctl(Of ListView)(Dlg, "Lista").Items.Cast(Of ListViewItem).FirstOrDefault(Function(I) I.Text.Trim = Id.Trim)
+                    If Fila Is Nothing Then Return False
+                    Fila.Selected = True
+                    Pulsa(Dlg, "CmdOk")
+                    Return True
+                End Function)
+            Assert.Equal({"SearchWindow"}, Busca.ToArray)
+            Assert.Equal(Id.Trim, Ventana.IDTextBox.Text.Trim)
             Assert.True(Borra(Ventana))
         Finally
             Cierra(Ventana)
