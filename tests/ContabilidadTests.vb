@@ -118,6 +118,34 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The account search of the chart of accounts (MnuPgc, its window's search) opens with its digits filter at the
+    ''' company's account length, so an account of that length is found by its name and chosen.
+    ''' </summary>
+    <Fact>
+    Public Sub LaBusquedaDeCuentasEncuentraUnaCuentaDeLaLongitudDeLaEmpresa()
+        Inicio()
+        Cuenta(CtaCaja, "CAJA T")
+        Dim F As DataForm = CType(AbreVentana("MnuPgc"), DataForm)
+        Try
+            Dim Vistos = ConMensajes(Sub() F.Search(), Responde:=
+                Function(Dlg)
+                    If Dlg.GetType.Name <> "SearchWindow" Then Return False
+                    Ctl(Of DGV)(Dlg, "GrFiltros").Rows.Cast(Of DGVRow).First(Function(R) CStr(R.Cells(0).Value) = "Nombre").Cells(2).Value = "CAJA T"
+                    Pulsa(Dlg, "CmdBuscar")
+                    Dim Fila = Ctl(Of System.Windows.Forms.ListView)(Dlg, "Lista").Items.Cast(Of ListViewItem).FirstOrDefault(Function(I) I.Text.Trim = CtaCaja)
+                    If Fila Is Nothing Then Return False
+                    Fila.Selected = True
+                    Pulsa(Dlg, "CmdOk")
+                    Return True
+                End Function)
+            Assert.Equal({"SearchWindow"}, Vistos.ToArray)
+            Assert.Equal(CtaCaja, F.IDTextBox.Text.Trim)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
     ''' <summary>An issued invoice of the accounting book with one VAT line at 21%.</summary>
     Private Shared Sub FacturaEmitida(ID As String, Nfra As String, Nif As String, Nombre As String, Comentario As String)
         Dim Sql As String = String.Format("INSERT INTO {0}.FacturasEmitidas (ID, Ejercicio, Fecha, FechaOperacion, Nfra, Comentario, ImporteTotal, ImporteBase, ImporteIVA, ClNif, ClNombreFiscal, Contabilizable)" &
