@@ -139,6 +139,30 @@ Public Class MaestrosTests
         End Try
     End Sub
 
+    ''' <summary>The country search (its window's search) with SI in its EU filter lists the EU members only.</summary>
+    <Fact>
+    Public Sub LaBusquedaDePaisesDeLaUnionEuropeaListaSusMiembros()
+        Dim Ventana = Abre("MnuPaises")
+        Dim Hallados As New List(Of String)
+        Try
+            ConMensajes(Sub() Ventana.Search(), Responde:=
+                Function(Dlg)
+                    If Dlg.GetType.Name <> "SearchWindow" Then Return False
+                    Dim Ue = Ctl(Of Pribeza.WinForms.DGV)(Dlg, "GrFiltros").Rows.Cast(Of Pribeza.WinForms.DGVRow).First(Function(R) CStr(R.Cells(0).Value) = "Union europea").Cells(2)
+                    Ue.Value = CType(Ue, Pribeza.WinForms.DGVComboBoxCell).Items(1)
+                    Pulsa(Dlg, "CmdBuscar")
+                    Hallados.AddRange(Ctl(Of ListView)(Dlg, "Lista").Items.Cast(Of ListViewItem).Select(Function(I) I.Text.Trim))
+                    Return False
+                End Function)
+            Assert.Contains("BE", Hallados)
+            Assert.Contains("ES", Hallados)
+            Assert.DoesNotContain("CH", Hallados)
+            Assert.DoesNotContain("US", Hallados)
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
     ''' <summary>A town keeps the country chosen in its list (the code of Main.Paises) and shows it read back.</summary>
     <Fact>
     Public Sub UnaPoblacionGuardaElCodigoDeSuPais()
