@@ -315,6 +315,7 @@ Partial Public Class FrmTickets
                                                             "Vuelva a cargar el Ticket e intente la operación de nuevo.", "Error al procesar el cobro", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                             Return False
                                         Else
+                                            Dim EntregaIDs As New System.Collections.Generic.List(Of String)
                                             For Each i As DlgCobroTicket.InformacionPago In DlgInfoCobros
                                                 ' Clear runs for each payment so every line is
                                                 ' written as a new entry. Comment, date, cash
@@ -334,6 +335,7 @@ Partial Public Class FrmTickets
                                                     Tools.Tools.ShowDbErrorMessage(Entregas.ICONN.LastErrorMsg)
                                                     Return False
                                                 End If
+                                                EntregaIDs.Add(Entregas.ID)
                                             Next
 
                                             ' The commit happens only after every payment line has
@@ -349,11 +351,10 @@ Partial Public Class FrmTickets
                                                 If MessageBox.Show("¿Desea imprimir un resguardo?", "¿Imprimir Resguardo?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                                                     Dim Pr As System.Drawing.Printing.PrinterSettings = CachePlantillas.GetPrinter(Tickets.ID, TipoPlantillas.Ticket)
                                                     If Pr IsNot Nothing Then
-                                                        ' Entregas holds the last entry written in the loop,
-                                                        ' so the receipt is printed for that entry's ID.
+                                                        ' The receipt covers every entry written in the loop.
                                                         ' Nothing is printed when no printer is configured
                                                         ' for the template.
-                                                        FENLEREN.Windows.Movimientos.Tesoreria.FrmEntregas.PrintPayReceipt(Pr, Entregas.ID)
+                                                        FENLEREN.Windows.Movimientos.Tesoreria.FrmEntregas.PrintPayReceipt(Pr, EntregaIDs.ToArray())
                                                     End If
                                                 End If
                                             End If
