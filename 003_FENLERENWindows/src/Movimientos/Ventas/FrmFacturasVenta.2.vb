@@ -269,6 +269,7 @@ Partial Public Class FrmFacturasVenta
                         ' One payment record is written per tender line from the payment dialog.
                         ' Clear resets TEntregas so each pass inserts a new record rather than
                         ' reusing the previous one.
+                        Dim EntregaIDs As New System.Collections.Generic.List(Of String)
                         For Each Pago As Windows.Movimientos.TPV.DlgCobroTicket.InformacionPago In dlgCobro
                             TEntregas.Clear()
                             Me.TEntregas.Comentario = Dlg.TxtComentario.Text
@@ -284,6 +285,7 @@ Partial Public Class FrmFacturasVenta
                                 Tools.Tools.ShowDbErrorMessage(TEntregas.ICONN.LastErrorMsg)
                                 Return False
                             End If
+                            EntregaIDs.Add(TEntregas.ID)
                         Next
                         Trans.Commit()
                         ' The drawer opens only after the commit, never for a payment that was not
@@ -292,9 +294,8 @@ Partial Public Class FrmFacturasVenta
                         If AskForPrint AndAlso MessageBox.Show("¿Desea imprimir un resguardo?", "¿Imprimir Resguardo?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                             Dim Prt As System.Drawing.Printing.PrinterSettings = Windows.Cache.Plantillas.CachePlantillas.GetPrinter(TFactVenta.ID, Data.Maestros.Otros.TipoPlantillas.FacturaDeVenta)
                             If Prt IsNot Nothing Then
-                                ' TEntregas.ID here belongs to the last payment written in the
-                                ' loop.
-                                Tesoreria.FrmEntregas.PrintPayReceipt(Prt, Me.TEntregas.ID)
+                                ' The receipt covers every payment written in the loop.
+                                Tesoreria.FrmEntregas.PrintPayReceipt(Prt, EntregaIDs.ToArray())
                             End If
                         End If
                         MessageBox.Show("Pago de Factura insertado correctamente.", "Información", MessageBoxButtons.OK, MessageBoxIcon.Information)
