@@ -872,6 +872,7 @@ Namespace Movimientos.Ventas
                             End If
 
                             'Insertamos las entregas
+                            Dim EntregaIDs As New System.Collections.Generic.List(Of String)
                             For Each Item As DlgCobroTicket.InformacionPago In dlgEntrega
 
                                 ' TEntregas is reused for every payment line. Clear resets it so each
@@ -895,6 +896,7 @@ Namespace Movimientos.Ventas
                                     Tools.Tools.ShowDbErrorMessage(TEntregas.ICONN.LastErrorMsg)
                                     Return False
                                 End If
+                                EntregaIDs.Add(TEntregas.ID)
                             Next
 
                             DbT.Commit()
@@ -907,9 +909,8 @@ Namespace Movimientos.Ventas
                                 ' With no printer configured for payment templates, no receipt is
                                 ' printed and no message is shown.
                                 Dim DefPrinter As PrinterSettings = CachePlantillas.GetPrinter(TAlbaranesVenta.ID, FENLEREN.Data.Maestros.Otros.TipoPlantillas.AlbaranDeVenta)
-                                ' TEntregas now holds the last inserted payment, so the receipt covers
-                                ' only that payment's ID even when several lines were entered.
-                                If DefPrinter IsNot Nothing Then FrmEntregas.PrintPayReceipt(DefPrinter, New String() {TEntregas.ID})
+                                ' The receipt covers every payment written in the loop.
+                                If DefPrinter IsNot Nothing Then FrmEntregas.PrintPayReceipt(DefPrinter, EntregaIDs.ToArray())
                             End If
 
                             'Avisamos al usuario.
