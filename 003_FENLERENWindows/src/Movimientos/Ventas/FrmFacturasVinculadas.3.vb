@@ -319,6 +319,7 @@ Partial Public Class FrmFacturasVinculadas
                         End If
 
                         'Insertamos las entregas
+                        Dim EntregaIDs As New System.Collections.Generic.List(Of String)
                         For Each Item As DlgCobroTicket.InformacionPago In dlgEntrega
 
                             ' TEntregas is reused for every payment line. Clear resets it so each
@@ -342,6 +343,7 @@ Partial Public Class FrmFacturasVinculadas
                                 Tools.Tools.ShowDbErrorMessage(TEntregas.ICONN.LastErrorMsg)
                                 Return False
                             End If
+                            EntregaIDs.Add(TEntregas.ID)
                         Next
 
                         DbT.Commit()
@@ -354,9 +356,8 @@ Partial Public Class FrmFacturasVinculadas
                             ' With no printer configured for payment templates, no receipt is
                             ' printed and no message is shown.
                             Dim DefPrinter As PrinterSettings = CachePlantillas.GetPrinter(TFactVenta.ID, FENLEREN.Data.Maestros.Otros.TipoPlantillas.FacturaDeVenta)
-                            ' TEntregas now holds the last inserted payment, so the receipt covers
-                            ' only that payment's ID even when several lines were entered.
-                            If DefPrinter IsNot Nothing Then FrmEntregas.PrintPayReceipt(DefPrinter, New String() {TEntregas.ID})
+                            ' The receipt covers every payment written in the loop.
+                            If DefPrinter IsNot Nothing Then FrmEntregas.PrintPayReceipt(DefPrinter, EntregaIDs.ToArray())
                         End If
 
                         'Avisamos al usuario.
