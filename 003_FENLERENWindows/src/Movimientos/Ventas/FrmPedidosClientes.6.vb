@@ -93,6 +93,7 @@ Partial Public Class FrmPedidosClientes
 
                         ' One advance payment record is written per payment line entered in the
                         ' dialog, such as cash and card.
+                        Dim EntregaIDs As New System.Collections.Generic.List(Of String)
                         For Each info As DlgCobroTicket.InformacionPago In dlgPagos
                             ' TEntregas is reused for each line, so it is cleared first to keep
                             ' values from the previous line out of this one.
@@ -111,6 +112,7 @@ Partial Public Class FrmPedidosClientes
                                 Tools.Tools.ShowDbErrorMessage(TEntregas.ICONN.LastErrorMsg)
                                 Return False
                             End If
+                            EntregaIDs.Add(TEntregas.ID)
                         Next
 
                         ' The commit comes before the cash drawer and the printing, so a failure
@@ -126,7 +128,7 @@ Partial Public Class FrmPedidosClientes
                             ' With no printer set for the treasury receipt template, the receipt
                             ' is skipped without any message.
                             If imp IsNot Nothing Then _
-                                FrmEntregas.PrintPayReceipt(imp, New String() {TEntregas.ID})
+                                FrmEntregas.PrintPayReceipt(imp, EntregaIDs.ToArray())
 
                         End If
                         MessageBox.Show("Pago de Pedido insertado correctamente.", "Información", MessageBoxButtons.OK, MessageBoxIcon.Information)
