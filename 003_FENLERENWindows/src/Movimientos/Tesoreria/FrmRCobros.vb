@@ -502,6 +502,7 @@ Public Class FrmRCobros
 
                         ' Each payment line is stored as its own Entrega. TEntregas is cleared on
                         ' every pass so no field carries over from the previous line.
+                        Dim EntregaIDs As New System.Collections.Generic.List(Of String)
                         For Each it As FENLEREN.Windows.Movimientos.TPV.DlgCobroTicket.InformacionPago In DlgCobroTk
                             TEntregas.Clear()
                             TEntregas.Comentario = dlgfrm.TxtComentario.Text
@@ -518,6 +519,7 @@ Public Class FrmRCobros
                                 ' disposes the open transaction.
                                 Return False
                             End If
+                            EntregaIDs.Add(TEntregas.ID)
                         Next
 
                         ' The cash drawer and the receipt prompt come only after commit, so a
@@ -532,7 +534,7 @@ Public Class FrmRCobros
                             If (MessageBox.Show("¿Desea imprimir un resguardo?", "¿Imprimir Resguardo?", _
                                                 MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
                                                 MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.Yes) Then
-                                FrmEntregas.PrintPayReceipt(Nothing, New String() {TEntregas.ID})
+                                FrmEntregas.PrintPayReceipt(Nothing, EntregaIDs.ToArray())
                             End If
                         End If
 
