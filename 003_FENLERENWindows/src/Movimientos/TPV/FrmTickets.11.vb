@@ -41,11 +41,11 @@ Partial Public Class FrmTickets
 						Dim Item As New ListViewItem
 						Item.Tag = Dr("ID")
 						Item.Text = FormatDateTime(Dr("Fecha"), DateFormat.ShortDate)
-						Item.SubItems.Add(Dr("NombreCaja"))
-						Item.SubItems.Add(Dr("NombreVendedor"))
+						Item.SubItems.Add(Dr("NombreCaja").ToString())
+						Item.SubItems.Add(Dr("NombreVendedor").ToString())
 						' The stored number is shown as its EnumTiposPago name.
 						Item.SubItems.Add(CType(Dr("TipoPago"), EnumTiposPago).ToString)
-						Item.SubItems.Add(Dr("Comentario"))
+						Item.SubItems.Add(Dr("Comentario").ToString())
 						' An empty placeholder keeps the amount at sub-item 6. It becomes sub-item
 						' 5 and is overwritten with CierreCaja when that value is present.
 						Item.SubItems.Add("")
