@@ -173,7 +173,7 @@ Partial Public Class FrmTickets
                                         'Calculamos el último campo y disparamos el Importe_Validating
                                         dgvr.Cells(ClImporte.ColumnIndex).Value = Data.Math.Math.GetImporteLinea(dgvr.Cells(ClUnidades.ColumnIndex).Value, dgvr.Cells(ClPrecio.ColumnIndex).Value, dgvr.Cells(ClDto.ColumnIndex).Value, 0, 0)
 
-                                        If Preferences.CurrentEmpresa.MostrarMargenesMovimientos Then
+                                        If Preferences.CurrentEmpresa.MostrarMargenesMovimientos AndAlso TxtFecha.DateValue IsNot Nothing Then
                                             ' Net unit price without VAT. For example, an amount
                                             ' of 24.20 for 2 units at 21% gives 12.10 × 100 / 121
                                             ' = 10.00. Zero units gives 0.
