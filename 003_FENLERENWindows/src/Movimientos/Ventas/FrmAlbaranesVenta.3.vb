@@ -102,6 +102,7 @@ Namespace Movimientos.Ventas
                 Using reader As SqlDataReader = FENLEREN.Data.Movimientos.Almacen.AlbaranesVenta.CheckMinimoAlmacen(lineas, TAlbaranesVenta.ID)
                     If reader Is Nothing Then
                         MessageBox.Show("Error de comprobación en la base de datos:" & vbCrLf & GlobalCompoments.Preferences.CurrentConection.LastErrorMsg.Message, "Error de lectura en BBDD", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
                         Exit Sub
                     Else
                         Do While (reader.Read())
