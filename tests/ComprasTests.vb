@@ -480,9 +480,11 @@ Public Class ComprasTests
         Datos()
         Dim Antes = Stock("C0003", "C1")
         Assert.True(Documento("MnuAlbcompra", "CALB000001",
-                              {{"TxtFecha", "09/12/2026"}, {"TxtAlmacen", "C1"}, {"TxtProveedor", "C00001"}, {"TxtVendedor", "001"}},
+                              {{"TxtFecha", "09/12/2026"}, {"TxtAlmacen", "C1"}, {"TxtProveedor", "C00001"}, {"TxtVendedor", "001"}, {"TxtVto1", "5"}},
                               {New Object() {"ClArticulo", "C0003", "ClUds", 2D, "ClPrecio", 5D}}), String.Join(" | ", Avisos))
         Assert.Equal(Antes + 2D, Stock("C0003", "C1"))
+        ' The first due day is stored as the note's first due day.
+        Assert.Equal(5, CInt(Valor("SELECT DiaVcto1 FROM {0}.AlbaranesCompra WHERE ID = 'CALB000001'")))
         Dim Total = CDec(Valor("SELECT Liquido FROM {0}.AlbaranesCompra WHERE ID = 'CALB000001'"))
 
         Dim F = Programa.AbreVentana("MnuConformacion")
