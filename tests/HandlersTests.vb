@@ -487,10 +487,13 @@ Public Class HandlersTests
             Dim Contactos = Ctl(Of DGV)(F, "DGVContactos")
             Muestra(Contactos)
             Celda(Contactos, 0, "CLContactosNombre", "CONTACTO BANCO J")
+            ' The country goes to its own column and leaves the province as the postal code gave it.
+            Ctl(Of Control)(F, "CmbPais").Text = "ES"
             Vistos = ConMensajes(Sub() Assert.True(DF.Save(), DF.DB.ICONN.LastErrorMsg?.Message))
             Assert.Empty(Vistos)
             Assert.Equal("ES9121000418450200051332", CStr(Sql("SELECT IBAN FROM {E}.Bancos WHERE ID = @p0", "J023")))
             Assert.Equal("CONTACTO BANCO J", CStr(Sql("SELECT Nombre FROM {E}.Contactos WHERE NuestroBanco = @p0", "J023")))
+            Assert.Equal({"PROVINCIA J", "ES"}, {"Provincia", "Pais"}.Select(Function(C) Convert.ToString(Sql("SELECT " & C & " FROM {E}.Bancos WHERE ID = @p0", "J023")).Trim).ToArray)
             ' Another record and back, as the user moves between them (no message may come up).
             Assert.Empty(ConMensajes(Sub()
                                          Escribe(F, DF.IDTextBox.Name, "")

@@ -393,6 +393,7 @@ Public Class MaestrosTests
 
             Dim Lista = Campo(Of ListView)(Ventana, "LstAusencias")
             Assert.Equal(1, Lista.Items.Count)
+            Assert.Equal({"Desde Fecha", "Hasta Fecha"}, {Lista.Columns(0).Text, Lista.Columns(1).Text})
             Assert.Equal("2026: 5 días", Lista.Items(0).Group.Header)
             Assert.Equal("GRIPE", Lista.Items(0).SubItems(3).Text)
             Assert.False(Barra.Items("TsRemoveAusencia").Enabled)
@@ -563,6 +564,8 @@ Public Class MaestrosTests
         Try
             Assert.True(Codigo(Ventana, "MC4"))
             Dim Id = Ventana.IDTextBox.Text
+            Dim Efectos = "4310" & "4".PadLeft(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.PgcChars - 4, "0"c)
+            Nuevo(New FENLEREN.Data.Maestros.Contabilidad.PGC, Efectos, "EFECTOS M")
             Campo(Of Control)(Ventana, "TxtNombre").Text = "ROSA"
             Dim C = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DGVContactos")
             Celda(C, 0, "CLContactosNombre", "ANA")
@@ -577,12 +580,16 @@ Public Class MaestrosTests
                 Campo(Of Control)(Dlg, "TxtDomicilio").Text = "CALLE " & Nombre
                 Campo(Of Control)(Dlg, "TxtCP").Text = "28001"
                 If Nombre = "NORTE" Then Celda(Campo(Of Pribeza.WinForms.DGV)(Dlg, "DGVContactos"), 0, "CLContactosNombre", "LUIS")
+                If Nombre = "NORTE" Then Campo(Of Control)(Dlg, "TxtCuentaEfectos").Text = Efectos
+                If Nombre = "NORTE" Then Campo(Of Control)(Dlg, "TxtComentarioEfectos").Text = "EFECTOS NORTE"
                 ConMensajes(Sub() Assert.True(Dlg.Save(), Dlg.DB.ICONN.LastErrorMsg?.Message), Vistos)
                 Assert.Empty(Vistos)
                 Programa.Cierra(Dlg)
             Next
             Assert.Equal({"NORTE", "SUR"}, Campo(Of ListView)(Ventana, "LstObras").Items.Cast(Of ListViewItem).Select(Function(I) I.SubItems(1).Text).OrderBy(Function(N) N))
             Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.Delegaciones WHERE Cliente = @p0 AND CP = '28001'", Id)))
+            ' The effects account and its comment each keep their own column.
+            Assert.Equal({Efectos, "EFECTOS NORTE"}, {"CuentaEfectos", "ComentCtaEfectos"}.Select(Function(Columna) Convert.ToString(Sql("SELECT " & Columna & " FROM {E}.Delegaciones WHERE Cliente = @p0 AND Nombre = 'NORTE'", Id)).Trim).ToArray)
             Ventana.ClearForm()
             Assert.True(Codigo(Ventana, Id))
             Assert.Equal({"ANA"}, Nombres(C))
