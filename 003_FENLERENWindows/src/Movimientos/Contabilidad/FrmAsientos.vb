@@ -212,6 +212,7 @@ Partial Public Class FrmAsientos
     End Sub
 
     Private Sub LstApuntes_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstApuntes.ItemActivate
+        If Me.LstApuntes.SelectedIndices.Count = 0 Then Return
         Dim ID As String = Me.LstApuntes.GetVirtualItem(Me.LstApuntes.SelectedIndices(0)).Text
 
         ' Modified is cleared only after AskForSave returns True, and only then is the chosen
