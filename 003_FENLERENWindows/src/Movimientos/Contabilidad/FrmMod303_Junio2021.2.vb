@@ -27,9 +27,13 @@ Partial Public Class FrmMod303_Junio2021
 	End Sub
 
 	Private Sub UpdateCasilla66(sender As Object, e As EventArgs) Handles TxtCasilla64.ValueChanged, TxtCasilla65.ValueChanged
-		' Both boxes need a value, since .Value on an empty Nullable throws. Rounds half away from
+		' If either box is empty, 66 stays empty, like the sums around it. Rounds half away from
 		' zero to cents, e.g. 1000.05 × 21 / 100 = 210.0105 → 210.01.
-		TxtCasilla66.Value = Math.Round(TxtCasilla64.Value.Value * TxtCasilla65.Value.Value / 100D, 2, MidpointRounding.AwayFromZero)
+		If TxtCasilla64.Value.HasValue AndAlso TxtCasilla65.Value.HasValue Then
+			TxtCasilla66.Value = Math.Round(TxtCasilla64.Value.Value * TxtCasilla65.Value.Value / 100D, 2, MidpointRounding.AwayFromZero)
+		Else
+			TxtCasilla66.Value = Nothing
+		End If
 	End Sub
 
 	Private Sub UpdateCasilla69(sender As Object, e As EventArgs) Handles TxtCasilla68.ValueChanged, TxtCasilla77.ValueChanged, TxtCasilla66.ValueChanged, TxtCasilla78.ValueChanged
