@@ -146,7 +146,8 @@ Partial Public Class FrmMod303
         ' = 400 is not.
         If TxtCasilla78.Value > TxtCasilla110.Value Then
             MessageBox.Show("El valor de la casilla 78 no puede ser superior al de la casilla 110.", "Datos no válidos", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
-            ' After the warning, the base save handler is not called.
+            ' After the warning the save is cancelled and the base save handler is not called.
+            e.Cancel = True
             Return
         End If
 
