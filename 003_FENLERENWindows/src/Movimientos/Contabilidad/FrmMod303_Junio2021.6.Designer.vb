@@ -626,7 +626,7 @@ Partial Class FrmMod303_Junio2021
         Me.TlpAdicional.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 45.0!))
         Me.TlpAdicional.Controls.Add(Me.LblTitulo61, 0, 4)
         Me.TlpAdicional.Controls.Add(Me.LblTitulo60, 0, 3)
-        Me.TlpAdicional.Controls.Add(Me.LblCuotaAdicional, 5, 6)
+        Me.TlpAdicional.Controls.Add(Me.LblCuotaAdicional, 4, 6)
         Me.TlpAdicional.Controls.Add(Me.LblAdicional, 0, 0)
         Me.TlpAdicional.Controls.Add(Me.TxtCasilla63, 4, 8)
         Me.TlpAdicional.Controls.Add(Me.TxtCasilla46, 4, 1)
