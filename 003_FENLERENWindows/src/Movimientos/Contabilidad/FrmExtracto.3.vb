@@ -348,10 +348,11 @@ Partial Public Class FrmExtracto
 		DesdeCCoste.Result = TxtDesdeCoste.Text
 		HastaCCoste.Result = TxtHastaCoste.Text
 		HastaFecha.Result = TxtHastaFecha.DateValue
-		' The date type picks the column used by both the date filter and the sort: index 0 is the
-		' entry date, and any other index is the value date.
+		' The date type picks the column used by the date filter, the sort and the running
+		' balance: index 0 is the entry date, and any other index is the value date.
 		HastaFecha.Fields(0) = If(CmbTipoFecha.SelectedIndex = 0, "B.Fecha", "B.FechaValor")
 		SortByDate.Items(0).Codigo = If(CmbTipoFecha.SelectedIndex = 0, "B.Fecha", "B.FechaValor")
+		RP.Results.First(Function(R) R.Alias = "Saldo").FieldName = "ISNULL(SUM(A.Debe-A.Haber) OVER (ORDER BY A.Ejercicio ASC, " & If(CmbTipoFecha.SelectedIndex = 0, "B.Fecha", "B.FechaValor") & " ASC, A.Asiento ASC, A.ID ASC), 0)"
 		DesdeEjercicio.Result = TxtDesdeEjercicio.Value
 		HastaEjercicio.Result = TxtHastaEjercicio.Value
 
