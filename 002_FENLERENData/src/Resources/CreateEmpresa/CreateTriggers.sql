@@ -627,7 +627,7 @@ BEGIN
 		FROM CODEMP.DetalleFacturasEmitidas A
 		INNER JOIN CODEMP.FacturasEmitidas B ON B.Ejercicio = A.Ejercicio AND B.ID = A.FacturaEmitida
 		INNER JOIN inserted I ON I.Ejercicio = B.EjModelo303 AND I.ID = B.IdModelo303
-		CROSS APPLY (SELECT TOP(1) IVA FROM CODEMP.DetalleImpuestos WHERE Impuesto = A.IDIva AND Fecha < B.FechaOperacion ORDER BY Fecha DESC) C
+		CROSS APPLY (SELECT TOP(1) IVA FROM CODEMP.DetalleImpuestos WHERE Impuesto = A.IDIva AND Fecha <= B.FechaOperacion ORDER BY Fecha DESC) C
 		WHERE C.IVA <> 0
 		GROUP BY B.EjModelo303, B.IdModelo303, C.IVA
 	INSERT INTO @Filas (Ejercicio, ID, Casilla, Base, Tipo, Cuota)
@@ -635,7 +635,7 @@ BEGIN
 		FROM CODEMP.DetalleFacturasEmitidas A
 		INNER JOIN CODEMP.FacturasEmitidas B ON B.Ejercicio = A.Ejercicio AND B.ID = A.FacturaEmitida
 		INNER JOIN inserted I ON I.Ejercicio = B.EjModelo303 AND I.ID = B.IdModelo303
-		CROSS APPLY (SELECT TOP(1) Req FROM CODEMP.DetalleImpuestos WHERE Impuesto = A.IDIva AND Fecha < B.FechaOperacion ORDER BY Fecha DESC) C
+		CROSS APPLY (SELECT TOP(1) Req FROM CODEMP.DetalleImpuestos WHERE Impuesto = A.IDIva AND Fecha <= B.FechaOperacion ORDER BY Fecha DESC) C
 		WHERE A.ImpReq <> 0
 		GROUP BY B.EjModelo303, B.IdModelo303, C.Req
 	INSERT INTO @Filas (Ejercicio, ID, Casilla, Base, Tipo, Cuota)
