@@ -24,7 +24,7 @@ Public Class DlgDatos347
 
     Private Sub CmdAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAccept.Click
         If ValidateChildren() Then
-            TMod347.NIF = TxtNif.Text
+            TMod347.NIF = TxtNif.Text.Trim()
             TMod347.Nombre = TxtNombre.Text
             TMod347.Apellidos = TxtApellidos.Text
             TMod347.NombreContacto = TxtNombreContacto.Text
