@@ -465,6 +465,39 @@ Public Class ContabilidadTests
     End Sub
 
     ''' <summary>
+    ''' FrmMod303: a return with box 78 above box 110 is refused with its message and not stored.
+    ''' </summary>
+    <Fact>
+    Public Sub ElModelo303NoGuardaLaCasilla78SuperiorALa110()
+        Inicio()
+        Dim FechaTrabajo = Campo(Of FENLEREN.Windows.Components.NumericTextBoxMenuItem)(VentanaPrincipal(), "TxtFechaTrabajo")
+        FechaTrabajo.DateValue = New Date(2022, 2, 10)
+        Try
+            Dim F As DataForm = CType(AbreVentana("MnuMod303Actual"), DataForm)
+            Try
+                F.IDTextBox.Text = ""
+                Assert.True(F.IDTextBox.Validar())
+                Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbPeriodo").SelectedIndex = 0
+                Dim Casilla = Function(N As String) Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtCasilla" & N)
+                For Each N In {"03", "06", "09", "11", "13", "15", "18", "21", "24", "26", "29", "31", "33", "35", "37", "39", "41", "42", "43", "44", "65", "68", "70", "76", "77", "78", "110"}
+                    Casilla(N).Value = 0D
+                Next
+                Casilla("110").Value = 100D
+                Casilla("78").Value = 200D
+                Dim Ok As Boolean
+                Dim Vistos = ConMensajes(Sub() Ok = F.Save())
+                Assert.False(Ok, String.Join(" / ", Vistos))
+                Assert.Contains(Vistos, Function(V) V.Contains("casilla 78 no puede ser superior"))
+                Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM {E}.Modelo303 WHERE Ejercicio = 2022")))
+            Finally
+                Cerrar(F)
+            End Try
+        Finally
+            FechaTrabajo.DateValue = Today
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' FrmLiquidaIVA (Contabilidad > Liquidación de IVA): the period's balances of output VAT (477) and input VAT (472)
     ''' are listed with the result, and the settlement entry posted cancels them against Hacienda acreedora (4750).
     ''' </summary>
