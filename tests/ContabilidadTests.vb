@@ -641,6 +641,8 @@ Public Class ContabilidadTests
             ' (1.000 × 60 + 500 × 15) / 1.500 = 45 days.
             Assert.Equal("45,00", Ctl(Of Control)(F, "LblRatioAAct").Text)
             Assert.Equal("45,00 Días", Ctl(Of Control)(F, "LblPeriodoAct").Text)
+            ' Both receipts are paid in full within 2001, so neither is listed as pending.
+            Assert.Empty(Ctl(Of DGV)(F, "DgvPendAct").Rows.Cast(Of DGVRow).Where(Function(R) Not R.IsNewRow))
         Finally
             Cierra(F)
         End Try
