@@ -69,13 +69,14 @@ Public Class ContabilidadTests
         Assert.Equal(1, CInt(Escalar("SELECT COUNT(*) FROM {0}.PGC WHERE ID = '" & ID & "'")))
     End Sub
 
-    ''' <summary>A line of the entry grid as the user types it: account, comment, debit, credit.</summary>
-    Private Shared Sub Apunte(G As DGV, Cta As String, Comentario As String, Debe As Decimal, Haber As Decimal)
+    ''' <summary>A line of the entry grid as the user types it: account, comment, debit, credit (and cost centre).</summary>
+    Private Shared Sub Apunte(G As DGV, Cta As String, Comentario As String, Debe As Decimal, Haber As Decimal, Optional CCoste As String = Nothing)
         Dim Fila As Integer = G.Rows.Count - 1
         Dim Fallos As New List(Of String)
         AddHandler G.CellValidationFails, Sub(s, e) Fallos.Add(e.FailReason.ToString)
         For Each Par In {New KeyValuePair(Of String, Object)("ClCuenta", Cta), New KeyValuePair(Of String, Object)("ClComentario", Comentario),
-                         New KeyValuePair(Of String, Object)("ClDebe", Debe), New KeyValuePair(Of String, Object)("ClHaber", Haber)}
+                         New KeyValuePair(Of String, Object)("ClDebe", Debe), New KeyValuePair(Of String, Object)("ClHaber", Haber)}.
+                         Concat(If(CCoste Is Nothing, New KeyValuePair(Of String, Object)() {}, {New KeyValuePair(Of String, Object)("ClCCoste", CCoste)}))
             G.CurrentCell = G.Rows(Fila).Cells(G.Columns.OfType(Of DgvColumn).First(Function(C) C.Name = Par.Key).ColumnIndex)
             G.BeginEdit()
             G.EditorValue = Par.Value
@@ -816,7 +817,7 @@ Public Class ContabilidadTests
     ''' The year-end closing and opening (FrmAsientos, Herramientas > Crear asientos cierre/apertura) of the working year
     ''' 2011, set in the main window's status bar, with two entries posted in the form: cash 570 +1.300, supplier 400 -300
     ''' and sales 700 -1.000. The closing entry of 31/12 cancels the balances of groups 1 to 5 (570 credit 1.300, 400 debit
-    ''' 300; 700 left out) and the opening entry of 01/01/2012 brings them back.
+    ''' 300; 700 left out) and the opening entry of 01/01/2012 brings them back, the supplier's in its cost centre T991.
     ''' </summary>
     <Fact>
     Public Sub ElCierreYAperturaDelEjercicioLlevaLosSaldosDeLasCuentas()
@@ -824,6 +825,7 @@ Public Class ContabilidadTests
         Cuenta(CtaCaja, "CAJA T")
         Cuenta("400009901", "PROVEEDOR T")
         Cuenta("700009901", "VENTAS T")
+        Sql("IF NOT EXISTS (SELECT 1 FROM {E}.CCoste WHERE ID = N'T991') INSERT INTO {E}.CCoste (ID, Nombre) VALUES (N'T991', N'CENTRO T')")
         Dim FechaTrabajo = Campo(Of FENLEREN.Windows.Components.NumericTextBoxMenuItem)(VentanaPrincipal(), "TxtFechaTrabajo")
         FechaTrabajo.DateValue = New Date(2011, 6, 30)
         Dim Antes = Application.OpenForms.Cast(Of Form).ToList
@@ -835,7 +837,7 @@ Public Class ContabilidadTests
                 Assert.True(F.IDTextBox.Validar())
                 Control(Of Pribeza.WinForms.DatePicker)(F, "TxtFecha").DateValue = New Date(2011, 6, 30)
                 Apunte(Control(Of DGV)(F, "DgvDetalle"), CtaCaja, "Cierre T", Par.Item2, 0D)
-                Apunte(Control(Of DGV)(F, "DgvDetalle"), Par.Item1, "Cierre T", 0D, Par.Item2)
+                Apunte(Control(Of DGV)(F, "DgvDetalle"), Par.Item1, "Cierre T", 0D, Par.Item2, "T991")
                 Assert.True(F.Save(), Preferences.CurrentConection.LastErrorMsg?.Message)
             Next
             ConMensajes(Sub() Pulsa(F, "TsbCierreApertura"), Vistos, Boton:="Sí|Yes")
@@ -844,6 +846,7 @@ Public Class ContabilidadTests
                 Rows.Cast(Of DataRow).Select(Function(R) R(0) & ":" & CInt(R(1)) & "/" & CInt(R(2))))
             Assert.Equal("400009901:300/0 570009901:0/1300", Lineas(2011, FENLEREN.Data.Movimientos.Contabilidad.TiposAsiento.Cierre))
             Assert.Equal("400009901:0/300 570009901:1300/0", Lineas(2012, FENLEREN.Data.Movimientos.Contabilidad.TiposAsiento.Apertura))
+            Assert.Equal("T991", Sql("SELECT CCoste FROM {E}.DetalleAsientos WHERE Ejercicio = 2012 AND Tipo = @p0 AND Cuenta = N'400009901'", CInt(FENLEREN.Data.Movimientos.Contabilidad.TiposAsiento.Apertura)).ToString)
         Catch ex As Exception
             Throw New Exception(String.Join(" | ", Vistos), ex)
         Finally
