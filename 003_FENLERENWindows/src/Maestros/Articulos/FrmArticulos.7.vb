@@ -280,9 +280,18 @@ Partial Public Class FrmArticulos
 
             Try
                 Using bmp As Bitmap = TImagenes.Image
-                    ' Save with no ImageFormat argument writes in the bitmap's own format, so the
-                    ' chosen extension does not convert the data.
-                    bmp.Save(Dlg.FileName)
+                    ' The encoder follows the type picked in the dialog; "Todos los archivos"
+                    ' encodes from the bitmap itself.
+                    Select Case Dlg.FilterIndex
+                        Case 1
+                            bmp.Save(Dlg.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                        Case 2
+                            bmp.Save(Dlg.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+                        Case 3
+                            bmp.Save(Dlg.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+                        Case Else
+                            bmp.Save(Dlg.FileName)
+                    End Select
                 End Using
             Catch ex As Exception
                 MessageBox.Show("Se ha producido un error almacenando la imágen en la ubicación seleccionada:" & vbCrLf &
