@@ -347,8 +347,10 @@ Partial Public Class FrmTickets
 
 							' Setting the ID and validating it makes the opened form load the new
 							' note.
-							Frm.IDTextBox.Text = tl_Albaran.ID
-							Frm.IDTextBox.Validar()
+							If Frm IsNot Nothing Then
+								Frm.IDTextBox.Text = tl_Albaran.ID
+								Frm.IDTextBox.Validar()
+							End If
 						End Using
 					End Using
 				End Using
