@@ -736,4 +736,62 @@ Public Class MaestrosTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 45: the task of an opportunity of a customer with no delegation is found by the search of FrmTareas
+    ''' (Tareas CRM), its due date cleared in the grid and saved with "Cambios guardados", and it is stored with none.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaTareaDeCrmSeBuscaYSeGuardaSinFechaDeVencimiento()
+        BaseDeDatos.EmpresaDePrueba()
+        Using C As New FENLEREN.Data.Maestros.Clientes.Clientes, O As New FENLEREN.Data.Maestros.CRM.Oportunidades, T As New FENLEREN.Data.Maestros.CRM.Tareas
+            If Not (C.Read("MTC001") AndAlso C.Found) Then
+                C.Clear()
+                C.ID = "MTC001"
+                C.Item("NombreFiscal") = "FERRETERIA TAREAS"
+                C.Item("Nombre") = "FERRETERIA TAREAS"
+                C.Item("Poblacion") = "MURCIA"
+                C.Item("Email") = "mtc001@cliente.test"
+                Assert.True(C.Update(), C.ICONN.LastErrorMsg?.Message)
+            End If
+            If Not (O.Read("MOP00001") AndAlso O.Found) Then
+                O.Clear()
+                O.ID = "MOP00001"
+                O.Item("Descripcion") = "OPORTUNIDAD TAREAS"
+                O.Item("TipoCliente") = 0
+                O.Item("Cliente") = "MTC001"
+                Assert.True(O.Update(), O.ICONN.LastErrorMsg?.Message)
+            End If
+            Assert.True(T.Read("MT0001"))
+            T.Item("CrmOportunidad") = "MOP00001"
+            T.Item("Descripcion") = "LLAMAR AL CLIENTE"
+            T.Item("FechaCreacion") = New Date(2026, 11, 2)
+            T.Item("FechaVencimiento") = New Date(2026, 11, 30)
+            Sql("IF NOT EXISTS (SELECT 1 FROM {E}.CrmTipoActividad WHERE ID = @p0) INSERT INTO {E}.CrmTipoActividad (ID, Nombre) VALUES (@p0, N'LLAMADA')", "MTA")
+            T.Item("CrmTipoActividad") = "MTA"
+            Assert.True(T.Update(), T.ICONN.LastErrorMsg?.Message)
+        End Using
+        Programa.VentanaPrincipal()
+        Dim Ventana = Programa.AbreVentana("MnuTareasCrm")
+        Try
+            ' The search window of the grid (Pribeza's FindWindow): the customer's range, then Buscar.
+            ConMensajes(Sub() Pulsa(Ventana, "CmdBuscarTareas"), Responde:=Function(Dlg)
+                                                                            If Dlg.GetType.Name <> "FindWindow" Then Return False
+                                                                            For Each Fila As Pribeza.WinForms.DGVRow In Formularios.Campo(Of Pribeza.WinForms.DGV)(Dlg, "GrFiltros").Rows
+                                                                                If {"Desde Cliente", "Hasta Cliente"}.Contains(CStr(Fila.Cells(0).Value)) Then Fila.Cells(2).Value = "MTC001"
+                                                                            Next
+                                                                            Pulsa(Dlg, "CmdBuscar")
+                                                                            Return True
+                                                                        End Function)
+            Dim G = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DGVTareas")
+            Dim Tarea = G.Rows.Cast(Of Pribeza.WinForms.DGVRow).FirstOrDefault(Function(R) CStr(R.Cells(Col(G, "ClID")).Value) = "MT0001")
+            Assert.True(Tarea IsNot Nothing, "La búsqueda no dio la tarea MT0001")
+            Celda(G, Tarea.RowIndex, "ClFVto", Nothing)
+            Dim Vistos = ConMensajes(Sub() Pulsa(Ventana, "CmdSaveTareas"))
+            Assert.Equal({"Cambios guardados: Cambios guardados correctamente."}, Vistos)
+            Assert.True(IsDBNull(Sql("SELECT FechaVencimiento FROM {E}.CrmTareas WHERE ID = @p0", "MT0001")))
+        Finally
+            Cerrar(Ventana)
+        End Try
+    End Sub
+
 End Class
