@@ -737,6 +737,28 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>
+    ''' Issue 45: a new bar code of an article whose sales unit is not its base unit takes the sales unit.
+    ''' </summary>
+    <Fact>
+    Public Sub UnCodigoDeBarrasNuevoTomaLaUnidadDeVentaDelArticulo()
+        Programa.VentanaPrincipal()
+        Nuevo(New FENLEREN.Data.Maestros.Articulos.UnidMedidas, "M5", "CAJA DE PRUEBA")
+        Dim Ventana = Abre("MnuArticulos")
+        Try
+            Assert.True(Codigo(Ventana, "MAR45"))
+            Campo(Of Pribeza.WinForms.ComboBox)(Ventana, "CmbUdMedida").IdValue = "01"
+            Campo(Of Pribeza.WinForms.ComboBox)(Ventana, "CmbUdMedidaVenta").IdValue = "M5"
+            Dim B = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DgvCodBarras")
+            Celda(B, 0, "ClCodBarras", "8400000450001")
+            Assert.Equal("M5", CStr(B.Rows(0).Cells(Col(B, "ClCodBarrasUdMedida")).DataValue))
+        Finally
+            Cierra(Ventana)
+            ' The unit made here is dropped: other tests' unit searches list it and would pick it.
+            Sql("DELETE FROM {E}.UnidMedidas WHERE ID = @p0", "M5")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Issue 45: the task of an opportunity of a customer with no delegation is found by the search of FrmTareas
     ''' (Tareas CRM), its due date cleared in the grid and saved with "Cambios guardados", and it is stored with none.
     ''' </summary>
