@@ -167,6 +167,13 @@ Namespace BaseControls
                     MyBase.Font = If(ThemeEnabled, Config.Config.ColorTheme.TextBoxFont, InternalFont)
             End Select
         End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then
+                RemoveHandler Config.Config.ColorTheme.PropertyChanged, AddressOf PropertyChanged
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
 End Namespace
