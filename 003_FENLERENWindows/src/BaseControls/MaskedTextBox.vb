@@ -122,6 +122,13 @@ Namespace BaseControls
                 End Select
             End If
         End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then
+                RemoveHandler Config.Config.ColorTheme.PropertyChanged, AddressOf PropertyChanged
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
 End Namespace
