@@ -143,5 +143,9 @@ Public Class NumericTextBox
 
 #End Region
 
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        If disposing Then RemoveHandler ColorTheme.PropertyChanged, AddressOf Me.PropertyChanged
+        MyBase.Dispose(disposing)
+    End Sub
 End Class
 End Namespace
