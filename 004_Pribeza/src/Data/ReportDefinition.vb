@@ -799,11 +799,11 @@ Public Class ReportDefinition
                 ' Example: working area 1920 wide, window 400 wide, X = 1700. Since 1700 + 400 >
                 ' 1920, X becomes 1520. Location is passed by value, so the caller's point is
                 ' unchanged.
-                If Location.Value.X + Ventana.Width > Screen.GetWorkingArea(Ventana).Width Then
-                    Location = New Point(Screen.GetWorkingArea(Ventana).Width - Ventana.Width, Location.Value.Y)
+                If Location.Value.X + Ventana.Width > Screen.GetWorkingArea(Ventana).Right Then
+                    Location = New Point(Screen.GetWorkingArea(Ventana).Right - Ventana.Width, Location.Value.Y)
                 End If
-                If Location.Value.Y + Ventana.Height > Screen.GetWorkingArea(Ventana).Height Then
-                    Location = New Point(Location.Value.X, Screen.GetWorkingArea(Ventana).Height - Ventana.Height)
+                If Location.Value.Y + Ventana.Height > Screen.GetWorkingArea(Ventana).Bottom Then
+                    Location = New Point(Location.Value.X, Screen.GetWorkingArea(Ventana).Bottom - Ventana.Height)
                 End If
                 Ventana.Location = Location.Value
             End If
