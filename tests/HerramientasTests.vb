@@ -917,6 +917,12 @@ Public Class HerramientasTests
             B = Programa.AbreVentana("MnuSeries")
             Assert.Same(Principal, A.MdiParent)
             Assert.Same(Principal, B.MdiParent)
+            ' A document's preview (PrintHelper.PrintPreview, FrmPlantillas' sample) opens inside the main window too.
+            Dim Vista As New CommonDialogs.FrmReportWindow With {.LocalReport = New CrystalDecisions.CrystalReports.Engine.ReportDocument}
+            Vista.ShowDocument("Documento H", True)
+            Dim PadreVista = Vista.MdiParent
+            Cierra(Vista)
+            Assert.Same(Principal, PadreVista)
             For Each V In {A, B}
                 V.WindowState = FormWindowState.Normal
                 V.Bounds = New Drawing.Rectangle(0, 0, 300, 200)
