@@ -521,6 +521,41 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
+    Public Sub H10b_LaTarjetaDeUnUsuarioSinAccesoALaEmpresaNoDesbloqueaAunqueSeRepita()
+        Dim F = Programa.VentanaPrincipal()
+        VuelveAdmin(Perfil())
+        ' A user with a card and the test company denied to him (company permission, Denegar 2).
+        CreaUsuario("HU8", "")
+        Sql("UPDATE Main.Usuarios SET BarCode = @p0 WHERE ID = @p1", "HTARJETA8", "HU8")
+        Sql("DELETE FROM Main.Permisos WHERE ID = @p0", "HP0008")
+        Sql("INSERT INTO Main.Permisos (ID, Usuario, Empresa, Tipo, Denegar) VALUES (@p0, @p1, @p2, 3, 2)", "HP0008", "HU8", BaseDeDatos.EmpresaDePrueba())
+        Dim Pasos As New List(Of String)
+        Try
+            ' His card in the lock dialog asks for a company; that choice is cancelled, and the card entered again.
+            Using Dlg As New CommonDialogs.DlgLockOnIdle
+                Contestando(Sub() Dlg.ShowDialog(F),
+                            Sub(Ventana)
+                                If Ventana Is Dlg Then
+                                    For Vez = 1 To 2
+                                        Escribe(Dlg, "TxtPassword", "HTARJETA8")
+                                        Campo(Of Button)(Dlg, "CmdAccept").PerformClick()
+                                        Pasos.Add(If(Dlg.DialogResult = DialogResult.OK, "Se abrió", "Sigue bloqueado"))
+                                        If Dlg.DialogResult = DialogResult.OK Then Exit For
+                                    Next
+                                    Dlg.Close()
+                                Else
+                                    Ventana.Close()
+                                End If
+                            End Sub)
+            End Using
+            Assert.Equal({"Sigue bloqueado", "Sigue bloqueado"}, Pasos.ToArray)
+        Finally
+            Sql("DELETE FROM Main.Permisos WHERE ID = @p0", "HP0008")
+            VuelveAdmin(Perfil())
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub H11_LaFirmaDeUnAlbaranSinTabletaLoDiceComoElPrograma()
         Programa.VentanaPrincipal()
         ' A delivery note's signature window; with no signature tablet attached (wgssSTU finds no USB device),
