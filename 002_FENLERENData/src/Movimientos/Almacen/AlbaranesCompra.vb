@@ -718,14 +718,14 @@ Namespace Movimientos.Almacen
             Dim tablaProveedores As New FENLEREN.Data.Maestros.Clientes.Proveedores
             Dim tablaAlmacenes As New Maestros.Articulos.Almacenes
 
-            ' The aliases L, A, V and CB are the names the article filters below refer to. Every
-            ' link is an inner join, so a note only matches through lines whose article has both a
-            ' variant row and a barcode row.
+            ' The aliases L, A, V and CB are the names the article filters below refer to. Variants
+            ' and barcodes are left joins, so a note is found even when its articles have none of
+            ' them.
             e.AddRelation(GlobalCompoments.Preferences.CurrentSchema, _
                           "LineasAlbaranesCompra", "ID", "Albaran", Pribeza.Data.RelationType.InnerJoin, "L", _
                           New Pribeza.Data.SearchRelation(MyBase.Schema, "Articulos", "Articulo", "ID", Pribeza.Data.RelationType.InnerJoin, "A", _
-                                                       New Pribeza.Data.SearchRelation(MyBase.Schema, "Variantes", "ID", "Articulo", Pribeza.Data.RelationType.InnerJoin, "V"), _
-                                                       New Pribeza.Data.SearchRelation(MyBase.Schema, "CodBarras", "ID", "Articulo", Pribeza.Data.RelationType.InnerJoin, "CB")))
+                                                       New Pribeza.Data.SearchRelation(MyBase.Schema, "Variantes", "ID", "Articulo", Pribeza.Data.RelationType.LeftJoin, "V"), _
+                                                       New Pribeza.Data.SearchRelation(MyBase.Schema, "CodBarras", "ID", "Articulo", Pribeza.Data.RelationType.LeftJoin, "CB")))
             ' AM supplies the warehouse name shown in the "Almacén" column.
             e.AddRelation(GlobalCompoments.Preferences.CurrentSchema, "Almacenes", "Almacen", "ID", Pribeza.Data.RelationType.InnerJoin, "AM")
 
