@@ -1111,12 +1111,12 @@ Public Class AlbaranesVenta
                              New SqlClient.SqlParameter("@Albaran", ID), DT.ToSqlParameter("@MiTabla")), SqlClient.SqlDataReader)
     End Function
     ''' <summary>
-    ''' This lists the notes attached to one invoice. Delegation columns fall back to empty strings,
-    ''' but NombreVendedor stays NULL for a note without a matching seller.
+    ''' This lists the notes attached to one invoice. Delegation and seller names fall back to empty
+    ''' strings for a note without a matching delegation or seller.
     ''' </summary>
     Public Shared Function ListAlbaranes(Factura As String) As Object
         Dim sSql As String = "SELECT A.ID, A.Fecha, A.Cliente, A.ClNombreFiscal, ISNULL(A.Delegacion, '') AS Delegacion, ISNULL(B.Nombre, '') AS NombreDelegacion,
-A.Vendedor, C.Nombre AS NombreVendedor, A.Liquido, A.Pendiente, A.Referencia FROM {0}.AlbaranesVenta A
+A.Vendedor, ISNULL(C.Nombre, '') AS NombreVendedor, A.Liquido, A.Pendiente, A.Referencia FROM {0}.AlbaranesVenta A
 LEFT JOIN {0}.Delegaciones B ON B.Cliente = A.Cliente AND B.ID = A.Delegacion LEFT JOIN {0}.Vendedores C ON C.ID = A.Vendedor WHERE Factura = @Value"
         Dim P1 As New SqlClient.SqlParameter("@Value", Factura)
         Return CType(Preferences.CurrentConection, Pribeza.Data.IConn).ExecuteRead(String.Format(sSql, Preferences.CurrentSchema), P1)
