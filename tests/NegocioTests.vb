@@ -456,6 +456,14 @@ Public Class NegocioTests
         Assert.Equal(100D, BI.TotalNeto)
         Assert.Equal(21D, BI.TotalIVA)
         Assert.Equal(121D, BI.TotalLiquido)
+
+        ' A general discount of 100% can't be taken back out of prices with VAT included and fails; the totals
+        ' are still computed again once the discount is corrected.
+        I.DtoGral = 100
+        Assert.ThrowsAny(Of Exception)(Sub() BI.ComputeTotals())
+        I.DtoGral = 0
+        BI.ComputeTotals()
+        Assert.Equal(121D, BI.TotalLiquido)
     End Sub
 
     Private Shared Sub Cuenta(Id As String, Nombre As String)
