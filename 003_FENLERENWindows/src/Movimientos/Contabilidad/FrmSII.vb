@@ -324,11 +324,11 @@ Public Class FrmSII
         RD_Recibidas = New ReportDefinition(Preferences.CurrentConection, "Vw_EnvioSII_Recibidas", Preferences.CurrentSchema, "A")
         RD_Recibidas.Title = "Búsqueda de facturas para enviar al SII"
 
-        Call RD_Recibidas.AddDatePickerFilter("Desde Fecha Factura", SearchCondition.BiggerThan, "A.FechaFactura")
+        Call RD_Recibidas.AddDatePickerFilter("Desde Fecha Factura", SearchCondition.BiggerOrEqual, "A.FechaFactura")
         Call RD_Recibidas.AddDatePickerFilter("Hasta Fecha Factura", SearchCondition.SmallerThan, "A.FechaFactura")
-        Call RD_Recibidas.AddDatePickerFilter("Desde Fecha Valor", SearchCondition.BiggerThan, "A.FechaValor")
+        Call RD_Recibidas.AddDatePickerFilter("Desde Fecha Valor", SearchCondition.BiggerOrEqual, "A.FechaValor")
         Call RD_Recibidas.AddDatePickerFilter("Hasta Fecha Valor", SearchCondition.SmallerThan, "A.FechaValor")
-        Call RD_Recibidas.AddDatePickerFilter("Desde Fecha Contable", SearchCondition.BiggerThan, "A.FechaContable")
+        Call RD_Recibidas.AddDatePickerFilter("Desde Fecha Contable", SearchCondition.BiggerOrEqual, "A.FechaContable")
         Call RD_Recibidas.AddDatePickerFilter("Hasta Fecha Contable", SearchCondition.SmallerThan, "A.FechaContable")
 
         With RD_Recibidas.AddComboBoxFilter("Filtro por envío", SearchCondition.Equals, New String() {"Pendientes de envío", "Ya enviadas"}, New String() {"CASE A.Envio WHEN 'OK' THEN 1 ELSE 0 END"})
@@ -363,10 +363,10 @@ Public Class FrmSII
             .CanDelete = True
         End With
 
-        RD_Recibidas.AddTextFilter("Desde Tercero", SearchCondition.BiggerThan, True, 6, New String() {"A.IDTercero"}).RelatedTable = TProveedores
+        RD_Recibidas.AddTextFilter("Desde Tercero", SearchCondition.BiggerOrEqual, True, 6, New String() {"A.IDTercero"}).RelatedTable = TProveedores
         RD_Recibidas.AddTextFilter("Hasta Tercero", SearchCondition.SmallerThan, True, 6, New String() {"A.IDTercero"}).RelatedTable = TProveedores
 
-        Call RD_Recibidas.AddTextFilter("Desde Nº Factura", SearchCondition.BiggerThan, New String() {"A.Nfra"})
+        Call RD_Recibidas.AddTextFilter("Desde Nº Factura", SearchCondition.BiggerOrEqual, New String() {"A.Nfra"})
         Call RD_Recibidas.AddTextFilter("Hasta Nº Factura", SearchCondition.SmallerThan, New String() {"A.Nfra"})
 
         Call RD_Recibidas.AddColumn("*")
