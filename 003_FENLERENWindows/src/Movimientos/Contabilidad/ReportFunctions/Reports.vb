@@ -31,16 +31,16 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             ' Defaults to the fiscal year currently selected in the preferences.
             Ejercicio.Result = Preferences.CurrentEjercicio
 
-            ReportDefinition.AddDatePickerFilter("Desde Fecha Factura", SearchCondition.Mayor, "F.FechaFactura")
+            ReportDefinition.AddDatePickerFilter("Desde Fecha Factura", SearchCondition.MayorIgual, "F.FechaFactura")
             ReportDefinition.AddDatePickerFilter("Hasta Fecha Factura", SearchCondition.Menor, "F.FechaFactura")
 
-            ReportDefinition.AddTextFilter("Desde Nº Factura", SearchCondition.Mayor, True, 10, New String() {"F.NFra"})
+            ReportDefinition.AddTextFilter("Desde Nº Factura", SearchCondition.MayorIgual, True, 10, New String() {"F.NFra"})
             ReportDefinition.AddTextFilter("Hasta Nº Factura", SearchCondition.Menor, True, 10, New String() {"F.NFra"})
 
-            ReportDefinition.AddTextFilter("Desde Proveedor", SearchCondition.Mayor, True, 6, New String() {"F.Proveedor"})
+            ReportDefinition.AddTextFilter("Desde Proveedor", SearchCondition.MayorIgual, True, 6, New String() {"F.Proveedor"})
             ReportDefinition.AddTextFilter("Hasta Proveedor", SearchCondition.Menor, True, 6, New String() {"F.Proveedor"})
 
-            ReportDefinition.AddNumericFilter("Desde Importe", SearchCondition.Mayor, New String() {"F.ImporteTotal"})
+            ReportDefinition.AddNumericFilter("Desde Importe", SearchCondition.MayorIgual, New String() {"F.ImporteTotal"})
             ReportDefinition.AddNumericFilter("Hasta Importe", SearchCondition.Menor, New String() {"F.ImporteTotal"})
 
             ' The items carry no explicit value and the result is an integer. Check how the stored
@@ -120,19 +120,19 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             Dim Ejercicio As SearchNumericField = ReportDefinition.AddNumericFilter("Ejercicio", SearchCondition.Igual, New String() {"F.Ejercicio"})
             Ejercicio.Result = Preferences.CurrentEjercicio
 
-            ReportDefinition.AddTextFilter("Desde Nº Recepción", SearchCondition.Mayor, True, 6, New String() {"F.ID"})
+            ReportDefinition.AddTextFilter("Desde Nº Recepción", SearchCondition.MayorIgual, True, 6, New String() {"F.ID"})
             ReportDefinition.AddTextFilter("Hasta Nº Recepción", SearchCondition.Menor, True, 6, New String() {"F.ID"})
 
-            ReportDefinition.AddDatePickerFilter("Desde Fecha Factura", SearchCondition.Mayor, "F.FechaFactura")
+            ReportDefinition.AddDatePickerFilter("Desde Fecha Factura", SearchCondition.MayorIgual, "F.FechaFactura")
             ReportDefinition.AddDatePickerFilter("Hasta Fecha Factura", SearchCondition.Menor, "F.FechaFactura")
 
-            ReportDefinition.AddDatePickerFilter("Desde Fecha Contable", SearchCondition.Mayor, "B.FechaContable")
+            ReportDefinition.AddDatePickerFilter("Desde Fecha Contable", SearchCondition.MayorIgual, "B.FechaContable")
             ReportDefinition.AddDatePickerFilter("Hasta Fecha Contable", SearchCondition.Menor, "B.FechaContable")
 
-            ReportDefinition.AddDatePickerFilter("Desde Fecha Valor", SearchCondition.Mayor, "F.FechaValor")
+            ReportDefinition.AddDatePickerFilter("Desde Fecha Valor", SearchCondition.MayorIgual, "F.FechaValor")
             ReportDefinition.AddDatePickerFilter("Hasta Fecha Valor", SearchCondition.Menor, "F.FechaValor")
 
-            ReportDefinition.AddTextFilter("Desde Nº Factura", SearchCondition.Mayor, True, 10, New String() {"F.NFra"})
+            ReportDefinition.AddTextFilter("Desde Nº Factura", SearchCondition.MayorIgual, True, 10, New String() {"F.NFra"})
             ReportDefinition.AddTextFilter("Hasta Nº Factura", SearchCondition.Menor, True, 10, New String() {"F.NFra"})
 
             ' With SearchCondition.Are the item value completes the condition: Acreedor means
@@ -142,15 +142,15 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             sectorAcreedor.ResultType = Pribeza.WinForms.DbContentType.String
             sectorAcreedor.CanDelete = True
 
-            ReportDefinition.AddTextFilter("Desde Proveedor", SearchCondition.Mayor, True, 6, New String() {"F.Proveedor"})
+            ReportDefinition.AddTextFilter("Desde Proveedor", SearchCondition.MayorIgual, True, 6, New String() {"F.Proveedor"})
             ReportDefinition.AddTextFilter("Hasta Proveedor", SearchCondition.Menor, True, 6, New String() {"F.Proveedor"})
 
-            ReportDefinition.AddNumericFilter("Desde Importe", SearchCondition.Mayor, New String() {"F.ImporteTotal"})
+            ReportDefinition.AddNumericFilter("Desde Importe", SearchCondition.MayorIgual, New String() {"F.ImporteTotal"})
             ReportDefinition.AddNumericFilter("Hasta Importe", SearchCondition.Menor, New String() {"F.ImporteTotal"})
 
             ' Cost centre is stored per detail line. An invoice whose lines are split across
             ' centres contributes only the lines inside the range.
-            ReportDefinition.AddTextFilter("Desde Centro Coste", SearchCondition.Mayor, New String() {"DF.CCoste"}).RelatedTable = tCCoste
+            ReportDefinition.AddTextFilter("Desde Centro Coste", SearchCondition.MayorIgual, New String() {"DF.CCoste"}).RelatedTable = tCCoste
             ReportDefinition.AddTextFilter("Hasta Centro Coste", SearchCondition.Menor, New String() {"DF.CCoste"}).RelatedTable = tCCoste
 
             ' Same invoice type list as the supplier totals report. Keep both in the same order.
