@@ -563,6 +563,31 @@ Public Class NegocioTests
             Assert.Equal(Movimientos.Contabilidad.ResultadoContabilizacion.Fail, R)
             Assert.Contains(Asiento, Cnn.LastErrorMsg.Message)
         End Using
+
+        ' Another invoice posted from an entry number the user gives gets an entry of that number.
+        Albaran("DAL0000C02", New Date(2026, 9, 11), "D00077", "DBAS1", 5, "01")
+        Dim Factura2 As String = ""
+        Using Alb As New Movimientos.Almacen.AlbaranesVenta
+            Assert.True(Alb.Read("DAL0000C02"))
+            Dim B As New Movimientos.Almacen.BasesGenerator(Movimientos.Almacen.BasesGenerator.TipoDocumento.Albaranes, Rejilla("DBAS1", 50, "01"))
+            B.ComputeTotals()
+            Using Tr = Cnn.NewTransaction
+                Assert.True(B.Save(Alb, Tr), Cnn.LastErrorMsg?.Message)
+                Tr.Commit()
+            End Using
+            Assert.True(Alb.Facturar(Factura2, New Date(2026, 9, 16), "", False), Alb.ICONN.LastErrorMsg?.Message)
+        End Using
+        Dim FactEmi2 As String
+        Using Fra As New Movimientos.Almacen.FacturasVenta
+            Assert.True(Fra.Read(Factura2))
+            FactEmi2 = Fra.FactEmi
+        End Using
+        Using Tr = Cnn.NewTransaction
+            Dim R = Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarFactEmi(2026, FactEmi2, Tr, "900077", Nothing)
+            Assert.True(R = Movimientos.Contabilidad.ResultadoContabilizacion.OK, Cnn.LastErrorMsg?.Message)
+            Tr.Commit()
+        End Using
+        Assert.Equal("900077", CStr(Cnn.ExecuteScalar("SELECT NumeroAsiento FROM " & Esquema & ".FacturasEmitidas WHERE Ejercicio = 2026 AND ID = @F", New SqlParameter("@F", FactEmi2))).Trim)
     End Sub
 
     ''' <summary>
