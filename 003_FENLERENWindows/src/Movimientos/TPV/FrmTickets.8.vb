@@ -95,9 +95,9 @@ Partial Public Class FrmTickets
 
 							' Totals come from the ticket's stored tax bases, not from the grid.
 							' ISNULL makes a ticket without special taxes add zero.
-							Dim Sql As String = String.Format("SELECT SUM(Bruto) AS Bruto, SUM(Neto) AS neto, SUM(ImpIVA + ImpReq) AS Impuestos, SUM(ISNULL(B.Importe, 0)) AS ImpEsp
+							Dim Sql As String = String.Format("SELECT SUM(Bruto) AS Bruto, SUM(Neto) AS neto, SUM(ImpIVA + ImpReq) AS Impuestos, ISNULL(MAX(B.Importe), 0) AS ImpEsp
 	                                        FROM {0}.BasesTickets A
-	                                        OUTER APPLY (SELECT Importe FROM {1}.ImpuestosEspTickets WHERE Albaran = A.Albaran) AS B
+	                                        OUTER APPLY (SELECT ISNULL(SUM(Importe), 0) AS Importe FROM {1}.ImpuestosEspTickets WHERE Albaran = A.Albaran) AS B
 	                                        WHERE A.Albaran = @Ticket", Data.GlobalCompoments.Preferences.CurrentSchema, Data.GlobalCompoments.Preferences.CurrentSchema)
 
 							Using dr As SqlClient.SqlDataReader = Data.GlobalCompoments.Preferences.CurrentConection.ExecuteRead(Sql, Trans,
