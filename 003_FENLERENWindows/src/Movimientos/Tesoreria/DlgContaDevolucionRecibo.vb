@@ -62,7 +62,7 @@ Public Class DlgContaDevolucionRecibo
         ErrorProvider.SetError(sender, "La cuenta contable proporcionada no exite.")
     End Sub
 
-    Private Sub TxtCuenta_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtFecha.Validated
+    Private Sub TxtCuenta_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtFecha.Validated, TxtCuenta.Validated
         ErrorProvider.SetError(sender, Nothing)
     End Sub
 
