@@ -45,15 +45,17 @@ Partial Public Class FrmDevCobros
                     ' Unlinks the delivery detail that was stored before, so it can be returned
                     ' again. The current detail is linked in OnDBAfterSave, once this return has
                     ' an ID.
-                    Using TDE As New DetalleEntregas
-                        If TDE.Read(TDCobros.DetalleEntregas, e.Transaction) = False Then ShowDbErrorMessage()
-                        TDE.DevolucionReciboCobro = Nothing
-                        If TDE.Update(e.Transaction) = False Then ShowDbErrorMessage()
-                    End Using
+                    If String.IsNullOrEmpty(TDCobros.DetalleEntregas) = False Then
+                        Using TDE As New DetalleEntregas
+                            If TDE.Read(TDCobros.DetalleEntregas, e.Transaction) = False Then ShowDbErrorMessage()
+                            TDE.DevolucionReciboCobro = Nothing
+                            If TDE.Update(e.Transaction) = False Then ShowDbErrorMessage()
+                        End Using
+                    End If
                     ' Updates the existing generated receipt when there is one; otherwise it
                     ' starts from a cleared record.
                     If String.IsNullOrEmpty(Me.TDevolucionesRecibosCobro.RecibosCobroGenerado) = False Then
-                        If TRCobros.Read(Me.TDevolucionesRecibosCobro.RecibosCobroGenerado, e.Transaction) = False Then ShowDbErrorMessage()
+                        If TRCobros.Read(Me.TDevolucionesRecibosCobro.RecibosCobroGenerado, e.Transaction) = False Then ShowDbErrorMessage() : e.Cancel = True : Exit Sub
                     Else
                         TRCobros.Clear()
                     End If
@@ -72,7 +74,7 @@ Partial Public Class FrmDevCobros
                     ' Fees are added only when charged to the customer. For example, 100.00
                     ' returned plus 6.50 fees gives 106.50; unchecked it stays 100.00.
                     TRCobros.Importe = Me.TReciboDevuelto.Importe + IIf(Me.ChkCobrarGastosCliente.Checked, Me.TxtGastos.Value, 0)
-                    If TRCobros.Update(e.Transaction) = False Then ShowDbErrorMessage()
+                    If TRCobros.Update(e.Transaction) = False Then ShowDbErrorMessage() : e.Cancel = True : Exit Sub
                     ' Puts the written receipt's ID on the form so the return saves its link to
                     ' it.
                     Me.TxtReciboGenerado.Text = TRCobros.ID
