@@ -94,7 +94,10 @@ Public Class FrmPrevisionPagos
         Me.TsYear.Text = CDbl(Me.TsYear.Text) + 1
     End Sub
     Private Sub TsYear_TextChanged(sender As Object, e As System.EventArgs) Handles TsYear.TextChanged
-        Me.DoSearch(False)
+        Dim yearValue As Integer
+        If Integer.TryParse(Me.TsYear.Text, yearValue) Then
+            Me.DoSearch(False)
+        End If
     End Sub
     Private Sub TsBuscar_Click(sender As Object, e As System.EventArgs) Handles TsBuscar.Click
         Me.DoSearch(True)
