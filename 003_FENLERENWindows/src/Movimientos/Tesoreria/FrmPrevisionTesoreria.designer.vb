@@ -594,7 +594,7 @@ Partial Class FrmPrevisionTesoreria
         DgvNumericCell14.MaxRangeValue = New Decimal(New Integer() {1874919423, 2328306, 0, 0})
         DgvNumericCell14.MaxValue = New Decimal(New Integer() {1874919423, 2328306, 0, 0})
         DgvNumericCell14.MinRangeValue = New Decimal(New Integer() {0, 0, 0, 0})
-        DgvNumericCell14.MinValue = New Decimal(New Integer() {1874919423, 2328306, 0, 0})
+        DgvNumericCell14.MinValue = New Decimal(New Integer() {1874919423, 2328306, 0, -2147483648})
         DgvNumericCell14.ShowButton = False
         Me.ClFebrero.DefaultCellStyle.Align = Pribeza.WinForms.DGVContentAlignment.MiddleRight
         Me.ClFebrero.DefaultCellStyle.BackColor = System.Drawing.Color.Empty
