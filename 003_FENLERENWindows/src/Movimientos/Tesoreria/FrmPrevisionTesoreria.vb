@@ -353,7 +353,7 @@ Public Class FrmPrevisionTesoreria
                         End If
 
                         If Saldo < 0 Then
-                            Cel.BackColor = Color.FromArgb(Cel.BackColor.A, Cel.BackColor.R, Cel.BackColor.B - 20, Cel.BackColor.G - 20)
+                            Cel.BackColor = Color.FromArgb(Cel.BackColor.A, Cel.BackColor.R, System.Math.Max(0, Cel.BackColor.G - 20), System.Math.Max(0, Cel.BackColor.B - 20))
                         End If
 
                         If DGVCalendario.Rows(Fila).Cells(Col).Value = 0 Then
@@ -395,7 +395,7 @@ Public Class FrmPrevisionTesoreria
 
         Dia = Fila + 1
 
-        If Mes > 0 And Mes < 13 AndAlso Columna <> ClAnterior.ColumnIndex AndAlso Columna <> CIPosterior.ColumnIndex Then
+        If Mes > 0 And Mes < 13 AndAlso Columna <> ClDia.ColumnIndex AndAlso Columna <> ClAnterior.ColumnIndex AndAlso Columna <> CIPosterior.ColumnIndex Then
             ' A cell with an amount always comes from a real due date in that month, so New Date
             ' gets a valid day.
             If DGVCalendario.Rows(Fila).Cells(Columna).Value <> 0 Then
@@ -427,7 +427,7 @@ Public Class FrmPrevisionTesoreria
         Dim Fecha As Integer
         Dim texto As String = ""
 
-        Dim punto As Integer = 1
+        Dim punto As Integer = 0
 
         'calcula La fecha
         Desplazamiento = Columna - 2
