@@ -662,6 +662,7 @@ Public Class FrmRemesas
             Config.Config.Save()
 
             '   Indicar en la remesa actual qué tipo de fichero se ha exportado
+            Dim Marcado As Boolean = False
             Using Transaction As System.Data.SqlClient.SqlTransaction = Preferences.CurrentConection.NewTransaction
                 ' The record is read again inside the transaction. The marker is committed only
                 ' when both the read and the update succeed.
@@ -669,12 +670,15 @@ Public Class FrmRemesas
                     TRemesas.Fichero = FileType
                     If TRemesas.Update(Transaction) Then
                         Transaction.Commit()
+                        Marcado = True
                     End If
                 End If
             End Using
+            If Not Marcado Then ShowDbErrorMessage(TRemesas.ICONN.LastErrorMsg)
 
             '   Recargar la remesa con los cambios
             LoadDBRow()
+            If Not Marcado Then Exit Sub
 
             '   Mensaje de información al usuario
             MessageBox.Show("Archivo exportado con éxito", "Generar SEPA", MessageBoxButtons.OK, MessageBoxIcon.Information)
