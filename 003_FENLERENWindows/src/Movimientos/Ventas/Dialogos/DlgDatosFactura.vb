@@ -25,7 +25,7 @@ Namespace Movimientos.Ventas.Dialogos
             Me.TxtFecha.DateValue = Fecha
             Me.TxtCliente.Text = Cliente
             If Numero <> String.Empty Then
-                If TxtSerie.Text <> String.Empty Then TxtSerie.Text = Numero.Substring(0, 4)
+                If TxtSerie.Text <> String.Empty Then TxtSerie.Text = Numero.Substring(0, System.Math.Min(TxtSerie.Text.Length, Numero.Length))
                 Me.TxtNumero.Text = Numero
             End If
         End Sub
