@@ -24,18 +24,24 @@ Public Class DlgHistoricoClienteArticulo
 
         If Not oCliente.Found() Then
             MessageBox.Show("El Cliente Seleccionado no existe.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Me.Close()
+            AddHandler Me.Load, AddressOf CerrarAlCargar
+            Exit Sub
         End If
 
         If Not oArticulo.Found() Then
             MessageBox.Show("El Articulo Seleccionado no existe.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Me.Close()
+            AddHandler Me.Load, AddressOf CerrarAlCargar
+            Exit Sub
         End If
 
         Me.Text = String.Format("HISTÓRICO CLIENTE: {0}        ARTÍCULO: {1}", oCliente.NombreFiscal, oArticulo.Nombre)
 
         oCliente.FillHistVentas(Me.LstDetalleVentas, CodigoArticulo)
 
+    End Sub
+
+    Private Sub CerrarAlCargar(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.Close()
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
