@@ -4,6 +4,8 @@ Namespace Movimientos.Ventas
 
 Public Class DlgHistoricoPresupuestosClienteArticulo
 
+    Private mCerrarAlCargar As Boolean = False
+
     Public Sub New(ByVal CodigoCliente As String, ByVal CodigoArticulo As String)
         MyBase.New()
 
@@ -15,22 +17,31 @@ Public Class DlgHistoricoPresupuestosClienteArticulo
         Dim Articulo As New Articulos.Articulos()
         Articulo.Read(CodigoArticulo)
 
-        ' Both lookups run first, so each missing record shows its own message. Close does not
-        ' leave the constructor; the title and list are still filled.
+        ' Both lookups run first, so each missing record shows its own message. The dialog
+        ' closes when it loads; the title and list are only filled when both records exist.
         If Not Cliente.Found Then
             MessageBox.Show("El Cliente Seleccionado no existe.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Me.Close()
+            mCerrarAlCargar = True
         End If
 
         If Not Articulo.Found Then
             MessageBox.Show("El Articulo Seleccionado no existe.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Me.Close()
+            mCerrarAlCargar = True
         End If
 
-        Me.Text = String.Format("HISTÓRICO PRESUPUESTOS CLIENTE: {0}        ARTÍCULO: {1}", Cliente.NombreFiscal, Articulo.Nombre)
+        If Not mCerrarAlCargar Then
+            Me.Text = String.Format("HISTÓRICO PRESUPUESTOS CLIENTE: {0}        ARTÍCULO: {1}", Cliente.NombreFiscal, Articulo.Nombre)
 
-        'Rellena el histórico de presupuestos del cliente para el artículo
-        Cliente.FillHistPresupuestos(Me.LstDetalleVentas, CodigoArticulo)
+            'Rellena el histórico de presupuestos del cliente para el artículo
+            Cliente.FillHistPresupuestos(Me.LstDetalleVentas, CodigoArticulo)
+        End If
+    End Sub
+
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        MyBase.OnLoad(e)
+        If mCerrarAlCargar Then
+            Me.Close()
+        End If
     End Sub
 
     ''' <summary>
