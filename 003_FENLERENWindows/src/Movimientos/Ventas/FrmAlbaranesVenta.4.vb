@@ -29,8 +29,8 @@ Partial Public Class FrmAlbaranesVenta
             ' Lot and expiry are taken from the raw entry before any lookup.
             FENLEREN.Data.Validations.Validations.UnPackEan128(e.NewValue, l, c)
             ' The raw entry is tried as a barcode first. The padded code is read only when the
-            ' barcode lookup returns False.
-            If TArticulos.ReadByBarcode(e.NewValue, Und, vrt, Unds) OrElse TArticulos.Read(icd) Then
+            ' barcode lookup returns False or finds no row.
+            If (TArticulos.ReadByBarcode(e.NewValue, Und, vrt, Unds) AndAlso TArticulos.Found) OrElse TArticulos.Read(icd) Then
                 ' Either call may return True without a matching row, so Found decides.
                 If Not TArticulos.Found Then
                     DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El Código de Artículo es un campo obligatorio."
