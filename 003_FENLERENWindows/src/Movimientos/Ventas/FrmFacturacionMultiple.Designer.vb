@@ -222,7 +222,7 @@ Partial Class FrmFacturacionMultiple
         '
         Me.LstAlbaranes.SetHeaderToolTip(ClUltFecha, "Indica la última fecha de factura que ha tenido el albarán si ya ha estado factu" & _
         "rado anteriormente")
-        Me.LstAlbaranes.SetSortDataType(ClUltFecha, "String")
+        Me.LstAlbaranes.SetSortDataType(ClUltFecha, "DateTime")
         Me.ClUltFecha.Text = "Última Fecha Fra"
         '
         'ClAlmacen
