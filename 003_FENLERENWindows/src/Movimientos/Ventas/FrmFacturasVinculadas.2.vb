@@ -323,7 +323,7 @@ Partial Public Class FrmFacturasVinculadas
             If Preferences.CurrentEmpresa.ColoreaPreciosManuales Then
 
                 If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, ClVariante.ColumnIndex,
-                                         ClUndMedida.ColumnIndex) OrElse
+                                         ClUndMedida.ColumnIndex, ClPrecio.ColumnIndex) OrElse
                     (Preferences.CurrentEmpresa.PrecioPorCantidad AndAlso
                      e.ColumnIndex = ClUds.ColumnIndex) Then
 
