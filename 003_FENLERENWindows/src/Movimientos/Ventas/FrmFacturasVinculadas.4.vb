@@ -424,7 +424,7 @@ Partial Public Class FrmFacturasVinculadas
                 ImportDataLinea(Row, reader)
             Loop
         End Using
-        AvoidCallStack = True
+        AvoidCallStack = False
         CalculaTotales()
     End Sub
 
