@@ -588,7 +588,8 @@ Partial Public Class FrmPasaPedidoVenta
 
                         If Reader Is Nothing Then
                             ' When the query returns no reader the method ends here, leaving costs
-                            ' as loaded and not refreshing the stock panel.
+                            ' as loaded and not refreshing the stock panel, after showing an error.
+                            ShowDbErrorMessage()
                             Return
                         Else
 
