@@ -230,7 +230,7 @@ Namespace Movimientos.Ventas
             CldDescripción.SummaryCell.Value = FormatNumber([Global], Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True) & " Unidades en Stock"
 
             If ClVariante.Visible Then
-                Dim Parcial As Decimal = TArticulos.GetStock(Art, DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value, DgvArticulos.Rows(RowIndex).Cells(ClVariante).Value, Nothing, Nothing, Nothing, StockKind.TotalStock)
+                Dim Parcial As Decimal = TArticulos.GetStock(Art, DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value, DgvArticulos.Rows(RowIndex).Cells(ClIDVariante).Value, Nothing, Nothing, Nothing, StockKind.TotalStock)
                 ClVariante.SummaryCell.Value = FormatNumber(Parcial, Preferences.CurrentEmpresa.DecimalesUnidades, TriState.True, TriState.False, TriState.True) & " Uds en Stock"
             End If
         End Sub
