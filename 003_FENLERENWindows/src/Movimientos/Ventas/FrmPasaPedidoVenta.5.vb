@@ -394,8 +394,8 @@ Partial Public Class FrmPasaPedidoVenta
                         Next
                     Next
                     ' What is left of the advances is applied to the note's Liquido: charges when
-                    ' Liquido is zero or more, credits when it is negative. The loop stops at the
-                    ' first zero movement.
+                    ' Liquido is zero or more, credits when it is negative. Zero movements are
+                    ' skipped.
                     Dim Liquido As Decimal = NewAlbaran.Liquido
                     Dim PedidosAConsumir As Generic.Dictionary(Of String, Decimal) =
                         If(NewAlbaran.Liquido >= 0, PedidosACargo, PedidosAbono)
@@ -403,7 +403,7 @@ Partial Public Class FrmPasaPedidoVenta
                         Dim Movimiento = FENLEREN.Data.Math.Math.RelativeMin(Liquido, PedidosAConsumir(Pedido))
                         Liquido -= Movimiento
                         If Movimiento = 0 Then
-                            Exit For
+                            Continue For
                         End If
                         If Not NewAlbaran.AddAnticipoPedido(Pedido, Movimiento, Transaction) Then
                             MessageBox.Show(
