@@ -188,9 +188,9 @@ Partial Public Class FrmPasaPedidoVenta
             If Lines.Count <= 0 Then
                 Dim Msg As String = $"{vbCrLf}Artículo {Cd_Art} "
 
-                If Variante IsNot String.Empty Then Msg += $"{vbCrLf}Variante {Variante}"
-                If UdMedida IsNot String.Empty Then Msg += $"{vbCrLf}Unidad de medida {UdMedida}"
-                If Lote IsNot String.Empty Then Msg += $"{vbCrLf}Lote {Lote}"
+                If Not String.IsNullOrEmpty(Variante) Then Msg += $"{vbCrLf}Variante {Variante}"
+                If Not String.IsNullOrEmpty(UdMedida) Then Msg += $"{vbCrLf}Unidad de medida {UdMedida}"
+                If Not String.IsNullOrEmpty(Lote) Then Msg += $"{vbCrLf}Lote {Lote}"
 
                 ErrorProvider.SetIconPadding(TxtCodBar, (ErrorProvider.Icon.Width * -1) - 2)
                 ErrorProvider.SetError(TxtCodBar, $"No se ha encontrado el artículo en los pedidos:{Msg}")
@@ -198,7 +198,13 @@ Partial Public Class FrmPasaPedidoVenta
                 e.Cancel = True
                 Exit Sub
             End If
-            For Each L In Lines
+            Dim LineRows As New List(Of DGVRow)
+            For Each Idx In Lines
+                LineRows.Add(DgvArticulos.Rows(Idx))
+            Next
+            Dim Movida As Boolean = False
+            For Each LineRow In LineRows
+                Dim L As Integer = LineRow.RowIndex
                 If Cantidad <= 0 Then Exit For
                 ' A row takes units while it still has pending units. A full row takes more only
                 ' when it already carries the scanned non-empty lot.
@@ -209,6 +215,7 @@ Partial Public Class FrmPasaPedidoVenta
                     DgvArticulos.Rows.Insert(0, DgvArticulos.Rows(L).Clone)
                     DgvArticulos.Rows.RemoveAt(L + 1)
                     DgvArticulos.EnsureVisible(0, 0)
+                    Movida = True
 
                     'Busco lugar para añadir la unidad a servir
                     Dim I As Decimal = 0
@@ -216,7 +223,7 @@ Partial Public Class FrmPasaPedidoVenta
                     ' Takes what fits in this row and carries the rest to the next matching row.
                     ' Example: pending 5, to serve 2, scan of 10 puts 3 here and carries 7.
                     If (DgvArticulos.Rows(0).Cells(CldUdsPendiente.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value) < Cantidad And
-                        (Lote <> DgvArticulos.Rows(0).Cells(ClLote.ColumnIndex).Value Or DgvArticulos.Rows(L).Cells(ClLote.ColumnIndex).Value = String.Empty) Then
+                        (Lote <> DgvArticulos.Rows(0).Cells(ClLote.ColumnIndex).Value Or DgvArticulos.Rows(0).Cells(ClLote.ColumnIndex).Value = String.Empty) Then
                         I += (DgvArticulos.Rows(0).Cells(CldUdsPendiente.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value)
                         Cantidad -= I
                     Else
@@ -234,7 +241,9 @@ Partial Public Class FrmPasaPedidoVenta
                             DgvArticulos.Rows(0).Cells(CldUdsPedido.ColumnIndex).Value = DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value + I
                             DgvArticulos.Rows(0).Cells(CldUdsPendiente.ColumnIndex).Value = DgvArticulos.Rows(0).Cells(CldUdsPedido.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServido.ColumnIndex).Value
                             DgvArticulos.Rows(1).Cells(CldUdsPedido.ColumnIndex).Value -= DgvArticulos.Rows(1).Cells(CldUdsServir.ColumnIndex).Value + I
-                            DgvArticulos.Rows(1).Cells(CldUdsPendiente.ColumnIndex).Value = DgvArticulos.Rows(1).Cells(CldUdsPedido.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServido.ColumnIndex).Value
+                            DgvArticulos.Rows(1).Cells(CldUdsServir.ColumnIndex).Value = 0
+                            DgvArticulos.Rows(1).Cells(CldUdsServido.ColumnIndex).Value = 0
+                            DgvArticulos.Rows(1).Cells(CldUdsPendiente.ColumnIndex).Value = DgvArticulos.Rows(1).Cells(CldUdsPedido.ColumnIndex).Value - DgvArticulos.Rows(1).Cells(CldUdsServido.ColumnIndex).Value
                         End If
                         DgvArticulos.Rows(0).Cells(ClLote.ColumnIndex).Value = Lote
                     End If
@@ -244,8 +253,9 @@ Partial Public Class FrmPasaPedidoVenta
             Next
 
             ' Units left once every matching row is full go onto row 0, the last row moved to the
-            ' top, and are served beyond the pending amount.
-            If Cantidad > 0 Then DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value += Cantidad
+            ' top (or the first matching row when none was moved), and are served beyond the
+            ' pending amount.
+            If Cantidad > 0 Then DgvArticulos.Rows(If(Movida, 0, Lines(0))).Cells(CldUdsServir.ColumnIndex).Value += Cantidad
 
             TxtCodBar.Text = String.Empty
             ' The multiplier applies to one scan only.
@@ -303,7 +313,7 @@ Partial Public Class FrmPasaPedidoVenta
         Public Sub AppendPedido(ByVal Pedido As String, ByVal Anticipo As Decimal)
             ' An order already in the text is not appended again and its advance is not added
             ' twice.
-            If Not Me.Text.Contains(Pedido) Then
+            If Array.IndexOf(Me.Pedidos, Pedido) < 0 Then
                 Me.Text += If(Me.Text = String.Empty, "", ", ") + Pedido
                 Me.Anticipo += Anticipo
             End If
