@@ -95,6 +95,7 @@ Public Class CW_Page2
     Private Sub CmdSearchServers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles CmdSearchServers.Click
         Me.CmdSearchServers.Enabled = False
+        Me.CmbSqlInstance.BeginUpdate()
         Me.CmbSqlInstance.Items.Clear()
         Cursor.Current = Cursors.WaitCursor
 
