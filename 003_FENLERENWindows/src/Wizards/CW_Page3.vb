@@ -82,13 +82,14 @@ Public Class CW_Page3
             MessageBox.Show("La base de datos se ha creado con éxito", "Base de datos creada", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Result = True
         Catch ex As Exception
-            ' Only the failure path disposes the connection.
+            ' The failure path disposes the connection here; the success path does so after the Try.
             If Con IsNot Nothing Then
                 Con.Dispose()
             End If
             MessageBox.Show("Se ha producido un error al crear la base de datos:" & ControlChars.NewLine & ex.Message, "Error en la base de datos", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Result = False
         End Try
+        If Result AndAlso Con IsNot Nothing Then Con.Dispose()
 
         LblStatus.Visible = False
         Progeso.Visible = False
