@@ -337,7 +337,7 @@ Partial Class EW_Page1
         Me.TxtPoblacion.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.TxtPoblacion.BackColor = System.Drawing.SystemColors.Window
-        Me.TxtPoblacion.DataBaseField = "NombreComercial"
+        Me.TxtPoblacion.DataBaseField = "Poblacion"
         Me.TxtPoblacion.DataBaseValue = ""
         Me.TxtPoblacion.FillCharacter = Global.Microsoft.VisualBasic.ChrW(48)
         Me.TxtPoblacion.FocusedBackColor = System.Drawing.Color.Azure
@@ -358,7 +358,7 @@ Partial Class EW_Page1
         Me.TxtProvincia.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.TxtProvincia.BackColor = System.Drawing.SystemColors.Window
-        Me.TxtProvincia.DataBaseField = "NombreComercial"
+        Me.TxtProvincia.DataBaseField = "Provincia"
         Me.TxtProvincia.DataBaseValue = ""
         Me.TxtProvincia.FillCharacter = Global.Microsoft.VisualBasic.ChrW(48)
         Me.TxtProvincia.FocusedBackColor = System.Drawing.Color.Azure
