@@ -9,10 +9,12 @@ Public Class EW_Page1
 
         ' Cargamos la tabla Grupos
         Try
-            ' Any error while loading the groups is swallowed, so the combo may stay empty and
-            ' every group typed is then offered as a new one.
+            ' If the groups cannot be loaded, the error is shown and the combo is disabled, so
+            ' no group can be typed or offered as a new one.
             Me.CmbGroups.LoadTable("Main", "Grupos", "Nombre")
         Catch ex As Exception
+            MessageBox.Show("No se pudo cargar la lista de grupos empresariales." & ControlChars.CrLf & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.CmbGroups.Enabled = False
         End Try
 
     End Sub
