@@ -124,11 +124,11 @@ Namespace Data
             ' NULL is returned unquoted so it can be placed directly into the SQL text.
             If Not [Date].HasValue Then Return "NULL"
             If IncludeTime Then
-                ' Jet date literals are enclosed in #. The "/" in the pattern is written as the
-                ' current culture's date separator.
-                Return "#" & Format([Date], "yyyy/MM/dd HH:mm:ss") & "#"
+                ' Jet date literals are enclosed in #. The invariant culture keeps "/" and ":" as
+                ' the separators.
+                Return "#" & [Date].Value.ToString("yyyy/MM/dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
             Else
-                Return "#" & Format([Date], "yyyy/MM/dd") & "#"
+                Return "#" & [Date].Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "#"
             End If
 
         End Function
@@ -369,7 +369,7 @@ Namespace Data
                 Cnn2.Dispose()
 
                 Try
-                    File.Delete(mOutPath)
+                    File.Delete(DbPath)
                 Catch
 
                 End Try
