@@ -71,14 +71,14 @@ Public Class CnnAccessX
     End Function
 
     Public Overloads Overrides Function FormatDate(ByVal [Date] As DateTime?, ByVal IncludeTime As Boolean) As String
-        ' Access date literals are delimited by '#'. The '/' and ':' in the patterns are the
-        ' current culture's date and time separators, not fixed characters.
+        ' Access date literals are delimited by '#'. The patterns are formatted with the
+        ' invariant culture, so '/' and ':' are fixed characters.
         If [Date] Is Nothing Then
             Return "NULL"
         ElseIf IncludeTime Then
-            Return "#" & Format([Date], "yyyy/MM/dd HH:mm:ss") & "#"
+            Return "#" & [Date].Value.ToString("yyyy/MM/dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
         Else
-            Return "#" & Format([Date], "yyyy/MM/dd") & "#"
+            Return "#" & [Date].Value.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "#"
         End If
     End Function
 
@@ -240,7 +240,7 @@ Public Class CnnAccessX
             Dim ex As Exception = Conn.LastErrorMsg
             Conn.Dispose()
             Try
-                System.IO.File.Delete(TmpFile)
+                System.IO.File.Delete(DbPath)
             Catch ex2 As Exception
             End Try
             Throw ex
