@@ -390,8 +390,10 @@ Public Class CnnMySql
     End Function
 
     Public Overrides Function NewParameter(Type As System.Data.DbType, Name As String, Value As Object) As DbParameter
-        Dim New_Param As New MySqlParameter(Name, Type)
+        Dim New_Param As New MySqlParameter()
+        New_Param.ParameterName = Name
         New_Param.Value = Value
+        New_Param.DbType = Type
         Return New_Param
     End Function
 
