@@ -108,11 +108,13 @@ Public Class CnnSQLCE
 
     Public Overrides Function NewDataSet(ByVal Command As String, ByRef Data As DataSet) As Boolean
         Try
-            Dim Cmd As SqlCeCommand = CType(NewCommand(), SqlCeCommand)
-            Cmd.CommandText = Command
-            Dim Adapter As New SqlCeDataAdapter(Cmd)
-            Data = New DataSet()
-            Adapter.Fill(Data)
+            Using Cmd As SqlCeCommand = CType(NewCommand(), SqlCeCommand)
+                Cmd.CommandText = Command
+                Using Adapter As New SqlCeDataAdapter(Cmd)
+                    Data = New DataSet()
+                    Adapter.Fill(Data)
+                End Using
+            End Using
             NewDataSet = True
         Catch ex As Exception
             LastErrorMsg = ex
@@ -134,14 +136,16 @@ Public Class CnnSQLCE
         Try
             ' Everything in information_schema.tables that is not a view is listed.
             Cmd.CommandText = "SELECT TABLE_NAME FROM information_schema.tables WHERE TABLE_TYPE <> 'VIEW'"
-            Dim Reader As DbDataReader = Cmd.ExecuteReader()
-            While Reader.Read()
-                List.Add(CStr(Reader("TABLE_NAME")))
-            End While
-            Reader.Close()
+            Using Reader As DbDataReader = Cmd.ExecuteReader()
+                While Reader.Read()
+                    List.Add(CStr(Reader("TABLE_NAME")))
+                End While
+                Reader.Close()
+            End Using
             Cmd.Dispose()
             Return List
         Catch ex As Exception
+            Cmd.Dispose()
             ' On failure the caller's transaction is rolled back, but only while it still has a
             ' connection.
             If Transaction IsNot Nothing AndAlso Transaction.Connection IsNot Nothing Then
@@ -169,14 +173,16 @@ Public Class CnnSQLCE
             Dim Params As New List(Of DbParameter)
             Cmd.CommandText = "SELECT TABLE_NAME FROM information_schema.tables WHERE TABLE_TYPE <> 'VIEW' AND " & Field.ToSQLClausule(Me, Nothing, Params)
             Cmd.Parameters.AddRange(Params.ToArray())
-            Dim Reader As DbDataReader = Cmd.ExecuteReader()
-            While Reader.Read()
-                List.Add(CStr(Reader("TABLE_NAME")))
-            End While
-            Reader.Close()
+            Using Reader As DbDataReader = Cmd.ExecuteReader()
+                While Reader.Read()
+                    List.Add(CStr(Reader("TABLE_NAME")))
+                End While
+                Reader.Close()
+            End Using
             Cmd.Dispose()
             Return List
         Catch ex As Exception
+            Cmd.Dispose()
             If Transaction IsNot Nothing AndAlso Transaction.Connection IsNot Nothing Then
                 Transaction.Rollback()
             End If
