@@ -175,9 +175,11 @@ Namespace Data
 
                 For idx = NewId.Length - 1 To 0 Step -1
                     If Not Char.IsDigit(NewId.Chars(idx)) Then
-                        RootId = NewId.Substring(0, idx)
+                        RootId = NewId.Substring(0, idx + 1)
+                        Exit For
                     End If
                 Next
+                Dim KeysClausule As String = DbFields.GetKeysClausule()
 
                 Cmd.Parameters.Add(ICONN.NewParameter("@Raiz", RootId))
                 Cmd.Parameters.Add(ICONN.NewParameter("@ID", NewId))
@@ -192,7 +194,7 @@ Namespace Data
                 ' "000043", "000044" and "000045", left-padded with zeros to 6 characters. A code
                 ' listed twice matches one row and is copied once.
                 Consulta &= String.Format("INSERT INTO @Output SELECT ID, @Raiz + RIGHT('{0}' + CAST( CAST(RIGHT(@ID, {1}) AS int) + ROW_NUMBER() OVER(ORDER BY ID) AS nvarchar({1})), {2})", StrDup(MaxIdLenght - RootId.Length, "0"), (MaxIdLenght - RootId.Length).ToString, MaxIdLenght.ToString) & vbCrLf
-                Consulta &= String.Format("FROM {0} WHERE ID IN ({1})", SQLTableName, String.Join(", ", ListaIDs.ToArray)) & vbCrLf & vbCrLf
+                Consulta &= String.Format("FROM {0} WHERE ID IN ({1}){2}", SQLTableName, String.Join(", ", ListaIDs.ToArray), KeysClausule) & vbCrLf & vbCrLf
                 Dim InsertFields As New List(Of String) From {"ID"}
                 Dim SelectFields As New List(Of String) From {"A.[Destino]"}
                 For Each DbField In DbFields.Values
@@ -202,14 +204,15 @@ Namespace Data
                     ' every copy. Unmodified fields are copied from each source row.
                     If DbField.Modified Then
                         SelectFields.Add("@" & DbField.FieldName)
-                        Command.Parameters.Add(DbField.ToDbParameter(ICONN, True))
+                        ' A key field's parameter is already there, from the keys clause.
+                        If Not Command.Parameters.Contains("@" & DbField.FieldName) Then Command.Parameters.Add(DbField.ToDbParameter(ICONN, True))
                     Else
                         SelectFields.Add("B.[" & DbField.FieldName & "]")
                     End If
                 Next
 
                 Consulta &= String.Format("INSERT INTO {0} ({1})", SQLTableName, String.Join(", ", InsertFields.ToArray)) & vbCrLf
-                Consulta &= String.Format("    SELECT {1} FROM @Output A LEFT JOIN {0} B ON B.ID = A.Origen", SQLTableName, String.Join(", ", SelectFields.ToArray)) & vbCrLf & vbCrLf
+                Consulta &= String.Format("    SELECT {1} FROM @Output A LEFT JOIN {0} B ON B.ID = A.Origen{2}", SQLTableName, String.Join(", ", SelectFields.ToArray), KeysClausule.Replace("[" & TableName & "].", "B.")) & vbCrLf & vbCrLf
                 Consulta &= "SELECT * FROM @Output"
                 Dim Valores As New List(Of CopyValuePair)
                 Cmd.CommandText = Consulta
@@ -264,7 +267,7 @@ Namespace Data
         ''' <returns>True si la operación fue satisfactoria, y falso en cualquier otro caso. Si la función devuelve falso, puede consultar la variable LasrErrorMsg, que contendrá la razón del fallo.</returns>
         ''' <remarks></remarks>
         Public Overridable Function Update(Transaction As System.Data.Common.DbTransaction, SavedTransactionName As String) As Boolean
-            Return Update(Transaction, Nothing, Nothing)
+            Return Update(Transaction, Nothing, SavedTransactionName)
         End Function
 
         ''' <summary>
@@ -536,8 +539,7 @@ Namespace Data
                 Return False
 
             Else
-                Me.Read(V)
-                Return True
+                Return Me.Read(V)
 
             End If
 
@@ -573,8 +575,7 @@ Namespace Data
                 Return False
 
             Else
-                Me.Read(V)
-                Return True
+                Return Me.Read(V)
 
             End If
 
@@ -789,14 +790,15 @@ Namespace Data
         End Function
 
         Public Overridable Function GetCount() As Integer
-            ' Counts every row in the table, ignoring key and filter fields. A query error returns
-            ' 0, the same as an empty table.
+            ' Counts every row in the table, ignoring key and filter fields. A query error sets
+            ' LastErrorMsg and returns -1.
             Command.CommandText = "SELECT COUNT(ID) FROM " & SQLTableName
 
             Try
                 Return CInt(Command.ExecuteScalar())
             Catch ex As Exception
-                Return 0
+                ICONN.LastErrorMsg = ex
+                Return -1
             End Try
 
         End Function
@@ -1378,7 +1380,17 @@ Namespace Data
                     Cmd.Parameters.Clear()
                     ' The callback writes dependent rows in the same transaction, right after the
                     ' main insert and before the version is read.
-                    If Not CallBack.Invoke(Me, Cmd.Transaction) Then Return False
+                    If Not CallBack.Invoke(Me, Cmd.Transaction) Then
+                        DoingUpdate = False
+                        If Not Cmd.Transaction Is Nothing AndAlso Not Cmd.Transaction.Connection Is Nothing Then
+                            If String.IsNullOrEmpty(SavedTransactionName) Then
+                                Cmd.Transaction.Rollback()
+                            Else
+                                CType(Cmd.Transaction, SqlClient.SqlTransaction).Rollback(SavedTransactionName)
+                            End If
+                        End If
+                        Return False
+                    End If
                     DoingUpdate = False
 
                 End If
@@ -1413,6 +1425,7 @@ Namespace Data
             DoingUpdate = False
 
             If E.Cancel Then
+                If Transaction Is Nothing AndAlso Cmd.Transaction.Connection IsNot Nothing Then Cmd.Transaction.Rollback()
                 Return False
             End If
 
@@ -1427,6 +1440,7 @@ Namespace Data
                 Me.OnAfterCopyRow(R)
                 OldID = String.Empty
                 If R.Cancel Then
+                    If Transaction Is Nothing AndAlso Cmd.Transaction.Connection IsNot Nothing Then Cmd.Transaction.Rollback()
                     Return False
                 End If
             End If
@@ -1463,6 +1477,7 @@ Namespace Data
 
             Cmd.Parameters.Clear()
             Cmd.Parameters.Add(id_param)
+            Cmd.Parameters.Add(ICONN.NewParameter("@OldID", OldID))
             Cmd.Parameters.Add(ICONN.NewParameter("@Version", Me.Version))
 
             For Each DbField As DbField In DbFields.Values
@@ -1471,9 +1486,10 @@ Namespace Data
                 Command.Parameters.Add(DbField.ToDbParameter(ICONN, True))
             Next
 
-            ' EnsureUpdate adds a no-op "ID = @ID". This makes the UPDATE, and with it the version
-            ' check, run even when no field was edited.
-            If Me.EnsureUpdate Then Campos.Add("ID = @ID")
+            ' EnsureUpdate adds "ID = @ID", a no-op unless the code changed. This makes the UPDATE,
+            ' and with it the version check, run even when no field was edited. A changed code is
+            ' written the same way.
+            If Me.EnsureUpdate OrElse NewID <> OldID Then Campos.Add("ID = @ID")
 
             'Actualizar la base de datos.
             If Campos.Count > 0 Then
@@ -1482,7 +1498,7 @@ Namespace Data
                     ' The version in the WHERE clause makes this an optimistic check. If another
                     ' user saved or deleted the row since it was read, no row matches and the
                     ' update fails with RowVersionException.
-                    Cmd.CommandText &= Chr(13) & Chr(10) & "Where ID = @ID AND Version = @Version" & DbFields.GetKeysClausule(DbFieldCollection.TipoConsulta.SQL, False)
+                    Cmd.CommandText &= Chr(13) & Chr(10) & "Where ID = @OldID AND Version = @Version" & DbFields.GetKeysClausule(DbFieldCollection.TipoConsulta.SQL, False)
 
                     If Cmd.ExecuteNonQuery = 0 Then
                         If Not Cmd.Transaction Is Nothing AndAlso Not Cmd.Transaction.Connection Is Nothing Then
@@ -2000,6 +2016,8 @@ Namespace Data
                     Exit For
                 End If
             Next
+
+            If NuevaID.Length > 0 AndAlso NuevaID = StrDup(ID.Length, "0"c) Then Return False
 
             ID = Left(ID, ID.Length - NuevaID.Length) & NuevaID
 
