@@ -48,6 +48,7 @@ Namespace Data
                                        "Tipo de campo: " & Me.GetType().ToString() & "; Tipo de datos: " & value.GetType.ToString)
         End Function
         Public Overrides Function ToSqlString(NewValue As Boolean) As String
+            If If(NewValue, After, Before) Is Nothing Then Return "NULL"
             Dim Sencillo As Boolean = If(NewValue, After, Before)
             ' Written as the bit literal 1 or 0.
             Return If(Sencillo, "1", "0")
@@ -60,6 +61,7 @@ Namespace Data
             Return ICONN.NewParameter(System.Data.DbType.Boolean, ParamName, Value)
         End Function
         Public Overrides Function ToJson(ByVal NewValue As Boolean) As String
+            If If(NewValue, After, Before) Is Nothing Then Return "null"
             Dim Sencillo As Boolean = If(NewValue, After, Before)
             Return If(Sencillo, "true", "false")
         End Function
