@@ -503,6 +503,7 @@ Namespace Data
         End Function
 
         Public Function Remove(item As KeyValuePair(Of String, DbField)) As Boolean Implements IDictionary(Of String, DbField).Remove
+            If DC.ContainsKey(item.Key) AndAlso Not DC.Item(item.Key).Equals(item.Value) Then Return False
             Return Me.Remove(item.Key)
         End Function
 
