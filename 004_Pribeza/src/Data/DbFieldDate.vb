@@ -71,7 +71,7 @@ Namespace Data
             If Value Is Nothing Then
                 Value = DBNull.Value
             End If
-            Return ICONN.NewParameter(System.Data.DbType.Date, ParamName, Value)
+            Return ICONN.NewParameter(If(IncludeTime, System.Data.DbType.DateTime, System.Data.DbType.Date), ParamName, Value)
         End Function
         Public Overrides Function ToSqlString(NewValue As Boolean) As String
             Dim Fecha As Date? = If(NewValue, After, Before)
