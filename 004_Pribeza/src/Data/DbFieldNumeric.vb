@@ -70,9 +70,13 @@ Namespace Data
                 value = System.Math.Round(value, Decimales)
                 Return value
             ElseIf TypeOf (value) Is String Then
-                Dim iValue As Integer = CInt(value)
+                Dim iValue As Integer
                 If Integer.TryParse(value, iValue) Then
                     Return iValue
+                End If
+                Dim dValue As Decimal
+                If Decimal.TryParse(value, dValue) Then
+                    Return System.Math.Round(dValue, Decimales)
                 End If
             ElseIf value.GetType.IsEnum Then
                 ' Enum values are stored as their Integer value.
