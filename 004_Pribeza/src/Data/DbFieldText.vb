@@ -103,8 +103,21 @@ Namespace Data
             If Dato Is Nothing Then
                 Return "null"
             Else
-                Return """" & Dato & """"
+                Return """" & EscapeJson(Dato) & """"
             End If
+        End Function
+        Private Shared Function EscapeJson(Text As String) As String
+            Dim Sb As New System.Text.StringBuilder(Text.Length + 8)
+            For Each C As Char In Text
+                If C = """"c OrElse C = "\"c Then
+                    Sb.Append("\"c).Append(C)
+                ElseIf AscW(C) < &H20 Then
+                    Sb.Append("\u").Append(AscW(C).ToString("x4"))
+                Else
+                    Sb.Append(C)
+                End If
+            Next
+            Return Sb.ToString()
         End Function
         Public Overrides Function ToSearchField(TableName As String) As SearchField
             Dim Field As String = If(String.IsNullOrEmpty(TableName), "", String.Format("[{0}].", TableName))
