@@ -69,12 +69,25 @@ Namespace Data
 
         Protected Overrides Function SetItems(editValue As Object, value() As Object) As Object
             Dim Dic = DirectCast(editValue, DbFieldCollection)
+            Dim Previous As New List(Of EditableKeyValuePair)
+            For Each kvp In Dic
+                Previous.Add(New EditableKeyValuePair(kvp.Key, kvp.Value, Dic))
+            Next
             ' The collection is cleared and every pair re-added, so removals in the editor take
             ' effect and the order follows the list.
             Dic.Clear()
-            For Each o As EditableKeyValuePair In value
-                Dic.Add(o.Key, o.Value)
-            Next
+            Try
+                For Each o As EditableKeyValuePair In value
+                    Dic.Add(o.Key, o.Value)
+                Next
+            Catch
+                ' The original contents are put back if the new list cannot be added.
+                Dic.Clear()
+                For Each o As EditableKeyValuePair In Previous
+                    Dic.Add(o.Key, o.Value)
+                Next
+                Throw
+            End Try
             Return Dic
         End Function
 
