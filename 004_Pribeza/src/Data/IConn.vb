@@ -101,9 +101,9 @@ Public MustInherit Class IConn
     ''' the caller.
     ''' </summary>
     Public Sub AlterTable(ByVal TableName As String, ByVal Column As FieldDescription)
-        Dim Cmd As DbCommand = NewCommand()
-        AlterTable(Cmd, TableName, Column)
-        Cmd.Dispose()
+        Using Cmd As DbCommand = NewCommand()
+            AlterTable(Cmd, TableName, Column)
+        End Using
     End Sub
 
     Public Sub AlterColumn(ByVal CMD As DbCommand, ByVal TableName As String, ByVal Column As FieldDescription)
@@ -139,9 +139,9 @@ Public MustInherit Class IConn
         CreateTable(CMD, TableName, TableDefinition, 0)
     End Sub
     Public Sub CreateTable(ByVal TableName As String, ByVal TableDefinition As Collection(Of FieldDescription), ByVal IdLength As Integer)
-        Dim Cmd As DbCommand = NewCommand()
-        CreateTable(Cmd, TableName, TableDefinition, IdLength)
-        Cmd.Dispose()
+        Using Cmd As DbCommand = NewCommand()
+            CreateTable(Cmd, TableName, TableDefinition, IdLength)
+        End Using
     End Sub
     Public Sub CreateTable(ByVal TableName As String, ByVal TableDefinition As Collection(Of FieldDescription))
         Dim Cmd As DbCommand = NewCommand()
