@@ -1431,6 +1431,7 @@ Public Class ReportDefinition
             ' a list. A fresh table dictionary is used, and the SQL reflects the filter values at
             ' the time of the call.
             Params.Clear()
+            Params.AddRange(Report._CustomParams.ToArray)
             Dim tablas As New Dictionary(Of String, String)
             Me.SQL = Report.GetSQLSentence(tablas, Params)
         End Sub
@@ -1442,8 +1443,10 @@ Public Class ReportDefinition
             ' Tables are collected into a new dictionary, not the one from the original query, and
             ' parameters are appended to the list passed in.
             Dim Tablas As New Dictionary(Of String, String)
-            If Not String.IsNullOrEmpty(Report.CustomQuery) Then
+            If String.IsNullOrEmpty(Report.CustomQuery) Then
                 Report.Relaciones.GetRelationString(Report.SQLTableName, Me.Report.Alias, Tablas)
+            Else
+                Report.Relaciones.GetRelationString("(" & Report.CustomQuery & ")", If(String.IsNullOrEmpty(Report.Alias), "DefaultAlias", Report.Alias), Tablas)
             End If
             Return Report.Connection.GetWhereClausule(params, Tablas, Report.FiltrosWhere.ToArray)
         End Function
