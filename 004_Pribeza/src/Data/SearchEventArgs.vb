@@ -88,7 +88,7 @@ Namespace Data
         End Function
         Public Function AddTextFilter(ByVal Text As String, ByVal Condition As SearchCondition, ByVal AutoFill As Boolean,
                                       ByVal Length As Int32, ByVal FillingChar As Char, ByVal ParamArray Field() As String) As SearchTextField
-            Return Campos.AddTextFilter(Text, Condition, AutoFill, Length, Field)
+            Return Campos.AddTextFilter(Text, Condition, AutoFill, Length, FillingChar, Field)
         End Function
 #End Region
 
