@@ -138,7 +138,7 @@ Partial Class SearchWindow
         Me.TableLayoutPanel1.ColumnCount = 2
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 120.0!))
-        Me.TableLayoutPanel1.Controls.Add(Me.CmdClear, 0, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.CmdClear, 1, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.GrFiltros, 0, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.CmdSalir, 1, 4)
         Me.TableLayoutPanel1.Controls.Add(Me.CmdBuscar, 1, 2)
