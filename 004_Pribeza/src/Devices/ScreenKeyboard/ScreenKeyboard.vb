@@ -33,7 +33,9 @@ Namespace Devices.ScreenKeyboard
             Try
                 Dim programFilesDir As String
                 Using key As RegistryKey = RegistryKey.OpenBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, RegistryView.Registry64)
-                    programFilesDir = CStr(key.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion").GetValue("ProgramFilesDir"))
+                    Using subKey As RegistryKey = key.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion")
+                        programFilesDir = CStr(subKey.GetValue("ProgramFilesDir"))
+                    End Using
                 End Using
                 programFilesDir = System.IO.Path.Combine(programFilesDir, "Common Files")
                 programFilesDir = System.IO.Path.Combine(programFilesDir, "Microsoft Shared")
