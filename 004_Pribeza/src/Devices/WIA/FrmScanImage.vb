@@ -43,6 +43,7 @@ Friend Class FrmScanImage
     End Sub
 
     Protected Overrides Sub OnSizeChanged(e As EventArgs)
+        MyBase.OnSizeChanged(e)
         RecalPanelSize()
         If Not Loading Then
             Config.WiaConfig.WindowState = WindowState
@@ -124,7 +125,7 @@ Friend Class FrmScanImage
         If Not Loading Then CmbProfile.SelectedIndex = 0
         ' "02" is the code given to the feeder entry in SelectDevice.
         If CType(CmbOrigen.SelectedItem, ExtendedComboItem).Codigo = "02" Then
-            If Device.DocumentHandlingCapabilities = DocumentHandlingCapabilities.DETECT_FEED Then
+            If (Device.DocumentHandlingCapabilities And DocumentHandlingCapabilities.DETECT_FEED) = DocumentHandlingCapabilities.DETECT_FEED Then
                 CmbAlimentacion.Enabled = True
             Else
                 CmbAlimentacion.Enabled = False
@@ -382,7 +383,9 @@ Friend Class FrmScanImage
     End Sub
 
     Private Sub CmdPreview_Click(sender As Object, e As EventArgs) Handles CmdPreview.Click
+        Dim oldImage As Image = PbPreview.Image
         PbPreview.Image = Scan()
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub CmdDigitalizar_Click(sender As Object, e As EventArgs) Handles CmdDigitalizar.Click
@@ -418,15 +421,18 @@ Friend Class FrmScanImage
         FileName = Path.Combine(CmdCarpeta.Tag, FileName)
         ' BMP, PNG and JPEG leave after one page. TIFF and PDF keep scanning until the user
         ' answers No.
+        Try
         Do
             Dim subFile As Image = Scan()
             pagesCount += 1
             Select Case CmbFileType.SelectedIndex
                 Case 0 'Bmp
                     subFile.Save(FileName, ImageFormat.Bmp)
+                    subFile.Dispose()
                     Exit Do
                 Case 1 'Png
                     subFile.Save(FileName, ImageFormat.Png)
+                    subFile.Dispose()
                     Exit Do
                 Case 2 'Tiff
                     Using tiffEncoderParms As New EncoderParameters(1)
@@ -449,8 +455,10 @@ Friend Class FrmScanImage
                                 subFile.Save(ms, ImageFormat.Tiff)
                                 Dim page As Bitmap = Bitmap.FromStream(ms)
                                 bmpPage.SaveAdd(page, tiffEncoderParms)
+                                page.Dispose()
                             End Using
                         End If
+                        subFile.Dispose()
                         ' No is the default button, so pressing Enter ends the document. Only No
                         ' writes the flush that finishes the TIFF file.
                         If MessageBox.Show("¿Quieres agregar otra página al documento?", "¿Seguir escaneando?",
@@ -462,6 +470,7 @@ Friend Class FrmScanImage
                     End Using
                 Case 3
                     subFile.Save(FileName, ImageFormat.Jpeg)
+                    subFile.Dispose()
                     Exit Do
                 ' PDF pages are held in memory and only written once the loop ends.
                 Case 4 'pdf
@@ -478,6 +487,12 @@ Friend Class FrmScanImage
                 Item.ImageToPDF(strm, pages.ToArray)
             End Using
         End If
+        Finally
+            If bmpPage IsNot Nothing Then bmpPage.Dispose()
+            For Each pdfPage As Image In pages
+                pdfPage.Dispose()
+            Next
+        End Try
     End Sub
 
     Private Function Scan() As Image
