@@ -41,7 +41,7 @@ Namespace IO
         Private Sub GetData1(ByRef formatetc As ComTypes.FORMATETC, ByRef medium As ComTypes.STGMEDIUM) Implements System.Runtime.InteropServices.ComTypes.IDataObject.GetData
             ' For this format, lindex names the file wanted, and GetData("FileContents") then
             ' returns the stream at that index.
-            If formatetc.cfFormat = -16192 Then
+            If (CInt(formatetc.cfFormat) And &HFFFF) = DataFormats.GetFormat("FileContents").Id Then
                 Me.CurrentFileIndex = formatetc.lindex
             End If
             medium = New ComTypes.STGMEDIUM
@@ -59,12 +59,14 @@ Namespace IO
                         Return
                     Catch
                         ' On failure the block is freed and the handle cleared, so nothing leaks
-                        ' before the fallback below.
+                        ' before the error is passed on.
                         GlobalFree(New HandleRef(medium, medium.unionmember))
                         medium.unionmember = IntPtr.Zero
+                        Throw
                     End Try
                 End If
                 medium.tymed = formatetc.tymed
+                CType(Me, System.Runtime.InteropServices.ComTypes.IDataObject).GetDataHere(formatetc, medium)
             Else
                 Marshal.ThrowExceptionForHR(-2147221399)
             End If
