@@ -20,7 +20,7 @@ Namespace IO.Encription
                 Dim FileDest = Path.GetTempFileName
                 EncryptFile(FileName, FileDest, PassWord1, PassWord2)
                 System.IO.File.Delete(FileName)
-                System.IO.File.Copy(FileDest, FileName)
+                System.IO.File.Move(FileDest, FileName)
             End Sub
 
             ''' <summary>
@@ -139,7 +139,7 @@ Namespace IO.Encription
                         ReDim Preserve IV(15)
                         Using Code As System.Security.Cryptography.Rijndael = System.Security.Cryptography.Rijndael.Create
                             Using Con As New System.Security.Cryptography.CryptoStream(OriginalFile, Code.CreateDecryptor(Key, IV), CryptoStreamMode.Read)
-                                Dim Control As Byte() = New Byte(PassWord1.Length - 1) {}
+                                Dim Control As Byte() = New Byte(Key.Length - 1) {}
                                 Con.Read(Control, 0, Control.Length)
                                 If Not CompareArray(Control, Key) Then 'Si el password no coincide, grosero!
                                     DestFile.Close()
@@ -164,22 +164,25 @@ Namespace IO.Encription
             ''' <param name="PassWord2">Contraseña a utilizar para la generación del vector</param>
             ''' <returns>El resultado de la decodificación en texto normal</returns>
             Public Function DecryptFromFile(FileName As String, PassWord1 As String, PassWord2 As String) As String
-                Dim OriginalFile As FileStream = System.IO.File.Open(FileName, FileMode.Open)
-                Dim Key As Byte() = System.Text.Encoding.Default.GetBytes(PassWord1) 'Tiene que medir 32
-                Dim IV As Byte() = System.Text.Encoding.Default.GetBytes(PassWord2) 'Tiene que medir 16
-                ReDim Preserve IV(15)
-                Dim Code As System.Security.Cryptography.Rijndael = System.Security.Cryptography.Rijndael.Create
-                Dim Con As New System.Security.Cryptography.CryptoStream(OriginalFile, Code.CreateDecryptor(Key, IV), CryptoStreamMode.Read)
-                Dim Control As Byte() = New Byte(PassWord1.Length - 1) {}
-                Con.Read(Control, 0, Control.Length)
-                If Not CompareArray(Control, Key) Then 'Si el password no coincide, grosero!
-                    OriginalFile.Close()
-                    OriginalFile.Dispose()
-                    Throw New DecryptException("El archivo que se trata de desencriptar no coincide con la contraseña proporcionada")
-                End If
-                DecryptFromFile = Stream.ReadFromStream(Con)
-                Con.Close()
-                Con.Dispose()
+                Using OriginalFile As FileStream = System.IO.File.Open(FileName, FileMode.Open)
+                    Dim Key As Byte() = System.Text.Encoding.Default.GetBytes(PassWord1) 'Tiene que medir 32
+                    Dim IV As Byte() = System.Text.Encoding.Default.GetBytes(PassWord2) 'Tiene que medir 16
+                    ReDim Preserve IV(15)
+                    Using Code As System.Security.Cryptography.Rijndael = System.Security.Cryptography.Rijndael.Create
+                        Using Con As New System.Security.Cryptography.CryptoStream(OriginalFile, Code.CreateDecryptor(Key, IV), CryptoStreamMode.Read)
+                            Dim Control As Byte() = New Byte(Key.Length - 1) {}
+                            Con.Read(Control, 0, Control.Length)
+                            If Not CompareArray(Control, Key) Then 'Si el password no coincide, grosero!
+                                OriginalFile.Close()
+                                OriginalFile.Dispose()
+                                Throw New DecryptException("El archivo que se trata de desencriptar no coincide con la contraseña proporcionada")
+                            End If
+                            DecryptFromFile = Stream.ReadFromStream(Con)
+                            Con.Close()
+                            Con.Dispose()
+                        End Using
+                    End Using
+                End Using
             End Function
 
             ''' <summary>
