@@ -9,6 +9,16 @@ Public Module File
     Private Const SHGFI_TYPENAME = &H400&
     Private Const SHGFI_USEFILEATTRIBUTES = &H10&
 
+    Private Declare Auto Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
+
+    Private Function TakeIcon(ByVal hIcon As IntPtr) As Icon
+        Try
+            Return CType(Icon.FromHandle(hIcon).Clone(), Icon)
+        Finally
+            If hIcon <> IntPtr.Zero Then DestroyIcon(hIcon)
+        End Try
+    End Function
+
     Public Function GetSmallIconFromFilename(ByVal FileName As String) As Icon
         Dim info As New NativeMethods.NativeMethods.SHFILEINFO
         info.szDisplayName = New String(vbNullChar, 260)
@@ -17,7 +27,7 @@ Public Module File
         Try
             NativeMethods.NativeMethods.SHGetFileInfo(FileName, 0, info, Runtime.InteropServices.Marshal.SizeOf(info), SHGFI_ICON Or SHGFI_SMALLICON Or SHGFI_USEFILEATTRIBUTES)
             ' Icon.FromHandle does not take ownership of the native icon handle.
-            Return Icon.FromHandle(info.hIcon)
+            Return TakeIcon(info.hIcon)
         Catch ex As Exception
             Return My.Resources.Generic_Document
         End Try
@@ -29,7 +39,7 @@ Public Module File
             ' Without SHGFI_USEFILEATTRIBUTES the shell inspects the actual file, so this call
             ' needs an existing path.
             NativeMethods.NativeMethods.SHGetFileInfo(FileName, 0, info, Runtime.InteropServices.Marshal.SizeOf(info), SHGFI_ICON Or SHGFI_LARGEICON)
-            Return Icon.FromHandle(info.hIcon)
+            Return TakeIcon(info.hIcon)
         Catch ex As Exception
             Return My.Resources.Generic_Document
         End Try
