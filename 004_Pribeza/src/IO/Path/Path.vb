@@ -65,7 +65,7 @@ Namespace IO.Path
         ''' conserva la extensión del archivo que se espera obtener
         ''' </remarks>
         Public Function GetTempFileName(FileName As String) As String
-            FileName = ClearPath(FileName)
+            If FileName IsNot Nothing Then FileName = ClearPath(FileName)
             If FileName Is Nothing OrElse FileName = String.Empty Then
                 Dim TF As String = System.IO.Path.GetTempFileName
                 Return TF
