@@ -19,15 +19,18 @@ Public Module Stream
         Dim Buffer As New StringBuilder
         Dim Data() As Byte = New Byte(10485760) {} '10MB por buffer
         Dim BytesRead As Long
+        Dim Dec As Decoder = System.Text.Encoding.Default.GetDecoder()
+        Dim Chars() As Char = New Char(System.Text.Encoding.Default.GetMaxCharCount(Data.Length)) {}
 
         While True
             BytesRead = Source.Read(Data, 0, Data.Length)
             If BytesRead = 0 Then
+                Buffer.Append(Chars, 0, Dec.GetChars(Data, 0, 0, Chars, 0, True))
                 Return Buffer.ToString
             End If
 
-            ' Decodes each chunk on its own with the system default code page.
-            Buffer.Append(System.Text.Encoding.Default.GetString(Data, 0, BytesRead))
+            ' Decodes each chunk with the system default code page, carrying partial characters into the next chunk.
+            Buffer.Append(Chars, 0, Dec.GetChars(Data, 0, BytesRead, Chars, 0))
         End While
     End Function
     Public Sub WriteToStream(ByVal Text As String, ByVal target As System.IO.Stream)
