@@ -287,7 +287,8 @@ Namespace Licensing
                                 Dim Words As String() = line.Split(Chr(32))
                                 ' On True, Info.AppVersion is replaced with the server's version,
                                 ' because Info is passed ByRef.
-                                If Words(1) > Info.AppVersion Then
+                                Dim sv As Version = Nothing, lv As Version = Nothing
+                                If If(Version.TryParse(Words(1), sv) AndAlso Version.TryParse(Info.AppVersion, lv), sv > lv, Words(1) > Info.AppVersion) Then
                                     Info.AppVersion = Words(1)
                                     Return True
                                 Else
@@ -396,6 +397,7 @@ Namespace Licensing
                                         System.Threading.Thread.Sleep(0)
                                         line = Reader.ReadLine
 
+                                        If line Is Nothing Then Throw New EndOfStreamException()
                                         If line = "." Then Exit Do
                                         SB.AppendLine(line)
 
