@@ -236,10 +236,10 @@ Namespace ShellExtensions
         ''' <summary>Longest path, in characters, that DragQueryFile writes.</summary>
         Private Const MAX_PATH As Integer = 260
         ''' <summary>
-        ''' Uses the ANSI entry point, so file names pass through the system ANSI code page.
+        ''' Uses the Unicode entry point, so file names keep all their characters.
         ''' </summary>
         <EditorBrowsable(EditorBrowsableState.Never)> _
-        Private Declare Function DragQueryFile Lib "shell32" Alias "DragQueryFileA" (ByVal hDrop As Integer, ByVal iFile As Integer, ByVal lpszFile As System.Text.StringBuilder, ByVal cch As Integer) As Integer
+        Private Declare Unicode Function DragQueryFile Lib "shell32" Alias "DragQueryFileW" (ByVal hDrop As Integer, ByVal iFile As Integer, ByVal lpszFile As System.Text.StringBuilder, ByVal cch As Integer) As Integer
 #End Region
 
 
