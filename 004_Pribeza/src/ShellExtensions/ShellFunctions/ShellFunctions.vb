@@ -31,15 +31,15 @@ Namespace ShellExtensions.ShellFunctions
             Dim classes_root As RegistryKey = Registry.ClassesRoot
             For Each ext As String In Extensiones
                 Dim rk As RegistryKey = classes_root.CreateSubKey(ext)
-                ' Each extension's default value points at CLSID\ plus the braced class id.
+                ' An extension without a default value gets CLSID\ plus the braced class id.
                 ' ExtensionKey names the shellex subkey.
-                rk.SetValue(Nothing, "CLSID\" & classid)
+                If rk.GetValue(Nothing) Is Nothing Then rk.SetValue(Nothing, "CLSID\" & classid)
                 rk.Close()
                 rk = classes_root.CreateSubKey(ext & "\" & "shellex\" & ExtensionKey)
                 rk.SetValue(Nothing, classid)
                 rk.Close()
                 rk = classes_root.CreateSubKey(ext & "\PersistentHandler")
-                rk.SetValue(Nothing, "{098f2470-bae0-11cd-b579-08002b30bfeb}")
+                If rk.GetValue(Nothing) Is Nothing Then rk.SetValue(Nothing, "{098f2470-bae0-11cd-b579-08002b30bfeb}")
                 rk.Close()
             Next
             classes_root = Nothing
@@ -60,11 +60,20 @@ Namespace ShellExtensions.ShellFunctions
             k.Close()
             Dim classes_root As RegistryKey = Registry.ClassesRoot
             For Each ext As String In Extensiones
-                ' Each DeleteSubKeyTree call throws if its key is missing, so unregistering twice
-                ' fails. The last call removes the whole extension key.
+                ' The shellex DeleteSubKeyTree call throws if its key is missing, so unregistering
+                ' twice fails. The extension key is removed only when nothing else is left in it.
                 classes_root.DeleteSubKeyTree(ext & "\" & "shellex\" & ExtensionKey)
-                classes_root.DeleteSubKeyTree(ext & "\PersistentHandler")
-                classes_root.DeleteSubKeyTree(ext)
+                Dim ph As RegistryKey = classes_root.OpenSubKey(ext & "\PersistentHandler")
+                Dim phOurs As Boolean = ph IsNot Nothing AndAlso String.Equals(TryCast(ph.GetValue(Nothing), String), "{098f2470-bae0-11cd-b579-08002b30bfeb}", StringComparison.OrdinalIgnoreCase)
+                If ph IsNot Nothing Then ph.Close()
+                If phOurs Then classes_root.DeleteSubKeyTree(ext & "\PersistentHandler")
+                Dim ek As RegistryKey = classes_root.OpenSubKey(ext, True)
+                If ek IsNot Nothing Then
+                    If String.Equals(TryCast(ek.GetValue(Nothing), String), "CLSID\" & classid, StringComparison.OrdinalIgnoreCase) Then ek.DeleteValue("", False)
+                    Dim extEmpty As Boolean = ek.SubKeyCount = 0 AndAlso ek.ValueCount = 0
+                    ek.Close()
+                    If extEmpty Then classes_root.DeleteSubKeyTree(ext)
+                End If
             Next
             classes_root = Nothing
         End Sub
