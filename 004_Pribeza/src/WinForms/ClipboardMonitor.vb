@@ -66,7 +66,7 @@ Namespace WinForms
 
             Protected Overrides Sub Dispose(ByVal disposing As Boolean)
                 If disposing Then
-                    If nextClipboardViewer <> IntPtr.Zero Then
+                    If Me.IsHandleCreated Then
                         ' Unlinking with our successor keeps the chain joined after this window
                         ' goes.
                         ChangeClipboardChain(Me.Handle, nextClipboardViewer)
