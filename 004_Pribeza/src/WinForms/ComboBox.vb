@@ -36,7 +36,7 @@ Namespace WinForms
         ''' </summary>
         <Category("Apariencia")> _
         <Description("Indica el color de fondo que mostrará el control")> _
-        <DefaultValue("Window")> _
+        <DefaultValue(GetType(Color), "Window")> _
         Public Overridable Shadows Property BackColor() As Color
             Get
                 Return ColorFondoNormal
@@ -399,12 +399,16 @@ Namespace WinForms
             If DrawMode <> DrawMode.Normal AndAlso e.Index >= 0 Then
                 Dim forecolorBrush As New SolidBrush(e.ForeColor)
 
-                e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(0,
+                Using transparentBrush As New SolidBrush(Color.FromArgb(0,
                 Color.Beige.R, Color.Beige.G,
-                        Color.Beige.B)), e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(255,
+                        Color.Beige.B))
+                    e.Graphics.FillRectangle(transparentBrush, e.Bounds)
+                End Using
+                Using beigeBrush As New SolidBrush(Color.FromArgb(255,
                 Color.Beige.R, Color.Beige.G,
-                        Color.Beige.B)), e.Bounds)
+                        Color.Beige.B))
+                    e.Graphics.FillRectangle(beigeBrush, e.Bounds)
+                End Using
                 e.DrawBackground()
                 e.Graphics.DrawString(Items(e.Index).ToString(), e.Font,
                         forecolorBrush, e.Bounds.Location)
