@@ -100,7 +100,7 @@ Namespace WinForms
                 Set(ByVal value As Boolean)
                     ' Setting the current state again creates no transaction and no undo entry.
                     If (value <> Me.Dock) Then
-                        Dim TransactionText As String = Format("ComboBox{0}DockingTransactionString", CStr(IIf(value, "Enable", "Disable")))
+                        Dim TransactionText As String = String.Format("ComboBox{0}DockingTransactionString", CStr(IIf(value, "Enable", "Disable")))
                         Me.SetProperty("Dock", TransactionText, IIf(value, System.Windows.Forms.DockStyle.Fill, System.Windows.Forms.DockStyle.None))
                     End If
                 End Set
