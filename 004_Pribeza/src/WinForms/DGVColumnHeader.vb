@@ -239,7 +239,7 @@ Namespace WinForms
                     ' Confines the pointer from the column's left plus MinimumWidth to the grid's
                     ' right. For example, left 40 and minimum 20 keep x at 60 or more, so the drag
                     ' cannot go below the minimum.
-                    Dim ClipRect As Rectangle = New Rectangle(C.Left + DGV.Columns(HT.SizingColumn).MinimumWidth, 0, DGV.Width - C.Left, DGV.Height)
+                    Dim ClipRect As Rectangle = New Rectangle(C.Left + DGV.Columns(HT.SizingColumn).MinimumWidth, 0, DGV.Width - C.Left - DGV.Columns(HT.SizingColumn).MinimumWidth, DGV.Height)
                     DGV.State = GridStates.ResizeColumn
                     Cursor.Clip = RectangleToScreen(ClipRect)
                 ElseIf HT.RecoveringColumn >= 0 Then
