@@ -100,7 +100,7 @@ Public Class DGVComboBoxCell
                             value = CType(DataGrid.Columns(ColumnIndex), DGVComboBoxColumn).Items.IndexOf(value)
                         End If
                     End If
-                    If value < 0 Then
+                    If value Is Nothing OrElse value < 0 Then
                         Me.Value = Nothing
                     Else
                         If UsePersonilizedItems Then
@@ -165,6 +165,7 @@ Public Class DGVComboBoxCell
         c.Lista = Me.Lista
 
         c.DropDownStyle = Me.DropDownStyle
+        c.MaxLenght = Me.MaxLenght
         c.AutoCompleteMode = Me.AutoCompleteMode
         c.AutoCompleteSource = Me.AutoCompleteSource
         c.AutoCompleteCustomSource = Me.AutoCompleteCustomSource
