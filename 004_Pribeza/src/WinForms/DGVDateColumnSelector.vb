@@ -67,7 +67,7 @@ Friend Class DGVDateColumnSelector
         Try
             Dim C As DgvColumn = context.Instance
             For Each Col As DgvColumn In C.DataGrid.Columns
-                If TypeOf (Col) Is DGVDatePickerColumn Then
+                If TypeOf (Col) Is DGVDatePickerColumn AndAlso Not Col.Equals(C) Then
                     Dim N As String = Col.Site.Name
                     If Not N Is Nothing AndAlso N <> String.Empty Then
                         Valores.Add(N)
