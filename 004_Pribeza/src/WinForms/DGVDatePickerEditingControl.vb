@@ -129,7 +129,7 @@ Public Class DGVDatePickerEditingControl
         If Not iData.GetDataPresent(DataFormats.Text) Then Return False
 
         Dim pastedText As String = CType(iData.GetData(DataFormats.Text), String)
-        If Not IsNumeric(pastedText) Then Return False
+        If pastedText Is Nothing Then Return False
 
         Dim newText As String = String.Empty
         If SelectionStart > 0 Then
@@ -137,11 +137,13 @@ Public Class DGVDatePickerEditingControl
         End If
 
         newText += pastedText
-        If SelectionStart + SelectionLength < Text.Length - 1 Then
+        If SelectionStart + SelectionLength < Text.Length Then
             newText += Text.Substring(SelectionStart + SelectionLength)
         End If
 
-        Return True
+        Dim date1 As Date? = Nothing
+        Dim errormsg As ValidationFailsReason = ValidationFailsReason.None
+        Return DatePicker.ValidateText(newText, IsRequired, date1, errormsg)
     End Function
     Protected Overrides Sub OnTextChanged(e As EventArgs)
         Dim date1 As Date? = Nothing
