@@ -157,7 +157,7 @@ Namespace WinForms
                         LastLocation = p
                         DownColumn = hi.SizingColumn
                         Dim cR = dgv.Columns(hi.SizingColumn).ClientRectangle
-                        Dim r As New Rectangle(cR.Left + dgv.Columns(hi.SizingColumn).MinimumWidth, 0, dgv.Width - cR.Left, dgv.Height)
+                        Dim r As New Rectangle(cR.Left + dgv.Columns(hi.SizingColumn).MinimumWidth, 0, dgv.Width - cR.Left - dgv.Columns(hi.SizingColumn).MinimumWidth, dgv.Height)
 
                         ' The move and button-up branches act only while the state is
                         ' ResizeColumn.
@@ -171,7 +171,7 @@ Namespace WinForms
                         ' clears Cursor.Clip.
                         Cursor.Clip = dgv.RectangleToScreen(r)
 
-                        Dim pds = System.ComponentModel.TypeDescriptor.GetProperties(dgv.Columns(hi.SizingColumn).MinimumWidth)
+                        Dim pds = System.ComponentModel.TypeDescriptor.GetProperties(dgv.Columns(hi.SizingColumn))
                         ' Announced before the change so the designer can record an undo step. It
                         ' is paired with RaiseComponentChanged on button up.
                         RaiseComponentChanging(pds.Find("Width", True))
@@ -190,7 +190,7 @@ Namespace WinForms
                         If dgv.VBar.Visible Then r.Width -= dgv.VBar.Width
                         Cursor.Clip = dgv.RectangleToScreen(r)
 
-                        Dim pds = System.ComponentModel.TypeDescriptor.GetProperties(dgv.Columns(hi.RecoveringColumn).MinimumWidth)
+                        Dim pds = System.ComponentModel.TypeDescriptor.GetProperties(dgv.Columns(hi.RecoveringColumn))
                         RaiseComponentChanging(pds.Find("Width", True))
 
                     End If
@@ -445,10 +445,11 @@ Namespace WinForms
                 Set(ByVal value As Pribeza.Data.DataTable)
                     ' Nothing is passed through and clears the grid's DataTable.
                     If Not Equals(value, Me.DataTable) Then
+                        Dim transactionName As String = "DGV{0}DataTableTransactionString"
                         If value IsNot Nothing Then
-                            Dim transactionName As String = "DGV" & value.TableName & "DataTableTransactionString"
+                            transactionName = "DGV" & value.TableName & "DataTableTransactionString"
                         End If
-                        SetProperty("DataTable", "DGV{0}DataTableTransactionString", value)
+                        SetProperty("DataTable", transactionName, value)
                     End If
                 End Set
             End Property
