@@ -95,7 +95,7 @@ Public Class DGVHourBoxCell
     Set(value As Object)
       Select Case ContentType
         Case HourBoxContentType.DateTime
-          If Not GetType(Date?).IsAssignableFrom(value.GetType) Then
+          If value IsNot Nothing AndAlso Not GetType(Date?).IsAssignableFrom(value.GetType) Then
             If ParentColumn IsNot Nothing Then
               Throw New InvalidOperationException("El valor indicado no es compatible con la columna " & ParentColumn.Name)
             Else
@@ -109,11 +109,11 @@ Public Class DGVHourBoxCell
             ' column.
             Me.Value = (CType(value, DateTime)).TimeOfDay
           End If
-          If DataGrid IsNot Nothing AndAlso CType(ParentColumn, DGVHourBoxColumn).DatePickerColumn IsNot Nothing Then
+          If value IsNot Nothing AndAlso DataGrid IsNot Nothing AndAlso CType(ParentColumn, DGVHourBoxColumn).DatePickerColumn IsNot Nothing Then
             DataGrid.Rows(RowIndex).Cells(CType(ParentColumn, DGVHourBoxColumn).DatePickerColumn).Value = CType(value, Date).Date
           End If
         Case HourBoxContentType.TimeSpan
-          If Not GetType(TimeSpan?).IsAssignableFrom(value.GetType) Then
+          If value IsNot Nothing AndAlso Not GetType(TimeSpan?).IsAssignableFrom(value.GetType) Then
             If ParentColumn IsNot Nothing Then
               Throw New InvalidOperationException("El valor indicado no es compatible con la columna " & ParentColumn.Name)
             Else
@@ -122,8 +122,8 @@ Public Class DGVHourBoxCell
           End If
           Me.Value = value
         Case HourBoxContentType.Minutes
-          ' Only an Integer is accepted here. Long or Double values throw.
-          If Not GetType(Integer).IsAssignableFrom(value.GetType) Then
+          ' Only an Integer or a Double is accepted here. Long values throw.
+          If value IsNot Nothing AndAlso Not (TypeOf value Is Integer OrElse TypeOf value Is Double) Then
             If ParentColumn IsNot Nothing Then
               Throw New InvalidOperationException("El valor indicado no es compatible con la columna " & ParentColumn.Name)
             Else
@@ -134,10 +134,10 @@ Public Class DGVHourBoxCell
             Me.Value = Nothing
           Else
             ' 90 minutes becomes 01:30:00.
-            Me.Value = New TimeSpan(0, CType(value, Integer), 0)
+            Me.Value = TimeSpan.FromMinutes(CDbl(value))
           End If
         Case HourBoxContentType.Seconds
-          If Not GetType(Integer).IsAssignableFrom(value.GetType) Then
+          If value IsNot Nothing AndAlso Not (TypeOf value Is Integer OrElse TypeOf value Is Double) Then
             If ParentColumn IsNot Nothing Then
               Throw New InvalidOperationException("El valor indicado no es compatible con la columna " & ParentColumn.Name)
             Else
@@ -148,7 +148,7 @@ Public Class DGVHourBoxCell
             Me.Value = Nothing
           Else
             ' 90 seconds becomes 00:01:30.
-            Me.Value = New TimeSpan(0, 0, CType(value, Integer))
+            Me.Value = TimeSpan.FromSeconds(CDbl(value))
           End If
         Case Else
           If Not GetType(String).IsAssignableFrom(value.GetType) Then
