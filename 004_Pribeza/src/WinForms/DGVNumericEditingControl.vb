@@ -319,7 +319,13 @@ Public Class DGVNumericEditingControl
         If Not IsNumeric(ClipText) Then Return False
         ' The text must round-trip exactly through Decimal.ToString in the current culture. Input
         ' such as "1,000", " 5" or "+5" is therefore rejected.
-        If CDec(ClipText).ToString <> ClipText Then Return False
+        Dim Numero As Decimal
+        Try
+            Numero = CDec(ClipText)
+        Catch ex As OverflowException
+            Return False
+        End Try
+        If Numero.ToString <> ClipText Then Return False
         If ClipText.Contains(GlobalProperties.DecimalChar) AndAlso MyBase.Text.Contains(GlobalProperties.DecimalChar) AndAlso Not Me.SelectedText.Contains(GlobalProperties.DecimalChar) Then Return False
         If ClipText.Contains(GlobalProperties.NegativeChar) AndAlso MyBase.Text.Contains(GlobalProperties.NegativeChar) AndAlso Not Me.SelectedText.Contains(GlobalProperties.NegativeChar) Then Return False
         ' A pasted minus is allowed only when the caret is at the start.
