@@ -137,6 +137,8 @@ Public Class DGVRowCollection
                 Throw New ArgumentException("El parámetro RowIndex está fuera del intervalo esperado.")
             End If
             If RowIndex = 0 Then Exit Sub
+            ' The placeholder must stay last, so it never moves up.
+            If Item(RowIndex).IsNewRow Then Exit Sub
             'anulamos la edicion si esta activada
             If DataGrid.Row = RowIndex Then
                 FueEnEdicion = DataGrid.Contenido.IsOnEdit
@@ -385,8 +387,10 @@ Public Class DGVRowCollection
                 If DGV.IsOnEdit AndAlso DGV.Row = index Then
                     DGV.CancelEdit()
                 End If
-                NormalizeRow(value)
+                Internal(index).RowCollection = Nothing
                 Internal(index) = value
+                value.RowCollection = Me
+                NormalizeRow(value)
             End SyncLock
             UpdateSummary()
             DGV.PerformLayout()
