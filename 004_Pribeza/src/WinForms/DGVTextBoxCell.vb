@@ -139,7 +139,7 @@ Namespace WinForms
             End Set
         End Property
 
-        <Description("Establece la letra que se usará para ocultar contraseñas en este campo"), Category("Comportamiento"), DefaultValue("0"c)>
+        <Description("Establece la letra que se usará para ocultar contraseñas en este campo"), Category("Comportamiento"), DefaultValue(ChrW(0))>
         Public Overridable Property PasswordChar As Char
             Get
                 Return _PasswordChar
