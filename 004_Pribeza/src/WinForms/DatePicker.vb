@@ -68,9 +68,11 @@ Namespace WinForms
 
             Dim pasteString As String = MyClipBoard.GetData(DataFormats.Text)
 
-            If Not IsNumeric(pasteString) Then
-                Return False
-            End If
+            For Each c As Char In pasteString
+                If c <> "/"c AndAlso Char.IsDigit(c) = False Then
+                    Return False
+                End If
+            Next
 
             Dim newString As String = String.Empty
 
@@ -80,11 +82,13 @@ Namespace WinForms
 
             newString += pasteString
 
-            If Me.SelectionStart + Me.SelectionLength < Me.Text.Length - 1 Then
+            If Me.SelectionStart + Me.SelectionLength < Me.Text.Length Then
                 newString += Me.Text.Substring(Me.SelectionStart + Me.SelectionLength)
             End If
 
-            Return True
+            Dim PastedDate As Nullable(Of Date)
+            Dim Reason As ValidationFailsReason
+            Return ValidateText(newString, False, PastedDate, Reason)
         End Function
 
         ''' <summary>
@@ -446,13 +450,13 @@ Namespace WinForms
             End Get
             Set(ByVal value As Nullable(Of Date))
                 ' The event is raised only when the date really changes. The text is rewritten
-                ' every time, so it is always normalised to the short date pattern.
+                ' every time, so it is always normalised to "dd/MM/yyyy".
                 If (value.HasValue = False AndAlso Fecha.HasValue) OrElse
                         (value.HasValue AndAlso value.Equals(Fecha) = False) Then
                     Fecha = value
                     Me.OnDateValueChanged(EventArgs.Empty)
                 End If
-                Dim Texto As String = Microsoft.VisualBasic.Strings.Format(Fecha, System.Globalization.DateTimeFormatInfo.CurrentInfo.ShortDatePattern)
+                Dim Texto As String = Microsoft.VisualBasic.Strings.Format(Fecha, "dd'/'MM'/'yyyy")
                 ' With DropDownList style, Text can only show a string that is in Items, so each
                 ' formatted date is added. The list keeps every distinct date that has been shown.
                 If Not MyBase.Items.Contains(Texto) Then MyBase.Items.Add(Texto)
@@ -681,8 +685,8 @@ Namespace WinForms
                     Return
                 End If
             ElseIf m.Msg = WM_PASTE Then
-                ' Setting the message to 0 turns the paste into a no-op. Only text that IsNumeric
-                ' accepts gets pasted.
+                ' Setting the message to 0 turns the paste into a no-op. Only digits and slashes
+                ' that leave a valid date get pasted.
                 If Me.ClipBoardHasValidDate() = False Then
                     m.Msg = 0
                 End If
