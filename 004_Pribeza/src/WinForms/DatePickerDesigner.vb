@@ -9,10 +9,10 @@ Friend Class DatePickerDesigner : Inherits Windows.Forms.Design.ControlDesigner
 #Region "Propiedades Visuales"
     Public Overrides ReadOnly Property SelectionRules As SelectionRules
         Get
-            ' Xor flips the top and bottom sizing flags of the base rules; where the base grants
-            ' them, the height handles go away and only width can be dragged.
+            ' And Not clears the top and bottom sizing flags of the base rules, so the height
+            ' handles go away and only width can be dragged.
             Return MyBase.SelectionRules _
-            Xor (SelectionRules.TopSizeable Or SelectionRules.BottomSizeable)
+            And Not (SelectionRules.TopSizeable Or SelectionRules.BottomSizeable)
         End Get
     End Property
 
@@ -130,7 +130,7 @@ Friend Class DatePickerDesigner : Inherits Windows.Forms.Design.ControlDesigner
             End Get
             Set(ByVal value As Boolean)
                 If value = Me.ReadOnly Then Return
-                Dim TransactionString As String = Format("TextBox{0}ResizingTransactionString", IIf(value, "Enable", "Diable"))
+                Dim TransactionString As String = String.Format("TextBox{0}ResizingTransactionString", IIf(value, "Enable", "Diable"))
                 SetProperty("ReadOnly", TransactionString, value)
             End Set
         End Property
@@ -141,7 +141,7 @@ Friend Class DatePickerDesigner : Inherits Windows.Forms.Design.ControlDesigner
             End Get
             Set(ByVal value As Boolean)
                 If value = Me.Dock Then Return
-                Dim TransactionString As String = Format("TextBox{0}DockingTransactionString", IIf(value, "Enable", "Diable"))
+                Dim TransactionString As String = String.Format("TextBox{0}DockingTransactionString", IIf(value, "Enable", "Diable"))
                 ' Checking sets Fill; unchecking sets None, dropping any other style.
                 SetProperty("Dock", TransactionString, IIf(value, Windows.Forms.DockStyle.Fill, Windows.Forms.DockStyle.None))
             End Set
