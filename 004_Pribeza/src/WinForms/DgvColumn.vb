@@ -41,6 +41,7 @@ Public Class DgvColumn : Inherits Component : Implements IDataGridViewColumn
 			EstiloCeldaDefecto.Dispose()
 			EstiloCeldaDefecto = Nothing
 		End If
+		MyBase.Dispose(disposing)
 	End Sub
 
 	''' <summary>Actualiza las fórmulas contenidas en la celda de totales</summary>
