@@ -194,6 +194,9 @@ Public NotInheritable Class DGVColumnCollection : Inherits System.Windows.Forms.
 			End If
 			Me.Internal.Insert(index, item)
 			item.ColumnCollection = Me
+			For Each Fila As DGVRow In Me.DataGrid.Rows
+				Me.DataGrid.Rows.NormalizeRow(Fila)
+			Next
 		End SyncLock
 		Me.DGV.PerformLayout() : Me.DGV.Invalidate()
 	End Sub
