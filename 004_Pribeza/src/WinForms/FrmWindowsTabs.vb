@@ -69,15 +69,16 @@ Namespace WinForms
         ''' <param name="e"></param>
         Friend Sub DetachMovement(sender As Object, e As MouseEventArgs)
 
-            ' With no tab left to place, the window is discarded.
-            If TabControl.TabPages.Count = 0 Then Dispose() : Exit Sub
-
             Dim MyTabControl As TabWindows = CType(sender, TabWindows)
-            Dim MyTab As TabWindows.Tab = TabControl.TabPages(0)
             ' Unhook before dispatching the drop, so a later MouseUp on the source does not run
             ' this again.
             RemoveHandler MyTabControl.MouseMove, AddressOf MoveWithMouse
             RemoveHandler MyTabControl.MouseUp, AddressOf DetachMovement
+
+            ' With no tab left to place, the window is discarded.
+            If TabControl.TabPages.Count = 0 Then Dispose() : Exit Sub
+
+            Dim MyTab As TabWindows.Tab = TabControl.TabPages(0)
 
             Dim ptrDrag As IntPtr = NativeMethods.NativeMethods.WindowFromPoint(NativeMethods.NativeMethods.ToNativePoint(MyTabControl.PointToScreen(e.Location)))
             If ptrDrag <> IntPtr.Zero Then
