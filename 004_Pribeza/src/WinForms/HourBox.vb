@@ -438,7 +438,8 @@ Namespace WinForms
 
       ' The first two digits are the hours and the rest are the minutes.
       Dim horas As Byte = CByte(Text.Substring(0, 2))
-      Dim minutos As Byte = CByte(Text.Substring(2))
+      Dim minutos As Byte
+      If Not Byte.TryParse(Text.Substring(2), minutos) Then Return False
 
       If Not Tools.Between(horas, 0, 23) Then Return False
       If Not Tools.Between(minutos, 0, 59) Then Return False
