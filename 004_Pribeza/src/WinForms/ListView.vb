@@ -192,8 +192,7 @@ Namespace WinForms
                         For Each index As Integer In Indices
                             If VirtualMode AndAlso VirtualData IsNot Nothing Then
                                 VirtualData.Rows.RemoveAt(index)
-                                If _CheckedItems.Contains(index) Then
-                                    _CheckedItems.Remove(index)
+                                If RemoveCheckedIndex(index) Then
                                     HaveCheckedItems = True
                                 End If
                             Else
@@ -227,11 +226,11 @@ Namespace WinForms
                 e.SuppressKeyPress = True
                 OnItemInsert(EventArgs.Empty)
                 Exit Sub
-            ElseIf (e.Control AndAlso MultiSelect AndAlso e.KeyCode = Keys.A) OrElse e.KeyCode = Keys.E Then
+            ElseIf e.Control AndAlso MultiSelect AndAlso (e.KeyCode = Keys.A OrElse e.KeyCode = Keys.E) Then
                 SelectAllItems()
                 Exit Sub
             ElseIf Me.VirtualMode AndAlso Me.VirtualCheckBoxes AndAlso e.KeyCode = Keys.Space AndAlso Me.SelectedIndices.Count <> 0 Then
-                Dim Deltas As New GraphicsPath
+                Using Deltas As New GraphicsPath
                 Dim Check As Boolean = False
 
                 For Each index As Integer In SelectedIndices
@@ -246,7 +245,10 @@ Namespace WinForms
                         Deltas.AddRectangle(GetItemRect(index))
                     End If
                 Next
-                Me.Invalidate(New Region(Deltas))
+                Using DeltaRegion As New Region(Deltas)
+                    Me.Invalidate(DeltaRegion)
+                End Using
+                End Using
                 OnVirtualCheckChanged(EventArgs.Empty)
             End If
         End Sub
@@ -574,14 +576,14 @@ Namespace WinForms
                     Dim index As Integer = CType(SendMessage(Me.Handle, ListViewMessage.LVM_HITTEST, -1, Info), IntPtr)
                     If index <> -1 AndAlso (Info.flags And LVHT_EX_GROUP_HEADER) <> 0 Then
                         Dim Changed As Boolean = False
-                        Dim Deltas As New Region
+                        Dim Deltas As New Region(Rectangle.Empty)
                         ' Each row in the group flips to the opposite of its own state rather than
                         ' to a common state. Rows whose change is cancelled in ItemStateChanging
                         ' keep their state.
                         For Each Row As DataRow In _Grupos(_GroupKeys(index)).Items
                             Dim Obj As ListViewItem = GetVirtualItem(_RowIndices(Row))
                             If SetVirtualItemCheck(_RowIndices(Row), Not Obj.Checked) Then
-                                If Obj.Index >= 0 Then Deltas.Complement(GetItemRect(Obj.Index))
+                                If Obj.Index >= 0 Then Deltas.Union(GetItemRect(Obj.Index))
                                 Changed = True
                             End If
                         Next
@@ -707,6 +709,7 @@ Namespace WinForms
                 For Each index As Integer In Indices
                     If VirtualData.Rows.Count > index Then
                         VirtualData.Rows.RemoveAt(index)
+                        RemoveCheckedIndex(index)
                     End If
                 Next
                 VirtualCache.Clear()
@@ -728,6 +731,14 @@ Namespace WinForms
                 RemoveItems(Indices)
             End If
         End Sub
+
+        Private Function RemoveCheckedIndex(ByVal Index As Integer) As Boolean
+            Dim Removed As Boolean = _CheckedItems.Remove(Index)
+            For i As Integer = 0 To _CheckedItems.Count - 1
+                If _CheckedItems(i) > Index Then _CheckedItems(i) -= 1
+            Next
+            Return Removed
+        End Function
 
         Public Sub RemoveCheckedItems()
             If VirtualMode Then Throw New NotSupportedException("No se pueden eliminar elementos de un ListView Virtual")
@@ -770,6 +781,7 @@ Namespace WinForms
 
         Public Sub UncheckAllItems()
             If VirtualMode Then
+                If VirtualData Is Nothing Then Exit Sub
                 Dim Repaint As Boolean = False
                 For Index As Integer = 0 To VirtualData.Rows.Count - 1
                     Repaint = Repaint Or SetVirtualItemCheck(Index, False)
@@ -894,7 +906,7 @@ Namespace WinForms
             Try
                 If Column Is Nothing Then Return
                 If Value Is Nothing OrElse Value = String.Empty Then
-                    Me.SortDataType(Column.Index) = Nothing
+                    TiposDato.Remove(Column)
                 Else
                     Dim t As Type
                     Try
@@ -1088,7 +1100,7 @@ Namespace WinForms
                 Next
             Else
                 '/Search up
-                For i As Integer = e.StartIndex To VirtualData.Rows.Count - 1
+                For i As Integer = e.StartIndex To 0 Step -1
                     If CheckVirtualItem(i, e.Text, e.IncludeSubItemsInSearch, e.IsPrefixSearch) Then
                         e.Index = i
                         Return
@@ -1215,7 +1227,7 @@ Namespace WinForms
         Public Function SetVirtualItemCheck(ByVal ItemIndex As Integer, ByVal Checked As Boolean) As Boolean
             Dim lvw As ListViewItem = GetVirtualItem(ItemIndex)
             If lvw.Checked = Checked Then Return False
-            Dim Evento As New ItemStateChangingEventArgs(ItemIndex, ListViewItemStates.Checked Or If(lvw.Checked, 0, ListViewItemStates.Default))
+            Dim Evento As New ItemStateChangingEventArgs(ItemIndex, ListViewItemStates.Checked Or If(Checked, 0, ListViewItemStates.Default))
             Me.OnItemStateChanging(Evento)
             If Evento.Cancel Then Return False
             If Checked Then
