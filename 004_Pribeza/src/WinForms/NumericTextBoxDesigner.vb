@@ -11,10 +11,10 @@ Friend Class NumericTextBoxDesigner : Inherits Windows.Forms.Design.ControlDesig
 #Region "Propiedades Visuales"
     Public Overrides ReadOnly Property SelectionRules As Windows.Forms.Design.SelectionRules
         Get
-            ' Xor flips the top and bottom sizing flags of the base rules; where the base grants
-            ' them, only the width stays adjustable.
+            ' And Not clears the top and bottom sizing flags of the base rules; only the width
+            ' stays adjustable.
             Return MyBase.SelectionRules _
-        Xor (Windows.Forms.Design.SelectionRules.TopSizeable Or Windows.Forms.Design.SelectionRules.BottomSizeable)
+        And Not (Windows.Forms.Design.SelectionRules.TopSizeable Or Windows.Forms.Design.SelectionRules.BottomSizeable)
         End Get
     End Property
 
