@@ -60,7 +60,7 @@ Public Class NumericUpdown
                 If DP IsNot Nothing Then
                     If Tools.FindType(DP, GetType(DataForm)) Then
                         DB = CType(DP, DataForm).DB
-                        If DB IsNot Nothing AndAlso DB.FieldCollection.Item(value).GetType.IsAssignableFrom(GetType(Data.DbFieldNumeric)) Then
+                        If DB IsNot Nothing AndAlso GetType(Data.DbFieldNumeric).IsAssignableFrom(DB.FieldCollection.Item(value).GetType) Then
                             DecimalPlaces = CType(DB.FieldCollection.Item(value), Data.DbFieldNumeric).Decimals
                         End If
                     End If
