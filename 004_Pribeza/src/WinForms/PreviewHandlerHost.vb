@@ -339,6 +339,7 @@ Public Class PreviewHandlerHost
                 Catch ex As Exception
 
                 End Try
+                If Marshal.IsComObject(_currentPreviewHandler) Then Marshal.FinalReleaseComObject(_currentPreviewHandler)
                 _currentPreviewHandler = Nothing
             End If
         Catch ex As Exception
@@ -383,21 +384,26 @@ Public Class PreviewHandlerHost
         ' Looks for the shellex subkey under the extension key, then under the class named by the
         ' extension's default value; Guid.Empty means no handler is registered. A malformed value
         ' makes New Guid throw, which reaches the outer Catch and ends as an Error result.
-        Dim regKey As RegistryKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(Path.GetExtension(filename))
+        Using regKey As RegistryKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(Path.GetExtension(filename))
         If (regKey IsNot Nothing) Then
             Dim regKey1 As RegistryKey = regKey.OpenSubKey("shellex\\{8895b1c6-b41f-4c1c-a562-0d564250836f}")
             If regKey1 IsNot Nothing Then
-                Return New Guid(Convert.ToString(regKey1.GetValue(Nothing)))
+                Using regKey1
+                    Return New Guid(Convert.ToString(regKey1.GetValue(Nothing)))
+                End Using
             Else
                 Dim str As String = Convert.ToString(regKey.GetValue(Nothing))
                 If str IsNot Nothing Then
                     regKey1 = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(str & "\\shellex\\{8895b1c6-b41f-4c1c-a562-0d564250836f}")
                     If regKey1 IsNot Nothing Then
-                        Return New Guid(Convert.ToString(regKey1.GetValue(Nothing)))
+                        Using regKey1
+                            Return New Guid(Convert.ToString(regKey1.GetValue(Nothing)))
+                        End Using
                     End If
                 End If
             End If
         End If
+        End Using
         Return Guid.Empty
     End Function
     Private Sub EndThread(ByVal Parameters As Params)
@@ -524,7 +530,7 @@ Inicio:
                         DirectCast(_currentPreviewHandler, IInitializeWithStream).Initialize(Wrapper, 0)
                     ElseIf TypeOf _currentPreviewHandler Is IInitializeWithFile AndAlso Params.Data IsNot Nothing Then
                         '//get temp filename
-                        Dim filename As String = IO.Path.GetTempFileName(Params.FileName)
+                        Dim filename As String = IO.Path.GetTempFileName()
                         '//store data
                         File.WriteAllBytes(filename, Params.Data)
                         DirectCast(_currentPreviewHandler, IInitializeWithFile).Initialize(filename, 0)
@@ -540,6 +546,10 @@ Inicio:
                 End Try
             End If
             If ImagePanel.SupportedExtension(Params.FileExtension) Then
+                If PnImage.Image IsNot Nothing Then
+                    PnImage.Image.Dispose()
+                    PnImage.Image = Nothing
+                End If
                 If Params.Data IsNot Nothing Then
                     ' GDI+ needs the source stream to stay open for as long as the Image is used,
                     ' so it is kept in the field instead of being disposed here.
