@@ -61,6 +61,7 @@ Public Class RadioBoxGroupItemCollection
   ''' </summary>
   Public Shadows Sub Clear(DisposeItems As Boolean)
     For Each Element As RadioBoxGroupItem In Lista
+      RemoveHandler Element.RadioButton.TabStopChanged, AddressOf CheckTabStop
       Element._RadioBoxGroup = Nothing
       Parent.Controls.Remove(Element.RadioButton)
 
@@ -128,16 +129,17 @@ Public Class RadioBoxGroupItemCollection
       Return CType(Lista.Item(index), RadioBoxGroupItem)
     End Get
     Set(value As RadioBoxGroupItem)
-      ' Nothing throws, and assigning the item already at that index does nothing. An item of this
-      ' group at another index throws.
+      ' Nothing throws, and assigning the item already at that index does nothing. An item that
+      ' belongs to any group, as in Add, throws.
       If value Is Nothing Then
         Throw New InvalidOperationException("El objeto no puede ser Nulo")
       Else
         If Not value.Equals(Lista.Item(index)) Then
-          If Parent.Equals(value._RadioBoxGroup) Then
+          If value._RadioBoxGroup IsNot Nothing Then
             Throw New InvalidOperationException("El item indicado ya pertenece a la lista")
           Else
             ' The replaced item is detached and its button removed, but it is not disposed.
+            RemoveHandler CType(Lista.Item(index), RadioBoxGroupItem).RadioButton.TabStopChanged, AddressOf CheckTabStop
             CType(Lista.Item(index), RadioBoxGroupItem)._RadioBoxGroup = Nothing
             Parent.Controls.Remove(CType(Lista.Item(index), RadioBoxGroupItem).RadioButton)
 
@@ -164,9 +166,11 @@ Public Class RadioBoxGroupItemCollection
     If Not Lista.Contains(item) Then
       Throw New ArgumentException("El item indicado no se encuentra en la lista")
     Else
+      RemoveHandler item.RadioButton.TabStopChanged, AddressOf CheckTabStop
       item._RadioBoxGroup = Nothing
       Parent.Controls.Remove(item.RadioButton)
       Lista.RemoveAt(Lista.IndexOf(item))
+      Parent.PerformLayout()
     End If
   End Sub
 
@@ -175,6 +179,7 @@ Public Class RadioBoxGroupItemCollection
     If index >= Lista.Count Then
       Throw New ArgumentOutOfRangeException("El valor de Index debe ser un número entre 0 y Count")
     Else
+      RemoveHandler CType(Lista.Item(index), RadioBoxGroupItem).RadioButton.TabStopChanged, AddressOf CheckTabStop
       CType(Lista.Item(index), RadioBoxGroupItem)._RadioBoxGroup = Nothing
       Parent.Controls.Remove(CType(Lista.Item(index), RadioBoxGroupItem).RadioButton)
 
