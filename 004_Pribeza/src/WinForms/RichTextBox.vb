@@ -411,13 +411,18 @@ Public Class RichTextBox
             .Filter = "Todos los archivos de imágen|" & "*.png;*.jpg;*.jpeg;*.bmp;*.gif|" & "Todos los archivos|*.*"
         }
             If ThisOpenFileDialog.ShowDialog() = DialogResult.OK Then
-                Dim ImagenSeleccionada As New Bitmap(ThisOpenFileDialog.FileName)
-                ' The earlier clipboard content is captured before the bitmap is placed on the
-                ' clipboard for pasting, and it is put back afterwards.
-                Dim ContenidoPortapapeles As IDataObject = Clipboard.GetDataObject()
-                Clipboard.SetDataObject(ImagenSeleccionada)
-                RtBox.Paste()
-                Clipboard.SetDataObject(ContenidoPortapapeles)
+                Try
+                    Using ImagenSeleccionada As New Bitmap(ThisOpenFileDialog.FileName)
+                        ' The earlier clipboard content is captured before the bitmap is placed on the
+                        ' clipboard for pasting, and it is put back afterwards.
+                        Dim ContenidoPortapapeles As IDataObject = Clipboard.GetDataObject()
+                        Clipboard.SetDataObject(ImagenSeleccionada)
+                        RtBox.Paste()
+                        Clipboard.SetDataObject(ContenidoPortapapeles)
+                    End Using
+                Catch ex As ArgumentException
+                    MessageBox.Show("No se ha podido abrir el archivo seleccionado", "Error de lectura", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                End Try
             End If
         End Using
     End Sub
@@ -652,12 +657,12 @@ Public Class RichTextBox
 
     ''' <summary>
     ''' Applies font, size and style to the selection only when this is not called from
-    ''' RtBox_SelectionChanged, both combos hold text and the size is numeric. A combination the
+    ''' RtBox_SelectionChanged, both combos hold text and the size is a positive number. A combination the
     ''' family cannot render is ignored, and the selection keeps its font.
     ''' </summary>
     Private Sub UpdateFont()
         If Not UpdatingFont AndAlso CmbFont.Text <> String.Empty AndAlso CmbFontSize.Text <> String.Empty AndAlso
-            IsNumeric(CmbFontSize.Text) Then
+            IsNumeric(CmbFontSize.Text) AndAlso CSng(CmbFontSize.Text) > 0 Then
             ' Actualiza los estilos en la fuente.
             Dim NewStyle As FontStyle = FontStyle.Regular
             If ToolNegrita.Checked Then NewStyle = NewStyle Or FontStyle.Bold
@@ -769,6 +774,13 @@ Public Class RichTextBox
         ' ended.
         _checkPrint = 0
 
+    End Sub
+
+    ' End of print process, release the formatting data cached by the control.
+    Private Sub PrintDocument_EndPrint(sender As Object,
+                                       e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument.EndPrint
+        ' EM_FORMATRANGE with a null lParam frees the cached information.
+        SendMessage(RtBox.Handle, 1081, IntPtr.Zero, IntPtr.Zero)
     End Sub
 
 #End Region
