@@ -53,7 +53,7 @@ Namespace WinForms
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             ' Both draw methods exit early for shapes they do not handle, so at most one of them
             ' paints after the clear.
-            e.Graphics.Clear(BackColor)
+            If BackColor.A = 255 Then e.Graphics.Clear(BackColor)
             DrawRectangles(e.Graphics)
             DrawLines(e.Graphics)
             MyBase.OnPaint(e)
@@ -437,7 +437,8 @@ Namespace WinForms
         ''' [Note    The TabStopChanged event is over written]
         ''' </summary>
         Protected Overrides Sub OnTabStopChanged(e As EventArgs)
-            TabStop = False
+            MyBase.TabStop = False
+            MyBase.OnTabStopChanged(e)
         End Sub
 #End Region
 
