@@ -303,6 +303,8 @@ Namespace WinForms
                 _ArrowButtonsVisible = Posición > Width
                 If Not _ArrowButtonsVisible Then
                     _ScrolledTab = 0
+                ElseIf _ScrolledTab > Pestañas.Count - 1 Then
+                    _ScrolledTab = Pestañas.Count - 1
                 End If
 
             End If
@@ -524,6 +526,7 @@ Namespace WinForms
                 G.FillPath(Brocha, RutaInterior)
             End Using
             G.DrawPath(BorderPen, RutaInterior)
+            RutaInterior.Dispose()
 
             ' Paints over the bottom border in the tab's colour, so the selected tab joins the
             ' content area.
@@ -533,7 +536,9 @@ Namespace WinForms
                 End Using
             End If
 
-            G.DrawImage(Pestañas(index).Form.Icon.ToBitmap, Bounds.X + 17 + FontPadding, CInt((HeaderSize - 16) / 2), 16, 16)
+            Using Icono As Bitmap = Pestañas(index).Form.Icon.ToBitmap
+                G.DrawImage(Icono, Bounds.X + 17 + FontPadding, CInt((HeaderSize - 16) / 2), 16, 16)
+            End Using
 
             If Index = HotIndex Then
 
@@ -871,7 +876,7 @@ Namespace WinForms
             End Sub
 
             Private Sub RefreshLayout(sender As Object, e As EventArgs)
-                Parent.PerformLayout()
+                If Parent IsNot Nothing Then Parent.PerformLayout()
             End Sub
 
             Private Sub Panel_VisibleChanged(sender As Object, e As EventArgs) Handles Panel.VisibleChanged
@@ -1158,6 +1163,7 @@ Namespace WinForms
 
                 If Not Parent.Splitter.Visible Then
                     BaseCollection.Insert(Index, Item)
+                    If Index <= Parent._SelectedIndex Then Parent._SelectedIndex += 1
                     Item.SetParent(Parent)
 
                     Parent.Controls.Add(Item.Panel)
@@ -1356,6 +1362,8 @@ Namespace WinForms
                         Parent.SelectedIndex = Parent._SelectedIndex - 1
                     ElseIf Parent._SelectedIndex >= Count Then
                         Parent.SelectedIndex = Count - 1
+                    ElseIf Parent._SelectedIndex = Index Then
+                        Parent.SelectedIndex = Index
                     End If
 
                     If NotifyEvent Then Parent.OnTabRemoved(EventArgs.Empty)
@@ -1363,9 +1371,9 @@ Namespace WinForms
                     Return True
                 Else
                     If Index < SubPanel1.Count Then
-                        Return SubPanel1.RemoveAt(Index)
+                        Return SubPanel1.RemoveAt(Index, Dispose, NotifyEvent)
                     Else
-                        SubPanel2.RemoveAt(Index - SubPanel1.Count)
+                        Return SubPanel2.RemoveAt(Index - SubPanel1.Count, Dispose, NotifyEvent)
                     End If
                 End If
             End Function
