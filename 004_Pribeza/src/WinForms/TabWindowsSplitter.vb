@@ -72,6 +72,7 @@ Friend Class TabWindowsSplitter
                 Control.Splitter = WinRemaining.Splitter
                 WinRemaining.Splitter = Nothing
                 Control.Refresh()
+                Control.BeginInvoke(New MethodInvoker(AddressOf Dispose))
             Else
                 ' Otherwise the split collapses: it hides, then its remaining pages move back to
                 ' the parent in their original order.
