@@ -448,7 +448,7 @@ Namespace WinForms
                 ' unchanged and related fields are not touched.
                 If MyBase.Text = Value Then Exit Property
                 If Not LeeDB(Value, True) Then Exit Property
-                MyBase.Text = Value
+                If _RelatedTable Is Nothing OrElse Value = String.Empty Then MyBase.Text = Value
                 Modified = True
             End Set
         End Property
@@ -698,7 +698,7 @@ Namespace WinForms
                 If Res = String.Empty Then
                     _RelatedTable.Clear()
                     For Each TextSearch As FieldRelation In CamposRelacionados
-                        If TextSearch.RelatedControl IsNot Nothing AndAlso TextSearch.OverWrite AndAlso IsNew Then
+                        If TextSearch.RelatedControl IsNot Nothing AndAlso TextSearch.FieldName <> String.Empty AndAlso TextSearch.OverWrite AndAlso IsNew Then
                             TextSearch.RelatedControl.DataBaseValue = _RelatedTable.FieldCollection(TextSearch.FieldName).DefaultValue
                         End If
                     Next
