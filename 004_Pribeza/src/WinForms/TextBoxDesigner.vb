@@ -19,9 +19,8 @@ Friend Class TextBoxDesigner : Inherits ControlDesigner
             If CType(Me.Component, TextBox).Multiline Then
                 rules = MyBase.SelectionRules
             Else
-                ' Xor toggles these flags, so this clears vertical sizing only because the base
-                ' rules include both of them.
-                rules = MyBase.SelectionRules Xor (SelectionRules.TopSizeable Or _
+                ' And Not clears these flags, whether or not the base rules include them.
+                rules = MyBase.SelectionRules And Not (SelectionRules.TopSizeable Or _
                     SelectionRules.BottomSizeable)
             End If
 
@@ -255,7 +254,7 @@ Friend Class TextBoxDesigner : Inherits ControlDesigner
                 If Value <> Required Then
                     ' For example, turning the flag on gives
                     ' "TextBoxEnableRequiredTransactionString".
-                    Dim Transaction As String = Format("TextBox{0}RequiredTransactionString", IIf(Value, "Enable", "Disable"))
+                    Dim Transaction As String = String.Format("TextBox{0}RequiredTransactionString", IIf(Value, "Enable", "Disable"))
                     SetProperty("IsRequired", Transaction, Value)
                 End If
             End Set
