@@ -436,7 +436,7 @@ Public Class Wizard
 
             ' -16 selects the window style, which is replaced after reparenting so the page draws
             ' inside the panel.
-            NativeMethods.NativeMethods.SetWindowLong(Pagina.Handle, -16, &H10000040)
+            NativeMethods.NativeMethods.SetWindowLong(Pagina.Handle, -16, &H50000040)
             ' Each page is placed at the panel origin, 5 pixels narrower than the content area and
             ' as tall as it.
             NativeMethods.NativeMethods.MoveWindow(Pagina.Handle, 0, 0, ContentWidth - 5, ContentHeight, True)
