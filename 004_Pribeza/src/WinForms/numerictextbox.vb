@@ -211,9 +211,10 @@ Public Class NumericTextBox
             Return False
         End If
         Dim ClipText As String = CStr(iData.GetData(DataFormats.Text))
+        Dim ClipValue As Decimal
         If Not IsNumeric(ClipText) Then
             Return False
-        ElseIf CDec(ClipText).ToString <> ClipText Then
+        ElseIf Not Decimal.TryParse(ClipText, ClipValue) OrElse ClipValue.ToString <> ClipText Then
             Return False
         ElseIf ClipText.Contains(GlobalProperties.DecimalChar) AndAlso
                 Me.Text.Contains(GlobalProperties.DecimalChar) AndAlso Not SelectedText.Contains(GlobalProperties.DecimalChar) Then
@@ -538,7 +539,7 @@ Public Class NumericTextBox
             If F Is Nothing Then Exit Property
             If Not Tools.FindType(F, GetType(DataForm)) Then Exit Property
             Dim DB As Data.DataTable = DirectCast(F, DataForm).DB
-            If DB Is Nothing OrElse Not DB.FieldCollection(value).GetType.IsAssignableFrom(GetType(Data.DbFieldNumeric)) Then Exit Property
+            If DB Is Nothing OrElse Not GetType(Data.DbFieldNumeric).IsAssignableFrom(DB.FieldCollection(value).GetType) Then Exit Property
             Decimales = DirectCast(DB.FieldCollection(value), Data.DbFieldNumeric).Decimals
         End Set
     End Property
