@@ -323,9 +323,7 @@ Public Class FactEmi
             L.Add(value, _CausaExencion, _CausaExencionSpecified)
             If TipoDesglose = TiposDesglose.SinDesglose Then
                 If TipoSin.Sujeta Is Nothing Then TipoSin.Sujeta = New SujetaType
-                If TipoSin.Sujeta.Exenta Is Nothing Then
-                    TipoSin.Sujeta.Exenta = L.ToArrayExenta
-                End If
+                TipoSin.Sujeta.Exenta = L.ToArrayExenta
 
             ElseIf TipoDesglose = TiposDesglose.Exportacion_Bienes Then
                 If TipoCon.Entrega Is Nothing Then TipoCon.Entrega = New TipoSinDesgloseType
@@ -335,9 +333,7 @@ Public Class FactEmi
             ElseIf TipoDesglose = TiposDesglose.Exportacion_Servicios Then
                 If TipoCon.PrestacionServicios Is Nothing Then TipoCon.PrestacionServicios = New TipoSinDesglosePrestacionType
                 If TipoCon.PrestacionServicios.Sujeta Is Nothing Then TipoCon.PrestacionServicios.Sujeta = New SujetaPrestacionType
-                If TipoCon.PrestacionServicios.Sujeta.Exenta Is Nothing Then
-                    TipoCon.PrestacionServicios.Sujeta.Exenta = L.ToArrayExenta
-                End If
+                TipoCon.PrestacionServicios.Sujeta.Exenta = L.ToArrayExenta
             End If
         End Set
     End Property
@@ -730,6 +726,7 @@ Public Class FactEmi
             Using MS As New IO.MemoryStream
                 Using Sha1 As New System.Security.Cryptography.SHA256Managed
                     Dim L As New XmlSerializerNamespaces()
+                    Dim Contraparte = Factura.FacturaExpedida.Contraparte
                     Dim Registro = Compile()
 
                     ' The prefix names and namespace URIs are part of the hashed XML. Changing
@@ -739,6 +736,7 @@ Public Class FactEmi
                     Dim Serializer As New XmlSerializer((GetType(LRfacturasEmitidasType)))
 
                     Serializer.Serialize(MS, Registro, L)
+                    Factura.FacturaExpedida.Contraparte = Contraparte
                     ' Rewind after serializing. Otherwise ComputeHash starts at the end of the
                     ' stream and hashes no bytes.
                     MS.Position = 0
