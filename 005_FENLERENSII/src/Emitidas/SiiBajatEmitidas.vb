@@ -217,6 +217,7 @@ Namespace Emitidas
             ' Shows a picker over the personal certificate store. Closing it without a choice
             ' returns Cancelled.
             Dim scollection As Security.Cryptography.X509Certificates.X509Certificate2Collection = Security.Cryptography.X509Certificates.X509Certificate2UI.SelectFromCollection(store.Certificates, "Test Certificate Select", "Select a certificate from the following list to get information on that certificate", Security.Cryptography.X509Certificates.X509SelectionFlag.SingleSelection)
+            store.Close()
             If scollection.Count = 0 Then
                 Return Respuesta.Cancelled
             Else
@@ -258,6 +259,16 @@ Namespace Emitidas
                 Ret = New Respuesta(Clnt.AnulacionLRFacturasEmitidas(Base), DctFra)
             Catch ex As Exception
                 Ret = New Respuesta(ex.Message)
+            Finally
+                If Clnt.State = ServiceModel.CommunicationState.Faulted Then
+                    Clnt.Abort()
+                Else
+                    Try
+                        Clnt.Close()
+                    Catch
+                        Clnt.Abort()
+                    End Try
+                End If
             End Try
             Return Ret
         End Function
