@@ -130,6 +130,7 @@ Namespace Emitidas
             Dim CertStore As New X509Store(StoreName.My)
             CertStore.Open(OpenFlags.ReadOnly)
             Dim certificados = X509Certificate2UI.SelectFromCollection(CertStore.Certificates, "Test Certificate Select", "Select a certificate from the following list to get information on that certificate", X509SelectionFlag.SingleSelection)
+            CertStore.Close()
 
             ' Nothing is compiled or sent when the dialog is closed without a choice.
             If certificados.Count = 0 Then
@@ -174,6 +175,12 @@ Namespace Emitidas
                 Return New Respuesta(Result, DctFra)
             Catch ex As Exception
                 Return New Respuesta(ex.Message)
+            Finally
+                Try
+                    Service.Close()
+                Catch
+                    Service.Abort()
+                End Try
             End Try
         End Function
 
