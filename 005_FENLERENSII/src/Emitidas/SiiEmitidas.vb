@@ -150,6 +150,7 @@ Namespace Emitidas
 			MyStore.Open(OpenFlags.ReadOnly)
 
 			Dim Certificates As X509Certificate2Collection = X509Certificate2UI.SelectFromCollection(MyStore.Certificates, "Test Certificate Select", "Select a certificate from the following list to get information on that certificate", X509SelectionFlag.SingleSelection)
+			MyStore.Close()
 			If Certificates.Count = 0 Then Return Respuesta.Cancelled()
 
 			Return Send(Certificates(0))
@@ -186,6 +187,12 @@ Namespace Emitidas
 				Return New Respuesta(Client.SuministroLRFacturasEmitidas(Base), DctFra)
 			Catch ex As Exception
 				Return New Respuesta(ex.Message)
+			Finally
+				Try
+					Client.Close()
+				Catch
+					Client.Abort()
+				End Try
 			End Try
 		End Function
 
