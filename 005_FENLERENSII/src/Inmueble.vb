@@ -2,7 +2,7 @@ Public Class Inmueble
     Friend I As New SumFactEmi.DatosInmuebleType
 
     Public Sub New()
-        Me.New(String.Empty, 0)
+        Me.New(String.Empty, 1)
     End Sub
 
     Public Sub New(ByVal ReferenciaCatastral As String, ByVal Situacion As Byte)
