@@ -227,7 +227,7 @@ Namespace Recibidas
                 If value <> 0 AndAlso Factura.FacturaRecibida.ImporteRectificacion Is Nothing Then
                     Factura.FacturaRecibida.ImporteRectificacion = New SumFactRecb.DesgloseRectificacionType
                 End If
-                Factura.FacturaRecibida.ImporteRectificacion.CuotaRecargoRectificado = Tools.Tools.ToString(value, 2)
+                If Factura.FacturaRecibida.ImporteRectificacion IsNot Nothing Then Factura.FacturaRecibida.ImporteRectificacion.CuotaRecargoRectificado = Tools.Tools.ToString(value, 2)
             End Set
         End Property
 
@@ -246,7 +246,7 @@ Namespace Recibidas
                 If value <> 0 AndAlso Factura.FacturaRecibida.ImporteRectificacion Is Nothing Then
                     Factura.FacturaRecibida.ImporteRectificacion = New SumFactRecb.DesgloseRectificacionType
                 End If
-                Factura.FacturaRecibida.ImporteRectificacion.CuotaRectificada = Tools.Tools.ToString(value, 2)
+                If Factura.FacturaRecibida.ImporteRectificacion IsNot Nothing Then Factura.FacturaRecibida.ImporteRectificacion.CuotaRectificada = Tools.Tools.ToString(value, 2)
             End Set
         End Property
 
@@ -265,7 +265,7 @@ Namespace Recibidas
                 If value <> 0 AndAlso Factura.FacturaRecibida.ImporteRectificacion Is Nothing Then
                     Factura.FacturaRecibida.ImporteRectificacion = New SumFactRecb.DesgloseRectificacionType
                 End If
-                Factura.FacturaRecibida.ImporteRectificacion.BaseRectificada = Tools.Tools.ToString(value, 2)
+                If Factura.FacturaRecibida.ImporteRectificacion IsNot Nothing Then Factura.FacturaRecibida.ImporteRectificacion.BaseRectificada = Tools.Tools.ToString(value, 2)
             End Set
         End Property
 
