@@ -136,8 +136,13 @@ Namespace Recibidas
 		''' </summary>
 		Public Function Send() As Respuesta
 			Dim MyStore As New X509Store(StoreName.My)
-			MyStore.Open(OpenFlags.ReadOnly)
-			Dim CertsSelected As X509Certificate2Collection = X509Certificate2UI.SelectFromCollection(MyStore.Certificates, "Test Certificate Select", "Select a certificate from the following list to get information on that certificate", X509SelectionFlag.SingleSelection)
+			Dim CertsSelected As X509Certificate2Collection
+			Try
+				MyStore.Open(OpenFlags.ReadOnly)
+				CertsSelected = X509Certificate2UI.SelectFromCollection(MyStore.Certificates, "Test Certificate Select", "Select a certificate from the following list to get information on that certificate", X509SelectionFlag.SingleSelection)
+			Finally
+				MyStore.Close()
+			End Try
 			If CertsSelected.Count = 0 Then
 				Return Respuesta.Cancelled()
 			End If
@@ -174,6 +179,12 @@ Namespace Recibidas
 				Return New Respuesta(Client.SuministroLRPagosRecibidas(Base), DctFra)
 			Catch ex As Exception
 				Return New Respuesta(ex.Message)
+			Finally
+				Try
+					If Client.State = CommunicationState.Faulted Then Client.Abort() Else Client.Close()
+				Catch
+					Client.Abort()
+				End Try
 			End Try
 		End Function
 
