@@ -122,6 +122,7 @@ Public Class SiiBajaBienesInv
         ' Shows a picker over the personal certificate store. Closing it without a choice
         ' returns Cancelled.
         Dim scollection As Security.Cryptography.X509Certificates.X509Certificate2Collection = Security.Cryptography.X509Certificates.X509Certificate2UI.SelectFromCollection(store.Certificates, "Test Certificate Select", "Select a certificate from the following list to get information on that certificate", Security.Cryptography.X509Certificates.X509SelectionFlag.SingleSelection)
+        store.Close()
         If scollection.Count = 0 Then
             Return Respuesta.Cancelled
         Else
@@ -162,6 +163,8 @@ Public Class SiiBajaBienesInv
             Ret = New Respuesta(Clnt.AnulacionLRBienesInversion(Base), DctFra)
         Catch ex As Exception
             Ret = New Respuesta(ex.Message)
+        Finally
+            Clnt.Abort()
         End Try
         Return Ret
     End Function
