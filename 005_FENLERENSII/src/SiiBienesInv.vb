@@ -165,6 +165,7 @@ Public Class SiiBienesInv
         xStore.Open(OpenFlags.ReadOnly)
 
         Dim xColl = X509Certificate2UI.SelectFromCollection(xStore.Certificates, "Test Certificate Select", "Select a certificate from the following list to get information on that certificate", X509SelectionFlag.SingleSelection)
+        xStore.Close()
         If xColl.Count = 0 Then
             Return Respuesta.Cancelled
         Else
@@ -211,6 +212,8 @@ Public Class SiiBienesInv
 
         Catch ex As Exception
             Return New Respuesta(ex.Message)
+        Finally
+            scli.Abort()
         End Try
     End Function
 
