@@ -305,6 +305,7 @@ Partial Public Class FrmPedidosClientes
                 Me.DgvArticulos.Rows(e.RowIndex).Cells(ClNombreVariante).Value = TVariantes.Nombre
                 ' The cell keeps the variant ID, not the name or barcode that was typed.
                 e.NewValue = TVariantes.ID
+                e.Handled = True
             End If
         End If
 
