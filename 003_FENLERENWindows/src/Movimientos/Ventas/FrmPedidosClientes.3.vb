@@ -317,8 +317,8 @@ Partial Public Class FrmPedidosClientes
                     AvoidCallStack = False
                     Using vReader As SqlClient.SqlDataReader = TArticulos.GetPmpDataGrid(vPmpReqs, False)
                         ' With no reader, the warehouse cells have already been changed, but
-                        ' costs, totals and stock info are not refreshed.
-                        If vReader Is Nothing Then Exit Sub
+                        ' costs, totals and stock info are not refreshed: the error is shown.
+                        If vReader Is Nothing Then Tools.ShowDbErrorMessage() : Exit Sub
 
                         While vReader.Read
                             ' SortIndex is the nLinea sent with each request, so every PMP

@@ -420,8 +420,8 @@ Namespace Movimientos.Ventas
                     ' Se comprueban los PMPs y se colocan
                     Using DrResult As SqlClient.SqlDataReader = TArticulos.GetPmpDataGrid(ld, False)
                         ' A Nothing reader leaves the costs unchanged and also skips the totals
-                        ' and stock refresh below.
-                        If DrResult Is Nothing Then Exit Sub
+                        ' and stock refresh below, after showing the error.
+                        If DrResult Is Nothing Then Tools.ShowDbErrorMessage() : Exit Sub
                         While DrResult.Read
                             DgvArticulos.Rows(DrResult("SortIndex")).Cells(CosteColumnIndex).Value = DrResult("PMP")
                         End While
