@@ -24,7 +24,7 @@ Namespace Movimientos.Compras
             Me.CldDescripción.SummaryCell.Value = FormatNumber(Stock, Preferences.CurrentEmpresa.DecimalesUnidades, True, False, True) & " Unidades en Stock"
 
             If Me.ClVariante.Visible Then
-                Dim StockVar As Decimal = TArticulos.GetStock(ArticuloID, CStr(DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value), CStr(DgvArticulos.Rows(RowIndex).Cells(ClVariante).Value))
+                Dim StockVar As Decimal = TArticulos.GetStock(ArticuloID, CStr(DgvArticulos.Rows(RowIndex).Cells(ClAlmacen).Value), CStr(DgvArticulos.Rows(RowIndex).Cells(ClIDVariante).Value))
                 Me.ClVariante.SummaryCell.Value = FormatNumber(StockVar, Preferences.CurrentEmpresa.DecimalesUnidades, True, False, True) & " Uds en Stock"
             End If
         End Sub
