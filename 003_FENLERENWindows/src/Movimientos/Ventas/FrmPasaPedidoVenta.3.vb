@@ -264,7 +264,7 @@ Partial Public Class FrmPasaPedidoVenta
                 .Item(CldCoste.ColumnIndex).Value = _
                     TArticulos.GetPMP(.Item(CldArticulo.ColumnIndex).Value,
                                       .Item(ClAlmacen.ColumnIndex).Value,
-                                      .Item(ClVariante.ColumnIndex).Value,
+                                      .Item(ClIDVariante.ColumnIndex).Value,
                                       .Item(ClUbicacion.ColumnIndex).Value,
                                       .Item(ClLote.ColumnIndex).Value,
                                       Nothing,
@@ -412,7 +412,7 @@ Partial Public Class FrmPasaPedidoVenta
         Dim ColUdsServir As Integer = CldUdsServir.ColumnIndex
         Dim ColPrecioCoste As Integer = CldCoste.ColumnIndex
         Dim ColArticulo As Integer = CldArticulo.ColumnIndex
-        Dim ColIdVariante As Integer = ClVariante.ColumnIndex
+        Dim ColIdVariante As Integer = ClIDVariante.ColumnIndex
         Dim ColAlmacen As Integer = ClAlmacen.ColumnIndex
         Dim ColUbicacion As Integer = ClUbicacion.ColumnIndex
         Dim ColLote As Integer = ClLote.ColumnIndex
@@ -549,7 +549,7 @@ Partial Public Class FrmPasaPedidoVenta
                 Dim ColAlmacen As Integer = ClAlmacen.ColumnIndex
                 Dim ColNombre As Integer = ClNombreAlmacen.ColumnIndex
                 Dim ColArticulo As Integer = CldArticulo.ColumnIndex
-                Dim ColVariante As Integer = ClVariante.ColumnIndex
+                Dim ColVariante As Integer = ClIDVariante.ColumnIndex
                 Dim ColPrecioCoste As Integer = CldCoste.ColumnIndex
                 Dim ColUbicacion As Integer = ClUbicacion.ColumnIndex
                 Dim ColLote As Integer = ClLote.ColumnIndex
