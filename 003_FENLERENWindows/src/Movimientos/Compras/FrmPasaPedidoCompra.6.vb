@@ -66,9 +66,9 @@ Namespace Movimientos.Compras
                 If Lines.Count <= 0 Then
                     Dim Msg As String = $"{vbCrLf}Artículo {Cd_Art} "
 
-                    If Variante IsNot String.Empty Then Msg += $"{vbCrLf}Variante {Variante}"
-                    If UdMedida IsNot String.Empty Then Msg += $"{vbCrLf}Unidad de medida {UdMedida}"
-                    If Lote IsNot String.Empty Then Msg += $"{vbCrLf}Lote {Lote}"
+                    If Not String.IsNullOrEmpty(Variante) Then Msg += $"{vbCrLf}Variante {Variante}"
+                    If Not String.IsNullOrEmpty(UdMedida) Then Msg += $"{vbCrLf}Unidad de medida {UdMedida}"
+                    If Not String.IsNullOrEmpty(Lote) Then Msg += $"{vbCrLf}Lote {Lote}"
 
                     ErrorProvider.SetIconPadding(TxtCodBar, (ErrorProvider.Icon.Width * -1) - 2)
                     ErrorProvider.SetError(TxtCodBar, $"No se ha encontrado el artículo en los pedidos:{Msg}")
