@@ -76,7 +76,12 @@ Namespace Movimientos.Compras
                     e.Cancel = True
                     Exit Sub
                 End If
-                For Each L In Lines
+                Dim LineRows As New List(Of DGVRow)
+                For Each Idx In Lines
+                    LineRows.Add(DgvArticulos.Rows(Idx))
+                Next
+                For Each LineRow In LineRows
+                    Dim L As Integer = LineRow.RowIndex
                     If Cantidad <= 0 Then Exit For
                     ' A row takes units while it still has pending units. A full row takes more only
                     ' when it already carries the scanned non-empty lot.
