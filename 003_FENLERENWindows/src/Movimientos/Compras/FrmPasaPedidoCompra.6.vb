@@ -99,7 +99,7 @@ Namespace Movimientos.Compras
                         ' Takes what fits in this row and carries the rest to the next matching row.
                         ' Example: pending 5, to serve 2, scan of 10 puts 3 here and carries 7.
                         If (DgvArticulos.Rows(0).Cells(CldUdsPendiente.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value) < Cantidad And
-                            (Lote <> DgvArticulos.Rows(0).Cells(ClLote.ColumnIndex).Value Or DgvArticulos.Rows(L).Cells(ClLote.ColumnIndex).Value = String.Empty) Then
+                            (Lote <> DgvArticulos.Rows(0).Cells(ClLote.ColumnIndex).Value Or DgvArticulos.Rows(0).Cells(ClLote.ColumnIndex).Value = String.Empty) Then
                             I += (DgvArticulos.Rows(0).Cells(CldUdsPendiente.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value)
                             Cantidad -= I
                         Else
