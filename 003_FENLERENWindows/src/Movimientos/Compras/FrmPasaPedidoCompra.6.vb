@@ -117,7 +117,9 @@ Namespace Movimientos.Compras
                                 DgvArticulos.Rows(0).Cells(CldUdsPedido.ColumnIndex).Value = DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value + I
                                 DgvArticulos.Rows(0).Cells(CldUdsPendiente.ColumnIndex).Value = DgvArticulos.Rows(0).Cells(CldUdsPedido.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServido.ColumnIndex).Value
                                 DgvArticulos.Rows(1).Cells(CldUdsPedido.ColumnIndex).Value -= DgvArticulos.Rows(1).Cells(CldUdsServir.ColumnIndex).Value + I
-                                DgvArticulos.Rows(1).Cells(CldUdsPendiente.ColumnIndex).Value = DgvArticulos.Rows(1).Cells(CldUdsPedido.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServido.ColumnIndex).Value
+                                DgvArticulos.Rows(1).Cells(CldUdsServir.ColumnIndex).Value = 0
+                                DgvArticulos.Rows(1).Cells(CldUdsServido.ColumnIndex).Value = 0
+                                DgvArticulos.Rows(1).Cells(CldUdsPendiente.ColumnIndex).Value = DgvArticulos.Rows(1).Cells(CldUdsPedido.ColumnIndex).Value - DgvArticulos.Rows(1).Cells(CldUdsServido.ColumnIndex).Value
                             End If
                             DgvArticulos.Rows(0).Cells(ClLote.ColumnIndex).Value = Lote
                         End If
