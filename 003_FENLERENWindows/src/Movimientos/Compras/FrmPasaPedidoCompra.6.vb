@@ -80,6 +80,7 @@ Namespace Movimientos.Compras
                 For Each Idx In Lines
                     LineRows.Add(DgvArticulos.Rows(Idx))
                 Next
+                Dim Movida As Boolean = False
                 For Each LineRow In LineRows
                     Dim L As Integer = LineRow.RowIndex
                     If Cantidad <= 0 Then Exit For
@@ -92,6 +93,7 @@ Namespace Movimientos.Compras
                         DgvArticulos.Rows.Insert(0, DgvArticulos.Rows(L).Clone)
                         DgvArticulos.Rows.RemoveAt(L + 1)
                         DgvArticulos.EnsureVisible(0, 0)
+                        Movida = True
 
                         'Busco lugar para añadir la unidad a servir
                         Dim I As Decimal = 0
@@ -129,8 +131,9 @@ Namespace Movimientos.Compras
                 Next
 
                 ' Units left once every matching row is full go onto row 0, the last row moved to the
-                ' top, and are served beyond the pending amount.
-                If Cantidad > 0 Then DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value += Cantidad
+                ' top (or the first matching row when none was moved), and are served beyond the
+                ' pending amount.
+                If Cantidad > 0 Then DgvArticulos.Rows(If(Movida, 0, Lines(0))).Cells(CldUdsServir.ColumnIndex).Value += Cantidad
 
                 TxtCodBar.Text = String.Empty
                 ' The multiplier applies to one scan only.
