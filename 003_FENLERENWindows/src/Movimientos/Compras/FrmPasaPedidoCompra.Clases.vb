@@ -16,7 +16,7 @@ Partial Public Class FrmPasaPedidoCompra
         End Sub
 
         Public Sub AppendPedido(ByVal Pedido As String)
-            If Not Me.Text.Contains(Pedido) Then
+            If Array.IndexOf(Me.Pedidos, Pedido) < 0 Then
                 Me.Text += If(Me.Text = String.Empty, "", ", ") + Pedido
             End If
         End Sub
