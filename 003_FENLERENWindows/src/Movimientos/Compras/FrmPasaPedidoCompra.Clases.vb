@@ -23,7 +23,7 @@ Partial Public Class FrmPasaPedidoCompra
 
         Public ReadOnly Property Pedidos As String()
             Get
-                Return Me.Text.Split(", ")
+                Return Me.Text.Split(New String() {", "}, StringSplitOptions.None)
             End Get
         End Property
 
