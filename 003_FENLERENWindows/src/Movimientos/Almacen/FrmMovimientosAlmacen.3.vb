@@ -381,6 +381,7 @@ Partial Public Class FrmMovimientosAlmacen
             DgvArticulos.Rows(e.RowIndex).Cells(ClNombreVariante).Value = TVariantes.Nombre
             ' The cell keeps the variant ID, whichever lookup found it.
             e.NewValue = TVariantes.ID
+            e.Handled = True
         End If
     End Sub
 

@@ -561,6 +561,7 @@ Namespace Movimientos.Almacen
                 DgvArticulos.Rows(e.RowIndex).Cells(ClNombreVariante).Value = TVariantes.Nombre
                 ' The cell keeps the variant ID, whichever lookup found it.
                 e.NewValue = TVariantes.ID
+                e.Handled = True
             End If
         End Sub
 

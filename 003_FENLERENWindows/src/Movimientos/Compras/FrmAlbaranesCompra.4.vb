@@ -370,6 +370,7 @@ Partial Public Class FrmAlbaranesCompra
 
       DgvArticulos.Rows(e.RowIndex).Cells(ClNombreVariante).Value = TVariantes.Nombre
       e.NewValue = TVariantes.ID
+      e.Handled = True
 
     End If
 

@@ -193,6 +193,7 @@ Partial Public Class FrmDevolucionesCompra
 
       DgvArticulos.Rows(e.RowIndex).Cells(ClNombreVariante).Value = TVariantes.Nombre
       e.NewValue = TVariantes.ID
+      e.Handled = True
 
     End If
 

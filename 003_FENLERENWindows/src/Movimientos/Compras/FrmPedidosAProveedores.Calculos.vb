@@ -209,6 +209,7 @@ Partial Public Class FrmPedidosAProveedores
 
       DgvArticulos.Rows(e.RowIndex).Cells(ClNombreVariante).Value = TVariantes.Nombre
       e.NewValue = TVariantes.ID
+      e.Handled = True
 
     End If
 

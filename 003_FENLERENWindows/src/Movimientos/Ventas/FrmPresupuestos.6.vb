@@ -146,6 +146,7 @@ Partial Public Class FrmPresupuestos
                 DgvArticulos.Rows(e.RowIndex).Cells(ClNombreVariante).Value = TVariantes.Nombre
                 ' As with articles, the cell stores the variant ID, not the text typed.
                 e.NewValue = TVariantes.ID
+                e.Handled = True
             End If
         End If
     End Sub
