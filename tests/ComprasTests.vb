@@ -303,6 +303,27 @@ Public Class ComprasTests
     End Sub
 
     ''' <summary>
+    ''' Two orders of one supplier received together (LoadPedidos with both, CmdAll) go into one purchase delivery note
+    ''' that holds the lines of both.
+    ''' </summary>
+    <Fact>
+    Public Sub DosPedidosDeUnProveedorSeRecibenEnUnAlbaran()
+        Pedido("CPED000005")
+        Pedido("CPED000006")
+        Avisos.Clear()
+        Dim F = Programa.AbreVentana("MnuRecibirPedidos")
+        Assert.True(CBool(F.GetType.GetMethod("LoadPedidos").Invoke(F, New Object() {New String() {"CPED000005", "CPED000006"}})), String.Join(" | ", Avisos))
+        Boton(F, "CmdAll").PerformClick()
+        Boton(F, "CmdFinalizar").PerformClick()
+        Application.DoEvents()
+        Assert.True(Avisos.Count = 0, String.Join(" | ", Avisos))
+        Programa.Cierra(Application.OpenForms.OfType(Of FENLEREN.Windows.Movimientos.Compras.FrmAlbaranesCompra).Last)
+        Dim Albaran = Function(Id As String) CStr(Valor("SELECT MAX(Albaran) FROM {0}.LineasAlbaranesCompra WHERE NumPedido = '" & Id & "'"))
+        Assert.False(String.IsNullOrEmpty(Albaran("CPED000005")))
+        Assert.Equal(Albaran("CPED000005"), Albaran("CPED000006"))
+    End Sub
+
+    ''' <summary>
     ''' A document filled in the window the menu item opens: its code, the header fields in order, then each line's
     ''' cells; saved with the window's Save. Gives the program's messages shown on the way.
     ''' </summary>
