@@ -265,6 +265,42 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>
+    ''' An order served in full (CmdAll) and then one more V0002 scanned in Servir Pedidos: the extra unit goes to the
+    ''' V0002 line, the only line of that article, and the note holds V0001 x 2 and V0002 x 4.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaUnidadDeMasLeidaSeSumaASuArticulo()
+        Dim Pedido = PedidoDePrueba("0000090006")
+        Dim F = AbreVentana("MnuServirPedidos")
+        Dim Msgs As New List(Of String)
+        Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+        Try
+            ConMensajes(Sub()
+                            Dim L = Campo(Of Pribeza.WinForms.ListView)(F, "LstPedidos")
+                            Dim Ids = Enumerable.Range(0, L.VirtualListSize).Select(Function(i) L.GetVirtualItem(i).Text.Trim).ToList
+                            Assert.True(L.SetVirtualItemCheck(Ids.IndexOf(Pedido), True))
+                            L.OnVirtualCheckChanged(EventArgs.Empty)
+                            Pulsa(F, "CmdSiguiente")
+                            Pulsa(F, "CmdAll")
+                            ' The scan box keeps the focus for the next code: it always cancels its own validation.
+                            Assert.False(Valida(Ctl(Of Control)(F, "TxtCodBar"), "V0002"))
+                            Pulsa(F, "CmdFinalizar")
+                        End Sub, Msgs)
+            Dim Alb = CStr(Sql("SELECT MAX(Albaran) FROM {E}.LineasAlbaranesVenta WHERE NumPedido = @p0", Pedido))
+            Assert.False(String.IsNullOrEmpty(Alb), String.Join(" | ", Msgs))
+            Assert.Equal(2D, CDec(Sql("SELECT SUM(Unidades) FROM {E}.LineasAlbaranesVenta WHERE Albaran = @p0 AND Articulo = 'V0001'", Alb)))
+            Assert.Equal(4D, CDec(Sql("SELECT SUM(Unidades) FROM {E}.LineasAlbaranesVenta WHERE Albaran = @p0 AND Articulo = 'V0002'", Alb)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Antes).ToList
+                Cerrar(Fo)
+            Next
+            If Not F.IsDisposed Then Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A delivery note typed in FrmAlbaranesVenta (V0001 x 2 at 10, 21% VAT; V0002 x 3 at 5, 10% VAT) and invoiced from
     ''' the form (TsFacturar, DlgDatosFactura): stock leaves the warehouse, the note is charged in cash (CmdCobrar), the invoice takes the note's totals
     ''' (35 + 4,20 + 1,50 = 40,70) and opens in FrmFacturasVenta. The invoice is in the issued-invoice register (issue 28):
