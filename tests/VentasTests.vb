@@ -183,6 +183,48 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>
+    ''' In a company that manages variants, a variant typed by its name on an order line (FrmPedidosClientes) is taken:
+    ''' the cell keeps the variant's code and the line shows its name.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaVarianteEscritaPorSuNombreQuedaEnLaLineaDelPedido()
+        CreaMaestros()
+        Dim Empresa = GlobalCompoments.Preferences.CurrentEmpresa
+        Empresa.GestionaVariantes = True
+        Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+        Using Va As New Maestros.Articulos.Variantes
+            Va.Clear()
+            Va.ID = "V901"
+            Va.Item("Articulo") = "V0001"
+            Va.Item("Nombre") = "AZUL VENTAS"
+            Assert.True(Va.Update(), Va.ICONN.LastErrorMsg?.Message)
+        End Using
+        Dim F As Form = Nothing
+        Dim Msgs As New List(Of String)
+        Try
+            F = AbreVentana("MnuPedidosDeCliente")
+            Dim DF = DirectCast(F, DataForm)
+            ConMensajes(Sub()
+                            Escribe(F, DF.IDTextBox.Name, "")
+                            Escribe(F, "TxtCliente", "V00001")
+                            Escribe(F, "TxtAlmacen", "01")
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Assert.True(Celda(G, 0, "ClArticulo", "V0001"))
+                            Assert.True(Celda(G, 0, "ClVariante", "AZUL VENTAS"))
+                            Assert.Equal("V901", CStr(G.Rows(0).Cells(Col(G, "ClVariante")).Value).Trim)
+                            Assert.Equal("AZUL VENTAS", CStr(G.Rows(0).Cells(Col(G, "ClNombreVariante")).Value).Trim)
+                        End Sub, Msgs)
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            If F IsNot Nothing Then Cerrar(F)
+            Empresa.GestionaVariantes = False
+            Empresa.Update()
+            Sql("DELETE FROM {E}.Variantes WHERE Articulo = 'V0001' AND ID = 'V901'")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A delivery note typed in FrmAlbaranesVenta whose last typed cell is the second line's article code, still in edit
     ''' when Guardar is pressed, saves with "Cambios guardados" and both lines (issue 37: the code's lookup ran inside the
     ''' save's transaction and failed, and nothing was saved).
