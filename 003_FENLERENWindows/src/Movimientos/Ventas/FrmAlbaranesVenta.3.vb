@@ -83,7 +83,7 @@ Namespace Movimientos.Ventas
 
                 ' Terminados de recorrer los artículos, hay que ver si hay mezcolanza con portes
                 If DebeGenerarFactura IsNot Nothing Then
-                    If Not DebeGenerarFactura Then
+                    If DebeGenerarFactura.Value Then
                         ' Same index-to-enum rule as the VAT regime: the combo order must match
                         ' TiposDePortes.
                         Dim ValorPortes As TiposDePortes = CType(CmbTipoPortes.SelectedIndex, TiposDePortes)
