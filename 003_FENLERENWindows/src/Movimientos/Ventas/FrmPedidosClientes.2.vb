@@ -129,7 +129,7 @@ Partial Public Class FrmPedidosClientes
             'Comprobar que los portes (si tienen) que no sean servicios
             If ControlaStock IsNot Nothing Then
                 'Si se ha detectado algún bien en el pedido
-                If Not ControlaStock.Value Then
+                If ControlaStock.Value Then
                     ' (Advertencia) Comprobar si queda algún servicio (portes) mezclado con bienes
                     Dim tPort As TiposDePortes = CType(Me.CmbTipoPortes.SelectedIndex, TiposDePortes)
                     ' If the freight value is empty the comparison gives Nothing, so the test
