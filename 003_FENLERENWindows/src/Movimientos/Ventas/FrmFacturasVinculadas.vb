@@ -188,8 +188,8 @@ Namespace Movimientos.Ventas
 
                 Next
 
-                'If are services, check if j has portes and if they are charged.
-                If (controla_stoks.HasValue AndAlso Not controla_stoks.Value) Then
+                'If are goods, check if j has portes and if they are charged.
+                If (controla_stoks.HasValue AndAlso controla_stoks.Value) Then
 
                     ' The combo index is cast to TiposDePortes, so the order of the items in
                     ' CmbTipoPortes must match the enum.
