@@ -333,7 +333,7 @@ Namespace Movimientos.Ventas
                 If Preferences.CurrentEmpresa.ColoreaPreciosManuales Then
 
                     If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, ClVariante.ColumnIndex,
-                                             ClUndMedida.ColumnIndex) OrElse
+                                             ClUndMedida.ColumnIndex, ClPrecio.ColumnIndex) OrElse
                         (Preferences.CurrentEmpresa.PrecioPorCantidad AndAlso
                          e.ColumnIndex = ClUds.ColumnIndex) Then
 

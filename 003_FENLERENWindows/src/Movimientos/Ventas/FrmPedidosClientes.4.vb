@@ -234,7 +234,7 @@ Partial Public Class FrmPedidosClientes
             If Preferences.CurrentEmpresa.ColoreaPreciosManuales Then
                 ' The price turns red when it differs from the article's base price and returns to
                 ' the default colour when it matches.
-                If e.ColumnIndex.IsOneOf({clArticulo.ColumnIndex, clVariante.ColumnIndex, clUndMedida.ColumnIndex}) _
+                If e.ColumnIndex.IsOneOf({clArticulo.ColumnIndex, clVariante.ColumnIndex, clUndMedida.ColumnIndex, clPrecio.ColumnIndex}) _
                 OrElse (Preferences.CurrentEmpresa.PrecioPorCantidad AndAlso e.ColumnIndex = clUds.ColumnIndex) Then
                     Dim precioDefecto As Decimal = TArticulos.GetPreciosBase(.Item(clArticulo).DataValue)
                     .Item(clPrecio).Style.ForeColor = If(precioDefecto = .Item(clPrecio).DataValue, Color.Empty, Color.Red)

@@ -351,7 +351,7 @@ Partial Public Class FrmPresupuestos
             ' The price turns red when it differs from the article's base price, and the colour is
             ' cleared when they match.
             If Data.GlobalCompoments.Preferences.CurrentEmpresa.ColoreaPreciosManuales Then
-                If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, ClVariante.ColumnIndex, ClUndMedida.ColumnIndex) _
+                If e.ColumnIndex.IsOneOf(ClArticulo.ColumnIndex, ClVariante.ColumnIndex, ClUndMedida.ColumnIndex, ClPrecio.ColumnIndex) _
                 OrElse (Data.GlobalCompoments.Preferences.CurrentEmpresa.PrecioPorCantidad AndAlso e.ColumnIndex = ClUds.ColumnIndex) Then
                     Dim vPrecioSugerido As Decimal = TArticulos.GetPreciosBase(.Item(ClArticulo).DataValue)
 
