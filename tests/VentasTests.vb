@@ -256,6 +256,52 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>
+    ''' Two IVA10 delivery notes of V00001 with a carriage charge of 5 of type "Pagados y Cargados" (a service): the one of
+    ''' goods (V0001, stock-controlled) is refused as goods mixed with carriage; the one of a service (V0009, no stock
+    ''' control) saves.
+    ''' </summary>
+    <Fact>
+    Public Sub UnAlbaranIva10DeBienesConPortesSeRechazaYUnoDeServiciosSeGraba()
+        CreaMaestros()
+        Using Art As New Maestros.Articulos.Articulos
+            If Not Art.Read("V0009") OrElse Not Art.Found Then
+                Art.Clear()
+                Art.ID = "V0009"
+                Art.Item("Nombre") = "SERVICIO VENTAS"
+                Art.Item("IVA") = "01"
+                Art.Item("UndMedida") = "01"
+                Art.Item("UndMedidaVenta") = "01"
+                Art.Item("UndMedidaCompra") = "01"
+                Art.Item("NoControlStock") = True
+                Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        For Each Caso In {({"V0001", "No"}), ({"V0009", "Sí"})}
+            Dim F = AbreVentana("MnuAlbaranesVenta")
+            Dim DF = DirectCast(F, DataForm)
+            Try
+                Dim Msgs = ConMensajes(Sub()
+                                           Escribe(F, DF.IDTextBox.Name, "")
+                                           Escribe(F, "TxtCliente", "V00001")
+                                           Escribe(F, "TxtAlmacen", "01")
+                                           Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbRegimenIva").SelectedIndex = CInt(FENLEREN.Data.Maestros.Clientes.RegimenesDeIva.IVA10)
+                                           Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbTipoPortes").SelectedIndex = CInt(Movimientos.Almacen.TiposDePortes.Servicio)
+                                           Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtPortes").Value = 5D
+                                           Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                                           Celda(G, 0, "ClArticulo", Caso(0))
+                                           Celda(G, 0, "ClUds", 1D)
+                                           Pulsa(F, "CmdSave")
+                                       End Sub)
+                Dim Rechazado = Msgs.Any(Function(M) M.Contains("mezclando bienes con portes"))
+                Assert.True(Rechazado = (Caso(1) = "No"), Caso(0) & ": " & String.Join(" | ", Msgs))
+                Assert.Equal(Caso(1) = "Sí", Msgs.Contains("Cambios guardados: Los cambios se han guardado con éxito."))
+            Finally
+                Cerrar(F)
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Issue 38: Servir Pedidos opens listing the pending orders, the one with no branch nor salesperson among them; that
     ''' one, checked in the list (Siguiente), is served in part.
     ''' </summary>
