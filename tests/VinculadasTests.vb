@@ -163,4 +163,74 @@ Public Class VinculadasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A delivery note of K00001 (K0001 x 2 at 10) imported into a new linked invoice (TsImportFromAlbaran, its search,
+    ''' header kept): the imported line's units then typed as 3 give the line an amount of 30.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaLineaImportadaDeUnAlbaranSeRecalculaAlCambiarSusUnidades()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        ClienteYArticulo()
+        VentanaPrincipal()
+        Using Alb As New Movimientos.Almacen.AlbaranesVenta, Lin As New Movimientos.Almacen.LineasAlbaranesVenta
+            If Not Alb.Read("KA00000001") OrElse Not Alb.Found Then
+                Alb.Clear()
+                Alb.ID = "KA00000001"
+                Alb.Item("Fecha") = Today
+                Alb.Item("Almacen") = "01"
+                Alb.Item("Cliente") = "K00001"
+                Alb.Item("ClNombre") = "CLIENTE VINCULADAS"
+                Alb.Item("FPago") = "001"
+                Alb.Item("Tarifa") = "01"
+                Alb.Item("Vendedor") = "001"
+                Assert.True(Alb.Update(), Alb.ICONN.LastErrorMsg?.Message)
+                Lin.Clear()
+                Lin.ID = "KL00000001"
+                Lin.Item("Albaran") = "KA00000001"
+                Lin.Item("Articulo") = "K0001"
+                Lin.Item("Almacen") = "01"
+                Lin.Item("UndMedida") = "01"
+                Lin.Item("Unidades") = 2
+                Lin.Item("Precio") = 10
+                Lin.Item("Importe") = 20
+                Lin.Item("IVA") = "01"
+                Assert.True(Lin.Update(), Lin.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Dim F = AbreVentana("MnuFacturasVinculadas")
+        Dim DF = DirectCast(F, DataForm)
+        Dim Msgs As New List(Of String)
+        Try
+            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+            ConMensajes(Sub()
+                            Assert.True(Valida(DF.IDTextBox, ""))
+                            Assert.True(Valida(Ctl(Of Control)(F, "TxtCliente"), "K00001"))
+                            Pulsa(F, "TsImportFromAlbaran")
+                        End Sub, Msgs, AddressOf AlbaranK, "No")
+            Assert.Equal("K0001", CStr(G.Rows(0).Cells(Col(G, "ClArticulo")).Value).Trim)
+            ConMensajes(Sub() Celda(G, 0, "ClUds", 3D), Msgs)
+            Assert.Equal(30D, CDec(G.Rows(0).Cells(Col(G, "ClImporte")).Value))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            DF.Modified = False
+            ConMensajes(Sub() Cierra(F))
+        End Try
+    End Sub
+
+    ''' <summary>Answers the search of delivery notes: searches and chooses KA00000001.</summary>
+    Private Shared Function AlbaranK(Fo As Form) As Boolean
+        If Fo.GetType.Name <> "SearchWindow" Then Return False
+        Todos(Fo).OfType(Of Button).First(Function(b) b.Name = "CmdClear").PerformClick()
+        Todos(Fo).OfType(Of Button).First(Function(b) b.Name = "CmdBuscar").PerformClick()
+        Dim Lista = Todos(Fo).OfType(Of System.Windows.Forms.ListView).First
+        Dim It = Lista.Items.Cast(Of ListViewItem).FirstOrDefault(Function(x) x.Text.Trim = "KA00000001")
+        If It Is Nothing Then Return False
+        ' The window is kept between searches: a row chosen before stays selected unless cleared.
+        Lista.SelectedItems.Clear()
+        It.Selected = True
+        Todos(Fo).OfType(Of Button).First(Function(b) b.Name = "CmdOk").PerformClick()
+        Return True
+    End Function
+
 End Class
