@@ -106,6 +106,32 @@ Public Class DataTableTests
     End Sub
 
     <Fact>
+    Public Sub UnRegistroConOtroCodigoSeGrabaConElCodigoNuevo()
+        BaseDeDatos.BaseConectada()
+        Using Nuevo As New MainTables.Usuarios
+            Nuevo.Clear()
+            Nuevo.ID = "RENOMBRA1"
+            Nuevo.Item("Nombre") = "Antes"
+            Assert.True(Nuevo.Update(), Nuevo.ICONN.LastErrorMsg?.Message)
+        End Using
+        Using Leido As New MainTables.Usuarios
+            Assert.True(Leido.Read("RENOMBRA1"))
+            Leido.ID = "RENOMBRA2"
+            Leido.Item("Nombre") = "Despues"
+            Assert.True(Leido.Update(), Leido.ICONN.LastErrorMsg?.Message)
+            Assert.Equal("RENOMBRA2", Leido.ID)
+        End Using
+        Using Leido As New MainTables.Usuarios
+            Assert.True(Leido.Read("RENOMBRA1"))
+            Assert.False(Leido.Found)
+            Assert.True(Leido.Read("RENOMBRA2"))
+            Assert.True(Leido.Found)
+            Assert.Equal("Despues", Leido.Item("Nombre"))
+            Assert.True(Leido.Delete())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnaTransaccionDeshechaNoDejaNada()
         BaseDeDatos.BaseConectada()
         Using Nuevo As New MainTables.Usuarios
