@@ -132,6 +132,41 @@ Public Class DataTableTests
     End Sub
 
     <Fact>
+    Public Sub UnFalloTrasUnPuntoDeGuardadoSoloDeshaceLoPosterior()
+        BaseDeDatos.BaseConectada()
+        Using Nuevo As New MainTables.Usuarios
+            Nuevo.Clear()
+            Nuevo.ID = "PUNTO1"
+            Nuevo.Item("Nombre") = "Punto"
+            Assert.True(Nuevo.Update(), Nuevo.ICONN.LastErrorMsg?.Message)
+        End Using
+        Using Leido As New MainTables.Usuarios, Otro As New MainTables.Usuarios, Previo As New MainTables.Usuarios
+            Assert.True(Leido.Read("PUNTO1"))
+            Assert.True(Otro.Read("PUNTO1"))
+            Otro.Item("Nombre") = "Otro antes"
+            Assert.True(Otro.Update())
+            ' As FrmSII does: work before the save point stays when a later save in the same transaction fails.
+            Dim Tr = CType(Leido.ICONN.NewTransaction, System.Data.SqlClient.SqlTransaction)
+            Previo.Clear()
+            Previo.ID = "PUNTO2"
+            Previo.Item("Nombre") = "Antes del punto"
+            Assert.True(Previo.Update(Tr), Previo.ICONN.LastErrorMsg?.Message)
+            Tr.Save("Punto")
+            Leido.Item("Nombre") = "Tarde"
+            Assert.False(Leido.Update(Tr, "Punto"))
+            Tr.Commit()
+        End Using
+        Using Leido As New MainTables.Usuarios
+            Assert.True(Leido.Read("PUNTO2"))
+            Assert.True(Leido.Found)
+            Assert.True(Leido.Delete())
+            Assert.True(Leido.Read("PUNTO1"))
+            Assert.Equal("Otro antes", Leido.Item("Nombre"))
+            Assert.True(Leido.Delete())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnaTransaccionDeshechaNoDejaNada()
         BaseDeDatos.BaseConectada()
         Using Nuevo As New MainTables.Usuarios
