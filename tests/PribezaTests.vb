@@ -23,6 +23,9 @@ Public Class PribezaTests
         Assert.Equal("AC", id)
         id = "9Z"
         Assert.False(Pribeza.Data.DataTable.BuscaProx(id))
+        ' A code of nines has no next code of its length.
+        id = "999"
+        Assert.False(Pribeza.Data.DataTable.BuscaProx(id))
     End Sub
 
 End Class
