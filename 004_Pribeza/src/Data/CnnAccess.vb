@@ -457,7 +457,7 @@ Namespace Data
 
             ' OLE DB binds parameters by their position in the command, not by name, so they must
             ' be added in the order the placeholders appear.
-            Return New OleDbParameter(Name, Type) With {.Value = Value}
+            Return New OleDbParameter(Name, Value) With {.DbType = Type}
 
         End Function
 

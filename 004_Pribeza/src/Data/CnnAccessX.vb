@@ -319,7 +319,7 @@ Public Class CnnAccessX
     Public Overrides Function NewParameter(Type As DbType, Name As String, Value As Object) As DbParameter
         ' OleDb binds parameters by position, so they must be added in the order their
         ' placeholders appear in the command text.
-        Return New OleDbParameter(Name, Type) With {.Value = Value}
+        Return New OleDbParameter(Name, Value) With {.DbType = Type}
     End Function
 
     <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)>

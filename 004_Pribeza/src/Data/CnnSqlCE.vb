@@ -337,7 +337,7 @@ Public Class CnnSQLCE
 
 
     Public Overrides Function NewParameter(Type As DbType, Name As String, Value As Object) As DbParameter
-        Return New SqlCeParameter(Name, Type) With {.Value = Value}
+        Return New SqlCeParameter(Name, Value) With {.DbType = Type}
     End Function
 
     <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Advanced)>
