@@ -77,7 +77,7 @@ Public Class CnnMySql
             Return "''"
         Else
             If IncludeTime Then
-                Return "'" & Format([Date], "yyyy-MM-dd HH:mm:ss") & "'"
+                Return "'" & [Date].Value.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
             Else
                 Return "'" & Format([Date], "yyyy-MM-dd") & "'"
             End If

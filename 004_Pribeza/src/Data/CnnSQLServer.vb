@@ -137,7 +137,7 @@ Namespace Data
 			If Not [Date].HasValue Then Return "NULL"
 			' yyyyMMdd is read the same way by SQL Server whatever the session language or date
 			' format. A missing date becomes the unquoted NULL literal.
-			Return CStr(IIf(IncludeTime, "'" & Format([Date], "yyyyMMdd HH:mm:ss") & "'", "'" & Format([Date], "yyyyMMdd") & "'"))
+			Return CStr(IIf(IncludeTime, "'" & [Date].Value.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'", "'" & Format([Date], "yyyyMMdd") & "'"))
 		End Function
 		Public Overrides Sub LockTable(Cmd As DbCommand, TableName As String)
 			' TableName is inserted as written, so a name needing brackets must come already

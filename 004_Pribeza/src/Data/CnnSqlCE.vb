@@ -72,9 +72,9 @@ Public Class CnnSQLCE
         If [Date] Is Nothing Then
             Return "NULL"
         ElseIf IncludeTime Then
-            ' The quoted literal uses the unseparated 'yyyyMMdd' form; ':' in the pattern is the
-            ' current culture's time separator.
-            Return "'" & Format([Date], "yyyyMMdd HH:mm:ss") & "'"
+            ' The quoted literal uses the unseparated 'yyyyMMdd' form; the invariant culture keeps
+            ' ':' as the time separator.
+            Return "'" & [Date].Value.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
         Else
             Return "'" & Format([Date], "yyyyMMdd") & "'"
         End If

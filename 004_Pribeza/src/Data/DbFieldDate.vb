@@ -79,7 +79,7 @@ Namespace Data
             If IncludeTime Then
                 ' Uses an unseparated year-month-day form, adding hours, minutes and seconds only
                 ' when IncludeTime is set.
-                Return "'" & Format(Fecha, "yyyyMMdd HH:mm:ss") & "'"
+                Return "'" & Fecha.Value.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
             Else
                 Return "'" & Format(Fecha, "yyyyMMdd") & "'"
             End If
