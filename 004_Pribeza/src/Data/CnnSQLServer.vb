@@ -262,14 +262,15 @@ Namespace Data
 			If Not Transaction Is Nothing Then Cmd.Transaction = Transaction
 			Try
 				Cmd.CommandText = "Select Name from sys.tables"
-				Dim Reader As DbDataReader = Cmd.ExecuteReader
-				Do While Reader.Read
-					Tables.Add(CType(Reader("Name"), String))
-				Loop
-				Reader.Close()
+				Using Reader As DbDataReader = Cmd.ExecuteReader
+					Do While Reader.Read
+						Tables.Add(CType(Reader("Name"), String))
+					Loop
+				End Using
 				Cmd.Dispose()
 				Return Tables
 			Catch ex As Exception
+				Cmd.Dispose()
 				' On error, the caller's transaction is rolled back completely. Nothing is
 				' returned, as opposed to an empty collection when there are no tables.
 				If Not Transaction Is Nothing AndAlso Not Transaction.Connection Is Nothing Then Transaction.Rollback()
@@ -298,14 +299,15 @@ Namespace Data
 				' parameters are added to this command right after.
 				Cmd.CommandText = "Select Name from sys.tables WHERE " & FilroSQL.ToSQLClausule(Me, ParamsDic, ParamsList)
 				Cmd.Parameters.AddRange(ParamsList.ToArray)
-				Dim Reader As DbDataReader = Cmd.ExecuteReader
-				Do While Reader.Read
-					Tables.Add(CType(Reader("Name"), String))
-				Loop
-				Reader.Close()
+				Using Reader As DbDataReader = Cmd.ExecuteReader
+					Do While Reader.Read
+						Tables.Add(CType(Reader("Name"), String))
+					Loop
+				End Using
 				Cmd.Dispose()
 				Return Tables
 			Catch ex As Exception
+				Cmd.Dispose()
 				If Not Transaction Is Nothing AndAlso Not Transaction.Connection Is Nothing Then Transaction.Rollback()
 				Me.LastErrorMsg = ex
 				Return Nothing
