@@ -111,9 +111,9 @@ Public MustInherit Class IConn
         CMD.ExecuteNonQuery()
     End Sub
     Public Sub AlterColumn(ByVal TableName As String, ByVal Column As FieldDescription)
-        Dim Cmd As DbCommand = NewCommand()
-        AlterColumn(Cmd, TableName, Column)
-        Cmd.Dispose()
+        Using Cmd As DbCommand = NewCommand()
+            AlterColumn(Cmd, TableName, Column)
+        End Using
     End Sub
 
     ''' <summary>
@@ -144,9 +144,9 @@ Public MustInherit Class IConn
         End Using
     End Sub
     Public Sub CreateTable(ByVal TableName As String, ByVal TableDefinition As Collection(Of FieldDescription))
-        Dim Cmd As DbCommand = NewCommand()
-        CreateTable(Cmd, TableName, TableDefinition, 0)
-        Cmd.Dispose()
+        Using Cmd As DbCommand = NewCommand()
+            CreateTable(Cmd, TableName, TableDefinition, 0)
+        End Using
     End Sub
 
     ''' <summary>
