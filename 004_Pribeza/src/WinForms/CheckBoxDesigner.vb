@@ -123,7 +123,7 @@ Friend Class CheckBoxDesigner : Inherits Windows.Forms.Design.ControlDesigner
             End Get
             Set(ByVal value As Boolean)
                 If value = Me.Dock Then Return
-                Dim TransactionString As String = Format("CheckBox{0}DockingTransactionString", IIf(value, "Enable", "Disable"))
+                Dim TransactionString As String = String.Format("CheckBox{0}DockingTransactionString", IIf(value, "Enable", "Disable"))
                 ' Unchecking sets None, not whatever style was set before Fill.
                 SetProperty("Dock", TransactionString, IIf(value, Windows.Forms.DockStyle.Fill, Windows.Forms.DockStyle.None))
             End Set

@@ -379,7 +379,7 @@ Namespace WinForms
                     ' Setting the current value does nothing, so no empty transaction is created.
                     ' The other setters below follow the same rule.
                     If value <> Me.AllowUserToAddRows Then
-                        Dim transactionName As String = Format("DGV{0}AddingTransactionString", CType(IIf(value, "Enable", "Diable"), String))
+                        Dim transactionName As String = String.Format("DGV{0}AddingTransactionString", CType(IIf(value, "Enable", "Diable"), String))
                         SetProperty("AllowUserToAddRows", transactionName, value)
                     End If
                 End Set
@@ -391,7 +391,7 @@ Namespace WinForms
                 End Get
                 Set(ByVal value As Boolean)
                     If value <> Me.AllowUserToDeleteRows Then
-                        Dim transactionName As String = Format("DGV{0}DeletingTransactionString", CType(IIf(value, "Enable", "Diable"), String))
+                        Dim transactionName As String = String.Format("DGV{0}DeletingTransactionString", CType(IIf(value, "Enable", "Diable"), String))
                         SetProperty("AllowUserToDeleteRows", transactionName, value)
                     End If
                 End Set
@@ -403,7 +403,7 @@ Namespace WinForms
                 End Get
                 Set(ByVal value As Boolean)
                     If value <> Me.AllowUserToSort Then
-                        Dim transactionName As String = Format("DGV{0}SortingTransactionString", CType(IIf(value, "Enable", "Diable"), String))
+                        Dim transactionName As String = String.Format("DGV{0}SortingTransactionString", CType(IIf(value, "Enable", "Diable"), String))
                         SetProperty("AllowUserToSort", transactionName, value)
                     End If
                 End Set
@@ -415,7 +415,7 @@ Namespace WinForms
                 End Get
                 Set(ByVal value As Boolean)
                     If value <> Me.AllowUserToResizeColumns Then
-                        Dim transactionName As String = Format("DGV{0}ResizingTransactionString", CType(IIf(value, "Enable", "Diable"), String))
+                        Dim transactionName As String = String.Format("DGV{0}ResizingTransactionString", CType(IIf(value, "Enable", "Diable"), String))
                         SetProperty("AllowUserToResizeColumns", transactionName, value)
                     End If
                 End Set
@@ -432,7 +432,7 @@ Namespace WinForms
                 End Get
                 Set(ByVal value As Boolean)
                     If value <> Me.Dock Then
-                        Dim transactionName As String = Format("DGV{0}DockingTransactionString", CType(IIf(value, "Enable", "Diable"), String))
+                        Dim transactionName As String = String.Format("DGV{0}DockingTransactionString", CType(IIf(value, "Enable", "Diable"), String))
                         SetProperty("Dock", transactionName, IIf(value, DockStyle.Fill, DockStyle.None))
                     End If
                 End Set

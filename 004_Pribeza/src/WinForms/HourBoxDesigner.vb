@@ -153,7 +153,7 @@ Friend Class HourBoxDesigner : Inherits Windows.Forms.Design.ControlDesigner
             End Get
             Set(ByVal value As Boolean)
                 If value = Me.Dock Then Return
-                Dim TransactionString As String = Format("HourBox{0}DockingTransactionString", IIf(value, "Enable", "Disable"))
+                Dim TransactionString As String = String.Format("HourBox{0}DockingTransactionString", IIf(value, "Enable", "Disable"))
                 ' Checking sets Fill; unchecking sets None.
                 SetProperty("Dock", TransactionString, IIf(value, Windows.Forms.DockStyle.Fill, Windows.Forms.DockStyle.None))
             End Set
@@ -164,7 +164,7 @@ Friend Class HourBoxDesigner : Inherits Windows.Forms.Design.ControlDesigner
             End Get
             Set(ByVal value As Boolean)
                 If value = Me.Required Then Return
-                Dim TransactionString As String = Format("HourBox{0}RequiredTransactionString", IIf(value, "Enable", "Disable"))
+                Dim TransactionString As String = String.Format("HourBox{0}RequiredTransactionString", IIf(value, "Enable", "Disable"))
                 ' The panel's Required maps to the control's IsRequired property, so this string
                 ' must track the control's property name.
                 SetProperty("IsRequired", TransactionString, value)

@@ -224,7 +224,7 @@ Namespace WinForms
                 Set(ByVal value As Boolean)
                     ' No transaction is opened when the state does not change.
                     If (value <> Me.Dock) Then
-                        Dim TransactionText As String = Format("RadioBoxGroup{0}DockingTransactionString", CStr(IIf(value, "Enable", "Disable")))
+                        Dim TransactionText As String = String.Format("RadioBoxGroup{0}DockingTransactionString", CStr(IIf(value, "Enable", "Disable")))
                         Me.SetProperty("Dock", TransactionText, IIf(value, System.Windows.Forms.DockStyle.Fill, System.Windows.Forms.DockStyle.None))
                     End If
                 End Set
