@@ -52,7 +52,7 @@ Namespace WinForms
         ''' <summary>Indica el color de fondo que mostrará el 
         ''' control se encuentre seleccionado por el usuario
         ''' </summary>
-        <DefaultValue("Azure")> _
+        <DefaultValue(GetType(Color), "Azure")> _
         <Description("Indica el color de fondo que mostrará el control se encuentre seleccionado por el usuario")> _
         <Category("Apariencia")> _
         Public Overridable Property FocusedBackColor() As Color

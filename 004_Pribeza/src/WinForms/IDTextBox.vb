@@ -71,7 +71,7 @@ Namespace WinForms
 
         <Description("Indica el color de fondo que mostrará el control cuando no se encuentra seleccionado")>
         <Category("Apariencia")>
-        <DefaultValue("Window")>
+        <DefaultValue(GetType(Color), "Window")>
         Public Overridable Shadows Property BackColor As Color
             Get
                 Return ColorFondoNormal
@@ -84,7 +84,7 @@ Namespace WinForms
 
         <Description("Indica el color de fondo del control cuando se encuentra seleccionado por el usuario")>
         <Category("Apariencia")>
-        <DefaultValue("Azure")>
+        <DefaultValue(GetType(Color), "Azure")>
         Public Overridable Property FocusedBackColor As Color
             Get
                 Return ColorFondoFoco
@@ -97,7 +97,7 @@ Namespace WinForms
 
         <Description("Indica el color de fondo del control cuando se marca como ReadOnly")>
         <Category("Apariencia")>
-        <DefaultValue("Info")>
+        <DefaultValue(GetType(Color), "Info")>
         Public Overridable Property ReadOnlyBackColor As Color
             Get
                 Return ColorFondoSl

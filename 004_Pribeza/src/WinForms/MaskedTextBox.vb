@@ -87,7 +87,7 @@ Namespace WinForms
 
         <System.ComponentModel.Description("Indica el color de fondo del control cuando se marca como Solo Lectura"),
         System.ComponentModel.Category("Apariencia"),
-        System.ComponentModel.DefaultValue("Info")>
+        System.ComponentModel.DefaultValue(GetType(System.Drawing.Color), "Info")>
         Public Overridable Property ReadOnlyBackColor() As System.Drawing.Color
             Get
                 Return ColorFondoSl
@@ -100,7 +100,7 @@ Namespace WinForms
 
         <System.ComponentModel.Description("Indica el color de fondo del control cuando contiene el foco"),
         System.ComponentModel.Category("Apariencia"),
-        System.ComponentModel.DefaultValue("Azure")>
+        System.ComponentModel.DefaultValue(GetType(System.Drawing.Color), "Azure")>
         Public Overridable Property FocusedBackColor() As System.Drawing.Color
             Get
                 Return ColorFondoFoco
@@ -113,7 +113,7 @@ Namespace WinForms
 
         <System.ComponentModel.Description("Indica el color de fondo del control cuando no se encuentra seleccionado por el usuario"),
         System.ComponentModel.Category("Apariencia"),
-        System.ComponentModel.DefaultValue("Window")>
+        System.ComponentModel.DefaultValue(GetType(System.Drawing.Color), "Window")>
         Public Overridable Shadows Property BackColor() As System.Drawing.Color
             Get
                 Return ColorFondoNormal
