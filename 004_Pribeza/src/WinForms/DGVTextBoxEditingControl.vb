@@ -220,7 +220,13 @@ Namespace WinForms
             ' Text that parses but is not written as a plain whole number is rejected. "12.0" and
             ' "007" fail because the floor prints as "12" and "7". Parsing uses the current
             ' culture.
-            If System.Math.Floor(CDec(ClipMS)).ToString() <> ClipMS Then Return False
+            Dim Numero As Decimal
+            Try
+                Numero = CDec(ClipMS)
+            Catch ex As OverflowException
+                Return False
+            End Try
+            If System.Math.Floor(Numero).ToString() <> ClipMS Then Return False
             Return True
         End Function
 
