@@ -115,6 +115,32 @@ Public Class DgvTests
     End Sub
 
     ''' <summary>
+    ''' A grid's lines loaded from a query (DGV.LoadData, as RetrieveData fills a document's lines) with a duration
+    ''' column kept as minutes: a line with 90 minutes shows 01:30 and a line without a duration loads empty.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaDuracionEnMinutosSeCargaYUnaVaciaQuedaEnBlanco()
+        Licencia.Activar()
+        Using W As New Form With {.Width = 400, .Height = 200}
+            Dim G As New DGV With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False}
+            G.Columns.Add(New DGVTextBoxColumn With {.ColumnTitle = "Código", .DataBaseField = "Codigo"})
+            G.Columns.Add(New DGVHourBoxColumn With {.ColumnTitle = "Duración", .DataBaseField = "Minutos", .ContentType = HourBoxContentType.Minutes})
+            W.Controls.Add(G)
+            W.Show()
+            Dim Datos As New System.Data.DataTable
+            Datos.Columns.Add("Codigo", GetType(String))
+            Datos.Columns.Add("Minutos", GetType(Double))
+            Datos.Rows.Add("A", 90.0)
+            Datos.Rows.Add("B", DBNull.Value)
+            G.LoadData(Datos.CreateDataReader())
+            Assert.Equal(2, G.Rows.Count)
+            Assert.Equal(New TimeSpan(1, 30, 0), G.Rows(0).Cells(1).Value)
+            Assert.Null(G.Rows(1).Cells(1).Value)
+            Assert.Equal(90.0, CDbl(G.Rows(0).Cells(1).DataValue))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A document's lines kept by the grid (IDbGrid, as DataForm drives it): loaded by the parent's key, new rows
     ''' inserted and a removed row deleted in the parent's transaction.
     ''' </summary>
