@@ -189,7 +189,7 @@ Friend Class NumericTextBoxDesigner : Inherits Windows.Forms.Design.ControlDesig
             End Get
             Set(ByVal value As Boolean)
                 If value = Me.ReadOnly Then Return
-                Dim TransactionString As String = Format("TextBox{0}ReadOnlingTransactionString", IIf(value, "Enable", "Diable"))
+                Dim TransactionString As String = String.Format("TextBox{0}ReadOnlingTransactionString", IIf(value, "Enable", "Diable"))
                 SetProperty("ReadOnly", TransactionString, value)
             End Set
         End Property
@@ -200,7 +200,7 @@ Friend Class NumericTextBoxDesigner : Inherits Windows.Forms.Design.ControlDesig
             End Get
             Set(ByVal value As Boolean)
                 If value = Me.Dock Then Return
-                Dim TransactionString As String = Format("TextBox{0}DockingTransactionString", IIf(value, "Enable", "Diable"))
+                Dim TransactionString As String = String.Format("TextBox{0}DockingTransactionString", IIf(value, "Enable", "Diable"))
                 ' Checking sets Fill; unchecking sets None, not an earlier style.
                 SetProperty("Dock", TransactionString, IIf(value, Windows.Forms.DockStyle.Fill, Windows.Forms.DockStyle.None))
             End Set
@@ -211,7 +211,7 @@ Friend Class NumericTextBoxDesigner : Inherits Windows.Forms.Design.ControlDesig
             End Get
             Set(ByVal value As Boolean)
                 If value = Me.Nullable Then Return
-                Dim TransactionString As String = Format("TextBox{0}NullableTransactionString", IIf(value, "Enable", "Diable"))
+                Dim TransactionString As String = String.Format("TextBox{0}NullableTransactionString", IIf(value, "Enable", "Diable"))
                 SetProperty("Nullable", TransactionString, value)
             End Set
         End Property

@@ -266,7 +266,7 @@ Friend Class TextBoxDesigner : Inherits ControlDesigner
             End Get
             Set(ByVal Value As Boolean)
                 If Value <> Multiline Then
-                    Dim Transaction As String = Format("TextBox{0}SortingTransactionString", IIf(Value, "Enable", "Disable"))
+                    Dim Transaction As String = String.Format("TextBox{0}SortingTransactionString", IIf(Value, "Enable", "Disable"))
                     SetProperty("Multiline", Transaction, Value)
                 End If
             End Set
@@ -278,7 +278,7 @@ Friend Class TextBoxDesigner : Inherits ControlDesigner
             End Get
             Set(ByVal Value As Boolean)
                 If Value <> [ReadOnly] Then
-                    Dim Transaction As String = Format("TextBox{0}ResizingTransactionString", IIf(Value, "Enable", "Disable"))
+                    Dim Transaction As String = String.Format("TextBox{0}ResizingTransactionString", IIf(Value, "Enable", "Disable"))
                     SetProperty("ReadOnly", Transaction, Value)
                 End If
             End Set
@@ -292,7 +292,7 @@ Friend Class TextBoxDesigner : Inherits ControlDesigner
             End Get
             Set(ByVal Value As Boolean)
                 If Value <> Dock Then
-                    Dim Transaction As String = Format("TextBox{0}DockingTransactionString", IIf(Value, "Enable", "Disable"))
+                    Dim Transaction As String = String.Format("TextBox{0}DockingTransactionString", IIf(Value, "Enable", "Disable"))
                     ' The DockStyle is boxed as Object by IIf before it reaches SetValue.
                     SetProperty("Dock", Transaction, IIf(Value, DockStyle.Fill, DockStyle.None))
                 End If
