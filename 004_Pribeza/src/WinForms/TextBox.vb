@@ -554,7 +554,7 @@ Namespace WinForms
                     If f IsNot Nothing AndAlso Tools.FindType(f, GetType(DataForm)) Then
                         Dim tbl As Pribeza.Data.DataTable = CType(f, DataForm).DB
                         If tbl IsNot Nothing Then
-                            If tbl.FieldCollection(value).GetType.IsAssignableFrom(GetType(Data.DbFieldText)) Then
+                            If GetType(Data.DbFieldText).IsAssignableFrom(tbl.FieldCollection(value).GetType) Then
                                 Me.MaxLength = CType(tbl.FieldCollection(value), Data.DbFieldText).MaxLength
                             End If
                         End If
