@@ -40,4 +40,26 @@ Public Class ProgramaTests
         Programa.Cierra(Ventana)
     End Sub
 
+    <Fact>
+    Public Sub AlCerrarLaPestanaActivaSeVeLaSiguienteVentana()
+        ' Two windows open as tabs of the main window; the user goes back to the first tab and closes it: the
+        ' window of the next tab shows in its place, not an empty area.
+        Dim Pestanas = Formularios.Campo(Of Pribeza.WinForms.TabWindows)(Programa.VentanaPrincipal(), "DockPanel")
+        Dim A = Programa.AbreVentana("MnuZonas")
+        Dim B As System.Windows.Forms.Form = Nothing
+        Try
+            B = Programa.AbreVentana("MnuSectores")
+            Pestanas.SelectedIndex = Pestanas.TabPages.IndexOf(Pribeza.WinForms.TabWindows.GetTabFromForm(A))
+            System.Windows.Forms.Application.DoEvents()
+            Assert.True(A.Visible)
+            Assert.False(B.Visible)
+            Programa.Cierra(A)
+            Assert.Equal(Pestanas.TabPages.IndexOf(Pribeza.WinForms.TabWindows.GetTabFromForm(B)), Pestanas.SelectedIndex)
+            Assert.True(B.Visible, "La ventana de la pestaña que queda seleccionada no se ve")
+        Finally
+            If Not A.IsDisposed Then Programa.Cierra(A)
+            If B IsNot Nothing Then Programa.Cierra(B)
+        End Try
+    End Sub
+
 End Class
