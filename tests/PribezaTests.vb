@@ -28,6 +28,27 @@ Public Class PribezaTests
         Assert.False(Pribeza.Data.DataTable.BuscaProx(id))
     End Sub
 
+    <Fact>
+    Public Sub UnTamañoDeLetraCeroNoRompeLasObservaciones()
+        ' In a text box with a format bar (Traspasos de almacén, Observaciones) the user picks a font and types 0 as
+        ' its size: the text keeps its font and the window goes on.
+        Dim F = Programa.AbreVentana("MnuTraspasosAlmacen")
+        Try
+            Dim Rtb = Formularios.Ctl(Of Pribeza.WinForms.RichTextBox)(F, "RtbObservaciones")
+            Dim Fuente = Formularios.Campo(Of System.Windows.Forms.ToolStripComboBox)(Rtb, "CmbFont")
+            Dim Tamaño = Formularios.Campo(Of System.Windows.Forms.ToolStripComboBox)(Rtb, "CmbFontSize")
+            Fuente.SelectedIndex = 0
+            Tamaño.Text = "10"
+            Dim Caja = Formularios.Campo(Of System.Windows.Forms.RichTextBox)(Rtb, "RtBox")
+            Assert.Equal(10.0F, Caja.SelectionFont.Size)
+            Tamaño.Text = "0"
+            System.Windows.Forms.Application.DoEvents()
+            Assert.Equal(10.0F, Caja.SelectionFont.Size)
+        Finally
+            Programa.Cierra(F)
+        End Try
+    End Sub
+
 End Class
 
 Public Class CnnSQLServerTests
