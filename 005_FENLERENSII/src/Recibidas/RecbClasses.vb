@@ -140,6 +140,7 @@ Namespace Recibidas
             store.Open(Cryptography.X509Certificates.OpenFlags.ReadOnly)
 
             Dim Colección As Cryptography.X509Certificates.X509Certificate2Collection = Cryptography.X509Certificates.X509Certificate2UI.SelectFromCollection(store.Certificates, "Test Certificate Select", "Select a certificate from the following list to get information on that certificate", Cryptography.X509Certificates.X509SelectionFlag.SingleSelection)
+            store.Close()
 
             Dim R As Respuesta
             If Colección.Count = 0 Then
@@ -359,6 +360,7 @@ Namespace Recibidas
             store.Open(Cryptography.X509Certificates.OpenFlags.ReadOnly)
 
             Dim Colección As Cryptography.X509Certificates.X509Certificate2Collection = Cryptography.X509Certificates.X509Certificate2UI.SelectFromCollection(store.Certificates, "Test Certificate Select", "Select a certificate from the following list to get information on that certificate", Cryptography.X509Certificates.X509SelectionFlag.SingleSelection)
+            store.Close()
 
             Dim R As Respuesta
             If Colección.Count = 0 Then
