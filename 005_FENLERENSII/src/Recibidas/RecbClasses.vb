@@ -182,6 +182,12 @@ Namespace Recibidas
                 Return New Respuesta(cliente.AnulacionLRFacturasRecibidas(Base), Me.DctFra)
             Catch ex As Exception
                 Return New Respuesta(ex.Message)
+            Finally
+                Try
+                    cliente.Close()
+                Catch
+                    cliente.Abort()
+                End Try
             End Try
         End Function
 
@@ -392,6 +398,12 @@ Namespace Recibidas
                 Return New Respuesta(cliente.SuministroLRFacturasRecibidas(Base), Me.DctFra)
             Catch ex As Exception
                 Return New Respuesta(ex.Message)
+            Finally
+                Try
+                    cliente.Close()
+                Catch
+                    cliente.Abort()
+                End Try
             End Try
         End Function
 
