@@ -58,4 +58,30 @@ Public Class SiiTests
         Assert.True(Repetida.ErrNumber = "3000", R2.EstadoEnvio.ToString & ": " & R2.MensajeError)
     End Sub
 
+    ''' <summary>
+    ''' An issued invoice with two exempt lines, added up as FrmSII does, carries the sum of both bases in the record
+    ''' that goes to the agency (written here by Export, which compiles it as Send does).
+    ''' </summary>
+    <Fact>
+    Public Sub LaBaseExentaDeVariasLineasSeSumaEnElRegistro()
+        Dim Envio As New SiiEmitidas With {.NifTitular = "B12345678", .NombreTitular = "EMPRESA DE PRUEBA"}
+        Dim Factura As FactEmi = Envio.CreateFactura(2026, 12)
+        Factura.Numero = "T-EXENTA-1" : Factura.Fecha = New Date(2026, 12, 1)
+        Factura.NifCliente = "A87654321" : Factura.NombreCliente = "CLIENTE SA"
+        Factura.Descripcion = "Venta" : Factura.ImporteTotal = 100D
+        For Each Base As Decimal In {40D, 60D}
+            Factura.CausaBaseExenta = Common.CausasExención.PorArticulo
+            Factura.BaseImponibleExenta += Base
+        Next
+        Dim Ruta As String = IO.Path.Combine(IO.Path.GetTempPath(), "sii-exenta-" & Guid.NewGuid.ToString("N") & ".xml")
+        Try
+            Envio.Export(Ruta)
+            Dim Bases = Xml.Linq.XDocument.Load(Ruta).Descendants().Where(Function(E) E.Name.LocalName = "DetalleExenta").
+                Select(Function(E) E.Elements().First(Function(B) B.Name.LocalName = "BaseImponible").Value).ToArray
+            Assert.Equal({"100.00"}, Bases)
+        Finally
+            IO.File.Delete(Ruta)
+        End Try
+    End Sub
+
 End Class
