@@ -127,6 +127,7 @@ Partial Public Class FrmAlbaranesVenta
                 DgvArticulos.Rows(e.RowIndex).Cells(ClNombreVariante).Value = TVariantes.Nombre
                 ' The cell stores the variant ID rather than the name typed.
                 e.NewValue = TVariantes.ID
+                e.Handled = True
             End If
 		End If
 	End Sub

@@ -484,6 +484,7 @@ Partial Public Class FrmFacturasVinculadas
         DgvArticulos.Rows(e.RowIndex).Cells(ClNombreVariante).Value = TVariantes.Nombre
         ' The cell keeps the variant ID, not the name or code typed.
         e.NewValue = TVariantes.ID
+        e.Handled = True
     End Sub
 #End Region
 
