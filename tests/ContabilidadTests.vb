@@ -191,8 +191,8 @@ Public Class ContabilidadTests
                     If CStr(L.GetVirtualValue(i, "NFra")).StartsWith(Serie) Then L.SetVirtualItemCheck(i, True)
                 Next
                 Assert.Equal(2, L.VirtualCheckedIndices.Count)
-                ' The clients of earlier sends, which the program leaves open, are finalized first: Mono may abort their
-                ' connections, and with them one a send is using (seen at the stand-in as a reset or an end of stream).
+                ' What earlier sends left behind is finalized first: Mono's finalizers may abort connections, and with
+                ' them one a send is using (seen at the stand-in as a reset or an end of stream).
                 GC.Collect() : GC.WaitForPendingFinalizers()
                 Control(Of ToolStrip)(F, "MainToolStrip").Items.Find("TsEnviarDatos", True).First.PerformClick()
                 Application.DoEvents()

@@ -30,8 +30,8 @@ Public Class SiiTests
             SinNif.Descripcion = "Venta" : SinNif.ImporteTotal = 121D
             SinNif.AddIva(100D, 21D, 21D)
 
-            ' The clients of earlier sends, which the program leaves open, are finalized first: Mono may abort their
-            ' connections, and with them one a send is using (seen at the stand-in as a reset or an end of stream).
+            ' What earlier sends left behind is finalized first: Mono's finalizers may abort connections, and with
+            ' them one a send is using (seen at the stand-in as a reset or an end of stream).
             GC.Collect() : GC.WaitForPendingFinalizers()
             R = Envio.Send(Cert)
             If R.EstadoEnvio <> Respuesta.Estados.SinRespuesta Then Exit For
