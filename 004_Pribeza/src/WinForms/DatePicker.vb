@@ -366,7 +366,7 @@ Namespace WinForms
             End Set
         End Property
 
-        <Category("Apariencia"), Description("Indica el color de fondo que mostrará el control"), DefaultValue("Window")>
+        <Category("Apariencia"), Description("Indica el color de fondo que mostrará el control"), DefaultValue(GetType(Color), "Window")>
         Public Overridable Overloads Property BackColor() As Color
             Get
                 Return ColorFondoNormal
@@ -381,7 +381,7 @@ Namespace WinForms
             End Set
         End Property
 
-        <Category("Apariencia"), Description("Indica el color de fondo que mostrará el control se encuentre seleccionado por el usuario"), DefaultValue("Azure")>
+        <Category("Apariencia"), Description("Indica el color de fondo que mostrará el control se encuentre seleccionado por el usuario"), DefaultValue(GetType(Color), "Azure")>
         Public Overridable Property FocusedBackColor() As Color
             Get
                 Return Me.ColorFondoFoco

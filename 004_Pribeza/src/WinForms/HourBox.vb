@@ -301,7 +301,7 @@ Namespace WinForms
     End Sub
 
     <Description("Indica el color de fondo del control cuando se marca como Solo Lectura")>
-    <DefaultValue("Info")>
+    <DefaultValue(GetType(Color), "Info")>
     <Category("Apariencia")>
     Overridable Property ReadOnlyBackColor As Color
       Get
@@ -314,7 +314,7 @@ Namespace WinForms
     End Property
 
     <Description("Indica el color de fondo del control cuando contiene el foco")>
-    <DefaultValue("Azure")>
+    <DefaultValue(GetType(Color), "Azure")>
     <Category("Apariencia")>
     Overridable Property FocusedBackColor As Color
       Get
@@ -327,7 +327,7 @@ Namespace WinForms
     End Property
 
     <Description("Indica el color de fondo del control cuando no se encuentra seleccionado por el usuario")>
-    <DefaultValue("Window")>
+    <DefaultValue(GetType(Color), "Window")>
     <Category("Apariencia")>
     Overridable Overloads Property BackColor As Color
       Get

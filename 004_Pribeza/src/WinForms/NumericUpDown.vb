@@ -11,7 +11,7 @@ Public Class NumericUpdown
 #Region "Properties"
     <Description("Indica el color de fondo del control cuando no tiene el foco.")>
     <Category("Apariencia")>
-    <DefaultValue("Window")>
+    <DefaultValue(GetType(Color), "Window")>
     Public Overridable Shadows Property BackColor As Color
         Get
             Return ColorFondoNormal
@@ -26,7 +26,7 @@ Public Class NumericUpdown
 
     <Description("Indica el color de fondo del control cuando está seleccionado por el usuario")>
     <Category("Apariencia")>
-    <DefaultValue("Azure")>
+    <DefaultValue(GetType(Color), "Azure")>
     Public Overridable Property FocusedBackColor As Color
         Get
             Return ColorFondoFoco

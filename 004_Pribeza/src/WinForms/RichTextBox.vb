@@ -105,7 +105,7 @@ Public Class RichTextBox
     End Property
 
     <Description("Establece el color de fondo utiilzado en el editor RTF")>
-    <DefaultValue("White")>
+    <DefaultValue(GetType(Color), "Window")>
     <Category("Apariencia")>
     Public Overrides Property BackColor() As Color
         Get

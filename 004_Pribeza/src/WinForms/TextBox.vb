@@ -314,7 +314,7 @@ Namespace WinForms
 
         <Description("Indica el color de fondo del control cuando se marca como Solo Lectura")>
         <Category("Apariencia")>
-        <DefaultValue("Info")>
+        <DefaultValue(GetType(Color), "Info")>
         Public Overridable Shadows Property ReadOnlyBackColor() As Color
             Get
                 Return ColorFondoSl
@@ -327,7 +327,7 @@ Namespace WinForms
 
         <Description("Indica el color de fondo del control cuando contiene el foco")>
         <Category("Apariencia")>
-        <DefaultValue("Azure")>
+        <DefaultValue(GetType(Color), "Azure")>
         Public Overridable Property FocusedBackColor() As Color
             Get
                 Return ColorFondoFoco
@@ -340,7 +340,7 @@ Namespace WinForms
 
         <Description("Indica el color de fondo del control cuando no se encuentra seleccionado por el usuario")>
         <Category("Apariencia")>
-        <DefaultValue("Window")>
+        <DefaultValue(GetType(Color), "Window")>
         Public Overridable Shadows Property BackColor() As Color
             Get
                 Return ColorFondoNormal

@@ -317,7 +317,7 @@ Public Class NumericTextBox
 
     <Description("Indica el color de fondo del control cuando se marca como Solo Lectura")>
     <Category("Apariencia")>
-    <DefaultValue("Info")>
+    <DefaultValue(GetType(Color), "Info")>
     Public Overridable Property ReadOnlyBackColor As Color
         Get
             Return ColorFondoSl
@@ -330,7 +330,7 @@ Public Class NumericTextBox
 
     <Description("Indica el color de fondo del control cuando contiene el foco")>
     <Category("Apariencia")>
-    <DefaultValue("Azure")>
+    <DefaultValue(GetType(Color), "Azure")>
     Public Overridable Property FocusedBackColor As Color
         Get
             Return ColorFondoFoco
@@ -343,7 +343,7 @@ Public Class NumericTextBox
 
     <Description("Indica el color de fondo del control cuando no se encuentra seleccionado por el usuario")>
     <Category("Apariencia")>
-    <DefaultValue("Window")>
+    <DefaultValue(GetType(Color), "Window")>
     Public Overridable Shadows Property BackColor As Color
         Get
             Return ColorFondoNormal
@@ -356,7 +356,7 @@ Public Class NumericTextBox
 
     <Description("Indica el color utilizado para dibujar texto en el control")>
     <Category("Apariencia")>
-    <DefaultValue("ControlText")>
+    <DefaultValue(GetType(Color), "ControlText")>
     Public Overridable Shadows Property ForeColor As Color
         Get
             Return ColorNormal
@@ -369,7 +369,7 @@ Public Class NumericTextBox
 
     <Description("Indica el color utilizado para dibujar texto en el control cuando el valor del campo excede los márgenes indicados por MaxRecommendedValue y MinRecommendedValue")>
     <Category("Comportamiento")>
-    <DefaultValue("ControlText")>
+    <DefaultValue(GetType(Color), "ControlText")>
     Public Overridable Overloads Property ForeColorSpecial As Color
         Get
             Return ColorEspecial
