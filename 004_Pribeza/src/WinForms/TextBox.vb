@@ -621,7 +621,13 @@ Namespace WinForms
             If Not IsNumeric(ClipBoardText) Then Return False
             ' Only whole numbers written in their plain form pass. "12" is accepted, while "12.5"
             ' and "012" are rejected because their floor prints as "12".
-            If System.Math.Floor(CType(ClipBoardText, Decimal)).ToString <> ClipBoardText Then Return False
+            Dim Numero As Decimal
+            Try
+                Numero = CType(ClipBoardText, Decimal)
+            Catch ex As OverflowException
+                Return False
+            End Try
+            If System.Math.Floor(Numero).ToString <> ClipBoardText Then Return False
             Return True
         End Function
 
