@@ -184,8 +184,7 @@ Public Class DGVDatePickerEditingControl
          e.SuppressKeyPress = True
          Call GlobalProperties.MoveFocus(Me, e.KeyCode = Keys.Enter, True)
       End If
-      ' Once focus has moved away, reassigning the held date rewrites the text in the short date
-      ' pattern.
+      ' Once focus has moved away, reassigning the held date rewrites the text as "dd/MM/yyyy".
       If Not Focused Then
          DateValue = Fecha
       End If
@@ -286,7 +285,7 @@ Public Class DGVDatePickerEditingControl
                 Fecha = value
                 EditingControlValueChanged = True
             End If
-            Dim dateString As String = Strings.Format(Fecha, DateTimeFormatInfo.CurrentInfo.ShortDatePattern)
+            Dim dateString As String = Strings.Format(Fecha, "dd'/'MM'/'yyyy")
             ' Each distinct formatted date is added to Items once.
             If Not Items.Contains(dateString) Then
                 Items.Add(dateString)
