@@ -135,10 +135,10 @@ Namespace WinForms
                             If f IsNot Nothing AndAlso FindType(f, GetType(DataForm)) Then
                                 Dim db = CType(f, DataForm).DB
                                 If db IsNot Nothing Then
-                                    If db.FieldCollection(value).GetType.IsAssignableFrom(GetType(Data.DbFieldText)) Then
+                                    If GetType(Data.DbFieldText).IsAssignableFrom(db.FieldCollection(value).GetType) Then
                                         If ContentType = DbContentType.Index Then ContentType = DbContentType.String
                                         MaxLength = CType(db.FieldCollection(value), Data.DbFieldText).MaxLength
-                                    ElseIf db.FieldCollection(value).GetType.IsAssignableFrom(GetType(Data.DbFieldNumeric)) Then
+                                    ElseIf GetType(Data.DbFieldNumeric).IsAssignableFrom(db.FieldCollection(value).GetType) Then
                                         If db.FieldCollection(value).Nullable Then
                                             ContentType = DbContentType.NullableIndex
                                         Else
