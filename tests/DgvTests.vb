@@ -185,4 +185,35 @@ Public Class DgvTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A date chosen in a grid line on a computer set to English (United States), where the short date is month-first:
+    ''' the line keeps that date, neither cleared nor with day and month swapped.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaFechaDeLaRejillaSeGuardaConElSistemaEnIngles()
+        Licencia.Activar()
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Using W As New Form With {.Width = 400, .Height = 200}
+                Dim G As New DGV With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False}
+                G.Columns.Add(New DGVDatePickerColumn With {.ColumnTitle = "Fecha"})
+                W.Controls.Add(G)
+                G.Rows.Add(New Date(2026, 1, 1))
+                G.Rows.Add(New Date(2026, 1, 2))
+                W.Show()
+                Application.DoEvents()
+                For Each Dia In {New Date(2026, 2, 15), New Date(2026, 2, 3)}
+                    G.CurrentCell = G.Rows(0).Cells(0)
+                    G.BeginEdit()
+                    G.EditorValue = Dia
+                    Assert.True(W.ValidateChildren())
+                    Assert.Equal(Dia, CDate(G.Rows(0).Cells(0).Value))
+                Next
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+        End Try
+    End Sub
+
 End Class
