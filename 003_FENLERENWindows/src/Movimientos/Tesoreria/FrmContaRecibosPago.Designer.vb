@@ -489,7 +489,7 @@ Partial Class FrmContaRecibosPago
         Me.ClPago.DefaultCellStyle.ReadonlyBackColor = System.Drawing.Color.Empty
         Me.ClPago.FillWeight = CType(100, Byte)
         Me.ClPago.MaxRangeValue = New Decimal(New Integer() {-727379969, 232, 0, 0})
-        Me.ClPago.MaxValue = New Decimal(New Integer() {100, 0, 0, 0})
+        Me.ClPago.MaxValue = New Decimal(New Integer() {-727379969, 232, 0, 0})
         Me.ClPago.MinRangeValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.ClPago.MinValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.ClPago.Name = "ClPago"
