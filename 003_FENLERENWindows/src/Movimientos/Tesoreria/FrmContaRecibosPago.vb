@@ -103,13 +103,14 @@ Public Class FrmContaRecibosPago : Inherits Components.BaseDialog
     End Sub
 
     Private Sub TxtFechaValor_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TxtFechaValor.Validating
-        ' The year check only sets an error icon and does not cancel, so it warns without keeping
-        ' focus in the field.
+        ' The year check sets an error icon and cancels, so focus stays in the field until both
+        ' dates share the same year.
         If TxtFecha.DateValue.HasValue Then
             If TxtFechaValor.DateValue.HasValue Then
                 If TxtFecha.DateValue.Value.Year <> TxtFechaValor.DateValue.Value.Year Then
                     ErrorProvider.SetIconPadding(sender, -36)
                     ErrorProvider.SetError(sender, "La fecha y la fecha valor deben pertenecer al mismo ejercicio")
+                    e.Cancel = True
                 End If
             End If
         End If
