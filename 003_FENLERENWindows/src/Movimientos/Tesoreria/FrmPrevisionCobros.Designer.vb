@@ -362,7 +362,7 @@ Partial Class FrmPrevisionCobros
         DgvNumericCell4.MaxRangeValue = New Decimal(New Integer() {1874919423, 2328306, 0, 0})
         DgvNumericCell4.MaxValue = New Decimal(New Integer() {1874919423, 2328306, 0, 0})
         DgvNumericCell4.MinRangeValue = New Decimal(New Integer() {0, 0, 0, 0})
-        DgvNumericCell4.MinValue = New Decimal(New Integer() {1874919423, 2328306, 0, 0})
+        DgvNumericCell4.MinValue = New Decimal(New Integer() {1874919423, 2328306, 0, -2147483648})
         DgvNumericCell4.ShowButton = False
         Me.ClFebrero.SummaryCell = DgvNumericCell4
         Me.ClFebrero.SummaryCellStyle.Align = CType(6, Pribeza.WinForms.DGVContentAlignment)
