@@ -131,8 +131,11 @@ Public Class FrmPrevisionTesoreria
     End Sub
 
     Private Sub TsYear_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TsYear.TextChanged
-        OrdenaDGVCalendario()
-        DoSearch(False)
+        Dim yearValue As Integer
+        If Integer.TryParse(TsYear.Text, yearValue) Then
+            OrdenaDGVCalendario()
+            DoSearch(False)
+        End If
     End Sub
 
     Private Sub TsPreviusMonth_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TsPreviusMonth.Click
