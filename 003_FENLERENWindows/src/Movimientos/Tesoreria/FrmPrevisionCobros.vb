@@ -92,7 +92,10 @@ Public Class FrmPrevisionCobros
     End Sub
 
     Private Sub TsYear_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TsYear.TextChanged
-        DoSearch(False)
+        Dim yearValue As Integer
+        If Integer.TryParse(TsYear.Text, yearValue) Then
+            DoSearch(False)
+        End If
     End Sub
 
     Private Sub TsBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TsBuscar.Click
