@@ -270,17 +270,21 @@ Public Class FrmGestionTransferencias
                     ' The exported flag is written only after the file is on disk, on a fresh read
                     ' inside its own transaction. If the read or the update fails, the transaction
                     ' is disposed without Commit and Fichero stays as it was.
+                    Dim Marcado As Boolean = False
                     Using tra As SqlClient.SqlTransaction = Preferences.CurrentConection.NewTransaction()
                         If TTransferencias.Read(TTransferencias.ID, tra) Then
                             TTransferencias.Fichero = True
                             If TTransferencias.Update(tra) Then
                                 tra.Commit()
+                                Marcado = True
                             End If
                         End If
                     End Using
+                    If Not Marcado Then Tools.Tools.ShowDbErrorMessage(TTransferencias.ICONN.LastErrorMsg)
                     ' Reloading shows Fichero as SI, which from then on blocks saving in
                     ' OnDBSaveFields.
                     LoadDBRow()
+                    If Not Marcado Then Exit Sub
                     MessageBox.Show("Fichero exportado con éxito", "Exportar fichero SEPA", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             End If
