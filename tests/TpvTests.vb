@@ -485,4 +485,73 @@ Public Class TpvTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A ticket of P0001 (21% VAT) and P0005 (10% VAT, special tax P1 of 0,50 a unit), paid by card, is turned into a
+    ''' delivery note with TsAlbaranar (DlgDatosAlbaran, confirmed): the note's gross and special tax are the ticket's, each
+    ''' counted once whatever the number of VAT bases.
+    ''' </summary>
+    <Fact>
+    Public Sub UnTicketConImpuestoEspecialSePasaAAlbaranConSusTotales()
+        CreaMaestros()
+        Using Art As New Maestros.Articulos.Articulos
+            If Not Art.Read("P0005") OrElse Not Art.Found Then
+                Art.Clear()
+                Art.ID = "P0005"
+                Art.Item("Nombre") = "ARTICULO TPV 5"
+                Art.Item("IVA") = "02"
+                Art.Item("UndMedida") = "01"
+                Art.Item("UndMedidaVenta") = "01"
+                Art.Item("UndMedidaCompra") = "01"
+                Assert.True(Art.Update(), Art.ICONN.LastErrorMsg?.Message)
+                Sql("INSERT INTO {E}.ImpuestosEspArt (ID, Articulo, SortIndex, Impuesto, Importe) VALUES ('P000000005', 'P0005', 0, 'P1', 0.5)")
+            End If
+        End Using
+        Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+        Dim F = AbreVentana("MnuTickets")
+        Dim Msgs As New List(Of String)
+        Dim DF = DirectCast(F, DataForm)
+        Try
+            ConMensajes(Sub()
+                            Cabecera(F)
+                            Dim G = Ctl(Of DGV)(F, "DgvArticulos")
+                            Celda(G, 0, "ClArticulo", "P0001")
+                            Celda(G, 0, "ClUnidades", 2D)
+                            Celda(G, 0, "ClPrecio", 10D)
+                            Celda(G, 1, "ClArticulo", "P0005")
+                            Celda(G, 1, "ClUnidades", 1D)
+                            Celda(G, 1, "ClPrecio", 5D)
+                            If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message & " " & Rechazos(F))
+                        End Sub, Msgs,
+                        Atiende(Msgs, Function(Dlg)
+                                          If Dlg.GetType.Name <> "DlgCobroTicket" Then Return False
+                                          Caja(Dlg, "TxtEfectivo").Value = 0D
+                                          Caja(Dlg, "TxtTarjeta").Value = 25D
+                                          Dlg.AcceptButton.PerformClick()
+                                          Return True
+                                      End Function))
+            Dim Id = DF.DB.ID
+            Dim Bruto = CDec(Sql("SELECT SUM(Bruto) FROM {E}.BasesTickets WHERE Albaran = @p0", Id))
+            Dim ImpEsp = CDec(Sql("SELECT SUM(Importe) FROM {E}.ImpuestosEspTickets WHERE Albaran = @p0", Id))
+            Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM {E}.BasesTickets WHERE Albaran = @p0", Id)))
+            Assert.Equal(0.5D, ImpEsp)
+            ConMensajes(Sub() Pulsa(F, "TsAlbaranar"), Msgs,
+                        Atiende(Msgs, Function(Dlg)
+                                          If Dlg.GetType.Name <> "DlgDatosAlbaran" Then Return False
+                                          Pulsa(Dlg, "CmdOK")
+                                          Return True
+                                      End Function), Boton:="Sí|Si|Yes")
+            Dim A = Application.OpenForms.Cast(Of Form).Except(Antes).OfType(Of DataForm).Single(Function(X) X.GetType.Name = "FrmAlbaranesVenta")
+            Dim Albaran = A.IDTextBox.Text
+            Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM {E}.Tickets WHERE ID = @p0", Id)))
+            Assert.Equal(Bruto, CDec(Sql("SELECT Bruto FROM {E}.AlbaranesVenta WHERE ID = @p0", Albaran)))
+            Assert.Equal(ImpEsp, CDec(Sql("SELECT ImpuestosEspeciales FROM {E}.AlbaranesVenta WHERE ID = @p0", Albaran)))
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Antes).ToList
+                Cerrar(Fo)
+            Next
+        End Try
+    End Sub
+
 End Class
