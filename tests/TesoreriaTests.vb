@@ -410,8 +410,11 @@ Public Class TesoreriaTests
             Ctl(Of Pribeza.WinForms.NumericTextBox)(F, "TxtGastos").Value = 3.5D
             Ctl(Of CheckBox)(F, "ChkCobrarGastosCliente").Checked = True
             Dim Bien As Boolean
+            Dim Detalles = CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleEntregas"))
             ConMensajes(Sub() Bien = F.Save(), Msgs)
             Assert.True(Bien, F.DB.ICONN.LastErrorMsg?.Message)
+            ' A new return has no collection line stored before it: the save writes no empty one.
+            Assert.Equal(Detalles, CInt(Sql("SELECT COUNT(*) FROM {E}.DetalleEntregas")))
             Dim Devolucion = F.IDTextBox.Text.Trim
             Dim Generado = CStr(Sql("SELECT RecibosCobroGenerado FROM {E}.DevolucionesRecibosCobro WHERE ID = @p0", Devolucion))
             Assert.Equal(53.5D, CDec(Sql("SELECT Pendiente FROM {E}.RecibosCobro WHERE ID = @p0", Generado)))
