@@ -172,6 +172,11 @@ Public Class TesoreriaTests
             Assert.Equal("Enero " & (Preferences.CurrentEjercicio + 1), Dgv.Columns(2).ColumnTitle)
             Dim Siguiente = CDec(Sql("SELECT COALESCE((SELECT SUM(Pendiente) FROM {E}.RecibosCobro WHERE FechaVcto = @p0), 0) - COALESCE((SELECT SUM(Pendiente) FROM {E}.RecibosPago WHERE FechaVcto = @p0), 0)", Vcto.AddYears(1)))
             Assert.Equal(Siguiente, CDec(Dgv.Rows(28).Cells(2 + 9).Value))
+            ' The year box emptied and typed again shows that year's.
+            Dim Ano = Campo(Of ToolStripTextBox)(F, "TsYear")
+            Ano.TextBox.Text = ""
+            Ano.TextBox.Text = CStr(Vcto.Year)
+            Assert.Equal(Esperado, CDec(Dgv.Rows(28).Cells(2 + 9).Value))
         Finally
             Cierra(F)
         End Try
@@ -647,6 +652,11 @@ Public Class TesoreriaTests
                 Dim Posterior = CDec(Sql("SELECT COALESCE(SUM(Pendiente), 0) FROM {E}." & Caso.Item2 & " WHERE YEAR(FechaVcto) > @p0 AND DAY(FechaVcto) = @p1", Dia.Year, Dia.Day))
                 Dim Columna As Integer = CallByName(Campo(Of Object)(F, "CIPosterior"), "ColumnIndex", CallType.Get)
                 Assert.Equal(Posterior, CDec(If(Dgv.Rows(Dia.Day - 1).Cells(Columna).Value, 0D)))
+                ' The year box emptied and typed again shows the same day.
+                Dim Ano = Campo(Of ToolStripTextBox)(F, "TsYear")
+                Ano.TextBox.Text = ""
+                Ano.TextBox.Text = CStr(Dia.Year)
+                Assert.Equal(Pendiente, CDec(Dgv.Rows(Dia.Day - 1).Cells(Dia.Month + 1).Value))
             Finally
                 Cerrar(F)
             End Try
