@@ -177,6 +177,17 @@ Public Class TesoreriaTests
             Ano.TextBox.Text = ""
             Ano.TextBox.Text = CStr(Vcto.Year)
             Assert.Equal(Esperado, CDec(Dgv.Rows(28).Cells(2 + 9).Value))
+            ' From March on, a double click on a day number (the Día column) opens no detail of an earlier month.
+            For I = 1 To 2
+                Pulsa(F, "TsNextMonth")
+            Next
+            Dgv.CurrentCell = Dgv.Rows(0).Cells(0)
+            Application.DoEvents()
+            Dim Panel = Dgv.Controls.Cast(Of Control).First(Function(C) C.GetType.Name = "DGVContentPanel")
+            Dim Celda0 = Dgv.GetCellBounds(0, 0)
+            Dim Vistos = ConMensajes(Sub() GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Panel,
+                                         New Object() {New MouseEventArgs(MouseButtons.Left, 2, Celda0.X - Panel.Left + 5, Celda0.Y - Panel.Top + 5, 0)}))
+            Assert.Empty(Vistos)
         Finally
             Cierra(F)
         End Try
