@@ -470,6 +470,13 @@ Public Class TesoreriaTests
         Try
             CallByName(F, "AddRecibo", CallType.Method, "W000000008")
             Escribe(F, "TxtCuenta", "572009919")
+            ' A value date of another year is refused where it is typed, and its warning stays; one of the same year is taken.
+            Dim FValor = Ctl(Of Pribeza.WinForms.DatePicker)(F, "TxtFechaValor")
+            FValor.DateValue = Today.AddYears(1)
+            Assert.False(Valida(FValor))
+            Assert.Equal("La fecha y la fecha valor deben pertenecer al mismo ejercicio", Campo(Of ErrorProvider)(F, "ErrorProvider").GetError(FValor))
+            FValor.DateValue = Today
+            Assert.True(Valida(FValor))
             ConMensajes(Sub() Campo(Of ToolStripSplitButton)(F, "TsContabilizar").PerformButtonClick(), Msgs)
             Application.DoEvents()
             Assert.Equal(64.2D, CDec(Sql("SELECT Pagado FROM {E}.RecibosCobro WHERE ID = @p0", "W000000008")))
@@ -517,14 +524,24 @@ Public Class TesoreriaTests
         Try
             Dim Lst = Ctl(Of Pribeza.WinForms.ListView)(F, "LstRecibos")
             Marca(Lst, "W000000101", "W000000106")
+            Dim Rechazada As Boolean, Aviso As String = Nothing
             ConMensajes(Sub() Pulsa(F, "TsContabilizar"), Msgs,
                         Function(Dlg)
                             If Dlg.GetType.Name <> "FrmContaRecibosPago" Then Return False
                             Escribe(Dlg, "TxtCuenta", "572009919")
+                            ' A value date of another year is refused where it is typed, and its warning stays; one of the same year is taken.
+                            Dim FValor = Ctl(Of Pribeza.WinForms.DatePicker)(Dlg, "TxtFechaValor")
+                            FValor.DateValue = Today.AddYears(1)
+                            Rechazada = Not Valida(FValor)
+                            Aviso = Campo(Of ErrorProvider)(Dlg, "ErrorProvider").GetError(FValor)
+                            FValor.DateValue = Today
+                            Valida(FValor)
                             Campo(Of ToolStripSplitButton)(Dlg, "TsContabilizar").PerformButtonClick()
                             If Dlg.Visible Then Dlg.Close()
                             Return True
                         End Function)
+            Assert.True(Rechazada)
+            Assert.Equal("La fecha y la fecha valor deben pertenecer al mismo ejercicio", Aviso)
             Assert.Equal(0D, CDec(Sql("SELECT SUM(Pendiente) FROM {E}.RecibosPago WHERE SuFactura = @p0", "WFR-0101")))
             Dim Asiento = Sql("SELECT MAX(Asiento) FROM {E}.DetallePagos WHERE Recibo = @p0", "W000000101")
             Assert.False(IsDBNull(Asiento), String.Join(" | ", Msgs))
