@@ -72,7 +72,8 @@ Public Class DlgDetalleTesoreria
 
         Using DtLocal = RPCB.CreateDataTable(False, Nothing)
 
-            LV.Items.Clear()
+            ' Mono refuses Items.Clear on a list in virtual mode, which holds no items of its own.
+            If Not LV.VirtualMode Then LV.Items.Clear()
             LV.SetVirtualData(DtLocal)
         End Using
         LV.EnableVirtualGroups("Tipo", "{4}", "Tipo")
