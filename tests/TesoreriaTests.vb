@@ -177,13 +177,26 @@ Public Class TesoreriaTests
             Ano.TextBox.Text = ""
             Ano.TextBox.Text = CStr(Vcto.Year)
             Assert.Equal(Esperado, CDec(Dgv.Rows(28).Cells(2 + 9).Value))
+            ' A double click on the receipt's day opens its detail (DlgDetalleTesoreria), which lists what falls due.
+            Dim Panel = Dgv.Controls.Cast(Of Control).First(Function(C) C.GetType.Name = "DGVContentPanel")
+            Dgv.CurrentCell = Dgv.Rows(28).Cells(2 + 9)
+            Dgv.EnsureVisible(2 + 9, 28)
+            Application.DoEvents()
+            Dim Dia = Dgv.GetCellBounds(28, 2 + 9)
+            Dim Lineas As Integer = -1
+            ConMensajes(Sub() GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Panel,
+                            New Object() {New MouseEventArgs(MouseButtons.Left, 2, Dia.X - Panel.Left + 5, Dia.Y - Panel.Top + 5, 0)}), Nothing,
+                        Function(Dlg)
+                            Lineas = Ctl(Of Pribeza.WinForms.ListView)(Dlg, "LV").VirtualListSize
+                            Return False
+                        End Function)
+            Assert.True(Lineas >= 1, "Detalle: " & Lineas)
             ' From March on, a double click on a day number (the Día column) opens no detail of an earlier month.
             For I = 1 To 2
                 Pulsa(F, "TsNextMonth")
             Next
             Dgv.CurrentCell = Dgv.Rows(0).Cells(0)
             Application.DoEvents()
-            Dim Panel = Dgv.Controls.Cast(Of Control).First(Function(C) C.GetType.Name = "DGVContentPanel")
             Dim Celda0 = Dgv.GetCellBounds(0, 0)
             Dim Vistos = ConMensajes(Sub() GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Panel,
                                          New Object() {New MouseEventArgs(MouseButtons.Left, 2, Celda0.X - Panel.Left + 5, Celda0.Y - Panel.Top + 5, 0)}))
