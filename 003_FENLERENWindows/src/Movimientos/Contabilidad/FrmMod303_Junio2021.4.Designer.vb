@@ -730,7 +730,7 @@ Partial Public Class FrmMod303_Junio2021
         'CmbPeriodo
         '
         Me.CmbPeriodo.BackColor = System.Drawing.Color.Empty
-        Me.CmbPeriodo.ContentType = Pribeza.WinForms.DbContentType.[String]
+        Me.CmbPeriodo.ContentType = Pribeza.WinForms.DbContentType.Index
         Me.CmbPeriodo.DataBaseField = "Periodo"
         Me.CmbPeriodo.DataBaseValue = -1
         Me.CmbPeriodo.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
