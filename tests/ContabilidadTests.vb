@@ -499,6 +499,42 @@ Public Class ContabilidadTests
     End Sub
 
     ''' <summary>
+    ''' FrmMod303_Junio2021 (Contabilidad > Modelo 303, the June 2021 form): a new return of the second quarter is saved
+    ''' with that period.
+    ''' </summary>
+    <Fact>
+    Public Sub ElModelo303DeJunio2021GuardaSuPeriodo()
+        Inicio()
+        Dim FechaTrabajo = Campo(Of FENLEREN.Windows.Components.NumericTextBoxMenuItem)(VentanaPrincipal(), "TxtFechaTrabajo")
+        FechaTrabajo.DateValue = New Date(2021, 8, 10)
+        Try
+            Dim F As DataForm = CType(AbreVentana("MnuMod303_Jun21"), DataForm)
+            Try
+                F.IDTextBox.Text = ""
+                Assert.True(F.IDTextBox.Validar())
+                Ctl(Of System.Windows.Forms.ComboBox)(F, "CmbPeriodo").SelectedIndex = 1
+                Dim Pendientes As New Stack(Of Control)({F})
+                While Pendientes.Count > 0
+                    Dim C = Pendientes.Pop()
+                    For Each Hijo As Control In C.Controls
+                        Pendientes.Push(Hijo)
+                    Next
+                    Dim Casilla = TryCast(C, Pribeza.WinForms.NumericTextBox)
+                    If Casilla IsNot Nothing AndAlso C.Name.StartsWith("TxtCasilla") AndAlso Casilla.Value Is Nothing Then Casilla.Value = 0D
+                End While
+                Dim Ok As Boolean
+                Dim Vistos = ConMensajes(Sub() Ok = F.Save())
+                Assert.True(Ok, String.Join(" / ", Vistos))
+                Assert.Equal(1, CInt(Sql("SELECT Periodo FROM {E}.Modelo303 WHERE Ejercicio = 2021")))
+            Finally
+                Cerrar(F)
+            End Try
+        Finally
+            FechaTrabajo.DateValue = Today
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' FrmLiquidaIVA (Contabilidad > Liquidación de IVA): the period's balances of output VAT (477) and input VAT (472)
     ''' are listed with the result, and the settlement entry posted cancels them against Hacienda acreedora (4750).
     ''' </summary>
