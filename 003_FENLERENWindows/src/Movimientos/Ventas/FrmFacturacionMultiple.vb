@@ -553,7 +553,7 @@ Public Class FrmFacturacionMultiple
                         ' previous number.
                         If Serie.Length = 10 Then
                             ' Incrementamos los números de factura
-                            Serie = CStr(Pribeza.Data.DataTable.BuscaProx(Serie))
+                            Pribeza.Data.DataTable.BuscaProx(Serie)
                         End If
                     Next Key
                     tr.Commit()
