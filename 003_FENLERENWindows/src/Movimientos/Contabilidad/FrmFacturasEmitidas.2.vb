@@ -322,7 +322,7 @@ Namespace Movimientos.Contabilidad
 
                         ' The next entry number comes from BuscaProx after each date. An empty
                         ' Asto is passed unchanged on every call.
-                        If Not String.IsNullOrEmpty(Asto) Then Asto = CStr(Pribeza.Data.DataTable.BuscaProx(Asto))
+                        If Not String.IsNullOrEmpty(Asto) Then Pribeza.Data.DataTable.BuscaProx(Asto)
                     Next
                     ' Skips the per-invoice loop below, so each invoice is posted once, through
                     ' its date group.
@@ -344,7 +344,7 @@ Namespace Movimientos.Contabilidad
                         PA.Result = ResultadoContabilizacion.Incorrecta : Exit Sub
                     End If
 
-                    If Not String.IsNullOrEmpty(Asto) Then Asto = CStr(Pribeza.Data.DataTable.BuscaProx(Asto))
+                    If Not String.IsNullOrEmpty(Asto) Then Pribeza.Data.DataTable.BuscaProx(Asto)
                 Next
 
 FincontabilizacionFacturas:
