@@ -603,9 +603,10 @@ Public Class VentasTests
     ''' <summary>
     ''' Delivery notes of customer V00001 (made with the data classes, as FacturacionTests makes one: one line of V0001 at
     ''' the price given, and its base at 21%) invoiced at once in FrmFacturacionMultiple with the grouping given
-    ''' (RbgTipoGrupo): all are checked in its list and CmdFacturar makes the invoices. Gives each note's invoice.
+    ''' (RbgTipoGrupo), from the first number typed, if one is given: all are checked in its list and CmdFacturar makes
+    ''' the invoices. Gives each note's invoice.
     ''' </summary>
-    Private Shared Function FacturaAlbaranes(Grupo As Integer, Albaranes As String(), Precios As Decimal()) As List(Of String)
+    Private Shared Function FacturaAlbaranes(Grupo As Integer, Albaranes As String(), Precios As Decimal(), Optional Numero As String = Nothing) As List(Of String)
         CreaMaestros()
         Using Alb As New Movimientos.Almacen.AlbaranesVenta, Lin As New Movimientos.Almacen.LineasAlbaranesVenta
             For I = 0 To Albaranes.Length - 1
@@ -640,6 +641,7 @@ Public Class VentasTests
         Try
             ConMensajes(Sub()
                             Campo(Of RadioBoxGroup)(F, "RbgTipoGrupo").SelectedIndex = Grupo
+                            If Numero IsNot Nothing Then Assert.True(Valida(Ctl(Of Control)(F, "TxtNumero"), Numero))
                             F.GetType.GetMethod("Busca", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, New Object() {False})
                             Dim L = Campo(Of Pribeza.WinForms.ListView)(F, "LstAlbaranes")
                             For I = 0 To L.VirtualListSize - 1
@@ -682,6 +684,13 @@ Public Class VentasTests
         Assert.Equal(2, Registro.Distinct.Count)
         ' Each its own total: it needs the SQL Server stand-in to update only the invoice's row (issue 27).
         Assert.Equal({12.1D, 24.2D}, Facturas.Select(Function(Fa) CDec(Sql("SELECT ImporteTotal FROM {E}.FacturasEmitidas WHERE Factura = @p0", Fa))))
+    End Sub
+
+    ''' <summary>Two notes invoiced one by one from a first number typed in TxtNumero take that number and the next.</summary>
+    <Fact>
+    Public Sub DosAlbaranesFacturadosDesdeUnNumeroDadoTomanNumerosSeguidos()
+        Dim Facturas = FacturaAlbaranes(2, {"VA00000301", "VA00000302"}, {10D, 20D}, "FM00000701")
+        Assert.Equal({"FM00000701", "FM00000702"}, Facturas.Select(Function(Fa) Fa.Trim))
     End Sub
 
 End Class
