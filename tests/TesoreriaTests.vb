@@ -179,13 +179,16 @@ Public Class TesoreriaTests
             Assert.Equal(Esperado, CDec(Dgv.Rows(28).Cells(2 + 9).Value))
             ' A double click on the receipt's day opens its detail (DlgDetalleTesoreria), which lists what falls due.
             Dim Panel = Dgv.Controls.Cast(Of Control).First(Function(C) C.GetType.Name = "DGVContentPanel")
+            Dim DobleClic = Sub(Fila As Integer, Columna As Integer)
+                                Dim Celda = Dgv.GetCellBounds(Fila, Columna)
+                                GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Panel,
+                                    New Object() {New MouseEventArgs(MouseButtons.Left, 2, Celda.X - Panel.Left + 5, Celda.Y - Panel.Top + 5, 0)})
+                            End Sub
             Dgv.CurrentCell = Dgv.Rows(28).Cells(2 + 9)
             Dgv.EnsureVisible(2 + 9, 28)
             Application.DoEvents()
-            Dim Dia = Dgv.GetCellBounds(28, 2 + 9)
             Dim Lineas As Integer = -1
-            ConMensajes(Sub() GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Panel,
-                            New Object() {New MouseEventArgs(MouseButtons.Left, 2, Dia.X - Panel.Left + 5, Dia.Y - Panel.Top + 5, 0)}), Nothing,
+            ConMensajes(Sub() DobleClic(28, 2 + 9), Nothing,
                         Function(Dlg)
                             Lineas = Ctl(Of Pribeza.WinForms.ListView)(Dlg, "LV").VirtualListSize
                             Return False
@@ -197,9 +200,7 @@ Public Class TesoreriaTests
             Next
             Dgv.CurrentCell = Dgv.Rows(0).Cells(0)
             Application.DoEvents()
-            Dim Celda0 = Dgv.GetCellBounds(0, 0)
-            Dim Vistos = ConMensajes(Sub() GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Panel,
-                                         New Object() {New MouseEventArgs(MouseButtons.Left, 2, Celda0.X - Panel.Left + 5, Celda0.Y - Panel.Top + 5, 0)}))
+            Dim Vistos = ConMensajes(Sub() DobleClic(0, 0))
             Assert.Empty(Vistos)
         Finally
             Cierra(F)
