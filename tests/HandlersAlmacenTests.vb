@@ -4,7 +4,7 @@ Imports Pribeza.WinForms
 Imports FENLEREN.Data
 
 ''' <summary>
-''' Handlers of issue 23 in the stock, production and purchase-receiving windows (FrmTraspasosAlmacen,
+''' Handlers in the stock, production and purchase-receiving windows (FrmTraspasosAlmacen,
 ''' FrmRegularizacionesAlmacen, FrmPartesProduccion, FrmPasaPedidoCompra, FrmPedidosAProveedores), raised through
 ''' their controls on the window the menu opens, against the SQL Server stand-in. Articles, warehouses and documents
 ''' of this file have codes starting "Q".

@@ -4,7 +4,7 @@ Imports Pribeza.WinForms
 Imports FENLEREN.Data
 
 ''' <summary>
-''' Handlers joined for issue 23 in FrmAlbaranesVenta, FrmTraspasosAlmacen and FrmConciliacionBancaria, raised through their controls on the window the menu opens,
+''' Handlers joined in FrmAlbaranesVenta, FrmTraspasosAlmacen and FrmConciliacionBancaria, raised through their controls on the window the menu opens,
 ''' against the SQL Server stand-in. Customer, article, carrier and template of this file have codes starting "J".
 ''' </summary>
 Public Class HandlersTests

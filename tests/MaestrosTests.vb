@@ -366,7 +366,7 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>
-    ''' An employee's absences (issue 23): one added through the absence dialog is listed under its year with the
+    ''' An employee's absences: one added through the absence dialog is listed under its year with the
     ''' days it counts, the selection enables edit and delete, and deleting it (confirmed) takes it off the table.
     ''' </summary>
     <Fact>
@@ -460,7 +460,7 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>
-    ''' Issue 33: an article with a price in its tariffs grid and a bar code is saved with the form's "Cambios
+    ''' An article with a price in its tariffs grid and a bar code is saved with the form's "Cambios
     ''' guardados", and its lines are stored as the article's own (Variante NULL, as the form reads them back).
     ''' </summary>
     <Fact>
@@ -497,7 +497,7 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>
-    ''' Issue 33: in a company that manages variants, a variant's tariff line made in the variants dialog
+    ''' In a company that manages variants, a variant's tariff line made in the variants dialog
     ''' (TsAddVariante) is not shown in the article's tariffs grid; the article's own price changed there saves with
     ''' "Cambios guardados", and the variant's line is left as it was.
     ''' </summary>
@@ -553,7 +553,7 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>
-    ''' Issue 33: a customer's branches, each added from the Delegaciones toolbar (TsAddObra) in the branch window with
+    ''' A customer's branches, each added from the Delegaciones toolbar (TsAddObra) in the branch window with
     ''' its name, address and postal code, are stored under the customer and listed in LstObras. A branch's own contact
     ''' is not shown among the customer's; the customer's own contact changed there is saved, and the branch keeps and
     ''' shows its contact.
@@ -609,7 +609,7 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>
-    ''' Issue 33: a contract type made in Recursos Humanos > Tipos de contrato is listed in an employee's contracts grid;
+    ''' A contract type made in Recursos Humanos > Tipos de contrato is listed in an employee's contracts grid;
     ''' the employee saved with a type B driving licence (stored as its position in the list) and such a contract shows
     ''' both when read back.
     ''' </summary>
@@ -649,7 +649,7 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>
-    ''' Issue 33: a PNG loaded into Editar imágenes de Artículo (TsReplaceImage, through Mono's file dialog) with the
+    ''' A PNG loaded into Editar imágenes de Artículo (TsReplaceImage, through Mono's file dialog) with the
     ''' format list as it opens is shown, stored for the article and shown again when its code is typed back; a
     ''' format chosen with no picture waits for one.
     ''' </summary>
@@ -693,7 +693,7 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>
-    ''' Issue 33: the toolbar search of Fórmulas de Escandallo lists the formulas of articles without variants.
+    ''' The toolbar search of Fórmulas de Escandallo lists the formulas of articles without variants.
     ''' </summary>
     <Fact>
     Public Sub LaBusquedaDeFormulasListaLasDeArticulosSinVariantes()
@@ -737,7 +737,7 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>
-    ''' Issue 45: a new bar code of an article whose sales unit is not its base unit takes the sales unit.
+    ''' A new bar code of an article whose sales unit is not its base unit takes the sales unit.
     ''' </summary>
     <Fact>
     Public Sub UnCodigoDeBarrasNuevoTomaLaUnidadDeVentaDelArticulo()
@@ -759,7 +759,7 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>
-    ''' Issue 45: the task of an opportunity of a customer with no delegation is found by the search of FrmTareas
+    ''' The task of an opportunity of a customer with no delegation is found by the search of FrmTareas
     ''' (Tareas CRM), its due date cleared in the grid and saved with "Cambios guardados", and it is stored with none.
     ''' </summary>
     <Fact>

@@ -707,7 +707,7 @@ Public Class TesoreriaTests
 
     ''' <summary>
     ''' A batch of two payment receipts, given in FrmGestionTransferencias a type, expenses and concept, is saved with them and
-    ''' its file flag (NO) and shows them when read back (issue 29: the combos kept their text, "", in numeric fields).
+    ''' its file flag (NO) and shows them when read back (the combos kept their text, "", in numeric fields).
     ''' </summary>
     <Fact>
     Public Sub UnaTransferenciaGuardaYMuestraSuTipoGastosConceptoYFichero()
@@ -740,10 +740,10 @@ Public Class TesoreriaTests
 
     ''' <summary>
     ''' A new batch typed in FrmGestionTransferencias, its line's bank code still in edit when Guardar is pressed, saves
-    ''' with "Cambios guardados" and its line and bank (issue 37: the code's lookup ran inside the save's transaction and
+    ''' with "Cambios guardados" and its line and bank (the code's lookup ran inside the save's transaction and
     ''' failed, "ExecuteReader requires the command to have a transaction", and nothing was saved). An amount of 0 keeps
     ''' its warning once left; an unknown bank is marked "no existe", and the right code typed over it clears the mark
-    ''' (issue 42: no error of that grid was ever cleared).
+    ''' (no error of that grid was ever cleared).
     ''' </summary>
     <Fact>
     Public Sub UnaTransferenciaTecleadaSeGuardaConElBancoAunEnEdicion()

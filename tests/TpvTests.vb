@@ -4,7 +4,7 @@ Imports Pribeza.WinForms
 Imports FENLEREN.Data
 
 ''' <summary>
-''' The till (issue 18) through FrmInicio's menu and the forms' own actions, against the SQL Server stand-in. Customer and
+''' The till through FrmInicio's menu and the forms' own actions, against the SQL Server stand-in. Customer and
 ''' articles of this file are made with the data classes, with codes starting "P".
 ''' </summary>
 Public Class TpvTests
@@ -306,7 +306,7 @@ Public Class TpvTests
     ''' <summary>
     ''' A ticket made from a reservation (FrmReservas, CmdGeneraTicket) whose reservation got another ticket meanwhile
     ''' fails when saved ("ya tiene asignado otro ticket"), and a later document still saves: a new ticket of 10,00 is
-    ''' saved (issue 37: the failed save left its transaction open and every later save was refused).
+    ''' saved (the failed save left its transaction open and every later save was refused).
     ''' </summary>
     <Fact>
     Public Sub UnTicketQueFallaAlGuardarNoImpideGuardarDespues()

@@ -4,7 +4,7 @@ Imports Pribeza.WinForms
 Imports FENLEREN.Data
 
 ''' <summary>
-''' Sales (issue 16) and the till (issue 18), through FrmInicio's menu and each form's own actions, against the SQL
+''' Sales and the till, through FrmInicio's menu and each form's own actions, against the SQL
 ''' Server stand-in. Customers and articles of this file are made with the data classes, with codes starting "V".
 ''' </summary>
 Public Class VentasTests
@@ -226,7 +226,7 @@ Public Class VentasTests
 
     ''' <summary>
     ''' A delivery note typed in FrmAlbaranesVenta whose last typed cell is the second line's article code, still in edit
-    ''' when Guardar is pressed, saves with "Cambios guardados" and both lines (issue 37: the code's lookup ran inside the
+    ''' when Guardar is pressed, saves with "Cambios guardados" and both lines (the code's lookup ran inside the
     ''' save's transaction and failed, and nothing was saved).
     ''' </summary>
     <Fact>
@@ -302,7 +302,7 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>
-    ''' Issue 38: Servir Pedidos opens listing the pending orders, the one with no branch nor salesperson among them; that
+    ''' Servir Pedidos opens listing the pending orders, the one with no branch nor salesperson among them; that
     ''' one, checked in the list (Siguiente), is served in part.
     ''' </summary>
     <Fact>
@@ -391,7 +391,7 @@ Public Class VentasTests
     ''' <summary>
     ''' A delivery note typed in FrmAlbaranesVenta (V0001 x 2 at 10, 21% VAT; V0002 x 3 at 5, 10% VAT) and invoiced from
     ''' the form (TsFacturar, DlgDatosFactura): stock leaves the warehouse, the note is charged in cash (CmdCobrar), the invoice takes the note's totals
-    ''' (35 + 4,20 + 1,50 = 40,70) and opens in FrmFacturasVenta. The invoice is in the issued-invoice register (issue 28):
+    ''' (35 + 4,20 + 1,50 = 40,70) and opens in FrmFacturasVenta. The invoice is in the issued-invoice register:
     ''' Contabilidad > Facturas Emitidas shows its bases, VAT and total and posts it, and FrmSII lists it.
     ''' </summary>
     <Fact>
@@ -672,7 +672,7 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>
-    ''' Two notes invoiced in one go with "Una factura por albarán" (issue 28): each invoice gets its own row in the
+    ''' Two notes invoiced in one go with "Una factura por albarán": each invoice gets its own row in the
     ''' issued-invoice register (FacturasVenta.FactEmi), with its own total (10 and 20 plus 21% VAT).
     ''' </summary>
     <Fact>
@@ -682,7 +682,7 @@ Public Class VentasTests
         Dim Registro = Facturas.Select(Function(Fa) CStr(Sql("SELECT E.ID FROM {E}.FacturasEmitidas E JOIN {E}.FacturasVenta F ON F.FactEmi = E.ID AND F.Ejercicio = E.Ejercicio WHERE F.ID = @p0 AND E.Factura = F.ID", Fa))).ToList
         Assert.DoesNotContain(Nothing, Registro)
         Assert.Equal(2, Registro.Distinct.Count)
-        ' Each its own total: it needs the SQL Server stand-in to update only the invoice's row (issue 27).
+        ' Each its own total: it needs the SQL Server stand-in to update only the invoice's row.
         Assert.Equal({12.1D, 24.2D}, Facturas.Select(Function(Fa) CDec(Sql("SELECT ImporteTotal FROM {E}.FacturasEmitidas WHERE Factura = @p0", Fa))))
     End Sub
 

@@ -4,7 +4,7 @@ Imports Pribeza.WinForms
 Imports FENLEREN.Data
 
 ''' <summary>
-''' Linked invoices (issue 16): FrmFacturasVinculadas through FrmInicio's menu, against the SQL Server stand-in. Its
+''' Linked invoices: FrmFacturasVinculadas through FrmInicio's menu, against the SQL Server stand-in. Its
 ''' customer and article are made with the data classes, with codes starting "K".
 ''' </summary>
 Public Class VinculadasTests
