@@ -1,6 +1,0 @@
-Namespace Maestros.CRM
-Partial Class FrmClientesPot
-    Inherits FENLEREN.Windows.Components.BaseWindow
-
-End Class
-End Namespace

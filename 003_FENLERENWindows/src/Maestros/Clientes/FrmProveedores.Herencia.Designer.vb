@@ -1,6 +1,0 @@
-Namespace Maestros.Clientes
-Partial Class FrmProveedores
-	Inherits FrmAcreedores
-
-End Class
-End Namespace
