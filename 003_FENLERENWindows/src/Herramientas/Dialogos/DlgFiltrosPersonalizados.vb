@@ -169,7 +169,7 @@ Public Class DlgFiltrosPersonalizados
                     TDetalleFiltros.AutoFill = ChkAutoFill.Checked
                     ' Length is capped at 255. For example, 1000 is saved as 255 and 40 is saved
                     ' as 40. TxtLongitud itself allows up to 1000000.
-                    TDetalleFiltros.Lenght = CInt(255)
+                    TDetalleFiltros.Lenght = 255
                     If TxtLongitud.Value < 255 Then
                         TDetalleFiltros.Lenght = CInt(TxtLongitud.Value)
                     End If
@@ -220,8 +220,8 @@ Public Class DlgFiltrosPersonalizados
                     TDetalleFiltros.Oculto = False
                     TDetalleFiltros.Skip = False
                     ' Every saved filter gets these fixed bounds, whatever the column type.
-                    TDetalleFiltros.MaxValue = CDec(999999999)
-                    TDetalleFiltros.MinValue = CDec(-999999999)
+                    TDetalleFiltros.MaxValue = 999999999
+                    TDetalleFiltros.MinValue = -999999999
                     TDetalleFiltros.SortIndex = CInt(TxtPosicion.Value)
                     If Not TDetalleFiltros.Update(Tx) Then
                         MessageBox.Show("Se ha producido un error tratando de escribir en la base de datos:" & vbCrLf & TDetalleFiltros.ICONN.LastErrorMsg.Message, "Error de escritura", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
