@@ -469,13 +469,13 @@ Namespace Movimientos.Contabilidad
 
             ' The items are listed as Proveedor first, then Acreedor. This matches the Tipo
             ' column, where EsAcreedor = 0 is shown as Proveedor.
-            Dim scbfl1 = e.AddComboBoxFilter("Acreedor o Proveedor",
+            Dim AcreedorFilter = e.AddComboBoxFilter("Acreedor o Proveedor",
                                              SearchCondition.Equal,
                                              {"Proveedor", "Acreedor"},
                                              String.Format("{0}.EsAcreedor", TableName))
 
-            scbfl1.CanDelete = True
-            scbfl1.ResultType = DbContentType.BooleanValue
+            AcreedorFilter.CanDelete = True
+            AcreedorFilter.ResultType = DbContentType.BooleanValue
 
             e.AddTextFilter("Desde Nº Proveedor / Acreedor", SearchCondition.GreaterOrEqual, True, 6, String.Format("{0}.Proveedor", TableName))
             e.AddTextFilter("Hasta Nº Proveedor / Acreedor", SearchCondition.LessOrEqual, True, 6, String.Format("{0}.Proveedor", TableName))
@@ -486,16 +486,16 @@ Namespace Movimientos.Contabilidad
 
             ' Each choice carries the NULL or NOT NULL text that is tested against CF.Albaran.
             ' Options makes the filter use the item's value instead of its position.
-            Dim srfx = e.AddComboBoxFilter("¿Ha sido conformada?",
+            Dim ConformadaFilter = e.AddComboBoxFilter("¿Ha sido conformada?",
                                            SearchCondition.IsNull,
                                            New String() {},
                                            "CF.Albaran")
-            With srfx.ComboBoxItems
+            With ConformadaFilter.ComboBoxItems
                 .Add(New ExtendedComboItem("SI", "NOT NULL"))
                 .Add(New ExtendedComboItem("NO", "NULL"))
             End With
 
-            With srfx
+            With ConformadaFilter
                 .ResultType = DbContentType.Options
                 .CanDelete = True
             End With
@@ -503,12 +503,12 @@ Namespace Movimientos.Contabilidad
             ' The order of these items matters. Index 4 ("Extranjero, Importación") is preselected
             ' for the DUA search, so inserting or reordering entries changes which regime the DUA
             ' search fixes.
-            Dim srfx1 = e.AddComboBoxFilter("Régimen de IVA",
+            Dim RegimenIvaFilter = e.AddComboBoxFilter("Régimen de IVA",
                                             SearchCondition.Equal,
                                             {"Régimen General", "Recargo de Equivalencia", "Exento: Canarias", "Intracomunitario", "Extranjero, Importación", "Exento: Otros motivos"},
                                             String.Format("{0}.TipoIva", TableName))
 
-            With srfx1
+            With RegimenIvaFilter
                 .ResultType = DbContentType.BooleanValue
                 ' For the DUA search the regime filter cannot be removed and is forced to the
                 ' import regime. The other search keys leave it optional and unselected.
@@ -521,12 +521,12 @@ Namespace Movimientos.Contabilidad
             ' Only the DUA search adds this filter. It is hidden and fixed at 0, so the user
             ' cannot see or change it.
             If SearchKey = "DUA" Then
-                Dim srS = e.AddNumericFilter("No nacionalizada",
+                Dim NacionalizadaFilter = e.AddNumericFilter("No nacionalizada",
                                              SearchCondition.Equal,
                                              {"Nacionalizada"})
 
-                srS.Result = 0
-                srS.Hidden = True
+                NacionalizadaFilter.Result = 0
+                NacionalizadaFilter.Hidden = True
             End If
 
             e.AddColumn(Columns:="Número Factura",
