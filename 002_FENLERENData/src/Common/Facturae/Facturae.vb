@@ -77,16 +77,16 @@ Public Module Facturae
     ''' Crea un nodo AdministrativeCenter a partir de la información de un centro administrativo
     ''' </summary>
     ''' <param name="doc">Xmldocument que está generando el archivo</param>
-    ''' <param name="gadmc">Raíz de la que colgará el nodo</param>
+    ''' <param name="CentrosAdmin">Raíz de la que colgará el nodo</param>
     ''' <param name="TAdmin">Instancia situada sobre un centro administrativo ya inicializada</param>
     ''' <param name="ID">Código de cliente</param>
     ''' <param name="Number">Código de centro Admin. en el tipo de objeto</param>
     ''' <remarks></remarks>
-    Private Sub AppendAdministrativeCenter(ByVal doc As XmlDocument, ByVal gadmc As XmlNode, ByVal TAdmin As CentrosAdministrativos,
+    Private Sub AppendAdministrativeCenter(ByVal doc As XmlDocument, ByVal CentrosAdmin As XmlNode, ByVal TAdmin As CentrosAdministrativos,
                                            ByVal ID As String, ByVal Number As String)
         ' Nothing is appended when the read fails or finds no centre.
         If TAdmin.Read(ID) AndAlso TAdmin.Found Then
-            Dim Node As XmlNode = gadmc.AppendChild(doc.CreateElement("AdministrativeCentre"))
+            Dim Node As XmlNode = CentrosAdmin.AppendChild(doc.CreateElement("AdministrativeCentre"))
             Node.AppendChild(doc.CreateElement("CentreCode")).InnerText = TAdmin.ID
             Node.AppendChild(doc.CreateElement("RoleTypeCode")).InnerText = Number
             Node.AppendChild(doc.CreateElement("Name")).InnerText = TAdmin.Responsable
@@ -340,15 +340,15 @@ Public Module Facturae
                             ' Residence defaults to "R". It becomes "U" only when the country is
                             ' found, is not "ES" and is European, and "E" for any other foreign
                             ' country. A country that is not found keeps "R".
-                            Dim xt As Char = "R"
+                            Dim ResidenceType As Char = "R"
                             If Tpais.Found AndAlso Tpais.ID <> "ES" Then
                                 If Tpais.Europa Then
-                                    xt = "U"
+                                    ResidenceType = "U"
                                 Else
-                                    xt = "E"
+                                    ResidenceType = "E"
                                 End If
                             End If
-                            TaxIdentification.AppendChild(xml.CreateElement("ResidenceTypeCode")).InnerText = xt
+                            TaxIdentification.AppendChild(xml.CreateElement("ResidenceTypeCode")).InnerText = ResidenceType
                             TaxIdentification.AppendChild(xml.CreateElement("TaxIdentificationNumber")).InnerText = Factura.ClNif
                             'Datos del Cliente Comprador
                             Dim node As XmlNode
@@ -395,7 +395,7 @@ Public Module Facturae
                             II.AppendChild(xml.CreateElement("LanguageName")).InnerText = "es"
 
                             'Grabamos las bases imponibles
-                            Dim XESb As XmlNode = Invoice.AppendChild(xml.CreateElement("TaxesOutputs"))
+                            Dim TaxesOutputs As XmlNode = Invoice.AppendChild(xml.CreateElement("TaxesOutputs"))
                             ' Factura.GetBases returns Nothing on a database error. Each row
                             ' becomes one Tax element, and no rows leaves TaxesOutputs empty.
                             Using REC As SqlClient.SqlDataReader = Factura.GetBases
@@ -407,15 +407,15 @@ Public Module Facturae
 
                                 Do While REC.Read
                                     'Código de IVA
-                                    Dim txt As XmlNode = XESb.AppendChild(xml.CreateElement("Tax"))
-                                    txt.AppendChild(xml.CreateElement("TaxTypeCode")).InnerText = "01" 'IVA
-                                    txt.AppendChild(xml.CreateElement("TaxRate")).InnerText = XmlFormatNumber(REC.Item("IVA"), 2)
-                                    txt.AppendChild(xml.CreateElement("TaxableBase")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(REC.Item("Neto"), 2)
-                                    txt.AppendChild(xml.CreateElement("TaxAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(REC.Item("ImpIva"), 2)
+                                    Dim Tax As XmlNode = TaxesOutputs.AppendChild(xml.CreateElement("Tax"))
+                                    Tax.AppendChild(xml.CreateElement("TaxTypeCode")).InnerText = "01" 'IVA
+                                    Tax.AppendChild(xml.CreateElement("TaxRate")).InnerText = XmlFormatNumber(REC.Item("IVA"), 2)
+                                    Tax.AppendChild(xml.CreateElement("TaxableBase")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(REC.Item("Neto"), 2)
+                                    Tax.AppendChild(xml.CreateElement("TaxAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(REC.Item("ImpIva"), 2)
                                     'Si lleva recargo de equivalencia, incluimos el recargo.
                                     If REC.Item("Req") <> 0 Then
-                                        txt.AppendChild(xml.CreateElement("EquivalenceSurcharge")).InnerText = XmlFormatNumber(REC.Item("Req"), 2)
-                                        txt.AppendChild(xml.CreateElement("EquivalenceSurchargeAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(REC.Item("ImpReq"), 2)
+                                        Tax.AppendChild(xml.CreateElement("EquivalenceSurcharge")).InnerText = XmlFormatNumber(REC.Item("Req"), 2)
+                                        Tax.AppendChild(xml.CreateElement("EquivalenceSurchargeAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(REC.Item("ImpReq"), 2)
                                     End If
                                 Loop
 
@@ -491,9 +491,9 @@ Public Module Facturae
                                     ' A delivery note reference is written only when the line has
                                     ' a delivery date.
                                     If Not IsDBNull(Rec.Item("Fecha")) Then
-                                        Dim ll As XmlNode = Linea.AppendChild(xml.CreateElement("DeliveryNotesReferences")).AppendChild(xml.CreateElement("DeliveryNote"))
-                                        ll.AppendChild(xml.CreateElement("DeliveryNoteNumber")).InnerText = Rec.Item("Albaran")
-                                        ll.AppendChild(xml.CreateElement("DeliveryNoteDate")).InnerText = Format(Rec.Item("Fecha"), "yyyy-MM-dd")
+                                        Dim DeliveryNote As XmlNode = Linea.AppendChild(xml.CreateElement("DeliveryNotesReferences")).AppendChild(xml.CreateElement("DeliveryNote"))
+                                        DeliveryNote.AppendChild(xml.CreateElement("DeliveryNoteNumber")).InnerText = Rec.Item("Albaran")
+                                        DeliveryNote.AppendChild(xml.CreateElement("DeliveryNoteDate")).InnerText = Format(Rec.Item("Fecha"), "yyyy-MM-dd")
                                     End If
                                     Linea.AppendChild(xml.CreateElement("ItemDescription")).InnerText = Rec.Item("Descripcion")
                                     Linea.AppendChild(xml.CreateElement("Quantity")).InnerText = XmlFormatNumber(Rec.Item("Unidades"), Preferences.CurrentEmpresa.DecimalesUnidades)
@@ -561,8 +561,8 @@ Public Module Facturae
                                     ' 5.2% gives 4.36.
                                     TAD = Math.Math.Round(Rec.Item("Importe") * Rec.Item("req") / 100, 2)
                                     Dim totreq As Decimal = TAD
-                                    XESb = Linea.AppendChild(xml.CreateElement("TaxesOutputs"))
-                                    node = XESb.AppendChild(xml.CreateElement("Tax"))
+                                    TaxesOutputs = Linea.AppendChild(xml.CreateElement("TaxesOutputs"))
+                                    node = TaxesOutputs.AppendChild(xml.CreateElement("Tax"))
                                     node.AppendChild(xml.CreateElement("TaxTypeCode")).InnerText = "01" 'IVA
                                     node.AppendChild(xml.CreateElement("TaxRate")).InnerText = XmlFormatNumber(Rec.Item("IVA"), 2)
                                     node.AppendChild(xml.CreateElement("TaxableBase")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(Rec.Item("Importe"), 2)
