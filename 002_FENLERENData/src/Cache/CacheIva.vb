@@ -15,7 +15,7 @@ Namespace Cache
         Private Preferences As Singleton.AppPreferences
 
         Private Structure Iva
-            Dim bz As Decimal
+            Dim TipoIva As Decimal
             Dim Recargo As Decimal
             Dim Fecha As Date
         End Structure
@@ -41,7 +41,7 @@ Namespace Cache
             GetIva = Nothing
             For Each Item In Me.DATA(ID)
                 If Item.Fecha > [Date] Then Return GetIva
-                GetIva = Item.bz
+                GetIva = Item.TipoIva
             Next
         End Function
         Public Function GetRecargo(ID As String, [Date] As Date) As Decimal
@@ -74,7 +74,7 @@ Namespace Cache
                 While DR.Read
                     Dim Tmp As New Iva
                     Tmp.Fecha = DR("Fecha")
-                    Tmp.bz = DR("IVA")
+                    Tmp.TipoIva = DR("IVA")
                     Tmp.Recargo = DR("Req")
                     Me.DATA(ID).Add(Tmp)
                 End While
