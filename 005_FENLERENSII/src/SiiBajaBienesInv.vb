@@ -142,8 +142,8 @@ Public Class SiiBajaBienesInv
         Dim eURL As ServiceModel.EndpointAddress
         Select Case ServiceEndPoint
             ' 0 and 1 select the two agenciatributaria hosts. 2 selects the prewww1 address.
-            Case 0 : eURL = New ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://www1.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/bi/SiiFactBIV1SOAP"))
-            Case 1 : eURL = New ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://www10.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/bi/SiiFactBIV1SOAP"))
+            Case Common.EndPointList.CertificadoDigital : eURL = New ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://www1.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/bi/SiiFactBIV1SOAP"))
+            Case Common.EndPointList.CertificadoSello : eURL = New ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://www10.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/bi/SiiFactBIV1SOAP"))
             Case Else : eURL = New ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://prewww1.aeat.es/wlpl/SSII-FACT/ws/bi/SiiFactBIV1SOAP"))
         End Select
         Dim Bnd As New ServiceModel.BasicHttpBinding(ServiceModel.BasicHttpSecurityMode.Transport)

@@ -181,9 +181,9 @@ Public Class SiiBienesInv
         Dim epa As EndpointAddress
         ' Case Else covers 2, because the setter rejects values above 2.
         Select Case Me.ServiceEndPoint
-            Case 0
+            Case Common.EndPointList.CertificadoDigital
                 epa = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationCert))
-            Case 1
+            Case Common.EndPointList.CertificadoSello
                 epa = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationSelo))
             Case Else
                 epa = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationDemo))

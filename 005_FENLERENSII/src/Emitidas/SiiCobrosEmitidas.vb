@@ -150,9 +150,9 @@ Namespace Emitidas
             Compilar()
             Dim EndPoint As EndpointAddress
             Select Case ServiceEndPoint
-                Case 0
+                Case Common.EndPointList.CertificadoDigital
                     EndPoint = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationCert))
-                Case 1
+                Case Common.EndPointList.CertificadoSello
                     EndPoint = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationSelo))
                 Case Else
                     EndPoint = New EndpointAddress(Tools.Tools.ServiceAddress(SrvLocationDemo))

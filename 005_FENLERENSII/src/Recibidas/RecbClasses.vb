@@ -160,9 +160,9 @@ Namespace Recibidas
 
             Dim EP As System.ServiceModel.EndpointAddress
             Select Case ServiceEndPoint
-                Case 0
+                Case Common.EndPointList.CertificadoDigital
                     EP = New System.ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://www1.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/fr/SiiFactFRV1SOAP"))
-                Case 1
+                Case Common.EndPointList.CertificadoSello
                     EP = New System.ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://www10.agenciatributaria.gob.es/wlpl/SSII-FACT/ws/fr/SiiFactFRV1SOAP"))
                 Case Else
                     EP = New System.ServiceModel.EndpointAddress(Tools.Tools.ServiceAddress("https://prewww1.aeat.es/wlpl/SSII-FACT/ws/fr/SiiFactFRV1SOAP"))
