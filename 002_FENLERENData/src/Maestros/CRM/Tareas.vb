@@ -19,7 +19,7 @@ Namespace Maestros.CRM
 
 
             ' The cast is needed to reach IsForeignKey on the field returned by AddText.
-            CType(MyBase.FieldCollection.AddText("CrmOportunidad"), Pribeza.Data.DbField).IsForeignKey = True
+            MyBase.FieldCollection.AddText("CrmOportunidad").IsForeignKey = True
             MyBase.FieldCollection.AddNumeric("SortIndex")
             MyBase.FieldCollection.AddNumeric("Prioridad")
             MyBase.FieldCollection.AddText("Descripcion", 1000)
@@ -284,7 +284,7 @@ Namespace Maestros.CRM
 
             ' The length of 6 matches MaxIdLenght of ClientesPotenciales, so any prospect ID fits
             ' here.
-            CType(MyBase.FieldCollection.AddText("ClientePotencial", 6), DbField).IsForeignKey = True
+            MyBase.FieldCollection.AddText("ClientePotencial", 6).IsForeignKey = True
             MyBase.FieldCollection.AddNumeric("SortIndex")
             ' The date is added with the same False argument as FechaCreacion in Tareas.
             MyBase.FieldCollection.AddDate("Fecha", False)

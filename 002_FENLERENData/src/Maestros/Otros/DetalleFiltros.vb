@@ -18,7 +18,7 @@ Public Class DetalleFiltros
         Me.MaxIdLenght = 10
         Me.FixedLenght = True
         Me.Schema = "Main"
-        CType(FieldCollection.AddText("Filtro", 10), Pribeza.Data.DbField).IsForeignKey = True
+        FieldCollection.AddText("Filtro", 10).IsForeignKey = True
         FieldCollection.AddNumeric("SortIndex")
         FieldCollection.AddNumeric("TipoFiltro")
         FieldCollection.AddNumeric("TipoContenido")

@@ -18,7 +18,7 @@ Public Class DetalleFiltrosComboBox
         Me.MaxIdLenght = 10
         Me.FixedLenght = True
         Me.Schema = "Main"
-        CType(FieldCollection.AddText("DetalleFiltros", 10), Pribeza.Data.DbField).IsForeignKey = True
+        FieldCollection.AddText("DetalleFiltros", 10).IsForeignKey = True
         FieldCollection.AddText("Nombre", 200)
         FieldCollection.AddText("Codigo", 200)
     End Sub

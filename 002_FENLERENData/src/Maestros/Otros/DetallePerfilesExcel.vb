@@ -18,7 +18,7 @@ Public Class DetallePerfilesExcel
         Me.MaxIdLenght = 6
         Me.FixedLenght = True
         Me.Schema = "Main"
-        CType(FieldCollection.AddText("Perfil", 3), Pribeza.Data.DbField).IsForeignKey = True
+        FieldCollection.AddText("Perfil", 3).IsForeignKey = True
         FieldCollection.AddNumeric("SortIndex")
         ' Origen allows at most 5 characters. Destino allows up to 100, so it can hold a full
         ' target name.

@@ -13,7 +13,7 @@ Public Class Matriculas
         Me.MaxIdLenght = 6
         Me.TableName = "Matriculas"
         Me.Schema = GlobalCompoments.Preferences.CurrentSchema
-        CType(Me.FieldCollection.AddText("Transporte", 6), Pribeza.Data.DbField).IsForeignKey = True
+        Me.FieldCollection.AddText("Transporte", 6).IsForeignKey = True
 
         Me.FieldCollection.AddNumeric("SortIndex")
         Me.FieldCollection.AddText("Conductor", 60, True)

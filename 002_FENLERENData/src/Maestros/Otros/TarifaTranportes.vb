@@ -17,7 +17,7 @@ Public Class TarifaTranportes
         Me.MaxIdLenght = 6
         Me.TableName = "TarifaTranportes"
         Me.Schema = GlobalCompoments.Preferences.CurrentSchema
-        CType(Me.FieldCollection.AddText("Transporte", 6), Pribeza.Data.DbField).IsForeignKey = True
+        Me.FieldCollection.AddText("Transporte", 6).IsForeignKey = True
 
         Me.FieldCollection.AddNumeric("SortIndex")
         Me.FieldCollection.AddNumeric("Peso", 3)

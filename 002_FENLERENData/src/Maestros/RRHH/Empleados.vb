@@ -77,7 +77,7 @@ Public Class Empleados
         MyBase.FieldCollection.AddNumeric("ComplementosNomina", 2, True)
         ' LiquidoNomina is marked read-only and has no typed accessor, so it is never written
         ' through this class.
-        CType(MyBase.FieldCollection.AddNumeric("LiquidoNomina", 2, True), Pribeza.Data.DbField).ReadOnly = True
+        MyBase.FieldCollection.AddNumeric("LiquidoNomina", 2, True).ReadOnly = True
         MyBase.FieldCollection.AddText("IBAN", 40)
         MyBase.FieldCollection.AddText("BancoSwift", 40, True)
         MyBase.FieldCollection.AddNumeric("EstadoCivil")

@@ -264,7 +264,7 @@ Namespace Maestros.Tesoreria
             Me.TableName = "DetalleImpuestos"
             ' Two characters, the same as Impuestos IDs, and flagged as the foreign key to that
             ' table.
-            CType(FieldCollection.AddText("Impuesto", 2), DbField).IsForeignKey = True
+            FieldCollection.AddText("Impuesto", 2).IsForeignKey = True
             FieldCollection.AddNumeric("SortIndex")
             FieldCollection.Add("Fecha", New DbFieldDate("Fecha"))
             ' IVA and Req both keep two decimals.
@@ -403,7 +403,7 @@ Namespace MainTables
             MyBase.FieldCollection.AddText("Propiedad", 50, True)
             MyBase.FieldCollection.AddText("Valor", 50, True)
             ' Nivel is marked read-only and has no property in this class.
-            CType(MyBase.FieldCollection.AddNumeric("Nivel"), Pribeza.Data.DbField).ReadOnly = True
+            MyBase.FieldCollection.AddNumeric("Nivel").ReadOnly = True
         End Sub
 
         <Browsable(False), [ReadOnly](True)>

@@ -18,7 +18,7 @@ Public Class LPresupuestos : Inherits FENLEREN.Data.Common.DataTable
 
 		With FieldCollection
 			' Presupuesto is 10 characters wide, the same as MaxIdLenght.
-			CType(.AddText("Presupuesto", 10), Pribeza.Data.DbField).IsForeignKey = True
+			.AddText("Presupuesto", 10).IsForeignKey = True
 			.AddNumeric("SortIndex")
 			.AddText("Articulo", 50)
             .AddText("Descripcion", 2000)

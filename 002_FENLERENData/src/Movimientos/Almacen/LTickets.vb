@@ -21,7 +21,7 @@ Public Class LTickets : Inherits FENLEREN.Data.Common.DataTable
 		With FieldCollection
 			' Ticket is the 8-character key of the parent ticket. It is flagged as a foreign key
 			' to tie each line to its ticket.
-			CType(.AddText("Ticket", 8), DbField).IsForeignKey = True
+			.AddText("Ticket", 8).IsForeignKey = True
 			.AddNumeric("SortIndex")
 			.AddText("Articulo", 50)
 			.AddText("Almacen", 2)

@@ -28,7 +28,7 @@ Namespace Movimientos.Almacen
             Dim res As DbField
 
             ' Albaran is the foreign key to the delivery note header that owns this line.
-            res = CType(FieldCollection.AddText("Albaran", 10), DbField)
+            res = FieldCollection.AddText("Albaran", 10)
             res.IsForeignKey = True
             FieldCollection.AddNumeric("SortIndex")
 
@@ -353,7 +353,7 @@ Namespace Movimientos.Almacen
             Dim res As DbField
 
             ' Pedido is the foreign key to the order header that owns this line.
-            res = CType(FieldCollection.AddText("Pedido", 10), DbField)
+            res = FieldCollection.AddText("Pedido", 10)
             res.IsForeignKey = True
             FieldCollection.AddNumeric("SortIndex")
             FieldCollection.AddText("Articulo", 50)
@@ -369,7 +369,7 @@ Namespace Movimientos.Almacen
 
             ' This column is marked read-only at field level. The UnidadesPendientes property
             ' derives its value instead of reading it from here.
-            CType(FieldCollection.AddNumeric("Pendientes", Preferences.CurrentEmpresa.DecimalesUnidades), DbField).ReadOnly = True
+            FieldCollection.AddNumeric("Pendientes", Preferences.CurrentEmpresa.DecimalesUnidades).ReadOnly = True
 
             FieldCollection.AddNumeric("Precio", Preferences.CurrentEmpresa.DecimalesVenta)
             FieldCollection.AddNumeric("Dto1", 2)

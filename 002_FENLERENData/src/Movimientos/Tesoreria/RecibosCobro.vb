@@ -29,7 +29,7 @@ Public Class RecibosCobro
         FieldCollection.AddText("Observaciones", 2000)
         FieldCollection.AddNumeric("Importe", 2)
         FieldCollection.AddNumeric("Pagado", 2)
-        CType(FieldCollection.AddNumeric("Pendiente", 2), DbFieldNumeric).ReadOnly = True
+        FieldCollection.AddNumeric("Pendiente", 2).ReadOnly = True
         FieldCollection.AddBoolean("StatusAgrupado")
         FieldCollection.AddBoolean("StatusDividido")
     End Sub
