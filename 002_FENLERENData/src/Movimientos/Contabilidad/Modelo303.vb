@@ -143,9 +143,7 @@ Namespace Movimientos.Contabilidad
       Dim tmpFromSql =
           $"SELECT TOP(1) DevolucionMensual FROM {Preferences.CurrentSchema}.Modelo303 ORDER BY Ejercicio DESC, ID DESC"
 
-      Dim tmpCurrent As Boolean = ICONN.ExecuteScalar(tmpFromSql)
-
-      Return tmpCurrent
+      Return ICONN.ExecuteScalar(tmpFromSql)
 
     End Function
 
@@ -168,9 +166,7 @@ Namespace Movimientos.Contabilidad
       Dim tmpFromSql =
           $"SELECT TOP(1) RegimenSimplificado FROM {Preferences.CurrentSchema}.Modelo303 ORDER BY Ejercicio DESC, ID DESC"
 
-      Dim tmpCurrent As Boolean = ICONN.ExecuteScalar(tmpFromSql)
-
-      Return tmpCurrent
+      Return ICONN.ExecuteScalar(tmpFromSql)
 
     End Function
 
@@ -179,9 +175,7 @@ Namespace Movimientos.Contabilidad
       Dim tmpFromSql =
           $"SELECT TOP(1) Autoliquidacion FROM {Preferences.CurrentSchema}.Modelo303 ORDER BY Ejercicio DESC, ID DESC"
 
-      Dim tmpCurrent As Boolean = ICONN.ExecuteScalar(tmpFromSql)
-
-      Return tmpCurrent
+      Return ICONN.ExecuteScalar(tmpFromSql)
 
     End Function
 
@@ -190,9 +184,7 @@ Namespace Movimientos.Contabilidad
       Dim tmpFromSql =
           $"SELECT TOP(1) Concurso FROM {Preferences.CurrentSchema}.Modelo303 ORDER BY Ejercicio DESC, ID DESC"
 
-      Dim tmpCurrent As Boolean = ICONN.ExecuteScalar(tmpFromSql)
-
-      Return tmpCurrent
+      Return ICONN.ExecuteScalar(tmpFromSql)
 
     End Function
 
@@ -238,9 +230,7 @@ Namespace Movimientos.Contabilidad
       Dim tmpFromSql =
           $"SELECT TOP(1) CriterioCaja FROM {Preferences.CurrentSchema}.Modelo303 ORDER BY Ejercicio DESC, ID DESC"
 
-      Dim tmpCurrent As Boolean = ICONN.ExecuteScalar(tmpFromSql)
-
-      Return tmpCurrent
+      Return ICONN.ExecuteScalar(tmpFromSql)
 
     End Function
 
@@ -249,9 +239,7 @@ Namespace Movimientos.Contabilidad
       Dim tmpFromSql =
           $"SELECT TOP(1) DestinatarioCaja FROM {Preferences.CurrentSchema}.Modelo303 ORDER BY Ejercicio DESC, ID DESC"
 
-      Dim tmpCurrent As Boolean = ICONN.ExecuteScalar(tmpFromSql)
-
-      Return tmpCurrent
+      Return ICONN.ExecuteScalar(tmpFromSql)
 
     End Function
 
@@ -260,9 +248,7 @@ Namespace Movimientos.Contabilidad
       Dim tmpFromSql =
           $"SELECT TOP(1) OpcionProrrata FROM {Preferences.CurrentSchema}.Modelo303 ORDER BY Ejercicio DESC, ID DESC"
 
-      Dim tmpCurrent As Boolean = ICONN.ExecuteScalar(tmpFromSql)
-
-      Return tmpCurrent
+      Return ICONN.ExecuteScalar(tmpFromSql)
 
     End Function
 
@@ -271,9 +257,7 @@ Namespace Movimientos.Contabilidad
       Dim tmpFromSql =
           $"SELECT TOP(1) RevocacionProrrata FROM {Preferences.CurrentSchema}.Modelo303 ORDER BY Ejercicio DESC, ID DESC"
 
-      Dim tmpCurrent As Boolean = ICONN.ExecuteScalar(tmpFromSql)
-
-      Return tmpCurrent
+      Return ICONN.ExecuteScalar(tmpFromSql)
 
     End Function
 
@@ -282,9 +266,7 @@ Namespace Movimientos.Contabilidad
       Dim tmpFromSql =
           $"SELECT TOP(1) LibrosAEAT FROM {Preferences.CurrentSchema}.Modelo303 ORDER BY Ejercicio DESC, ID DESC"
 
-      Dim tmpCurrent As Boolean = ICONN.ExecuteScalar(tmpFromSql)
-
-      Return tmpCurrent
+      Return ICONN.ExecuteScalar(tmpFromSql)
 
     End Function
 
@@ -293,9 +275,7 @@ Namespace Movimientos.Contabilidad
       Dim tmpFromSql =
           $"SELECT TOP(1) VolumenAnual FROM {Preferences.CurrentSchema}.Modelo303 ORDER BY Ejercicio DESC, ID DESC"
 
-      Dim tmpCurrent As Boolean = ICONN.ExecuteScalar(tmpFromSql)
-
-      Return tmpCurrent
+      Return ICONN.ExecuteScalar(tmpFromSql)
 
     End Function
 
