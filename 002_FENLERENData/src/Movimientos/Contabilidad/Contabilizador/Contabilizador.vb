@@ -2078,9 +2078,9 @@ Namespace Movimientos.Contabilidad.Contabilizador
                     ' One description per DetalleEntregas row, joined with commas, such as
                     ' "Entrega en Efectivo de Factura F1, Albarán A2". TipoPago.ToString gives the
                     ' enum member name.
-                    Dim Rasgos() As String = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToArray(Squeri, TRS,
+                    Dim Documentos() As String = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToArray(Squeri, TRS,
                                                                                                                {New SqlParameter("@Entrega", idEntrega)})
-                    Dim Detalle As String = String.Concat(String.Format("Entrega en {0} de ", TEntrega.TipoPago.ToString), String.Join(", ", Rasgos))
+                    Dim Detalle As String = String.Concat(String.Format("Entrega en {0} de ", TEntrega.TipoPago.ToString), String.Join(", ", Documentos))
                     Dim Cuenta As String = ResuelveCuentaCliente(TCliente)
                     If String.IsNullOrEmpty(Cuenta) Then
                         TEntrega.ICONN.LastErrorMsg = New System.InvalidOperationException("No se ha definido una cuenta contable para el cliente " & TCliente.ID)
