@@ -1180,11 +1180,11 @@ Public Class Clientes
 
         Dim SQL As String = String.Format("SELECT TOP(1) Banco FROM {0}.BancosClientes
                                     WHERE Cliente = @Cliente AND IBAN = @IBAN ORDER BY SortIndex ASC", Schema)
-        Dim UNO As Object = ICONN.ExecuteScalar(SQL, {New SqlClient.SqlParameter("@Cliente", Me.ID), New SqlClient.SqlParameter("@IBAN", IBAN)})
-        If IsDBNull(UNO) OrElse UNO Is Nothing Then
+        Dim Banco As Object = ICONN.ExecuteScalar(SQL, {New SqlClient.SqlParameter("@Cliente", Me.ID), New SqlClient.SqlParameter("@IBAN", IBAN)})
+        If IsDBNull(Banco) OrElse Banco Is Nothing Then
             Return String.Empty
         Else
-            Return UNO
+            Return Banco
         End If
     End Function
 
@@ -1223,11 +1223,11 @@ Public Class Clientes
         Dim S1 As New SqlClient.SqlParameter("@ID1", If(ID.StartsWith("+"), ID.Substring(1).ToUpper.PadLeft(6, "0"c), String.Empty))
         Dim S2 As New SqlClient.SqlParameter("@ID2", ID)
 
-        Dim FLG As Object = ICONN.ExecuteScalar(SQL, {S1, S2})
+        Dim IdEncontrado As Object = ICONN.ExecuteScalar(SQL, {S1, S2})
 
-        If IsDBNull(FLG) OrElse String.IsNullOrEmpty(FLG) Then
+        If IsDBNull(IdEncontrado) OrElse String.IsNullOrEmpty(IdEncontrado) Then
             Return False
-        ElseIf Not Read(FLG) Then
+        ElseIf Not Read(IdEncontrado) Then
             Return False
         Else
             Return True
