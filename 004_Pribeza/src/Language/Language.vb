@@ -208,20 +208,20 @@ Namespace Language
                         ' Columns are matched by index: the third column reads COLUMN_2. Columns
                         ' without an element keep their text.
                         For I = 0 To LV.Columns.Count - 1
-                            Dim Czinor_Node As New LanguageNode(Sub_Node.Node.Item("COLUMN_" & I.ToString))
-                            If Czinor_Node.Node IsNot Nothing Then
-                                LV.Columns.Item(I).Text = Czinor_Node.Text
+                            Dim Column_Node As New LanguageNode(Sub_Node.Node.Item("COLUMN_" & I.ToString))
+                            If Column_Node.Node IsNot Nothing Then
+                                LV.Columns.Item(I).Text = Column_Node.Text
                             End If
                         Next
                     ElseIf Tools.FindType(CTipo, GetType(DataGridView)) Then
                         Dim DGV As DataGridView = CType(C, DataGridView)
                         For I = 0 To DGV.Columns.Count - 1
-                            Dim Czinor_Node As New LanguageNode(Sub_Node.Node.Item("COLUMN_" & I.ToString))
-                            If Czinor_Node.Node IsNot Nothing Then
-                                DGV.Columns.Item(I).HeaderText = Czinor_Node.Text
+                            Dim Column_Node As New LanguageNode(Sub_Node.Node.Item("COLUMN_" & I.ToString))
+                            If Column_Node.Node IsNot Nothing Then
+                                DGV.Columns.Item(I).HeaderText = Column_Node.Text
                                 ' Grid columns also take a header tooltip. List view columns take
                                 ' only text.
-                                DGV.Columns.Item(I).ToolTipText = Czinor_Node.ToolTipText
+                                DGV.Columns.Item(I).ToolTipText = Column_Node.ToolTipText
                             End If
                         Next
                     ElseIf Tools.FindType(CTipo, GetType(MenuStrip)) Then
