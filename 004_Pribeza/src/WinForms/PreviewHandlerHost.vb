@@ -69,19 +69,19 @@ Public Class PreviewHandlerHost
             Status = New ToolStrip
             Status.Dock = DockStyle.Bottom
             Status.GripStyle = ToolStripGripStyle.Hidden
-            Dim Coso As New ToolStripComboBox
-            Coso.Alignment = ToolStripItemAlignment.Right
-            Coso.MaxLength = 3
-            Coso.Items.Add("Tamaño Real")
-            Coso.Items.Add("Ajustar al marco")
+            Dim CmbZoom As New ToolStripComboBox
+            CmbZoom.Alignment = ToolStripItemAlignment.Right
+            CmbZoom.MaxLength = 3
+            CmbZoom.Items.Add("Tamaño Real")
+            CmbZoom.Items.Add("Ajustar al marco")
             ' Items 2 to 21 hold 10% to 200%, so index 11 is 100% and index 12 is 110%.
             For s As Integer = 10 To 200 Step 10
-                Coso.Items.Add(s.ToString & "%")
+                CmbZoom.Items.Add(s.ToString & "%")
             Next
-            Coso.SelectedIndex = 1
-            AddHandler Coso.SelectedIndexChanged, AddressOf ZoomChanged
-            AddHandler Coso.TextChanged, AddressOf ZoomChanged
-            Status.Items.Add(Coso)
+            CmbZoom.SelectedIndex = 1
+            AddHandler CmbZoom.SelectedIndexChanged, AddressOf ZoomChanged
+            AddHandler CmbZoom.TextChanged, AddressOf ZoomChanged
+            Status.Items.Add(CmbZoom)
             Status.Items.Add(New ToolStripLabel("Zoom") With {.Alignment = ToolStripItemAlignment.Right})
             Controls.Add(Status)
         End Sub
@@ -191,9 +191,9 @@ Public Class PreviewHandlerHost
             ' Each wheel notch is 120: a Delta of -240 clicks "Reducir Zoom" twice. The division
             ' is floating-point and is rounded when converted, so a Delta of 60 gives 0 steps.
             Dim n As Integer = System.Math.Abs(e.Delta / 120)
-            Dim zz As Byte = If(e.Delta > 0, 3, 4) 'Indice del Menú.
+            Dim IndiceMenu As Byte = If(e.Delta > 0, 3, 4) 'Indice del Menú.
             For t As Integer = 1 To n
-                Menu.Items(zz).PerformClick()
+                Menu.Items(IndiceMenu).PerformClick()
             Next
             MyBase.OnMouseWheel(e)
         End Sub
