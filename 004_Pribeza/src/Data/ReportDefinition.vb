@@ -765,13 +765,13 @@ Public Class ReportDefinition
                 ' limited by MaxSize.
                 Ventana.ClientSize = New Size(System.Math.Min(100, MaxSize.Width), System.Math.Min(Ventana.Lista.GetHeaderHeight * 2, MaxSize.Height))
             Else 'Calculamos el tamaño de la ventana hasta 20 registros
-                Dim RectCanguro = Ventana.Lista.GetItemRect(0)
+                Dim RectFila = Ventana.Lista.GetItemRect(0)
                 ' The height covers every loaded row (up to 100), the header and the list's
                 ' border, and is then cut to MaxSize.Height. Rows 17 high, 10 rows, a header of 20
                 ' and a border of 4 give 17 * 10 + 20 + 4 = 194, which fits the default 200; 12
-                ' rows give 228, cut to 200. RectCanguro's height is taken as the height of every
+                ' rows give 228, cut to 200. RectFila's height is taken as the height of every
                 ' row.
-                Dim h As Integer = RectCanguro.Height * Ventana.Lista.Items.Count + Ventana.Lista.GetHeaderHeight + (Ventana.Lista.Size.Height - Ventana.Lista.ClientSize.Height)
+                Dim h As Integer = RectFila.Height * Ventana.Lista.Items.Count + Ventana.Lista.GetHeaderHeight + (Ventana.Lista.Size.Height - Ventana.Lista.ClientSize.Height)
                 ' The width is the list's border plus the sum of the auto-sized column widths, cut
                 ' to MaxSize.Width (600 by default).
                 Dim w As Integer = Ventana.Lista.Size.Width - Ventana.Lista.ClientSize.Width
