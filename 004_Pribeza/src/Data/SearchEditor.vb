@@ -610,13 +610,13 @@ Namespace Data
                         ' uses ConditionString.
                         If DcTablas IsNot Nothing AndAlso TypeOf iConn Is CnnSQLServer Then
                             If Condition = SearchCondition.Contains OrElse Condition = SearchCondition.StartsWith Then
-                                Dim Queja As String = String.Empty
-                                Dim Tabla As String = Col
-                                GetTableName(Tabla, Queja)
-                                ' GetTableName fills Queja, which must be a key of DcTablas. That
-                                ' key's value joined with Tabla by "." and upper-cased must appear
+                                Dim NombreTabla As String = String.Empty
+                                Dim NombreCampo As String = Col
+                                GetTableName(NombreCampo, NombreTabla)
+                                ' GetTableName fills NombreTabla, which must be a key of DcTablas. That
+                                ' key's value joined with NombreCampo by "." and upper-cased must appear
                                 ' in FullTextColumns.
-                                If DcTablas.ContainsKey(Queja) Then bFullText = DirectCast(iConn, CnnSQLServer).FullTextColumns.Contains((DcTablas(Queja) & "." & Tabla).ToUpper)
+                                If DcTablas.ContainsKey(NombreTabla) Then bFullText = DirectCast(iConn, CnnSQLServer).FullTextColumns.Contains((DcTablas(NombreTabla) & "." & NombreCampo).ToUpper)
                             End If
                         End If
                         If bFullText Then
