@@ -446,10 +446,10 @@ Namespace Data
         ''' lists.
         ''' </summary>
         Public Sub Clear() Implements IDictionary(Of String, DbField).Clear
-            For Each KET As DbField In DC.Values
-                RemoveHandler KET.IsFilterChanged, AddressOf FilterChanged
-                RemoveHandler KET.IsKeyChanged, AddressOf KeyChanged
-                RemoveHandler KET.IsForeignKeyChanged, AddressOf ForeignKeyChanged
+            For Each Campo As DbField In DC.Values
+                RemoveHandler Campo.IsFilterChanged, AddressOf FilterChanged
+                RemoveHandler Campo.IsKeyChanged, AddressOf KeyChanged
+                RemoveHandler Campo.IsForeignKeyChanged, AddressOf ForeignKeyChanged
             Next
             DC.Clear()
             KeyList.Clear()

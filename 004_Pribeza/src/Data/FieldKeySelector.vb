@@ -49,8 +49,8 @@ Namespace Data
                     If Table Is Nothing Then Return New StandardValuesCollection(strings)
 
                     ''recogemos los valores
-                    For Each KET As String In Table.FieldCollection.Keys
-                        strings.Add(KET)
+                    For Each Clave As String In Table.FieldCollection.Keys
+                        strings.Add(Clave)
                     Next
                     'Ordenamos la colección
                     strings.Sort()
