@@ -49,9 +49,9 @@ Namespace Data
         End Function
         Public Overrides Function ToSqlString(NewValue As Boolean) As String
             If If(NewValue, After, Before) Is Nothing Then Return "NULL"
-            Dim Sencillo As Boolean = If(NewValue, After, Before)
+            Dim Dato As Boolean = If(NewValue, After, Before)
             ' Written as the bit literal 1 or 0.
-            Return If(Sencillo, "1", "0")
+            Return If(Dato, "1", "0")
         End Function
         Protected Friend Overrides Function ToDbParameter(ICONN As IConn, ParamName As String, Value As Object) As System.Data.Common.DbParameter
             If ICONN Is Nothing Then Throw New ArgumentException("El valor del parámetro ICONN no puede ser un valor nulo")
@@ -62,8 +62,8 @@ Namespace Data
         End Function
         Public Overrides Function ToJson(ByVal NewValue As Boolean) As String
             If If(NewValue, After, Before) Is Nothing Then Return "null"
-            Dim Sencillo As Boolean = If(NewValue, After, Before)
-            Return If(Sencillo, "true", "false")
+            Dim Dato As Boolean = If(NewValue, After, Before)
+            Return If(Dato, "true", "false")
         End Function
         Public Overrides Function ToSearchField(TableName As String) As SearchField
             Dim Field As String = If(String.IsNullOrEmpty(TableName), "", String.Format("[{0}].", TableName))
