@@ -67,8 +67,7 @@ Namespace IO.Path
         Public Function GetTempFileName(FileName As String) As String
             If FileName IsNot Nothing Then FileName = ClearPath(FileName)
             If FileName Is Nothing OrElse FileName = String.Empty Then
-                Dim TF As String = System.IO.Path.GetTempFileName
-                Return TF
+                Return System.IO.Path.GetTempFileName
             End If
             Dim MyTempFile As String = System.IO.Path.Combine(TempFolder, FileName)
             Dim Index As Integer = 0
