@@ -313,7 +313,7 @@ Namespace Data
                         End If
                     Case Else
                         If Condition = SearchCondition.IS Then
-                            sResultText = CStr(ResultText)
+                            sResultText = ResultText
                         ElseIf Condition = SearchCondition.Contains Then
                             Params.Add(iConn.NewParameter(sResultText, CType(iConn.LikeOperator, String) & Result.Nombre & CType(iConn.LikeOperator, String)))
                         ElseIf Condition = SearchCondition.StartsWith Then
