@@ -573,7 +573,7 @@ Namespace WinForms
                     ' group header. On a header hit, index is used as a position in _GroupKeys.
                     ' This holds because groups are inserted in _GroupKeys order, with IDs 0, 1, 2
                     ' and so on.
-                    Dim index As Integer = CType(SendMessage(Me.Handle, ListViewMessage.LVM_HITTEST, -1, Info), IntPtr)
+                    Dim index As Integer = SendMessage(Me.Handle, ListViewMessage.LVM_HITTEST, -1, Info)
                     If index <> -1 AndAlso (Info.flags And LVHT_EX_GROUP_HEADER) <> 0 Then
                         Dim Changed As Boolean = False
                         Dim Deltas As New Region(Rectangle.Empty)
