@@ -1498,7 +1498,7 @@ Namespace Data
                     ' The version in the WHERE clause makes this an optimistic check. If another
                     ' user saved or deleted the row since it was read, no row matches and the
                     ' update fails with RowVersionException.
-                    Cmd.CommandText &= Chr(13) & Chr(10) & "Where ID = @OldID AND Version = @Version" & DbFields.GetKeysClausule(DbFieldCollection.TipoConsulta.SQL, False)
+                    Cmd.CommandText &= vbCrLf & "Where ID = @OldID AND Version = @Version" & DbFields.GetKeysClausule(DbFieldCollection.TipoConsulta.SQL, False)
 
                     If Cmd.ExecuteNonQuery = 0 Then
                         If Not Cmd.Transaction Is Nothing AndAlso Not Cmd.Transaction.Connection Is Nothing Then
