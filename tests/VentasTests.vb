@@ -690,7 +690,8 @@ Public Class VentasTests
     <Fact>
     Public Sub DosAlbaranesFacturadosDesdeUnNumeroDadoTomanNumerosSeguidos()
         Dim Facturas = FacturaAlbaranes(2, {"VA00000301", "VA00000302"}, {10D, 20D}, "FM00000701")
-        Assert.Equal({"FM00000701", "FM00000702"}, Facturas.Select(Function(Fa) Fa.Trim))
+        ' The list orders the notes by customer only, so which of the two is invoiced first is not fixed.
+        Assert.Equal({"FM00000701", "FM00000702"}, Facturas.Select(Function(Fa) Fa.Trim).OrderBy(Function(Fa) Fa))
     End Sub
 
 End Class
