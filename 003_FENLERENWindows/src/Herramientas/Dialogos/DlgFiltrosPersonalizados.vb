@@ -378,11 +378,11 @@ Public Class DlgFiltrosPersonalizados
         If IsLoading Then Return
         ' Builds the caption from the column and the operator. For example, "Importe" and Equal
         ' give "Importe Igual". The combo text is used when ConditionText returns "".
-        Dim txcnd As String = CmbCondicion.Text
+        Dim TextoCondicion As String = CmbCondicion.Text
         If Not String.IsNullOrEmpty(ConditionText(CmbCondicion.IdValue)) Then
-            txcnd = ConditionText(CmbCondicion.IdValue)
+            TextoCondicion = ConditionText(CmbCondicion.IdValue)
         End If
-        TxtTextoFiltro.Text = String.Format("{0} {1}", CmbCampoFiltro.Text, txcnd)
+        TxtTextoFiltro.Text = String.Format("{0} {1}", CmbCampoFiltro.Text, TextoCondicion)
     End Sub
 
 
@@ -442,8 +442,8 @@ Public Class DlgFiltrosPersonalizados
                 If ConditionIsPosible(elm, tipofiltro) Then
                     Dim txt As String = ConditionString(elm)
                     Dim txt1 As String = ConditionText(elm)
-                    Dim il As Integer = elm
-                    Dim NewItem As New ExtendedComboItem(txt1, il.ToString)
+                    Dim ValorCondicion As Integer = elm
+                    Dim NewItem As New ExtendedComboItem(txt1, ValorCondicion.ToString)
                     CmbCondicion.Items.Add(NewItem)
                 End If
             Next
@@ -469,9 +469,9 @@ Public Class DlgFiltrosPersonalizados
             If a.IsDynamic = False Then
                 For Each tipo As Type In a.GetExportedTypes
                     If tipo.IsSubclassOf(T) Then
-                        Dim attx As AuditableAttribute = CType(tipo.GetCustomAttribute(GetType(AuditableAttribute), True), AuditableAttribute)
-                        If attx IsNot Nothing Then
-                            If attx.NombreTabla = tabla Then
+                        Dim Atributo As AuditableAttribute = CType(tipo.GetCustomAttribute(GetType(AuditableAttribute), True), AuditableAttribute)
+                        If Atributo IsNot Nothing Then
+                            If Atributo.NombreTabla = tabla Then
                                 Lretorno = tipo.AssemblyQualifiedName
                             End If
                             If (String.IsNullOrEmpty(Lretorno) = False) Then Exit For
