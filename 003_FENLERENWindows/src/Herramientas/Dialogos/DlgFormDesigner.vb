@@ -248,24 +248,24 @@ Namespace Herramientas.Dialogos
         End Function
 
         Private Sub RecursivePaint(ByVal Origen As Control, ByVal image As Bitmap, ByVal Coordinates As Point)
-            For Each Controlador As Control In Origen.Controls
+            For Each Hijo As Control In Origen.Controls
                 ' Evitamos pintar las descargas de tipo VScrollBar y HScrollBar
-                If TypeOf Controlador Is VScrollBar OrElse TypeOf Controlador Is HScrollBar Then Continue For
+                If TypeOf Hijo Is VScrollBar OrElse TypeOf Hijo Is HScrollBar Then Continue For
 
                 ' Si el control actual es una TabPage y no es la que está seleccionada no se pinta.
-                If TypeOf Controlador Is TabPage AndAlso CType(CType(Controlador, TabPage).Parent, TabControl).SelectedTab IsNot Controlador Then Continue For
+                If TypeOf Hijo Is TabPage AndAlso CType(CType(Hijo, TabPage).Parent, TabControl).SelectedTab IsNot Hijo Then Continue For
 
-                If IsVisible(Controlador) Then
+                If IsVisible(Hijo) Then
                     ' Dibujamos el contenido en la imágen
-                    If Controlador.Height > 0 AndAlso Controlador.Width > 0 Then
+                    If Hijo.Height > 0 AndAlso Hijo.Width > 0 Then
                         ' Each child is drawn at its accumulated offset over what its parents
                         ' drew. Zero-sized controls are not drawn, but their children are still
                         ' visited.
-                        Controlador.DrawToBitmap(image, New Rectangle(Coordinates + Controlador.Location, Controlador.Size))
+                        Hijo.DrawToBitmap(image, New Rectangle(Coordinates + Hijo.Location, Hijo.Size))
                     End If
 
                     ' Llamada recursiva
-                    RecursivePaint(Controlador, image, Coordinates + Controlador.Location)
+                    RecursivePaint(Hijo, image, Coordinates + Hijo.Location)
                 End If
             Next
         End Sub
@@ -334,8 +334,8 @@ Namespace Herramientas.Dialogos
 
             ' Verificamos los controles contenidos dentro del control como un recorrido en profundidad
             ' La idea principal es que las propiedades se asignen de "Dentro a Fuera"
-            For Each Controlador As Control In Origen.Controls
-                FillComboBox(Controlador)
+            For Each Hijo As Control In Origen.Controls
+                FillComboBox(Hijo)
             Next
 
             ' Siguientes tipos deshechados:
