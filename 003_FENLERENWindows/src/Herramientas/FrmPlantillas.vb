@@ -66,8 +66,8 @@ Public Class FrmPlantillas
                     Exit Sub
                 End Try
 
-                Dim Retval As TipoPlantillas = GetTipoDocumento(Report)
-                If Retval = 0 Then
+                Dim TipoArchivo As TipoPlantillas = GetTipoDocumento(Report)
+                If TipoArchivo = 0 Then
                     MessageBox.Show("El archivo que ha seleccionado no corresponde a ningún documento de plantilla compatible con la aplicación.", "Plantilla inválida", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 End If
@@ -381,8 +381,8 @@ Public Class FrmPlantillas
                     Exit Sub
                 End Try
 
-                Dim Retval As TipoPlantillas = GetTipoDocumento(Report)
-                If Retval = 0 Then
+                Dim TipoArchivo As TipoPlantillas = GetTipoDocumento(Report)
+                If TipoArchivo = 0 Then
                     MessageBox.Show("El archivo que ha seleccionado no corresponde a ningún documento de plantilla compatible con la aplicación.", "Plantilla inválida", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 End If
@@ -475,11 +475,11 @@ Public Class FrmPlantillas
 
         'Ahora a procesar los xml
         Using Stream As IO.Stream = Response.GetResponseStream
-            Using MXL As XmlReader = XmlReader.Create(Stream)
+            Using Reader As XmlReader = XmlReader.Create(Stream)
                 'Buscamos el elemento raíz!
-                MXL.ReadStartElement("Root")
+                Reader.ReadStartElement("Root")
                 Do
-                    Dim Info As ReportInfo = ReportInfo.Deserialize(MXL)
+                    Dim Info As ReportInfo = ReportInfo.Deserialize(Reader)
                     If Info Is Nothing Then Exit Do
                     'Añadir novo nodo ao treeview
                     AddItemToTree(Info)
