@@ -67,7 +67,7 @@ Public Class FrmPlantillas
                 End Try
 
                 Dim TipoArchivo As TipoPlantillas = GetTipoDocumento(Report)
-                If TipoArchivo = 0 Then
+                If TipoArchivo = TipoPlantillas.None Then
                     MessageBox.Show("El archivo que ha seleccionado no corresponde a ningún documento de plantilla compatible con la aplicación.", "Plantilla inválida", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 End If
@@ -382,7 +382,7 @@ Public Class FrmPlantillas
                 End Try
 
                 Dim TipoArchivo As TipoPlantillas = GetTipoDocumento(Report)
-                If TipoArchivo = 0 Then
+                If TipoArchivo = TipoPlantillas.None Then
                     MessageBox.Show("El archivo que ha seleccionado no corresponde a ningún documento de plantilla compatible con la aplicación.", "Plantilla inválida", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 End If
