@@ -165,8 +165,8 @@ Public Class FrmPlantillas
 
     Private Sub TsInstall_Click(sender As Object, e As EventArgs) Handles TsInstall.Click
         'Verificar elección
-        If MessageBox.Show("Dependiento del tamaño de la plantilla este proceso puede tardar unos segundos en completarse." & Chr(13) & Chr(10) & _
-           "Por favor, espere mientras se completa la descarga." & Chr(13) & Chr(10) & _
+        If MessageBox.Show("Dependiento del tamaño de la plantilla este proceso puede tardar unos segundos en completarse." & vbCrLf & _
+           "Por favor, espere mientras se completa la descarga." & vbCrLf & _
            "Pulse Aceptar para continuar", "Instalar nueva plantilla", MessageBoxButtons.OKCancel, MessageBoxIcon.Question) = DialogResult.Cancel Then Exit Sub
 
         'Aquí haremos la descarga
@@ -184,7 +184,7 @@ Public Class FrmPlantillas
         Try
             Response = Request.GetResponse
         Catch ex As WebException
-            MessageBox.Show("En estos momentos no se puede comunicar con el servidor externo." & Chr(13) & Chr(10) & _
+            MessageBox.Show("En estos momentos no se puede comunicar con el servidor externo." & vbCrLf & _
                             "Por favor, verifique su conexión de internet e inténtelo de nuevo.", "Imposible conectar", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End Try
@@ -217,8 +217,8 @@ Public Class FrmPlantillas
 
     Private Sub TsUpdate_Click(sender As Object, e As EventArgs) Handles TsUpdate.Click
         'Verificar elección
-        If MessageBox.Show("Dependiento del tamaño de la plantilla este proceso puede tardar unos segundos en completarse." & Chr(13) & Chr(10) & _
-           "Por favor, espere mientras se completa la descarga." & Chr(13) & Chr(10) & _
+        If MessageBox.Show("Dependiento del tamaño de la plantilla este proceso puede tardar unos segundos en completarse." & vbCrLf & _
+           "Por favor, espere mientras se completa la descarga." & vbCrLf & _
            "Pulse Aceptar para continuar", "Actualizar plantilla", MessageBoxButtons.OKCancel, MessageBoxIcon.Question) = DialogResult.Cancel Then Exit Sub
 
         'Aquí haremos la descarga
@@ -236,7 +236,7 @@ Public Class FrmPlantillas
         Try
             Response = Request.GetResponse
         Catch ex As WebException
-            MessageBox.Show("En estos momentos no se puede comunicar con el servidor externo." & Chr(13) & Chr(10) & _
+            MessageBox.Show("En estos momentos no se puede comunicar con el servidor externo." & vbCrLf & _
                             "Por favor, verifique su conexión de internet e inténtelo de nuevo.", "Imposible conectar", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End Try
@@ -277,8 +277,8 @@ Public Class FrmPlantillas
 
     Private Sub TsPreview_Click(sender As Object, e As EventArgs) Handles TsPreview.Click
         'Verificar elección
-        If MessageBox.Show("Dependiento del tamaño de la plantilla este proceso puede tardar unos segundos en completarse." & Chr(13) & Chr(10) & _
-           "Por favor, espere mientras se completa la descarga." & Chr(13) & Chr(10) & _
+        If MessageBox.Show("Dependiento del tamaño de la plantilla este proceso puede tardar unos segundos en completarse." & vbCrLf & _
+           "Por favor, espere mientras se completa la descarga." & vbCrLf & _
            "Pulse Aceptar para continuar", "Previsualizar plantilla", MessageBoxButtons.OKCancel, MessageBoxIcon.Question) = DialogResult.Cancel Then Exit Sub
 
         'Aquí haremos la descarga
@@ -296,7 +296,7 @@ Public Class FrmPlantillas
         Try
             Response = Request.GetResponse
         Catch ex As WebException
-            MessageBox.Show("En estos momentos no se puede comunicar con el servidor externo." & Chr(13) & Chr(10) & _
+            MessageBox.Show("En estos momentos no se puede comunicar con el servidor externo." & vbCrLf & _
                             "Por favor, verifique su conexión de internet e inténtelo de nuevo.", "Imposible conectar", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End Try
@@ -468,7 +468,7 @@ Public Class FrmPlantillas
         Try
             Response = Request.GetResponse
         Catch ex As WebException
-            MessageBox.Show("En estos momentos no se puede comunicar con el servidor externo." & Chr(13) & Chr(10) & _
+            MessageBox.Show("En estos momentos no se puede comunicar con el servidor externo." & vbCrLf & _
                             "Por favor, verifique su conexión de internet e inténtelo de nuevo.", "Imposible conectar", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return False
         End Try

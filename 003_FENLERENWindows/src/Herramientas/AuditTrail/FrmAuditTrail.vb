@@ -119,8 +119,8 @@ Namespace Herramientas.AuditTrail
             ' Stopping on an empty list keeps the IN list below from being empty.
             If LstBusqueda.VirtualListSize = 0 Then Exit Sub
 
-            Dim QuestionTxt As String = "Se procederán a borrar todos los registros maestros contenidos en la lista," & Chr(13) & Chr(10) &
-                        "y en consecuencia todos los registros de tabla vinculados con estos, aún cuando no se muestren en la lista." & Chr(13) & Chr(10) &
+            Dim QuestionTxt As String = "Se procederán a borrar todos los registros maestros contenidos en la lista," & vbCrLf &
+                        "y en consecuencia todos los registros de tabla vinculados con estos, aún cuando no se muestren en la lista." & vbCrLf &
                             "¿Desea continuar de todos modos?"
 
             If MessageBox.Show(QuestionTxt, "¿Borrar Audit Trail?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = System.Windows.Forms.DialogResult.No Then
