@@ -485,7 +485,7 @@ Public Class PrintHelper
         Dim Titulo As String = DocumentTitle(IDs)
         Dim Archivo As String = Pribeza.IO.Path.Path.GetTempFileName(Pribeza.IO.Path.Path.ClearPath(Titulo) & Extension(Formato))
         If Not ExportToDisk(IDs, Formato, Plantilla, False, Archivo) Then Exit Sub
-        Dim Cuerpo As String = "Le adjuntamos la siguiente información: """ & Titulo & Chr(34)
+        Dim Cuerpo As String = "Le adjuntamos la siguiente información: """ & Titulo & ControlChars.Quote
         Dim Destinos As List(Of Recipient) = If(Recipients, New Recipient() {}).Where(Function(R) R IsNot Nothing AndAlso Not String.IsNullOrEmpty(R.Address)).ToList
         Try
             If ShowMailWindow OrElse Destinos.Count = 0 Then
