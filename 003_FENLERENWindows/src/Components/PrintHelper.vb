@@ -232,8 +232,7 @@ Public Class PrintHelper
         Dim Presentes = Columnas.Where(Function(C) Tabla.Columns.Contains(C)).Distinct(StringComparer.OrdinalIgnoreCase).ToList
         If Presentes.Count < 3 Then Return Tabla
         Dim Vista As New DataView(Tabla)
-        Dim Resultado As System.Data.DataTable = Vista.ToTable(Tabla.TableName, False, Presentes.ToArray)
-        Return Resultado
+        Return Vista.ToTable(Tabla.TableName, False, Presentes.ToArray)
     End Function
 
     ''' <summary>
