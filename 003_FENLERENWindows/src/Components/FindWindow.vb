@@ -447,10 +447,10 @@ Public Class FindWindow
         CmbPerfiles.BeginUpdate()
         CmbPerfiles.Items.Clear()
         Using TFiltros As New Filtros()
-            Using con As SqlClient.SqlDataReader = TFiltros.GetFiltros(IdBusqueda, Nothing)
+            Using Reader As SqlClient.SqlDataReader = TFiltros.GetFiltros(IdBusqueda, Nothing)
                 ' A Nothing reader leaves the list empty.
-                Do While con IsNot Nothing AndAlso con.Read
-                    CmbPerfiles.Items.Add(New ExtendedComboItem(con("Descripcion"), con("ID")))
+                Do While Reader IsNot Nothing AndAlso Reader.Read
+                    CmbPerfiles.Items.Add(New ExtendedComboItem(Reader("Descripcion"), Reader("ID")))
                 Loop
             End Using
 
