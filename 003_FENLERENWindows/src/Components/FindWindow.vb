@@ -560,7 +560,7 @@ Public Class FindWindow
             ' (Descendente) are valid.
             newCell.Value = newCell.Items(Sort.DefaultSortType)
             Row.Cells(1) = newCell
-            DirectCast(newCell, DGVComboBoxCell).ReadOnly = False
+            newCell.ReadOnly = False
             newCell.CanDelete = False
 
             newCell = New DGVComboBoxCell() With {.UsePersonilizedItems = True}
