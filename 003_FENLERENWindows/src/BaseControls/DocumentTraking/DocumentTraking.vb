@@ -69,8 +69,8 @@ Module DocumentTraking
                         FS.CopyTo(FStream)
                         Dim P As New System.Data.SqlClient.SqlParameter("@Data", FStream.ToArray)
                         Dim ID As New System.Data.SqlClient.SqlParameter("@ID", Me.DocumentID)
-                        Dim sp As String = String.Format("UPDATE {0}.Documentos SET Documento = @Data WHERE ID = @ID", Me.DocumentSchema)
-                        FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(sp, P, ID)
+                        Dim SQL As String = String.Format("UPDATE {0}.Documentos SET Documento = @Data WHERE ID = @ID", Me.DocumentSchema)
+                        FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(SQL, P, ID)
                     End Using
                 End Using
 
