@@ -37,7 +37,7 @@ Public Class BaseWindow
           Dim PropFld As System.Reflection.PropertyInfo = Me.GetType.GetProperty(Permiso.Campo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
 
           If Not PropFld Is Nothing Then
-            Dim y As Object = PropFld.GetValue(Me) ' Objecto que estamos comprobando
+            Dim Objeto As Object = PropFld.GetValue(Me) ' Objecto que estamos comprobando
 
             Dim PropCampo As System.Reflection.PropertyInfo = PropFld.PropertyType.GetProperty(Permiso.Propiedad, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
 
@@ -47,7 +47,7 @@ Public Class BaseWindow
               ' permission is skipped entirely, including the TabStop and visibility follow-up
               ' below.
               Try
-                PropCampo.SetValue(y, CBool(Permiso.ValorAplicable))
+                PropCampo.SetValue(Objeto, CBool(Permiso.ValorAplicable))
               Catch ex As Exception
                 Continue For
               End Try
@@ -59,18 +59,18 @@ Public Class BaseWindow
                   ' acordarme de cambiar TabStop al cambiar ReadOnly
                   PropCampo = PropFld.PropertyType.GetProperty("TabStop", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
                   If Not PropCampo Is Nothing Then
-                    PropCampo.SetValue(y, Not CBool(Permiso.ValorAplicable))
+                    PropCampo.SetValue(Objeto, Not CBool(Permiso.ValorAplicable))
                   End If
 
                 Case "Visible"
                   ' Runs whatever value was applied. Cells collapse only when nothing in their row
                   ' or column would remain visible.
-                  CheckVisibility(y)
+                  CheckVisibility(Objeto)
                   ' Setting Visible on a TabPage does not hide its tab, so a hidden page is
                   ' removed from its TabControl instead.
-                  If GetType(TabPage).IsAssignableFrom(y.GetType) AndAlso CBool(Permiso.ValorAplicable) = False Then
+                  If GetType(TabPage).IsAssignableFrom(Objeto.GetType) AndAlso CBool(Permiso.ValorAplicable) = False Then
                     ' Quitar la pestaña del control TabControl.
-                    CType(y.Parent, TabControl).TabPages.Remove(CType(y, TabPage))
+                    CType(Objeto.Parent, TabControl).TabPages.Remove(CType(Objeto, TabPage))
                   End If
 
               End Select
