@@ -132,8 +132,8 @@ Public Class CW_Page3
         If String.Compare(s, "BORRAR") = 0 Then
             Cursor.Current = Cursors.WaitCursor
             Try
-                Dim xcnn As CW_Page2 = CType(LastPage, CW_Page2)
-                CnnSQLServer.DeleteDataBase(False, CType(xcnn.CmbSqlInstance, System.Windows.Forms.ComboBox).Text, xcnn.RBAuthWindows.Checked, xcnn.TxtUsuario.Text, xcnn.TxtSqlPassword.Text, CmbDataBase.Text)
+                Dim PaginaServidor As CW_Page2 = CType(LastPage, CW_Page2)
+                CnnSQLServer.DeleteDataBase(False, CType(PaginaServidor.CmbSqlInstance, System.Windows.Forms.ComboBox).Text, PaginaServidor.RBAuthWindows.Checked, PaginaServidor.TxtUsuario.Text, PaginaServidor.TxtSqlPassword.Text, CmbDataBase.Text)
 
                 MessageBox.Show("La base de datos se ha borrado con éxito", "Borrar base de datos", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' Refreshing the list means the deleted name no longer counts as existing in
