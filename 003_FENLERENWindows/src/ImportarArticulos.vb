@@ -96,7 +96,7 @@ Public Module ImportarArticulos
     ''' </summary>
     Private Sub CargaExcel(Data() As Object, PA As ProgressArguments)
 
-        Dim ds As ExcelFile = Data(0)
+        Dim Libro As ExcelFile = Data(0)
         Dim Relacion As Dictionary(Of String, String) = Data(1)
         Dim lArticulos As New Dictionary(Of Tuple(Of String, String, String, Decimal), List(Of DGVRow))
         Dim Articulo As New Articulos
@@ -104,7 +104,7 @@ Public Module ImportarArticulos
         Dim TarifaArt As New TarifasArt
 
         ' Only the first worksheet is read.
-        Dim ws As Worksheet = ds(1)
+        Dim ws As Worksheet = Libro(1)
         Dim sb As New StringBuilder
         ' Row is incremented before each read, so reading starts at row 2 and row 1 is left for
         ' headings.
@@ -289,10 +289,10 @@ Public Module ImportarArticulos
 
                 ' CargaExcel receives the workbook and the mapping as an Object array. An empty
                 ' result means no errors.
-                Dim ires As String = New ProgressDialog(AddressOf CargaExcel).Start("Carga de Datos del Excel", False, New Object() {xls, Relacion})
+                Dim Errores As String = New ProgressDialog(AddressOf CargaExcel).Start("Carga de Datos del Excel", False, New Object() {xls, Relacion})
 
-                If Not String.IsNullOrEmpty(ires) Then
-                    Using dlg As New DlgMensajeError("Errores al importar fichero", ires)
+                If Not String.IsNullOrEmpty(Errores) Then
+                    Using dlg As New DlgMensajeError("Errores al importar fichero", Errores)
                         dlg.ShowDialog()
                     End Using
                 Else
