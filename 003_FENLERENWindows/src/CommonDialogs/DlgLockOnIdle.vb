@@ -55,7 +55,7 @@ Public Class DlgLockOnIdle
         End If
 
         ' Guardar el usuario actual para restaurarlo si no se completa el cambio...
-        Dim N_UsuarioAnterior As String = CStr(Data.GlobalCompoments.Preferences.CurrentUser.ID)
+        Dim N_UsuarioAnterior As String = Data.GlobalCompoments.Preferences.CurrentUser.ID
 
         ' Actualizar control de SessionVars...
         Data.MainTables.SessionVars.Initialize(CStr(N_Usuario), Data.GlobalCompoments.Preferences.CurrentConection)
