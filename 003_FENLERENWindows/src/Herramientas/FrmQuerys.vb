@@ -129,7 +129,7 @@ Public Class FrmQuerys
     Private Sub LstTipoPlantilla_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LstTipoPlantilla.SelectedIndexChanged
         If LstTipoPlantilla.SelectedItems.Count > 0 Then
             ' The first column is zero width and holds the enum number as text.
-            If Not Me.TQuerys.LoadData(Me.LstQuerys, CInt(Me.LstTipoPlantilla.SelectedItems.Item(0).Text.ToString)) Then
+            If Not Me.TQuerys.LoadData(Me.LstQuerys, CInt(Me.LstTipoPlantilla.SelectedItems.Item(0).Text)) Then
                 MessageBox.Show("Se ha producido un error de lectura en la base de datos: " & vbCrLf & Me.TQuerys.ICONN.LastErrorMsg.Message, "Error de lectura", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
         End If
