@@ -23,17 +23,17 @@ Public Class FrmReportWindow
 	Public Sub New()
 		MyBase.New()
 		Me.InitializeComponent()
-		Dim Panel1 As ToolStrip
+		Dim BarraVisor As ToolStrip
 		' The viewer's toolbar and its buttons are found by position. Removing at 15 twice drops
 		' the items first at 15 and 16, because the list shifts after the first removal. Index 12
 		' lies below them, so it is read unchanged.
-		Panel1 = ReportViewer.Controls.Item(4)
-		Panel1.Items.RemoveAt(15)
-		Panel1.Items.RemoveAt(15)
-		Me.SearchButton = Panel1.Items.Item(12)
-		ReportOptions = Panel1.Items.Add(My.Resources.configure)
+		BarraVisor = ReportViewer.Controls.Item(4)
+		BarraVisor.Items.RemoveAt(15)
+		BarraVisor.Items.RemoveAt(15)
+		Me.SearchButton = BarraVisor.Items.Item(12)
+		ReportOptions = BarraVisor.Items.Add(My.Resources.configure)
 		ReportOptions.ToolTipText = "Establecer propiedades del documento"
-		ShowGridShadow = Panel1.Items.Add(My.Resources.AlternateRowColor)
+		ShowGridShadow = BarraVisor.Items.Add(My.Resources.AlternateRowColor)
 		ShowGridShadow.ToolTipText = "Mostrar / Ocultar fondo en filas pares"
 		ShowGridShadow.CheckOnClick = True
 		ShowGridShadow.Checked = False
@@ -141,8 +141,8 @@ Public Class FrmReportWindow
 
 			' The query dialog is offered only when report options are enabled and the caller has
 			' not turned it off.
-			Dim FR = ReportDefinition.CreateDataSet(Me.ShowReportOptions AndAlso Me.ShowRefreshDialog, Me, False)
-			If FR Is Nothing Then
+			Dim DS = ReportDefinition.CreateDataSet(Me.ShowReportOptions AndAlso Me.ShowRefreshDialog, Me, False)
+			If DS Is Nothing Then
 				' A cancel by the user leaves a CancelledByUser error, so no message box is shown
 				' for it.
 				If Not DirectCast(Preferences.CurrentConection, Pribeza.Data.IConn).LastErrorMsg.GetType.Equals(GetType(Pribeza.Data.Exceptions.CancelledByUser)) Then
@@ -158,7 +158,7 @@ Public Class FrmReportWindow
 					Exit Sub
 				End If
 			End If
-			Tools.SetDataSourceHelper(LocalReport, FR)
+			Tools.SetDataSourceHelper(LocalReport, DS)
 			Me.ShowRefreshDialog = True
 		End If
 	End Sub
