@@ -475,7 +475,7 @@ Namespace Movimientos.Almacen
                         e.NewValue = TArticulos.ID
                         e.Handled = True
                         ' Only Obsoleto = 2 blocks the line; Handled is already set at this point.
-                        If TArticulos.Obsoleto = 2 Then
+                        If TArticulos.Obsoleto = Obsolescencias.Obsoleto Then
                             CType(DgvArticulos.Rows(e.RowIndex).Cells(ClArticulo), Pribeza.WinForms.DGVTextBoxCell).ErrorText = "El artículo indicado está marcado como obsoleto y no puede ser vendido."
                             .Cancel = True
                             Exit Sub
@@ -553,7 +553,7 @@ Namespace Movimientos.Almacen
                         Exit Sub
                     End If
                 End If
-                If TVariantes.Obsoleto = 2 Then
+                If TVariantes.Obsoleto = Obsolescencias.Obsoleto Then
                     DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El código de variante que ha proporcionado se encuentra obsoleto."
                     e.Cancel = True
                     Exit Sub
