@@ -307,7 +307,7 @@ Namespace Movimientos.Compras
             ' Validate the focused control first. If it refuses, no search starts.
             If Not [Validate]() Then Exit Sub
 
-            'BUG-1487 - Seleccionamos el código postal actual
+            'Seleccionamos el código postal actual
             TxtCodPostal.Select()
 
             TPoblaciones.Search()
