@@ -114,12 +114,12 @@ Namespace Movimientos.Compras
                         End If
 
                         'Comprobamos si la fecha es distinta a la guardada y pedimos confirmación
-                        Dim impFecha As Date? = FENLEREN.Data.Cache.Cache.Articulos.GetCaducidad(.Item(ClArticulo).Value, .Item(ClLote).Value, True)
+                        Dim Caducidad As Date? = FENLEREN.Data.Cache.Cache.Articulos.GetCaducidad(.Item(ClArticulo).Value, .Item(ClLote).Value, True)
 
                         ' This only asks when the article and lot already have a stored expiry
                         ' that differs from the new one. The default button is No, so pressing
                         ' Enter keeps the stored date.
-                        If impFecha.HasValue AndAlso Not impFecha.Equals(e.NewValue) Then
+                        If Caducidad.HasValue AndAlso Not Caducidad.Equals(e.NewValue) Then
 
                             If System.Windows.Forms.MessageBox.Show("Está introduciendo una fecha de caducidad distinta a la almacenada en el sistema." & ControlChars.NewLine &
                                                                     "La fecha será reemplazada para futuros documentos, pero los ya emitidos conservarán su valor actual." & ControlChars.NewLine &
@@ -535,18 +535,18 @@ Namespace Movimientos.Compras
 
             Using DlgImprimirEtiquetasArt As DlgImprimirEtiquetasArt = Injection.Resolve(Of DlgImprimirEtiquetasArt)()
 
-                For Each Tuple As DGVRow In DgvArticulos.Rows
+                For Each Row As DGVRow In DgvArticulos.Rows
                     ' Skip the new-row placeholder so no empty label is added.
-                    If Tuple.IsNewRow Then Continue For
+                    If Row.IsNewRow Then Continue For
 
-                    DlgImprimirEtiquetasArt.AddRow(Tuple.Cells(ClArticulo).DataValue,
-                                                   Tuple.Cells(ClNombreArticulo).DataValue,
-                                                   Tuple.Cells(ClVariante).DataValue,
-                                                   Tuple.Cells(ClNombreVariante).DataValue,
-                                                   Tuple.Cells(ClUndMedida).DataValue,
-                                                   Tuple.Cells(ClLote).DataValue,
-                                                   Tuple.Cells(ClCaducidad).DataValue,
-                                                   Tuple.Cells(ClUds).DataValue)
+                    DlgImprimirEtiquetasArt.AddRow(Row.Cells(ClArticulo).DataValue,
+                                                   Row.Cells(ClNombreArticulo).DataValue,
+                                                   Row.Cells(ClVariante).DataValue,
+                                                   Row.Cells(ClNombreVariante).DataValue,
+                                                   Row.Cells(ClUndMedida).DataValue,
+                                                   Row.Cells(ClLote).DataValue,
+                                                   Row.Cells(ClCaducidad).DataValue,
+                                                   Row.Cells(ClUds).DataValue)
 
                 Next
 

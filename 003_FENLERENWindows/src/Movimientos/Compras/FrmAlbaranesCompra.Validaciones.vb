@@ -479,12 +479,12 @@ Partial Public Class FrmAlbaranesCompra
 
         ' Item1 is passed to ShowForm, and Item2 is written to the invoice window's ID box and
         ' validated there.
-        Dim Tag = CType(LstFacturas.SelectedItems(0).Tag, Tuple(Of Short, String))
-        Dim FrmFacturas = CType(Tools.Tools.ShowForm(GetType(FrmFacturasRecibidas), Tag.Item1), FrmFacturasRecibidas)
+        Dim Documento = CType(LstFacturas.SelectedItems(0).Tag, Tuple(Of Short, String))
+        Dim FrmFacturas = CType(Tools.Tools.ShowForm(GetType(FrmFacturasRecibidas), Documento.Item1), FrmFacturasRecibidas)
 
         ' ShowForm can return Nothing, and then no invoice is opened.
         If FrmFacturas IsNot Nothing Then
-            FrmFacturas.IDTextBox.Text = Tag.Item2
+            FrmFacturas.IDTextBox.Text = Documento.Item2
             FrmFacturas.IDTextBox.Validar()
         End If
     End Sub
