@@ -180,14 +180,14 @@ Namespace Movimientos.Compras
                 DPs.Add(New SqlClient.SqlParameter("@MesNoPago", TProveedores.MesSinPago))
 
                 Dim Fecha As Date
-                Dim Fec As Integer = TFPagos.PrimerPago
+                Dim Periodo As Integer = TFPagos.PrimerPago
                 Dim Pdte As Decimal = TxtImporte.Value
                 ' Math.Max keeps a Recibos of 0 from dividing by zero; in that case the loop adds
                 ' no instalments. For example, 100 in 3 instalments gives 33.33, 33.33 and 33.34.
                 Dim Imp As Decimal = Math.Round(CDec(TxtImporte.Value) / Math.Max(TFPagos.Recibos, 1), 2, MidpointRounding.AwayFromZero)
                 For I As Integer = 0 To TFPagos.Recibos - 1
-                    DPs(1).Value = Fec
-                    Fec += TFPagos.Cadencia
+                    DPs(1).Value = Periodo
+                    Periodo += TFPagos.Cadencia
                     Fecha = CDate(FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteScalar("SELECT Main.GetVcto(@Fecha, @Periodo, @DiaPago1, @DiaPago2, @DiaPago3, @MesNoPago)", DPs.ToArray))
 
                     ' The last instalment takes whatever remains, so the instalments always add up

@@ -42,10 +42,10 @@ Namespace Movimientos.Compras
                         For Each row As DGVRow In Me.DgvDetalle.Rows
                             ' The row's Tag lists its origin lines; each origin line's Tag is its document's item.
                             For Each Origen As DGVRow In CType(row.Tag, IEnumerable)
-                                Dim DGVItem As System.Windows.Forms.ListViewItem = CType(Origen.Tag, System.Windows.Forms.ListViewItem)
+                                Dim ItemDocumento As System.Windows.Forms.ListViewItem = CType(Origen.Tag, System.Windows.Forms.ListViewItem)
                                 ' Any item whose text is not "Alb" is read as a purchase return,
                                 ' so a new document kind would be looked up in the returns table.
-                                If DGVItem.Text = "Alb" Then
+                                If ItemDocumento.Text = "Alb" Then
                                     ' TDocumento only points at the two Using objects and must not
                                     ' be kept after they are disposed. Every Return inside the
                                     ' loop still disposes both.
@@ -53,7 +53,7 @@ Namespace Movimientos.Compras
                                 Else
                                     TDocumento = TDevolucion
                                 End If
-                                Dim NumDoc As String = DGVItem.SubItems(Me.ClNumDocumento.Index).Text
+                                Dim NumDoc As String = ItemDocumento.SubItems(Me.ClNumDocumento.Index).Text
                                 If Not TDocumento.Read(NumDoc, TRS) Then
                                     Tools.Tools.ShowDbErrorMessage()
                                     Return False

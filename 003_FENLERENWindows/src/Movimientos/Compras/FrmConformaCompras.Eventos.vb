@@ -40,15 +40,15 @@ Partial Public Class FrmConformaCompras
             ' IgnoreCheck is raised around the check set in code, so handlers that test it can
             ' tell it apart from a user click.
             IgnoreCheck = True
-            Dim lstAlbCliente As ListViewItem = LstAlbaranes.GetVirtualItem(LstAlbaranes.SelectedIndices(0))
+            Dim ItemDocumento As ListViewItem = LstAlbaranes.GetVirtualItem(LstAlbaranes.SelectedIndices(0))
             LstAlbaranes.SetVirtualItemCheck(LstAlbaranes.SelectedIndices(0), (decConformando <> 0D))
             IgnoreCheck = False
             ' The document turns salmon only when the match is partial. For example, with 100
             ' pending, a total of 40 is salmon, while 100 or 0 keeps the default colour.
             If (decConformando <> ClDocPdte.SummaryCell.Value) AndAlso decConformando <> 0 Then
-                lstAlbCliente.BackColor = Color.LightSalmon
+                ItemDocumento.BackColor = Color.LightSalmon
             Else
-                lstAlbCliente.BackColor = Color.Empty
+                ItemDocumento.BackColor = Color.Empty
             End If
             RecalculaBases()
         End If
