@@ -263,7 +263,7 @@ Namespace Movimientos.Compras
 
 #Region "Eventos implementados"
         Private Sub TxtDocumento_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles TxtDocumento.Validating
-            TxtDocumento.Text = TAsientos.NextDocumento(CStr(TxtDocumento.Text))
+            TxtDocumento.Text = TAsientos.NextDocumento(TxtDocumento.Text)
         End Sub
 
         Private Sub TxtFechaFra_DateValueChanged(sender As Object, e As EventArgs) Handles TxtFechaFra.DateValueChanged
