@@ -63,7 +63,7 @@ Namespace Movimientos.Compras
                             ' For VAT regime 3 or invoice type index 3, the VAT amount is
                             ' recomputed as net × rate / 100, rounded half away from zero. For
                             ' example, 120.50 at 21 gives 25.305, which becomes 25.31.
-                            If CByte(LstAlbaranes.GetVirtualValue(Index, "RegimenIva")) = 3 OrElse CmbTipoFactura.SelectedIndex = 3 Then
+                            If CByte(LstAlbaranes.GetVirtualValue(Index, "RegimenIva")) = FENLEREN.Data.Maestros.Clientes.RegimenesDeIva.Intracomunitario OrElse CmbTipoFactura.SelectedIndex = TiposFacturasRecibidas.ISP Then
                                 Row.Cells.Item(ClDocImpIVA).DataValue = Math.Round(Row.Cells.Item(ClDocNeto).DataValue * Row.Cells.Item(ClDocIVA).DataValue / 100D, 2, MidpointRounding.AwayFromZero)
                             End If
 

@@ -74,7 +74,7 @@ DoNothing:
             Dim fct As TiposFacturasRecibidas = CType(CByte(CmbTipoFactura.SelectedIndex), TiposFacturasRecibidas)
             ' Regime index 6 accepts only invoice types 0 and 1. Validation is cancelled and focus
             ' stays on the combo until this is corrected.
-            If (rgm = 6 AndAlso fct > 1) Then
+            If (rgm = FENLEREN.Data.Maestros.Clientes.RegimenesDeIva.DUA AndAlso fct > 1) Then
                 ' A negative padding moves the error icon 40 pixels into the combo.
                 ErrorProvider.SetIconPadding(sender, -40)
                 e.Cancel = True

@@ -20,14 +20,14 @@ Partial Public Class FrmConformaCompras
             ' For type index 3 the invoice amount is checked against the sum of bases, and for
             ' every other type against the sum of totals. The same rule picks ImporteTotal at 172
             ' and each line's Total at 197, so the three places must change together.
-            If CmbTipoFactura.SelectedIndex = 3 AndAlso ClBase.SummaryCell.Value <> TxtImporte.Value Then
+            If CmbTipoFactura.SelectedIndex = TiposFacturasRecibidas.ISP AndAlso ClBase.SummaryCell.Value <> TxtImporte.Value Then
                 MessageBox.Show(String.Format("La suma total de las bases imponibles no coincide con el importe de la factura.{0}Por favor, revise los importes antes de continuar.", vbNewLine),
                                 "Datos erróneos",
                                 MessageBoxButtons.OK,
                                 MessageBoxIcon.Information,
                                 MessageBoxDefaultButton.Button1)
                 Exit Sub
-            ElseIf CmbTipoFactura.SelectedIndex <> 3 AndAlso ClImpTotal.SummaryCell.Value <> TxtImporte.Value Then
+            ElseIf CmbTipoFactura.SelectedIndex <> TiposFacturasRecibidas.ISP AndAlso ClImpTotal.SummaryCell.Value <> TxtImporte.Value Then
                 MessageBox.Show(String.Format("La suma total de las bases imponibles no coincide con el importe de la factura.{0}Por favor, revise los importes antes de continuar.", vbNewLine),
                                 "Datos erróneos",
                                 MessageBoxButtons.OK,
@@ -156,7 +156,7 @@ Partial Public Class FrmConformaCompras
                     TFacturasRecibidas.ImporteBase = ClBase.SummaryCell.Value
                     TFacturasRecibidas.ImporteIVA = ClImpIVA.SummaryCell.Value
                     TFacturasRecibidas.ImporteReq = ClImpReq.SummaryCell.Value
-                    TFacturasRecibidas.ImporteTotal = If(CmbTipoFactura.SelectedIndex = 3, ClBase.SummaryCell.Value, ClImpTotal.SummaryCell.Value)
+                    TFacturasRecibidas.ImporteTotal = If(CmbTipoFactura.SelectedIndex = TiposFacturasRecibidas.ISP, ClBase.SummaryCell.Value, ClImpTotal.SummaryCell.Value)
                     TFacturasRecibidas.Nfra = TxtFactura.Text
                     TFacturasRecibidas.NoDeducible = ClNoDeducible.SummaryCell.Value
                     TFacturasRecibidas.NumDocumento = TxtDocumento.Text
@@ -184,7 +184,7 @@ Partial Public Class FrmConformaCompras
                         TDetalleFactRecb.ImporteIVA = RwD.Cells(ClImpIVA).Value
                         TDetalleFactRecb.ImporteRecargo = RwD.Cells(ClImpReq).Value
                         TDetalleFactRecb.IRPF = RwD.Cells(ClImpIRPF).Value
-                        TDetalleFactRecb.Total = If(CmbTipoFactura.SelectedIndex = 3, RwD.Cells(ClBase).Value, RwD.Cells(ClImpTotal).Value)
+                        TDetalleFactRecb.Total = If(CmbTipoFactura.SelectedIndex = TiposFacturasRecibidas.ISP, RwD.Cells(ClBase).Value, RwD.Cells(ClImpTotal).Value)
                         TDetalleFactRecb.NoDeducible = RwD.Cells(ClNoDeducible).Value
                         TDetalleFactRecb.Portes = RwD.Cells(ClPortes).Value
                         TDetalleFactRecb.Retencion = RwD.Cells(ClRetencion).Value
