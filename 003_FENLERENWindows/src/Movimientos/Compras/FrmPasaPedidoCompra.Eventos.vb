@@ -276,12 +276,12 @@ Namespace Movimientos.Compras
             ' measure and quantity, including rows with zero units.
             Using Lines As New SqlDataTypes.LinesOnScreen
                 Dim ColAlmacen As Integer = ClAlmacen.ColumnIndex
-                Dim ColSerie As Integer = CldArticulo.ColumnIndex
+                Dim ColArticulo As Integer = CldArticulo.ColumnIndex
                 Dim ColUdMedida As Integer = ClUdMedida.ColumnIndex
                 Dim ColUnidades As Integer = CldUdsServir.ColumnIndex
                 For Each Row As DGVRow In DgvArticulos.Rows
                     If Row.IsNewRow Then Continue For
-                    Lines.AddRow(Row.Cells(ColSerie).Value,
+                    Lines.AddRow(Row.Cells(ColArticulo).Value,
                                  Row.Cells(ColAlmacen).Value,
                                  Row.Cells(ColUdMedida).DataValue,
                                  Row.Cells(ColUnidades).Value)

@@ -43,7 +43,7 @@ Namespace Movimientos.Compras
             Dim RegIVA As RegimenesDeIva = Parameters(3)
 
             ' Starting note number. Later notes in the same run are numbered from it.
-            Dim IDFactura As String = TxtAlbaran.Text
+            Dim IDAlbaran As String = TxtAlbaran.Text
 
             Dim Albaranes As New List(Of String)
 
@@ -117,7 +117,7 @@ Namespace Movimientos.Compras
                             ' previous note must be cleared first.
                             TCabecera.Clear()
 
-                            TCabecera.ID = IDFactura
+                            TCabecera.ID = IDAlbaran
                             TCabecera.Almacen = Almacen
 
                             TCabecera.RegimenIVA = RegIVA
@@ -272,8 +272,8 @@ Namespace Movimientos.Compras
 
                             ' The first note uses the number typed in TxtAlbaran. Each later note
                             ' takes the next number BuscaProx finds after the one just used.
-                            IDFactura = TCabecera.ID
-                            TCabecera.BuscaProx(IDFactura)
+                            IDAlbaran = TCabecera.ID
+                            TCabecera.BuscaProx(IDAlbaran)
 
                         Next
 
