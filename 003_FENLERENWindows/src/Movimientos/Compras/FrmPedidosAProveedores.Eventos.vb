@@ -393,7 +393,7 @@ Partial Public Class FrmPedidosAProveedores
 									MessageBoxDefaultButton.Button2 _
 					) = System.Windows.Forms.DialogResult.No Then Exit Sub
 
-			Dim id As String = CStr(Me.IDTextBox.Text)
+			Dim id As String = Me.IDTextBox.Text
 			Dim frm As FrmPasaPedidoCompra = CType( _
 							ShowForm(GetType(FrmPasaPedidoCompra)), _
 							FrmPasaPedidoCompra)

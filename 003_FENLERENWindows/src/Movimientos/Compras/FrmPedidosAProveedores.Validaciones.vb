@@ -167,7 +167,7 @@ Partial Public Class FrmPedidosAProveedores
 
     Private Sub TxtAlmacen_ValidationFails(sender As Object, e As Pribeza.WinForms.ValidationFailsEventArgs) Handles TxtAlmacen.ValidationFails
         'Si falla la validación porque el dato está vacío, mostramos el Error
-        ErrorProvider.SetIconPadding(TxtAlmacen, CInt(ErrorProvider.Icon.Width * -1) - 2)
+        ErrorProvider.SetIconPadding(TxtAlmacen, ErrorProvider.Icon.Width * -1 - 2)
         If e.FailReason = Pribeza.WinForms.ValidationFailsReason.IsEmpty Then
             Me.ErrorProvider.SetError(TxtAlmacen, "El Código de Almacén es un campo obligatorio.")
         ElseIf e.FailReason = Pribeza.WinForms.ValidationFailsReason.Custom1 Then
@@ -177,7 +177,7 @@ Partial Public Class FrmPedidosAProveedores
 
     Private Sub TxtProveedor_ValidationFails(sender As Object, e As Pribeza.WinForms.ValidationFailsEventArgs) Handles TxtProveedor.ValidationFails
         'Si falla la validación porque el dato está vacío, mostramos el Error
-        ErrorProvider.SetIconPadding(TxtProveedor, CInt(ErrorProvider.Icon.Width * -1) - 2)
+        ErrorProvider.SetIconPadding(TxtProveedor, ErrorProvider.Icon.Width * -1 - 2)
         If e.FailReason = Pribeza.WinForms.ValidationFailsReason.IsEmpty Then
             Me.ErrorProvider.SetError(TxtProveedor, "El Código de Proveedor es un campo obligatorio.")
         ElseIf e.FailReason = Pribeza.WinForms.ValidationFailsReason.Custom1 Then
@@ -204,7 +204,7 @@ Partial Public Class FrmPedidosAProveedores
 
     Private Sub TxtTarifa_ValidationFails(sender As Object, e As Pribeza.WinForms.ValidationFailsEventArgs) Handles TxtTarifa.ValidationFails
         'Si falla la validación porque el dato está vacío, mostramos el Error
-        ErrorProvider.SetIconPadding(TxtTarifa, CInt(ErrorProvider.Icon.Width * -1) - 2)
+        ErrorProvider.SetIconPadding(TxtTarifa, ErrorProvider.Icon.Width * -1 - 2)
         If e.FailReason = Pribeza.WinForms.ValidationFailsReason.IsEmpty Then
             Me.ErrorProvider.SetError(TxtTarifa, "El Código de Tarifa es un campo obligatorio.")
         ElseIf e.FailReason = Pribeza.WinForms.ValidationFailsReason.Custom1 Then
@@ -214,7 +214,7 @@ Partial Public Class FrmPedidosAProveedores
 
     Private Sub TxtVendedor_ValidationFails(sender As Object, e As Pribeza.WinForms.ValidationFailsEventArgs) Handles TxtVendedor.ValidationFails
         'Si falla la validación porque el dato está vacío, mostramos el Error
-        ErrorProvider.SetIconPadding(TxtVendedor, CInt(ErrorProvider.Icon.Width * -1) - 2)
+        ErrorProvider.SetIconPadding(TxtVendedor, ErrorProvider.Icon.Width * -1 - 2)
         If e.FailReason = Pribeza.WinForms.ValidationFailsReason.IsEmpty Then
             Me.ErrorProvider.SetError(TxtVendedor, "El Código de Vendedor es un campo obligatorio.")
         ElseIf e.FailReason = Pribeza.WinForms.ValidationFailsReason.Custom1 Then
@@ -224,7 +224,7 @@ Partial Public Class FrmPedidosAProveedores
 
     Private Sub TxtTransportista_ValidationFails(sender As Object, e As Pribeza.WinForms.ValidationFailsEventArgs) Handles TxtTransportista.ValidationFails
         'Si falla la validación porque el dato está vacío, mostramos el Error
-        ErrorProvider.SetIconPadding(CType(sender, Control), CInt(ErrorProvider.Icon.Width * -1) - 2)
+        ErrorProvider.SetIconPadding(CType(sender, Control), ErrorProvider.Icon.Width * -1 - 2)
         ' Only the "code not found" message is shown for the carrier, whatever the failure reason.
         Me.ErrorProvider.SetError(CType(sender, Control), "El Código de transportista que ha indicado no existe en la base de datos.")
     End Sub
@@ -247,7 +247,7 @@ Partial Public Class FrmPedidosAProveedores
     Private Sub TxtVendedor_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TxtVendedor.Validating
         'Comprobamos que el Vendedor no esté bloqueado
         If TxtVendedor.Text <> String.Empty AndAlso TVendedores.Bloqueado Then
-            ErrorProvider.SetIconPadding(TxtVendedor, CInt(ErrorProvider.Icon.Width * -1) - 2)
+            ErrorProvider.SetIconPadding(TxtVendedor, ErrorProvider.Icon.Width * -1 - 2)
             Me.ErrorProvider.SetError(CType(sender, Control), "El Vendedor está bloqueado.")
             TxtVendedor.SelectAll()
             e.Cancel = True
@@ -258,11 +258,11 @@ Partial Public Class FrmPedidosAProveedores
         'Comprobamos bloqueos de provedor
         Select Case TProveedores.TipoBloqueo
             Case LockTypes.Aviso
-                WarningProvider.SetIconPadding(TxtProveedor, CInt(ErrorProvider.Icon.Width * -1) - 2)
+                WarningProvider.SetIconPadding(TxtProveedor, ErrorProvider.Icon.Width * -1 - 2)
                 Me.WarningProvider.SetError(CType(sender, Control), "Advertencia de Proveedor:" & vbCrLf & TProveedores.TextoBloqueo)
                 Me.ErrorProvider.SetError(CType(sender, Control), Nothing)
             Case LockTypes.Bloqueado
-                ErrorProvider.SetIconPadding(TxtProveedor, CInt(ErrorProvider.Icon.Width * -1) - 2)
+                ErrorProvider.SetIconPadding(TxtProveedor, ErrorProvider.Icon.Width * -1 - 2)
                 Me.ErrorProvider.SetError(CType(sender, Control), "Bloqueo de Proveedor:" & vbCrLf & TProveedores.TextoBloqueo)
                 Me.WarningProvider.SetError(CType(sender, Control), Nothing)
                 TxtProveedor.SelectAll()
