@@ -300,8 +300,8 @@ Partial Public Class FrmPedidosAProveedores
             ' without asking. Otherwise the user is asked, with No as the default button, and any
             ' answer other than No updates the lines.
             If Not FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.AlmacenPorLinea OrElse MessageBox.Show("¿Desea actualizar el nuevo almacén en todas las lineas del documento?", "¿Actualizar almacén?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.No Then
-                Dim IdxCl As Integer = ClAlmacen.ColumnIndex
-                Dim IdxClN As Integer = ClNombreAlmacen.ColumnIndex
+                Dim IdxAlmacen As Integer = ClAlmacen.ColumnIndex
+                Dim IdxNombreAlmacen As Integer = ClNombreAlmacen.ColumnIndex
                 ' The flag stays set for the whole loop and is cleared before CalculaTotales, so
                 ' totals are computed once, after every line has the new warehouse.
                 AvoidCallStack = True
@@ -310,8 +310,8 @@ Partial Public Class FrmPedidosAProveedores
                     ' The blank entry row is skipped so the update does not turn it into a real
                     ' line.
                     If Not F.IsNewRow Then
-                        F.Cells(IdxCl).Value = TAlmacenes.ID
-                        F.Cells(IdxClN).Value = TAlmacenes.Nombre
+                        F.Cells(IdxAlmacen).Value = TAlmacenes.ID
+                        F.Cells(IdxNombreAlmacen).Value = TAlmacenes.Nombre
                     End If
                 Next
                 AvoidCallStack = False
