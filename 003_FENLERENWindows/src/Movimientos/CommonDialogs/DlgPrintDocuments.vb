@@ -486,7 +486,7 @@ Public Class DlgPrintDocuments
             DocList.AddRange(Documentos(Key).ToArray)
         Next
         Dim Subject As String = PrintHelper.DocumentTitle(DocList.ToArray)
-        MAPI.SendMailPopup(Subject, "Le adjuntamos la siguiente información: """ & Subject & Chr(34))
+        MAPI.SendMailPopup(Subject, "Le adjuntamos la siguiente información: """ & Subject & ControlChars.Quote)
 
     End Sub
 
@@ -513,7 +513,7 @@ Public Class DlgPrintDocuments
             DocList.Add(Documento.Text)
         Next
         Dim Subject As String = PrintHelper.DocumentTitle(DocList.ToArray)
-        MAPI.SendMailPopup(Subject, "Le adjuntamos la siguiente información: """ & Subject & Chr(34))
+        MAPI.SendMailPopup(Subject, "Le adjuntamos la siguiente información: """ & Subject & ControlChars.Quote)
     End Sub
 
     ''' <summary>
@@ -566,7 +566,7 @@ Public Class DlgPrintDocuments
             Next
             MAPI.AddRecipientTo(email)
             Dim Subject As String = PrintHelper.DocumentTitle(Documentos_.ToArray)
-            MAPI.SendMailDirect(Subject, "Le adjuntamos la siguiente información: """ & Subject & Chr(34))
+            MAPI.SendMailDirect(Subject, "Le adjuntamos la siguiente información: """ & Subject & ControlChars.Quote)
         Next
     End Sub
 
@@ -620,7 +620,7 @@ Public Class DlgPrintDocuments
             Next
             MAPI.AddRecipientTo(email)
             Dim Subject As String = PrintHelper.DocumentTitle(Documentos_.ToArray)
-            MAPI.SendMailDirect(Subject, "Le adjuntamos la siguiente información: """ & Subject & Chr(34))
+            MAPI.SendMailDirect(Subject, "Le adjuntamos la siguiente información: """ & Subject & ControlChars.Quote)
         Next
     End Sub
 
