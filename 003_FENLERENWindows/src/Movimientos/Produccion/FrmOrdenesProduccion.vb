@@ -213,9 +213,9 @@ Namespace Movimientos.Produccion
                 Dim UMTemp As String = String.Empty
                 Dim CodigoVar As String = Nothing
                 Dim LoteTemp As String = String.Empty
-                Dim FrecTemp As Date?
+                Dim CaducidadTemp As Date?
 
-                Validations.UnPackEan128(e.NewValue, LoteTemp, FrecTemp)
+                Validations.UnPackEan128(e.NewValue, LoteTemp, CaducidadTemp)
 
                 ' ReadByBarcode gets the raw input and Read gets the padded code. Read runs only
                 ' when the barcode lookup fails. UMTemp, CodigoVar and CantidadTemp are filled
