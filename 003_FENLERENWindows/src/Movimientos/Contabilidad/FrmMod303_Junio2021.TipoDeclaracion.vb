@@ -10,13 +10,13 @@ Partial Public Class FrmMod303_Junio2021
         Dim Periodo As Periodos303 = CmbPeriodo.SelectedIndex
 
         If TxtCasilla71.Value = 0 Then
-            CmbTipoDeclaracion.SelectedIndex = 4
+            CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.N
         ElseIf TxtCasilla71.Value < 0 AndAlso (Periodo = Periodos303.Anual OrElse Periodo = Periodos303.CuartoTrimestre) Then
-            CmbTipoDeclaracion.SelectedIndex = 6
+            CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.U
         ElseIf TxtCasilla71.Value < 0 Then
-            CmbTipoDeclaracion.SelectedIndex = 0
+            CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.Compensacion
         Else
-            CmbTipoDeclaracion.SelectedIndex = 2
+            CmbTipoDeclaracion.SelectedIndex = TiposDeclaracionMod303.Ingreso
 
         End If
 
