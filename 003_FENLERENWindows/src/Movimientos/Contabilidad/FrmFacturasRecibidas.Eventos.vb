@@ -215,7 +215,7 @@ Partial Public Class FrmFacturasRecibidas
     Private Sub CmbTipoFactura_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbTipoFactura.SelectedIndexChanged
         Dim Visible As Boolean = False
         ' Only invoice type index 2 shows the property fields.
-        If CmbTipoFactura.SelectedIndex = 2 Then Visible = True
+        If CmbTipoFactura.SelectedIndex = TiposFacturasRecibidas.Alquileres Then Visible = True
         LblInmueble.Visible = Visible
         TxtInmueble.Visible = Visible
         CmdSearchInmueble.Visible = Visible
