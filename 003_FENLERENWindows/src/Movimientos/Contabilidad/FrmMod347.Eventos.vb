@@ -129,7 +129,7 @@ Partial Public Class FrmMod347
     ''' <summary>
     ''' The template type must match the one passed to TemplateToToolStrip in OnLoad.
     ''' </summary>
-    Private PrintHelper As New PrintHelper(CType(150, TipoPlantillas))
+    Private PrintHelper As New PrintHelper(TipoPlantillas.Carta347)
 
 #End Region
 
@@ -144,7 +144,7 @@ Partial Public Class FrmMod347
     Protected Overrides Sub OnLoad(e As EventArgs)
         ' This uses the same template type as PrintHelper, so the buttons list the templates it
         ' prints.
-        CachePlantillas.TemplateToToolStrip(CType(150, TipoPlantillas), BtnCartasPrevisualizarAll, BtnCartasPrevisualizarOnlyOne, BtnCartasImprimirAll, BtnCartasImprimirOnlyOne, BtnCartasPdfAll, BtnCartasPdfOnlyOne, BtnCartasEMailAll, BtnCartasEMailAllToOne, BtnCartasEMailOnlyOne, BtnCartasEMailOnlyOneToOne)
+        CachePlantillas.TemplateToToolStrip(TipoPlantillas.Carta347, BtnCartasPrevisualizarAll, BtnCartasPrevisualizarOnlyOne, BtnCartasImprimirAll, BtnCartasImprimirOnlyOne, BtnCartasPdfAll, BtnCartasPdfOnlyOne, BtnCartasEMailAll, BtnCartasEMailAllToOne, BtnCartasEMailOnlyOne, BtnCartasEMailOnlyOneToOne)
 
         MyBase.OnLoad(e)
     End Sub
