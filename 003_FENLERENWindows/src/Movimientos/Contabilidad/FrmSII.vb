@@ -432,7 +432,7 @@ Public Class FrmSII
         Using TRS As SqlTransaction = Preferences.CurrentConection.NewTransaction()
             Call TRet.EnsureAuditID(TRS, "Envío de facturas al SII")
             For Each Index As Integer In LstFacturasRecibidas.VirtualCheckedIndices
-                Dim Envío As TipoComunicacion = 0
+                Dim Envío As TipoComunicacion = TipoComunicacion.Altas
                 Dim ID As String = LstFacturasRecibidas.GetVirtualValue(Index, "Ejercicio").ToString() + LstFacturasRecibidas.GetVirtualValue(Index, "ID")
                 Dim EstadoEnvio As String = LstFacturasRecibidas.GetVirtualValue(Index, "Envio")
                 If EstadoEnvio = "OK" Then Continue For
@@ -755,7 +755,7 @@ Public Class FrmSII
         Using TRS As SqlTransaction = Preferences.CurrentConection.NewTransaction()
             Call TRet.EnsureAuditID(TRS, "Envío de facturas al SII")
             For Each Index As Integer In LstFacturasEmitidas.VirtualCheckedIndices
-                Dim Envío As TipoComunicacion = 0
+                Dim Envío As TipoComunicacion = TipoComunicacion.Altas
                 Dim ID As String = LstFacturasEmitidas.GetVirtualValue(Index, "Ejercicio").ToString() + LstFacturasEmitidas.GetVirtualValue(Index, "ID")
                 Dim EstadoEnvio As String = LstFacturasEmitidas.GetVirtualValue(Index, "Envio")
                 If EstadoEnvio = "OK" Then Continue For
