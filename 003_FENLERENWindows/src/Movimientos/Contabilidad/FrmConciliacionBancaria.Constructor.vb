@@ -91,7 +91,7 @@ Partial Public Class FrmConciliacionBancaria
         Dim args As New KeyEventArgs(keyData)
 
         ' Only a bare F5 is handled. Shift+F5 and other combinations go to the base class.
-        If args.Modifiers = 0 Then
+        If args.Modifiers = Keys.None Then
             Select Case args.KeyCode
                 Case Keys.F5               ' Actualizar
                     args.Handled = True
