@@ -92,7 +92,7 @@ Public Class DlgAsientoPredefinido
     Private Sub CmbPredefinido_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CmbPredefinido.SelectedIndexChanged
         DgvLineas.Rows.Clear()
         If CmbPredefinido.SelectedItem Is Nothing Then Exit Sub
-        Dim ID As String = CStr(DirectCast(CmbPredefinido.SelectedItem, Pribeza.WinForms.ExtendedComboItem).Codigo)
+        Dim ID As String = DirectCast(CmbPredefinido.SelectedItem, Pribeza.WinForms.ExtendedComboItem).Codigo
         Dim SQL As String = String.Format("SELECT IDL, Concepto, Prefijo, Cuenta, ISNULL(CCoste, N'') AS CCoste, DebeHaber, Formula FROM {0}.LineasAsientosPredefinidos WHERE AsientoPredefinido = @ID ORDER BY SortIndex", Preferences.CurrentSchema)
         Using DR As System.Data.Common.DbDataReader = Preferences.CurrentConection.ExecuteRead(SQL, New SqlParameter("@ID", ID))
             If DR Is Nothing Then
