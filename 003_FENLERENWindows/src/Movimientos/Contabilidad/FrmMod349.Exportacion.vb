@@ -377,31 +377,31 @@ Partial Public Class FrmMod349
                 Dim Ejercicio As Integer = row.Item(1)
                 Dim CdFactura As String = row.Item(2)
                 Dim FechaOperacion As Date = row.Item(3)
-                Dim CdOperador As String = row.Item(4)
+                Dim Nfra As String = row.Item(4)
                 Dim Importe As Decimal = row.Item(5)
-                Dim EjercicioRec As Integer = row.Item(6)
-                Dim NombreTercero As String = row.Item(7)
+                Dim TipoIva As Integer = row.Item(6)
+                Dim CdTercero As String = row.Item(7)
                 Dim NumeroOperador As String = row.Item(8)
-                Dim Tercero As String = row.Item(9)
+                Dim NombreFiscal As String = row.Item(9)
                 Dim CdPais As String = row.Item(10)
-                Dim Rectificativa As Boolean = row.Item(11)
+                Dim EsAcreedor As Boolean = row.Item(11)
 
                 Dim Clave As ClaveOperacionMod349
                 Dim TipoRec As TipoRecMod349 = TipoRecMod349.Normal
                 Dim TipoTerc As TipoMod349
                 ' FE rows are sales with key E. All other rows are key A purchases from a supplier,
-                ' rectifying ones too (TipoMod349 has no Posclave of its own).
+                ' creditors (EsAcreedor) too.
                 If TipoDoc = "FE" Then
                     Clave = ClaveOperacionMod349.E
                     TipoTerc = TipoMod349.Cliente
                 Else
                     Clave = ClaveOperacionMod349.A
                     TipoTerc = TipoMod349.Proveedor
-                    If Rectificativa Then _
+                    If EsAcreedor Then _
                         TipoTerc = TipoMod349.Proveedor
                 End If
                 'Load pre procecesado.
-                AddData(DIC, Clave, TipoRec, TipoTerc, NumeroOperador, CdPais, 0, -1, NombreTercero, Tercero, 0, Importe, Ejercicio, CdFactura)
+                AddData(DIC, Clave, TipoRec, TipoTerc, NumeroOperador, CdPais, 0, -1, CdTercero, NombreFiscal, 0, Importe, Ejercicio, CdFactura)
             Next
         End Using
 
