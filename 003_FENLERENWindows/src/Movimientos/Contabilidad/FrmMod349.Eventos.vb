@@ -242,7 +242,7 @@ Partial Public Class FrmMod349
         Dim Sql As String
         Dim MF As New Data.Movimientos.Contabilidad.Modelo349
         Dim DtModOp As New Data.Movimientos.Contabilidad.DetalleOperadores349
-        Dim SqlModeloAnt As String
+        Dim SqlDetalleFactura As String
         ' AddData adds onto existing entries, so both dictionaries are emptied before every run.
         DC.Clear()
         DCAnt.Clear()
@@ -382,9 +382,9 @@ Partial Public Class FrmMod349
                                 Dim IdParam As New SqlClient.SqlParameter("@IdOperadores349", CType(TDetalleOperadores349, Pribeza.Data.DataTable).ID)
                                 Dim EjercicioParam As New SqlClient.SqlParameter("@EjFact", CdFact.Ejercicio)
                                 Dim IdFactParam As New SqlClient.SqlParameter("@IdFact", CdFact.Numero)
-                                SqlModeloAnt = String.Format("INSERT INTO {0}.DetalleFacturas349 (DetMod349, Ejercicio{1}, ID{2})
+                                SqlDetalleFactura = String.Format("INSERT INTO {0}.DetalleFacturas349 (DetMod349, Ejercicio{1}, ID{2})
                                 VALUES (@IdOperadores349, @EjFact, @IdFact)", Preferences.CurrentSchema, TipoTercero, TipoTercero)
-                                If Not Preferences.CurrentConection.ExecuteNonQuery(SqlModeloAnt, Tran, {IdParam, EjercicioParam, IdFactParam}) Then Tools.Tools.ShowDbErrorMessage() : Exit Sub
+                                If Not Preferences.CurrentConection.ExecuteNonQuery(SqlDetalleFactura, Tran, {IdParam, EjercicioParam, IdFactParam}) Then Tools.Tools.ShowDbErrorMessage() : Exit Sub
                             End If
                         Next
                     End If
