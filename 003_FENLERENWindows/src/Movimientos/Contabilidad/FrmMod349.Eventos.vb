@@ -146,11 +146,11 @@ Partial Public Class FrmMod349
     Private Sub LstEmitidas_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstEmitidas.ItemActivate
         If Me.LstEmitidas.SelectedIndices.Count <> 0 Then
             Dim ln As ListViewItem = LstEmitidas.GetVirtualItem(LstEmitidas.SelectedIndices(0))
-            Dim item As Components.BaseWindow = Nothing
-            item = Tools.Tools.ShowForm(GetType(FrmFacturasEmitidas))
-            If item IsNot Nothing Then
-                item.IDTextBox.Text = ln.Text
-                item.IDTextBox.Validar()
+            Dim Frm As Components.BaseWindow = Nothing
+            Frm = Tools.Tools.ShowForm(GetType(FrmFacturasEmitidas))
+            If Frm IsNot Nothing Then
+                Frm.IDTextBox.Text = ln.Text
+                Frm.IDTextBox.Validar()
             End If
         End If
     End Sub
@@ -158,29 +158,29 @@ Partial Public Class FrmMod349
     Private Sub LstRecibidas_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstRecibidas.ItemActivate
         If Me.LstRecibidas.SelectedIndices.Count <> 0 Then
             Dim ln As ListViewItem = LstRecibidas.GetVirtualItem(LstRecibidas.SelectedIndices(0))
-            Dim item As Components.BaseWindow = Nothing
-            item = Tools.Tools.ShowForm(GetType(FrmFacturasRecibidas))
-            If item IsNot Nothing Then
-                item.IDTextBox.Text = ln.Text
-                item.IDTextBox.Validar()
+            Dim Frm As Components.BaseWindow = Nothing
+            Frm = Tools.Tools.ShowForm(GetType(FrmFacturasRecibidas))
+            If Frm IsNot Nothing Then
+                Frm.IDTextBox.Text = ln.Text
+                Frm.IDTextBox.Validar()
             End If
         End If
     End Sub
     Private Sub LstFacturasOperacion_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstFacturasOperacion.ItemActivate
         If Me.LstFacturasOperacion.SelectedIndices.Count <> 0 Then
             Dim ln As ListViewItem = Me.LstFacturasOperacion.GetVirtualItem(Me.LstFacturasOperacion.SelectedIndices(0))
-            Dim item As Components.BaseWindow = Nothing
+            Dim Frm As Components.BaseWindow = Nothing
             ' Any third-party text other than "Cliente" opens the received-invoices window.
             If ln.SubItems(Me.ClNTipoTercero.Index).Text = "Cliente" Then
-                item = Tools.Tools.ShowForm(GetType(FrmFacturasEmitidas))
+                Frm = Tools.Tools.ShowForm(GetType(FrmFacturasEmitidas))
             Else
-                item = Tools.Tools.ShowForm(GetType(FrmFacturasRecibidas))
+                Frm = Tools.Tools.ShowForm(GetType(FrmFacturasRecibidas))
             End If
-            If item IsNot Nothing Then
+            If Frm IsNot Nothing Then
                 ' The item text is the invoice ID. Validar loads that invoice in the opened
                 ' window.
-                item.IDTextBox.Text = ln.Text
-                item.IDTextBox.Validar()
+                Frm.IDTextBox.Text = ln.Text
+                Frm.IDTextBox.Validar()
             End If
         End If
     End Sub
