@@ -151,10 +151,10 @@ Partial Public Class FrmConciliacionBancaria
         If e.RowIndex >= 0 AndAlso e.RowIndex < DgvDetalles.Rows.Count AndAlso Not e.ColumnIndex = ClRevisado.ColumnIndex _
            AndAlso DgvDetalles.Rows(e.RowIndex).Cells(ClAsiento).Value <> String.Empty Then
             Dim Ejercicio As Short = CShort(DgvDetalles.Rows(e.RowIndex).Cells(ClEjercicio).Value)
-            Dim Apunte As FrmAsientos = ShowForm(GetType(FrmAsientos), New Object() {Ejercicio})
-            If Apunte IsNot Nothing Then
-                Apunte.IDTextBox.Text = DgvDetalles.Rows(e.RowIndex).Cells(ClAsiento).Value
-                Apunte.IDTextBox.Validar()
+            Dim Frm As FrmAsientos = ShowForm(GetType(FrmAsientos), New Object() {Ejercicio})
+            If Frm IsNot Nothing Then
+                Frm.IDTextBox.Text = DgvDetalles.Rows(e.RowIndex).Cells(ClAsiento).Value
+                Frm.IDTextBox.Validar()
             End If
         End If
     End Sub

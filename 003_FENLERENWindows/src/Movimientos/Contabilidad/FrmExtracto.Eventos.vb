@@ -200,10 +200,10 @@ Partial Public Class FrmExtracto
 			Dim Ejercicio As Short = DgvApuntes.Rows(e.RowIndex).Cells(ClEjercicio).Value
 			' The entries form opens for the row's fiscal year, and validating its ID loads that
 			' entry.
-			Dim Apunte As FrmAsientos = ShowForm(GetType(FrmAsientos), New Object() {Ejercicio})
-			If Apunte IsNot Nothing Then
-				Apunte.IDTextBox.Text = DgvApuntes.Rows(e.RowIndex).Cells(ClAsiento).Value
-				Apunte.IDTextBox.Validar()
+			Dim Frm As FrmAsientos = ShowForm(GetType(FrmAsientos), New Object() {Ejercicio})
+			If Frm IsNot Nothing Then
+				Frm.IDTextBox.Text = DgvApuntes.Rows(e.RowIndex).Cells(ClAsiento).Value
+				Frm.IDTextBox.Validar()
 			End If
 		End If
 	End Sub
