@@ -631,32 +631,32 @@ Partial Public Class FrmAsientos
                                 End If
 
 
-                                Using Asiento As Data.Movimientos.Contabilidad.DetalleAsientos = New Data.Movimientos.Contabilidad.DetalleAsientos
+                                Using TLineas As Data.Movimientos.Contabilidad.DetalleAsientos = New Data.Movimientos.Contabilidad.DetalleAsientos
                                     For Each SaldoCuenta As DataRow In SaldosCuentas.Rows
                                         'Iniciamos el borrado y la inicialización de las variables
-                                        Asiento.Clear()
+                                        TLineas.Clear()
 
-                                        Asiento.SortIndex = NumApunte
-                                        Asiento.Ejercicio = Data.GlobalCompoments.Preferences.CurrentEjercicio
-                                        Asiento.Asiento = TAsientosCierre.ID
-                                        Asiento.Fecha = TAsientosCierre.Fecha
-                                        Asiento.Tipo = Data.Movimientos.Contabilidad.TiposAsiento.Cierre
+                                        TLineas.SortIndex = NumApunte
+                                        TLineas.Ejercicio = Data.GlobalCompoments.Preferences.CurrentEjercicio
+                                        TLineas.Asiento = TAsientosCierre.ID
+                                        TLineas.Fecha = TAsientosCierre.Fecha
+                                        TLineas.Tipo = Data.Movimientos.Contabilidad.TiposAsiento.Cierre
 
-                                        Asiento.Cuenta = CStr(SaldoCuenta("Cuenta"))
-                                        Asiento.Comentario = "Cierre ejercicio " & Data.GlobalCompoments.Preferences.CurrentEjercicio
-                                        Asiento.CCoste = SaldoCuenta("CCoste").ToString
+                                        TLineas.Cuenta = CStr(SaldoCuenta("Cuenta"))
+                                        TLineas.Comentario = "Cierre ejercicio " & Data.GlobalCompoments.Preferences.CurrentEjercicio
+                                        TLineas.CCoste = SaldoCuenta("CCoste").ToString
 
                                         ' Closing cancels each balance: 800 gives Haber 800, -300
                                         ' gives Debe 300.
                                         If SaldoCuenta("Saldo") > 0 Then
-                                            Asiento.Haber = CDec(SaldoCuenta("Saldo"))
+                                            TLineas.Haber = CDec(SaldoCuenta("Saldo"))
                                             HaberAsiento += SaldoCuenta("SAldo")
                                         Else
-                                            Asiento.Debe = Math.Abs(SaldoCuenta("Saldo"))
+                                            TLineas.Debe = Math.Abs(SaldoCuenta("Saldo"))
                                             DebeAsiento += Math.Abs(SaldoCuenta("SAldo"))
                                         End If
 
-                                        If Not Asiento.Update(Trans) Then
+                                        If Not TLineas.Update(Trans) Then
                                             MessageBox.Show("No se ha podido realizar el cierre del ejercicio " & Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg.Message, "Cierre ejercicio", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                             Return
                                         Else
@@ -695,32 +695,32 @@ Partial Public Class FrmAsientos
                                     Return
                                 End If
 
-                                Using Asiento As Data.Movimientos.Contabilidad.DetalleAsientos = New Data.Movimientos.Contabilidad.DetalleAsientos
+                                Using TLineas As Data.Movimientos.Contabilidad.DetalleAsientos = New Data.Movimientos.Contabilidad.DetalleAsientos
                                     ' The same balance rows are reused with the sides swapped, so
                                     ' the opening reinstates them: 800 gives Debe 800, -300 gives
                                     ' Haber 300.
                                     For Each SaldoCuenta As DataRow In SaldosCuentas.Rows
                                         'Iniciamos el borrado y la inicialización de las variables
-                                        Asiento.Clear()
+                                        TLineas.Clear()
 
-                                        Asiento.SortIndex = NumApunte
-                                        Asiento.Ejercicio = CShort(Data.GlobalCompoments.Preferences.CurrentEjercicio + 1)
-                                        Asiento.Asiento = TAsientosApertura.ID
-                                        Asiento.Fecha = TAsientosApertura.Fecha
-                                        Asiento.Tipo = Data.Movimientos.Contabilidad.TiposAsiento.Apertura
+                                        TLineas.SortIndex = NumApunte
+                                        TLineas.Ejercicio = CShort(Data.GlobalCompoments.Preferences.CurrentEjercicio + 1)
+                                        TLineas.Asiento = TAsientosApertura.ID
+                                        TLineas.Fecha = TAsientosApertura.Fecha
+                                        TLineas.Tipo = Data.Movimientos.Contabilidad.TiposAsiento.Apertura
 
-                                        Asiento.Cuenta = CStr(SaldoCuenta("Cuenta"))
-                                        Asiento.Comentario = TAsientosApertura.Observaciones
-                                        Asiento.CCoste = SaldoCuenta("CCoste").ToString
+                                        TLineas.Cuenta = CStr(SaldoCuenta("Cuenta"))
+                                        TLineas.Comentario = TAsientosApertura.Observaciones
+                                        TLineas.CCoste = SaldoCuenta("CCoste").ToString
                                         If SaldoCuenta("Saldo") > 0 Then
-                                            Asiento.Debe = CDec(SaldoCuenta("Saldo"))
+                                            TLineas.Debe = CDec(SaldoCuenta("Saldo"))
                                             DebeAsiento += SaldoCuenta("SAldo")
                                         Else
-                                            Asiento.Haber = Math.Abs(SaldoCuenta("Saldo"))
+                                            TLineas.Haber = Math.Abs(SaldoCuenta("Saldo"))
                                             HaberAsiento += Math.Abs(SaldoCuenta("SAldo"))
                                         End If
 
-                                        If Not Asiento.Update(Trans) Then
+                                        If Not TLineas.Update(Trans) Then
                                             MessageBox.Show("No se ha podido realizar el cierre/apertura del ejercicio." & vbLf & vbCr & "Se ha cancelado el proceso. " & vbLf & vbCr & Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg.Message, "Cierre/Apertura Ejercicio", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                             Return
                                         Else
