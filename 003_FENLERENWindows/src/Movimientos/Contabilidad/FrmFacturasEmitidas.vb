@@ -470,54 +470,54 @@ Partial Public Class FrmFacturasEmitidas
     End Sub
 
     Private Sub TsContabilizar_Click(sender As Object, e As EventArgs) Handles TsContabilizar.Click
-        Dim SelStock As New ReportDefinition(Preferences.CurrentConection, TFactEmi.TableName, TFactEmi.Schema)
+        Dim SelFacturas As New ReportDefinition(Preferences.CurrentConection, TFactEmi.TableName, TFactEmi.Schema)
 
-        SelStock.Title = "Selección de facturas a contabilizar"
+        SelFacturas.Title = "Selección de facturas a contabilizar"
 
-        SelStock.AddDatePickerFilter("Desde Fecha Factura", SearchCondition.GreaterOrEqual, "Fecha")
-        SelStock.AddDatePickerFilter("Hasta Fecha Factura", SearchCondition.LessOrEqual, "Fecha")
+        SelFacturas.AddDatePickerFilter("Desde Fecha Factura", SearchCondition.GreaterOrEqual, "Fecha")
+        SelFacturas.AddDatePickerFilter("Hasta Fecha Factura", SearchCondition.LessOrEqual, "Fecha")
 
-        SelStock.AddTextFilter("Desde Número de Factura", SearchCondition.GreaterOrEqual, True, 10, "Nfra")
-        SelStock.AddTextFilter("Hasta Número de Factura", SearchCondition.LessOrEqual, True, 10, "Nfra")
+        SelFacturas.AddTextFilter("Desde Número de Factura", SearchCondition.GreaterOrEqual, True, 10, "Nfra")
+        SelFacturas.AddTextFilter("Hasta Número de Factura", SearchCondition.LessOrEqual, True, 10, "Nfra")
 
-        SelStock.AddTextFilter("Desde Número de Emisión", SearchCondition.GreaterOrEqual, True, 6, "ID")
-        SelStock.AddTextFilter("Hasta Número de Emisión", SearchCondition.LessOrEqual, True, 6, "ID")
+        SelFacturas.AddTextFilter("Desde Número de Emisión", SearchCondition.GreaterOrEqual, True, 6, "ID")
+        SelFacturas.AddTextFilter("Hasta Número de Emisión", SearchCondition.LessOrEqual, True, 6, "ID")
 
-        Dim FldTotalizar As SearchComboBoxField = SelStock.AddComboBoxFilter("Totalizar IVA por día", SearchCondition.Equal, New String() {"NO", "SI"}, "")
+        Dim FldTotalizar As SearchComboBoxField = SelFacturas.AddComboBoxFilter("Totalizar IVA por día", SearchCondition.Equal, New String() {"NO", "SI"}, "")
         ' This field has no column. Its value only reaches Contabilizar through Args.
         FldTotalizar.Skip = True
         FldTotalizar.ResultType = DbContentType.Numeric
         FldTotalizar.CanDelete = False
         FldTotalizar.SelectedIndex = 0
 
-        Dim FldAsiento As SearchTextField = SelStock.AddTextFilter("Número de asiento inicial", SearchCondition.Equal, True, 6, "")
+        Dim FldAsiento As SearchTextField = SelFacturas.AddTextFilter("Número de asiento inicial", SearchCondition.Equal, True, 6, "")
         FldAsiento.Skip = True
 
-        Dim FldCCoste As SearchTextField = SelStock.AddTextFilter("Usar el centro de coste:", SearchCondition.Equal, True, 4, "")
+        Dim FldCCoste As SearchTextField = SelFacturas.AddTextFilter("Usar el centro de coste:", SearchCondition.Equal, True, 4, "")
         FldCCoste.Skip = True
         FldCCoste.RelatedTable = New Data.Maestros.Contabilidad.CCoste()
 
         ' These hidden filters limit the list to invoices of this exercise that are marked as
         ' postable (index 1, "SI") and have no NumeroAsiento yet.
-        Dim FldNoContabilizado As SearchTextField = SelStock.AddTextFilter("NO Contabilizado", SearchCondition.IsNull, "NumeroAsiento")
+        Dim FldNoContabilizado As SearchTextField = SelFacturas.AddTextFilter("NO Contabilizado", SearchCondition.IsNull, "NumeroAsiento")
         FldNoContabilizado.Result = "NULL"
         FldNoContabilizado.Hidden = True
 
-        Dim FldContabilizable As SearchComboBoxField = SelStock.AddComboBoxFilter("Contabilizable", SearchCondition.Equal, New String() {"NO", "SI"}, "Contabilizable")
+        Dim FldContabilizable As SearchComboBoxField = SelFacturas.AddComboBoxFilter("Contabilizable", SearchCondition.Equal, New String() {"NO", "SI"}, "Contabilizable")
         FldContabilizable.ResultType = DbContentType.Numeric
         FldContabilizable.SelectedIndex = 1
         FldContabilizable.Hidden = True
 
-        Dim FldEjercicio As SearchNumericField = SelStock.AddNumericFilter("Ejercicio", SearchCondition.Equal, "Ejercicio")
+        Dim FldEjercicio As SearchNumericField = SelFacturas.AddNumericFilter("Ejercicio", SearchCondition.Equal, "Ejercicio")
         FldEjercicio.Result = TxtEjercicio.Value
         FldEjercicio.Hidden = True
 
-        SelStock.AddColumn("ID")
-        SelStock.AddColumn("Fecha")
+        SelFacturas.AddColumn("ID")
+        SelFacturas.AddColumn("Fecha")
 
         ' Nothing means the selection was cancelled, and an empty table means there is nothing to
         ' post.
-        Using dtFrasEmi As System.Data.DataTable = SelStock.CreateDataTable(True, Me)
+        Using dtFrasEmi As System.Data.DataTable = SelFacturas.CreateDataTable(True, Me)
             If dtFrasEmi Is Nothing Then
                 Return
             ElseIf dtFrasEmi.Rows.Count = 0 Then
