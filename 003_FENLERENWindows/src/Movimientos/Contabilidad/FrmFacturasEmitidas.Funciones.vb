@@ -277,8 +277,8 @@ Namespace Movimientos.Contabilidad
         Private Sub Contabilizar(ByVal Data() As Object, ByVal PA As ProgressArguments)
 
             ' Data carries, in this order: the invoices table, the group-by-date flag, the first
-            ' entry number, the entry number passed as Asientoincor, and the fiscal year.
-            Dim Facturas As System.Data.DataTable = DirectCast(Data(0), System.Data.DataTable), Aseguir As Boolean = CBool(Data(1)), Asto As String = CStr(Data(2)), Asientoincor As String = CStr(Data(3)), Ej As Short = CShort(Data(4))
+            ' entry number, the cost centre, and the fiscal year.
+            Dim Facturas As System.Data.DataTable = DirectCast(Data(0), System.Data.DataTable), Totalizar As Boolean = CBool(Data(1)), Asto As String = CStr(Data(2)), CentroCoste As String = CStr(Data(3)), Ej As Short = CShort(Data(4))
 
             Dim CurProgress As Integer = 0 : Call PA.UpdateInfo("Realizando apuntes contables de facturas emitidas")
 
@@ -290,7 +290,7 @@ Namespace Movimientos.Contabilidad
                 ' With the sequential option set, invoices are grouped by date and each date is
                 ' posted in one call with all its invoice IDs, so each date gets one entry rather
                 ' than one per invoice.
-                If Aseguir Then
+                If Totalizar Then
 
                     Dim FecP As New Dictionary(Of Date, List(Of String)), Item As DataRow
                     For Each Item In Facturas.Rows
@@ -316,7 +316,7 @@ Namespace Movimientos.Contabilidad
 
                         CurProgress += 1 : Call PA.UpdateProgress(CurProgress)
 
-                        If FENLEREN.Data.Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarFactEmi(Ej, FecP(Fecha).ToArray, Trans, Asto, Asientoincor) = ResultadoContabilizacion.Incorrecta Then
+                        If FENLEREN.Data.Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarFactEmi(Ej, FecP(Fecha).ToArray, Trans, Asto, CentroCoste) = ResultadoContabilizacion.Incorrecta Then
                             PA.Result = ResultadoContabilizacion.Incorrecta : Exit Sub
                         End If
 
@@ -340,7 +340,7 @@ Namespace Movimientos.Contabilidad
                     CurProgress += 1 : Call PA.UpdateProgress(CurProgress)
 
                     ' Without grouping, each invoice is posted on its own call, in table order.
-                    If FENLEREN.Data.Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarFactEmi(Ej, drFra("ID"), Trans, Asto, Asientoincor) = ResultadoContabilizacion.Incorrecta Then
+                    If FENLEREN.Data.Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarFactEmi(Ej, drFra("ID"), Trans, Asto, CentroCoste) = ResultadoContabilizacion.Incorrecta Then
                         PA.Result = ResultadoContabilizacion.Incorrecta : Exit Sub
                     End If
 
