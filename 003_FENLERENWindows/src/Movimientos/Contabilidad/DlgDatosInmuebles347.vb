@@ -16,7 +16,7 @@ Public Class DlgDatosInmuebles347
     ''' Row captured once at construction. If the parent's CurrentRow changes later, this still
     ''' writes to the row the dialog was opened from.
     ''' </summary>
-    Private TDetOp347 As Pribeza.WinForms.DGVRow
+    Private FilaInmueble As Pribeza.WinForms.DGVRow
     Private FrmParent As FrmMod347
 
 #End Region
@@ -29,36 +29,36 @@ Public Class DlgDatosInmuebles347
     ''' </summary>
     Sub New(ByVal Parent As FrmMod347)
         InitializeComponent()
-        TDetOp347 = Parent.DgvInmuebles.CurrentRow
+        FilaInmueble = Parent.DgvInmuebles.CurrentRow
         FrmParent = Parent
 
         ' The fiscal year comes from the preferences, not from the row, and its field is
         ' read-only.
         TxtEjercicio.Value = GlobalCompoments.Preferences.CurrentEjercicio
-        TxtNif.Text = CType(TDetOp347.Cells(Parent.ClInmNifArrendatario.ColumnIndex).DataValue, String)
-        TxtNombre.Text = CType(TDetOp347.Cells(Parent.ClInmNombre.ColumnIndex).DataValue, String)
-        TxtApellidos.Text = CType(TDetOp347.Cells(Parent.ClInmApellidos.ColumnIndex).DataValue, String)
+        TxtNif.Text = CType(FilaInmueble.Cells(Parent.ClInmNifArrendatario.ColumnIndex).DataValue, String)
+        TxtNombre.Text = CType(FilaInmueble.Cells(Parent.ClInmNombre.ColumnIndex).DataValue, String)
+        TxtApellidos.Text = CType(FilaInmueble.Cells(Parent.ClInmApellidos.ColumnIndex).DataValue, String)
         ' The amount is read as a nullable Decimal, so an empty amount cell stays empty instead of
         ' becoming 0.
-        TxtImporte.Value = CType(TDetOp347.Cells(Parent.ClInmImporte.ColumnIndex).DataValue, Nullable(Of Decimal))
+        TxtImporte.Value = CType(FilaInmueble.Cells(Parent.ClInmImporte.ColumnIndex).DataValue, Nullable(Of Decimal))
         ' The row stores the list index (0 to 3) of the situation items. Reordering the designer
         ' item list changes the meaning of stored values.
-        CmbSituacion.SelectedIndex = CType(TDetOp347.Cells(Parent.ClInmSituacion.ColumnIndex).DataValue, Integer)
-        TxtRefCatastral.Text = CType(TDetOp347.Cells(Parent.ClInmRefCatastral.ColumnIndex).DataValue, String)
-        CmbTipoVia.Text = CType(TDetOp347.Cells(Parent.ClInmTipoVia.ColumnIndex).DataValue, String)
-        TxtNombreVia.Text = CType(TDetOp347.Cells(Parent.ClInmNombreVia.ColumnIndex).DataValue, String)
-        CmbTipoNumero.Text = CType(TDetOp347.Cells(Parent.ClInmTipoNum.ColumnIndex).DataValue, String)
-        TxtNum.Text = CType(TDetOp347.Cells(Parent.ClInmNum.ColumnIndex).DataValue, String)
-        TxtBloque.Text = CType(TDetOp347.Cells(Parent.ClInmBloque.ColumnIndex).DataValue, String)
-        TxtPortal.Text = CType(TDetOp347.Cells(Parent.ClInmPortal.ColumnIndex).DataValue, String)
-        TxtEscalera.Text = CType(TDetOp347.Cells(Parent.ClInmEscalera.ColumnIndex).DataValue, String)
-        TxtPlanta.Text = CType(TDetOp347.Cells(Parent.ClInmPlanta.ColumnIndex).DataValue, String)
-        TxtPuerta.Text = CType(TDetOp347.Cells(Parent.ClInmPuerta.ColumnIndex).DataValue, String)
-        TxtComplemento.Text = CType(TDetOp347.Cells(Parent.ClInmComplemento.ColumnIndex).DataValue, String)
-        CmbPoblacion.Text = CType(TDetOp347.Cells(Parent.ClInmPoblacion.ColumnIndex).DataValue, String)
-        TxtCodProvincia.Text = CType(TDetOp347.Cells(Parent.ClInmCodProvincia.ColumnIndex).DataValue, String)
-        TxtCodMunicipio.Text = CType(TDetOp347.Cells(Parent.ClInmCodMunicipio.ColumnIndex).DataValue, String)
-        TxtCodPostal.Text = CType(TDetOp347.Cells(Parent.ClInmCodPostal.ColumnIndex).DataValue, String)
+        CmbSituacion.SelectedIndex = CType(FilaInmueble.Cells(Parent.ClInmSituacion.ColumnIndex).DataValue, Integer)
+        TxtRefCatastral.Text = CType(FilaInmueble.Cells(Parent.ClInmRefCatastral.ColumnIndex).DataValue, String)
+        CmbTipoVia.Text = CType(FilaInmueble.Cells(Parent.ClInmTipoVia.ColumnIndex).DataValue, String)
+        TxtNombreVia.Text = CType(FilaInmueble.Cells(Parent.ClInmNombreVia.ColumnIndex).DataValue, String)
+        CmbTipoNumero.Text = CType(FilaInmueble.Cells(Parent.ClInmTipoNum.ColumnIndex).DataValue, String)
+        TxtNum.Text = CType(FilaInmueble.Cells(Parent.ClInmNum.ColumnIndex).DataValue, String)
+        TxtBloque.Text = CType(FilaInmueble.Cells(Parent.ClInmBloque.ColumnIndex).DataValue, String)
+        TxtPortal.Text = CType(FilaInmueble.Cells(Parent.ClInmPortal.ColumnIndex).DataValue, String)
+        TxtEscalera.Text = CType(FilaInmueble.Cells(Parent.ClInmEscalera.ColumnIndex).DataValue, String)
+        TxtPlanta.Text = CType(FilaInmueble.Cells(Parent.ClInmPlanta.ColumnIndex).DataValue, String)
+        TxtPuerta.Text = CType(FilaInmueble.Cells(Parent.ClInmPuerta.ColumnIndex).DataValue, String)
+        TxtComplemento.Text = CType(FilaInmueble.Cells(Parent.ClInmComplemento.ColumnIndex).DataValue, String)
+        CmbPoblacion.Text = CType(FilaInmueble.Cells(Parent.ClInmPoblacion.ColumnIndex).DataValue, String)
+        TxtCodProvincia.Text = CType(FilaInmueble.Cells(Parent.ClInmCodProvincia.ColumnIndex).DataValue, String)
+        TxtCodMunicipio.Text = CType(FilaInmueble.Cells(Parent.ClInmCodMunicipio.ColumnIndex).DataValue, String)
+        TxtCodPostal.Text = CType(FilaInmueble.Cells(Parent.ClInmCodPostal.ColumnIndex).DataValue, String)
 
         ' Fills both combos from the TipoNum and TipoVia columns of Inmuebles in the current
         ' schema. These items feed their ListItems autocomplete.
@@ -99,28 +99,28 @@ Public Class DlgDatosInmuebles347
         ' When the checks fail, nothing is written and the dialog stays open.
         If Not ComprobacionesPrevias() Then Exit Sub
 
-        TDetOp347.Cells(FrmParent.ClInmNifArrendatario.ColumnIndex).DataValue = TxtNif.Text
-        TDetOp347.Cells(FrmParent.ClInmNombre.ColumnIndex).DataValue = TxtNombre.Text
-        TDetOp347.Cells(FrmParent.ClInmApellidos.ColumnIndex).DataValue = TxtApellidos.Text
-        TDetOp347.Cells(FrmParent.ClInmImporte.ColumnIndex).DataValue = TxtImporte.Value
-        TDetOp347.Cells(FrmParent.ClInmCodProvincia.ColumnIndex).DataValue = TxtCodProvincia.Text
+        FilaInmueble.Cells(FrmParent.ClInmNifArrendatario.ColumnIndex).DataValue = TxtNif.Text
+        FilaInmueble.Cells(FrmParent.ClInmNombre.ColumnIndex).DataValue = TxtNombre.Text
+        FilaInmueble.Cells(FrmParent.ClInmApellidos.ColumnIndex).DataValue = TxtApellidos.Text
+        FilaInmueble.Cells(FrmParent.ClInmImporte.ColumnIndex).DataValue = TxtImporte.Value
+        FilaInmueble.Cells(FrmParent.ClInmCodProvincia.ColumnIndex).DataValue = TxtCodProvincia.Text
         ' -1 is written when no situation is selected.
-        TDetOp347.Cells(FrmParent.ClInmSituacion.ColumnIndex).DataValue = CmbSituacion.SelectedIndex
-        TDetOp347.Cells(FrmParent.ClInmRefCatastral.ColumnIndex).DataValue = TxtRefCatastral.Text
-        TDetOp347.Cells(FrmParent.ClInmTipoVia.ColumnIndex).DataValue = CmbTipoVia.Text
-        TDetOp347.Cells(FrmParent.ClInmNombreVia.ColumnIndex).DataValue = TxtNombreVia.Text
-        TDetOp347.Cells(FrmParent.ClInmTipoNum.ColumnIndex).DataValue = CmbTipoNumero.Text
-        TDetOp347.Cells(FrmParent.ClInmNum.ColumnIndex).DataValue = TxtNum.Text
-        TDetOp347.Cells(FrmParent.ClInmBloque.ColumnIndex).DataValue = TxtBloque.Text
-        TDetOp347.Cells(FrmParent.ClInmPortal.ColumnIndex).DataValue = TxtPortal.Text
-        TDetOp347.Cells(FrmParent.ClInmEscalera.ColumnIndex).DataValue = TxtEscalera.Text
-        TDetOp347.Cells(FrmParent.ClInmPlanta.ColumnIndex).DataValue = TxtPlanta.Text
-        TDetOp347.Cells(FrmParent.ClInmPuerta.ColumnIndex).DataValue = TxtPuerta.Text
-        TDetOp347.Cells(FrmParent.ClInmComplemento.ColumnIndex).DataValue = TxtComplemento.Text
-        TDetOp347.Cells(FrmParent.ClInmPoblacion.ColumnIndex).DataValue = CmbPoblacion.Text
-        TDetOp347.Cells(FrmParent.ClInmCodProvincia.ColumnIndex).DataValue = TxtCodProvincia.Text
-        TDetOp347.Cells(FrmParent.ClInmCodMunicipio.ColumnIndex).DataValue = TxtCodMunicipio.Text
-        TDetOp347.Cells(FrmParent.ClInmCodPostal.ColumnIndex).DataValue = TxtCodPostal.Text
+        FilaInmueble.Cells(FrmParent.ClInmSituacion.ColumnIndex).DataValue = CmbSituacion.SelectedIndex
+        FilaInmueble.Cells(FrmParent.ClInmRefCatastral.ColumnIndex).DataValue = TxtRefCatastral.Text
+        FilaInmueble.Cells(FrmParent.ClInmTipoVia.ColumnIndex).DataValue = CmbTipoVia.Text
+        FilaInmueble.Cells(FrmParent.ClInmNombreVia.ColumnIndex).DataValue = TxtNombreVia.Text
+        FilaInmueble.Cells(FrmParent.ClInmTipoNum.ColumnIndex).DataValue = CmbTipoNumero.Text
+        FilaInmueble.Cells(FrmParent.ClInmNum.ColumnIndex).DataValue = TxtNum.Text
+        FilaInmueble.Cells(FrmParent.ClInmBloque.ColumnIndex).DataValue = TxtBloque.Text
+        FilaInmueble.Cells(FrmParent.ClInmPortal.ColumnIndex).DataValue = TxtPortal.Text
+        FilaInmueble.Cells(FrmParent.ClInmEscalera.ColumnIndex).DataValue = TxtEscalera.Text
+        FilaInmueble.Cells(FrmParent.ClInmPlanta.ColumnIndex).DataValue = TxtPlanta.Text
+        FilaInmueble.Cells(FrmParent.ClInmPuerta.ColumnIndex).DataValue = TxtPuerta.Text
+        FilaInmueble.Cells(FrmParent.ClInmComplemento.ColumnIndex).DataValue = TxtComplemento.Text
+        FilaInmueble.Cells(FrmParent.ClInmPoblacion.ColumnIndex).DataValue = CmbPoblacion.Text
+        FilaInmueble.Cells(FrmParent.ClInmCodProvincia.ColumnIndex).DataValue = TxtCodProvincia.Text
+        FilaInmueble.Cells(FrmParent.ClInmCodMunicipio.ColumnIndex).DataValue = TxtCodMunicipio.Text
+        FilaInmueble.Cells(FrmParent.ClInmCodPostal.ColumnIndex).DataValue = TxtCodPostal.Text
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub

@@ -7,7 +7,7 @@ Namespace Movimientos.Contabilidad
 ''' is built and are only written back to the same row's cells on Accept.
 ''' </summary>
 Public Class DlgDatosOperadores347
-    Dim TDetOp347 As DGVRow
+    Dim FilaOperador As DGVRow
     Dim FrmParent As FrmMod347
 
 
@@ -19,36 +19,36 @@ Public Class DlgDatosOperadores347
 
         ' The row is captured once, when the dialog is built. Accept writes back to this row even
         ' if the parent grid's current row changes while the dialog is open.
-        TDetOp347 = Parent.DgvOperadores.CurrentRow
+        FilaOperador = Parent.DgvOperadores.CurrentRow
         FrmParent = Parent
 
         'Implementación del Constructor.
         TxtEjercicio.Value = Data.GlobalCompoments.Preferences.CurrentEjercicio
         'Recuperar las propiedades de la fila del Grid de operadores en el FrmMod347
-        TxtNif.Text = TDetOp347.Cells(Parent.ClNumero.ColumnIndex).DataValue
-        TxtNombre.Text = TDetOp347.Cells(Parent.ClNombre.ColumnIndex).DataValue
-        TxtApellidos.Text = TDetOp347.Cells(Parent.ClApellidos.ColumnIndex).DataValue
-        TxtImporteOperaciones.Value = TDetOp347.Cells(Parent.ClImporte.ColumnIndex).DataValue
-        txtCodProvincia.Text = TDetOp347.Cells(Parent.ClCodigoProvincia.ColumnIndex).DataValue
+        TxtNif.Text = FilaOperador.Cells(Parent.ClNumero.ColumnIndex).DataValue
+        TxtNombre.Text = FilaOperador.Cells(Parent.ClNombre.ColumnIndex).DataValue
+        TxtApellidos.Text = FilaOperador.Cells(Parent.ClApellidos.ColumnIndex).DataValue
+        TxtImporteOperaciones.Value = FilaOperador.Cells(Parent.ClImporte.ColumnIndex).DataValue
+        txtCodProvincia.Text = FilaOperador.Cells(Parent.ClCodigoProvincia.ColumnIndex).DataValue
         ' A cell value equal to True selects "SI". Any other value selects "NO".
-        CmbOperacionSeguro.SelectedIndex = IIf(TDetOp347.Cells(Parent.ClOperacionSeguro.ColumnIndex).DataValue = True, 1, 0)
-        CmbArrendamientoLocal.SelectedIndex = IIf(TDetOp347.Cells(Parent.ClArrendamientoLocal.ColumnIndex).DataValue = True, 1, 0)
-        TxtImporteMetalico.Value = TDetOp347.Cells(Parent.ClImporteMetalico.ColumnIndex).DataValue
-        TxtImporteInmueble.Value = TDetOp347.Cells(Parent.ClImporteInmueble.ColumnIndex).DataValue
-        TxtEjercicioMetalico.Value = TDetOp347.Cells(Parent.ClEjercicioMetalico.ColumnIndex).DataValue
-        TxtImporteOperaciones1T.Value = TDetOp347.Cells(Parent.ClImporteOperaciones1T.ColumnIndex).DataValue
-        TxtImporteInmueble1T.Value = TDetOp347.Cells(Parent.ClImporteInmueble1T.ColumnIndex).DataValue
-        TxtImporteOperaciones2T.Value = TDetOp347.Cells(Parent.ClImporteOperaciones2T.ColumnIndex).DataValue
-        TxtImporteInmueble2T.Value = TDetOp347.Cells(Parent.ClImporteInmueble2T.ColumnIndex).DataValue
-        TxtImporteOperaciones3T.Value = TDetOp347.Cells(Parent.ClImporteOperaciones3T.ColumnIndex).DataValue
-        TxtImporteInmueble3T.Value = TDetOp347.Cells(Parent.ClImporteInmueble3T.ColumnIndex).DataValue
-        TxtImporteOperaciones4T.Value = TDetOp347.Cells(Parent.ClImporteOperaciones4T.ColumnIndex).DataValue
-        TxtImporteInmueble4T.Value = TDetOp347.Cells(Parent.ClImporteInmueble4T.ColumnIndex).DataValue
-        TxtNifComunitario.Text = TDetOp347.Cells(Parent.ClNifComunitario.ColumnIndex).DataValue
-        CmbCriterioCaja.SelectedIndex = IIf(TDetOp347.Cells(Parent.ClCriterioCaja.ColumnIndex).DataValue = True, 1, 0)
-        CmbInvSujPas.SelectedIndex = IIf(TDetOp347.Cells(Parent.ClInvSujPas.ColumnIndex).DataValue = True, 1, 0)
-        CmbDepositoAduanero.SelectedIndex = IIf(TDetOp347.Cells(Parent.ClRegDepositoAduanero.ColumnIndex).DataValue = True, 1, 0)
-        TxtImporteCriterioCaja.Value = TDetOp347.Cells(Parent.ClImporteCriterioCaja.ColumnIndex).DataValue
+        CmbOperacionSeguro.SelectedIndex = IIf(FilaOperador.Cells(Parent.ClOperacionSeguro.ColumnIndex).DataValue = True, 1, 0)
+        CmbArrendamientoLocal.SelectedIndex = IIf(FilaOperador.Cells(Parent.ClArrendamientoLocal.ColumnIndex).DataValue = True, 1, 0)
+        TxtImporteMetalico.Value = FilaOperador.Cells(Parent.ClImporteMetalico.ColumnIndex).DataValue
+        TxtImporteInmueble.Value = FilaOperador.Cells(Parent.ClImporteInmueble.ColumnIndex).DataValue
+        TxtEjercicioMetalico.Value = FilaOperador.Cells(Parent.ClEjercicioMetalico.ColumnIndex).DataValue
+        TxtImporteOperaciones1T.Value = FilaOperador.Cells(Parent.ClImporteOperaciones1T.ColumnIndex).DataValue
+        TxtImporteInmueble1T.Value = FilaOperador.Cells(Parent.ClImporteInmueble1T.ColumnIndex).DataValue
+        TxtImporteOperaciones2T.Value = FilaOperador.Cells(Parent.ClImporteOperaciones2T.ColumnIndex).DataValue
+        TxtImporteInmueble2T.Value = FilaOperador.Cells(Parent.ClImporteInmueble2T.ColumnIndex).DataValue
+        TxtImporteOperaciones3T.Value = FilaOperador.Cells(Parent.ClImporteOperaciones3T.ColumnIndex).DataValue
+        TxtImporteInmueble3T.Value = FilaOperador.Cells(Parent.ClImporteInmueble3T.ColumnIndex).DataValue
+        TxtImporteOperaciones4T.Value = FilaOperador.Cells(Parent.ClImporteOperaciones4T.ColumnIndex).DataValue
+        TxtImporteInmueble4T.Value = FilaOperador.Cells(Parent.ClImporteInmueble4T.ColumnIndex).DataValue
+        TxtNifComunitario.Text = FilaOperador.Cells(Parent.ClNifComunitario.ColumnIndex).DataValue
+        CmbCriterioCaja.SelectedIndex = IIf(FilaOperador.Cells(Parent.ClCriterioCaja.ColumnIndex).DataValue = True, 1, 0)
+        CmbInvSujPas.SelectedIndex = IIf(FilaOperador.Cells(Parent.ClInvSujPas.ColumnIndex).DataValue = True, 1, 0)
+        CmbDepositoAduanero.SelectedIndex = IIf(FilaOperador.Cells(Parent.ClRegDepositoAduanero.ColumnIndex).DataValue = True, 1, 0)
+        TxtImporteCriterioCaja.Value = FilaOperador.Cells(Parent.ClImporteCriterioCaja.ColumnIndex).DataValue
     End Sub
 
     Private Sub CmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancel.Click
@@ -68,31 +68,31 @@ Public Class DlgDatosOperadores347
         'Aqui hay que comprobar que los datos introducidos sean correctos.
         If ComprobacionesPrevias() Then
             'Actualizar el grid.
-            TDetOp347.Cells(FrmParent.ClNumero.ColumnIndex).DataValue = TxtNif.Text
-            TDetOp347.Cells(FrmParent.ClNombre.ColumnIndex).DataValue = TxtNombre.Text
-            TDetOp347.Cells(FrmParent.ClApellidos.ColumnIndex).DataValue = TxtApellidos.Text
-            TDetOp347.Cells(FrmParent.ClImporte.ColumnIndex).DataValue = TxtImporteOperaciones.Value
-            TDetOp347.Cells(FrmParent.ClCodigoProvincia.ColumnIndex).DataValue = txtCodProvincia.Text
+            FilaOperador.Cells(FrmParent.ClNumero.ColumnIndex).DataValue = TxtNif.Text
+            FilaOperador.Cells(FrmParent.ClNombre.ColumnIndex).DataValue = TxtNombre.Text
+            FilaOperador.Cells(FrmParent.ClApellidos.ColumnIndex).DataValue = TxtApellidos.Text
+            FilaOperador.Cells(FrmParent.ClImporte.ColumnIndex).DataValue = TxtImporteOperaciones.Value
+            FilaOperador.Cells(FrmParent.ClCodigoProvincia.ColumnIndex).DataValue = txtCodProvincia.Text
             ' Only index 1 ("SI") is stored as True. Index 0 and no selection (-1) are both stored
             ' as False.
-            TDetOp347.Cells(FrmParent.ClOperacionSeguro.ColumnIndex).DataValue = IIf(CmbOperacionSeguro.SelectedIndex = 1, True, False)
-            TDetOp347.Cells(FrmParent.ClArrendamientoLocal.ColumnIndex).DataValue = IIf(CmbArrendamientoLocal.SelectedIndex = 1, True, False)
-            TDetOp347.Cells(FrmParent.ClImporteMetalico.ColumnIndex).DataValue = TxtImporteMetalico.Value
-            TDetOp347.Cells(FrmParent.ClImporteInmueble.ColumnIndex).DataValue = TxtImporteInmueble.Value
-            TDetOp347.Cells(FrmParent.ClEjercicioMetalico.ColumnIndex).DataValue = TxtEjercicioMetalico.Value
-            TDetOp347.Cells(FrmParent.ClImporteOperaciones1T.ColumnIndex).DataValue = TxtImporteOperaciones1T.Value
-            TDetOp347.Cells(FrmParent.ClImporteInmueble1T.ColumnIndex).DataValue = TxtImporteInmueble1T.Value
-            TDetOp347.Cells(FrmParent.ClImporteOperaciones2T.ColumnIndex).DataValue = TxtImporteOperaciones2T.Value
-            TDetOp347.Cells(FrmParent.ClImporteInmueble2T.ColumnIndex).DataValue = TxtImporteInmueble2T.Value
-            TDetOp347.Cells(FrmParent.ClImporteOperaciones3T.ColumnIndex).DataValue = TxtImporteOperaciones3T.Value
-            TDetOp347.Cells(FrmParent.ClImporteInmueble3T.ColumnIndex).DataValue = TxtImporteInmueble3T.Value
-            TDetOp347.Cells(FrmParent.ClImporteOperaciones4T.ColumnIndex).DataValue = TxtImporteOperaciones4T.Value
-            TDetOp347.Cells(FrmParent.ClImporteInmueble4T.ColumnIndex).DataValue = TxtImporteInmueble4T.Value
-            TDetOp347.Cells(FrmParent.ClNifComunitario.ColumnIndex).DataValue = TxtNifComunitario.Text
-            TDetOp347.Cells(FrmParent.ClCriterioCaja.ColumnIndex).DataValue = IIf(CmbCriterioCaja.SelectedIndex = 1, True, False)
-            TDetOp347.Cells(FrmParent.ClInvSujPas.ColumnIndex).DataValue = IIf(CmbInvSujPas.SelectedIndex = 1, True, False)
-            TDetOp347.Cells(FrmParent.ClRegDepositoAduanero.ColumnIndex).DataValue = IIf(CmbDepositoAduanero.SelectedIndex = 1, True, False)
-            TDetOp347.Cells(FrmParent.ClImporteCriterioCaja.ColumnIndex).DataValue = TxtImporteCriterioCaja.Value
+            FilaOperador.Cells(FrmParent.ClOperacionSeguro.ColumnIndex).DataValue = IIf(CmbOperacionSeguro.SelectedIndex = 1, True, False)
+            FilaOperador.Cells(FrmParent.ClArrendamientoLocal.ColumnIndex).DataValue = IIf(CmbArrendamientoLocal.SelectedIndex = 1, True, False)
+            FilaOperador.Cells(FrmParent.ClImporteMetalico.ColumnIndex).DataValue = TxtImporteMetalico.Value
+            FilaOperador.Cells(FrmParent.ClImporteInmueble.ColumnIndex).DataValue = TxtImporteInmueble.Value
+            FilaOperador.Cells(FrmParent.ClEjercicioMetalico.ColumnIndex).DataValue = TxtEjercicioMetalico.Value
+            FilaOperador.Cells(FrmParent.ClImporteOperaciones1T.ColumnIndex).DataValue = TxtImporteOperaciones1T.Value
+            FilaOperador.Cells(FrmParent.ClImporteInmueble1T.ColumnIndex).DataValue = TxtImporteInmueble1T.Value
+            FilaOperador.Cells(FrmParent.ClImporteOperaciones2T.ColumnIndex).DataValue = TxtImporteOperaciones2T.Value
+            FilaOperador.Cells(FrmParent.ClImporteInmueble2T.ColumnIndex).DataValue = TxtImporteInmueble2T.Value
+            FilaOperador.Cells(FrmParent.ClImporteOperaciones3T.ColumnIndex).DataValue = TxtImporteOperaciones3T.Value
+            FilaOperador.Cells(FrmParent.ClImporteInmueble3T.ColumnIndex).DataValue = TxtImporteInmueble3T.Value
+            FilaOperador.Cells(FrmParent.ClImporteOperaciones4T.ColumnIndex).DataValue = TxtImporteOperaciones4T.Value
+            FilaOperador.Cells(FrmParent.ClImporteInmueble4T.ColumnIndex).DataValue = TxtImporteInmueble4T.Value
+            FilaOperador.Cells(FrmParent.ClNifComunitario.ColumnIndex).DataValue = TxtNifComunitario.Text
+            FilaOperador.Cells(FrmParent.ClCriterioCaja.ColumnIndex).DataValue = IIf(CmbCriterioCaja.SelectedIndex = 1, True, False)
+            FilaOperador.Cells(FrmParent.ClInvSujPas.ColumnIndex).DataValue = IIf(CmbInvSujPas.SelectedIndex = 1, True, False)
+            FilaOperador.Cells(FrmParent.ClRegDepositoAduanero.ColumnIndex).DataValue = IIf(CmbDepositoAduanero.SelectedIndex = 1, True, False)
+            FilaOperador.Cells(FrmParent.ClImporteCriterioCaja.ColumnIndex).DataValue = TxtImporteCriterioCaja.Value
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
         End If
