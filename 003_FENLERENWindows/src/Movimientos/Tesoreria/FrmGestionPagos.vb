@@ -673,12 +673,12 @@ Public Class FrmGestionPagos
         ' Nothing is posted when every checked receipt has zero pending.
         If DChecked.Count = 0 Then Exit Sub
 
-        Using LstCobros As FrmContaRecibosPago = Injection.Resolve(Of FrmContaRecibosPago)()
-            LstCobros.AddRecibos(DChecked)
-            LstCobros.TxtFecha.DateValue = FechaVcto
-            LstCobros.TxtFechaValor.DateValue = FechaVcto
+        Using FrmConta As FrmContaRecibosPago = Injection.Resolve(Of FrmContaRecibosPago)()
+            FrmConta.AddRecibos(DChecked)
+            FrmConta.TxtFecha.DateValue = FechaVcto
+            FrmConta.TxtFechaValor.DateValue = FechaVcto
             ' Only a confirmed posting reloads the list.
-            If LstCobros.ShowDialog(Me) = DialogResult.OK Then
+            If FrmConta.ShowDialog(Me) = DialogResult.OK Then
                 Call Search(False)
             End If
         End Using
