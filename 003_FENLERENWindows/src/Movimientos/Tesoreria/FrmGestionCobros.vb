@@ -481,7 +481,7 @@ Public Class FrmGestionCobros
 
 #Region " Gestión de datos "
     Protected Overridable Sub DoSearch(ByVal ShowDialog As Boolean)
-        Dim SortType As Integer = Me.LstRecibos.SortColumn
+        Dim ColIndex As Integer = Me.LstRecibos.SortColumn
         Dim SortDirect As Byte = Me.LstRecibos.VirtualSortDirection
         ' A Nothing result leaves the list, the totals and the button states as they were.
         Dim MyTable As DataTable = RP.CreateDataTable(ShowDialog)
@@ -490,10 +490,10 @@ Public Class FrmGestionCobros
             Me.LstRecibos.SetVirtualData(MyTable)
             ' A previous sort column and direction are kept across refreshes. Without one, the
             ' list sorts by due date, ascending.
-            If SortType < 0 Then
+            If ColIndex < 0 Then
                 Me.LstRecibos.Sort(Me.ClFechaVcto.Index, SortOrder.Ascending)
             Else
-                Me.LstRecibos.Sort(SortType, SortDirect)
+                Me.LstRecibos.Sort(ColIndex, SortDirect)
             End If
             Me.LstRecibos.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
             Me.LstRecibos.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
