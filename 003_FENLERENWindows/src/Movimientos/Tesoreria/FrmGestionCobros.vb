@@ -521,8 +521,8 @@ Public Class FrmGestionCobros
         '
         'Anyadimos en el tipo de pago la entidad FPagos, para poder filtrar la búsqueda por todos los campos de dicha entidad.
         '
-        Dim RRE As New Pribeza.Data.SearchRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "TipoPago", "TipoPago", "ID", Pribeza.Data.RelationType.InnerJoin, "T")
-        RP.AddRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "FPagos", "FPago", "ID", Pribeza.Data.RelationType.InnerJoin, "F", RRE)
+        Dim RelTipoPago As New Pribeza.Data.SearchRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "TipoPago", "TipoPago", "ID", Pribeza.Data.RelationType.InnerJoin, "T")
+        RP.AddRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "FPagos", "FPago", "ID", Pribeza.Data.RelationType.InnerJoin, "F", RelTipoPago)
         RP.AddRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "Clientes", "Cliente", "ID", Pribeza.Data.RelationType.InnerJoin, "C")
         RP.AddRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "Factura", "ID", Pribeza.Data.RelationType.LeftJoin, "FV")
         RP.AddRelation(Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "SuFactura", "ID", Pribeza.Data.RelationType.LeftJoin, "FVX")
@@ -530,10 +530,10 @@ Public Class FrmGestionCobros
         RP.AddTextFilter("Nombre de cliente", Pribeza.Data.SearchCondition.Like, "C.NombreFiscal", "C.NombreComercial")
         RP.AddDatePickerFilter("Desde Fecha emisión", Pribeza.Data.SearchCondition.MinorEqualThan, "R.FechaEmision")
         RP.AddDatePickerFilter("Hasta Fecha emisión", Pribeza.Data.SearchCondition.GreaterEqualThan, "R.FechaEmision")
-        Dim DDFF As Pribeza.Data.SearchDateField = RP.AddDatePickerFilter("Desde Fecha vencimiento", Pribeza.Data.SearchCondition.MinorEqualThan, "R.FechaVcto")
-        If DesdeFecha.HasValue Then DDFF.Result = DesdeFecha
-        Dim HDFF As Pribeza.Data.SearchDateField = RP.AddDatePickerFilter("Hasta Fecha vencimiento", Pribeza.Data.SearchCondition.GreaterEqualThan, "R.FechaVcto")
-        If HastaFecha.HasValue Then HDFF.Result = HastaFecha
+        Dim FiltroDesdeVcto As Pribeza.Data.SearchDateField = RP.AddDatePickerFilter("Desde Fecha vencimiento", Pribeza.Data.SearchCondition.MinorEqualThan, "R.FechaVcto")
+        If DesdeFecha.HasValue Then FiltroDesdeVcto.Result = DesdeFecha
+        Dim FiltroHastaVcto As Pribeza.Data.SearchDateField = RP.AddDatePickerFilter("Hasta Fecha vencimiento", Pribeza.Data.SearchCondition.GreaterEqualThan, "R.FechaVcto")
+        If HastaFecha.HasValue Then FiltroHastaVcto.Result = HastaFecha
         RP.AddTextFilter("Desde Número Factura", Pribeza.Data.SearchCondition.MinorEqualThan, True, 10, "R.SuFactura").RelatedTable = TFacturas
         RP.AddTextFilter("Hasta Número Factura", Pribeza.Data.SearchCondition.GreaterEqualThan, True, 10, "R.SuFactura").RelatedTable = TFacturas
         Dim TF As Pribeza.Data.SearchTextField
