@@ -239,7 +239,7 @@ Public Class FrmPrevisionTesoreria
 
         If IsLoading Then Exit Sub
 
-        Dim Dia As Integer = 0, Mes As Integer, Ejercicio As Integer, d As Decimal
+        Dim Columna As Integer = 0, Mes As Integer, Fila As Integer, d As Decimal
         Dim Fecha As Date, FechaIni As Date, FechaFin As Date
         Dim TotalPositivo As Decimal = 0
         Dim TotalNegativo As Decimal = 0
@@ -270,11 +270,11 @@ Public Class FrmPrevisionTesoreria
                 ' Fields are read by position in the AddColumn order set on RP: 0 FechaVcto, 1
                 ' ANO, 2 MES, 3 DIA, 4 Pendiente, 5 Tipo.
                 Fecha = Row.Item(0)
-                Dim Dia2 As Integer = Row.Item(1)
+                Dim Anyo As Integer = Row.Item(1)
                 Mes = Row.Item(2)
-                ' Ejercicio here holds the day of the month minus one, which is the grid row
-                ' index, so day 1 goes to row 0.
-                Ejercicio = Row.Item(3) - 1
+                ' Fila is the day of the month minus one, which is the grid row index, so
+                ' day 1 goes to row 0.
+                Fila = Row.Item(3) - 1
                 d = Row.Item(4)
                 ' Both query branches sum Pendiente as a positive amount. Payments are totalled
                 ' positive for TxtTTTPagos but stored negated in the grid, so each cell holds
@@ -294,17 +294,17 @@ Public Class FrmPrevisionTesoreria
                 PeriodoFin = PeriodoIni.AddYears(1).AddDays(-1)
 
                 If Fecha < PeriodoIni Then
-                    Dia = ClAnterior.ColumnIndex
+                    Columna = ClAnterior.ColumnIndex
                 ElseIf Fecha > PeriodoFin Then
-                    Dia = CIPosterior.ColumnIndex
+                    Columna = CIPosterior.ColumnIndex
                 Else
                     ' Dates inside the window always find their month, because OrdenaDGVCalendario
                     ' maps all twelve. It must already have run for the current Month.Value and
                     ' TsYear.
-                    Dia = equivalenciaMesColumna.Item(Mes)
+                    Columna = equivalenciaMesColumna.Item(Mes)
                 End If
 
-                With DGVCalendario.Rows(Ejercicio).Cells(Dia)
+                With DGVCalendario.Rows(Fila).Cells(Columna)
                     .Value += d
                 End With
             Next
