@@ -427,7 +427,7 @@ Public Class FrmPrevisionTesoreria
         Dim Ejercicio As Integer = CInt(Int(TsYear.Text))
         Dim Desplazamiento As Integer
 
-        Dim Fecha As Integer
+        Dim DiaMes As Integer
         Dim texto As String = ""
 
         Dim punto As Integer = 0
@@ -439,7 +439,7 @@ Public Class FrmPrevisionTesoreria
             Mes -= 12
             Ejercicio += 1
         End If
-        Fecha = Fila + 1
+        DiaMes = Fila + 1
 
 
         If Mes < 1 OrElse Columna = ClAnterior.ColumnIndex Then
@@ -450,7 +450,7 @@ Public Class FrmPrevisionTesoreria
             Try
                 ' Rows for days a month lacks, such as 31 in a 30-day month, make New Date throw,
                 ' and the label stays empty.
-                Dim aux As New Date(Ejercicio, Mes, Fecha)
+                Dim aux As New Date(Ejercicio, Mes, DiaMes)
                 texto = aux.ToLongDateString
 
             Catch
