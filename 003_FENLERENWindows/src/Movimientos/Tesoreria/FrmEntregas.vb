@@ -149,13 +149,13 @@ Public Class FrmEntregas
         ' Every group is posted in this one transaction. Each Exit Sub below leaves the Using
         ' block without Commit, so an error or a cancel posts none of the groups, even ones
         ' already processed.
-        Using CN As System.Data.SqlClient.SqlTransaction = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.NewTransaction
-            Using TEntregas As System.Data.DataTable = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(SQL, CN, Params.ToArray)
+        Using TR As System.Data.SqlClient.SqlTransaction = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.NewTransaction
+            Using DtEntregas As System.Data.DataTable = FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(SQL, TR, Params.ToArray)
 
                 'Salimos si se han producido errores
-                If TEntregas Is Nothing Then
+                If DtEntregas Is Nothing Then
                     PA.Result = ResultadoContabilizacion.Errores : Exit Sub
-                ElseIf TEntregas.Rows.Count = 0 Then
+                ElseIf DtEntregas.Rows.Count = 0 Then
                     'En realidad no se han contabilizado entregas
                     FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg = New InvalidOperationException("No existen Entregas pendientes de contabilizar para el rango seleccionado")
                     ' An empty selection is reported as an error so the caller's message shows
@@ -174,8 +174,8 @@ Public Class FrmEntregas
                 '################################################################################################################################
                 PA.UpdateInfo("Agrupando entregas a cuenta")
                 'Registramos el AuditID antes de empezar. Solo una vez
-                If Not FENLEREN.Data.Common.AuditTrail.AuditTrail.EnsureAuditID(CN, "Contabilización de entregas a cuenta") Then PA.Result = ResultadoContabilizacion.Errores : Exit Sub
-                For Each ReadRow As System.Data.DataRow In TEntregas.Rows
+                If Not FENLEREN.Data.Common.AuditTrail.AuditTrail.EnsureAuditID(TR, "Contabilización de entregas a cuenta") Then PA.Result = ResultadoContabilizacion.Errores : Exit Sub
+                For Each ReadRow As System.Data.DataRow In DtEntregas.Rows
                     ID = CStr(ReadRow("ID"))
                     Fecha = CDate(ReadRow("Fecha"))
                     Dim Key As String
@@ -213,13 +213,13 @@ Public Class FrmEntregas
                     End If
                 End If
                 ' One failed group ends the run and discards every earlier group in this call.
-                If FENLEREN.Data.Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarEntregasACuenta(CN, CC, FechaAsientos(Key), Asiento, Entregas.Item(Key).ToArray) = ResultadoContabilizacion.Errores Then PA.Result = ResultadoContabilizacion.Errores : Exit Sub
+                If FENLEREN.Data.Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarEntregasACuenta(TR, CC, FechaAsientos(Key), Asiento, Entregas.Item(Key).ToArray) = ResultadoContabilizacion.Errores Then PA.Result = ResultadoContabilizacion.Errores : Exit Sub
                 If Not String.IsNullOrEmpty(Asiento) Then
                     Pribeza.Data.DataTable.BuscaProx(Asiento)
                 End If
                 Pos += 1
             Next
-            CN.Commit()
+            TR.Commit()
             PA.Result = ResultadoContabilizacion.Correcto
         End Using
     End Sub
