@@ -136,8 +136,8 @@ Namespace Movimientos.Tesoreria
             Dim numAsiento As String = Nothing
             ' The dialog supplies the cost centre, document number, date and value date.
             ' Cancelling it leaves the database untouched.
-            Using dae = New DlgContaCompensacionRec
-                If Not dae.ShowDialog() = DialogResult.OK Then Exit Sub
+            Using Dlg = New DlgContaCompensacionRec
+                If Not Dlg.ShowDialog() = DialogResult.OK Then Exit Sub
 
                 Using transaction As SqlTransaction = GlobalCompoments.Preferences.CurrentConection.NewTransaction()
                     ' The audit ID is set inside the same transaction before the entry is posted.
@@ -145,10 +145,10 @@ Namespace Movimientos.Tesoreria
                     If FENLEREN.Data.Movimientos.Contabilidad.Contabilizador.Contabilizador.ContabilizarCompensacion(transaction, _
                                                                                                        recibosCobroAfectados, _
                                                                                                        recibosPagoAfectados, _
-                                                                                                       dae.txtCCoste.Text, _
-                                                                                                       dae.txtNumDoc.Text, _
-                                                                                                       dae.txtFecha.DateValue.Value, _
-                                                                                                       dae.txtFValor.DateValue.Value, _
+                                                                                                       Dlg.txtCCoste.Text, _
+                                                                                                       Dlg.txtNumDoc.Text, _
+                                                                                                       Dlg.txtFecha.DateValue.Value, _
+                                                                                                       Dlg.txtFValor.DateValue.Value, _
                                                                                                        numAsiento) = FENLEREN.Data.Movimientos.Contabilidad.ResultadoContabilizacion.ErrorGeneral Then
 
                         ' Leaving the Using block without Commit disposes the SqlTransaction,
@@ -161,7 +161,7 @@ Namespace Movimientos.Tesoreria
                 End Using
 
                 'Abrimos el asiento generado.
-                Dim frm As Contabilidad.FrmAsientos = Tools.Tools.ShowForm(GetType(Contabilidad.FrmAsientos), CShort(dae.txtFecha.DateValue.Value.Year))
+                Dim frm As Contabilidad.FrmAsientos = Tools.Tools.ShowForm(GetType(Contabilidad.FrmAsientos), CShort(Dlg.txtFecha.DateValue.Value.Year))
 
                 ' The entry is already committed at this point. Returning early only skips opening
                 ' it and reloading the lists.
