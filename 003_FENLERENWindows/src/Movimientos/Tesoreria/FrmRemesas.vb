@@ -386,31 +386,31 @@ Public Class FrmRemesas
         End If
 
         '   Recopilar los recibos que hayan sido asignados
-        '   export > keyObject:= Cliente + Cuenta + FechaVcto;  exportCount > Lista de recibos que coinciden en estos tres aspectos
-        Dim exportedCliente As Dictionary(Of Tuple(Of String, String, Date), List(Of System.Tuple(Of String, Decimal)))
+        '   Grupos > objectKey:= Cliente + Cuenta + FechaVcto;  valor > Lista de recibos que coinciden en estos tres aspectos
+        Dim Grupos As Dictionary(Of Tuple(Of String, String, Date), List(Of System.Tuple(Of String, Decimal)))
         ' Receipts are bucketed by customer, account and due date. Tuple equality compares by
         ' value, so two rows with the same three values share one list. Example: two receipts of
         ' one customer and account due on the same day form one group.
-        exportedCliente = New Dictionary(Of Tuple(Of String, String, Date), List(Of System.Tuple(Of String, Decimal)))
+        Grupos = New Dictionary(Of Tuple(Of String, String, Date), List(Of System.Tuple(Of String, Decimal)))
         For Each Row As Pribeza.WinForms.DGVRow In DgvLineasRemesa.Rows
             If Not Row.IsNewRow Then
                 Dim objectKey As New Tuple(Of String, String, Date)(Row.Cells(ClCliente).Value, Row.Cells(ClCuenta).Value, Row.Cells(ClFechaVcto).Value)
-                If Not exportedCliente.ContainsKey(objectKey) Then exportedCliente(objectKey) = New List(Of System.Tuple(Of String, Decimal))
-                exportedCliente(objectKey).Add(New System.Tuple(Of String, Decimal)(Row.Cells(ClRecibo).Value, Row.Cells(ClImporte).Value))
+                If Not Grupos.ContainsKey(objectKey) Then Grupos(objectKey) = New List(Of System.Tuple(Of String, Decimal))
+                Grupos(objectKey).Add(New System.Tuple(Of String, Decimal)(Row.Cells(ClRecibo).Value, Row.Cells(ClImporte).Value))
             End If
         Next
 
-        '   recipients > Cada una de las listas de recibos a agrupar
-        '   export ahora contendrá aquellas cuentas que tienen más de 1 recibo asociado
-        Dim recipients As New List(Of List(Of System.Tuple(Of String, Decimal)))
-        For Each objKey As Tuple(Of String, String, Date) In exportedCliente.Keys
+        '   GruposAgrupables > Cada una de las listas de recibos a agrupar
+        '   GruposAgrupables contendrá aquellas cuentas que tienen más de 1 recibo asociado
+        Dim GruposAgrupables As New List(Of List(Of System.Tuple(Of String, Decimal)))
+        For Each objKey As Tuple(Of String, String, Date) In Grupos.Keys
             ' Buckets holding a single receipt have nothing to merge and are left out.
-            If exportedCliente(objKey).Count > 1 Then
-                recipients.Add(exportedCliente(objKey))
+            If Grupos(objKey).Count > 1 Then
+                GruposAgrupables.Add(Grupos(objKey))
             End If
         Next
 
-        If recipients.Count = 0 Then
+        If GruposAgrupables.Count = 0 Then
             MessageBox.Show("No existen recibos que puedan ser agrupados en la remesa actual.", "No agrupable", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
 
@@ -421,9 +421,9 @@ Public Class FrmRemesas
             ' All groups share one transaction. Leaving the Using block through Exit Sub without
             ' Commit disposes the transaction, which rolls back every group already done, so the
             ' remittance is grouped entirely or not at all.
-            For Each grouprecipient As List(Of System.Tuple(Of String, Decimal)) In recipients
+            For Each Grupo As List(Of System.Tuple(Of String, Decimal)) In GruposAgrupables
                 Try
-                    RecibosCobro.Agrupar(t, grouprecipient, TipoAgrupacionVcto.Ultimo, TRemesas.ID)
+                    RecibosCobro.Agrupar(t, Grupo, TipoAgrupacionVcto.Ultimo, TRemesas.ID)
 
                 Catch ex As Exception
                     MessageBox.Show("Se ha producido un problema al tratar de agrupar los recibos:" & vbCrLf & ex.Message, "Error al agrupar", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -452,18 +452,18 @@ Public Class FrmRemesas
         End If
 
         '   Recopilar los recibos que hayan sido asignados
-        Dim toExport As New List(Of String)
+        Dim RecibosAgrupados As New List(Of String)
         For Each Row As Pribeza.WinForms.DGVRow In DgvLineasRemesa.Rows
             If Not Row.IsNewRow Then
                 ' The receipt is read again to check its grouped status in the database, not the
                 ' state shown in the grid.
                 TRecibosCobro.Read(Row.Cells(ClRecibo).Value)
                 If TRecibosCobro.StatusAgrupado Then
-                    toExport.Add(Row.GetID)
+                    RecibosAgrupados.Add(Row.GetID)
                 End If
             End If
         Next
-        If toExport.Count = 0 Then
+        If RecibosAgrupados.Count = 0 Then
             MessageBox.Show("No existen recibos agrupados en la remesa actual.", "No desagrupable", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
@@ -472,7 +472,7 @@ Public Class FrmRemesas
         Using t As System.Data.SqlClient.SqlTransaction = Preferences.CurrentConection.NewTransaction
             ' Same all-or-nothing rule as grouping: an exception exits before Commit, so no
             ' receipt stays ungrouped.
-            For Each ReciboDesagrupar As String In toExport
+            For Each ReciboDesagrupar As String In RecibosAgrupados
                 Try
                     RecibosCobro.DesAgrupar(t, ReciboDesagrupar)
 
@@ -536,28 +536,28 @@ Public Class FrmRemesas
         End If
 
         '   Recopilar los recibos que hayan sido asignados
-        '   export > keyObject:= Cliente + Cuenta; 	exportCount > Lista de recibos que coinciden en estos tres aspectos
-        Dim exportedCliente As Dictionary(Of Tuple(Of String, String), List(Of System.Tuple(Of String, Decimal)))
-        exportedCliente = New Dictionary(Of Tuple(Of String, String), List(Of System.Tuple(Of String, Decimal)))
+        '   Grupos > objectKey:= Cliente + Cuenta; 	valor > Lista de recibos que coinciden en estos tres aspectos
+        Dim Grupos As Dictionary(Of Tuple(Of String, String), List(Of System.Tuple(Of String, Decimal)))
+        Grupos = New Dictionary(Of Tuple(Of String, String), List(Of System.Tuple(Of String, Decimal)))
         For Each Row As Pribeza.WinForms.DGVRow In DgvLineasRemesa.Rows
             If Not Row.IsNewRow Then
                 ' The due date is not part of the key here. Receipts of the same customer and
                 ' account are merged, and the resulting due date is chosen by tipoAgrupacion.
                 Dim objectKey As New Tuple(Of String, String)(Row.Cells(ClCliente).Value, Row.Cells(ClCuenta).Value)
-                If Not exportedCliente.ContainsKey(objectKey) Then exportedCliente(objectKey) = New List(Of System.Tuple(Of String, Decimal))
-                exportedCliente(objectKey).Add(New System.Tuple(Of String, Decimal)(Row.Cells(ClRecibo).Value, Row.Cells(ClImporte).Value))
+                If Not Grupos.ContainsKey(objectKey) Then Grupos(objectKey) = New List(Of System.Tuple(Of String, Decimal))
+                Grupos(objectKey).Add(New System.Tuple(Of String, Decimal)(Row.Cells(ClRecibo).Value, Row.Cells(ClImporte).Value))
             End If
         Next
 
-        '   recipients > Cada una de las listas de recibos a agrupar
-        Dim recipients As New List(Of List(Of System.Tuple(Of String, Decimal)))
-        For Each objKey As Tuple(Of String, String) In exportedCliente.Keys
-            If exportedCliente(objKey).Count > 1 Then
-                recipients.Add(exportedCliente(objKey))
+        '   GruposAgrupables > Cada una de las listas de recibos a agrupar
+        Dim GruposAgrupables As New List(Of List(Of System.Tuple(Of String, Decimal)))
+        For Each objKey As Tuple(Of String, String) In Grupos.Keys
+            If Grupos(objKey).Count > 1 Then
+                GruposAgrupables.Add(Grupos(objKey))
             End If
         Next
 
-        If recipients.Count = 0 Then
+        If GruposAgrupables.Count = 0 Then
             MessageBox.Show("No existen recibos que puedan ser agrupados en la remesa actual.", "No agrupable", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
 
@@ -565,9 +565,9 @@ Public Class FrmRemesas
 
         '   Realizar la agrupación de recibos
         Using t As System.Data.SqlClient.SqlTransaction = Preferences.CurrentConection.NewTransaction
-            For Each recipient As List(Of System.Tuple(Of String, Decimal)) In recipients
+            For Each Grupo As List(Of System.Tuple(Of String, Decimal)) In GruposAgrupables
                 Try
-                    RecibosCobro.Agrupar(t, recipient, tipoAgrupacion, TRemesas.ID)
+                    RecibosCobro.Agrupar(t, Grupo, tipoAgrupacion, TRemesas.ID)
 
                 Catch ex As Exception
                     MessageBox.Show("Se ha producido un problema al tratar de agrupar los recibos:" & vbCrLf & ex.Message, "Error al agrupar", MessageBoxButtons.OK, MessageBoxIcon.Error)
