@@ -122,7 +122,7 @@ Public Class FrmContaRecibosPago : Inherits Components.BaseDialog
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Dim e As New PreviewKeyDownEventArgs(keyData)
-        If e.KeyCode = Keys.F5 AndAlso e.Modifiers = 0 Then
+        If e.KeyCode = Keys.F5 AndAlso e.Modifiers = Keys.None Then
             TsContabilizar_ButtonClick(TsContabilizar, EventArgs.Empty)
             Return True
         Else
