@@ -303,43 +303,43 @@ Partial Public Class FrmTickets : Inherits BaseWindow
     Private Sub EnableForm()
         ' The ticket is locked once it is credited and paid, included in a cash close, or
         ' invoiced.
-        Dim EnableState As Boolean = ((TTickets.Credito > 0 AndAlso TTickets.Pagado > 0) OrElse
+        Dim Bloqueado As Boolean = ((TTickets.Credito > 0 AndAlso TTickets.Pagado > 0) OrElse
                                       TTickets.CierreCaja <> String.Empty OrElse TTickets.FacturaEmitida <> String.Empty)
 
-        TxtFecha.ReadOnly = EnableState
-        TxtVendedor.ReadOnly = EnableState
-        TxtCliente.ReadOnly = EnableState
-        TxtAlmacen.ReadOnly = EnableState
-        TxtCaja.ReadOnly = EnableState
-        TxtReferencia.ReadOnly = EnableState
-        TxtTarifa.ReadOnly = EnableState
-        TxtTjDto.ReadOnly = EnableState
-        TxtDtoRedondeo.ReadOnly = EnableState
+        TxtFecha.ReadOnly = Bloqueado
+        TxtVendedor.ReadOnly = Bloqueado
+        TxtCliente.ReadOnly = Bloqueado
+        TxtAlmacen.ReadOnly = Bloqueado
+        TxtCaja.ReadOnly = Bloqueado
+        TxtReferencia.ReadOnly = Bloqueado
+        TxtTarifa.ReadOnly = Bloqueado
+        TxtTjDto.ReadOnly = Bloqueado
+        TxtDtoRedondeo.ReadOnly = Bloqueado
 
-        TxtObservacionesImpresora.ReadOnly = EnableState
-        TxtObservacionesPantalla.ReadOnly = EnableState
+        TxtObservacionesImpresora.ReadOnly = Bloqueado
+        TxtObservacionesPantalla.ReadOnly = Bloqueado
 
-        TxtNombre.ReadOnly = EnableState
-        TxtApellido1.ReadOnly = EnableState
-        TxtApellido2.ReadOnly = EnableState
-        TxtNombreComercial.ReadOnly = EnableState
-        TxtDomicilio.ReadOnly = EnableState
-        TxtCodPostal.ReadOnly = EnableState
-        CmbPoblacion.Enabled = Not EnableState
-        CmbProvincia.Enabled = Not EnableState
-        CmbPais.Enabled = Not EnableState
-        TxtNif.ReadOnly = EnableState
-        TxtTelefonos.ReadOnly = EnableState
-        CmbRegimenIVA.Enabled = Not EnableState
+        TxtNombre.ReadOnly = Bloqueado
+        TxtApellido1.ReadOnly = Bloqueado
+        TxtApellido2.ReadOnly = Bloqueado
+        TxtNombreComercial.ReadOnly = Bloqueado
+        TxtDomicilio.ReadOnly = Bloqueado
+        TxtCodPostal.ReadOnly = Bloqueado
+        CmbPoblacion.Enabled = Not Bloqueado
+        CmbProvincia.Enabled = Not Bloqueado
+        CmbPais.Enabled = Not Bloqueado
+        TxtNif.ReadOnly = Bloqueado
+        TxtTelefonos.ReadOnly = Bloqueado
+        CmbRegimenIVA.Enabled = Not Bloqueado
 
 
-        TsAlbaranar.Enabled = Not EnableState
-        TsSaveAs.Enabled = Not EnableState
-        TsAlbaranar.Enabled = Not EnableState
-        CmdSave.Enabled = Not EnableState
-        CmdDelete.Enabled = Not EnableState
+        TsAlbaranar.Enabled = Not Bloqueado
+        TsSaveAs.Enabled = Not Bloqueado
+        TsAlbaranar.Enabled = Not Bloqueado
+        CmdSave.Enabled = Not Bloqueado
+        CmdDelete.Enabled = Not Bloqueado
 
-        DgvArticulos.ReadOnly = EnableState
+        DgvArticulos.ReadOnly = Bloqueado
     End Sub
 
     Private Sub LoadDocuments()
