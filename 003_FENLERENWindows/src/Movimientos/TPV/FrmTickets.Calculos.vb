@@ -169,16 +169,16 @@ Partial Public Class FrmTickets : Inherits BaseWindow
         If GlobalCompoments.Preferences.CurrentEmpresa.MostrarMargenesMovimientos Then
             For Each row As DGVRow In DgvArticulos.Rows
                 If Not row.IsNewRow Then
-                    Dim TotalSiva = If(row.Cells(ClUnidades).Value = 0, 0, row.Cells(ClImporte).Value / row.Cells(ClUnidades).Value)
+                    Dim PrecioSinIva = If(row.Cells(ClUnidades).Value = 0, 0, row.Cells(ClImporte).Value / row.Cells(ClUnidades).Value)
                     ' VAT is taken out of the unit price. For example, 12.10 for one unit at 21 %
                     ' gives 10.00.
-                    TotalSiva = (TotalSiva * 100 / (100 + FENLEREN.Data.Cache.Cache.IVA.GetIva(row.Cells(ClIVA).DataValue, TxtFecha.DateValue.Value)))
+                    PrecioSinIva = (PrecioSinIva * 100 / (100 + FENLEREN.Data.Cache.Cache.IVA.GetIva(row.Cells(ClIVA).DataValue, TxtFecha.DateValue.Value)))
 
                     ' The net margin is measured on the sale price and the PMP margin on cost. For
                     ' example, a price of 10.00 with a cost of 8.00 gives 20.00 and 25.00. Zero
                     ' price or zero cost yields 0 instead of dividing.
-                    row.Cells(ClMrgNeto).Value = If(TotalSiva = 0, 0, System.Math.Round((TotalSiva - row.Cells(ClCoste).Value) * 100 / TotalSiva, 2, MidpointRounding.AwayFromZero))
-                    row.Cells(ClMrgPmp).Value = If(row.Cells(ClCoste).Value = 0, 0, System.Math.Round((TotalSiva - row.Cells(ClCoste).Value) * 100 / row.Cells(ClCoste).Value, 2, MidpointRounding.AwayFromZero))
+                    row.Cells(ClMrgNeto).Value = If(PrecioSinIva = 0, 0, System.Math.Round((PrecioSinIva - row.Cells(ClCoste).Value) * 100 / PrecioSinIva, 2, MidpointRounding.AwayFromZero))
+                    row.Cells(ClMrgPmp).Value = If(row.Cells(ClCoste).Value = 0, 0, System.Math.Round((PrecioSinIva - row.Cells(ClCoste).Value) * 100 / row.Cells(ClCoste).Value, 2, MidpointRounding.AwayFromZero))
                 End If
             Next
         End If
