@@ -246,48 +246,48 @@ Partial Public Class FrmTickets : Inherits BaseWindow
         If Variante Is Nothing Then Variante = String.Empty
         If UdMedida Is Nothing Then UdMedida = String.Empty
 
-        Dim durow As DGVRow = Nothing
+        Dim FilaPrevia As DGVRow = Nothing
         Dim ArticuloIndex As Integer = (ClArticulo).ColumnIndex
         ' The search runs from the bottom, so the most recent matching line absorbs the units.
         For index = DgvArticulos.Rows.Count - 1 To 0 Step -1
-            Dim dur As DGVRow = DgvArticulos.Rows(index)
+            Dim Fila As DGVRow = DgvArticulos.Rows(index)
 
-            If Not dur.IsNewRow AndAlso Not dur.Equals(DgvArticulos.CurrentRow) _
-               AndAlso dur.Cells(ArticuloIndex).Value = NewValue _
-               AndAlso dur.Cells((ClUndMedida).ColumnIndex).DataValue = UdMedida _
-               AndAlso dur.Cells((ClVariante).ColumnIndex).Value = Variante Then
-                durow = dur
+            If Not Fila.IsNewRow AndAlso Not Fila.Equals(DgvArticulos.CurrentRow) _
+               AndAlso Fila.Cells(ArticuloIndex).Value = NewValue _
+               AndAlso Fila.Cells((ClUndMedida).ColumnIndex).DataValue = UdMedida _
+               AndAlso Fila.Cells((ClVariante).ColumnIndex).Value = Variante Then
+                FilaPrevia = Fila
                 Exit For
             End If
         Next
 
-        If durow Is Nothing Then Return False
+        If FilaPrevia Is Nothing Then Return False
 
 
-        durow.Cells((ClUnidades).ColumnIndex).Value += Uds
-        durow.Cells((ClImporte).ColumnIndex).Value = FENLEREN.Data.Math.Math.GetImporteLinea(
-            durow.Cells((ClUnidades).ColumnIndex).Value,
-            durow.Cells((ClPrecio).ColumnIndex).Value,
-            durow.Cells((ClDto).ColumnIndex).Value,
+        FilaPrevia.Cells((ClUnidades).ColumnIndex).Value += Uds
+        FilaPrevia.Cells((ClImporte).ColumnIndex).Value = FENLEREN.Data.Math.Math.GetImporteLinea(
+            FilaPrevia.Cells((ClUnidades).ColumnIndex).Value,
+            FilaPrevia.Cells((ClPrecio).ColumnIndex).Value,
+            FilaPrevia.Cells((ClDto).ColumnIndex).Value,
             0,
             0)
         ' Cost is looked up again for the merged line's warehouse, variant, location and lot.
-        durow.Cells(ClCoste).Value = TArticulos.GetPMP(
-            CStr(durow.Cells(ClArticulo).Value),
-            CStr(durow.Cells(ClAlmacen).Value),
-            CStr(durow.Cells(ClVariante).Value),
-            CStr(durow.Cells(ClUbicacion).Value),
-            CStr(durow.Cells(ClLote).Value),
+        FilaPrevia.Cells(ClCoste).Value = TArticulos.GetPMP(
+            CStr(FilaPrevia.Cells(ClArticulo).Value),
+            CStr(FilaPrevia.Cells(ClAlmacen).Value),
+            CStr(FilaPrevia.Cells(ClVariante).Value),
+            CStr(FilaPrevia.Cells(ClUbicacion).Value),
+            CStr(FilaPrevia.Cells(ClLote).Value),
             Nothing,
             Nothing)
 
         DgvArticulos.CancelEdit()
         ' The merged line is moved to the end of the grid. If its units net to zero, for example
         ' after returning the same quantity, it is dropped.
-        DgvArticulos.Rows.Remove(durow)
-        If durow.Cells((ClUnidades).ColumnIndex).Value <> 0 Then
-            DgvArticulos.Rows.Add(durow)
-            DgvArticulos.Row = durow.RowIndex
+        DgvArticulos.Rows.Remove(FilaPrevia)
+        If FilaPrevia.Cells((ClUnidades).ColumnIndex).Value <> 0 Then
+            DgvArticulos.Rows.Add(FilaPrevia)
+            DgvArticulos.Row = FilaPrevia.RowIndex
         End If
         DgvArticulos.Row = DgvArticulos.Rows.Count - 1
         DgvArticulos.BeginEdit()
