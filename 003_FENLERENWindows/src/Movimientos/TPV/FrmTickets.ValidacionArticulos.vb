@@ -129,27 +129,27 @@ Partial Public Class FrmTickets
                                 ' the price is calculated.
                                 If TArticulos.ID <> e.NewValue Then TArticulos.Read(CStr(e.NewValue))
 
-                                Dim dPrecio As Decimal = Nothing
+                                Dim dDto As Decimal = Nothing
                                 Dim dDto1 As Decimal = Nothing
 
                                 ' Without a ticket date no price is looked up, and the discount
                                 ' stays 0.
-                                If Not TxtFecha.DateValue Is Nothing Then Data.Math.Math.GetPrecioCli(TxtFecha.DateValue, TArticulos, TTarifas, TxtCliente.Text, "", True, dgvr.Cells(ClUndMedida).DataValue, dgvr.Cells(ClVariante).DataValue, dgvr.Cells(ClUnidades).Value, dgvr.Cells(ClPrecio).Value, dPrecio, dDto1, Nothing)
-                                ' Despite its name, dPrecio holds a discount percentage here. When
-                                ' it is 0, the second discount takes its place, so a single
-                                ' discount passes through unchanged.
-                                If dPrecio = 0 Then
-                                    dPrecio = dDto1
+                                If Not TxtFecha.DateValue Is Nothing Then Data.Math.Math.GetPrecioCli(TxtFecha.DateValue, TArticulos, TTarifas, TxtCliente.Text, "", True, dgvr.Cells(ClUndMedida).DataValue, dgvr.Cells(ClVariante).DataValue, dgvr.Cells(ClUnidades).Value, dgvr.Cells(ClPrecio).Value, dDto, dDto1, Nothing)
+                                ' dDto holds the first discount percentage. When it is 0, the
+                                ' second discount takes its place, so a single discount passes
+                                ' through unchanged.
+                                If dDto = 0 Then
+                                    dDto = dDto1
                                     dDto1 = 0
                                 End If
 
                                 ' Two discounts are cascaded, not added. For example, 10 and 5
                                 ' give 10 + 5 − 0.5 = 14.5, rounded to 2 decimals.
                                 If Not dDto1 = 0 Then
-                                    dPrecio = System.Math.Round(dPrecio + dDto1 - ((dDto1 * dPrecio) / 100), 2, MidpointRounding.AwayFromZero)
+                                    dDto = System.Math.Round(dDto + dDto1 - ((dDto1 * dDto) / 100), 2, MidpointRounding.AwayFromZero)
                                 End If
 
-                                dgvr.Cells(ClDto.ColumnIndex).Value = dPrecio
+                                dgvr.Cells(ClDto.ColumnIndex).Value = dDto
                                 Dim dDtoTj As Decimal = If(Not TxtTjDto.Text = String.Empty, TTjDto.DtoPorcentaje, 0)
                                 ' The discount card does not add to the line discount; the larger
                                 ' one wins. For example, a line discount of 14.5 and a card of 20
