@@ -133,22 +133,22 @@ Partial Public Class FrmTickets
             Dim oAlmacen As Integer = ClAlmacen.ColumnIndex
             Dim oArticulo As Integer = ClArticulo.ColumnIndex
             Dim oArtUdMed As Integer = ClUndMedida.ColumnIndex
-            Dim oArtOrigin As Integer = ClUnidades.ColumnIndex
+            Dim oUnidades As Integer = ClUnidades.ColumnIndex
             ' Stays Nothing until the first real line, then holds that line's ControlaStock flag;
             ' every later line must carry the same flag.
-            Dim oArtIsService As Nullable(Of Boolean) = Nothing
+            Dim oControlaStock As Nullable(Of Boolean) = Nothing
             ' The combo's item order must match the RegimenesDeIva values, because the selected
             ' position is cast straight to the enum.
             Dim oRegimenIva As RegimenesDeIva = CmbRegimenIVA.SelectedIndex
             For Each xRow As DGVRow In DgvArticulos.Rows
                 If xRow.IsNewRow = False Then
-                    oTransLines.AddRow(xRow.Cells(oArticulo).Value, xRow.Cells(oAlmacen).Value, xRow.Cells(oArtUdMed).DataValue, xRow.Cells(oArtOrigin).Value)
+                    oTransLines.AddRow(xRow.Cells(oArticulo).Value, xRow.Cells(oAlmacen).Value, xRow.Cells(oArtUdMed).DataValue, xRow.Cells(oUnidades).Value)
                     ' Under the Canarias regime, lines whose ControlaStock flag differs from the
                     ' first line's cancel the save at the first mismatch.
                     If oRegimenIva = RegimenesDeIva.Canarias Then
-                        If oArtIsService Is Nothing Then
-                            oArtIsService = Global.FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(xRow.Cells(oArticulo).Value)
-                        ElseIf oArtIsService <> Global.FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(xRow.Cells(oArticulo).Value) Then
+                        If oControlaStock Is Nothing Then
+                            oControlaStock = Global.FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(xRow.Cells(oArticulo).Value)
+                        ElseIf oControlaStock <> Global.FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(xRow.Cells(oArticulo).Value) Then
                             System.Windows.Forms.MessageBox.Show(
                                 "Está mezclando bienes y servicios en una venta a las islas canarias desde la península. Esto no está permitido con la legislación fiscal actual. Por favor revise y corrija el documento de venta.",
                                 "Datos no válidos",
