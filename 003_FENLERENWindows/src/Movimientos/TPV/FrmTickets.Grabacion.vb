@@ -445,48 +445,48 @@ Partial Public Class FrmTickets
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, keyData As System.Windows.Forms.Keys) As Boolean
-        Dim xHand As New System.Windows.Forms.KeyEventArgs(keyData)
+        Dim Tecla As New System.Windows.Forms.KeyEventArgs(keyData)
         ' Modifier combinations are tested before the plain key of the same F-number; otherwise
         ' Ctrl+F8, Shift+F8 or Ctrl+F9 would take the plain action.
-        If xHand.Shift AndAlso xHand.KeyCode = Keys.F5 Then
-            xHand.Handled = True
-            xHand.SuppressKeyPress = True
+        If Tecla.Shift AndAlso Tecla.KeyCode = Keys.F5 Then
+            Tecla.Handled = True
+            Tecla.SuppressKeyPress = True
             TsSaveAs.PerformClick()
-        ElseIf xHand.Control AndAlso xHand.KeyCode = Keys.F5 Then
-            xHand.Handled = True
-            xHand.SuppressKeyPress = True
+        ElseIf Tecla.Control AndAlso Tecla.KeyCode = Keys.F5 Then
+            Tecla.Handled = True
+            Tecla.SuppressKeyPress = True
             CmdParking.PerformClick()
-        ElseIf xHand.KeyCode = Keys.F6 Then
-            xHand.Handled = True
-            xHand.SuppressKeyPress = True
+        ElseIf Tecla.KeyCode = Keys.F6 Then
+            Tecla.Handled = True
+            Tecla.SuppressKeyPress = True
             TsOpenCashDrawer.PerformClick()
-        ElseIf xHand.KeyCode = Keys.F7 Then
-            xHand.Handled = True
-            xHand.SuppressKeyPress = True
+        ElseIf Tecla.KeyCode = Keys.F7 Then
+            Tecla.Handled = True
+            Tecla.SuppressKeyPress = True
             TsPreview.PerformButtonClick()
-        ElseIf xHand.Control AndAlso xHand.KeyCode = Keys.F8 Then
-            xHand.Handled = True
-            xHand.SuppressKeyPress = True
+        ElseIf Tecla.Control AndAlso Tecla.KeyCode = Keys.F8 Then
+            Tecla.Handled = True
+            Tecla.SuppressKeyPress = True
             TsPrintA4.PerformButtonClick()
-        ElseIf xHand.Shift AndAlso xHand.KeyCode = Keys.F8 Then
-            xHand.Handled = True
-            xHand.SuppressKeyPress = True
+        ElseIf Tecla.Shift AndAlso Tecla.KeyCode = Keys.F8 Then
+            Tecla.Handled = True
+            Tecla.SuppressKeyPress = True
             TsPrintRegalo.PerformClick()
-        ElseIf xHand.KeyCode = Keys.F8 Then
-            xHand.Handled = True
-            xHand.SuppressKeyPress = True
+        ElseIf Tecla.KeyCode = Keys.F8 Then
+            Tecla.Handled = True
+            Tecla.SuppressKeyPress = True
             TsPrintNormal.PerformButtonClick()
-        ElseIf xHand.Control AndAlso xHand.KeyCode = Keys.F9 Then
-            xHand.Handled = True
-            xHand.SuppressKeyPress = True
+        ElseIf Tecla.Control AndAlso Tecla.KeyCode = Keys.F9 Then
+            Tecla.Handled = True
+            Tecla.SuppressKeyPress = True
             CmdSendMail.PerformButtonClick()
-        ElseIf xHand.KeyCode = Keys.F9 Then
-            xHand.Handled = True
-            xHand.SuppressKeyPress = True
+        ElseIf Tecla.KeyCode = Keys.F9 Then
+            Tecla.Handled = True
+            Tecla.SuppressKeyPress = True
             CmdExportPDF.PerformButtonClick()
         End If
         ' Handled keys stop here; plain F5 and every other key go to the base handling.
-        Return If(xHand.Handled, True, MyBase.ProcessCmdKey(msg, keyData))
+        Return If(Tecla.Handled, True, MyBase.ProcessCmdKey(msg, keyData))
     End Function
 
 End Class
