@@ -197,7 +197,7 @@ Partial Public Class FrmTickets
                 IDTicket = TPTicket.ID
             End Using
 
-            Using TPTicket As LParkingTickets = New LParkingTickets()
+            Using TPLineas As LParkingTickets = New LParkingTickets()
                 For Each DGVR As DGVRow In DgvArticulos.Rows
                     ' The grid's new-row placeholder is not a line. Only real rows set lineas and
                     ' get saved.
@@ -205,32 +205,32 @@ Partial Public Class FrmTickets
                         ' Clear runs for every row because Caducidad is only assigned when its
                         ' cell has a value. Without Clear, one line's expiry date would carry over
                         ' to the next line.
-                        TPTicket.Clear()
+                        TPLineas.Clear()
                         lineas = True
 
-                        TPTicket.Ticket = IDTicket
+                        TPLineas.Ticket = IDTicket
                         ' The grid row index is stored as the sort order, so lines come back in
                         ' the same order they had on screen. For example, rows 0, 1 and 2 keep 0,
                         ' 1 and 2.
-                        TPTicket.SortIndex = DGVR.RowIndex
-                        TPTicket.Articulo = CStr(DGVR.Cells(ClArticulo.ColumnIndex).Value)
-                        TPTicket.Cantidad = CDec(DGVR.Cells(ClUnidades.ColumnIndex).Value)
-                        TPTicket.Descripcion = CStr(DGVR.Cells(ClDescripcion.ColumnIndex).Value)
-                        TPTicket.Dto = CDec(DGVR.Cells(ClDto.ColumnIndex).Value)
-                        TPTicket.Precio = CDec(DGVR.Cells(ClPrecio.ColumnIndex).Value)
-                        TPTicket.IVA = CStr(DGVR.Cells(ClIVA.ColumnIndex).Value)
+                        TPLineas.SortIndex = DGVR.RowIndex
+                        TPLineas.Articulo = CStr(DGVR.Cells(ClArticulo.ColumnIndex).Value)
+                        TPLineas.Cantidad = CDec(DGVR.Cells(ClUnidades.ColumnIndex).Value)
+                        TPLineas.Descripcion = CStr(DGVR.Cells(ClDescripcion.ColumnIndex).Value)
+                        TPLineas.Dto = CDec(DGVR.Cells(ClDto.ColumnIndex).Value)
+                        TPLineas.Precio = CDec(DGVR.Cells(ClPrecio.ColumnIndex).Value)
+                        TPLineas.IVA = CStr(DGVR.Cells(ClIVA.ColumnIndex).Value)
 
                         ' This column is read through DataValue, while the other cells are read
                         ' through Value.
-                        TPTicket.UndMedida = CStr(DGVR.Cells(ClUndMedida).DataValue)
-                        TPTicket.Variante = CStr(DGVR.Cells(ClVariante.ColumnIndex).Value)
-                        TPTicket.Almacen = CStr(DGVR.Cells(ClAlmacen.ColumnIndex).Value)
-                        TPTicket.Ubicacion = CStr(DGVR.Cells(ClUbicacion.ColumnIndex).Value)
-                        TPTicket.Lote = CStr(DGVR.Cells(ClLote.ColumnIndex).Value)
+                        TPLineas.UndMedida = CStr(DGVR.Cells(ClUndMedida).DataValue)
+                        TPLineas.Variante = CStr(DGVR.Cells(ClVariante.ColumnIndex).Value)
+                        TPLineas.Almacen = CStr(DGVR.Cells(ClAlmacen.ColumnIndex).Value)
+                        TPLineas.Ubicacion = CStr(DGVR.Cells(ClUbicacion.ColumnIndex).Value)
+                        TPLineas.Lote = CStr(DGVR.Cells(ClLote.ColumnIndex).Value)
 
-                        If DGVR.Cells(ClCaducidad.ColumnIndex).Value IsNot Nothing Then TPTicket.Caducidad = CDate(DGVR.Cells(ClCaducidad.ColumnIndex).Value)
+                        If DGVR.Cells(ClCaducidad.ColumnIndex).Value IsNot Nothing Then TPLineas.Caducidad = CDate(DGVR.Cells(ClCaducidad.ColumnIndex).Value)
 
-                        If TPTicket.Update(Tran) = False Then
+                        If TPLineas.Update(Tran) = False Then
                             MessageBox.Show("Error en la base de datos: " & vbNewLine & Preferences.CurrentConection.LastErrorMsg.Message, "ERROR DB", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Return
                         End If
