@@ -344,34 +344,33 @@ Partial Public Class FrmReservas
 
 #Region "Enable and Disable elements"
     Private Sub EnableForm()
-        ' Despite its name, a true value locks the form. The reservation becomes read-only once
-        ' anything has been paid or once it has a ticket.
-        Dim enabled As Boolean = (TReservas.Pagado > 0 OrElse Not String.IsNullOrEmpty(TReservas.Ticket))
+        ' The reservation becomes read-only once anything has been paid or once it has a ticket.
+        Dim Bloqueado As Boolean = (TReservas.Pagado > 0 OrElse Not String.IsNullOrEmpty(TReservas.Ticket))
 
-        TxtFecha.ReadOnly = enabled
-        TxtVendedor.ReadOnly = enabled
-        TxtCliente.ReadOnly = enabled
-        TxtAlmacen.ReadOnly = enabled
-        TxtReferencia.ReadOnly = enabled
-        TxtTarifa.ReadOnly = enabled
-        TxtObservacionesImpresora.ReadOnly = enabled
-        TxtObservacionesPantalla.ReadOnly = enabled
-        TxtNombre.ReadOnly = enabled
-        TxtApellido1.ReadOnly = enabled
-        TxtApellido2.ReadOnly = enabled
-        TxtNombreComercial.ReadOnly = enabled
-        TxtDomicilio.ReadOnly = enabled
-        TxtCodPostal.ReadOnly = enabled
-        TxtNif.ReadOnly = enabled
-        TxtTelefonos.ReadOnly = enabled
-        CmbPoblacion.Enabled = Not enabled
-        CmbProvincia.Enabled = Not enabled
-        CmbPais.Enabled = Not enabled
-        CmbRegimenIVA.Enabled = Not enabled
-        CmdSave.Enabled = Not enabled
-        CmdDelete.Enabled = Not enabled
+        TxtFecha.ReadOnly = Bloqueado
+        TxtVendedor.ReadOnly = Bloqueado
+        TxtCliente.ReadOnly = Bloqueado
+        TxtAlmacen.ReadOnly = Bloqueado
+        TxtReferencia.ReadOnly = Bloqueado
+        TxtTarifa.ReadOnly = Bloqueado
+        TxtObservacionesImpresora.ReadOnly = Bloqueado
+        TxtObservacionesPantalla.ReadOnly = Bloqueado
+        TxtNombre.ReadOnly = Bloqueado
+        TxtApellido1.ReadOnly = Bloqueado
+        TxtApellido2.ReadOnly = Bloqueado
+        TxtNombreComercial.ReadOnly = Bloqueado
+        TxtDomicilio.ReadOnly = Bloqueado
+        TxtCodPostal.ReadOnly = Bloqueado
+        TxtNif.ReadOnly = Bloqueado
+        TxtTelefonos.ReadOnly = Bloqueado
+        CmbPoblacion.Enabled = Not Bloqueado
+        CmbProvincia.Enabled = Not Bloqueado
+        CmbPais.Enabled = Not Bloqueado
+        CmbRegimenIVA.Enabled = Not Bloqueado
+        CmdSave.Enabled = Not Bloqueado
+        CmdDelete.Enabled = Not Bloqueado
 
-        DgvArticulos.ReadOnly = enabled
+        DgvArticulos.ReadOnly = Bloqueado
     End Sub
 #End Region
 
