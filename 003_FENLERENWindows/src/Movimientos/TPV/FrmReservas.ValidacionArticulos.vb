@@ -176,8 +176,8 @@ Partial Public Class FrmReservas
                 e.NewValue = String.Empty
             Else
                 Dim art As String = e.NewValue
-                Dim old_cost As Decimal = 0
-                Dim old_var As String = String.Empty
+                Dim Cantidad As Decimal = 0
+                Dim UdMedidaVenta As String = String.Empty
                 Dim varianteNueva As String = Nothing
                 ' With fixed-length codes the entry is left-padded with zeros. For example, "42"
                 ' with CdArChars 6 becomes "000042".
@@ -185,7 +185,7 @@ Partial Public Class FrmReservas
                 Validations.UnPackEan128(e.NewValue, String.Empty, Nothing)
                 ' A barcode lookup on the raw entry is tried first. The padded article code is
                 ' only read if that fails.
-                If TArticulos.ReadByBarcode(e.NewValue, old_var, varianteNueva, old_cost) OrElse TArticulos.Read(art) Then
+                If TArticulos.ReadByBarcode(e.NewValue, UdMedidaVenta, varianteNueva, Cantidad) OrElse TArticulos.Read(art) Then
                     If Not TArticulos.Found() Then
                         DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El Código de Artículo es un campo obligatorio."
                         e.Cancel = True
@@ -204,8 +204,8 @@ Partial Public Class FrmReservas
                         Dim row As DGVRow = DgvArticulos.Rows(e.RowIndex)
                         ' When the barcode gives no unit of measure, the article's own unit is
                         ' used.
-                        old_var = If(String.IsNullOrEmpty(old_var), TArticulos.UndMedida, old_var)
-                        Dim udsVenta As Decimal = GetUdsVenta(old_cost, False)
+                        UdMedidaVenta = If(String.IsNullOrEmpty(UdMedidaVenta), TArticulos.UndMedida, UdMedidaVenta)
+                        Dim udsVenta As Decimal = GetUdsVenta(Cantidad, False)
 
                         ' Lines are refilled only when the article changes or the barcode names a
                         ' different variant. Revalidating the same article leaves the line's other
@@ -220,8 +220,8 @@ Partial Public Class FrmReservas
 
                             DgvArticulos.Rows(e.RowIndex).Cells(ClDescripcion.ColumnIndex).Value = TArticulos.Nombre
                             DgvArticulos.Rows(e.RowIndex).Cells(ClIVA.ColumnIndex).Value = TArticulos.IVA
-                            row.Cells(ClUndMedida).DataValue = If(String.IsNullOrEmpty(old_var),
-                                                                  TArticulos.UndMedida, old_var)
+                            row.Cells(ClUndMedida).DataValue = If(String.IsNullOrEmpty(UdMedidaVenta),
+                                                                  TArticulos.UndMedida, UdMedidaVenta)
                             row.Cells(ClDescripcion).Value = TArticulos.ComputedName
 
                             If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.GestionaVariantes Then
