@@ -27,9 +27,9 @@ Partial Public Class FrmReservas
         End If
     End Sub
     Private Sub CmbRegimenIVA_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles CmbRegimenIVA.SelectedIndexChanged
-        ' Depends on the item order of CmbRegimenIVA. Index 1 only shows a warning and never
+        ' Depends on the item order of CmbRegimenIVA. Recargo only shows a warning and never
         ' blocks.
-        If CmbRegimenIVA.SelectedIndex = 1 Then
+        If CmbRegimenIVA.SelectedIndex = Clientes.RegimenesDeIva.Recargo Then
             WarningProvider.SetIconPadding(sender, -40)
             WarningProvider.SetError(sender, "OJO!! Los precios del TPV (Reserva) son IVA Incluido, por lo que se restará el recargo de equivalencia sobre el total!")
         Else
@@ -264,7 +264,7 @@ Partial Public Class FrmReservas
             Exit Sub
         End If
         '#############################################--> para validar el tipo de artículo offline <--
-        If CmbRegimenIVA.SelectedIndex = 2 Then
+        If CmbRegimenIVA.SelectedIndex = Clientes.RegimenesDeIva.Canarias Then
             ' Nothing until the first real line sets the reference value. Every later line must
             ' match it or the save is cancelled.
             Dim ControlaStock As Boolean? = Nothing

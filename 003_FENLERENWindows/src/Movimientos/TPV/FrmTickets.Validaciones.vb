@@ -69,8 +69,8 @@ Namespace Movimientos.TPV
         End Sub
 
         Private Sub CmbRegimenIVA_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbRegimenIVA.SelectedIndexChanged
-            ' Only index 1 shows the warning. Any other choice clears it.
-            If CmbRegimenIVA.SelectedIndex = 1 Then
+            ' Only the Recargo regime shows the warning. Any other choice clears it.
+            If CmbRegimenIVA.SelectedIndex = RegimenesDeIva.Recargo Then
                 WarningProvider.SetIconPadding(sender, -40)
                 WarningProvider.SetError(sender, "OJO!! Los precios del Ticket son IVA Incluido, por lo que se restará el recargo de equivalencia sobre el total!")
             Else
