@@ -326,8 +326,8 @@ Partial Public Class FrmFacturasVenta
         ' Both buttons are disabled on every call. The lists are filled only while TbpMasDatos is
         ' the selected tab.
         If MainTabControl.SelectedTab IsNot TbpMasDatos Then Exit Sub
-        Me.TEntregas.LoadEntregas("Factura", CStr(Me.IDTextBox.Text), Me.LstPagos)
-        Using RRC As System.Data.SqlClient.SqlDataReader = Data.Movimientos.Tesoreria.RecibosCobro.ListRecibos(CStr(Me.IDTextBox.Text))
+        Me.TEntregas.LoadEntregas("Factura", Me.IDTextBox.Text, Me.LstPagos)
+        Using RRC As System.Data.SqlClient.SqlDataReader = Data.Movimientos.Tesoreria.RecibosCobro.ListRecibos(Me.IDTextBox.Text)
             ' A Nothing reader signals a database error, and exiting here also skips the
             ' delivery-note list.
             If RRC Is Nothing Then Tools.Tools.ShowDbErrorMessage(TEntregas.ICONN.LastErrorMsg) : Exit Sub
@@ -348,7 +348,7 @@ Partial Public Class FrmFacturasVenta
             Me.LstRecibosCobro.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
             Me.LstRecibosCobro.EndUpdate()
         End Using
-        Using RRC As System.Data.SqlClient.SqlDataReader = Data.Movimientos.Almacen.AlbaranesVenta.ListAlbaranes(CStr(Me.IDTextBox.Text))
+        Using RRC As System.Data.SqlClient.SqlDataReader = Data.Movimientos.Almacen.AlbaranesVenta.ListAlbaranes(Me.IDTextBox.Text)
             If RRC Is Nothing Then Tools.Tools.ShowDbErrorMessage(TEntregas.ICONN.LastErrorMsg) : Exit Sub
             Me.LstAlbaranes.BeginUpdate()
             Me.LstAlbaranes.Items.Clear()

@@ -184,7 +184,7 @@ Partial Public Class FrmPresupuestos
                 ' same applies to TiposDePortes below.
                 .Regimen = CType(CByte(If(CmbRegimenIva.SelectedIndex < 0, 0, CmbRegimenIva.SelectedIndex)), RegimenesDeIva)
                 .TipoPortes = CType(CByte(If(CmbTipoPortes.SelectedIndex < 0, 0, CmbTipoPortes.SelectedIndex)), TiposDePortes)
-                .Centimo = CType(CmdCentimo.Value, Decimal)
+                .Centimo = CmdCentimo.Value
             End With
 
             ' ComputeTotals must run after every RequiredValues field is set; the Total properties

@@ -290,7 +290,7 @@ Namespace Movimientos.Ventas.ReportFunctions
             ' Reads the company's decimal settings in the query itself, as columns X.DecVenta and
             ' X.DecUds. Single quotes in the ID are doubled so the value cannot end the string
             ' literal early.
-            rd.AddOuterApply($"SELECT DecVenta, DecUds FROM Main.Empresas WHERE ID = '{Replace(CStr(Preferences.CurrentEmpresa.ID), "'", "''")}'", "X")
+            rd.AddOuterApply($"SELECT DecVenta, DecUds FROM Main.Empresas WHERE ID = '{Replace(Preferences.CurrentEmpresa.ID, "'", "''")}'", "X")
 
             Dim susVendedores As New Vendedores
             Dim susClientes As New Clientes
