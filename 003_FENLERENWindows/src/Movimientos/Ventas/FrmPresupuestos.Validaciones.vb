@@ -70,7 +70,7 @@ Namespace Movimientos.Ventas
             e.Cancel = Not Bases.Save(TPresupuestos, e.Transaction)
 
             If e.Cancel Then
-                MessageBox.Show(String.Format("Se ha producido un error almacenando en la base de datos:" & Chr(13) & Chr(10) & "{0}", Preferences.CurrentConection.LastErrorMsg.Message), "Error de escritura en DDBB", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(String.Format("Se ha producido un error almacenando en la base de datos:" & vbCrLf & "{0}", Preferences.CurrentConection.LastErrorMsg.Message), "Error de escritura en DDBB", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
             MyBase.OnDBAfterSave(e)
@@ -249,7 +249,7 @@ Namespace Movimientos.Ventas
                 ' date the comparison gives Nothing and the warning is cleared.
                 If TxtFechaValidez.DateValue <= TxtFecha.DateValue Then
                     WarningProvider.SetIconPadding(sender, -40)
-                    WarningProvider.SetError(sender, "La fecha de validez es igual o inferior a la fecha de emisión" & Chr(13) & Chr(10) & "Por favor, revise las fechas.")
+                    WarningProvider.SetError(sender, "La fecha de validez es igual o inferior a la fecha de emisión" & vbCrLf & "Por favor, revise las fechas.")
                 Else
                     WarningProvider.SetError(sender, Nothing)
                 End If
@@ -272,11 +272,11 @@ Namespace Movimientos.Ventas
             Select Case TClientes.TipoBloqueo
                 Case Data.Maestros.Clientes.LockTypes.Warning 'Warning
                     WarningProvider.SetIconPadding(TxtCliente, -ErrorProvider.Icon.Width - 2)
-                    WarningProvider.SetError(sender, "Advertencia de cliente:" & Chr(13) & Chr(10) & TClientes.TextoBloqueo)
+                    WarningProvider.SetError(sender, "Advertencia de cliente:" & vbCrLf & TClientes.TextoBloqueo)
                     ErrorProvider.SetError(sender, Nothing)
                 Case Data.Maestros.Clientes.LockTypes.Locked 'Locked
                     ErrorProvider.SetIconPadding(TxtCliente, -ErrorProvider.Icon.Width - 2)
-                    ErrorProvider.SetError(sender, "Bloqueo de cliente:" & Chr(13) & Chr(10) & TClientes.TextoBloqueo)
+                    ErrorProvider.SetError(sender, "Bloqueo de cliente:" & vbCrLf & TClientes.TextoBloqueo)
                     WarningProvider.SetError(sender, Nothing)
                     TxtCliente.SelectAll()
                     e.Cancel = True

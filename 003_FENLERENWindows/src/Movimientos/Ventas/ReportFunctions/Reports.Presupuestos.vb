@@ -24,8 +24,8 @@ Partial Public Module Reports
         ' with no delivery notes are kept and get NULL here. The alias LAV is what the Albaranes
         ' column refers to.
         RP.AddOuterApply(String.Format( _
-            "SELECT (SELECT Albaran + ',' AS [text()] FROM {0}.LineasAlbaranesVenta ST1" & Chr(13) & Chr(10) & _
-            Chr(9) & Chr(9) & Chr(9) & "                    WHERE ST1.LinPedido = L.ID FOR XML PATH ('')) AS Albaranes", Preferences.CurrentSchema), "LAV")
+            "SELECT (SELECT Albaran + ',' AS [text()] FROM {0}.LineasAlbaranesVenta ST1" & vbCrLf & _
+            vbTab & vbTab & vbTab & "                    WHERE ST1.LinPedido = L.ID FOR XML PATH ('')) AS Albaranes", Preferences.CurrentSchema), "LAV")
 
         Dim BAC As New FENLEREN.Data.Maestros.Articulos.Articulos
         Dim BFA As New FENLEREN.Data.Maestros.Articulos.Familias
