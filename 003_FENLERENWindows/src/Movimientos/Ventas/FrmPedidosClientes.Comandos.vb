@@ -165,7 +165,7 @@ Namespace Movimientos.Ventas
             If IdTxt.Text <> String.Empty AndAlso TPedCli.Found Then
                 ' Advances are accepted only while the order is in state 0; later states take
                 ' payments through the delivery note or the receivables.
-                If TPedCli.Estado <> 0 Then
+                If TPedCli.Estado <> EstadoPedidos.Pendiente Then
                     MessageBox.Show("No se pueden agregar anticipios a pedidos que ya están en tramite o han sido tramitados. Debe gestionar el pago por el albarán o la cartera de efectos.", "No se puede cobrar", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If

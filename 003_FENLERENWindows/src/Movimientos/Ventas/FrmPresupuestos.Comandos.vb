@@ -288,7 +288,7 @@ Namespace Movimientos.Ventas
                             End If
                             ' Index 1 is the accepted state, saved before the order is made from
                             ' it.
-                            Me.CmbEstado.SelectedIndex = 1
+                            Me.CmbEstado.SelectedIndex = EstadoPresupuestos.Aceptado
                             If Not MyBase.Save() Then Exit Sub
                         End If
 

@@ -162,12 +162,12 @@ Partial Public Class FrmPresupuestos
         ' An empty country or ES selects regime 0, a European country selects 3 and any other
         ' selects 4.
         If String.IsNullOrEmpty(TClientesPotenciales.Pais) OrElse TClientesPotenciales.Pais = "ES" Then
-            CmbRegimenIva.SelectedIndex = 0
+            CmbRegimenIva.SelectedIndex = Data.Maestros.Clientes.RegimenesDeIva.RegimenGeneral
         Else
             If TPaises.Europa Then
-                CmbRegimenIva.SelectedIndex = 3
+                CmbRegimenIva.SelectedIndex = Data.Maestros.Clientes.RegimenesDeIva.Intracomunitario
             Else
-                CmbRegimenIva.SelectedIndex = 4
+                CmbRegimenIva.SelectedIndex = Data.Maestros.Clientes.RegimenesDeIva.ExtraComunitario
             End If
         End If
 
