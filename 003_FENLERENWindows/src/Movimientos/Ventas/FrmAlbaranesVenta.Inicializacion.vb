@@ -137,18 +137,18 @@ Partial Public Class FrmAlbaranesVenta
         TxtRiesgoAcumulado.Value = TClientes.RiesgoUtilizado + TxtLiquido.Value - IIf(TAlbaranesVenta.Cliente = TClientes.ID, TAlbaranesVenta.Liquido, 0D)
         LoadDocuments()
         EnableForm()
-        Dim temp As Boolean = False
+        Dim HayPedidos As Boolean = False
         Dim ColPedido As Integer = ClNumPedido.ColumnIndex
         ' The order number column is shown only if at least one line has a non-empty order number.
         ' The loop stops at the first one. In this comparison an empty cell holding Nothing counts
         ' as "".
         For Each r In DgvArticulos.Rows
             If Not r.Cells(ColPedido).Value = "" Then
-                temp = True
+                HayPedidos = True
                 Exit For
             End If
         Next
-        ClNumPedido.Visible = temp
+        ClNumPedido.Visible = HayPedidos
         ' Margins and price colours are worked out after the rows and the order column have been
         ' set up.
         CalculaMargenes()

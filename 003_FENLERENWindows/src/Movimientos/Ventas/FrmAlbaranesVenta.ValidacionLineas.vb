@@ -15,22 +15,22 @@ Partial Public Class FrmAlbaranesVenta
 
 	Private Sub ValidateArticulo(ByRef e As DGVCellValidatingEventArgs)
 		If e.NewValue <> String.Empty Then
-			Dim icd As String = CStr(e.NewValue)
+			Dim CodArticulo As String = CStr(e.NewValue)
 			' Codes of fixed length are padded with zeros. Example: "12" with 5 characters becomes
 			' "00012".
 			If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed Then
-                icd = icd.PadLeft(CInt(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArChars), "0"c)
+                CodArticulo = CodArticulo.PadLeft(CInt(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArChars), "0"c)
 			End If
 			Dim Unds As Decimal = 0
 			Dim Und As String = String.Empty
 			Dim vrt As String = Nothing
-			Dim l As String = String.Empty
-            Dim c As Date? = Nothing
+			Dim Lote As String = String.Empty
+            Dim Caducidad As Date? = Nothing
             ' Lot and expiry are taken from the raw entry before any lookup.
-            FENLEREN.Data.Validations.Validations.UnPackEan128(e.NewValue, l, c)
+            FENLEREN.Data.Validations.Validations.UnPackEan128(e.NewValue, Lote, Caducidad)
             ' The raw entry is tried as a barcode first. The padded code is read only when the
             ' barcode lookup returns False or finds no row.
-            If (TArticulos.ReadByBarcode(e.NewValue, Und, vrt, Unds) AndAlso TArticulos.Found) OrElse TArticulos.Read(icd) Then
+            If (TArticulos.ReadByBarcode(e.NewValue, Und, vrt, Unds) AndAlso TArticulos.Found) OrElse TArticulos.Read(CodArticulo) Then
                 ' Either call may return True without a matching row, so Found decides.
                 If Not TArticulos.Found Then
                     DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El Código de Artículo es un campo obligatorio."
@@ -48,9 +48,9 @@ Partial Public Class FrmAlbaranesVenta
                             ' Lot and expiry are overwritten when the article changes or the entry
                             ' carried a lot. Re-entering the same article without a lot keeps the
                             ' existing ones.
-                            If .Cells(ClArticulo).Value <> e.NewValue OrElse l <> String.Empty Then
-                                .Cells(ClLote).Value = l
-                                .Cells(ClCaducidad).Value = c
+                            If .Cells(ClArticulo).Value <> e.NewValue OrElse Lote <> String.Empty Then
+                                .Cells(ClLote).Value = Lote
+                                .Cells(ClCaducidad).Value = Caducidad
                             End If
 
                             ' During validation the cell still holds the old value. Row details
