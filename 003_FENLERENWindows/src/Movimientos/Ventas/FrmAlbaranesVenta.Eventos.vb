@@ -383,18 +383,18 @@ Namespace Movimientos.Ventas
                 If margenMinimo Is Nothing Then Exit Sub
 
                 Dim importe As Decimal = .Cells(ClImporte).Value
-                Dim coste As Decimal
                 Dim beneficio As Decimal
-                Dim margen As Decimal
+                Dim margenCoste As Decimal
+                Dim margenPvp As Decimal
 
                 ' Line cost is unit cost times units, so 4 units at cost 20 gives 80. The general
                 ' discount, prompt-payment discount and rappel are applied on top. Value.Value needs
                 ' each of those three fields to hold a value.
-                FENLEREN.Data.Math.Math.GetCostesLinea(.Cells(ClCoste).Value * .Cells(ClUds).Value, importe, coste, beneficio, margen, TxtDtoGral.Value.Value,
+                FENLEREN.Data.Math.Math.GetCostesLinea(.Cells(ClCoste).Value * .Cells(ClUds).Value, importe, beneficio, margenCoste, margenPvp, TxtDtoGral.Value.Value,
                                   TxtDtoPp.Value.Value,
                                   TxtRappel.Value.Value)
 
-                If margen < margenMinimo Then
+                If margenPvp < margenMinimo Then
 
                     Call MessageBox.Show(
                         String.Format(

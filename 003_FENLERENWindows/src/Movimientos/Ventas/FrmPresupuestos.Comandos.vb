@@ -37,14 +37,14 @@ Namespace Movimientos.Ventas
                 ' Cost is unit cost times units times the conversion factor for the row's unit of
                 ' measure. For example, cost 2, 10 units and factor 6 give 60.
                 Dim TotalCoste As Decimal = .Cells(ClCoste).Value * .Cells(ClUds).Value * Factor
-                Dim Descuentos As Decimal = 0
-                Dim Rappels As Decimal = 0
+                Dim Beneficio As Decimal = 0
+                Dim MargenCoste As Decimal = 0
                 Dim MargenNeto As Decimal
-                ' Descuentos, Rappels and MargenNeto start empty and MargenNeto is read right
+                ' Beneficio, MargenCoste and MargenNeto start empty and MargenNeto is read right
                 ' after, so this call must fill them. The header's general, prompt-payment and
                 ' rappel discounts all apply, and each must hold a value because .Value on an
                 ' empty Nullable throws.
-                GetCostesLinea(TotalCoste, Importe, Descuentos, Rappels, MargenNeto, _
+                GetCostesLinea(TotalCoste, Importe, Beneficio, MargenCoste, MargenNeto, _
                                Me.TxtDtoGral.Value.Value, Me.TxtDtoPp.Value.Value, Me.TxtRappel.Value.Value)
 
                 If MargenNeto < MargenMinimo Then
