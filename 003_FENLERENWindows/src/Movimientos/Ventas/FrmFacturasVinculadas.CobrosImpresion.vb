@@ -267,9 +267,9 @@ Partial Public Class FrmFacturasVinculadas
             If Not row.IsNewRow Then Lista.AddRow(CStr(row.Cells(ClArticulo).DataValue), String.Empty, String.Empty, 0D)
         Next
 
-        Dim Lista2 As Dictionary(Of String, Decimal) = TArticulos.GetPreciosBase(Lista)
+        Dim PreciosBase As Dictionary(Of String, Decimal) = TArticulos.GetPreciosBase(Lista)
         ' Nothing signals a database error, not an empty list.
-        If Lista2 Is Nothing Then
+        If PreciosBase Is Nothing Then
             Tools.Tools.ShowDbErrorMessage()
             Exit Sub
         End If
@@ -280,7 +280,7 @@ Partial Public Class FrmFacturasVinculadas
             Dim Art As String = CStr(row.Cells(ClArticulo).DataValue)
             ' Prices differing from the base price are painted red, and so are articles missing
             ' from the base-price result. Matching cells are left as they are.
-            If Lista2.ContainsKey(Art) AndAlso Lista2(Art) = row.Cells(ClPrecio).DataValue Then Continue For
+            If PreciosBase.ContainsKey(Art) AndAlso PreciosBase(Art) = row.Cells(ClPrecio).DataValue Then Continue For
             row.Cells(ClPrecio).Style.ForeColor = Color.Red
         Next
     End Sub

@@ -311,10 +311,10 @@ Partial Public Class FrmFacturasVinculadas
 
                     ' Unit net price, with 0 units giving 0 instead of dividing by zero. Net 100
                     ' over 4 units is 25; with cost 20, net margin is 20 and margin on PMP is 25.
-                    Dim importe As Object = If(.Item(ClUds).Value = 0, 0, .Item(ClNeto).Value / .Item(ClUds).Value)
+                    Dim precioNeto As Object = If(.Item(ClUds).Value = 0, 0, .Item(ClNeto).Value / .Item(ClUds).Value)
 
-                    .Item(ClMrgNeto).Value = If(importe = 0, 0, System.Math.Round((importe - .Item(ClCoste).Value) * 100 / importe, 2, MidpointRounding.AwayFromZero))
-                    .Item(ClMrgPmp).Value = If(.Item(ClCoste).Value = 0, 0, System.Math.Round((importe - .Item(ClCoste).Value) * 100 / .Item(ClCoste).Value, 2, MidpointRounding.AwayFromZero))
+                    .Item(ClMrgNeto).Value = If(precioNeto = 0, 0, System.Math.Round((precioNeto - .Item(ClCoste).Value) * 100 / precioNeto, 2, MidpointRounding.AwayFromZero))
+                    .Item(ClMrgPmp).Value = If(.Item(ClCoste).Value = 0, 0, System.Math.Round((precioNeto - .Item(ClCoste).Value) * 100 / .Item(ClCoste).Value, 2, MidpointRounding.AwayFromZero))
 
                 End If
 

@@ -136,9 +136,9 @@ Namespace Movimientos.Ventas
 
             ' ISNULL makes the sum 0 when no order is linked to this invoice. The schema name is
             ' inserted with String.Format, while the invoice ID goes in as a parameter.
-            Dim insert_sentence = String.Format("SELECT ISNULL(SUM(Liquido), 0) FROM {0}.PedidosCliente WHERE FacturaVinculada = @Factura", Preferences.CurrentSchema)
+            Dim select_sentence = String.Format("SELECT ISNULL(SUM(Liquido), 0) FROM {0}.PedidosCliente WHERE FacturaVinculada = @Factura", Preferences.CurrentSchema)
 
-            TxtPedVinculado.Value = Preferences.CurrentConection.ExecuteScalar(insert_sentence, New SqlClient.SqlParameter("@Factura", TFactVenta.ID))
+            TxtPedVinculado.Value = Preferences.CurrentConection.ExecuteScalar(select_sentence, New SqlClient.SqlParameter("@Factura", TFactVenta.ID))
 
             'Loading documents
             LoadDocuments()
@@ -469,10 +469,10 @@ Namespace Movimientos.Ventas
             ' ItemActivate can fire with nothing selected.
             If LstAlbaranes.SelectedIndices.Count = 0 Then Exit Sub
 
-            Dim pw As FrmAlbaranesVenta = CType(ShowForm(GetType(FrmAlbaranesVenta)), FrmAlbaranesVenta)
+            Dim frm As FrmAlbaranesVenta = CType(ShowForm(GetType(FrmAlbaranesVenta)), FrmAlbaranesVenta)
             ' Setting the number and then validating loads that delivery note in the opened form.
-            pw.IDTextBox.Text = LstAlbaranes.SelectedItems(0).Text
-            pw.IDTextBox.Validar()
+            frm.IDTextBox.Text = LstAlbaranes.SelectedItems(0).Text
+            frm.IDTextBox.Validar()
         End Sub
 
 #End Region
