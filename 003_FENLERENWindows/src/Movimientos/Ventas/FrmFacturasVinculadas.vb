@@ -42,7 +42,7 @@ Namespace Movimientos.Ventas
 #Region " Constructors "
 
         Public Sub New()
-            AvoidCallStack = False 'fix demand from user
+            AvoidCallStack = False
 
             ' Llamada necesaria para el Diseñador de Windows Forms.
             InitializeComponent()
