@@ -47,9 +47,9 @@ Partial Public Class FrmFacturasVenta
     Private Sub CmdPrintPayReceipt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdPrintPayReceipt.Click
         ' Only the first selected entry is used, and only collection entries print a receipt.
         If Me.LstPagos.SelectedIndices.Count = 0 Then Return
-        Dim ListPagos As Data.Movimientos.Tesoreria.ItemEntrega = LstPagos.SelectedItems(0)
-        If ListPagos.Tipo = Data.Movimientos.Tesoreria.ItemEntrega.TiposDePago.Cobro Then
-            Tesoreria.FrmEntregas.PrintPayReceipt(Nothing, ListPagos.ID)
+        Dim Pago As Data.Movimientos.Tesoreria.ItemEntrega = LstPagos.SelectedItems(0)
+        If Pago.Tipo = Data.Movimientos.Tesoreria.ItemEntrega.TiposDePago.Cobro Then
+            Tesoreria.FrmEntregas.PrintPayReceipt(Nothing, Pago.ID)
         End If
     End Sub
 #End Region
@@ -60,12 +60,12 @@ Partial Public Class FrmFacturasVenta
         ' The row is reloaded after deleting, which would discard unsaved edits, so those are
         ' settled first.
         If Not AskForSave(SaveReasons.SubDialog) Then Exit Sub
-        Dim LstPago As Data.Movimientos.Tesoreria.ItemEntrega = Me.LstPagos.SelectedItems(0)
+        Dim Pago As Data.Movimientos.Tesoreria.ItemEntrega = Me.LstPagos.SelectedItems(0)
         ' Only collection entries can be deleted here; other payment types are ignored without a
         ' message.
-        If LstPago.Tipo <> Data.Movimientos.Tesoreria.ItemEntrega.TiposDePago.Cobro Then Exit Sub
+        If Pago.Tipo <> Data.Movimientos.Tesoreria.ItemEntrega.TiposDePago.Cobro Then Exit Sub
         If MessageBox.Show("¿Está seguro de querer borrar el cobro seleccionado?", "¿Borar cobro?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then Exit Sub
-        If Not Me.TEntregas.Delete(LstPago.ID) Then
+        If Not Me.TEntregas.Delete(Pago.ID) Then
             MessageBox.Show("ERROR: No se ha podido borrar el anticipo seleccionado." & vbNewLine & Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg.Message, "ERROR Borrando el anticipo", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -217,16 +217,16 @@ Partial Public Class FrmFacturasVenta
     ''' </summary>
     Protected Friend Overridable Sub ColoreaPreciosVenta()
         If Data.GlobalCompoments.Preferences.CurrentEmpresa.ColoreaPreciosManuales Then
-            Dim LoL As New Data.SqlDataTypes.LinesOnScreen
+            Dim Lineas As New Data.SqlDataTypes.LinesOnScreen
             Dim dPreciosBase As System.Collections.Generic.Dictionary(Of String, Decimal)
             For Each Row As Pribeza.WinForms.DGVRow In DgvArticulos.Rows
                 If Not Row.IsNewRow Then
                     ' Only the article code is needed to look up base prices; the other fields are
                     ' left empty or zero.
-                    LoL.AddRow(Row.Cells(ClArticulo).DataValue, String.Empty, String.Empty, Decimal.Zero)
+                    Lineas.AddRow(Row.Cells(ClArticulo).DataValue, String.Empty, String.Empty, Decimal.Zero)
                 End If
             Next
-            dPreciosBase = TArticulos.GetPreciosBase(LoL)
+            dPreciosBase = TArticulos.GetPreciosBase(Lineas)
             ' Nothing means the lookup failed, so no cell is coloured.
             If dPreciosBase Is Nothing Then
                 Tools.Tools.ShowDbErrorMessage() : Exit Sub
