@@ -171,20 +171,20 @@ Public Class FrmFacturacionMultiple
         ' first number. Different numbers, no checks, or no previous invoice leave TxtNumero
         ' empty. Any check change overwrites what the user typed. Nothing marks "no row seen yet",
         ' which is different from an empty number.
-        Dim Ok As String = Nothing
+        Dim FacturaComun As String = Nothing
         For Each idx As Integer In LstAlbaranes.VirtualCheckedIndices
             Dim ultfac As String = String.Empty
             If Not IsDBNull(LstAlbaranes.GetVirtualValue(idx, "FacturaAnterior")) Then
                 ultfac = CStr(LstAlbaranes.GetVirtualValue(idx, "FacturaAnterior"))
             End If
-            If Ok Is Nothing Then
-                Ok = ultfac
-            ElseIf Ok <> ultfac Then
-                Ok = String.Empty
+            If FacturaComun Is Nothing Then
+                FacturaComun = ultfac
+            ElseIf FacturaComun <> ultfac Then
+                FacturaComun = String.Empty
                 Exit For
             End If
         Next idx
-        TxtNumero.Text = If(Ok, String.Empty)
+        TxtNumero.Text = If(FacturaComun, String.Empty)
     End Sub
 
     Private Sub RbgTipoGrupo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RbgTipoGrupo.SelectedIndexChanged
