@@ -292,12 +292,12 @@ Partial Public Class FrmPasaPedidoVenta
             ' This is the unit-of-measure conversion factor, not a cost. For example, a cost of
             ' 2.5 per base unit, 4 units served and a factor of 12 give a real cost of 2.5 × 4 ×
             ' 12 = 120.
-            Dim Coste_Uni As Decimal = Data.Cache.Cache.Articulos.FactorConversion(
+            Dim Factor As Decimal = Data.Cache.Cache.Articulos.FactorConversion(
                 row.Cells(CldArticulo.ColumnIndex).Value,
                 row.Cells(ClUdMedida.ColumnIndex).DataValue)
 
-            Dim Coste_Sinimp As Decimal = row.Cells(CldImporte.ColumnIndex).Value
-            Dim Coste_Real As Decimal = row.Cells(CldCoste.ColumnIndex).Value * row.Cells(CldUdsServir.ColumnIndex).Value * Coste_Uni
+            Dim Importe_Sinimp As Decimal = row.Cells(CldImporte.ColumnIndex).Value
+            Dim Coste_Real As Decimal = row.Cells(CldCoste.ColumnIndex).Value * row.Cells(CldUdsServir.ColumnIndex).Value * Factor
 
             Dim DtoGen As Decimal = 0
             Dim Rappel As Decimal = 0
@@ -313,7 +313,7 @@ Partial Public Class FrmPasaPedidoVenta
 
             Dim Margen_Bruto As Decimal
 
-            GetCosteslinea(Coste_Real, Coste_Sinimp, Nothing, Nothing, Margen_Bruto, {DtoGen, DtoPP, Rappel})
+            GetCosteslinea(Coste_Real, Importe_Sinimp, Nothing, Nothing, Margen_Bruto, {DtoGen, DtoPP, Rappel})
 
             ' Cancelling keeps the user on the row until the amounts meet the article's minimum
             ' margin.

@@ -218,16 +218,16 @@ Partial Public Class FrmPasaPedidoVenta
                     Movida = True
 
                     'Busco lugar para añadir la unidad a servir
-                    Dim I As Decimal = 0
+                    Dim UdsFila As Decimal = 0
 
                     ' Takes what fits in this row and carries the rest to the next matching row.
                     ' Example: pending 5, to serve 2, scan of 10 puts 3 here and carries 7.
                     If (DgvArticulos.Rows(0).Cells(CldUdsPendiente.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value) < Cantidad And
                         (Lote <> DgvArticulos.Rows(0).Cells(ClLote.ColumnIndex).Value Or DgvArticulos.Rows(0).Cells(ClLote.ColumnIndex).Value = String.Empty) Then
-                        I += (DgvArticulos.Rows(0).Cells(CldUdsPendiente.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value)
-                        Cantidad -= I
+                        UdsFila += (DgvArticulos.Rows(0).Cells(CldUdsPendiente.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value)
+                        Cantidad -= UdsFila
                     Else
-                        I += Cantidad
+                        UdsFila += Cantidad
                         Cantidad = 0
                     End If
 
@@ -238,9 +238,9 @@ Partial Public Class FrmPasaPedidoVenta
                     If Lote <> String.Empty AndAlso DgvArticulos.Rows(0).Cells(ClLote.ColumnIndex).Value <> Lote Then
                         If DgvArticulos.Rows(0).Cells(CldUdsPendiente.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value > 0 Then
                             DgvArticulos.Rows.Insert(1, DgvArticulos.Rows(0).Clone)
-                            DgvArticulos.Rows(0).Cells(CldUdsPedido.ColumnIndex).Value = DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value + I
+                            DgvArticulos.Rows(0).Cells(CldUdsPedido.ColumnIndex).Value = DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value + UdsFila
                             DgvArticulos.Rows(0).Cells(CldUdsPendiente.ColumnIndex).Value = DgvArticulos.Rows(0).Cells(CldUdsPedido.ColumnIndex).Value - DgvArticulos.Rows(0).Cells(CldUdsServido.ColumnIndex).Value
-                            DgvArticulos.Rows(1).Cells(CldUdsPedido.ColumnIndex).Value -= DgvArticulos.Rows(1).Cells(CldUdsServir.ColumnIndex).Value + I
+                            DgvArticulos.Rows(1).Cells(CldUdsPedido.ColumnIndex).Value -= DgvArticulos.Rows(1).Cells(CldUdsServir.ColumnIndex).Value + UdsFila
                             DgvArticulos.Rows(1).Cells(CldUdsServir.ColumnIndex).Value = 0
                             DgvArticulos.Rows(1).Cells(CldUdsServido.ColumnIndex).Value = 0
                             DgvArticulos.Rows(1).Cells(CldUdsPendiente.ColumnIndex).Value = DgvArticulos.Rows(1).Cells(CldUdsPedido.ColumnIndex).Value - DgvArticulos.Rows(1).Cells(CldUdsServido.ColumnIndex).Value
@@ -248,7 +248,7 @@ Partial Public Class FrmPasaPedidoVenta
                         DgvArticulos.Rows(0).Cells(ClLote.ColumnIndex).Value = Lote
                     End If
 
-                    DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value += I
+                    DgvArticulos.Rows(0).Cells(CldUdsServir.ColumnIndex).Value += UdsFila
                 End If
             Next
 

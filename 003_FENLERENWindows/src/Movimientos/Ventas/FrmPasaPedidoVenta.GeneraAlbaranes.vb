@@ -295,13 +295,13 @@ Partial Public Class FrmPasaPedidoVenta
                             ' (IConn, String, Boolean). If that signature changes, GetMethod
                             ' returns Nothing and the Invoke below throws a
                             ' NullReferenceException.
-                            Dim FD As Reflection.MethodInfo = field.GetType.GetMethod(
+                            Dim MetodoParametro As Reflection.MethodInfo = field.GetType.GetMethod(
                                       "ToDbParameter",
                                       Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing,
                                       {GetType(IConn), GetType(String), GetType(Boolean)},
                                       Nothing)
                             BatchActionParameters.Add(
-                               CType(FD.Invoke(field, {
+                               CType(MetodoParametro.Invoke(field, {
                                                NewLineaAlbaran.ICONN,
                                                "@Param" & BatchActionParameters.Count.ToString,
                                                True
