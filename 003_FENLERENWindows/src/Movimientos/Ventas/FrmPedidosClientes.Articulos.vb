@@ -174,9 +174,9 @@ Partial Public Class FrmPedidosClientes
                     ' Unit net price is line net divided by units, and is zero when there are no
                     ' units. For example, neto 120 over 10 units gives 12. With a cost of 9,
                     ' MrgNeto = 3*100/12 = 25.00 and MrgPmp = 3*100/9 = 33.33.
-                    Dim cantidad = If(.Item(clUds).Value = 0, 0, .Item(clNeto).Value / .Item(clUds).Value)
-                    .Item(clMrgNeto).Value = If(cantidad = 0, 0, System.Math.Round((cantidad - .Item(clCoste).Value) * 100 / cantidad, 2, MidpointRounding.AwayFromZero))
-                    .Item(clMrgPmp).Value = If(.Item(clCoste).Value = 0, 0, System.Math.Round((cantidad - .Item(clCoste).Value) * 100 / .Item(clCoste).Value, 2, MidpointRounding.AwayFromZero))
+                    Dim precioNeto = If(.Item(clUds).Value = 0, 0, .Item(clNeto).Value / .Item(clUds).Value)
+                    .Item(clMrgNeto).Value = If(precioNeto = 0, 0, System.Math.Round((precioNeto - .Item(clCoste).Value) * 100 / precioNeto, 2, MidpointRounding.AwayFromZero))
+                    .Item(clMrgPmp).Value = If(.Item(clCoste).Value = 0, 0, System.Math.Round((precioNeto - .Item(clCoste).Value) * 100 / .Item(clCoste).Value, 2, MidpointRounding.AwayFromZero))
                 End If
             End If
             If e.ColumnIndex.IsOneOf({clArticulo.ColumnIndex, clAlmacen.ColumnIndex, clVariante.ColumnIndex}) Then

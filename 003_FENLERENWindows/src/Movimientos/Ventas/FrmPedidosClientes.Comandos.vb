@@ -102,10 +102,10 @@ Namespace Movimientos.Ventas
 
         Private Sub CmdSendMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSendMail.ButtonClick
             If AskForSave(SaveReasons.SendEMail) Then
-                Using l As New FENLEREN.Windows.CommonDialogs.DlgSelectEMail
+                Using Dlg As New FENLEREN.Windows.CommonDialogs.DlgSelectEMail
                     ' Candidate addresses are offered with the branch e-mail first, then the
                     ' customer e-mail. A result of Nothing means the dialog was cancelled.
-                    Dim lRecipients As Pribeza.IO.MAPI.Recipient() = l.ShowClientes(TClientes.ID, TDelegaciones.ID, New String() {TDelegaciones.Email, TClientes.Email})
+                    Dim lRecipients As Pribeza.IO.MAPI.Recipient() = Dlg.ShowClientes(TClientes.ID, TDelegaciones.ID, New String() {TDelegaciones.Email, TClientes.Email})
                     If Not lRecipients Is Nothing Then
                         PrintHelper.SendByEmail(TPedCli.ID, CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, lRecipients)
                     End If
@@ -116,8 +116,8 @@ Namespace Movimientos.Ventas
         Private Sub CmdSendMail_DropDownItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles CmdSendMail.DropDownItemClicked
             CmdSendMail.DropDown.Close()
             If AskForSave(SaveReasons.SendEMail) Then
-                Using l As New FENLEREN.Windows.CommonDialogs.DlgSelectEMail
-                    Dim lRecipients As Pribeza.IO.MAPI.Recipient() = l.ShowClientes(TClientes.ID, TDelegaciones.ID, New String() {TDelegaciones.Email, TClientes.Email})
+                Using Dlg As New FENLEREN.Windows.CommonDialogs.DlgSelectEMail
+                    Dim lRecipients As Pribeza.IO.MAPI.Recipient() = Dlg.ShowClientes(TClientes.ID, TDelegaciones.ID, New String() {TDelegaciones.Email, TClientes.Email})
                     If Not lRecipients Is Nothing Then
                         PrintHelper.SendByEmail(TPedCli.ID, CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, CachePlantillas.GetPlantilla(e.ClickedItem.Tag), lRecipients)
                     End If
@@ -258,8 +258,8 @@ Namespace Movimientos.Ventas
             If Not TPedCli.Found Then
                 MessageBox.Show("Debe seleccionar un pedido que ya esté terminado.", "Pedido no válido", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
-                Using l As New Movimientos.CommonDialogs.DlgRelacionesPedido(TPedCli.ID, CommonDialogs.DlgRelacionesPedido.TipoRelacion.Ventas)
-                    l.ShowDialog()
+                Using Dlg As New Movimientos.CommonDialogs.DlgRelacionesPedido(TPedCli.ID, CommonDialogs.DlgRelacionesPedido.TipoRelacion.Ventas)
+                    Dlg.ShowDialog()
                 End Using
             End If
         End Sub

@@ -72,9 +72,9 @@ Partial Public Class FrmPedidosClientes
                 ' All payment lines of this collection are written in one transaction, so they are
                 ' committed together or not at all.
                 Using tranBE As System.Data.Common.DbTransaction = GlobalCompoments.Preferences.CurrentConection.NewTransaction
-                    Using TAL As New Data.Movimientos.Almacen.PedidosCliente
-                        If Not TAL.Read(TPedCli.ID, tranBE) Then Throw TAL.ICONN.LastErrorMsg
-                        If Not TAL.Found Then
+                    Using Pedido As New Data.Movimientos.Almacen.PedidosCliente
+                        If Not Pedido.Read(TPedCli.ID, tranBE) Then Throw Pedido.ICONN.LastErrorMsg
+                        If Not Pedido.Found Then
                             tranBE.Rollback()
                             MessageBox.Show("No se ha podido leer el Pedido solicitado", "Error de lectura", MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Return False
@@ -83,7 +83,7 @@ Partial Public Class FrmPedidosClientes
                         ' RowVersion is the one captured when the form loaded the order. If
                         ' another user saved it since then, the collection is abandoned rather
                         ' than attaching payments to a changed order.
-                        If Not TAL.VersionEqual(TPedCli.RowVersion) Then
+                        If Not Pedido.VersionEqual(TPedCli.RowVersion) Then
                             tranBE.Rollback()
                             MessageBox.Show("El pedido ha sido modificado mientras rellenaba los datos del cobro." & ControlChars.CrLf & _
                                             "Vuelva a cargar el pedido e intente la operación de nuevo.", _
@@ -103,12 +103,12 @@ Partial Public Class FrmPedidosClientes
                             TEntregas.Fecha = dlg.TxtFecha.DateValue.Value
                             TEntregas.Caja = dlg.TxtCaja.Text
                             TEntregas.Vendedor = dlg.TxtVendedor.Text
-                            TEntregas.Cliente = TAL.Cliente
+                            TEntregas.Cliente = Pedido.Cliente
                             TEntregas.Importe = info.Importe
                             TEntregas.TipoPago = info.TipoPago
 
                             ' Se asocia el pago al pedido pasado como referencia
-                            If Not TEntregas.UpdateWithPedido(TAL.ID, tranBE) Then
+                            If Not TEntregas.UpdateWithPedido(Pedido.ID, tranBE) Then
                                 Tools.Tools.ShowDbErrorMessage(TEntregas.ICONN.LastErrorMsg)
                                 Return False
                             End If
