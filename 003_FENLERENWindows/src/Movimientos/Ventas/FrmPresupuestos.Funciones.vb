@@ -40,15 +40,15 @@ Partial Public Class FrmPresupuestos
 
         Dim Udsenvase As Decimal = 0.0
 
-        Dim Unidades As String = String.Empty
+        Dim UndMedida As String = String.Empty
         Dim Variante As String = Nothing
 
         UnPackEan128(e.NewValue, String.Empty, Nothing)
 
         ' The raw typed value is tried as a barcode first, and only then the padded code.
-        ' Unidades, Variante and Udsenvase start empty, Nothing and zero; if they stay that way,
+        ' UndMedida, Variante and Udsenvase start empty, Nothing and zero; if they stay that way,
         ' the row takes the article's sale unit and keeps its variant.
-        If TArticulos.ReadByBarcode(e.NewValue, Unidades, Variante, Udsenvase) OrElse (TArticulos.Read(Articulo)) Then
+        If TArticulos.ReadByBarcode(e.NewValue, UndMedida, Variante, Udsenvase) OrElse (TArticulos.Read(Articulo)) Then
 
             If Not TArticulos.Found Then
                 DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El Código de Artículo es un campo obligatorio."
@@ -84,7 +84,7 @@ Partial Public Class FrmPresupuestos
                                 .Cells(ClNombreAlmacen).DataValue = TxtAlmacenNombre.Text
                             End If
 
-                            .Cells(ClUndMedida).DataValue = If(String.IsNullOrEmpty(Unidades), TArticulos.UndMedidaVenta, Unidades)
+                            .Cells(ClUndMedida).DataValue = If(String.IsNullOrEmpty(UndMedida), TArticulos.UndMedidaVenta, UndMedida)
                             ' Quantity is overwritten with Udsenvase, which starts at zero, so a
                             ' plain article code resets the line quantity to 0.
                             .Cells(ClUds).Value = Udsenvase

@@ -402,8 +402,8 @@ Namespace Movimientos.Ventas
                     ' AvoidCallStack is set only while the cells are rewritten and is lowered
                     ' before the cost query.
                     AvoidCallStack = True
-                    For DgvRow As Integer = 0 To DgvArticulos.Rows.Count - 1
-                        Dim row As Pribeza.WinForms.DGVRow = DgvArticulos.Rows(DgvRow)
+                    For nLinea As Integer = 0 To DgvArticulos.Rows.Count - 1
+                        Dim row As Pribeza.WinForms.DGVRow = DgvArticulos.Rows(nLinea)
                         If Not row.IsNewRow Then
                             row.Cells(AlmacenColumnIndex).Value = TAlmacenes.ID
                             row.Cells(NombreAlmacenColumnIndex).Value = TAlmacenes.Nombre
@@ -411,7 +411,7 @@ Namespace Movimientos.Ventas
                             ' The grid row index goes in as the sort index. The reader below uses
                             ' SortIndex to put each PMP back on its row, so rows must not be
                             ' added, removed or reordered between the two steps.
-                            ld.AddRow(row.Cells(ArticuloColumnIndex).Value, TAlmacenes.ID, row.Cells(UndMedidaColumnIndex).DataValue, row.Cells(VarianteColumnIndex).Value, DgvRow)
+                            ld.AddRow(row.Cells(ArticuloColumnIndex).Value, TAlmacenes.ID, row.Cells(UndMedidaColumnIndex).DataValue, row.Cells(VarianteColumnIndex).Value, nLinea)
                         End If
                     Next
 
