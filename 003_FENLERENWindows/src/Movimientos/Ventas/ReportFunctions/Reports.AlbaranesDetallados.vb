@@ -38,43 +38,43 @@ Namespace Movimientos.Ventas.ReportFunctions
 
             ' Vendedores is nested under AlbaranesVenta because the seller is read from the note
             ' header (AV.Vendedor), not from the line. AV must be joined for V to resolve.
-            Dim susRelation As New SearchRelation(Preferences.CurrentSchema, "Vendedores", "Vendedor", "ID", RelationType.LeftJoin, "V")
+            Dim RelVendedores As New SearchRelation(Preferences.CurrentSchema, "Vendedores", "Vendedor", "ID", RelationType.LeftJoin, "V")
 
-            rd.AddRelation(Preferences.CurrentSchema, "AlbaranesVenta", "Albaran", "ID", RelationType.LeftJoin, "AV", susRelation)
+            rd.AddRelation(Preferences.CurrentSchema, "AlbaranesVenta", "Albaran", "ID", RelationType.LeftJoin, "AV", RelVendedores)
             rd.AddRelation(Preferences.CurrentSchema, "UnidMedidas", "UndMedida", "ID", RelationType.LeftJoin, "UM")
             rd.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.LeftJoin, "A")
             ' Variants are matched on both article and variant, not on the variant alone.
             rd.AddRelation(Preferences.CurrentSchema, "Variantes", {"Articulo", "Variante"}, {"Articulo", "ID"}, RelationType.LeftJoin, "VA")
 
-            Dim susVendedores As New Vendedores
-            Dim susClientes As New Clientes
-            Dim susAlmacenes As New Almacenes
-            Dim susAlbaranesVenta As New AlbaranesVenta
-            Dim susArticulos As New Articulos
-            Dim susFamilias As New Familias
-            Dim susSubFamilias As New SubFamilias
+            Dim TVendedores As New Vendedores
+            Dim TClientes As New Clientes
+            Dim TAlmacenes As New Almacenes
+            Dim TAlbaranes As New AlbaranesVenta
+            Dim TArticulos As New Articulos
+            Dim TFamilias As New Familias
+            Dim TSubFamilias As New SubFamilias
 
             'Filters
             rd.AddDatePickerFilter("Desde Fecha", SearchCondition.GreaterThanEqual, "AV.Fecha")
             rd.AddDatePickerFilter("Hasta Fecha", SearchCondition.LessThanEqual, "AV.Fecha")
-            rd.AddTextFilter("Desde Nº Albaran", SearchCondition.GreaterThanEqual, True, 10, "AV.ID").RelatedTable = susAlbaranesVenta
-            rd.AddTextFilter("Hasta Nº Albaran", SearchCondition.LessThanEqual, True, 10, "AV.ID").RelatedTable = susAlbaranesVenta
-            rd.AddTextFilter("Desde Vendedor", SearchCondition.GreaterThanEqual, True, 3, "AV.Vendedor").RelatedTable = susVendedores
-            rd.AddTextFilter("Hasta Vendedor", SearchCondition.LessThanEqual, True, 3, "AV.Vendedor").RelatedTable = susVendedores
-            rd.AddTextFilter("Desde Cliente", SearchCondition.GreaterThanEqual, True, 6, "Cliente").RelatedTable = susClientes
-            rd.AddTextFilter("Hasta Cliente", SearchCondition.LessThanEqual, True, 6, "Cliente").RelatedTable = susClientes
+            rd.AddTextFilter("Desde Nº Albaran", SearchCondition.GreaterThanEqual, True, 10, "AV.ID").RelatedTable = TAlbaranes
+            rd.AddTextFilter("Hasta Nº Albaran", SearchCondition.LessThanEqual, True, 10, "AV.ID").RelatedTable = TAlbaranes
+            rd.AddTextFilter("Desde Vendedor", SearchCondition.GreaterThanEqual, True, 3, "AV.Vendedor").RelatedTable = TVendedores
+            rd.AddTextFilter("Hasta Vendedor", SearchCondition.LessThanEqual, True, 3, "AV.Vendedor").RelatedTable = TVendedores
+            rd.AddTextFilter("Desde Cliente", SearchCondition.GreaterThanEqual, True, 6, "Cliente").RelatedTable = TClientes
+            rd.AddTextFilter("Hasta Cliente", SearchCondition.LessThanEqual, True, 6, "Cliente").RelatedTable = TClientes
             ' Several customers can be excluded in one entry by separating them with &.
-            rd.AddTextFilter("Exluir Clientes (Separar con &)", SearchCondition.NotStartOfExcludeListOfAnds, "AV.Cliente").RelatedTable = susClientes
-            rd.AddTextFilter("Desde Almacen", SearchCondition.GreaterThanEqual, True, 2, "L.Almacen").RelatedTable = susAlmacenes
-            rd.AddTextFilter("Hasta Almacen", SearchCondition.LessThanEqual, True, 2, "L.Almacen").RelatedTable = susAlmacenes
+            rd.AddTextFilter("Exluir Clientes (Separar con &)", SearchCondition.NotStartOfExcludeListOfAnds, "AV.Cliente").RelatedTable = TClientes
+            rd.AddTextFilter("Desde Almacen", SearchCondition.GreaterThanEqual, True, 2, "L.Almacen").RelatedTable = TAlmacenes
+            rd.AddTextFilter("Hasta Almacen", SearchCondition.LessThanEqual, True, 2, "L.Almacen").RelatedTable = TAlmacenes
             ' The width and fixed flag for article codes come from the company settings rather
             ' than a constant, so they follow each company's code length.
-            rd.AddTextFilter("Desde Articulo", SearchCondition.GreaterThanEqual, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "Articulo").RelatedTable = susArticulos
-            rd.AddTextFilter("Hasta Articulo", SearchCondition.LessThanEqual, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "Articulo").RelatedTable = susArticulos
-            rd.AddTextFilter("Desde Familia", SearchCondition.GreaterThanEqual, True, 6, "Familia").RelatedTable = susFamilias
-            rd.AddTextFilter("Hasta Familia", SearchCondition.LessThanEqual, True, 6, "Familia").RelatedTable = susFamilias
-            rd.AddTextFilter("Desde SubFamilia", SearchCondition.GreaterThanEqual, True, 6, "SubFamilia").RelatedTable = susSubFamilias
-            rd.AddTextFilter("Hasta SubFamilia", SearchCondition.LessThanEqual, True, 6, "SubFamilia").RelatedTable = susSubFamilias
+            rd.AddTextFilter("Desde Articulo", SearchCondition.GreaterThanEqual, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "Articulo").RelatedTable = TArticulos
+            rd.AddTextFilter("Hasta Articulo", SearchCondition.LessThanEqual, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "Articulo").RelatedTable = TArticulos
+            rd.AddTextFilter("Desde Familia", SearchCondition.GreaterThanEqual, True, 6, "Familia").RelatedTable = TFamilias
+            rd.AddTextFilter("Hasta Familia", SearchCondition.LessThanEqual, True, 6, "Familia").RelatedTable = TFamilias
+            rd.AddTextFilter("Desde SubFamilia", SearchCondition.GreaterThanEqual, True, 6, "SubFamilia").RelatedTable = TSubFamilias
+            rd.AddTextFilter("Hasta SubFamilia", SearchCondition.LessThanEqual, True, 6, "SubFamilia").RelatedTable = TSubFamilias
 
             ' A delivery note counts as invoiced when AV.Factura is not NULL. CanDelete lets the
             ' user clear the choice and list both kinds.
@@ -167,43 +167,43 @@ Namespace Movimientos.Ventas.ReportFunctions
             ' Together with the CB.Numero = 1 filter, this joins at most one barcode per line.
             ' Without the filter, a product with several barcodes would repeat the line and
             ' inflate units, net and weight.
-            Dim susCodBarras = rd.AddRelation(String.Empty, $"(SELECT *, ROW_NUMBER() OVER(PARTITION BY Articulo, Variante, UdMedida ORDER BY SortIndex ASC) AS Numero FROM {Preferences.CurrentSchema}.CodBarras)", RelationType.LeftJoin, "CB")
-            susCodBarras.IsSubQuery = True
-            susCodBarras.ManualFilter = "CB.Numero = 1"
+            Dim RelCodBarras = rd.AddRelation(String.Empty, $"(SELECT *, ROW_NUMBER() OVER(PARTITION BY Articulo, Variante, UdMedida ORDER BY SortIndex ASC) AS Numero FROM {Preferences.CurrentSchema}.CodBarras)", RelationType.LeftJoin, "CB")
+            RelCodBarras.IsSubQuery = True
+            RelCodBarras.ManualFilter = "CB.Numero = 1"
             ' The left and right field lists are paired by position, so entries must be added to
             ' both lists in the same order.
-            susCodBarras.LeftFields.Add(New SearchRelationField("Articulo"))
-            susCodBarras.RightFields.Add(New SearchRelationField("Articulo"))
+            RelCodBarras.LeftFields.Add(New SearchRelationField("Articulo"))
+            RelCodBarras.RightFields.Add(New SearchRelationField("Articulo"))
             ' Missing variants are compared as empty strings, because in SQL NULL never equals
             ' NULL. Without this, a line without a variant would never find its barcode.
-            susCodBarras.LeftFields.Add(New SearchRelationField("ISNULL(CB.Variante, '')", True))
-            susCodBarras.RightFields.Add(New SearchRelationField("ISNULL(L.Variante, '')", True))
-            susCodBarras.LeftFields.Add(New SearchRelationField("UndMedida"))
-            susCodBarras.RightFields.Add(New SearchRelationField("UdMedida"))
+            RelCodBarras.LeftFields.Add(New SearchRelationField("ISNULL(CB.Variante, '')", True))
+            RelCodBarras.RightFields.Add(New SearchRelationField("ISNULL(L.Variante, '')", True))
+            RelCodBarras.LeftFields.Add(New SearchRelationField("UndMedida"))
+            RelCodBarras.RightFields.Add(New SearchRelationField("UdMedida"))
 
-            Dim susVendedores As New Vendedores
-            Dim susClientes As New Clientes
-            Dim susAlmacenes As New Almacenes
-            Dim susAlbaranesVenta As New AlbaranesVenta
-            Dim susArticulos As New Articulos
-            Dim susFamilias As New Familias
+            Dim TVendedores As New Vendedores
+            Dim TClientes As New Clientes
+            Dim TAlmacenes As New Almacenes
+            Dim TAlbaranes As New AlbaranesVenta
+            Dim TArticulos As New Articulos
+            Dim TFamilias As New Familias
 
             'Filters
             rd.AddDatePickerFilter("Desde Fecha", SearchCondition.GreaterThanEqual, "AV.Fecha")
             rd.AddDatePickerFilter("Hasta Fecha", SearchCondition.LessThanEqual, "AV.Fecha")
-            rd.AddTextFilter("Desde Nº Albaran", SearchCondition.GreaterThanEqual, True, 10, "AV.ID").RelatedTable = susAlbaranesVenta
-            rd.AddTextFilter("Hasta Nº Albaran", SearchCondition.LessThanEqual, True, 10, "AV.ID").RelatedTable = susAlbaranesVenta
-            rd.AddTextFilter("Desde Vendedor", SearchCondition.GreaterThanEqual, True, 3, "Vendedor").RelatedTable = susVendedores
-            rd.AddTextFilter("Hasta Vendedor", SearchCondition.LessThanEqual, True, 3, "Vendedor").RelatedTable = susVendedores
-            rd.AddTextFilter("Desde Cliente", SearchCondition.GreaterThanEqual, True, 6, "Cliente").RelatedTable = susClientes
-            rd.AddTextFilter("Hasta Cliente", SearchCondition.LessThanEqual, True, 6, "Cliente").RelatedTable = susClientes
-            rd.AddTextFilter("Exluir Clientes (Separar con &)", SearchCondition.NotStartOfExcludeListOfAnds, "AV.Cliente").RelatedTable = susClientes
-            rd.AddTextFilter("Desde Almacen", SearchCondition.GreaterThanEqual, True, 2, "L.Almacen").RelatedTable = susAlmacenes
-            rd.AddTextFilter("Hasta Almacen", SearchCondition.LessThanEqual, True, 2, "L.Almacen").RelatedTable = susAlmacenes
-            rd.AddTextFilter("Desde Articulo", SearchCondition.GreaterThanEqual, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "Articulo").RelatedTable = susArticulos
-            rd.AddTextFilter("Hasta Articulo", SearchCondition.LessThanEqual, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "Articulo").RelatedTable = susArticulos
-            rd.AddTextFilter("Desde Familia", SearchCondition.GreaterThanEqual, True, 6, "Familia").RelatedTable = susFamilias
-            rd.AddTextFilter("Hasta Familia", SearchCondition.LessThanEqual, True, 6, "Familia").RelatedTable = susFamilias
+            rd.AddTextFilter("Desde Nº Albaran", SearchCondition.GreaterThanEqual, True, 10, "AV.ID").RelatedTable = TAlbaranes
+            rd.AddTextFilter("Hasta Nº Albaran", SearchCondition.LessThanEqual, True, 10, "AV.ID").RelatedTable = TAlbaranes
+            rd.AddTextFilter("Desde Vendedor", SearchCondition.GreaterThanEqual, True, 3, "Vendedor").RelatedTable = TVendedores
+            rd.AddTextFilter("Hasta Vendedor", SearchCondition.LessThanEqual, True, 3, "Vendedor").RelatedTable = TVendedores
+            rd.AddTextFilter("Desde Cliente", SearchCondition.GreaterThanEqual, True, 6, "Cliente").RelatedTable = TClientes
+            rd.AddTextFilter("Hasta Cliente", SearchCondition.LessThanEqual, True, 6, "Cliente").RelatedTable = TClientes
+            rd.AddTextFilter("Exluir Clientes (Separar con &)", SearchCondition.NotStartOfExcludeListOfAnds, "AV.Cliente").RelatedTable = TClientes
+            rd.AddTextFilter("Desde Almacen", SearchCondition.GreaterThanEqual, True, 2, "L.Almacen").RelatedTable = TAlmacenes
+            rd.AddTextFilter("Hasta Almacen", SearchCondition.LessThanEqual, True, 2, "L.Almacen").RelatedTable = TAlmacenes
+            rd.AddTextFilter("Desde Articulo", SearchCondition.GreaterThanEqual, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "Articulo").RelatedTable = TArticulos
+            rd.AddTextFilter("Hasta Articulo", SearchCondition.LessThanEqual, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "Articulo").RelatedTable = TArticulos
+            rd.AddTextFilter("Desde Familia", SearchCondition.GreaterThanEqual, True, 6, "Familia").RelatedTable = TFamilias
+            rd.AddTextFilter("Hasta Familia", SearchCondition.LessThanEqual, True, 6, "Familia").RelatedTable = TFamilias
 
             With rd.AddComboBoxFilter("¿Facturado?", SearchCondition.CollectionAnds, {New WinForms.ExtendedComboItem("Si", "Not NULL"), New WinForms.ExtendedComboItem("No", "NULL")}, "AV.Factura")
                 .ResultType = WinForms.DbContentType.FechaHora
@@ -292,12 +292,12 @@ Namespace Movimientos.Ventas.ReportFunctions
             ' literal early.
             rd.AddOuterApply($"SELECT DecVenta, DecUds FROM Main.Empresas WHERE ID = '{Replace(Preferences.CurrentEmpresa.ID, "'", "''")}'", "X")
 
-            Dim susVendedores As New Vendedores
-            Dim susClientes As New Clientes
-            Dim susAlmacenes As New Almacenes
-            Dim susAlbaranesVenta As New AlbaranesVenta
-            Dim susArticulos As New Articulos
-            Dim susFamilias As New Familias
+            Dim TVendedores As New Vendedores
+            Dim TClientes As New Clientes
+            Dim TAlmacenes As New Almacenes
+            Dim TAlbaranes As New AlbaranesVenta
+            Dim TArticulos As New Articulos
+            Dim TFamilias As New Familias
 
             'Filters
             rd.AddDatePickerFilter("Desde Fecha", SearchCondition.GreaterThanEqual, "AV.Fecha")
@@ -318,19 +318,19 @@ Namespace Movimientos.Ventas.ReportFunctions
                 .Decimals = 2
             End With
 
-            rd.AddTextFilter("Desde Nº Albaran", SearchCondition.GreaterThanEqual, True, 10, "AV.ID").RelatedTable = susAlbaranesVenta
-            rd.AddTextFilter("Hasta Nº Albaran", SearchCondition.LessThanEqual, True, 10, "AV.ID").RelatedTable = susAlbaranesVenta
-            rd.AddTextFilter("Desde Vendedor", SearchCondition.GreaterThanEqual, True, 3, "AV.Vendedor").RelatedTable = susVendedores
-            rd.AddTextFilter("Hasta Vendedor", SearchCondition.LessThanEqual, True, 3, "AV.Vendedor").RelatedTable = susVendedores
-            rd.AddTextFilter("Desde Cliente", SearchCondition.GreaterThanEqual, True, 6, "AV.Cliente").RelatedTable = susClientes
-            rd.AddTextFilter("Hasta Cliente", SearchCondition.LessThanEqual, True, 6, "AV.Cliente").RelatedTable = susClientes
-            rd.AddTextFilter("Exluir Clientes (Separar con &)", SearchCondition.NotStartOfExcludeListOfAnds, "AV.Cliente").RelatedTable = susClientes
-            rd.AddTextFilter("Desde Almacen", SearchCondition.GreaterThanEqual, True, 2, "L.Almacen").RelatedTable = susAlmacenes
-            rd.AddTextFilter("Hasta Almacen", SearchCondition.LessThanEqual, True, 2, "L.Almacen").RelatedTable = susAlmacenes
-            rd.AddTextFilter("Desde Articulo", SearchCondition.GreaterThanEqual, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.Articulo").RelatedTable = susArticulos
-            rd.AddTextFilter("Hasta Articulo", SearchCondition.LessThanEqual, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.Articulo").RelatedTable = susArticulos
-            rd.AddTextFilter("Desde Familia", SearchCondition.GreaterThanEqual, True, 6, "A.Familia").RelatedTable = susFamilias
-            rd.AddTextFilter("Hasta Familia", SearchCondition.LessThanEqual, True, 6, "A.Familia").RelatedTable = susFamilias
+            rd.AddTextFilter("Desde Nº Albaran", SearchCondition.GreaterThanEqual, True, 10, "AV.ID").RelatedTable = TAlbaranes
+            rd.AddTextFilter("Hasta Nº Albaran", SearchCondition.LessThanEqual, True, 10, "AV.ID").RelatedTable = TAlbaranes
+            rd.AddTextFilter("Desde Vendedor", SearchCondition.GreaterThanEqual, True, 3, "AV.Vendedor").RelatedTable = TVendedores
+            rd.AddTextFilter("Hasta Vendedor", SearchCondition.LessThanEqual, True, 3, "AV.Vendedor").RelatedTable = TVendedores
+            rd.AddTextFilter("Desde Cliente", SearchCondition.GreaterThanEqual, True, 6, "AV.Cliente").RelatedTable = TClientes
+            rd.AddTextFilter("Hasta Cliente", SearchCondition.LessThanEqual, True, 6, "AV.Cliente").RelatedTable = TClientes
+            rd.AddTextFilter("Exluir Clientes (Separar con &)", SearchCondition.NotStartOfExcludeListOfAnds, "AV.Cliente").RelatedTable = TClientes
+            rd.AddTextFilter("Desde Almacen", SearchCondition.GreaterThanEqual, True, 2, "L.Almacen").RelatedTable = TAlmacenes
+            rd.AddTextFilter("Hasta Almacen", SearchCondition.LessThanEqual, True, 2, "L.Almacen").RelatedTable = TAlmacenes
+            rd.AddTextFilter("Desde Articulo", SearchCondition.GreaterThanEqual, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.Articulo").RelatedTable = TArticulos
+            rd.AddTextFilter("Hasta Articulo", SearchCondition.LessThanEqual, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.Articulo").RelatedTable = TArticulos
+            rd.AddTextFilter("Desde Familia", SearchCondition.GreaterThanEqual, True, 6, "A.Familia").RelatedTable = TFamilias
+            rd.AddTextFilter("Hasta Familia", SearchCondition.LessThanEqual, True, 6, "A.Familia").RelatedTable = TFamilias
 
             ' Pending amounts under one cent in absolute value count as paid, so rounding
             ' remainders do not leave a note pending.

@@ -139,21 +139,21 @@ Namespace Movimientos.Ventas.ReportFunctions
         <BlockableReport("Movimientos de Venta", "Listado de Artículos pendientes de servir por Cliente y Variante")>
         Public Sub ListadoArticulosPendientes_Cliente_Variante(ByVal MdiParent As Form)
 
-            Dim DefIF As ReportDefinition = New ReportDefinition(IConn.DefaultConnection, "LineasPedCli", Preferences.CurrentSchema, "L")
-            DefIF.DataSetName = "comando"
-            DefIF.Title = "Listado de Artículos pendientes de servir por Cliente y Variante"
+            Dim PedidosClienteDef As ReportDefinition = New ReportDefinition(IConn.DefaultConnection, "LineasPedCli", Preferences.CurrentSchema, "L")
+            PedidosClienteDef.DataSetName = "comando"
+            PedidosClienteDef.Title = "Listado de Artículos pendientes de servir por Cliente y Variante"
 
-            DefIF.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.Left, "A")
+            PedidosClienteDef.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.Left, "A")
             ' Variants are joined on both Articulo and Variante. The variant ID alone does not
             ' identify the row here.
-            DefIF.AddRelation(Preferences.CurrentSchema, "Variantes", New String() {"Articulo", "Variante"}, New String() {"Articulo", "ID"}, RelationType.Left, "VA")
+            PedidosClienteDef.AddRelation(Preferences.CurrentSchema, "Variantes", New String() {"Articulo", "Variante"}, New String() {"Articulo", "ID"}, RelationType.Left, "VA")
             Dim rdel As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Delegaciones", RelationType.Left, "DLG")
             rdel.LeftFields.Add(New SearchRelationField("Cliente"))
             rdel.RightFields.Add(New SearchRelationField("Cliente"))
             rdel.LeftFields.Add(New SearchRelationField("Delegacion"))
             rdel.RightFields.Add(New SearchRelationField("ID"))
             Dim rcli As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.Left, "CLI")
-            DefIF.AddRelation(Preferences.CurrentSchema, "PedidosCliente", "Pedido", "ID", RelationType.Left, "PV", rdel, rcli)
+            PedidosClienteDef.AddRelation(Preferences.CurrentSchema, "PedidosCliente", "Pedido", "ID", RelationType.Left, "PV", rdel, rcli)
 
             ' Grouped by article and variant, so E.Stock is the total for the line's own variant,
             ' summed over all warehouses.
@@ -162,7 +162,7 @@ Namespace Movimientos.Ventas.ReportFunctions
                                                              "GROUP BY Articulo, Variante)", Preferences.CurrentSchema)
             ' Joins only on Articulo. The variant half of the match is done by ManualFilter below,
             ' so this relation and that filter must be changed together.
-            Dim E As SearchRelation = DefIF.AddRelation(String.Empty, sqQueryExistencias, "Articulo", "Articulo", RelationType.Left, "E")
+            Dim E As SearchRelation = PedidosClienteDef.AddRelation(String.Empty, sqQueryExistencias, "Articulo", "Articulo", RelationType.Left, "E")
             E.IsSubQuery = True
             ' The variant is matched here rather than in the join keys so that a null variant on
             ' either side still pairs up. Plain SQL equality never matches NULL to NULL. Without
@@ -178,62 +178,62 @@ Namespace Movimientos.Ventas.ReportFunctions
             Dim Familias As New FENLEREN.Data.Maestros.Articulos.Familias()
             Dim Subfamilias As New FENLEREN.Data.Maestros.Articulos.SubFamilias()
             Dim Marcas As New FENLEREN.Data.Maestros.Articulos.Marcas()
-            DefIF.AddTextFilter("Desde Artículo", Pribeza.Data.SearchCondition.GreaterEqualsThan, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.articulo").RelatedTable = Articulos
-            DefIF.AddTextFilter("Hasta Artículo", Pribeza.Data.SearchCondition.LessEqualsThan, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.articulo").RelatedTable = Articulos
-            DefIF.AddTextFilter("Desde Familia", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "A.Familia").RelatedTable = Familias
-            DefIF.AddTextFilter("Hasta Familia", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "A.Familia").RelatedTable = Familias
-            DefIF.AddTextFilter("Desde SubFamilia", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "A.SubFamilia").RelatedTable = Subfamilias
-            DefIF.AddTextFilter("Hasta SubFamilia", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "A.SubFamilia").RelatedTable = Subfamilias
-            DefIF.AddTextFilter("Desde Marca Comercial", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "A.Marca").RelatedTable = Marcas
-            DefIF.AddTextFilter("Hasta Marca Comercial", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "A.Marca").RelatedTable = Marcas
-            DefIF.AddDatePickerFilter("Desde Fecha", SearchCondition.GreaterEqualsThan, "PV.Fecha")
-            DefIF.AddDatePickerFilter("Hasta Fecha", SearchCondition.LessEqualsThan, "PV.Fecha")
-            DefIF.AddDatePickerFilter("Desde Fecha Entrega", SearchCondition.GreaterEqualsThan, "PV.FechaEntrega")
-            DefIF.AddDatePickerFilter("Hasta Fecha Entrega", SearchCondition.LessEqualsThan, "PV.FechaEntrega")
-            DefIF.AddTextFilter("Desde Nº Pedido", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 10, "PV.ID").RelatedTable = Pedidos
-            DefIF.AddTextFilter("Hasta Nº Pedido", Pribeza.Data.SearchCondition.LessEqualsThan, True, 10, "PV.ID").RelatedTable = Pedidos
-            DefIF.AddTextFilter("Desde Cliente", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "PV.Cliente").RelatedTable = Clientes
-            DefIF.AddTextFilter("Hasta Cliente", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "PV.Cliente").RelatedTable = Clientes
-            DefIF.AddTextFilter("Nombre Delegación", Pribeza.Data.SearchCondition.Like, "DLG.Nombre")
-            DefIF.AddTextFilter("Desde Vendedor", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 3, "PV.Vendedor").RelatedTable = Vendedores
-            DefIF.AddTextFilter("Hasta Vendedor", Pribeza.Data.SearchCondition.LessEqualsThan, True, 3, "PV.Vendedor").RelatedTable = Vendedores
-            DefIF.AddTextFilter("Desde Almacen", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 2, "L.Almacen").RelatedTable = Almacenes
-            DefIF.AddTextFilter("Hasta Almacen", Pribeza.Data.SearchCondition.LessEqualsThan, True, 2, "L.Almacen").RelatedTable = Almacenes
-            Dim scField As SearchComboBoxField = DefIF.AddComboBoxFilter("Estado del pedido", SearchCondition.Contains,
+            PedidosClienteDef.AddTextFilter("Desde Artículo", Pribeza.Data.SearchCondition.GreaterEqualsThan, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.articulo").RelatedTable = Articulos
+            PedidosClienteDef.AddTextFilter("Hasta Artículo", Pribeza.Data.SearchCondition.LessEqualsThan, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.articulo").RelatedTable = Articulos
+            PedidosClienteDef.AddTextFilter("Desde Familia", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "A.Familia").RelatedTable = Familias
+            PedidosClienteDef.AddTextFilter("Hasta Familia", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "A.Familia").RelatedTable = Familias
+            PedidosClienteDef.AddTextFilter("Desde SubFamilia", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "A.SubFamilia").RelatedTable = Subfamilias
+            PedidosClienteDef.AddTextFilter("Hasta SubFamilia", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "A.SubFamilia").RelatedTable = Subfamilias
+            PedidosClienteDef.AddTextFilter("Desde Marca Comercial", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "A.Marca").RelatedTable = Marcas
+            PedidosClienteDef.AddTextFilter("Hasta Marca Comercial", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "A.Marca").RelatedTable = Marcas
+            PedidosClienteDef.AddDatePickerFilter("Desde Fecha", SearchCondition.GreaterEqualsThan, "PV.Fecha")
+            PedidosClienteDef.AddDatePickerFilter("Hasta Fecha", SearchCondition.LessEqualsThan, "PV.Fecha")
+            PedidosClienteDef.AddDatePickerFilter("Desde Fecha Entrega", SearchCondition.GreaterEqualsThan, "PV.FechaEntrega")
+            PedidosClienteDef.AddDatePickerFilter("Hasta Fecha Entrega", SearchCondition.LessEqualsThan, "PV.FechaEntrega")
+            PedidosClienteDef.AddTextFilter("Desde Nº Pedido", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 10, "PV.ID").RelatedTable = Pedidos
+            PedidosClienteDef.AddTextFilter("Hasta Nº Pedido", Pribeza.Data.SearchCondition.LessEqualsThan, True, 10, "PV.ID").RelatedTable = Pedidos
+            PedidosClienteDef.AddTextFilter("Desde Cliente", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "PV.Cliente").RelatedTable = Clientes
+            PedidosClienteDef.AddTextFilter("Hasta Cliente", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "PV.Cliente").RelatedTable = Clientes
+            PedidosClienteDef.AddTextFilter("Nombre Delegación", Pribeza.Data.SearchCondition.Like, "DLG.Nombre")
+            PedidosClienteDef.AddTextFilter("Desde Vendedor", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 3, "PV.Vendedor").RelatedTable = Vendedores
+            PedidosClienteDef.AddTextFilter("Hasta Vendedor", Pribeza.Data.SearchCondition.LessEqualsThan, True, 3, "PV.Vendedor").RelatedTable = Vendedores
+            PedidosClienteDef.AddTextFilter("Desde Almacen", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 2, "L.Almacen").RelatedTable = Almacenes
+            PedidosClienteDef.AddTextFilter("Hasta Almacen", Pribeza.Data.SearchCondition.LessEqualsThan, True, 2, "L.Almacen").RelatedTable = Almacenes
+            Dim scField As SearchComboBoxField = PedidosClienteDef.AddComboBoxFilter("Estado del pedido", SearchCondition.Contains,
                                  {"Pendiente", "Parcial"},
                                  {"PV.Estado"})
             scField.ResultType = WinForms.DbContentType.Code
             scField.CanDelete = True
-            Dim fldPend As SearchTextField = DefIF.AddTextFilter("Pendiente", SearchCondition.Constant, {"pendientes"})
+            Dim fldPend As SearchTextField = PedidosClienteDef.AddTextFilter("Pendiente", SearchCondition.Constant, {"pendientes"})
             fldPend.Result = 0
             fldPend.Hidden = True
 
-            DefIF.SortBy.Add(New SortField("Ordenar por....", True))
-            DefIF.SortBy(0).Items.Add(New WinForms.ExtendedComboItem("Pedido", "PV.ID"))
+            PedidosClienteDef.SortBy.Add(New SortField("Ordenar por....", True))
+            PedidosClienteDef.SortBy(0).Items.Add(New WinForms.ExtendedComboItem("Pedido", "PV.ID"))
             ' Sorts by the fiscal name stored on the order, not by the CLI.NombreFiscal column.
-            DefIF.SortBy(0).Items.Add(New WinForms.ExtendedComboItem("Cliente", "PV.ClNombreFiscal"))
-            DefIF.SortBy(0).DefaultIndex = 0
+            PedidosClienteDef.SortBy(0).Items.Add(New WinForms.ExtendedComboItem("Cliente", "PV.ClNombreFiscal"))
+            PedidosClienteDef.SortBy(0).DefaultIndex = 0
 
             ' Adds L.Variante and VA.Nombre as NombreVariante to the columns of the report by
             ' customer.
-            DefIF.AddColumn("L.Articulo")
-            DefIF.AddColumn("A.Nombre", "NombreArticulo")
-            DefIF.AddColumn("PV.Cliente")
-            DefIF.AddColumn("CLI.NombreFiscal")
-            DefIF.AddColumn("L.Pedido")
-            DefIF.AddColumn("PV.Fecha")
-            DefIF.AddColumn("PV.FechaEntrega")
-            DefIF.AddColumn("L.Variante")
-            DefIF.AddColumn("VA.Nombre", "NombreVariante")
-            DefIF.AddColumn("L.Unidades")
-            DefIF.AddColumn("L.Servidas")
-            DefIF.AddColumn("L.Pendientes")
-            DefIF.AddColumn("L.Neto")
-            DefIF.AddColumn("E.Stock")
-            DefIF.AddColumn(Preferences.CurrentEmpresa.DecimalesUnidades, "DecUds")
+            PedidosClienteDef.AddColumn("L.Articulo")
+            PedidosClienteDef.AddColumn("A.Nombre", "NombreArticulo")
+            PedidosClienteDef.AddColumn("PV.Cliente")
+            PedidosClienteDef.AddColumn("CLI.NombreFiscal")
+            PedidosClienteDef.AddColumn("L.Pedido")
+            PedidosClienteDef.AddColumn("PV.Fecha")
+            PedidosClienteDef.AddColumn("PV.FechaEntrega")
+            PedidosClienteDef.AddColumn("L.Variante")
+            PedidosClienteDef.AddColumn("VA.Nombre", "NombreVariante")
+            PedidosClienteDef.AddColumn("L.Unidades")
+            PedidosClienteDef.AddColumn("L.Servidas")
+            PedidosClienteDef.AddColumn("L.Pendientes")
+            PedidosClienteDef.AddColumn("L.Neto")
+            PedidosClienteDef.AddColumn("E.Stock")
+            PedidosClienteDef.AddColumn(Preferences.CurrentEmpresa.DecimalesUnidades, "DecUds")
 
             Dim frm As FrmReportWindow = New FrmReportWindow()
-            frm.ReportDefinition = DefIF
+            frm.ReportDefinition = PedidosClienteDef
             ' Layout grouped by customer and variant.
             frm.LocalReport = New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.ArtPendienteServir_Cliente_Variante()
             frm.ShowReport(MdiParent)
@@ -253,27 +253,27 @@ Namespace Movimientos.Ventas.ReportFunctions
         <BlockableReport("Movimientos de Venta", "Listado de Artículos pendientes de servir por Variante")>
         Public Sub ListadoArticulosPendientes_Variante(ByVal MdiParent As Form)
 
-            Dim DefIF As ReportDefinition = New ReportDefinition(IConn.DefaultConnection, "LineasPedCli", Preferences.CurrentSchema, "L")
-            DefIF.DataSetName = "comando"
-            DefIF.Title = "Listado de Artículos pendientes de servir por Variante"
+            Dim PedidosClienteDef As ReportDefinition = New ReportDefinition(IConn.DefaultConnection, "LineasPedCli", Preferences.CurrentSchema, "L")
+            PedidosClienteDef.DataSetName = "comando"
+            PedidosClienteDef.Title = "Listado de Artículos pendientes de servir por Variante"
 
-            DefIF.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.Left, "A")
+            PedidosClienteDef.AddRelation(Preferences.CurrentSchema, "Articulos", "Articulo", "ID", RelationType.Left, "A")
             ' Same two-field variant join as in the report by customer and variant.
-            DefIF.AddRelation(Preferences.CurrentSchema, "Variantes", New String() {"Articulo", "Variante"}, New String() {"Articulo", "ID"}, RelationType.Left, "VA")
+            PedidosClienteDef.AddRelation(Preferences.CurrentSchema, "Variantes", New String() {"Articulo", "Variante"}, New String() {"Articulo", "ID"}, RelationType.Left, "VA")
             Dim rdel As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Delegaciones", RelationType.Left, "DLG")
             rdel.LeftFields.Add(New SearchRelationField("Cliente"))
             rdel.RightFields.Add(New SearchRelationField("Cliente"))
             rdel.LeftFields.Add(New SearchRelationField("Delegacion"))
             rdel.RightFields.Add(New SearchRelationField("ID"))
             Dim rcli As SearchRelation = New SearchRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.Left, "CLI")
-            DefIF.AddRelation(Preferences.CurrentSchema, "PedidosCliente", "Pedido", "ID", RelationType.Left, "PV", rdel, rcli)
+            PedidosClienteDef.AddRelation(Preferences.CurrentSchema, "PedidosCliente", "Pedido", "ID", RelationType.Left, "PV", rdel, rcli)
 
             ' Same per-article and per-variant stock total as the report by customer and variant.
             Dim sqQueryExistencias As String = String.Format("(SELECT Articulo, Variante, SUM(Stock) AS Stock " &
                                                              "FROM {0}.Existencias " &
                                                              "GROUP BY Articulo, Variante)", Preferences.CurrentSchema)
             ' Joined on Articulo only. The variant is matched by ManualFilter below.
-            Dim E As SearchRelation = DefIF.AddRelation(String.Empty, sqQueryExistencias, "Articulo", "Articulo", RelationType.Left, "E")
+            Dim E As SearchRelation = PedidosClienteDef.AddRelation(String.Empty, sqQueryExistencias, "Articulo", "Articulo", RelationType.Left, "E")
             E.IsSubQuery = True
             ' Same null-tolerant variant match as in the report by customer and variant.
             E.ManualFilter = "ISNULL(E.Variante, '') = ISNULL(L.Variante, '')"
@@ -287,62 +287,62 @@ Namespace Movimientos.Ventas.ReportFunctions
             Dim Familias As New FENLEREN.Data.Maestros.Articulos.Familias()
             Dim Subfamilias As New FENLEREN.Data.Maestros.Articulos.SubFamilias()
             Dim Marcas As New FENLEREN.Data.Maestros.Articulos.Marcas()
-            DefIF.AddTextFilter("Desde Artículo", Pribeza.Data.SearchCondition.GreaterEqualsThan, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.articulo").RelatedTable = Articulos
-            DefIF.AddTextFilter("Hasta Artículo", Pribeza.Data.SearchCondition.LessEqualsThan, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.articulo").RelatedTable = Articulos
-            DefIF.AddTextFilter("Desde Familia", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "A.Familia").RelatedTable = Familias
-            DefIF.AddTextFilter("Hasta Familia", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "A.Familia").RelatedTable = Familias
-            DefIF.AddTextFilter("Desde SubFamilia", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "A.SubFamilia").RelatedTable = Subfamilias
-            DefIF.AddTextFilter("Hasta SubFamilia", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "A.SubFamilia").RelatedTable = Subfamilias
-            DefIF.AddTextFilter("Desde Marca Comercial", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "A.Marca").RelatedTable = Marcas
-            DefIF.AddTextFilter("Hasta Marca Comercial", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "A.Marca").RelatedTable = Marcas
-            DefIF.AddDatePickerFilter("Desde Fecha", SearchCondition.GreaterEqualsThan, "PV.Fecha")
-            DefIF.AddDatePickerFilter("Hasta Fecha", SearchCondition.LessEqualsThan, "PV.Fecha")
-            DefIF.AddDatePickerFilter("Desde Fecha Entrega", SearchCondition.GreaterEqualsThan, "PV.FechaEntrega")
-            DefIF.AddDatePickerFilter("Hasta Fecha Entrega", SearchCondition.LessEqualsThan, "PV.FechaEntrega")
-            DefIF.AddTextFilter("Desde Nº Pedido", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 10, "PV.ID").RelatedTable = Pedidos
-            DefIF.AddTextFilter("Hasta Nº Pedido", Pribeza.Data.SearchCondition.LessEqualsThan, True, 10, "PV.ID").RelatedTable = Pedidos
-            DefIF.AddTextFilter("Desde Cliente", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "PV.Cliente").RelatedTable = Clientes
-            DefIF.AddTextFilter("Hasta Cliente", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "PV.Cliente").RelatedTable = Clientes
-            DefIF.AddTextFilter("Nombre Delegación", Pribeza.Data.SearchCondition.Like, "DLG.Nombre")
-            DefIF.AddTextFilter("Desde Vendedor", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 3, "PV.Vendedor").RelatedTable = Vendedores
-            DefIF.AddTextFilter("Hasta Vendedor", Pribeza.Data.SearchCondition.LessEqualsThan, True, 3, "PV.Vendedor").RelatedTable = Vendedores
-            DefIF.AddTextFilter("Desde Almacen", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 2, "L.Almacen").RelatedTable = Almacenes
-            DefIF.AddTextFilter("Hasta Almacen", Pribeza.Data.SearchCondition.LessEqualsThan, True, 2, "L.Almacen").RelatedTable = Almacenes
-            Dim scField As SearchComboBoxField = DefIF.AddComboBoxFilter("Estado del pedido", SearchCondition.Contains,
+            PedidosClienteDef.AddTextFilter("Desde Artículo", Pribeza.Data.SearchCondition.GreaterEqualsThan, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.articulo").RelatedTable = Articulos
+            PedidosClienteDef.AddTextFilter("Hasta Artículo", Pribeza.Data.SearchCondition.LessEqualsThan, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.articulo").RelatedTable = Articulos
+            PedidosClienteDef.AddTextFilter("Desde Familia", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "A.Familia").RelatedTable = Familias
+            PedidosClienteDef.AddTextFilter("Hasta Familia", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "A.Familia").RelatedTable = Familias
+            PedidosClienteDef.AddTextFilter("Desde SubFamilia", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "A.SubFamilia").RelatedTable = Subfamilias
+            PedidosClienteDef.AddTextFilter("Hasta SubFamilia", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "A.SubFamilia").RelatedTable = Subfamilias
+            PedidosClienteDef.AddTextFilter("Desde Marca Comercial", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "A.Marca").RelatedTable = Marcas
+            PedidosClienteDef.AddTextFilter("Hasta Marca Comercial", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "A.Marca").RelatedTable = Marcas
+            PedidosClienteDef.AddDatePickerFilter("Desde Fecha", SearchCondition.GreaterEqualsThan, "PV.Fecha")
+            PedidosClienteDef.AddDatePickerFilter("Hasta Fecha", SearchCondition.LessEqualsThan, "PV.Fecha")
+            PedidosClienteDef.AddDatePickerFilter("Desde Fecha Entrega", SearchCondition.GreaterEqualsThan, "PV.FechaEntrega")
+            PedidosClienteDef.AddDatePickerFilter("Hasta Fecha Entrega", SearchCondition.LessEqualsThan, "PV.FechaEntrega")
+            PedidosClienteDef.AddTextFilter("Desde Nº Pedido", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 10, "PV.ID").RelatedTable = Pedidos
+            PedidosClienteDef.AddTextFilter("Hasta Nº Pedido", Pribeza.Data.SearchCondition.LessEqualsThan, True, 10, "PV.ID").RelatedTable = Pedidos
+            PedidosClienteDef.AddTextFilter("Desde Cliente", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 6, "PV.Cliente").RelatedTable = Clientes
+            PedidosClienteDef.AddTextFilter("Hasta Cliente", Pribeza.Data.SearchCondition.LessEqualsThan, True, 6, "PV.Cliente").RelatedTable = Clientes
+            PedidosClienteDef.AddTextFilter("Nombre Delegación", Pribeza.Data.SearchCondition.Like, "DLG.Nombre")
+            PedidosClienteDef.AddTextFilter("Desde Vendedor", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 3, "PV.Vendedor").RelatedTable = Vendedores
+            PedidosClienteDef.AddTextFilter("Hasta Vendedor", Pribeza.Data.SearchCondition.LessEqualsThan, True, 3, "PV.Vendedor").RelatedTable = Vendedores
+            PedidosClienteDef.AddTextFilter("Desde Almacen", Pribeza.Data.SearchCondition.GreaterEqualsThan, True, 2, "L.Almacen").RelatedTable = Almacenes
+            PedidosClienteDef.AddTextFilter("Hasta Almacen", Pribeza.Data.SearchCondition.LessEqualsThan, True, 2, "L.Almacen").RelatedTable = Almacenes
+            Dim scField As SearchComboBoxField = PedidosClienteDef.AddComboBoxFilter("Estado del pedido", SearchCondition.Contains,
                                  {"Pendiente", "Parcial"},
                                  {"PV.Estado"})
             scField.ResultType = WinForms.DbContentType.Code
             scField.CanDelete = True
-            Dim fldPend As SearchTextField = DefIF.AddTextFilter("Pendiente", SearchCondition.Constant, {"pendientes"})
+            Dim fldPend As SearchTextField = PedidosClienteDef.AddTextFilter("Pendiente", SearchCondition.Constant, {"pendientes"})
             fldPend.Result = 0
             fldPend.Hidden = True
 
-            DefIF.SortBy.Add(New SortField("Ordenar por....", True))
-            DefIF.SortBy(0).Items.Add(New WinForms.ExtendedComboItem("Pedido", "PV.ID"))
+            PedidosClienteDef.SortBy.Add(New SortField("Ordenar por....", True))
+            PedidosClienteDef.SortBy(0).Items.Add(New WinForms.ExtendedComboItem("Pedido", "PV.ID"))
             ' Sorts by the fiscal name stored on the order, not by the CLI.NombreFiscal column.
-            DefIF.SortBy(0).Items.Add(New WinForms.ExtendedComboItem("Cliente", "PV.ClNombreFiscal"))
-            DefIF.SortBy(0).DefaultIndex = 0
+            PedidosClienteDef.SortBy(0).Items.Add(New WinForms.ExtendedComboItem("Cliente", "PV.ClNombreFiscal"))
+            PedidosClienteDef.SortBy(0).DefaultIndex = 0
 
             ' Same columns as the report by customer and variant. Only the report file set below
             ' differs.
-            DefIF.AddColumn("L.Articulo")
-            DefIF.AddColumn("A.Nombre", "NombreArticulo")
-            DefIF.AddColumn("PV.Cliente")
-            DefIF.AddColumn("CLI.NombreFiscal")
-            DefIF.AddColumn("L.Pedido")
-            DefIF.AddColumn("PV.Fecha")
-            DefIF.AddColumn("PV.FechaEntrega")
-            DefIF.AddColumn("L.Variante")
-            DefIF.AddColumn("VA.Nombre", "NombreVariante")
-            DefIF.AddColumn("L.Unidades")
-            DefIF.AddColumn("L.Servidas")
-            DefIF.AddColumn("L.Pendientes")
-            DefIF.AddColumn("L.Neto")
-            DefIF.AddColumn("E.Stock")
-            DefIF.AddColumn(Preferences.CurrentEmpresa.DecimalesUnidades, "DecUds")
+            PedidosClienteDef.AddColumn("L.Articulo")
+            PedidosClienteDef.AddColumn("A.Nombre", "NombreArticulo")
+            PedidosClienteDef.AddColumn("PV.Cliente")
+            PedidosClienteDef.AddColumn("CLI.NombreFiscal")
+            PedidosClienteDef.AddColumn("L.Pedido")
+            PedidosClienteDef.AddColumn("PV.Fecha")
+            PedidosClienteDef.AddColumn("PV.FechaEntrega")
+            PedidosClienteDef.AddColumn("L.Variante")
+            PedidosClienteDef.AddColumn("VA.Nombre", "NombreVariante")
+            PedidosClienteDef.AddColumn("L.Unidades")
+            PedidosClienteDef.AddColumn("L.Servidas")
+            PedidosClienteDef.AddColumn("L.Pendientes")
+            PedidosClienteDef.AddColumn("L.Neto")
+            PedidosClienteDef.AddColumn("E.Stock")
+            PedidosClienteDef.AddColumn(Preferences.CurrentEmpresa.DecimalesUnidades, "DecUds")
 
             Dim frm As FrmReportWindow = New FrmReportWindow()
-            frm.ReportDefinition = DefIF
+            frm.ReportDefinition = PedidosClienteDef
             ' Layout grouped by variant, over the same data as the report by customer and variant.
             frm.LocalReport = New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.ArtPendienteServir_Variante()
             frm.ShowReport(MdiParent)

@@ -27,34 +27,34 @@ Partial Public Module Reports
             "SELECT (SELECT Albaran + ',' AS [text()] FROM {0}.LineasAlbaranesVenta ST1" & vbCrLf & _
             vbTab & vbTab & vbTab & "                    WHERE ST1.LinPedido = L.ID FOR XML PATH ('')) AS Albaranes", Preferences.CurrentSchema), "LAV")
 
-        Dim BAC As New FENLEREN.Data.Maestros.Articulos.Articulos
-        Dim BFA As New FENLEREN.Data.Maestros.Articulos.Familias
-        Dim BV As New FENLEREN.Data.Maestros.Otros.Vendedores
-        Dim BA As New FENLEREN.Data.Maestros.Articulos.Almacenes
-        Dim BPC As New FENLEREN.Data.Movimientos.Almacen.PedidosCliente
-        Dim BC As New FENLEREN.Data.Maestros.Clientes.Clientes
-        Dim BSF As New FENLEREN.Data.Maestros.Articulos.SubFamilias
+        Dim TArticulos As New FENLEREN.Data.Maestros.Articulos.Articulos
+        Dim TFamilias As New FENLEREN.Data.Maestros.Articulos.Familias
+        Dim TVendedores As New FENLEREN.Data.Maestros.Otros.Vendedores
+        Dim TAlmacenes As New FENLEREN.Data.Maestros.Articulos.Almacenes
+        Dim TPedidos As New FENLEREN.Data.Movimientos.Almacen.PedidosCliente
+        Dim TClientes As New FENLEREN.Data.Maestros.Clientes.Clientes
+        Dim TSubFamilias As New FENLEREN.Data.Maestros.Articulos.SubFamilias
 
         ' The article range takes its two format arguments from company preferences. The other
         ' code filters use a fixed True and a fixed length.
-        RP.AddTextFilter("Desde Artículo", SearchCondition.GreaterEqualThan, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.articulo").RelatedTable = BAC
-        RP.AddTextFilter("Hasta Artículo", SearchCondition.SmallerEqualThan, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.articulo").RelatedTable = BAC
-        RP.AddTextFilter("Desde Familia", SearchCondition.GreaterEqualThan, True, 6, "A.Familia").RelatedTable = BFA
-        RP.AddTextFilter("Hasta Familia", SearchCondition.SmallerEqualThan, True, 6, "A.Familia").RelatedTable = BFA
-        RP.AddTextFilter("Desde SubFamilia", SearchCondition.GreaterEqualThan, True, 6, "A.SubFamilia").RelatedTable = BSF
-        RP.AddTextFilter("Hasta SubFamilia", SearchCondition.SmallerEqualThan, True, 6, "A.SubFamilia").RelatedTable = BSF
+        RP.AddTextFilter("Desde Artículo", SearchCondition.GreaterEqualThan, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.articulo").RelatedTable = TArticulos
+        RP.AddTextFilter("Hasta Artículo", SearchCondition.SmallerEqualThan, Preferences.CurrentEmpresa.CdArFixed, Preferences.CurrentEmpresa.CdArChars, "L.articulo").RelatedTable = TArticulos
+        RP.AddTextFilter("Desde Familia", SearchCondition.GreaterEqualThan, True, 6, "A.Familia").RelatedTable = TFamilias
+        RP.AddTextFilter("Hasta Familia", SearchCondition.SmallerEqualThan, True, 6, "A.Familia").RelatedTable = TFamilias
+        RP.AddTextFilter("Desde SubFamilia", SearchCondition.GreaterEqualThan, True, 6, "A.SubFamilia").RelatedTable = TSubFamilias
+        RP.AddTextFilter("Hasta SubFamilia", SearchCondition.SmallerEqualThan, True, 6, "A.SubFamilia").RelatedTable = TSubFamilias
         RP.AddDatePickerFilter("Desde Fecha", SearchCondition.GreaterEqualThan, "P.Fecha")
         RP.AddDatePickerFilter("Hasta Fecha", SearchCondition.SmallerEqualThan, "P.Fecha")
         RP.AddDatePickerFilter("Desde Fecha Entrega", SearchCondition.GreaterEqualThan, "P.FechaEntrega")
         RP.AddDatePickerFilter("Hasta Fecha Entrega", SearchCondition.SmallerEqualThan, "P.FechaEntrega")
-        RP.AddTextFilter("Desde Nº Pedido", SearchCondition.GreaterEqualThan, True, 10, "P.ID").RelatedTable = BPC
-        RP.AddTextFilter("Hasta Nº Pedido", SearchCondition.SmallerEqualThan, True, 10, "P.ID").RelatedTable = BPC
-        RP.AddTextFilter("Desde Cliente", SearchCondition.GreaterEqualThan, True, 6, "P.Cliente").RelatedTable = BC
-        RP.AddTextFilter("Hasta Cliente", SearchCondition.SmallerEqualThan, True, 6, "P.Cliente").RelatedTable = BC
-        RP.AddTextFilter("Desde Vendedor", SearchCondition.GreaterEqualThan, True, 3, "P.Vendedor").RelatedTable = BV
-        RP.AddTextFilter("Hasta Vendedor", SearchCondition.SmallerEqualThan, True, 3, "P.Vendedor").RelatedTable = BV
-        RP.AddTextFilter("Desde Almacen", SearchCondition.GreaterEqualThan, True, 2, "L.Almacen").RelatedTable = BA
-        RP.AddTextFilter("Hasta Almacen", SearchCondition.SmallerEqualThan, True, 2, "L.Almacen").RelatedTable = BA
+        RP.AddTextFilter("Desde Nº Pedido", SearchCondition.GreaterEqualThan, True, 10, "P.ID").RelatedTable = TPedidos
+        RP.AddTextFilter("Hasta Nº Pedido", SearchCondition.SmallerEqualThan, True, 10, "P.ID").RelatedTable = TPedidos
+        RP.AddTextFilter("Desde Cliente", SearchCondition.GreaterEqualThan, True, 6, "P.Cliente").RelatedTable = TClientes
+        RP.AddTextFilter("Hasta Cliente", SearchCondition.SmallerEqualThan, True, 6, "P.Cliente").RelatedTable = TClientes
+        RP.AddTextFilter("Desde Vendedor", SearchCondition.GreaterEqualThan, True, 3, "P.Vendedor").RelatedTable = TVendedores
+        RP.AddTextFilter("Hasta Vendedor", SearchCondition.SmallerEqualThan, True, 3, "P.Vendedor").RelatedTable = TVendedores
+        RP.AddTextFilter("Desde Almacen", SearchCondition.GreaterEqualThan, True, 2, "L.Almacen").RelatedTable = TAlmacenes
+        RP.AddTextFilter("Hasta Almacen", SearchCondition.SmallerEqualThan, True, 2, "L.Almacen").RelatedTable = TAlmacenes
         ' The selected status's position (EstadoPedidos) is compared with P.Estado.
         Dim CB As SearchComboBoxField = RP.AddComboBoxFilter("Estado Pedido", SearchCondition.Equal, New String() {"Pendiente", "En Curso", "Finalizado"}, "P.Estado")
         CB.ResultType = Pribeza.WinForms.DbContentType.Index
@@ -106,10 +106,10 @@ Partial Public Module Reports
         ' This is an inner join, so quotes whose seller has no row in vendedores are excluded.
         RP.AddRelation(Preferences.CurrentSchema, "vendedores", "vendedor", "ID", RelationType.InnerJoin, "v")
 
-        Dim BV As New FENLEREN.Data.Maestros.Otros.Vendedores
-        Dim BA As New FENLEREN.Data.Maestros.Articulos.Almacenes
-        Dim BP As New FENLEREN.Data.Movimientos.Almacen.Presupuestos
-        Dim BC As New FENLEREN.Data.Maestros.Clientes.Clientes
+        Dim TVendedores As New FENLEREN.Data.Maestros.Otros.Vendedores
+        Dim TAlmacenes As New FENLEREN.Data.Maestros.Articulos.Almacenes
+        Dim TPresupuestos As New FENLEREN.Data.Movimientos.Almacen.Presupuestos
+        Dim TClientes As New FENLEREN.Data.Maestros.Clientes.Clientes
         ' This inner join matches on two pairs: Cliente = Cliente, plus Delegacion = ID from the
         ' fields added below. Quotes with no delegation row matching both are left out of the
         ' listing.
@@ -121,16 +121,16 @@ Partial Public Module Reports
         ' joined table (v, D) has a column of the same name.
         RP.AddDatePickerFilter("Desde Fecha", SearchCondition.GreaterEqualThan, "Fecha")
         RP.AddDatePickerFilter("Hasta Fecha", SearchCondition.SmallerEqualThan, "Fecha")
-        RP.AddTextFilter("Desde Nº Presupuesto", SearchCondition.GreaterEqualThan, True, 10, "P.ID").RelatedTable = BP
-        RP.AddTextFilter("Hasta Nº Presupuesto", SearchCondition.SmallerEqualThan, True, 10, "P.ID").RelatedTable = BP
-        RP.AddTextFilter("Desde Cliente", SearchCondition.GreaterEqualThan, True, 6, "P.Cliente").RelatedTable = BC
-        RP.AddTextFilter("Hasta Cliente", SearchCondition.SmallerEqualThan, True, 6, "P.Cliente").RelatedTable = BC
+        RP.AddTextFilter("Desde Nº Presupuesto", SearchCondition.GreaterEqualThan, True, 10, "P.ID").RelatedTable = TPresupuestos
+        RP.AddTextFilter("Hasta Nº Presupuesto", SearchCondition.SmallerEqualThan, True, 10, "P.ID").RelatedTable = TPresupuestos
+        RP.AddTextFilter("Desde Cliente", SearchCondition.GreaterEqualThan, True, 6, "P.Cliente").RelatedTable = TClientes
+        RP.AddTextFilter("Hasta Cliente", SearchCondition.SmallerEqualThan, True, 6, "P.Cliente").RelatedTable = TClientes
         ' This is a free-text Contains match on the delegation name, with no related lookup table.
         RP.AddTextFilter("Delegación", SearchCondition.Contains, "D.Nombre")
-        RP.AddTextFilter("Desde Vendedor", SearchCondition.GreaterEqualThan, True, 3, "P.Vendedor").RelatedTable = BV
-        RP.AddTextFilter("Hasta Vendedor", SearchCondition.SmallerEqualThan, True, 3, "P.Vendedor").RelatedTable = BV
-        RP.AddTextFilter("Desde Almacen", SearchCondition.GreaterEqualThan, True, 2, "Almacen").RelatedTable = BA
-        RP.AddTextFilter("Hasta Almacen", SearchCondition.SmallerEqualThan, True, 2, "Almacen").RelatedTable = BA
+        RP.AddTextFilter("Desde Vendedor", SearchCondition.GreaterEqualThan, True, 3, "P.Vendedor").RelatedTable = TVendedores
+        RP.AddTextFilter("Hasta Vendedor", SearchCondition.SmallerEqualThan, True, 3, "P.Vendedor").RelatedTable = TVendedores
+        RP.AddTextFilter("Desde Almacen", SearchCondition.GreaterEqualThan, True, 2, "Almacen").RelatedTable = TAlmacenes
+        RP.AddTextFilter("Hasta Almacen", SearchCondition.SmallerEqualThan, True, 2, "Almacen").RelatedTable = TAlmacenes
         ' The status's position (EstadoPresupuestos) is compared with the estado column.
         Dim CB As SearchComboBoxField = RP.AddComboBoxFilter("Estado", SearchCondition.Equal, New String() {"Creado", "Aceptado", "Rechazado"}, "estado")
         CB.ResultType = Pribeza.WinForms.DbContentType.Index
@@ -183,10 +183,10 @@ Partial Public Module Reports
         RP.DataSetName = "comando"
         RP.AddRelation(Preferences.CurrentSchema, "vendedores", "vendedor", "ID", RelationType.InnerJoin, "v")
 
-        Dim BV As New FENLEREN.Data.Maestros.Otros.Vendedores
-        Dim BA As New FENLEREN.Data.Maestros.Articulos.Almacenes
-        Dim BP As New FENLEREN.Data.Movimientos.Almacen.Presupuestos
-        Dim BC As New FENLEREN.Data.Maestros.Clientes.Clientes
+        Dim TVendedores As New FENLEREN.Data.Maestros.Otros.Vendedores
+        Dim TAlmacenes As New FENLEREN.Data.Maestros.Articulos.Almacenes
+        Dim TPresupuestos As New FENLEREN.Data.Movimientos.Almacen.Presupuestos
+        Dim TClientes As New FENLEREN.Data.Maestros.Clientes.Clientes
         ' This join matches on Cliente and on Delegacion = ID, the same as in the general listing.
         ' Quotes without a matching delegation are not listed.
         Dim rel As SearchRelation = RP.AddRelation(Preferences.CurrentSchema, "Delegaciones", "Cliente", "Cliente", RelationType.InnerJoin, "D")
@@ -195,15 +195,15 @@ Partial Public Module Reports
 
         RP.AddDatePickerFilter("Desde Fecha", SearchCondition.GreaterEqualThan, "Fecha")
         RP.AddDatePickerFilter("Hasta Fecha", SearchCondition.SmallerEqualThan, "Fecha")
-        RP.AddTextFilter("Desde Nº Presupuesto", SearchCondition.GreaterEqualThan, True, 10, "P.ID").RelatedTable = BP
-        RP.AddTextFilter("Hasta Nº Presupuesto", SearchCondition.SmallerEqualThan, True, 10, "P.ID").RelatedTable = BP
-        RP.AddTextFilter("Desde Cliente", SearchCondition.GreaterEqualThan, True, 6, "P.Cliente").RelatedTable = BC
-        RP.AddTextFilter("Hasta Cliente", SearchCondition.SmallerEqualThan, True, 6, "P.Cliente").RelatedTable = BC
+        RP.AddTextFilter("Desde Nº Presupuesto", SearchCondition.GreaterEqualThan, True, 10, "P.ID").RelatedTable = TPresupuestos
+        RP.AddTextFilter("Hasta Nº Presupuesto", SearchCondition.SmallerEqualThan, True, 10, "P.ID").RelatedTable = TPresupuestos
+        RP.AddTextFilter("Desde Cliente", SearchCondition.GreaterEqualThan, True, 6, "P.Cliente").RelatedTable = TClientes
+        RP.AddTextFilter("Hasta Cliente", SearchCondition.SmallerEqualThan, True, 6, "P.Cliente").RelatedTable = TClientes
         RP.AddTextFilter("Delegación", SearchCondition.Contains, "D.Nombre")
-        RP.AddTextFilter("Desde Vendedor", SearchCondition.GreaterEqualThan, True, 3, "P.Vendedor").RelatedTable = BV
-        RP.AddTextFilter("Hasta Vendedor", SearchCondition.SmallerEqualThan, True, 3, "P.Vendedor").RelatedTable = BV
-        RP.AddTextFilter("Desde Almacen", SearchCondition.GreaterEqualThan, True, 2, "Almacen").RelatedTable = BA
-        RP.AddTextFilter("Hasta Almacen", SearchCondition.SmallerEqualThan, True, 2, "Almacen").RelatedTable = BA
+        RP.AddTextFilter("Desde Vendedor", SearchCondition.GreaterEqualThan, True, 3, "P.Vendedor").RelatedTable = TVendedores
+        RP.AddTextFilter("Hasta Vendedor", SearchCondition.SmallerEqualThan, True, 3, "P.Vendedor").RelatedTable = TVendedores
+        RP.AddTextFilter("Desde Almacen", SearchCondition.GreaterEqualThan, True, 2, "Almacen").RelatedTable = TAlmacenes
+        RP.AddTextFilter("Hasta Almacen", SearchCondition.SmallerEqualThan, True, 2, "Almacen").RelatedTable = TAlmacenes
         Dim CB As SearchComboBoxField = RP.AddComboBoxFilter("Estado", SearchCondition.Equal, New String() {"Creado", "Aceptado", "Rechazado"}, "estado")
         CB.ResultType = Pribeza.WinForms.DbContentType.Index
         CB.CanDelete = True
