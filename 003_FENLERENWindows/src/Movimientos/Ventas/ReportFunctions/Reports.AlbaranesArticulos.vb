@@ -61,10 +61,10 @@ Partial Public Module Reports
         ' A note counts as paid when the absolute pending amount is below 0.01, so rounding
         ' leftovers still count as paid. For example, Pendiente 0.004 or -0.006 gives 0 (paid),
         ' and 0.02 gives 1 (pending).
-        Dim AllBitCombo As Pribeza.Data.SearchComboBoxField = RepDef.AddComboBoxFilter("Filtro por cobro", Pribeza.Data.SearchCondition.BitOperation, New String() {"Solo Pagados", "Solo Pendientes de cobro"}, New String() {"CASE WHEN ABS(AV.Pendiente) < 0.01 THEN 0 ELSE 1 END"})
+        Dim IsPaidCombo As Pribeza.Data.SearchComboBoxField = RepDef.AddComboBoxFilter("Filtro por cobro", Pribeza.Data.SearchCondition.BitOperation, New String() {"Solo Pagados", "Solo Pendientes de cobro"}, New String() {"CASE WHEN ABS(AV.Pendiente) < 0.01 THEN 0 ELSE 1 END"})
         ' Bit matches the 0/1 result of the CASE expression above.
-        AllBitCombo.ResultType = Pribeza.WinForms.DbContentType.Bit
-        AllBitCombo.CanDelete = True
+        IsPaidCombo.ResultType = Pribeza.WinForms.DbContentType.Bit
+        IsPaidCombo.CanDelete = True
         ' The IsNull condition applies to AV.Factura. "Si" selects notes that carry an invoice
         ' (Not NULL), and "No" selects notes without one.
         Dim IsInvoicedCombo As Pribeza.Data.SearchComboBoxField = RepDef.AddComboBoxFilter("¿Facturado?", Pribeza.Data.SearchCondition.IsNull, New Pribeza.WinForms.ExtendedComboItem() {New Pribeza.WinForms.ExtendedComboItem("Si", "Not NULL"), New Pribeza.WinForms.ExtendedComboItem("No", "NULL")}, New String() {"AV.Factura"})
@@ -153,9 +153,9 @@ Partial Public Module Reports
         RepDef.AddTextFilter("Hasta Familia", Pribeza.Data.SearchCondition.LessEqual, True, 6, "Familia").RelatedTable = Familia
 
 
-        Dim AllBitCombo As Pribeza.Data.SearchComboBoxField = RepDef.AddComboBoxFilter("Filtro por cobro", Pribeza.Data.SearchCondition.BitOperation, New String() {"Solo Pagados", "Solo Pendientes de cobro"}, New String() {"CASE WHEN ABS(AV.Pendiente) < 0.01 THEN 0 ELSE 1 END"})
-        AllBitCombo.ResultType = Pribeza.WinForms.DbContentType.Bit
-        AllBitCombo.CanDelete = True
+        Dim IsPaidCombo As Pribeza.Data.SearchComboBoxField = RepDef.AddComboBoxFilter("Filtro por cobro", Pribeza.Data.SearchCondition.BitOperation, New String() {"Solo Pagados", "Solo Pendientes de cobro"}, New String() {"CASE WHEN ABS(AV.Pendiente) < 0.01 THEN 0 ELSE 1 END"})
+        IsPaidCombo.ResultType = Pribeza.WinForms.DbContentType.Bit
+        IsPaidCombo.CanDelete = True
         Dim IsInvoicedCombo As Pribeza.Data.SearchComboBoxField = RepDef.AddComboBoxFilter("¿Facturado?", Pribeza.Data.SearchCondition.IsNull, New Pribeza.WinForms.ExtendedComboItem() {New Pribeza.WinForms.ExtendedComboItem("Si", "Not NULL"), New Pribeza.WinForms.ExtendedComboItem("No", "NULL")}, New String() {"AV.Factura"})
         IsInvoicedCombo.ResultType = Pribeza.WinForms.DbContentType.Text
         IsInvoicedCombo.CanDelete = True

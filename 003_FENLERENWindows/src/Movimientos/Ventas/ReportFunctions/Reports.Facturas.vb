@@ -81,25 +81,25 @@ Namespace Movimientos.Ventas.ReportFunctions
         End Sub
 
         Private Sub FacturasVentaDelegacion(ByVal sender As Object, ByVal e As ReportDefinition.ResultPreviewEventArgs)
-            Dim field1 As SearchTextField = Nothing
-            Dim field2 As SearchTextField = Nothing
+            Dim DesdeZonaDelg As SearchTextField = Nothing
+            Dim HastaZonaDelg As SearchTextField = Nothing
             For Each field As SearchField In sender.Fields
                 ' Matched against the column text given to the zone filters, so this comparison
                 ' and the filter definitions must agree.
                 If field.Fields(0) = "D.Zona" And field.Condition = SearchCondition.MayorIgual Then
-                    field1 = field
+                    DesdeZonaDelg = field
                 End If
                 If field.Fields(0) = "D.Zona" And field.Condition = SearchCondition.Menor Then
-                    field2 = field
+                    HastaZonaDelg = field
                 End If
             Next
             ' Exits unless both zone bounds are found. Only one rewrite is made (the lower bound
             ' wins), and it works by exact text match on the generated SQL. If that text is not
             ' there, Replace leaves the SQL unchanged.
-            If field1 Is Nothing Or field2 Is Nothing Then Exit Sub
-            If field1.Result <> "" Then
+            If DesdeZonaDelg Is Nothing Or HastaZonaDelg Is Nothing Then Exit Sub
+            If DesdeZonaDelg.Result <> "" Then
                 e.SQL = e.SQL.Replace("C.ZONA >= @Param000000", "C.ZONA >= @Param000000 AND F.DELEGACION IS NULL")
-            ElseIf field2.Result <> "" Then
+            ElseIf HastaZonaDelg.Result <> "" Then
                 e.SQL = e.SQL.Replace("C.ZONA <= @Param000001", "C.ZONA <= @Param000001 AND F.DELEGACION IS NULL")
             End If
 
@@ -325,22 +325,22 @@ Namespace Movimientos.Ventas.ReportFunctions
             AddHandler rpt.ResultPreview, AddressOf Post_SecuenciaDeFacturas
             ' Skip keeps the value out of the generated WHERE clause. It is only read by
             ' Post_SecuenciaDeFacturas, which formats it into LEFT(..., n) in the query.
-            Dim s1 As SearchNumericField = rpt.AddNumericFilter("Longitud de la serie", SearchCondition.Igual, "Serie")
-            s1.Skip = True
+            Dim LongitudSerie As SearchNumericField = rpt.AddNumericFilter("Longitud de la serie", SearchCondition.Igual, "Serie")
+            LongitudSerie.Skip = True
             ' A range of 0 to 8 characters of series prefix, with 4 as the default.
-            s1.MaxValue = 8
-            s1.MinValue = 0
-            s1.IsRequired = True
+            LongitudSerie.MaxValue = 8
+            LongitudSerie.MinValue = 0
+            LongitudSerie.IsRequired = True
             ' Required because the handler reads Result.Value without a null check.
-            s1.Result = 4
-            Dim s2 As SearchNumericField = rpt.AddNumericFilter("Ejercicio", SearchCondition.Igual, "Ejercicio")
-            s2.Skip = True
-            s2.MaxValue = 9999
-            s2.MinValue = 1900
+            LongitudSerie.Result = 4
+            Dim Ejercicio As SearchNumericField = rpt.AddNumericFilter("Ejercicio", SearchCondition.Igual, "Ejercicio")
+            Ejercicio.Skip = True
+            Ejercicio.MaxValue = 9999
+            Ejercicio.MinValue = 1900
             ' Optional, and defaults to the current fiscal year. When cleared, the handler adds no
             ' year condition.
-            s2.IsRequired = False
-            s2.Result = Preferences.CurrentEjercicio
+            Ejercicio.IsRequired = False
+            Ejercicio.Result = Preferences.CurrentEjercicio
             rpt.AddColumn("*")
             Dim frm As New FrmReportWindow()
             frm.ReportDefinition = rpt
@@ -357,8 +357,8 @@ Namespace Movimientos.Ventas.ReportFunctions
         Private Sub Post_SecuenciaDeFacturas(sender As Object, e As ReportDefinition.ResultPreviewEventArgs)
             Dim rpt As ReportDefinition = CType(sender, ReportDefinition)
             ' Converting to Int32 means only a whole number reaches the SQL text.
-            Dim s1 As String = Convert.ToInt32(CType(rpt.Fields(0), SearchNumericField).Result.Value).ToString
-            Dim s2 As Decimal? = CType(rpt.Fields(1), SearchNumericField).Result
+            Dim LongitudSerie As String = Convert.ToInt32(CType(rpt.Fields(0), SearchNumericField).Result.Value).ToString
+            Dim Ejercicio As Decimal? = CType(rpt.Fields(1), SearchNumericField).Result
             ' Invoices are ordered by ID and only break rows are kept: the first (Expected is
             ' NULL), the last (Proximo is NULL), any ID that differs from Main.BuscaProx of the
             ' previous ID, and any date earlier than the previous one. LEAD then pairs each break
@@ -383,8 +383,8 @@ Namespace Movimientos.Ventas.ReportFunctions
                                   vbTab & "                ) Z" & vbCrLf &
                                   vbTab & "                WHERE Z.Ultimo IS NOT NULL" & vbTab & vbCrLf &
                                   vbTab & "                ORDER BY Primero ASC", _
-                                  s1, s1, Preferences.CurrentSchema, _
-                                  If(s2.HasValue, "WHERE YEAR(Fecha) = " & s2.Value.ToString, String.Empty))
+                                  LongitudSerie, LongitudSerie, Preferences.CurrentSchema, _
+                                  If(Ejercicio.HasValue, "WHERE YEAR(Fecha) = " & Ejercicio.Value.ToString, String.Empty))
         End Sub
 
     End Module

@@ -33,10 +33,10 @@ Partial Public Module Reports
         rd.AddTextFilter("Hasta Vendedor", Pribeza.Data.SearchCondition.SmallerEquals, True, 3, "PV.Vendedor").RelatedTable = vendedor
         rd.AddTextFilter("Desde Almacen", Pribeza.Data.SearchCondition.GreaterEquals, True, 2, "Almacen").RelatedTable = almacen
         rd.AddTextFilter("Hasta Almacen", Pribeza.Data.SearchCondition.SmallerEquals, True, 2, "Almacen").RelatedTable = almacen
-        Dim objectArray As String() = New String() {"Pendiente", "Parcialmente Pediente", "Servido"}
+        Dim EstadosPedido As String() = New String() {"Pendiente", "Parcialmente Pediente", "Servido"}
         ' The chosen state is compared as an integer with the estado column, so the order of these
         ' labels decides which value each option sends.
-        Dim cfEstado As Pribeza.Data.SearchComboBoxField = rd.AddComboBoxFilter("Estado", Pribeza.Data.SearchCondition.Equals, objectArray, New String() {"estado"})
+        Dim cfEstado As Pribeza.Data.SearchComboBoxField = rd.AddComboBoxFilter("Estado", Pribeza.Data.SearchCondition.Equals, EstadosPedido, New String() {"estado"})
         cfEstado.ResultType = DbContentType.IntegerData
         cfEstado.CanDelete = True
 
@@ -113,10 +113,10 @@ Partial Public Module Reports
         rd.AddTextFilter("Hasta Vendedor", Pribeza.Data.SearchCondition.SmallerEquals, True, 3, "PV.Vendedor").RelatedTable = vendedor
         rd.AddTextFilter("Desde Almacen", Pribeza.Data.SearchCondition.GreaterEquals, True, 2, "PV.Almacen").RelatedTable = almacen
         rd.AddTextFilter("Hasta Almacen", Pribeza.Data.SearchCondition.SmallerEquals, True, 2, "PV.Almacen").RelatedTable = almacen
-        Dim objectArray As String() = New String() {"Pendiente", "Parcialmente Pediente", "Servido"}
+        Dim EstadosPedido As String() = New String() {"Pendiente", "Parcialmente Pediente", "Servido"}
         ' The labels and integer comparison match those of the plain order listing, so the two
         ' reports should keep the same state order.
-        Dim cfEstado As Pribeza.Data.SearchComboBoxField = rd.AddComboBoxFilter("Estado", Pribeza.Data.SearchCondition.Equals, objectArray, New String() {"PV.Estado"})
+        Dim cfEstado As Pribeza.Data.SearchComboBoxField = rd.AddComboBoxFilter("Estado", Pribeza.Data.SearchCondition.Equals, EstadosPedido, New String() {"PV.Estado"})
         cfEstado.ResultType = DbContentType.IntegerData
         cfEstado.CanDelete = True
         rd.SortBy.Add(New Pribeza.Data.SortField("Ordenar por....", False))
