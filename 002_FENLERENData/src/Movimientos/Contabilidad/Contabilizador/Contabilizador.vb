@@ -455,7 +455,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
 
                 Dim Importe As Decimal
                 Dim ComentarioGrp As String
-                Dim Daux As String()
+                Dim Consultas As String()
 
                 ' Suplidos and aranceles come from the invoice header and are posted once, before
                 ' the detail rows, with no cost centre.
@@ -531,11 +531,11 @@ Namespace Movimientos.Contabilidad.Contabilizador
                 ' method runs batch 1 for the detail rows and batch 2 for the contrapartidas, so
                 ' those indexes only hold while the resource keeps that batch order. Blank batches
                 ' are dropped by RemoveEmptyEntries. The separator must be exactly CRLF, GO, CRLF;
-                ' with other line endings the split yields one element and Daux(1) throws
+                ' with other line endings the split yields one element and Consultas(1) throws
                 ' IndexOutOfRangeException.
-                Daux = String.Format(My.Resources.DbQueriesContabilidad.SelectContabilizarFactRcb, TRecibida.Schema).Split(New String() {vbCrLf & "GO" & vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+                Consultas = String.Format(My.Resources.DbQueriesContabilidad.SelectContabilizarFactRcb, TRecibida.Schema).Split(New String() {vbCrLf & "GO" & vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
 
-                Using BDetalles As System.Data.DataTable = TRecibida.ICONN.ExecuteReadToTable(Daux(1), TRS, New SqlParameter("@Ejercicio", TRecibida.Ejercicio), New SqlParameter("@Factura", TRecibida.ID))
+                Using BDetalles As System.Data.DataTable = TRecibida.ICONN.ExecuteReadToTable(Consultas(1), TRS, New SqlParameter("@Ejercicio", TRecibida.Ejercicio), New SqlParameter("@Factura", TRecibida.ID))
                     If BDetalles Is Nothing Then Return ResultadoContabilizacion.Fail
                     For Each DDrw As DataRow In BDetalles.Rows
                         ' Cargando datos de la linea
@@ -554,7 +554,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                             ' purchases line is made.
                             If TRecibida.Gestion Then
                                 ' Primero restamos las contrapartidas
-                                Using Dreader As SqlDataReader = TRecibida.ICONN.ExecuteRead(Daux(2), TRS,
+                                Using Dreader As SqlDataReader = TRecibida.ICONN.ExecuteRead(Consultas(2), TRS,
                                                                                                      New SqlParameter("@Ejercicio", TRecibida.Ejercicio),
                                                                                                      New SqlParameter("@Factura", TRecibida.ID),
                                                                                                      New SqlParameter("@IVA", DDrw.Item("IDIVA")))
@@ -884,9 +884,9 @@ Namespace Movimientos.Contabilidad.Contabilizador
                     Dim ComentarioGrp As String
 
                     ComentarioGrp = String.Empty
-                    Dim Daux = String.Format(My.Resources.DbQueriesContabilidad.SelectContabilizarFactEmi, TFactura.Schema).Split(New String() {vbCrLf & "GO" & vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+                    Dim Consultas = String.Format(My.Resources.DbQueriesContabilidad.SelectContabilizarFactEmi, TFactura.Schema).Split(New String() {vbCrLf & "GO" & vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
 
-                    Using BDetalles As System.Data.DataTable = TFactura.ICONN.ExecuteReadToTable(Daux(1), TRS,
+                    Using BDetalles As System.Data.DataTable = TFactura.ICONN.ExecuteReadToTable(Consultas(1), TRS,
                                                                                       New SqlParameter("@Ejercicio", Ejercicio),
                                                                                       New SqlParameter("@Factura", TFactura.ID))
                         If BDetalles Is Nothing Then Return ResultadoContabilizacion.Fail
@@ -904,7 +904,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                             ' Contrapartidas are only fetched for rows that carry a Factura. They
                             ' are credited and subtracted from the base.
                             If Not IsDBNull(drw.Item("Factura")) Then
-                                Using Dreader As SqlDataReader = TFactura.ICONN.ExecuteRead(Daux(2), TRS,
+                                Using Dreader As SqlDataReader = TFactura.ICONN.ExecuteRead(Consultas(2), TRS,
                                                                                              New SqlParameter("@Factura", drw.Item("Factura")),
                                                                                              New SqlParameter("@IVA", drw.Item("IDIVA")))
                                     If Dreader Is Nothing Then Return ResultadoContabilizacion.Fail
@@ -1144,7 +1144,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
             Using TAsiento As New Asientos,
                     TAsientoLin As New DetalleAsientos,
                     TRecibo As New Movimientos.Tesoreria.RecibosCobro,
-                    Talm As New Movimientos.Almacen.FacturasVenta,
+                    TFactura As New Movimientos.Almacen.FacturasVenta,
                     TCliente As New Maestros.Clientes.Clientes,
                     TCCoste As New CCoste,
                     TDEntrega As New DetalleEntregas
@@ -1191,7 +1191,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                 For Each Vencimiento As String In Cobros.Keys
                     Dim ImporteCobro As Decimal
                     Dim Cuenta As String
-                    Dim Daux As Decimal
+                    Dim ImporteEntrega As Decimal
                     ' Cargamos el recibo !
                     If Cobros(Vencimiento) <> 0 Then
                         ' Zero amounts are skipped entirely: no line, no DetalleEntregas and no
@@ -1212,7 +1212,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                             Return ResultadoContabilizacion.Fail
                         End If
                         If Not TCliente.Read(TRecibo.Cliente, TRS) Then Return ResultadoContabilizacion.Fail
-                        If Not Talm.Read(TRecibo.Factura, TRS) Then Return ResultadoContabilizacion.Fail
+                        If Not TFactura.Read(TRecibo.Factura, TRS) Then Return ResultadoContabilizacion.Fail
                         ' ComentarioGrp ends up as the client's fiscal name only when every paid
                         ' recibo belongs to the same client. A second, different name empties it,
                         ' and an empty value stops the renaming below.
@@ -1238,11 +1238,11 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         ' A Vinculada invoice takes the payment in one DetalleEntregas against the
                         ' invoice, limited by its pending amount. Otherwise the albaranes with
                         ' something pending are paid oldest first, by Fecha and then by ID.
-                        If Talm.Tipo = Almacen.TiposFactura.Vinculada Then
-                            Daux = RelativeMin(ImporteCobro, Talm.Pendiente)
-                            ImporteCobro -= Daux
+                        If TFactura.Tipo = Almacen.TiposFactura.Vinculada Then
+                            ImporteEntrega = RelativeMin(ImporteCobro, TFactura.Pendiente)
+                            ImporteCobro -= ImporteEntrega
                             TDEntrega.Clear()
-                            TDEntrega.Importe = Daux
+                            TDEntrega.Importe = ImporteEntrega
                             TDEntrega.Factura = TRecibo.Factura
                             TDEntrega.Recibo = TRecibo.ID
                             TDEntrega.Ejercicio = TAsiento.Ejercicio
@@ -1251,12 +1251,12 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         Else
                             Using BAlbaranes As System.Data.DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(String.Format("SELECT ID, Pendiente FROM {0}.AlbaranesVenta WHERE Factura = @Factura AND Pendiente <> 0 ORDER BY Fecha ASC, ID ASC", GlobalCompoments.Preferences.CurrentSchema),
                                                                                              TRS, New SqlParameter("@Factura", TRecibo.Factura))
-                                For Each ALM As DataRow In BAlbaranes.Rows
-                                    Daux = RelativeMin(ImporteCobro, CDec(ALM.Item("Pendiente")))
-                                    ImporteCobro -= Daux
+                                For Each FilaAlbaran As DataRow In BAlbaranes.Rows
+                                    ImporteEntrega = RelativeMin(ImporteCobro, CDec(FilaAlbaran.Item("Pendiente")))
+                                    ImporteCobro -= ImporteEntrega
                                     TDEntrega.Clear()
-                                    TDEntrega.Albaran = CStr(ALM.Item("ID"))
-                                    TDEntrega.Importe = Daux
+                                    TDEntrega.Albaran = CStr(FilaAlbaran.Item("ID"))
+                                    TDEntrega.Importe = ImporteEntrega
                                     TDEntrega.Factura = TRecibo.Factura
                                     TDEntrega.Recibo = TRecibo.ID
                                     TDEntrega.Ejercicio = TAsiento.Ejercicio
@@ -1273,7 +1273,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         ' other case the rest is stored as an entrega tied only to the recibo,
                         ' with no invoice.
                         If ImporteCobro <> 0 Then
-                            If Talm.Found AndAlso Talm.Tipo <> Movimientos.Almacen.TiposFactura.Vinculada Then
+                            If TFactura.Found AndAlso TFactura.Tipo <> Movimientos.Almacen.TiposFactura.Vinculada Then
                                 TRecibo.ICONN.LastErrorMsg = New System.InvalidOperationException("Error de cuadre: El importe de pago no coincide con los importes pendientes por recibo.")
                                 TRS.Rollback()
                                 Return ResultadoContabilizacion.Fail
@@ -1379,7 +1379,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                 TAsiento.NumDocumento = NumDocumento
                 If Not TAsiento.Update(TRS) Then Return ResultadoContabilizacion.Fail
 
-                Dim eaux As String
+                Dim Cuenta As String
                 For Each Vencimiento As String In Pagos.Keys
                     ' Cargamos el recibo !
                     If Pagos(Vencimiento) <> 0 Then
@@ -1398,8 +1398,8 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         End If
                         TProveedor.EsAcreedor = TRecibo.EsAcreedor
                         If Not TProveedor.Read(TRecibo.Proveedor, TRS) Then Return ResultadoContabilizacion.Fail
-                        eaux = ResuelveCuentaProveedor(TProveedor)
-                        If String.IsNullOrEmpty(eaux) Then
+                        Cuenta = ResuelveCuentaProveedor(TProveedor)
+                        If String.IsNullOrEmpty(Cuenta) Then
                             TRecibo.ICONN.LastErrorMsg = New System.InvalidOperationException(String.Format("No se ha definido una cuenta contable para el {0} {1}", If(TProveedor.EsAcreedor, "Acreedor", "Proveedor"), TProveedor.ID))
                             TRS.Rollback()
                             Return ResultadoContabilizacion.Fail
@@ -1408,7 +1408,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         ' Mirror of the cobro posting: proveedor on Debe, caja on Haber, and one
                         ' DetallePagos per recibo for the full amount. There is no albarán split
                         ' and no client-name suffix on the grouped line.
-                        EID = New BookEntryKey(eaux, ResuelveComentarioProveedor(TProveedor, TRecibo, MedioPago), CCoste, DebeHaber.Debe, iRecibo)
+                        EID = New BookEntryKey(Cuenta, ResuelveComentarioProveedor(TProveedor, TRecibo, MedioPago), CCoste, DebeHaber.Debe, iRecibo)
                         iRecibo += 1
                         If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                         AsientoEntries(EID) += Pagos(Vencimiento)
@@ -1502,21 +1502,21 @@ Namespace Movimientos.Contabilidad.Contabilizador
                     ' and Haber X on the discount account. For example, recibos of 100 and 50 with
                     ' CuentaUnica give client credits of 100 and 50, CuentaUnica debits of 100 and
                     ' 50, one discount credit of 150 and one treasury debit of 150.
-                    For Each REECloC As DataRow In BRecibos.Rows
-                        If Not TRecibo.Read(CStr(REECloC.Item("Recibo")), TRS) Then Return ResultadoContabilizacion.Fail
+                    For Each LineaRemesa As DataRow In BRecibos.Rows
+                        If Not TRecibo.Read(CStr(LineaRemesa.Item("Recibo")), TRS) Then Return ResultadoContabilizacion.Fail
                         If Not TCliente.Read(TRecibo.Cliente, TRS) Then Return ResultadoContabilizacion.Fail
                         Dim idcuenta As String = ResuelveCuentaCliente(TCliente)
                         Dim comment As String = ResuelveComentarioCliente(TCliente, TRemesa, TRecibo)
                         ' Comentario stays empty, so remittance lines carry no cost centre.
                         EID = New BookEntryKey(idcuenta, comment, Comentario, DebeHaber.Haber, ntmp)
                         If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
-                        AsientoEntries.Item(EID) += REECloC.Item("Importe")
+                        AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
                         ntmp += 1
 
                         If TipoCta = MainTables.TiposCtaRemesas.CuentaUnica Then
                             EID = New BookEntryKey(CuentaUnica, comment, Comentario, DebeHaber.Debe, ntmp)
                             If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
-                            AsientoEntries.Item(EID) += REECloC.Item("Importe")
+                            AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
                             ntmp += 1
                         ElseIf TipoCta = MainTables.TiposCtaRemesas.CuentaEspecifica Then
                             ' The client's efectos account is created in the chart under the
@@ -1529,7 +1529,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                             End If
                             EID = New BookEntryKey(idcuenta, comment, Comentario, DebeHaber.Debe, ntmp)
                             If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
-                            AsientoEntries.Item(EID) += REECloC.Item("Importe")
+                            AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
                             ntmp += 1
                         End If
                         If TipoCta <> MainTables.TiposCtaRemesas.SinContabilizar Then
@@ -1538,12 +1538,12 @@ Namespace Movimientos.Contabilidad.Contabilizador
                             ' highest SortPriority values.
                             EID = New BookEntryKey(TNuestroBanco.CuentaDtoEfectos, String.Format("Anticipo Crédito Remesa Nº {0}", Remesa), Comentario, DebeHaber.Haber, Integer.MaxValue - 1)
                             If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
-                            AsientoEntries.Item(EID) += REECloC.Item("Importe")
+                            AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
                         End If
 
                         EID = New BookEntryKey(TNuestroBanco.CuentaTesoreria, String.Format("Remesa Nº {0}", Remesa), Comentario, DebeHaber.Debe, Integer.MaxValue)
                         If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
-                        AsientoEntries.Item(EID) += REECloC.Item("Importe")
+                        AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
                     Next
 
                     'Insertamos el asiento
@@ -1586,7 +1586,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                     TDPago As New Movimientos.Tesoreria.DetallePagos,
                     TDEntrega As New Movimientos.Tesoreria.DetalleEntregas,
                     TCCoste As New CCoste(),
-                    TAlmCobro As New Movimientos.Almacen.FacturasVenta
+                    TFacturaCobro As New Movimientos.Almacen.FacturasVenta
 
                 ' Comprobamos que la fecha de Valor pertenezca al mismo ejercicio
                 If Fecha.Year <> FechaValor.Year Then
@@ -1672,7 +1672,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                             Return ResultadoContabilizacion.Fail
                         End If
                         If Not TCliente.Read(TReciboCobro.Cliente, TRS) Then Return ResultadoContabilizacion.Fail
-                        If Not TAlmCobro.Read(TReciboCobro.Factura, TRS) Then Return ResultadoContabilizacion.Fail
+                        If Not TFacturaCobro.Read(TReciboCobro.Factura, TRS) Then Return ResultadoContabilizacion.Fail
                         idcliente = ResuelveCuentaCliente(TCliente)
                         If String.IsNullOrEmpty(idcliente) Then
                             TReciboCobro.ICONN.LastErrorMsg = New System.InvalidOperationException("No se ha definido una cuenta contable del cliente " & TCliente.ID)
@@ -1688,12 +1688,12 @@ Namespace Movimientos.Contabilidad.Contabilizador
 
                         ' Añadimos las entregas a cuenta
                         Dim ImporteCobro As Decimal = Cobros(Vencimiento)
-                        If TAlmCobro.Tipo = Almacen.TiposFactura.Vinculada Then
-                            Dim Daux As Decimal
-                            Daux = RelativeMin(ImporteCobro, TAlmCobro.Pendiente)
-                            ImporteCobro -= Daux
+                        If TFacturaCobro.Tipo = Almacen.TiposFactura.Vinculada Then
+                            Dim ImporteEntrega As Decimal
+                            ImporteEntrega = RelativeMin(ImporteCobro, TFacturaCobro.Pendiente)
+                            ImporteCobro -= ImporteEntrega
                             TDEntrega.Clear()
-                            TDEntrega.Importe = Daux
+                            TDEntrega.Importe = ImporteEntrega
                             TDEntrega.Factura = TReciboCobro.Factura
                             TDEntrega.Recibo = TReciboCobro.ID
                             TDEntrega.Ejercicio = TAsiento.Ejercicio
@@ -1702,13 +1702,13 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         Else
                             Using BAlbaranes As System.Data.DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(String.Format("SELECT ID, Pendiente FROM {0}.AlbaranesVenta WHERE Factura = @Factura AND Pendiente <> 0 ORDER BY Fecha ASC, ID ASC", GlobalCompoments.Preferences.CurrentSchema),
                                                                                              TRS, New SqlParameter("@Factura", TReciboCobro.Factura))
-                                Dim Daux As Decimal
-                                For Each ALM As DataRow In BAlbaranes.Rows
-                                    Daux = RelativeMin(ImporteCobro, CDec(ALM.Item("Pendiente")))
-                                    ImporteCobro -= Daux
+                                Dim ImporteEntrega As Decimal
+                                For Each FilaAlbaran As DataRow In BAlbaranes.Rows
+                                    ImporteEntrega = RelativeMin(ImporteCobro, CDec(FilaAlbaran.Item("Pendiente")))
+                                    ImporteCobro -= ImporteEntrega
                                     TDEntrega.Clear()
-                                    TDEntrega.Albaran = CStr(ALM.Item("ID"))
-                                    TDEntrega.Importe = Daux
+                                    TDEntrega.Albaran = CStr(FilaAlbaran.Item("ID"))
+                                    TDEntrega.Importe = ImporteEntrega
                                     TDEntrega.Factura = TReciboCobro.Factura
                                     TDEntrega.Recibo = TReciboCobro.ID
                                     TDEntrega.Ejercicio = TAsiento.Ejercicio
