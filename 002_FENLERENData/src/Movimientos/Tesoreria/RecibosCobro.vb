@@ -303,11 +303,11 @@ Public Class RecibosCobro
     ''' with one line for the grouped receipt and moves their links.
     ''' </summary>
     Public Shared Sub Agrupar(TRS As SqlClient.SqlTransaction, Lista As List(Of System.Tuple(Of String, Decimal)), FechaVcto As TipoAgrupacionVcto, IDRemesa As String)
-        Using rpt1 As New RecibosCobro,
-              rpt2 As New RecibosCobro,
+        Using TRecibo As New RecibosCobro,
+              TAgrupado As New RecibosCobro,
               drem As New DetalleRemesas,
               dent As New DetalleEntregas,
-              fcs As New FacturasVenta
+              TFactura As New FacturasVenta
 
             Dim ListaFacturas As New List(Of String)
             Dim ListaObservaciones As New List(Of String)
@@ -318,38 +318,38 @@ Public Class RecibosCobro
             For Each tup In Lista
                 ' Read failing and the receipt not existing are treated separately. Both throw,
                 ' and the caller's transaction owns the rollback.
-                If Not rpt1.Read(tup.Item1, TRS) Then Throw rpt1.ICONN.LastErrorMsg
-                If Not rpt1.Found Then Throw New InvalidOperationException(String.Format("El recibo {0} no existe en la base de datos.", tup.Item1))
+                If Not TRecibo.Read(tup.Item1, TRS) Then Throw TRecibo.ICONN.LastErrorMsg
+                If Not TRecibo.Found Then Throw New InvalidOperationException(String.Format("El recibo {0} no existe en la base de datos.", tup.Item1))
 
                 ' Default entry with an empty invoice and type 0. Receipts without SuFactura keep
                 ' it and take the single-link branch further down.
                 dct(tup) = New System.Tuple(Of String, FENLEREN.Data.Movimientos.Almacen.TiposFactura)(String.Empty, 0)
 
-                If rpt1.SuFactura <> String.Empty Then
-                    ListaFacturas.Add(rpt1.SuFactura)
-                    If Not fcs.Read(rpt1.SuFactura, TRS) Then Throw rpt1.ICONN.LastErrorMsg
-                    dct.Item(tup) = New System.Tuple(Of String, FENLEREN.Data.Movimientos.Almacen.TiposFactura)(rpt1.SuFactura, fcs.Tipo)
+                If TRecibo.SuFactura <> String.Empty Then
+                    ListaFacturas.Add(TRecibo.SuFactura)
+                    If Not TFactura.Read(TRecibo.SuFactura, TRS) Then Throw TRecibo.ICONN.LastErrorMsg
+                    dct.Item(tup) = New System.Tuple(Of String, FENLEREN.Data.Movimientos.Almacen.TiposFactura)(TRecibo.SuFactura, TFactura.Tipo)
                 End If
 
-                If rpt1.Observaciones <> String.Empty Then ListaObservaciones.Add(rpt1.Observaciones)
+                If TRecibo.Observaciones <> String.Empty Then ListaObservaciones.Add(TRecibo.Observaciones)
                 If FVto.HasValue Then
                     Select Case True
                         ' Moves the chosen date only for FechaMasAlta or FechaMasBaja. Example:
                         ' due days 5 and 12 give day 12 with FechaMasAlta and day 5 with
                         ' FechaMasBaja. Any other mode keeps the first receipt's date.
-                        Case FechaVcto = TipoAgrupacionVcto.FechaMasAlta AndAlso FVto < rpt1.FechaVcto, FechaVcto = TipoAgrupacionVcto.FechaMasBaja AndAlso FVto > rpt1.FechaVcto
-                            FVto = rpt1.FechaVcto
+                        Case FechaVcto = TipoAgrupacionVcto.FechaMasAlta AndAlso FVto < TRecibo.FechaVcto, FechaVcto = TipoAgrupacionVcto.FechaMasBaja AndAlso FVto > TRecibo.FechaVcto
+                            FVto = TRecibo.FechaVcto
                     End Select
                 Else
-                    FVto = rpt1.FechaVcto
+                    FVto = TRecibo.FechaVcto
                 End If
                 ' The client, payment method, IBAN and bank of the grouped receipt all come from
                 ' the first receipt in the list.
                 If Lista.IndexOf(tup) = 0 Then
-                    rpt2.Cliente = rpt1.Cliente
-                    rpt2.FPago = rpt1.FPago
-                    rpt2.Iban = rpt1.Iban
-                    rpt2.Banco = rpt1.Banco
+                    TAgrupado.Cliente = TRecibo.Cliente
+                    TAgrupado.FPago = TRecibo.FPago
+                    TAgrupado.Iban = TRecibo.Iban
+                    TAgrupado.Banco = TRecibo.Banco
                 End If
                 ' Sums the amounts passed in the list, not each receipt's Importe, so only part of
                 ' a receipt can be grouped. Example: (R1, 40) and (R2, 60) give a grouped Importe
@@ -357,26 +357,26 @@ Public Class RecibosCobro
                 TotalImporte += tup.Item2
             Next
 
-            rpt2.StatusAgrupado = True
-            rpt2.NumeroVcto = 1
+            TAgrupado.StatusAgrupado = True
+            TAgrupado.NumeroVcto = 1
             ' The issue date is the system date, while new records otherwise default to the work
             ' date from preferences.
-            rpt2.FechaEmision = Today
+            TAgrupado.FechaEmision = Today
             ' An empty list leaves FVto without a value, so .Value throws here before anything is
             ' written.
-            rpt2.FechaVcto = FVto.Value
-            rpt2.Importe = TotalImporte
-            rpt2.SuFactura = String.Join(", ", ListaFacturas.ToArray)
-            rpt2.Concepto = "Facturas incluidas en su recibo: " + String.Join(", ", ListaFacturas.ToArray)
-            rpt2.Observaciones = String.Join(vbCrLf, ListaObservaciones.ToArray)
-            ' rpt2.ID is used by the links and the remittance line below, so the grouped receipt
+            TAgrupado.FechaVcto = FVto.Value
+            TAgrupado.Importe = TotalImporte
+            TAgrupado.SuFactura = String.Join(", ", ListaFacturas.ToArray)
+            TAgrupado.Concepto = "Facturas incluidas en su recibo: " + String.Join(", ", ListaFacturas.ToArray)
+            TAgrupado.Observaciones = String.Join(vbCrLf, ListaObservaciones.ToArray)
+            ' TAgrupado.ID is used by the links and the remittance line below, so the grouped receipt
             ' is written first, inside the same transaction.
-            If Not rpt2.Update(TRS) Then Throw rpt2.ICONN.LastErrorMsg
+            If Not TAgrupado.Update(TRS) Then Throw TAgrupado.ICONN.LastErrorMsg
 
             If String.IsNullOrEmpty(IDRemesa) Then
                 For Each tup In Lista
                     ' TotalImporte is reused here as the amount still to assign for this receipt.
-                    ' The overall total has already been stored in rpt2.
+                    ' The overall total has already been stored in TAgrupado.
                     TotalImporte = tup.Item2
                     ' A receipt with no invoice, or with a Vinculada invoice, gets a single link
                     ' for its whole amount and no delivery note.
@@ -384,7 +384,7 @@ Public Class RecibosCobro
                         dent.Clear()
                         dent.Recibo = tup.Item1
                         dent.Factura = dct(tup).Item1
-                        dent.ReciboAgrupado = rpt2.ID
+                        dent.ReciboAgrupado = TAgrupado.ID
                         dent.Importe = TotalImporte
                         If Not dent.Update(TRS) Then Throw GlobalCompoments.Preferences.CurrentConection.LastErrorMsg
                     Else
@@ -402,7 +402,7 @@ Public Class RecibosCobro
                                 dent.Importe = ImportePendiente
                                 dent.Factura = dct(tup).Item1
                                 dent.Recibo = tup.Item1
-                                dent.ReciboAgrupado = rpt2.ID
+                                dent.ReciboAgrupado = TAgrupado.ID
                                 If Not dent.Update(TRS) Then Throw GlobalCompoments.Preferences.CurrentConection.LastErrorMsg
                                 ' Stops as soon as the remaining amount is exactly zero. If the
                                 ' notes run out first, the rest of the amount gets no delivery
@@ -416,7 +416,7 @@ Public Class RecibosCobro
                 For Each tup In Lista
                     Dim pmsRE = New SqlClient.SqlParameter("@Remesa", IDRemesa)
                     Dim pmsRC = New SqlClient.SqlParameter("@Recibo", tup.Item1)
-                    Dim pmsRA = New SqlClient.SqlParameter("@Destino", rpt2.ID)
+                    Dim pmsRA = New SqlClient.SqlParameter("@Destino", TAgrupado.ID)
 
                     ' Moves the receipt's delivery links from the remittance onto the grouped
                     ' receipt. Remesa is cleared so they no longer count against the remittance.
@@ -433,8 +433,8 @@ Public Class RecibosCobro
                     If Not GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(qry, TRS, New SqlClient.SqlParameter() {pmsRE, pmsRC}) Then Throw GlobalCompoments.Preferences.CurrentConection.LastErrorMsg
                 Next
                 drem.Remesa = IDRemesa
-                drem.Recibo = rpt2.ID
-                drem.Importe = rpt2.Importe
+                drem.Recibo = TAgrupado.ID
+                drem.Importe = TAgrupado.Importe
                 If Not drem.Update(TRS) Then Throw drem.ICONN.LastErrorMsg
             End If
         End Using
