@@ -388,11 +388,11 @@ Public Module Facturae
                             InvHeader.AppendChild(xml.CreateElement("InvoiceNumber")).InnerText = Factura.ID
                             InvHeader.AppendChild(xml.CreateElement("InvoiceDocumentType")).InnerText = "FC" 'Factura Comercial
                             InvHeader.AppendChild(xml.CreateElement("InvoiceClass")).InnerText = "OO" 'Factura Original.
-                            Dim II As XmlNode = Invoice.AppendChild(xml.CreateElement("InvoiceIssueData"))
-                            II.AppendChild(xml.CreateElement("IssueDate")).InnerText = Format(Factura.Fecha, "yyyy-MM-dd")
-                            II.AppendChild(xml.CreateElement("InvoiceCurrencyCode")).InnerText = "EUR"
-                            II.AppendChild(xml.CreateElement("TaxCurrencyCode")).InnerText = "EUR"
-                            II.AppendChild(xml.CreateElement("LanguageName")).InnerText = "es"
+                            Dim InvoiceIssueData As XmlNode = Invoice.AppendChild(xml.CreateElement("InvoiceIssueData"))
+                            InvoiceIssueData.AppendChild(xml.CreateElement("IssueDate")).InnerText = Format(Factura.Fecha, "yyyy-MM-dd")
+                            InvoiceIssueData.AppendChild(xml.CreateElement("InvoiceCurrencyCode")).InnerText = "EUR"
+                            InvoiceIssueData.AppendChild(xml.CreateElement("TaxCurrencyCode")).InnerText = "EUR"
+                            InvoiceIssueData.AppendChild(xml.CreateElement("LanguageName")).InnerText = "es"
 
                             'Grabamos las bases imponibles
                             Dim TaxesOutputs As XmlNode = Invoice.AppendChild(xml.CreateElement("TaxesOutputs"))
@@ -433,24 +433,24 @@ Public Module Facturae
                                 Lista = FTot.AppendChild(xml.CreateElement("GeneralDiscounts"))
                             End If
                             If Factura.TotalDtoGen <> 0 Then
-                                Dim node5 As XmlNode = Lista.AppendChild(xml.CreateElement("Discount"))
-                                node5.AppendChild(xml.CreateElement("DiscountReason")).InnerText = "Descuento General"
-                                node5.AppendChild(xml.CreateElement("DiscountAmount")).InnerText = XmlFormatNumber(Factura.TotalDtoGen, 6)
+                                Dim Discount As XmlNode = Lista.AppendChild(xml.CreateElement("Discount"))
+                                Discount.AppendChild(xml.CreateElement("DiscountReason")).InnerText = "Descuento General"
+                                Discount.AppendChild(xml.CreateElement("DiscountAmount")).InnerText = XmlFormatNumber(Factura.TotalDtoGen, 6)
                             End If
                             If Factura.TotalDtoPp <> 0 Then
-                                Dim node5 As XmlNode = Lista.AppendChild(xml.CreateElement("Discount"))
-                                node5.AppendChild(xml.CreateElement("DiscountReason")).InnerText = "Descuento por Pronto Pago"
-                                node5.AppendChild(xml.CreateElement("DiscountAmount")).InnerText = XmlFormatNumber(Factura.TotalDtoPp, 6)
+                                Dim Discount As XmlNode = Lista.AppendChild(xml.CreateElement("Discount"))
+                                Discount.AppendChild(xml.CreateElement("DiscountReason")).InnerText = "Descuento por Pronto Pago"
+                                Discount.AppendChild(xml.CreateElement("DiscountAmount")).InnerText = XmlFormatNumber(Factura.TotalDtoPp, 6)
                             End If
                             If Factura.TipoPortes = TiposDePortes.Descontados And Factura.Portes > 0 Then
-                                Dim node5 As XmlNode = Lista.AppendChild(xml.CreateElement("Discount"))
-                                node5.AppendChild(xml.CreateElement("DiscountReason")).InnerText = "Abono de Portes"
-                                node5.AppendChild(xml.CreateElement("DiscountAmount")).InnerText = XmlFormatNumber(Factura.Portes, 6)
+                                Dim Discount As XmlNode = Lista.AppendChild(xml.CreateElement("Discount"))
+                                Discount.AppendChild(xml.CreateElement("DiscountReason")).InnerText = "Abono de Portes"
+                                Discount.AppendChild(xml.CreateElement("DiscountAmount")).InnerText = XmlFormatNumber(Factura.Portes, 6)
                             End If
                             If Factura.TipoPortes = TiposDePortes.Cargados And Factura.Portes > 0 Then
-                                Dim node5 As XmlNode = FTot.AppendChild(xml.CreateElement("GeneralSurcharges")).AppendChild(xml.CreateElement("Charge"))
-                                node5.AppendChild(xml.CreateElement("ChargeReason")).InnerText = "Portes"
-                                node5.AppendChild(xml.CreateElement("ChargeAmount")).InnerText = XmlFormatNumber(Factura.Portes, 6)
+                                Dim Charge As XmlNode = FTot.AppendChild(xml.CreateElement("GeneralSurcharges")).AppendChild(xml.CreateElement("Charge"))
+                                Charge.AppendChild(xml.CreateElement("ChargeReason")).InnerText = "Portes"
+                                Charge.AppendChild(xml.CreateElement("ChargeAmount")).InnerText = XmlFormatNumber(Factura.Portes, 6)
                             End If
                             ' TD is reused here as the total of general discounts. For example, 10
                             ' general + 5 prompt payment + 7 deducted freight gives "22.00". TD is
