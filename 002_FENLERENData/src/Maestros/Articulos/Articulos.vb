@@ -1270,14 +1270,14 @@ Public Class Articulos
         Control.Items.Clear()
 
         Using rdr As SqlDataReader = CType(Me.ICONN.ExecuteRead(SQL_Cmd, p_Articulo, p_Desde, p_Hasta), SqlDataReader)
-            Dim dim_Importe, dim_Unidades As Decimal
+            Dim suma_Importe, suma_Unidades As Decimal
             Dim item As ListViewItem
 
             If rdr Is Nothing Then Exit Sub
             Control.BeginUpdate()
 
-            dim_Unidades = 0
-            dim_Importe = 0
+            suma_Unidades = 0
+            suma_Importe = 0
 
             While rdr.Read()
                 item = New ListViewItem(rdr("Cliente").ToString())
@@ -1287,16 +1287,16 @@ Public Class Articulos
                 item.SubItems.Add(FormatNumber(rdr("Importe"), 2))
                 Control.Items.Add(item)
 
-                dim_Unidades += rdr("Unidades")
-                dim_Importe += rdr("Importe")
+                suma_Unidades += rdr("Unidades")
+                suma_Importe += rdr("Importe")
             End While
 
             Dim total As ListViewItem = New ListViewItem(String.Empty)
             total.BackColor = System.Drawing.Color.LightBlue
             total.SubItems.Add("TOTAL")
-            total.SubItems.Add(FormatNumber(dim_Unidades, CInt(Me.Preferences.CurrentEmpresa.DecimalesUnidades)))
+            total.SubItems.Add(FormatNumber(suma_Unidades, CInt(Me.Preferences.CurrentEmpresa.DecimalesUnidades)))
             total.SubItems.Add(String.Empty)
-            total.SubItems.Add(FormatNumber(dim_Importe, 2))
+            total.SubItems.Add(FormatNumber(suma_Importe, 2))
 
             Control.Items.Add(total)
             Control.Sort(3, System.Windows.Forms.SortOrder.Descending)
