@@ -13,7 +13,7 @@ Public Class LineasAlbaranesCompra
     Public Sub New()
         MaxIdLenght = 10
         Schema = Preferences.CurrentSchema
-        TableName = CStr("LineasAlbaranesCompra")
+        TableName = "LineasAlbaranesCompra"
         ' Albaran is the only column flagged as a foreign key. It is 10 characters wide, the same
         ' as MaxIdLenght.
         Dim Fld As DbField = FieldCollection.AddText("Albaran", 10)
