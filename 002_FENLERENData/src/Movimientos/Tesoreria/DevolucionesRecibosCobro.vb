@@ -19,7 +19,7 @@ Namespace Movimientos.Tesoreria
             Me.Schema = GlobalCompoments.Preferences.CurrentSchema
             ' The default is a function, so the work date is read when the default is applied, not
             ' when the table is built.
-            Me.FieldCollection.AddDate("Fecha").DefaultFunction = Function() CDate(GlobalCompoments.Preferences.WorkDate)
+            Me.FieldCollection.AddDate("Fecha").DefaultFunction = Function() GlobalCompoments.Preferences.WorkDate
             Me.FieldCollection.AddText("Cliente", 6)
             Me.FieldCollection.AddText("DetalleEntregas", 10)
             Me.FieldCollection.AddText("RecibosCobroDevuelto", 10)

@@ -23,8 +23,8 @@ Namespace Movimientos.Tesoreria
             Me.FieldCollection.AddText("SuFactura", 50, False)
             ' Both dates default through a function, so they take the work date current when the
             ' default is applied.
-            Me.FieldCollection.AddDate("FechaEmision").DefaultFunction = Function() CDate(GlobalCompoments.Preferences.WorkDate)
-            Me.FieldCollection.AddDate("FechaVcto").DefaultFunction = Function() CDate(GlobalCompoments.Preferences.WorkDate)
+            Me.FieldCollection.AddDate("FechaEmision").DefaultFunction = Function() GlobalCompoments.Preferences.WorkDate
+            Me.FieldCollection.AddDate("FechaVcto").DefaultFunction = Function() GlobalCompoments.Preferences.WorkDate
             Me.FieldCollection.AddNumeric("NumeroVcto")
             Me.FieldCollection.AddBoolean("EsAcreedor")
             Me.FieldCollection.AddText("Proveedor", 6)
