@@ -1492,7 +1492,7 @@ Namespace Movimientos.Almacen
                     ' Rows with 0 units are skipped, so a line may keep an empty lot while its
                     ' units are 0. A Nothing lot compares equal to an empty string.
                     If Not Fila.IsNewRow AndAlso Fila.Cells(ClUnidades).Value <> 0 AndAlso Fila.Cells(ClLote).Value = String.Empty Then
-                        'Cambio mantishub-645: Despiece, que ClUnidades ponga solo el 0 o la cantidad a despiezar ajusta en lote. Descartamos filas cuando las unidades sean 0
+                        'Despiece: que ClUnidades ponga solo el 0 o la cantidad a despiezar ajusta en lote. Descartamos filas cuando las unidades sean 0
                         LosEnPantalla.AddRow(CStr(Fila.Cells(ClArticulo).Value), CStr(Fila.Cells(ClAlmacen).Value), CStr(Fila.Cells(ClUdMedida).DataValue), CStr(Fila.Cells(ClVariante).Value), 0)
 
                         'Valida imput de lote
