@@ -712,11 +712,11 @@ Namespace Movimientos.Almacen
       ' Delegaciones has a two-part key: the quotation's (Cliente, Delegacion) matches the
       ' delegation's (Cliente, ID). The aliases D, L, A, V and CB are referenced by the filters
       ' below, so renaming one breaks its filter.
-      Dim Presupesto As SearchRelation = e.AddRelation(Me.Schema, "Delegaciones", RelationType.OneToOne, "D")
-      Presupesto.LeftFields.Add(New SearchRelationField("Cliente"))
-      Presupesto.LeftFields.Add(New SearchRelationField("Delegacion"))
-      Presupesto.RightFields.Add(New SearchRelationField("Cliente"))
-      Presupesto.RightFields.Add(New SearchRelationField("ID"))
+      Dim RelDelegacion As SearchRelation = e.AddRelation(Me.Schema, "Delegaciones", RelationType.OneToOne, "D")
+      RelDelegacion.LeftFields.Add(New SearchRelationField("Cliente"))
+      RelDelegacion.LeftFields.Add(New SearchRelationField("Delegacion"))
+      RelDelegacion.RightFields.Add(New SearchRelationField("Cliente"))
+      RelDelegacion.RightFields.Add(New SearchRelationField("ID"))
       e.AddRelation(Me.Schema, "LineasPresupuestos", "ID", "Presupuesto", RelationType.OneToOne, "L",
                     New SearchRelation(Me.Schema, "Articulos", "Articulo", "ID", RelationType.OneToOne, "A",
                                        New SearchRelation(Me.Schema, "Variantes", "ID", "Articulo", RelationType.OneToOne, "V"),
