@@ -227,9 +227,9 @@ Public Class RecibosCobro
             New ExtendedComboItem("Recibos pagados", "NO")}
         ' Turns the stored pending amount into SI/NO so the combo can compare it with Equals. Only
         ' an exact zero counts as paid.
-        Dim rID1 As String = "CASE WHEN RecibosCobro.Pendiente = 0 THEN 'NO' ELSE 'SI' END"
+        Dim EstadoCobro As String = "CASE WHEN RecibosCobro.Pendiente = 0 THEN 'NO' ELSE 'SI' END"
 
-        Dim FLT As SearchComboBoxField = e.AddComboBoxFilter("Filtro por cobro", SearchCondition.Equals, ITMS, {rID1})
+        Dim FLT As SearchComboBoxField = e.AddComboBoxFilter("Filtro por cobro", SearchCondition.Equals, ITMS, {EstadoCobro})
         With FLT
             .CanDelete = True
             .ResultType = DbContentType.DatosInternos
