@@ -45,8 +45,8 @@ Public Class UserPreferences
         FieldCollection.AddBoolean("ModoEntradaRecPago")
 
         ' New records start with both ViewAll options set to True.
-        CType(FieldCollection.AddBoolean("ServirPedidosCompraViewAll"), DbField).DefaultValue = True
-        CType(FieldCollection.AddBoolean("ServirPedidosVentaViewAll"), DbField).DefaultValue = True
+        FieldCollection.AddBoolean("ServirPedidosCompraViewAll").DefaultValue = True
+        FieldCollection.AddBoolean("ServirPedidosVentaViewAll").DefaultValue = True
 
     End Sub
 
