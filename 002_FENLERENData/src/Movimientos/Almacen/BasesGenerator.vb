@@ -803,9 +803,9 @@ Namespace Movimientos.Almacen
             Dim NGP As Decimal = RequiredValues.OtrosPortes
             Dim Puntos As New Dictionary(Of Common.Tuple(Of String, String), Decimal)
 
-            ' Header shipping joins the amount to prorate only when TipoPortes is 0 or Cargados,
+            ' Header shipping joins the amount to prorate only when TipoPortes is Debidos or Cargados,
             ' so Descontados shipping is never prorated.
-            If RequiredValues.TipoPortes = 0 OrElse RequiredValues.TipoPortes = TiposDePortes.Cargados Then NGP += RequiredValues.Portes
+            If RequiredValues.TipoPortes = TiposDePortes.Debidos OrElse RequiredValues.TipoPortes = TiposDePortes.Cargados Then NGP += RequiredValues.Portes
 
             Dim ClNeto As Nullable(Of Integer)
             Dim ClFiltro As Nullable(Of Integer)
