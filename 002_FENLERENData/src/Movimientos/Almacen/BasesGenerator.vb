@@ -798,14 +798,14 @@ Namespace Movimientos.Almacen
             Dim IndiceUdsMedidas As Integer = RequiredValues.ClUdMedida.ColumnIndex
             Dim IndiceUnidades As Integer = RequiredValues.ClUnidades.ColumnIndex
 
-            ' NGP is used only to fill the ClPorte cells below; the totals never read it. Header
+            ' PortesAProrratear is used only to fill the ClPorte cells below; the totals never read it. Header
             ' shipping reaches the totals through the Portes row set after the second pass.
-            Dim NGP As Decimal = RequiredValues.OtrosPortes
+            Dim PortesAProrratear As Decimal = RequiredValues.OtrosPortes
             Dim Puntos As New Dictionary(Of Common.Tuple(Of String, String), Decimal)
 
             ' Header shipping joins the amount to prorate only when TipoPortes is Debidos or Cargados,
             ' so Descontados shipping is never prorated.
-            If RequiredValues.TipoPortes = TiposDePortes.Debidos OrElse RequiredValues.TipoPortes = TiposDePortes.Cargados Then NGP += RequiredValues.Portes
+            If RequiredValues.TipoPortes = TiposDePortes.Debidos OrElse RequiredValues.TipoPortes = TiposDePortes.Cargados Then PortesAProrratear += RequiredValues.Portes
 
             Dim ClNeto As Nullable(Of Integer)
             Dim ClFiltro As Nullable(Of Integer)
@@ -852,9 +852,9 @@ Namespace Movimientos.Almacen
                         Next
 
                         ' Shipping articles were already added to their rate row's Bruto above.
-                        ' Here their amount is also added to NGP, but only when the grid has a
+                        ' Here their amount is also added to PortesAProrratear, but only when the grid has a
                         ' ClPorte column.
-                        If RequiredValues.ClPorte IsNot Nothing AndAlso CacheArticulos.EsPorte(CStr(Fila.Cells(IndiceArticulo).Value)) Then NGP += Fila.Cells(IndiceImport).Value
+                        If RequiredValues.ClPorte IsNot Nothing AndAlso CacheArticulos.EsPorte(CStr(Fila.Cells(IndiceArticulo).Value)) Then PortesAProrratear += Fila.Cells(IndiceImport).Value
 
                         If ClNeto.HasValue Then
                             Dim Bruto As Decimal = CDec(Fila.Cells(IndiceImport).Value)
@@ -894,8 +894,8 @@ Namespace Movimientos.Almacen
             Next
 
             ' This pass needs TotalBruto from the whole first pass, so it cannot be merged into
-            ' the first loop. Each counted line gets a share of NGP in proportion to its amount.
-            ' Shipping articles get 0, and every line gets 0 when TotalBruto is 0. Example: NGP 10
+            ' the first loop. Each counted line gets a share of PortesAProrratear in proportion to its amount.
+            ' Shipping articles get 0, and every line gets 0 when TotalBruto is 0. Example: PortesAProrratear 10
             ' and a line of 30 out of TotalBruto 120 gets 2.50, unrounded.
             For Each Fila As DGVRow In RequiredValues.DGV.Rows
                 If RequiredValues.ClPorte Is Nothing Then Exit For
@@ -904,7 +904,7 @@ Namespace Movimientos.Almacen
                         Dim CalculoProrrateo As Decimal = 0
 
                         If TotalBruto <> 0 AndAlso Not CacheArticulos.EsPorte(CStr(Fila.Cells(IndiceArticulo).Value)) Then
-                            CalculoProrrateo = NGP * Fila.Cells(IndiceImport).Value / TotalBruto
+                            CalculoProrrateo = PortesAProrratear * Fila.Cells(IndiceImport).Value / TotalBruto
                         End If
                         Fila.Cells(RequiredValues.ClPorte).Value = CalculoProrrateo
                     End If
