@@ -37,7 +37,7 @@ Public Class FrmFamilias
         If e.FailReason = ValidationFailsReason.RequiredFieldFail Then
             ' Negative padding draws the icon inside the box's right edge; a 16-pixel icon gives
             ' -18.
-            ErrorProvider.SetIconPadding(Me.TxtNombre, CInt(ErrorProvider.Icon.Width * -1) - 2)
+            ErrorProvider.SetIconPadding(Me.TxtNombre, ErrorProvider.Icon.Width * -1 - 2)
             ErrorProvider.SetError(Me.TxtNombre, "Debe indicar un Nombre de Familia.")
         End If
 

@@ -19,7 +19,7 @@ Public Class FrmSectores
     Private Sub TxtNombre_ValidationFails(ByVal sender As Object, ByVal e As Pribeza.WinForms.ValidationFailsEventArgs) Handles TxtNombre.ValidationFails
         ' Negative padding draws the error icon inside the box's right edge; a 16-pixel icon gives
         ' -18.
-        Me.ErrorProvider.SetIconPadding(Me.TxtNombre, (CType(Me.ErrorProvider.Icon.Width * -1 - 2, Integer)))
+        Me.ErrorProvider.SetIconPadding(Me.TxtNombre, (Me.ErrorProvider.Icon.Width * -1 - 2))
         Me.ErrorProvider.SetError(Me.TxtNombre, "Debe indicar un Nombre.")
     End Sub
 

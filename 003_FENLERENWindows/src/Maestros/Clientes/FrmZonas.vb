@@ -15,7 +15,7 @@ Public Class FrmZonas
 
     Private Sub TxtNombre_ValidationFails(ByVal sender As Object, ByVal e As Pribeza.WinForms.ValidationFailsEventArgs) Handles TxtNombre.ValidationFails
         ' Negative padding places the error icon inside the box.
-        Me.ErrorProvider.SetIconPadding(Me.TxtNombre, (CType(Me.ErrorProvider.Icon.Width * -1 - 2, Integer)))
+        Me.ErrorProvider.SetIconPadding(Me.TxtNombre, (Me.ErrorProvider.Icon.Width * -1 - 2))
         Me.ErrorProvider.SetError(Me.TxtNombre, "Debe indicar un Nombre de Zona.")
     End Sub
 End Class

@@ -92,7 +92,7 @@ Namespace Maestros.Contabilidad
             If e.FailReason = Pribeza.WinForms.ValidationFailsReason.IsNothing Then
                 ' A negative padding of the icon width plus 2 draws the error icon inside the
                 ' right edge of the box.
-                Me.ErrorProvider.SetIconPadding(Me.txtNombre, CType(-Me.ErrorProvider.Icon.Width - 2, Integer))
+                Me.ErrorProvider.SetIconPadding(Me.txtNombre, -Me.ErrorProvider.Icon.Width - 2)
                 Me.ErrorProvider.SetError(Me.txtNombre, "Debe indicar un nombre de cuenta.")
             End If
         End Sub
