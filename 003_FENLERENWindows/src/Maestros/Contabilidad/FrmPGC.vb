@@ -38,7 +38,7 @@ Namespace Maestros.Contabilidad
             Me.txtId.MaxLength = Preferences.CurrentEmpresa.PgcChars
             ' Kept equal to txtId.MaxLength so typed codes and stored IDs share the same length
             ' limit.
-            Me.TPGC.MaxIdLenght = CType(Preferences.CurrentEmpresa.PgcChars, Byte)
+            Me.TPGC.MaxIdLenght = Preferences.CurrentEmpresa.PgcChars
         End Sub
 
         ''' <summary>

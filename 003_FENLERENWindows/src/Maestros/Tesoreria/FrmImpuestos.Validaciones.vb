@@ -10,7 +10,7 @@ Partial Public Class FrmImpuestos
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         ' The designer leaves the account lookup with no code length, which cuts every code typed to nothing: it takes
         ' the company's, as FrmConciliacionBancaria does.
-        TPgc.MaxIdLenght = CByte(Preferences.CurrentEmpresa.PgcChars)
+        TPgc.MaxIdLenght = Preferences.CurrentEmpresa.PgcChars
         MyBase.OnLoad(e)
     End Sub
 
