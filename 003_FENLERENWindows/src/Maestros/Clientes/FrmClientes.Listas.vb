@@ -366,7 +366,7 @@ Namespace Maestros.Clientes
             ' MnuCopiaCondicionesDeCliente_SearchEnded: 0 the search object, 1 replace (True) or
             ' append (False), 2 the grid stored by CtxCopiarCondiciones_Opening, 3 False for a
             ' customer source. The slot order must match the handler.
-            CtxCopiarCondiciones.Tag = New Object() {cClientes, bolReplace, CtxCopiarCondiciones.Tag, CType(False, Boolean)}
+            CtxCopiarCondiciones.Tag = New Object() {cClientes, bolReplace, CtxCopiarCondiciones.Tag, False}
             cClientes.Search()
         End Sub
 
@@ -378,7 +378,7 @@ Namespace Maestros.Clientes
             AddHandler cDelegaciones.SearchEnded, AddressOf MnuCopiaCondicionesDeCliente_SearchEnded
             ' Same layout as the customer copy, but slot 3 is True, which is the only thing
             ' telling the shared handler the source is a branch.
-            CtxCopiarCondiciones.Tag = New Object() {cDelegaciones, bolReplace, CtxCopiarCondiciones.Tag, CType(True, Boolean)}
+            CtxCopiarCondiciones.Tag = New Object() {cDelegaciones, bolReplace, CtxCopiarCondiciones.Tag, True}
             cDelegaciones.Search()
         End Sub
 

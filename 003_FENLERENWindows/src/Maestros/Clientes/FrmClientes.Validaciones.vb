@@ -278,15 +278,15 @@ Namespace Maestros.Clientes
 
             ' The NIF is normalised by CalculaNIF and written back to the box before the duplicate
             ' check, so the check and the stored value both use the normalised form.
-            TxtNIF.Text = CalculaNIF(CStr(TxtNIF.Text))
+            TxtNIF.Text = CalculaNIF(TxtNIF.Text)
             ' The duplicate check comes first, so the missing-NIF warning shows only when no
             ' duplicate is reported. The current record's ID is passed along with the NIF.
-            If TClientes.NifDuplicado(TxtNIF.Text, CStr(IDTextBox.Text)) Then
+            If TClientes.NifDuplicado(TxtNIF.Text, IDTextBox.Text) Then
                 ' These are warnings, not errors: e.Cancel is never set here, so the user can
                 ' leave the field with a duplicate or empty NIF.
                 WarningProvider.SetIconPadding(DirectCast(sender, Control), -20)
                 WarningProvider.SetError(DirectCast(sender, Control), "El NIF/DNI que ha proporcionado se encuentra duplicado.")
-            ElseIf String.IsNullOrEmpty(CStr(TxtNIF.Text).Trim) Then
+            ElseIf String.IsNullOrEmpty(TxtNIF.Text.Trim) Then
                 WarningProvider.SetIconPadding(DirectCast(sender, Control), -20)
                 WarningProvider.SetError(DirectCast(sender, Control),
                                          $"No ha proporcionado un NIF/DNI.{vbCrLf}Esta campo es de obligado cumplimiento para la emisión de facturas y la presentación de los correspondientes modelos fiscales.")
