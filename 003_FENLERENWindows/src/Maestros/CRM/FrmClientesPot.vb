@@ -193,18 +193,18 @@ Partial Public Class FrmClientesPot
 
     Private Sub DgvPersonas_RowValidating(ByVal sender As System.Object, ByVal e As Pribeza.WinForms.DGVRowValidatingEventArgs) Handles DgvPersonas.RowValidating
 
-        Dim iColLigthColor As Integer = Me.ClContactoMail.ColumnIndex
+        Dim iColMail As Integer = Me.ClContactoMail.ColumnIndex
 
         ' The placeholder new row is never flagged. This check only sets or clears the error text
         ' and does not set e.Cancel, so the row can still be left with the error showing.
         If Not Me.DgvPersonas.Rows(e.RowIndex).IsNewRow Then
-            If Not Data.Validations.Validations.ValidateEmail(Me.DgvPersonas.Rows(e.RowIndex).Cells(iColLigthColor).Value) Then
-                Me.DgvPersonas.Rows(e.RowIndex).Cells(iColLigthColor).ErrorText = "El Formato del correo electrónico no parece correcto. Revíselo antes de continuar."
+            If Not Data.Validations.Validations.ValidateEmail(Me.DgvPersonas.Rows(e.RowIndex).Cells(iColMail).Value) Then
+                Me.DgvPersonas.Rows(e.RowIndex).Cells(iColMail).ErrorText = "El Formato del correo electrónico no parece correcto. Revíselo antes de continuar."
             Else
-                Me.DgvPersonas.Rows(e.RowIndex).Cells(iColLigthColor).ErrorText = Nothing
+                Me.DgvPersonas.Rows(e.RowIndex).Cells(iColMail).ErrorText = Nothing
             End If
         Else
-            Me.DgvPersonas.Rows(e.RowIndex).Cells(iColLigthColor).ErrorText = Nothing
+            Me.DgvPersonas.Rows(e.RowIndex).Cells(iColMail).ErrorText = Nothing
         End If
     End Sub
 #End Region
