@@ -24,10 +24,10 @@ Partial Public Class FrmFormulasEscandallo
         Dim Unds As Decimal = 0
         Dim UndMedida As String = String.Empty
         Dim ValorVariante As String = Nothing
-        Dim CdMa As String = String.Empty
+        Dim Lote As String = String.Empty
         Dim FcCd As Date? = Nothing
 
-        Validations.Validations.UnPackEan128(e.NewValue, CdMa, FcCd)
+        Validations.Validations.UnPackEan128(e.NewValue, Lote, FcCd)
 
         ' A barcode lookup is tried first on the raw input, which can also supply a unit, a
         ' variant and a quantity. Only if that fails is the article read by its (possibly padded)

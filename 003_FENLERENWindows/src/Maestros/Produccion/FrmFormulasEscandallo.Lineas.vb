@@ -189,17 +189,17 @@ Partial Public Class FrmFormulasEscandallo
       ' The padded ID is used only by the code lookup. The barcode lookup gets the raw entry. With
       ' fixed-length codes of 6 characters, "123" becomes "000123".
       If Preferences.CurrentEmpresa.CdArFixed Then ID = ID.PadLeft(Preferences.CurrentEmpresa.CdArChars, CChar("0"))
-      Dim Dimensions As Decimal = Nothing
+      Dim Cantidad As Decimal = Nothing
       Dim UndMedida As String = String.Empty
       Dim Variante As String = Nothing
-      Dim secNumber As String = String.Empty
-      Dim validThru As Date? = Nothing
+      Dim Lote As String = String.Empty
+      Dim Caducidad As Date? = Nothing
 
-      Validations.UnPackEan128(e.NewValue, secNumber, validThru)
+      Validations.UnPackEan128(e.NewValue, Lote, Caducidad)
       ' The barcode lookup runs first. Because of OrElse, the plain code lookup runs only when the
       ' barcode lookup returns False. The barcode path can also supply the unit, variant and
       ' quantity.
-      If TArticulosMatPrima.ReadByBarcode(e.NewValue, UndMedida, Variante, Dimensions) OrElse _
+      If TArticulosMatPrima.ReadByBarcode(e.NewValue, UndMedida, Variante, Cantidad) OrElse _
           TArticulosMatPrima.Read(ID) Then
         ' Found, not the Read result, decides whether the article exists.
         If Not TArticulosMatPrima.Found Then
@@ -231,9 +231,9 @@ Partial Public Class FrmFormulasEscandallo
                 End If
                 ' A unit carried by the barcode takes precedence over the article's default unit.
                 .Cells(ClMPUndMedida).DataValue = If(String.IsNullOrEmpty(UndMedida), Me.TArticulosMatPrima.UndMedida, UndMedida)
-                ' Dimensions starts at 0 (Nothing for Decimal). Unless the barcode lookup sets it,
+                ' Cantidad starts at 0 (Nothing for Decimal). Unless the barcode lookup sets it,
                 ' the quantity is reset to 0.
-                .Cells(ClMPUnidades).Value = Dimensions
+                .Cells(ClMPUnidades).Value = Cantidad
               End If
             End With
           End If
