@@ -130,10 +130,10 @@ Public Class FrmMaquinas
         'de ceros equivalente a la longitud máxima.
         If FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed Then CdArticulo = CdArticulo.PadLeft(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CdArChars, "0"c)
         Dim Unidades As Decimal = 0D
-        Dim UndMedida As String = String.Empty, Variante As String = Nothing, Ean128 As String = String.Empty
+        Dim UndMedida As String = String.Empty, Variante As String = Nothing, Lote As String = String.Empty
         Dim Caducidad As Date? = Nothing
         'Descomponer el valor si se trata de un código EAN128.
-        FENLEREN.Data.Validations.Validations.UnPackEan128(e.NewValue, Ean128, Caducidad)
+        FENLEREN.Data.Validations.Validations.UnPackEan128(e.NewValue, Lote, Caducidad)
         'si el valor NO es un codigo de barras, intenta leerlo.
         If Me.TArticulos.ReadByBarcode(e.NewValue, UndMedida, Variante, Unidades) OrElse Me.TArticulos.Read(CdArticulo) Then
             If Not Me.TArticulos.Found Then
