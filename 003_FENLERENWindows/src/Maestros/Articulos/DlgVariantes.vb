@@ -100,16 +100,16 @@ Public Class DlgVariantes
 
                 'Código de bArras duplicado en la base de datos
                 Dim Row As DataRow
-                Dim Modified As Boolean
+                Dim CodigoCargado As Boolean
                 ' A code that was already among this grid's loaded rows belongs to this variant,
                 ' so the database duplicate check is skipped for it.
                 For Each Row In DgvCodBarras.GetOldData.Rows
                     If e.NewValue = Row("CodBarras") Then
-                        Modified = True
+                        CodigoCargado = True
                         Exit For
                     End If
                 Next
-                If Not Modified Then
+                If Not CodigoCargado Then
                     If TArticulos.CheckDuplicate(CStr(e.NewValue), MyBase.IDTextBox.Text) Then
                         DgvCodBarras.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = _
                                 "El código de barras que ha insertado ya existe en la base de datos. Elija otro código o borre la fila."
