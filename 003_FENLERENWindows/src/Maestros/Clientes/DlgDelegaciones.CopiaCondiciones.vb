@@ -12,8 +12,8 @@ Partial Public Class DlgDelegaciones
         ' The menu's Tag holds four slots: 0 is the open search, 1 the replace flag, 2 the target
         ' grid and 3 the branch flag.
         Dim ReemplazaCondiciones As Boolean = CtxCopiarCondiciones.Tag(1)
-        Dim EvitaAplicarBaseDeCliente As Boolean = CtxCopiarCondiciones.Tag(3)
-        Dim DgvOriginal As DataGridView = CtxCopiarCondiciones.Tag(2)
+        Dim DesdeDelegacion As Boolean = CtxCopiarCondiciones.Tag(3)
+        Dim DgvDestino As DataGridView = CtxCopiarCondiciones.Tag(2)
         ' Marks the search result as dealt with here.
         e.Handled = True
         ' The search in slot 0 is disposed on every outcome, including a cancelled search where
@@ -22,7 +22,7 @@ Partial Public Class DlgDelegaciones
         If e.Item IsNot Nothing Then
             ' Picking this same customer is refused only when copying customer-level conditions.
             ' With slot 3 set, a branch of this same customer is an allowed source.
-            If e.Item.Text = TClientes.ID AndAlso EvitaAplicarBaseDeCliente = False Then
+            If e.Item.Text = TClientes.ID AndAlso DesdeDelegacion = False Then
                 MessageBox.Show("Ha seleccionado al mismo cliente!", "Datos de origen erróneos!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return
             End If
@@ -31,8 +31,8 @@ Partial Public Class DlgDelegaciones
             ' An empty @Delegacion matches rows whose Delegacion is NULL or empty, which are the
             ' customer's own conditions. With slot 3 set, SubItems(2) of the chosen item supplies
             ' the branch code.
-            Params.Add(New SqlClient.SqlParameter("@Delegacion", If(EvitaAplicarBaseDeCliente, e.Item.SubItems(2).Text, String.Empty)))
-            If DgvOriginal Is DgvDtosCliente Then
+            Params.Add(New SqlClient.SqlParameter("@Delegacion", If(DesdeDelegacion, e.Item.SubItems(2).Text, String.Empty)))
+            If DgvDestino Is DgvDtosCliente Then
                 ' Only the schema name is formatted into the text. Customer and branch values
                 ' travel as parameters.
                 Dim Statement As String = String.Format("SELECT A.Familia, F.Nombre, A.SubFamilia, S.Nombre, A.Tipo, T.Nombre, A.Modelo, Mo.Nombre, A.Marca, Ma.Nombre, A.Proveedor, P.NombreFiscal, A.Dto, A.Caduca 
@@ -63,40 +63,40 @@ Partial Public Class DlgDelegaciones
                         ' ones. Duplicate categories are not filtered.
                         If ReemplazaCondiciones Then DgvDtosCliente.Rows.Clear()
                         For Each Rw As DataRow In CODtos.Rows
-                            Dim NField As Pribeza.WinForms.DGVRow = DgvDtosCliente.Rows.Add
+                            Dim NuevaFila As Pribeza.WinForms.DGVRow = DgvDtosCliente.Rows.Add
                             ' Names are read by position because several joined columns share the
                             ' name "Nombre". Positions 1, 3, 5, 7 and 9 depend on the SELECT
                             ' column order, so reordering that list breaks these reads.
                             If Not IsDBNull(Rw("Familia")) Then
-                                NField.Cells(ClDtosFamilia).DataValue = Rw("Familia")
-                                NField.Cells(ClDtosNombreFamilia).DataValue = Rw(1)
+                                NuevaFila.Cells(ClDtosFamilia).DataValue = Rw("Familia")
+                                NuevaFila.Cells(ClDtosNombreFamilia).DataValue = Rw(1)
                             End If
                             If Not IsDBNull(Rw("SubFamilia")) Then
-                                NField.Cells(ClDtosSubFamilia).DataValue = Rw("SubFamilia")
-                                NField.Cells(ClDtosNombreSubFamilia).DataValue = Rw(3)
+                                NuevaFila.Cells(ClDtosSubFamilia).DataValue = Rw("SubFamilia")
+                                NuevaFila.Cells(ClDtosNombreSubFamilia).DataValue = Rw(3)
                             End If
                             If Not IsDBNull(Rw("Tipo")) Then
-                                NField.Cells(ClDtosTipo).DataValue = Rw("Tipo")
-                                NField.Cells(ClDtosNombreTipo).DataValue = Rw(5)
+                                NuevaFila.Cells(ClDtosTipo).DataValue = Rw("Tipo")
+                                NuevaFila.Cells(ClDtosNombreTipo).DataValue = Rw(5)
                             End If
                             If Not IsDBNull(Rw("Modelo")) Then
-                                NField.Cells(ClDtosModelo).DataValue = Rw("Modelo")
-                                NField.Cells(ClDtosNombreModelo).DataValue = Rw(7)
+                                NuevaFila.Cells(ClDtosModelo).DataValue = Rw("Modelo")
+                                NuevaFila.Cells(ClDtosNombreModelo).DataValue = Rw(7)
                             End If
                             If Not IsDBNull(Rw("Marca")) Then
-                                NField.Cells(ClDtosMarca).DataValue = Rw("Marca")
-                                NField.Cells(ClDtosNombreMarca).DataValue = Rw(9)
+                                NuevaFila.Cells(ClDtosMarca).DataValue = Rw("Marca")
+                                NuevaFila.Cells(ClDtosNombreMarca).DataValue = Rw(9)
                             End If
                             If Not IsDBNull(Rw("Proveedor")) Then
                                 ' The supplier name comes from NombreFiscal. The join only accepts
                                 ' suppliers with EsAcreedor = 0, so any other supplier id copies
                                 ' with no name.
-                                NField.Cells(CdDtosProveedor).DataValue = Rw("Proveedor")
-                                NField.Cells(ClDtosNombreProveedor).DataValue = Rw("NombreFiscal")
+                                NuevaFila.Cells(CdDtosProveedor).DataValue = Rw("Proveedor")
+                                NuevaFila.Cells(ClDtosNombreProveedor).DataValue = Rw("NombreFiscal")
                             End If
-                            If Not IsDBNull(Rw("Caduca")) Then NField.Cells(ClDtosCaduca).DataValue = Rw("Caduca")
+                            If Not IsDBNull(Rw("Caduca")) Then NuevaFila.Cells(ClDtosCaduca).DataValue = Rw("Caduca")
                             ' Dto is copied even when it is NULL.
-                            NField.Cells(CLDtosDto).DataValue = Rw("Dto")
+                            NuevaFila.Cells(CLDtosDto).DataValue = Rw("Dto")
                         Next
                         DgvDtosCliente.EndUpdate()
                         ' Scrolls to the last row. At least one row was added, so Count - 1 is
@@ -125,15 +125,15 @@ Partial Public Class DlgDelegaciones
                         ' appended.
                         If ReemplazaCondiciones Then DgvPreciosCliente.Rows.Clear()
                         For Each Rw As DataRow In COPrecios.Rows
-                            Dim NField As Pribeza.WinForms.DGVRow = DgvPreciosCliente.Rows.Add
-                            NField.Cells(ClArtículosArticulo).DataValue = Rw("Articulo")
-                            NField.Cells(ClArticulosNombre).DataValue = Rw("Nombre")
+                            Dim NuevaFila As Pribeza.WinForms.DGVRow = DgvPreciosCliente.Rows.Add
+                            NuevaFila.Cells(ClArtículosArticulo).DataValue = Rw("Articulo")
+                            NuevaFila.Cells(ClArticulosNombre).DataValue = Rw("Nombre")
                             ' Quantity, discount, expiry and price stay blank when the source
                             ' holds NULL.
-                            If Not IsDBNull(Rw("UdsMin")) Then NField.Cells(ClArticulosCantidad).DataValue = Rw("UdsMin")
-                            If Not IsDBNull(Rw("Dto")) Then NField.Cells(ClArticulosDto).DataValue = Rw("Dto")
-                            If Not IsDBNull(Rw("Caduca")) Then NField.Cells(ClArticulosCaduca).DataValue = Rw("Caduca")
-                            If Not IsDBNull(Rw("Precio")) Then NField.Cells(ClArticulosPrecio).DataValue = Rw("Precio")
+                            If Not IsDBNull(Rw("UdsMin")) Then NuevaFila.Cells(ClArticulosCantidad).DataValue = Rw("UdsMin")
+                            If Not IsDBNull(Rw("Dto")) Then NuevaFila.Cells(ClArticulosDto).DataValue = Rw("Dto")
+                            If Not IsDBNull(Rw("Caduca")) Then NuevaFila.Cells(ClArticulosCaduca).DataValue = Rw("Caduca")
+                            If Not IsDBNull(Rw("Precio")) Then NuevaFila.Cells(ClArticulosPrecio).DataValue = Rw("Precio")
                         Next
                         DgvPreciosCliente.EndUpdate()
                         DgvPreciosCliente.EnsureVisible(0, DgvPreciosCliente.Rows.Count - 1)
