@@ -90,7 +90,7 @@ Partial Public Class FrmClientes
                 End If
                 Try
                     System.Diagnostics.Process.Start(Tmp)
-                Catch datNotSupp As Exception
+                Catch ex As Exception
                     MessageBox.Show("Dirección de página web no reconocida por el sistema operativo.", "No reconocido", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End Try
 
