@@ -55,12 +55,12 @@ Namespace Maestros.Clientes
 
             ' The invoice ID is the first-column text of the first selected item; any further
             ' selected items are ignored.
-            Dim prmReserva = New SqlClient.SqlParameter("@Factura", LstFacturasVenta.GetVirtualItem(LstFacturasVenta.SelectedIndices.Item(0)).Text)
+            Dim prmFactura = New SqlClient.SqlParameter("@Factura", LstFacturasVenta.GetVirtualItem(LstFacturasVenta.SelectedIndices.Item(0)).Text)
 
             ' BeginUpdate/EndUpdate cover both the data load and the two resizes, so the list
             ' repaints once at the end.
             LstDetalleAlbFact.BeginUpdate()
-            LstDetalleAlbFact.SetVirtualData(Preferences.CurrentConection.ExecuteReadToTable(strSQL, New SqlClient.SqlParameter() {prmReserva}),
+            LstDetalleAlbFact.SetVirtualData(Preferences.CurrentConection.ExecuteReadToTable(strSQL, New SqlClient.SqlParameter() {prmFactura}),
                                              dtsResult)
             LstDetalleAlbFact.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
             LstDetalleAlbFact.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
