@@ -44,14 +44,14 @@ Namespace Maestros.Clientes
             ' One ResultFormat per column, matched by position, so the list needs exactly
             ' Columns.Count entries. With fewer, the indexing by ClVtasUds2.Index and
             ' ClVtasPrecio2.Index below would throw.
-            Dim dtsResult As List(Of ResultFormat) = New List(Of ResultFormat)
+            Dim Formatos As List(Of ResultFormat) = New List(Of ResultFormat)
             For i As Int32 = 0 To LstDetalleAlbFact.Columns.Count - 1
-                dtsResult.Add(New ResultFormat)
+                Formatos.Add(New ResultFormat)
             Next
             ' Only units and price follow the company's decimal settings. With DecimalesUnidades =
             ' 3, units show as 2.500; other columns keep the default format.
-            dtsResult(Me.ClVtasUds2.Index).Decimals = Preferences.CurrentEmpresa.DecimalesUnidades
-            dtsResult(Me.ClVtasPrecio2.Index).Decimals = Preferences.CurrentEmpresa.DecimalesVenta
+            Formatos(Me.ClVtasUds2.Index).Decimals = Preferences.CurrentEmpresa.DecimalesUnidades
+            Formatos(Me.ClVtasPrecio2.Index).Decimals = Preferences.CurrentEmpresa.DecimalesVenta
 
             ' The invoice ID is the first-column text of the first selected item; any further
             ' selected items are ignored.
@@ -61,7 +61,7 @@ Namespace Maestros.Clientes
             ' repaints once at the end.
             LstDetalleAlbFact.BeginUpdate()
             LstDetalleAlbFact.SetVirtualData(Preferences.CurrentConection.ExecuteReadToTable(strSQL, New SqlClient.SqlParameter() {prmFactura}),
-                                             dtsResult)
+                                             Formatos)
             LstDetalleAlbFact.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
             LstDetalleAlbFact.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
             LstDetalleAlbFact.EndUpdate()
@@ -84,16 +84,16 @@ Namespace Maestros.Clientes
                                                  Preferences.CurrentSchema, Preferences.CurrentSchema, Preferences.CurrentSchema)
 
 
-            Dim dtsResult As List(Of ResultFormat) = New List(Of ResultFormat)
+            Dim Formatos As List(Of ResultFormat) = New List(Of ResultFormat)
             For i As Int32 = 0 To LvDetalleReservas.Columns.Count - 1
-                dtsResult.Add(New ResultFormat)
+                Formatos.Add(New ResultFormat)
             Next
 
             Dim prmReserva = New SqlClient.SqlParameter("@Reserva", LvReservas.GetVirtualItem(LvReservas.SelectedIndices.Item(0)).Text)
 
             LvDetalleReservas.BeginUpdate()
             LvDetalleReservas.SetVirtualData(Preferences.CurrentConection.ExecuteReadToTable(strSQL, New SqlClient.SqlParameter() {prmReserva}),
-                                             dtsResult)
+                                             Formatos)
             LvDetalleReservas.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
             LvDetalleReservas.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
             LvDetalleReservas.EndUpdate()
@@ -121,16 +121,16 @@ Namespace Maestros.Clientes
 
             ' The format list is sized from LvDetalleReservas because that is the list being
             ' filled.
-            Dim dtsResult As List(Of ResultFormat) = New List(Of ResultFormat)
+            Dim Formatos As List(Of ResultFormat) = New List(Of ResultFormat)
             For i As Int32 = 0 To LvDetalleReservas.Columns.Count - 1
-                dtsResult.Add(New ResultFormat)
+                Formatos.Add(New ResultFormat)
             Next
 
             Dim prmReserva = New SqlClient.SqlParameter("@Reserva", LvTickets.GetVirtualItem(LvTickets.SelectedIndices.Item(0)).Text)
 
             LvDetalleReservas.BeginUpdate()
             LvDetalleReservas.SetVirtualData(Preferences.CurrentConection.ExecuteReadToTable(strSQL, New SqlClient.SqlParameter() {prmReserva}),
-                                             dtsResult)
+                                             Formatos)
             LvDetalleReservas.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
             LvDetalleReservas.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
             LvDetalleReservas.EndUpdate()
