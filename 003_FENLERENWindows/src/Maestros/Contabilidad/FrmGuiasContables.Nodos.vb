@@ -252,7 +252,7 @@ Namespace Maestros.Contabilidad
 #End Region
 
         Private Sub DuplicarRegistro(ByVal sender As Object, ByVal e As EventArgs)
-            Dim Cuenta As String = String.Empty
+            Dim NuevoCodigo As String = String.Empty
 
             ' Copying works from the stored guide, so pending changes must be saved first.
             ' Declining or a failed save cancels the copy.
@@ -267,19 +267,19 @@ Namespace Maestros.Contabilidad
                 Exit Sub
             End If
 
-            If InputBox.ShowDialog("Copiar Guía de Balance", "Indique el Código o Serie que desea para la nueva guía.", Cuenta, 3) = System.Windows.Forms.DialogResult.Cancel Then
+            If InputBox.ShowDialog("Copiar Guía de Balance", "Indique el Código o Serie que desea para la nueva guía.", NuevoCodigo, 3) = System.Windows.Forms.DialogResult.Cancel Then
                 Exit Sub
             End If
 
-            Cuenta = Cuenta.ToUpper.Trim
+            NuevoCodigo = NuevoCodigo.ToUpper.Trim
 
-            If Cuenta = String.Empty Then Cuenta = "."
+            If NuevoCodigo = String.Empty Then NuevoCodigo = "."
 
             ' Codes not ending in "." are zero-padded to three characters, e.g. " 7 " becomes
             ' "007"; "12." and an empty entry (turned into ".") are kept as they are.
-            If Not Cuenta.EndsWith(".") Then Cuenta = Cuenta.PadLeft(3, "0")
+            If Not NuevoCodigo.EndsWith(".") Then NuevoCodigo = NuevoCodigo.PadLeft(3, "0")
 
-            If MyBase.CopyTo(Cuenta, New Pribeza.WinForms.IDbGrid() {}) Then
+            If MyBase.CopyTo(NuevoCodigo, New Pribeza.WinForms.IDbGrid() {}) Then
                 MessageBox.Show("Proceso de copia completado. El nuevo registro está cargado en pantalla.", "Copia completada", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
