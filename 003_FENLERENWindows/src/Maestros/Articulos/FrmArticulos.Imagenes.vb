@@ -331,12 +331,12 @@ Partial Public Class FrmArticulos
         Dim Paths As List(Of String) = DirectCast(Parameters, List(Of String))
         Dim BasePath As String = Paths(0)
         For i As Integer = 1 To Paths.Count - 1
-            Dim Path As String = Paths(i)
+            Dim IdImagen As String = Paths(i)
             ' Only the image IDs are counted, so the total is Count - 1 and i runs from 1 to that
             ' total.
             e.UpdateProgress(i, Paths.Count - 1)
             If e.CancelPending Then Exit For
-            If Not TImagenes.Read(Path) Then
+            If Not TImagenes.Read(IdImagen) Then
                 MessageBox.Show("Ha ocurrido un error al leer en la base de datos:" & vbCrLf &
                                 TImagenes.ICONN.LastErrorMsg.Message, "Error de lectura", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return
