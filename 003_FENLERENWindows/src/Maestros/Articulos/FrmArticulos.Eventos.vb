@@ -118,17 +118,17 @@ Namespace Maestros.Articulos
                             Return
                         End If
 
-                        Dim i As String = IdText.Text.Trim
+                        Dim Codigo As String = IdText.Text.Trim
                         ' Example with CdArChars = 6: when CdArFixed is set, "42" becomes
                         ' "000042". Text longer than 6, like "12345678", is cut to "123456"
                         ' whether or not CdArFixed is set.
-                        If GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed AndAlso i.Length < GlobalCompoments.Preferences.CurrentEmpresa.CdArChars Then
-                            i = i.PadLeft(GlobalCompoments.Preferences.CurrentEmpresa.CdArChars, "0"c)
+                        If GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed AndAlso Codigo.Length < GlobalCompoments.Preferences.CurrentEmpresa.CdArChars Then
+                            Codigo = Codigo.PadLeft(GlobalCompoments.Preferences.CurrentEmpresa.CdArChars, "0"c)
                         End If
-                        If i.Length > GlobalCompoments.Preferences.CurrentEmpresa.CdArChars Then
-                            i = i.Substring(0, GlobalCompoments.Preferences.CurrentEmpresa.CdArChars)
+                        If Codigo.Length > GlobalCompoments.Preferences.CurrentEmpresa.CdArChars Then
+                            Codigo = Codigo.Substring(0, GlobalCompoments.Preferences.CurrentEmpresa.CdArChars)
                         End If
-                        IdText.Text = i
+                        IdText.Text = Codigo
 
                     End If
                 End If
