@@ -51,12 +51,12 @@ Partial Public Class FrmArticulos
         If ShowMessage Then
             Dim Mensaje As String = "Este proceso recalculará la Existencia y Precios Medios de todos los artículos y en todos los almacenes. Es un proceso que puede consumir gran cantidad de tiempo e impedirá que se realicen movimientos mientras no finalice. " & vbNewLine & _
                                     "Si desea realizar este proceso ahora escriba ""CONTINUAR"""
-            Dim MiDB As New Pribeza.WinForms.InputBox("Recálculo de Existencia y precios medios", Mensaje)
+            Dim InpDlg As New Pribeza.WinForms.InputBox("Recálculo de Existencia y precios medios", Mensaje)
             Dim Respuesta As String = String.Empty
-            MiDB.Size = New Size(MiDB.Size.Width, 200)
+            InpDlg.Size = New Size(InpDlg.Size.Width, 200)
             Do
                 ' Cancelling returns False without running the recalculation.
-                If MiDB.ShowDialog(Respuesta) = System.Windows.Forms.DialogResult.Cancel Then
+                If InpDlg.ShowDialog(Respuesta) = System.Windows.Forms.DialogResult.Cancel Then
                     Return False
                 End If
                 ' String.Compare is case-sensitive here, so "continuar" is rejected and the prompt
