@@ -486,16 +486,16 @@ Public Class DlgImprimirEtiquetasArt
             End If
 
             Dim Cantidad As Decimal = 0
-            Dim Partida As String = String.Empty
+            Dim UndMedida As String = String.Empty
             Dim Variante As String = Nothing
             Dim Caducidad As Date? = Nothing
             Dim lote As String = String.Empty
             ' lote and Caducidad start empty. Whatever this call fills in is copied to the row
             ' further down.
             Data.Validations.Validations.UnPackEan128(e.NewValue, lote, Caducidad)
-            ' The barcode lookup uses the raw input and can return a unit (Partida), a variant and
+            ' The barcode lookup uses the raw input and can return a unit (UndMedida), a variant and
             ' a quantity. The padded code is tried only if that lookup fails.
-            If TArticulos.ReadByBarcode(e.NewValue, Partida, Variante, Cantidad) OrElse TArticulos.Read(Articulo) Then
+            If TArticulos.ReadByBarcode(e.NewValue, UndMedida, Variante, Cantidad) OrElse TArticulos.Read(Articulo) Then
 
                 If Not TArticulos.Found Then
                     Me.DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El Código de Artículo es un campo obligatorio."
@@ -536,7 +536,7 @@ Public Class DlgImprimirEtiquetasArt
                         End If
                         ' A unit returned by the barcode lookup takes priority over the article's
                         ' default unit.
-                        .Cells(Me.ClUndMedida).DataValue = If(String.IsNullOrEmpty(Partida), TArticulos.UndMedida, Partida)
+                        .Cells(Me.ClUndMedida).DataValue = If(String.IsNullOrEmpty(UndMedida), TArticulos.UndMedida, UndMedida)
                         .Cells(ClCodBarras).Value = GetCodigoBarras(CStr(e.NewValue), CStr(.Cells(ClUndMedida).DataValue), CStr(.Cells(ClVariante).DataValue))
                     End If
                 End With
