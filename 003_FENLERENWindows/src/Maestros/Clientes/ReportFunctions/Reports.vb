@@ -520,15 +520,15 @@ Friend Module Reports
     Definition.Title = "Listado general de " & If(EsAcreedor, "Acreedores", "Proveedores")
 
     ' Filters ====================================================================
-    Dim foundEsAcreedor As SearchComboBoxField
+    Dim FiltroEsAcreedor As SearchComboBoxField
     ' This hidden filter limits the rows to one kind. The items are ordered Proveedor, Acreedor so
     ' that SelectedIndex can take the EsAcreedor flag directly: 0 selects Proveedor and 1 selects
     ' Acreedor. Reordering the items would list the other kind. The chosen value is passed as a
     ' bit.
-    foundEsAcreedor = Definition.AddComboBoxFilter("¿Acreedor o Proveedor?", SearchCondition.Likely, New String() {"Proveedor", "Acreedor"}, New String() {"EsAcreedor"})
-    foundEsAcreedor.ResultType = Pribeza.WinForms.DbContentType.Bit
-    foundEsAcreedor.SelectedIndex = EsAcreedor
-    foundEsAcreedor.Hidden = True
+    FiltroEsAcreedor = Definition.AddComboBoxFilter("¿Acreedor o Proveedor?", SearchCondition.Likely, New String() {"Proveedor", "Acreedor"}, New String() {"EsAcreedor"})
+    FiltroEsAcreedor.ResultType = Pribeza.WinForms.DbContentType.Bit
+    FiltroEsAcreedor.SelectedIndex = EsAcreedor
+    FiltroEsAcreedor.Hidden = True
 
     ' Code bounds use the same kind-specific lookup as the hidden filter.
     Definition.AddTextFilter("Desde Codigo", SearchCondition.GreatherEqual, True, 6, New String() {"ID"}).RelatedTable = Acreedor
@@ -604,13 +604,13 @@ Friend Module Reports
     Definition.Title = "Listado de contactos de " & If(EsAcreedor, "Acreedores", "Proveedores")
 
     ' Filters ====================================================================
-    Dim foundEsAcreedor As SearchComboBoxField
+    Dim FiltroEsAcreedor As SearchComboBoxField
     ' The kind filter is qualified with A because the joined Contactos table also has an
     ' EsAcreedor column.
-    foundEsAcreedor = Definition.AddComboBoxFilter("¿Acreedor o Proveedor?", SearchCondition.Likely, New String() {"Proveedor", "Acreedor"}, New String() {"A.EsAcreedor"})
-    foundEsAcreedor.ResultType = Pribeza.WinForms.DbContentType.Bit
-    foundEsAcreedor.SelectedIndex = EsAcreedor
-    foundEsAcreedor.Hidden = True
+    FiltroEsAcreedor = Definition.AddComboBoxFilter("¿Acreedor o Proveedor?", SearchCondition.Likely, New String() {"Proveedor", "Acreedor"}, New String() {"A.EsAcreedor"})
+    FiltroEsAcreedor.ResultType = Pribeza.WinForms.DbContentType.Bit
+    FiltroEsAcreedor.SelectedIndex = EsAcreedor
+    FiltroEsAcreedor.Hidden = True
 
     Definition.AddTextFilter("Desde Codigo", SearchCondition.GreatherEqual, True, 6, New String() {"A.ID"}).RelatedTable = Acreedor
     Definition.AddTextFilter("Hasta Codigo", SearchCondition.LessEqual, True, 6, New String() {"A.ID"}).RelatedTable = Acreedor
@@ -691,11 +691,11 @@ Friend Module Reports
 
     Definition.Title = String.Format("Listado de {0} por Sector de actividad", If(EsAcreedor, "Acreedores", "Proveedores"))
 
-    Dim foundEsAcreedor As SearchComboBoxField
-    foundEsAcreedor = Definition.AddComboBoxFilter("¿Acreedor o Proveedor?", SearchCondition.Likely, New String() {"Proveedor", "Acreedor"}, New String() {"EsAcreedor"})
-    foundEsAcreedor.ResultType = Pribeza.WinForms.DbContentType.Bit
-    foundEsAcreedor.SelectedIndex = EsAcreedor
-    foundEsAcreedor.Hidden = True
+    Dim FiltroEsAcreedor As SearchComboBoxField
+    FiltroEsAcreedor = Definition.AddComboBoxFilter("¿Acreedor o Proveedor?", SearchCondition.Likely, New String() {"Proveedor", "Acreedor"}, New String() {"EsAcreedor"})
+    FiltroEsAcreedor.ResultType = Pribeza.WinForms.DbContentType.Bit
+    FiltroEsAcreedor.SelectedIndex = EsAcreedor
+    FiltroEsAcreedor.Hidden = True
 
     Definition.AddTextFilter("Desde Codigo", SearchCondition.GreatherEqual, True, 6, New String() {"ID"}).RelatedTable = Acreedor
     Definition.AddTextFilter("Hasta Codigo", SearchCondition.LessEqual, True, 6, New String() {"ID"}).RelatedTable = Acreedor
@@ -770,11 +770,11 @@ Friend Module Reports
 
     Definition.Title = String.Format("Listado de {0} por Zona", If(EsAcreedor, "Acreedores", "Proveedores"))
 
-    Dim foundEsAcreedor As SearchComboBoxField
-    foundEsAcreedor = Definition.AddComboBoxFilter("¿Acreedor o Proveedor?", SearchCondition.Likely, New String() {"Proveedor", "Acreedor"}, New String() {"EsAcreedor"})
-    foundEsAcreedor.ResultType = Pribeza.WinForms.DbContentType.Bit
-    foundEsAcreedor.SelectedIndex = EsAcreedor
-    foundEsAcreedor.Hidden = True
+    Dim FiltroEsAcreedor As SearchComboBoxField
+    FiltroEsAcreedor = Definition.AddComboBoxFilter("¿Acreedor o Proveedor?", SearchCondition.Likely, New String() {"Proveedor", "Acreedor"}, New String() {"EsAcreedor"})
+    FiltroEsAcreedor.ResultType = Pribeza.WinForms.DbContentType.Bit
+    FiltroEsAcreedor.SelectedIndex = EsAcreedor
+    FiltroEsAcreedor.Hidden = True
 
     Definition.AddTextFilter("Desde Codigo", SearchCondition.GreatherEqual, True, 6, New String() {"ID"}).RelatedTable = Acreedor
     Definition.AddTextFilter("Hasta Codigo", SearchCondition.LessEqual, True, 6, New String() {"ID"}).RelatedTable = Acreedor
