@@ -51,13 +51,13 @@ Partial Public Class DlgDelegaciones
         ' LoadTable, so each combo is loaded with its own Tipo value. Reordering these lines would
         ' load a combo with another combo's Tipo.
         Dim TipoSearch As New SearchNumericField("Tipo", SearchCondition.Equals, "Tipo")
-        TipoSearch.Result = 4
+        TipoSearch.Result = Data.Maestros.Otros.TipoPlantillas.PresupuestoDeVenta
         CmbPlantillaPresupuesto.LoadTable(Preferences.CurrentSchema, "Plantillas", "Nombre", TipoSearch)
-        TipoSearch.Result = 5
+        TipoSearch.Result = Data.Maestros.Otros.TipoPlantillas.PedidoDeCliente
         CmbPlantillaPedido.LoadTable(Preferences.CurrentSchema, "Plantillas", "Nombre", TipoSearch)
-        TipoSearch.Result = 6
+        TipoSearch.Result = Data.Maestros.Otros.TipoPlantillas.AlbaranDeVenta
         CmbPlantillaAlbaran.LoadTable(Preferences.CurrentSchema, "Plantillas", "Nombre", TipoSearch)
-        TipoSearch.Result = 7
+        TipoSearch.Result = Data.Maestros.Otros.TipoPlantillas.FacturaDeVenta
         CmbPlantillaFactura.LoadTable(Preferences.CurrentSchema, "Plantillas", "Nombre", TipoSearch)
     End Sub
 #End Region

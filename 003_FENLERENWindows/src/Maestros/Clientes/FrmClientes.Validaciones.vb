@@ -104,13 +104,13 @@ Namespace Maestros.Clientes
                 ' set just before the LoadTable call it belongs to. Tipo 4 goes with Presupuesto,
                 ' 5 with Pedido, 6 with Albaran and 7 with Factura.
                 Dim frCombos As New SearchNumericField("Tipo", SearchCondition.Igual, "Tipo")
-                frCombos.Result = CType(4, Decimal?)
+                frCombos.Result = CType(Data.Maestros.Otros.TipoPlantillas.PresupuestoDeVenta, Decimal?)
                 CmbPlantillaPresupuesto.LoadTable(Preferences.CurrentSchema, "Plantillas", "Nombre", frCombos)
-                frCombos.Result = CType(5, Decimal?)
+                frCombos.Result = CType(Data.Maestros.Otros.TipoPlantillas.PedidoDeCliente, Decimal?)
                 CmbPlantillaPedido.LoadTable(Preferences.CurrentSchema, "Plantillas", "Nombre", frCombos)
-                frCombos.Result = CType(6, Decimal?)
+                frCombos.Result = CType(Data.Maestros.Otros.TipoPlantillas.AlbaranDeVenta, Decimal?)
                 CmbPlantillaAlbaran.LoadTable(Preferences.CurrentSchema, "Plantillas", "Nombre", frCombos)
-                frCombos.Result = CType(7, Decimal?)
+                frCombos.Result = CType(Data.Maestros.Otros.TipoPlantillas.FacturaDeVenta, Decimal?)
                 CmbPlantillaFactura.LoadTable(Preferences.CurrentSchema, "Plantillas", "Nombre", frCombos)
 
                 ' The chart starts from the current year and compares as many years as the user's

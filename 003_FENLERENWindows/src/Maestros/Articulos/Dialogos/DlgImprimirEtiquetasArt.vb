@@ -31,7 +31,7 @@ Public Class DlgImprimirEtiquetasArt
 
         Me.ClUndMedida.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "UnidMedidas", "Nombre")
 
-        Me.CmbPlantilla.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "Plantillas", "Nombre", New Pribeza.Data.SearchField() {New Pribeza.Data.SearchNumericField("", Pribeza.Data.SearchCondition.Igual, "Tipo", 100)})
+        Me.CmbPlantilla.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "Plantillas", "Nombre", New Pribeza.Data.SearchField() {New Pribeza.Data.SearchNumericField("", Pribeza.Data.SearchCondition.Igual, "Tipo", Data.Maestros.Otros.TipoPlantillas.EtiquetaArticulo)})
 
         Me.CmbTarifa.LoadTable(GlobalCompoments.Preferences.CurrentSchema, "Tarifas", "Nombre", New Pribeza.Data.SearchField() {})
 
