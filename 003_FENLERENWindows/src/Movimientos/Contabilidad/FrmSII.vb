@@ -9,7 +9,7 @@ Imports Pribeza.Threading
 Imports FENLEREN.SII
 Imports FENLEREN.SII.Common
 Imports System.Security.Cryptography.X509Certificates
-Imports TRet = FENLEREN.Data.Common.AuditTrail.AuditTrail
+Imports AuditTrailDb = FENLEREN.Data.Common.AuditTrail.AuditTrail
 Imports System.Data.SqlClient
 
 Namespace Movimientos.Contabilidad
@@ -430,7 +430,7 @@ Public Class FrmSII
         Dim Lista As New ListaDocumentos()
 
         Using TRS As SqlTransaction = Preferences.CurrentConection.NewTransaction()
-            Call TRet.EnsureAuditID(TRS, "Envío de facturas al SII")
+            Call AuditTrailDb.EnsureAuditID(TRS, "Envío de facturas al SII")
             For Each Index As Integer In LstFacturasRecibidas.VirtualCheckedIndices
                 Dim Envío As TipoComunicacion = TipoComunicacion.Altas
                 Dim ID As String = LstFacturasRecibidas.GetVirtualValue(Index, "Ejercicio").ToString() + LstFacturasRecibidas.GetVirtualValue(Index, "ID")
@@ -753,7 +753,7 @@ Public Class FrmSII
         Dim Lista As New ListaDocumentos()
 
         Using TRS As SqlTransaction = Preferences.CurrentConection.NewTransaction()
-            Call TRet.EnsureAuditID(TRS, "Envío de facturas al SII")
+            Call AuditTrailDb.EnsureAuditID(TRS, "Envío de facturas al SII")
             For Each Index As Integer In LstFacturasEmitidas.VirtualCheckedIndices
                 Dim Envío As TipoComunicacion = TipoComunicacion.Altas
                 Dim ID As String = LstFacturasEmitidas.GetVirtualValue(Index, "Ejercicio").ToString() + LstFacturasEmitidas.GetVirtualValue(Index, "ID")
