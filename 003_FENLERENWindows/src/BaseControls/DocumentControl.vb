@@ -875,7 +875,7 @@ Public Class DocumentControl
 
         'Extraemos y guardamos cada archivo
         Using TS As DbTransaction = TDocumentos.ICONN.NewTransaction
-            For Index As Integer = 0 To CInt(FileNames.Length - 1)
+            For Index As Integer = 0 To FileNames.Length - 1
 
                 TDocumentos.Clear()
                 If Not String.IsNullOrEmpty(DataBaseKey) Then TDocumentos(DataBaseKey) = DataForm.DB(DataBaseKey)
