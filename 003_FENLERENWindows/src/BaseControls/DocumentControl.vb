@@ -319,10 +319,10 @@ Public Class DocumentControl
 
             ' The temp file keeps the document's name and extension, so the associated application
             ' can open it.
-            Dim tempFileDir As String = Pribeza.IO.Path.Path.GetTempFileName(TDocumentos.FileName)
+            Dim TempFilePath As String = Pribeza.IO.Path.Path.GetTempFileName(TDocumentos.FileName)
             Try
-                IO.File.WriteAllBytes(tempFileDir, TDocumentos.Documento)
-                TrackDocument(tempFileDir, TDocumentos.ID, TDocumentos.Schema)
+                IO.File.WriteAllBytes(TempFilePath, TDocumentos.Documento)
+                TrackDocument(TempFilePath, TDocumentos.ID, TDocumentos.Schema)
             Catch ex As Exception
                 MessageBox.Show("Se ha producido un error tratando de abrir el documento:" & vbCrLf & ex.Message, "Error al abrir documento", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
@@ -486,10 +486,10 @@ Public Class DocumentControl
                     Exit Sub
                 End If
 
-                Dim tempFileDir As String = Pribeza.IO.Path.Path.GetTempFileName(DocumentItem.FileName)
+                Dim TempFilePath As String = Pribeza.IO.Path.Path.GetTempFileName(DocumentItem.FileName)
                 Try
-                    IO.File.WriteAllBytes(tempFileDir, TDocumentos.Documento)
-                    email.AddAttachment(tempFileDir)
+                    IO.File.WriteAllBytes(TempFilePath, TDocumentos.Documento)
+                    email.AddAttachment(TempFilePath)
                 Catch ex As Exception
                     MessageBox.Show(String.Format("No se ha podido guardar el documento {0} en la ubicación temporal:", DocumentItem.FileName) & vbCrLf & ex.Message, "Error enviado documento por email", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
@@ -512,9 +512,9 @@ Public Class DocumentControl
                 If TDocumentos.Found AndAlso TDocumentos(DataBaseField) = DataForm.IDTextBox.Text Then
                     ' The temp file is named after the document, so the extension picks the
                     ' application that prints it.
-                    Dim tempFileDir As String = Pribeza.IO.Path.Path.GetTempFileName(DocumentItem.FileName)
+                    Dim TempFilePath As String = Pribeza.IO.Path.Path.GetTempFileName(DocumentItem.FileName)
                     Try
-                        IO.File.WriteAllBytes(tempFileDir, TDocumentos.Documento)
+                        IO.File.WriteAllBytes(TempFilePath, TDocumentos.Documento)
                     Catch ex As Exception
                         MessageBox.Show(String.Format("No se ha podido guardar el documento {0} en la ubicación temporal:", DocumentItem.FileName) & vbCrLf & ex.Message, "Error imprimiendo documento", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Exit Sub
@@ -522,7 +522,7 @@ Public Class DocumentControl
 
                     Try
                         With New Process()
-                            .StartInfo.FileName = tempFileDir
+                            .StartInfo.FileName = TempFilePath
                             ' The "Print" verb goes through the shell file association for the
                             ' temp file's extension.
                             .StartInfo.Verb = "Print"
@@ -537,7 +537,7 @@ Public Class DocumentControl
                     End Try
 
                     Try
-                        IO.File.Delete(tempFileDir)
+                        IO.File.Delete(TempFilePath)
                     Catch ex As Exception
                         'Da igual si el archivo no se ha borrado, eso pasa si está
                         'abierto, lo eliminará el sistema tarde o temprano.
