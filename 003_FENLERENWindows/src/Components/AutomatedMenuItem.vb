@@ -61,7 +61,7 @@ Namespace Components
 
         <Description("Indica si el formulario se mostrará al usuario como un cuadro de diálogo")>
         <Category("Comportamiento")>
-        <DefaultValue(CBool(False))>
+        <DefaultValue(False)>
         Public Property IsDialog As Boolean
 
         <Description("Indica el informe que se activará al hacer click sobre la opción de menú")>
