@@ -195,9 +195,9 @@ Namespace Components
                             ' method.
                             If VarMethod.GetCustomAttributes(GetType(BlockableReportAttribute), True).Length Then
 
-                                Dim ReportInfo As String = VarType.FullName & ":" & VarMethod.Name
+                                Dim ReportMethod As String = VarType.FullName & ":" & VarMethod.Name
 
-                                values.Add(ReportInfo)
+                                values.Add(ReportMethod)
 
                             End If
                         Next
