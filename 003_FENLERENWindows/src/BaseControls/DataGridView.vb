@@ -90,15 +90,15 @@ Public Class DataGridView
             If Dlg.RbClipBoard.Checked Then
                 ' Copiar al portapapeles
                 Try
-                    ' CSV checked maps to copy mode 1, otherwise 0.
-                    Me.CopyToClipBoard(Dlg.RbIncludeHeaders.Checked, CType(IIf(Dlg.RbCSV.Checked, 1, 0), Pribeza.WinForms.ListViewCopyMode))
+                    ' CSV checked maps to copy mode CSV, otherwise Excel.
+                    Me.CopyToClipBoard(Dlg.RbIncludeHeaders.Checked, CType(IIf(Dlg.RbCSV.Checked, Pribeza.WinForms.ListViewCopyMode.CSV, Pribeza.WinForms.ListViewCopyMode.Excel), Pribeza.WinForms.ListViewCopyMode))
                     Exit Sub
                 Catch ex As Exception
                     MessageBox.Show("Imposible acceder al portapapeles. Inténtelo más tarde." & vbNewLine & ex.Message, "Portapapeles no disponible", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End Try
             End If
-            Dim Out = Me.DumpToText(Dlg.RbIncludeHeaders.Checked, CType(IIf(Dlg.RbCSV.Checked, 1, 0), Pribeza.WinForms.ListViewCopyMode))
+            Dim Out = Me.DumpToText(Dlg.RbIncludeHeaders.Checked, CType(IIf(Dlg.RbCSV.Checked, Pribeza.WinForms.ListViewCopyMode.CSV, Pribeza.WinForms.ListViewCopyMode.Excel), Pribeza.WinForms.ListViewCopyMode))
             ' Nothing or an empty dump ends here, before any file dialog is shown.
             If String.IsNullOrEmpty(Out) Then
                 MessageBox.Show("No hay datos que exportar", "No hay datos", MessageBoxButtons.OK, MessageBoxIcon.Information)
