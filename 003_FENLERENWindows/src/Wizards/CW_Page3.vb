@@ -74,8 +74,8 @@ Public Class CW_Page3
         Dim Con As IConn = Nothing
         Try
             ' LastPage must be CW_Page2; otherwise CType throws InvalidCastException.
-            Dim c As CW_Page2 = CType(LastPage, CW_Page2)
-            Con = CnnSQLServer.CreateDataBase(False, CType(c.CmbSqlInstance, System.Windows.Forms.ComboBox).Text, c.RBAuthWindows.Checked, CmbDataBase.Text, c.TxtUsuario.Text, c.TxtSqlPassword.Text)
+            Dim PaginaServidor As CW_Page2 = CType(LastPage, CW_Page2)
+            Con = CnnSQLServer.CreateDataBase(False, CType(PaginaServidor.CmbSqlInstance, System.Windows.Forms.ComboBox).Text, PaginaServidor.RBAuthWindows.Checked, CmbDataBase.Text, PaginaServidor.TxtUsuario.Text, PaginaServidor.TxtSqlPassword.Text)
 
             FENLEREN.Data.DataTools.DataTools.CreateDataBaseMainTables(Con, LblStatus, Progeso)
 
@@ -153,8 +153,8 @@ Public Class CW_Page3
     ''' </summary>
     Private Sub ListDataBases()
         CmbDataBase.Items.Clear()
-        Dim c As CW_Page2 = CType(LastPage, CW_Page2)
-        Dim ls As Specialized.StringCollection = CnnSQLServer.GetDataBases(False, CType(c.CmbSqlInstance, System.Windows.Forms.ComboBox).Text, c.RBAuthWindows.Checked, c.TxtUsuario.Text, c.TxtSqlPassword.Text)
+        Dim PaginaServidor As CW_Page2 = CType(LastPage, CW_Page2)
+        Dim ls As Specialized.StringCollection = CnnSQLServer.GetDataBases(False, CType(PaginaServidor.CmbSqlInstance, System.Windows.Forms.ComboBox).Text, PaginaServidor.RBAuthWindows.Checked, PaginaServidor.TxtUsuario.Text, PaginaServidor.TxtSqlPassword.Text)
 
         ' The combo is Sorted, so items appear alphabetically whatever order GetDataBases returns.
         CmbDataBase.BeginUpdate()
