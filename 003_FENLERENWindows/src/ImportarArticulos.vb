@@ -257,7 +257,7 @@ Public Module ImportarArticulos
     Public Sub ImportarExcel()
         Using dlgPerfiles As New DlgConfigExcelImport(TipoPerfilesExcel.ImportarTarifas)
 
-            If dlgPerfiles.ShowDialog() = CType(DialogResult.Cancel, System.Windows.Forms.DialogResult) Then Exit Sub
+            If dlgPerfiles.ShowDialog() = DialogResult.Cancel Then Exit Sub
 
             ' The profile is saved as soon as the dialog is accepted, even if the import is then
             ' abandoned at tariff or unit selection.
