@@ -63,14 +63,12 @@ Namespace Data
             If b Is Nothing Then
                 Return "NULL"
             Else
-                Dim Valor As String
                 Dim sbValor As New System.Text.StringBuilder
                 sbValor.Append("0x")
                 For Each bByte As Byte In b
                     sbValor.Append(Hex(bByte).PadLeft(2, "0"c))
                 Next
-                Valor = sbValor.ToString
-                Return Valor
+                Return sbValor.ToString
             End If
         End Function
         Protected Friend Overrides Function ToDbParameter(ICONN As IConn, ParamName As String, Value As Object) As System.Data.Common.DbParameter

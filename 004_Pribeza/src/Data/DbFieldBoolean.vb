@@ -71,8 +71,7 @@ Namespace Data
 
             ' A NO/SI choice whose index 0 means False and 1 means True, selected from the current
             ' value.
-            Dim Sfield As New SearchComboBoxField(FieldName, SearchCondition.Equal, New String() {"NO", "SI"}, Field) With {.ResultType = WinForms.DbContentType.Index, .SelectedIndex = If(CBool(After), 1, 0)}
-            Return Sfield
+            Return New SearchComboBoxField(FieldName, SearchCondition.Equal, New String() {"NO", "SI"}, Field) With {.ResultType = WinForms.DbContentType.Index, .SelectedIndex = If(CBool(After), 1, 0)}
         End Function
     End Class
 End Namespace

@@ -101,8 +101,7 @@ Namespace Data
             Dim Field As String = If(String.IsNullOrEmpty(TableName), "", String.Format("[{0}].", TableName))
             Field += String.Format("[{0}]", FieldName)
             ' The filter is seeded with the current value, including its time part.
-            Dim Sfield As New SearchDateField(FieldName, SearchCondition.Equal, Field) With {.Result = After}
-            Return Sfield
+            Return New SearchDateField(FieldName, SearchCondition.Equal, Field) With {.Result = After}
         End Function
     End Class
 End Namespace

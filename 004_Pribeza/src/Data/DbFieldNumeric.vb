@@ -148,8 +148,7 @@ Namespace Data
             Dim Field As String = If(String.IsNullOrEmpty(TableName), "", String.Format("[{0}].", TableName))
             Field += String.Format("[{0}]", FieldName)
 
-            Dim Sfield As New SearchNumericField(FieldName, SearchCondition.Equal, Field) With {.Decimals = Decimals, .Result = After}
-            Return Sfield
+            Return New SearchNumericField(FieldName, SearchCondition.Equal, Field) With {.Decimals = Decimals, .Result = After}
         End Function
     End Class
 End Namespace

@@ -124,8 +124,7 @@ Namespace Data
             Field += String.Format("[{0}]", FieldName)
 
             ' The filter carries MaxLength as well as the current value.
-            Dim Sfield As New SearchTextField(FieldName, SearchCondition.Equal, Field) With {.MaxLength = MaxLength, .Result = After}
-            Return Sfield
+            Return New SearchTextField(FieldName, SearchCondition.Equal, Field) With {.MaxLength = MaxLength, .Result = After}
         End Function
     End Class
 End Namespace
