@@ -39,7 +39,7 @@ Public NotInheritable Class SearchNumericField
         ' Default range is 0 to Int32.MaxValue, so negative values fall outside it unless MinValue
         ' is changed.
         Me.MinValue = 0
-        Me.MaxValue = 2147483647
+        Me.MaxValue = Integer.MaxValue
         For Each Field As String In Fields
             Me.Fields.Add(Field)
         Next
