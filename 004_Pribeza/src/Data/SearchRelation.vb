@@ -234,9 +234,9 @@ Public Class SearchRelation
     ''' Genera la cláusula JOIN de esta relación y de sus relaciones en cascada
     ''' </summary>
     ''' <param name="Tabla">Nombre (o alias) de la tabla actual</param>
-    ''' <param name="Parents">Contador de paréntesis abiertos. Negativo para no cerrar paréntesis</param>
+    ''' <param name="Parentesis">Contador de paréntesis abiertos. Negativo para no cerrar paréntesis</param>
     ''' <param name="DcTablas">Diccionario donde se anotan las tablas empleadas. Puede ser nulo</param>
-    Friend Function GetRelationString(ByVal Tabla As String, ByRef Parents As Integer, ByVal DcTablas As Dictionary(Of String, String)) As String
+    Friend Function GetRelationString(ByVal Tabla As String, ByRef Parentesis As Integer, ByVal DcTablas As Dictionary(Of String, String)) As String
         Dim Condiciones As New List(Of String)
         Dim Resultado As String = String.Empty
         ' Fields are matched by position, so a length mismatch cannot be paired and is rejected
@@ -287,15 +287,15 @@ Public Class SearchRelation
         End Select
         ' A negative count turns parentheses off for the whole cascade. Otherwise every join,
         ' nested ones included, ends with ")" and bumps the shared ByRef count so the caller can
-        ' balance it. Two relations starting from 0 leave Parents at 2.
-        If Parents >= 0 Then
+        ' balance it. Two relations starting from 0 leave Parentesis at 2.
+        If Parentesis >= 0 Then
             Resultado &= ")"
-            Parents += 1
+            Parentesis += 1
         End If
         ' Nested relations come after this join so they can reference it, and they join against
         ' its alias or table name.
         For Each Relacion As SearchRelation In Relaciones
-            Resultado &= Relacion.GetRelationString(CStr(IIf(Apodo = String.Empty, TablaDestino, Apodo)), Parents, DcTablas)
+            Resultado &= Relacion.GetRelationString(CStr(IIf(Apodo = String.Empty, TablaDestino, Apodo)), Parentesis, DcTablas)
         Next
         Return Resultado
     End Function
