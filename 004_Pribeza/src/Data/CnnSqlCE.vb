@@ -254,12 +254,12 @@ Public Class CnnSQLCE
         Cmd.Dispose()
         Cn.Close()
         Cn.Dispose()
-        Dim CnnStr2 As New CnnSQLServer(InstanceName, AuthByWindows)
+        Dim NewCnn As New CnnSQLServer(InstanceName, AuthByWindows)
         ' If the new database cannot be opened, deleting it is attempted and any error from that
         ' is ignored, so the open error is the one thrown.
-        If Not CnnStr2.Open(DataBase, UserName, PassWord) Then
-            Dim ex As Exception = CnnStr2.LastErrorMsg
-            CnnStr2.Dispose()
+        If Not NewCnn.Open(DataBase, UserName, PassWord) Then
+            Dim ex As Exception = NewCnn.LastErrorMsg
+            NewCnn.Dispose()
             Try
                 CnnSQLServer.DeleteDataBase(False, InstanceName, AuthByWindows, UserName, PassWord, DataBase)
             Catch ex2 As Exception
@@ -267,7 +267,7 @@ Public Class CnnSQLCE
             End Try
             Throw ex
         End If
-        Return CnnStr2
+        Return NewCnn
     End Function
 
 #Region "Propiedades específicas del motor"
