@@ -365,8 +365,8 @@ Public Class CnnMySql
     Protected Friend Overrides Function FormatVersion(Command As DbCommand, Version As Object) As String
         ' CDate throws if Version cannot be converted. The time part is dropped because FormatDate
         ' is called without IncludeTime.
-        Dim Nulo As New Nullable(Of Date)(CDate(Version))
-        Return FormatDate(Nulo)
+        Dim Fecha As New Nullable(Of Date)(CDate(Version))
+        Return FormatDate(Fecha)
     End Function
 
     Public Overrides Function Backup(FilePath As String) As Boolean
