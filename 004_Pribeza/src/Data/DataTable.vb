@@ -1190,7 +1190,7 @@ Namespace Data
                     NewRow = .Rows.Add
 
                     For c = 0 To .Columns.Count - 1
-                        Dim DGVCel As Pribeza.WinForms.IDataGridViewColumn = CType(.Columns(c), Pribeza.WinForms.IDataGridViewColumn)
+                        Dim DGVCol As Pribeza.WinForms.IDataGridViewColumn = CType(.Columns(c), Pribeza.WinForms.IDataGridViewColumn)
                         ' Columns filled through a related table come back aliased as COL plus the
                         ' grid column index padded to three digits, so column 7 reads "COL007".
                         Dim SQLCol As String = "COL" & c.ToString.PadLeft(3, "0"c)
@@ -1200,8 +1200,8 @@ Namespace Data
 
                         ' A column bound to a field of this table reads that field instead of any
                         ' COL alias.
-                        If Not DGVCel.DataBaseField = String.Empty Then
-                            ResultCol = FieldCollection(DGVCel.DataBaseField).FieldName
+                        If Not DGVCol.DataBaseField = String.Empty Then
+                            ResultCol = FieldCollection(DGVCol.DataBaseField).FieldName
                         End If
 
                         If Not ResultCol Is Nothing Then
