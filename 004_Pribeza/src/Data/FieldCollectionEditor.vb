@@ -31,9 +31,9 @@ Namespace Data
             ' Offers every DbField subclass in this assembly that has a public parameterless
             ' constructor, since the designer creates new items without arguments.
             Dim types As Type() = System.Reflection.Assembly.GetExecutingAssembly.GetTypes()
-            For Each TipoPadre In types
-                If TipoPadre.IsSubclassOf(GetType(DbField)) AndAlso Not TipoPadre.GetConstructor({}) Is Nothing Then
-                    Tipos.Add(TipoPadre)
+            For Each Tipo In types
+                If Tipo.IsSubclassOf(GetType(DbField)) AndAlso Not Tipo.GetConstructor({}) Is Nothing Then
+                    Tipos.Add(Tipo)
                 End If
             Next
             Return Tipos.ToArray
