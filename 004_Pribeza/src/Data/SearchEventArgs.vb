@@ -166,9 +166,9 @@ Namespace Data
                                     ByVal LeftField As String, ByVal RigthField As String,
                                     ByVal RelationType As RelationType,
                                     ByVal ParamArray Relations As SearchRelation()) As SearchRelation
-            Dim CN As SearchRelation = New SearchRelation(Schema, RelatedTableName, LeftField, RigthField, RelationType, Relations)
-            Me.Relations.Add(CN)
-            Return CN
+            Dim Rel As SearchRelation = New SearchRelation(Schema, RelatedTableName, LeftField, RigthField, RelationType, Relations)
+            Me.Relations.Add(Rel)
+            Return Rel
         End Function
 
         Public Function AddRelation(ByVal Schema As String, ByVal RelatedTableName As String,
@@ -176,18 +176,18 @@ Namespace Data
                                     ByVal RelationType As RelationType,
                                     ByVal [Alias] As String,
                                     ByVal ParamArray Relations As SearchRelation()) As SearchRelation
-            Dim CN As SearchRelation = New SearchRelation(Schema, RelatedTableName, LeftField, RigthField, RelationType, [Alias], Relations)
-            Me.Relations.Add(CN)
-            Return CN
+            Dim Rel As SearchRelation = New SearchRelation(Schema, RelatedTableName, LeftField, RigthField, RelationType, [Alias], Relations)
+            Me.Relations.Add(Rel)
+            Return Rel
         End Function
 
         ''' <summary>
         ''' This overload takes no join fields, only the table, the join type and the alias.
         ''' </summary>
         Public Function AddRelation(ByVal Schema As String, ByVal RelatedTableName As String, ByVal RelationType As RelationType, ByVal [Alias] As String) As SearchRelation
-            Dim CN As SearchRelation = New SearchRelation(Schema, RelatedTableName, RelationType, [Alias])
-            Me.Relations.Add(CN)
-            Return CN
+            Dim Rel As SearchRelation = New SearchRelation(Schema, RelatedTableName, RelationType, [Alias])
+            Me.Relations.Add(Rel)
+            Return Rel
         End Function
 
         ''' <summary>
