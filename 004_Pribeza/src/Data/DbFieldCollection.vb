@@ -531,8 +531,8 @@ Namespace Data
                 ' when it throws. With 3 fields, an array of length 4 and arrayIndex 2, two pairs
                 ' are copied and the third throws.
                 If array.Length <= arrayIndex Then Throw New ArgumentException("El número de elementos a copiar es superior al tamaño de la matriz")
-                Dim DPC As New KeyValuePair(Of String, DbField)(Clave, DC.Item(Clave))
-                array(arrayIndex) = DPC
+                Dim Par As New KeyValuePair(Of String, DbField)(Clave, DC.Item(Clave))
+                array(arrayIndex) = Par
                 arrayIndex += 1
             Next
         End Sub
