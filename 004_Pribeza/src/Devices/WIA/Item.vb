@@ -52,11 +52,11 @@ Namespace Devices.WIA
 
         Friend Function Transfer() As Image
             ' A Nothing result from ShowTransfer is passed on as Nothing.
-            Dim Item As Object = CreateObject("WIA.CommonDialog").ShowTransfer(ComClass)
-            If Item Is Nothing Then
+            Dim ImageFile As Object = CreateObject("WIA.CommonDialog").ShowTransfer(ComClass)
+            If ImageFile Is Nothing Then
                 Return Nothing
             End If
-            Dim Datos As Byte() = Item.FileData.BinaryData
+            Dim Datos As Byte() = ImageFile.FileData.BinaryData
             ' The MemoryStream is left open because GDI+ needs the source stream for the whole
             ' lifetime of an Image created from it.
             Return System.Drawing.Image.FromStream(New System.IO.MemoryStream(Datos))
