@@ -437,11 +437,10 @@ Friend Class FrmScanImage
                 Case 2 'Tiff
                     Using tiffEncoderParms As New EncoderParameters(1)
                         If pagesCount = 1 Then
-                            ' The SaveFlag values are GDI+ EncoderValue members: 18 is MultiFrame
-                            ' and opens the file, 23 is FrameDimensionPage and appends a page, 20
-                            ' is Flush and closes the file. The first page must go through Save
-                            ' with 18 before any SaveAdd.
-                            tiffEncoderParms.Param(0) = New EncoderParameter(Encoder.SaveFlag, 18L)
+                            ' MultiFrame opens the file, FrameDimensionPage appends a page and Flush
+                            ' closes the file. The first page must go through Save with MultiFrame
+                            ' before any SaveAdd.
+                            tiffEncoderParms.Param(0) = New EncoderParameter(Encoder.SaveFlag, CLng(EncoderValue.MultiFrame))
                             ' Each page goes through an in-memory TIFF encoding first, so the
                             ' encoder always receives a Bitmap decoded from TIFF data.
                             Using ms As New MemoryStream()
@@ -450,7 +449,7 @@ Friend Class FrmScanImage
                                 bmpPage.Save(FileName, TiffCoder, tiffEncoderParms)
                             End Using
                         Else
-                            tiffEncoderParms.Param(0) = New EncoderParameter(Encoder.SaveFlag, 23L)
+                            tiffEncoderParms.Param(0) = New EncoderParameter(Encoder.SaveFlag, CLng(EncoderValue.FrameDimensionPage))
                             Using ms As New MemoryStream()
                                 subFile.Save(ms, ImageFormat.Tiff)
                                 Dim page As Bitmap = Bitmap.FromStream(ms)
@@ -463,7 +462,7 @@ Friend Class FrmScanImage
                         ' writes the flush that finishes the TIFF file.
                         If MessageBox.Show("¿Quieres agregar otra página al documento?", "¿Seguir escaneando?",
                                            MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.[No] Then
-                            tiffEncoderParms.Param(0) = New EncoderParameter(Encoder.SaveFlag, 20L)
+                            tiffEncoderParms.Param(0) = New EncoderParameter(Encoder.SaveFlag, CLng(EncoderValue.Flush))
                             bmpPage.SaveAdd(tiffEncoderParms)
                             Exit Do
                         End If
