@@ -117,7 +117,7 @@ Public Class NumericUpdown
         MyBase.OnKeyPress(e)
         ' Enter and Escape characters that still reach KeyPress are swallowed so the edit box does
         ' not handle them.
-        If e.KeyChar = Chr(13) OrElse e.KeyChar = Chr(27) Then e.Handled = True
+        If e.KeyChar = ControlChars.Cr OrElse e.KeyChar = Chr(27) Then e.Handled = True
     End Sub
 
     Public Sub ClearData() Implements IDbControl.ClearData
