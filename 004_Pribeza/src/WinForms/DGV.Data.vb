@@ -358,7 +358,7 @@ Partial Public Class DGV
     End Function
 
     Private Shared Function Entrecomillar(Texto As String) As String
-        Return Chr(34) & If(Texto, String.Empty).Replace(Chr(34), Chr(34) & Chr(34)) & Chr(34)
+        Return ControlChars.Quote & If(Texto, String.Empty).Replace(ControlChars.Quote, ControlChars.Quote & ControlChars.Quote) & ControlChars.Quote
     End Function
 
     Public Sub CopyToClipBoard(IncludeHeaders As Boolean, CopyMode As ListViewCopyMode)

@@ -845,7 +845,7 @@ Namespace WinForms
                         If ColumnOrder(ColumnOrder.Length - 1) <> index Then tabs.Append(vbTab)
                     Else
                         ' CSV text is quoted with inner quotes doubled, so a"b becomes "a""b".
-                        tabs.Append(Chr(34) & Columns(index).Text.Replace(Chr(34), Chr(34) & Chr(34)) & Chr(34))
+                        tabs.Append(ControlChars.Quote & Columns(index).Text.Replace(ControlChars.Quote, ControlChars.Quote & ControlChars.Quote) & ControlChars.Quote)
                         If ColumnOrder(ColumnOrder.Length - 1) <> index Then tabs.Append(",")
                     End If
                 Next
@@ -881,7 +881,7 @@ Namespace WinForms
                             data = FormatNumber(data, Decimals, TriState.True, TriState.False, TriState.False).Replace(CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator, ".")
                         Else
                             ' All other types, integers included, are written as quoted text.
-                            data = Chr(34) & data.ToString.Replace(Chr(34), Chr(34) & Chr(34)) & Chr(34)
+                            data = ControlChars.Quote & data.ToString.Replace(ControlChars.Quote, ControlChars.Quote & ControlChars.Quote) & ControlChars.Quote
                         End If
                         tabs.Append(data)
                         If ColumnOrder(ColumnOrder.Length - 1) <> ColumnIndex Then tabs.Append(",")
