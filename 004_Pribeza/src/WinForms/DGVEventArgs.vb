@@ -27,15 +27,14 @@ End Class
 Public Class CellValidationFailsEventArgs
     Inherits EventArgs
     Private ReadOnly Motivo As ValidationFailsReason
-    Private ReadOnly IndiceCelda As Integer = Nothing
+    Private ReadOnly IndiceFila As Integer = Nothing
     Private ReadOnly IndiceColumna As Integer = Nothing
     ''' <summary>
     ''' The column index comes before the row index here, the reverse of DGVCellKeyEventArgs.
-    ''' IndiceCelda stores the row index.
     ''' </summary>
     Public Sub New(Reason As ValidationFailsReason, ColumnIndex As Integer, RowIndex As Integer)
         Me.Motivo = Reason
-        Me.IndiceCelda = RowIndex
+        Me.IndiceFila = RowIndex
         Me.IndiceColumna = ColumnIndex
     End Sub
     Public ReadOnly Property FailReason As ValidationFailsReason
@@ -50,7 +49,7 @@ Public Class CellValidationFailsEventArgs
     Public Property Handled As Boolean = False
     Public ReadOnly Property RowIndex As Integer
         Get
-            Return IndiceCelda
+            Return IndiceFila
         End Get
     End Property
     Public ReadOnly Property ColumnIndex As Integer
