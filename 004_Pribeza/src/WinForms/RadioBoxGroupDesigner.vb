@@ -52,15 +52,14 @@ Namespace WinForms
             ''' </summary>
             Private hostSvc As IDesignerHost
             Private compSvc As IComponentChangeService
-            Private columnsPD As PropertyDescriptor
+            Private ItemsPD As PropertyDescriptor
             Public Sub New(Component As IComponent)
                 MyBase.New(Component)
                 ' Shortcut references for frequently used services
                 Me.hostSvc = CType(Component.Site.GetService(GetType(IDesignerHost)), IDesignerHost)
                 Me.compSvc = CType(Component.Site.GetService(GetType(IComponentChangeService)), _
                  IComponentChangeService)
-                ' columnsPD holds the descriptor of the Items property.
-                Me.columnsPD = TypeDescriptor.GetProperties(Component)("Items")
+                Me.ItemsPD = TypeDescriptor.GetProperties(Component)("Items")
             End Sub
 
 
@@ -89,7 +88,7 @@ Namespace WinForms
             End Sub
 
             Public Sub EditItems()
-                Dim UITE As UITypeEditor = CType(columnsPD.GetEditor(GetType(UITypeEditor)), UITypeEditor)
+                Dim UITE As UITypeEditor = CType(ItemsPD.GetEditor(GetType(UITypeEditor)), UITypeEditor)
                 ' The editor's return value is ignored, so only in-place changes to Items are
                 ' kept.
                 UITE.EditValue(Me, Me, CType(Me.Component, RadioBoxGroup).Items)
@@ -138,18 +137,18 @@ Namespace WinForms
             ''' </summary>
             Sub OnComponentChanged() Implements ITypeDescriptorContext.OnComponentChanged
                 Dim Valor As Object = CType(Component, Pribeza.WinForms.RadioBoxGroup).Items
-                compSvc.OnComponentChanged(Component, columnsPD, Valor, Valor)
+                compSvc.OnComponentChanged(Component, ItemsPD, Valor, Valor)
             End Sub
 
             Function OnComponentChanging() As Boolean Implements ITypeDescriptorContext.OnComponentChanging
-                compSvc.OnComponentChanging(Component, columnsPD)
+                compSvc.OnComponentChanging(Component, ItemsPD)
                 Return True
             End Function
 
             ReadOnly Property PropertyDescriptor() As PropertyDescriptor _
                      Implements ITypeDescriptorContext.PropertyDescriptor
                 Get
-                    Return columnsPD
+                    Return ItemsPD
                 End Get
             End Property
 
