@@ -52,7 +52,7 @@ Friend Class TextBoxDesigner : Inherits ControlDesigner
 
         Private hostSvc As IDesignerHost
         Private compSvc As IComponentChangeService
-        Private columnsPD As PropertyDescriptor
+        Private RelatedFieldsPD As PropertyDescriptor
 
         Public Sub New(ByVal Component As IComponent)
             MyBase.New(Component)
@@ -61,7 +61,7 @@ Friend Class TextBoxDesigner : Inherits ControlDesigner
             compSvc = CType(Component.Site.GetService(GetType(IComponentChangeService)), IComponentChangeService)
             ' Descriptor for RelatedFields; change notifications for collection edits are reported
             ' against it.
-            columnsPD = TypeDescriptor.GetProperties(Component)("RelatedFields")
+            RelatedFieldsPD = TypeDescriptor.GetProperties(Component)("RelatedFields")
         End Sub
 
         Public Sub SetProperty(ByVal propertyName As String, ByVal transactionName As String, ByVal value As Object)
@@ -87,7 +87,7 @@ Friend Class TextBoxDesigner : Inherits ControlDesigner
         Public Sub EditRelations()
             ' Passes this object as both context and service provider; the editor gets its dialog
             ' service through GetService below.
-            CType(columnsPD.GetEditor(GetType(UITypeEditor)), UITypeEditor).EditValue(Me, Me, CType(Component, TextBox).RelatedFields)
+            CType(RelatedFieldsPD.GetEditor(GetType(UITypeEditor)), UITypeEditor).EditValue(Me, Me, CType(Component, TextBox).RelatedFields)
         End Sub
 
         Public Overrides Function GetSortedActionItems() As DesignerActionItemCollection
@@ -160,19 +160,19 @@ Friend Class TextBoxDesigner : Inherits ControlDesigner
         ''' Old and new values are the same object, because the collection is edited in place.
         ''' </summary>
         Public Sub OnComponentChanged() Implements ITypeDescriptorContext.OnComponentChanged
-            Dim columns As Object = CType(Component, TextBox).RelatedFields
-            compSvc.OnComponentChanged(Component, columnsPD, columns, columns)
+            Dim Relations As Object = CType(Component, TextBox).RelatedFields
+            compSvc.OnComponentChanged(Component, RelatedFieldsPD, Relations, Relations)
         End Sub
 
         Public Function OnComponentChanging() As Boolean Implements ITypeDescriptorContext.OnComponentChanging
-            compSvc.OnComponentChanging(Component, columnsPD)
+            compSvc.OnComponentChanging(Component, RelatedFieldsPD)
             ' Always returns True, so the change is never vetoed here.
             Return True
         End Function
 
         Public ReadOnly Property PropertyDescriptor() As System.ComponentModel.PropertyDescriptor Implements ITypeDescriptorContext.PropertyDescriptor
             Get
-                Return columnsPD
+                Return RelatedFieldsPD
             End Get
         End Property
 
