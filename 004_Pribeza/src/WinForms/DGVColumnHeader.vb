@@ -116,7 +116,7 @@ Namespace WinForms
                         End If
                     End If
                     ' Sort arrow is a triangle about 10 px wide whose right tip sits 4 px inside
-                    ' the column edge. Direction 0 points up (apex above Middle), any other value
+                    ' the column edge. Ascending points up (apex above Middle), any other value
                     ' points down.
                     If DGV._SortedColumn = i Then
                         Dim Rect = C.ClientRectangle
@@ -131,7 +131,7 @@ Namespace WinForms
                         ' 24 gives 12.
                         Middle = CInt(DGV.HeaderHeight / 2)
 
-                        If DGV._SortedDirection = 0 Then
+                        If DGV._SortedDirection = ListSortDirection.Ascending Then
                             Pos(0) = New Point(Center + 5, Middle - 3)
                             Pos(1) = New Point(Center, Middle + 3)
                             Pos(2) = New Point(Center + 10, Middle + 3)
