@@ -221,16 +221,16 @@ Namespace WinForms
                 ' This is the top of an image 16 pixels tall, centred vertically. Example: Top 10
                 ' and Height 25 give 10 + 12.5 - 8 = 14.5, and CInt rounds half to even, giving
                 ' 14.
-                Dim x As Integer = CInt((CellBounds.Top + (CellBounds.Height / 2)) - 8)
+                Dim IconTop As Integer = CInt((CellBounds.Top + (CellBounds.Height / 2)) - 8)
                 Select Case ErrorKind
                     Case MessageKind.Info
                         ' Icons are drawn 19 pixels in from the right edge, inside the 20 pixels
                         ' removed from the text width below.
-                        Graphics.DrawImage(DataGrid.InfoIcon, CellBounds.Right - 19, x)
+                        Graphics.DrawImage(DataGrid.InfoIcon, CellBounds.Right - 19, IconTop)
                     Case MessageKind.Warning
-                        Graphics.DrawImage(DataGrid.WarningIcon, CellBounds.Right - 19, x)
+                        Graphics.DrawImage(DataGrid.WarningIcon, CellBounds.Right - 19, IconTop)
                     Case MessageKind.Error
-                        Graphics.DrawImage(DataGrid.ErrorIcon, CellBounds.Right - 19, x)
+                        Graphics.DrawImage(DataGrid.ErrorIcon, CellBounds.Right - 19, IconTop)
                 End Select
             End If
             'Establecer formato del texto
