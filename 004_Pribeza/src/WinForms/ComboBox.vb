@@ -542,16 +542,16 @@ Namespace WinForms
         ''' <summary>
         ''' A new instance starts with Save as its result.
         ''' </summary>
-        Private Cancelar As DBClearValidatingResult = DBClearValidatingResult.Save
+        Private Resultado As DBClearValidatingResult = DBClearValidatingResult.Save
         ''' <summary>
         ''' indica como sigue la validación del formulario.
         ''' </summary>
         Public Property Result As DBClearValidatingResult
             Get
-                Return Cancelar
+                Return Resultado
             End Get
             Set(value As DBClearValidatingResult)
-                Cancelar = value
+                Resultado = value
             End Set
         End Property
 
