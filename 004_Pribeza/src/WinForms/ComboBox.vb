@@ -256,7 +256,7 @@ Namespace WinForms
             ' The current code is captured before Items.Clear drops the selection, so it can be
             ' selected again once the new rows are loaded. If the reload no longer holds that
             ' code, the restore at the end leaves nothing selected.
-            Dim criteria = IdValue
+            Dim SelectedCode = IdValue
 
             Dim params_list As New List(Of System.Data.Common.DbParameter)
 
@@ -281,7 +281,7 @@ Namespace WinForms
             ' This runs after the Using block, so it also runs when the reader came back Nothing.
             ' In that case the old items were never cleared, and the same code is simply selected
             ' again.
-            Me.IdValue = criteria
+            Me.IdValue = SelectedCode
         End Sub
 
         ''' <summary>
