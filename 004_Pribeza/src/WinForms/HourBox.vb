@@ -144,16 +144,16 @@ Namespace WinForms
           e.SuppressKeyPress = True
 
           ' Starting an empty box at minus one minute makes the first Up give 00:00.
-          Dim Segundos As New TimeSpan(0, -1, 0)
+          Dim Hora As New TimeSpan(0, -1, 0)
           If Me.TimeValue.HasValue Then
-            Segundos = Me.TimeValue.Value
+            Hora = Me.TimeValue.Value
           End If
 
           ' At 23:59 or later, Up wraps to 00:00.
-          If Segundos >= New TimeSpan(23, 59, 0) Then
+          If Hora >= New TimeSpan(23, 59, 0) Then
             Me.TimeValue = (New TimeSpan(0, 0, 0))
           Else
-            Me.TimeValue = (Segundos.Add(New TimeSpan(0, 1, 0)))
+            Me.TimeValue = (Hora.Add(New TimeSpan(0, 1, 0)))
           End If
 
           Me.SelectAll()
@@ -162,15 +162,15 @@ Namespace WinForms
           e.SuppressKeyPress = True
 
           ' Starting an empty box at 24:00 makes the first Down give 23:59.
-          Dim Segundos As New TimeSpan(24, 0, 0)
+          Dim Hora As New TimeSpan(24, 0, 0)
           If Me.TimeValue.HasValue Then
-            Segundos = Me.TimeValue.Value
+            Hora = Me.TimeValue.Value
           End If
 
-          If Segundos <= New TimeSpan(0, 0, 0) Then
+          If Hora <= New TimeSpan(0, 0, 0) Then
             Me.TimeValue = New TimeSpan(23, 59, 0)
           Else
-            Me.TimeValue = (Segundos.Add(New TimeSpan(0, -1, 0)))
+            Me.TimeValue = (Hora.Add(New TimeSpan(0, -1, 0)))
           End If
 
           Me.SelectAll()
