@@ -58,7 +58,7 @@ Public Class DataForm
     Next
 
     ' Taken before DB.CopyTo so DBCopyRow receives the ID before and after the copy.
-    Dim NewID As String = DB.ID
+    Dim SourceID As String = DB.ID
 
     ' Leaving this block without Commit, through an error or a Cancel, disposes the transaction
     ' uncommitted.
@@ -71,7 +71,7 @@ Public Class DataForm
         Return False
       End If
 
-      Dim E As New DBCopyEventArgs(TRS, NewID, DB.ID)
+      Dim E As New DBCopyEventArgs(TRS, SourceID, DB.ID)
 
       OnDBCopyRow(E)
 
