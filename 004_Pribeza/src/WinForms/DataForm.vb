@@ -565,9 +565,9 @@ Public Class DataForm
     End Get
     Set(value As Boolean)
       ' True when the value actually changes; ModifiedChanged is raised only then.
-      Dim AnteriorModified As Boolean = Not value = _Modified
+      Dim Cambiado As Boolean = Not value = _Modified
       _Modified = value
-      If AnteriorModified Then OnModifiedChanged(EventArgs.Empty)
+      If Cambiado Then OnModifiedChanged(EventArgs.Empty)
     End Set
   End Property
 
