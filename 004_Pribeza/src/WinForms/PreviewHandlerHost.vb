@@ -122,24 +122,24 @@ Public Class PreviewHandlerHost
                     ' width then overflows. Example: 300x300 control, 25-pixel strip, 800x600
                     ' image: 275 high gives 367 wide, too wide, so 300x225 is drawn at (0, 25).
                     If Zoom < 0 Then 'Ajustar al marco
-                        Dim MaxY As Integer = (Height - Status.Height)
-                        Dim NewX As Integer = CInt((MaxY * Image.Width) / Image.Height)
-                        If NewX > Width Then
-                            NewX = Width
-                            MaxY = (NewX * Image.Height) / Image.Width
+                        Dim DrawHeight As Integer = (Height - Status.Height)
+                        Dim DrawWidth As Integer = CInt((DrawHeight * Image.Width) / Image.Height)
+                        If DrawWidth > Width Then
+                            DrawWidth = Width
+                            DrawHeight = (DrawWidth * Image.Height) / Image.Width
                         End If
-                        Dim NewY As Integer = (Width - NewX) / 2
-                        Dim NewX2 As Integer = (Height - MaxY - Status.Height) / 2
-                        .DrawImage(Image, NewY, NewX2, NewX, MaxY)
+                        Dim DrawLeft As Integer = (Width - DrawWidth) / 2
+                        Dim DrawTop As Integer = (Height - DrawHeight - Status.Height) / 2
+                        .DrawImage(Image, DrawLeft, DrawTop, DrawWidth, DrawHeight)
                     Else  'Ajustar al porcentaje
                         ' Percent mode centres the scaled image; offsets go negative and the image
                         ' is clipped when it is larger than the control. 50% of 800x600 draws
                         ' 400x300.
-                        Dim NewY As Integer = (Image.Height * Zoom) / 100
-                        Dim NewX As Integer = (Image.Width * Zoom) / 100
-                        Dim NewY2 As Integer = (Width - NewX) / 2
-                        Dim NewX2 As Integer = (Height - NewY - Status.Height) / 2
-                        .DrawImage(Image, NewY2, NewX2, NewX, NewY)
+                        Dim DrawHeight As Integer = (Image.Height * Zoom) / 100
+                        Dim DrawWidth As Integer = (Image.Width * Zoom) / 100
+                        Dim DrawLeft As Integer = (Width - DrawWidth) / 2
+                        Dim DrawTop As Integer = (Height - DrawHeight - Status.Height) / 2
+                        .DrawImage(Image, DrawLeft, DrawTop, DrawWidth, DrawHeight)
                     End If
                 End If
             End With
