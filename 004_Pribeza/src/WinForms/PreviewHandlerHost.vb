@@ -162,25 +162,25 @@ Public Class PreviewHandlerHost
             ' Status.Items(0) is the zoom combo box, the first item added. Menu indexes follow the
             ' Add order, with separators at 2 and 5; zoom changes go through the combo box so its
             ' display stays in step with Zoom.
-            Dim s As ToolStripComboBox = Status.Items(0)
+            Dim CmbZoom As ToolStripComboBox = Status.Items(0)
             Dim i As Integer = Menu.Items.IndexOf(e.ClickedItem)
             Select Case i
                 Case 0
-                    s.SelectedIndex = 0
+                    CmbZoom.SelectedIndex = 0
                 Case 1
-                    s.SelectedIndex = 1
+                    CmbZoom.SelectedIndex = 1
                 Case 3 'Aumentar zoom %
-                    If s.SelectedIndex >= 2 AndAlso s.SelectedIndex < s.Items.Count - 1 Then
-                        s.SelectedIndex += 1
-                    ElseIf s.SelectedIndex < 2 Then
+                    If CmbZoom.SelectedIndex >= 2 AndAlso CmbZoom.SelectedIndex < CmbZoom.Items.Count - 1 Then
+                        CmbZoom.SelectedIndex += 1
+                    ElseIf CmbZoom.SelectedIndex < 2 Then
                         ' From "real size" or "fit", both zoom commands jump to index 12 (110%).
-                        s.SelectedIndex = 12
+                        CmbZoom.SelectedIndex = 12
                     End If
                 Case 4 'Reducir zoom %
-                    If s.SelectedIndex > 2 Then
-                        s.SelectedIndex -= 1
-                    ElseIf s.SelectedIndex < 2 Then
-                        s.SelectedIndex = 12
+                    If CmbZoom.SelectedIndex > 2 Then
+                        CmbZoom.SelectedIndex -= 1
+                    ElseIf CmbZoom.SelectedIndex < 2 Then
+                        CmbZoom.SelectedIndex = 12
                     End If
                 Case 6
                     Clipboard.Clear()
