@@ -356,12 +356,12 @@ Namespace WinForms
             Set(ByVal Value As Boolean)
                 SoloLectura = Value
 
-                ' GW_CHILD (5) gets the combo's edit box, and the edit box is made read-only
+                ' GW_CHILD gets the combo's edit box, and the edit box is made read-only
                 ' natively. Reading Handle creates the window if it does not exist yet.
                 If Value Then
-                    SendMessage(GetWindow(Me.Handle, 5), EM_SETREADONLY, 1, 0)
+                    SendMessage(GetWindow(Me.Handle, GW_CHILD), EM_SETREADONLY, 1, 0)
                 Else
-                    SendMessage(GetWindow(Me.Handle, 5), EM_SETREADONLY, 0, 0)
+                    SendMessage(GetWindow(Me.Handle, GW_CHILD), EM_SETREADONLY, 0, 0)
                 End If
             End Set
         End Property
