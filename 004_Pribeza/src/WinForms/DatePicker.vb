@@ -265,7 +265,7 @@ Namespace WinForms
 
             If e.Handled Then Return
 
-            If e.Modifiers <> 0 Then Return
+            If e.Modifiers <> Keys.None Then Return
 
             Select Case e.KeyCode
                 Case Keys.Up
