@@ -792,9 +792,9 @@ Namespace WinForms
 
             ' ConfigureForm handlers may take over how the form is shown. Otherwise a visible form
             ' is brought forward, or a hidden one is shown modelessly.
-            Dim FormA As New ConfigureFormEventArgs(OpenedForm, Me)
-            Global.Pribeza.WinForms.Events.OnConfigureForm(FormA)
-            If Not FormA.Handled Then
+            Dim Args As New ConfigureFormEventArgs(OpenedForm, Me)
+            Global.Pribeza.WinForms.Events.OnConfigureForm(Args)
+            If Not Args.Handled Then
                 If OpenedForm.Visible Then
                     OpenedForm.BringToFront()
                     OpenedForm.Activate()
