@@ -441,9 +441,9 @@ Namespace WinForms
             Dim theType As Type = lstvwgrp.GetType
 
             If Not theType Is Nothing Then
-                Dim HeaderProperty As PropertyInfo = theType.GetProperty("ID", BindingFlags.NonPublic Or BindingFlags.Instance)
-                If HeaderProperty IsNot Nothing Then
-                    Dim FinalValue As Object = HeaderProperty.GetValue(lstvwgrp, Nothing)
+                Dim IdProperty As PropertyInfo = theType.GetProperty("ID", BindingFlags.NonPublic Or BindingFlags.Instance)
+                If IdProperty IsNot Nothing Then
+                    Dim FinalValue As Object = IdProperty.GetValue(lstvwgrp, Nothing)
                     If FinalValue IsNot Nothing Then
                         GetGroupID = CInt(FinalValue)
                     End If
