@@ -1013,28 +1013,28 @@ Namespace WinForms
             If VirtualCache.ContainsKey(Index) Then Return VirtualCache(Index)
             Dim Row As DataRow = VirtualData.Rows(Index)
             Dim Lvw As ListViewItem = New ListViewItem
-            For Count As Integer = 0 To VirtualData.Columns.Count - 1
+            For ColumnIndex As Integer = 0 To VirtualData.Columns.Count - 1
                 ' Skipped array columns shift every following subitem one place left of its data
                 ' column.
-                If Not VirtualData.Columns(Count).DataType.IsArray Then 'Ignorar los tipos array
-                    If VirtualData.Columns(Count).ColumnName = "_CheckBox_" Then
-                        Lvw.Checked = CBool(Row(Count))
+                If Not VirtualData.Columns(ColumnIndex).DataType.IsArray Then 'Ignorar los tipos array
+                    If VirtualData.Columns(ColumnIndex).ColumnName = "_CheckBox_" Then
+                        Lvw.Checked = CBool(Row(ColumnIndex))
                     Else
                         ' Formats are indexed by data column, not by displayed subitem. A missing
                         ' entry means a default ResultFormat.
-                        Dim RowFormat As ResultFormat = If(Count >= VirtualFormats.Count, New ResultFormat, VirtualFormats(Count))
-                        If Row.IsNull(Count) Then
+                        Dim RowFormat As ResultFormat = If(ColumnIndex >= VirtualFormats.Count, New ResultFormat, VirtualFormats(ColumnIndex))
+                        If Row.IsNull(ColumnIndex) Then
                             Lvw.SubItems.Add(String.Empty)
                         ElseIf Not RowFormat.CustomFormat = String.Empty Then
-                            Lvw.SubItems.Add(Strings.Format(Row(Count), RowFormat.CustomFormat))
-                        ElseIf VirtualData.Columns(Count).DataType.Equals(GetType(Date)) Then
-                            Lvw.SubItems.Add(FormatDateTime(CDate(Row(Count)), RowFormat.DateFormat))
-                        ElseIf VirtualData.Columns(Count).DataType.Equals(GetType(Decimal)) Then
-                            Lvw.SubItems.Add((FormatNumber(Row(Count), RowFormat.Decimals, TriState.True, TriState.False, RowFormat.GroupDigist)))
-                        ElseIf DbFieldNumeric.IsNumericType(VirtualData.Columns(Count).DataType) Then
-                            Lvw.SubItems.Add(FormatNumber(Row(Count), 0, TriState.True, TriState.False, RowFormat.GroupDigist))
+                            Lvw.SubItems.Add(Strings.Format(Row(ColumnIndex), RowFormat.CustomFormat))
+                        ElseIf VirtualData.Columns(ColumnIndex).DataType.Equals(GetType(Date)) Then
+                            Lvw.SubItems.Add(FormatDateTime(CDate(Row(ColumnIndex)), RowFormat.DateFormat))
+                        ElseIf VirtualData.Columns(ColumnIndex).DataType.Equals(GetType(Decimal)) Then
+                            Lvw.SubItems.Add((FormatNumber(Row(ColumnIndex), RowFormat.Decimals, TriState.True, TriState.False, RowFormat.GroupDigist)))
+                        ElseIf DbFieldNumeric.IsNumericType(VirtualData.Columns(ColumnIndex).DataType) Then
+                            Lvw.SubItems.Add(FormatNumber(Row(ColumnIndex), 0, TriState.True, TriState.False, RowFormat.GroupDigist))
                         Else
-                            Lvw.SubItems.Add(Row(Count).ToString)
+                            Lvw.SubItems.Add(Row(ColumnIndex).ToString)
                         End If
                     End If
                 End If
