@@ -137,7 +137,7 @@ Namespace WinForms
                 ' does not validate its focused control and block the change. The setting is
                 ' restored afterwards. The control must be on a form, because FindForm is used
                 ' directly.
-                Dim Enable As AutoValidate = FindForm.AutoValidate
+                Dim AutoValidateAnterior As AutoValidate = FindForm.AutoValidate
                 FindForm.AutoValidate = AutoValidate.Disable
 
                 ' After a removal the stored index can point past the end. Only a tab that still
@@ -152,7 +152,7 @@ Namespace WinForms
                 Pestañas(Value).Panel.Visible = True
                 _SelectedIndex = Value
                 Invalidate()
-                FindForm.AutoValidate = Enable
+                FindForm.AutoValidate = AutoValidateAnterior
             End Set
         End Property
 
