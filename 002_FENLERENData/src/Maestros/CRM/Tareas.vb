@@ -18,7 +18,6 @@ Namespace Maestros.CRM
             MyBase.Schema = GlobalCompoments.Preferences.CurrentSchema
 
 
-            ' The cast is needed to reach IsForeignKey on the field returned by AddText.
             MyBase.FieldCollection.AddText("CrmOportunidad").IsForeignKey = True
             MyBase.FieldCollection.AddNumeric("SortIndex")
             MyBase.FieldCollection.AddNumeric("Prioridad")
