@@ -232,11 +232,11 @@ Public Module Validations
             ' in either order.
             If Fcad Is Nothing Then
               If Final.Substring(4, 2) <> "00" Then
-                Fcad = New Date(CInt(2000 + Integer.Parse(Final.Substring(0, 2))), Integer.Parse(Final.Substring(2, 2)), Integer.Parse(Final.Substring(4, 2)))
+                Fcad = New Date(2000 + Integer.Parse(Final.Substring(0, 2)), Integer.Parse(Final.Substring(2, 2)), Integer.Parse(Final.Substring(4, 2)))
               Else
                 ' Day 00 means the last day of the month: 240200 gives 29 February 2024. Years are
                 ' read as 2000–2099.
-                Dim y As Integer = CInt(2000 + Integer.Parse(Final.Substring(0, 2)))
+                Dim y As Integer = 2000 + Integer.Parse(Final.Substring(0, 2))
                 Dim m As Integer = Integer.Parse(Final.Substring(2, 2))
                 Fcad = New Date(y, m, DateTime.DaysInMonth(y, m))
               End If
@@ -244,9 +244,9 @@ Public Module Validations
             Final = Final.Substring(6)
           Case "17"
             If Final.Substring(4, 2) <> "00" Then
-              Fcad = New Date(CInt(2000 + Integer.Parse(Final.Substring(0, 2))), Integer.Parse(Final.Substring(2, 2)), Integer.Parse(Final.Substring(4, 2)))
+              Fcad = New Date(2000 + Integer.Parse(Final.Substring(0, 2)), Integer.Parse(Final.Substring(2, 2)), Integer.Parse(Final.Substring(4, 2)))
             Else
-              Dim y As Integer = CInt(2000 + Integer.Parse(Final.Substring(0, 2)))
+              Dim y As Integer = 2000 + Integer.Parse(Final.Substring(0, 2))
               Dim m As Integer = Integer.Parse(Final.Substring(2, 2))
               Fcad = New Date(y, m, DateTime.DaysInMonth(y, m))
             End If
