@@ -52,9 +52,9 @@ Namespace Cache
             Me.ClearCache(Transportista)
 
             Dim SQL As String = String.Format("SELECT Peso, Precio, TipoPrecio FROM {0}.TarifaTranportes WHERE Transporte = @Transporte", GlobalCompoments.Preferences.CurrentSchema)
-            Dim Command As New SqlClient.SqlParameter("@Transporte", Transportista)
+            Dim Parametro As New SqlClient.SqlParameter("@Transporte", Transportista)
 
-            Using DR As IDataReader = CType(GlobalCompoments.Preferences.CurrentConection, IConn).ExecuteRead(SQL, New DbParameter() {Command})
+            Using DR As IDataReader = CType(GlobalCompoments.Preferences.CurrentConection, IConn).ExecuteRead(SQL, New DbParameter() {Parametro})
                 ' No entry is stored here, so GetImporte returns Default and the next call loads
                 ' again.
                 If DR Is Nothing Then Return

@@ -30,12 +30,12 @@ Namespace Cache
             Me.ClearCache(Tarifa)
 
             Dim SQL As String = String.Format("SELECT IvaIncluido FROM {0}.Tarifas WHERE ID = @Tarifa", GlobalCompoments.Preferences.CurrentSchema)
-            Dim Command As SqlClient.SqlParameter = New SqlClient.SqlParameter("@Tarifa", Tarifa)
+            Dim Parametro As SqlClient.SqlParameter = New SqlClient.SqlParameter("@Tarifa", Tarifa)
 
             ' CBool turns Nothing into False, and a DBNull value throws InvalidCastException. A
             ' value is always stored, so the fallback in GetIvaIncluido only matters if this
             ' throws.
-            Me.DATA(Tarifa) = CBool(CType(GlobalCompoments.Preferences.CurrentConection, IConn).ExecuteScalar(SQL, New DbParameter() {Command}))
+            Me.DATA(Tarifa) = CBool(CType(GlobalCompoments.Preferences.CurrentConection, IConn).ExecuteScalar(SQL, New DbParameter() {Parametro}))
         End Sub
 
         Public Sub ClearCache(Tarifa As String)
