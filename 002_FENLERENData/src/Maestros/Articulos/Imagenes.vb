@@ -168,20 +168,20 @@ Public Class Imagenes
     ''' </summary>
     Public Function SetImage(ByVal value As Drawing.Bitmap, ByVal Format As ImageFormat) As Long
         Dim byteArr As Byte()
-        Using PNGStream As New System.IO.MemoryStream
+        Using ImageStream As New System.IO.MemoryStream
             Select Case Format
                 Case ImageFormat.Jpg
-                    value.Save(PNGStream, Drawing.Imaging.ImageFormat.Jpeg)
+                    value.Save(ImageStream, Drawing.Imaging.ImageFormat.Jpeg)
                 Case ImageFormat.Gif
-                    value.Save(PNGStream, Drawing.Imaging.ImageFormat.Gif)
+                    value.Save(ImageStream, Drawing.Imaging.ImageFormat.Gif)
                 Case ImageFormat.Tiff
-                    value.Save(PNGStream, Drawing.Imaging.ImageFormat.Tiff)
+                    value.Save(ImageStream, Drawing.Imaging.ImageFormat.Tiff)
                 Case ImageFormat.Png
-                    value.Save(PNGStream, Drawing.Imaging.ImageFormat.Png)
+                    value.Save(ImageStream, Drawing.Imaging.ImageFormat.Png)
                 Case Else
-                    value.Save(PNGStream, Drawing.Imaging.ImageFormat.Jpeg)
+                    value.Save(ImageStream, Drawing.Imaging.ImageFormat.Jpeg)
             End Select
-            byteArr = PNGStream.ToArray
+            byteArr = ImageStream.ToArray
             Me.ImageFormat = Format
             Me.Item("imagen") = byteArr
         End Using
@@ -198,20 +198,20 @@ Public Class Imagenes
     ''' </summary>
     Public Shared Function ProcessImage(ByVal value As Drawing.Bitmap, ByVal format As ImageFormat) As Byte()
         Dim byteArr As Byte()
-        Using PNGStream As New System.IO.MemoryStream
+        Using ImageStream As New System.IO.MemoryStream
             Select Case format
                 Case ImageFormat.Jpg
-                    value.Save(PNGStream, Drawing.Imaging.ImageFormat.Jpeg)
+                    value.Save(ImageStream, Drawing.Imaging.ImageFormat.Jpeg)
                 Case ImageFormat.Gif
-                    value.Save(PNGStream, Drawing.Imaging.ImageFormat.Gif)
+                    value.Save(ImageStream, Drawing.Imaging.ImageFormat.Gif)
                 Case ImageFormat.Tiff
-                    value.Save(PNGStream, Drawing.Imaging.ImageFormat.Tiff)
+                    value.Save(ImageStream, Drawing.Imaging.ImageFormat.Tiff)
                 Case ImageFormat.Png
-                    value.Save(PNGStream, Drawing.Imaging.ImageFormat.Png)
+                    value.Save(ImageStream, Drawing.Imaging.ImageFormat.Png)
                 Case Else
-                    value.Save(PNGStream, Drawing.Imaging.ImageFormat.Jpeg)
+                    value.Save(ImageStream, Drawing.Imaging.ImageFormat.Jpeg)
             End Select
-            byteArr = PNGStream.ToArray
+            byteArr = ImageStream.ToArray
             Return byteArr
         End Using
     End Function
