@@ -197,7 +197,6 @@ Public Class Imagenes
     ''' Uses the same encoding rules as SetImage but touches no row and makes no thumbnail.
     ''' </summary>
     Public Shared Function ProcessImage(ByVal value As Drawing.Bitmap, ByVal format As ImageFormat) As Byte()
-        Dim byteArr As Byte()
         Using ImageStream As New System.IO.MemoryStream
             Select Case format
                 Case ImageFormat.Jpg
@@ -211,8 +210,7 @@ Public Class Imagenes
                 Case Else
                     value.Save(ImageStream, Drawing.Imaging.ImageFormat.Jpeg)
             End Select
-            byteArr = ImageStream.ToArray
-            Return byteArr
+            Return ImageStream.ToArray
         End Using
     End Function
 
