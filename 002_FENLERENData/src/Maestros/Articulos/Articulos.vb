@@ -1533,8 +1533,8 @@ Public Class Articulos
     Public Sub CalculaMargenes(ByVal IDIVA As String, ByVal PMP As Decimal, ByVal PVP As Decimal, ByVal Dto As Decimal, ByVal CodTarifa As String, ByVal FactorConversion As Decimal, ByRef Neto As Decimal, ByRef MrgNeto As Decimal, ByRef MrgPMP As Decimal)
         Dim IncluyeIVA As Boolean
         Dim ValueIVA As Decimal
-        Dim LeftMrgNeto As Decimal
-        Dim LeftMrgPMP As Decimal
+        Dim NetoSinIVA As Decimal
+        Dim CosteUnidad As Decimal
 
         ' The VAT rate is the one in force today according to the cache, not the rate on any
         ' document date.
@@ -1544,17 +1544,17 @@ Public Class Articulos
         ' GlobalCompoments.Preferences, not from this instance's Preferences.
         Neto = PVP - System.Math.Round((PVP * Dto) / 100, CInt(GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta), MidpointRounding.AwayFromZero)
         IncluyeIVA = Cache.Cache.Tarifas.GetIvaIncluido(CodTarifa)
-        LeftMrgNeto = Neto
+        NetoSinIVA = Neto
 
         ' VAT is stripped only for VAT-inclusive tariffs, so both margins are always worked on a
         ' VAT-free amount. The returned Neto is not changed by this step.
-        If IncluyeIVA Then LeftMrgNeto = System.Math.Round(Neto / (1 + (ValueIVA / 100.0)), CInt(GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta), MidpointRounding.AwayFromZero)
+        If IncluyeIVA Then NetoSinIVA = System.Math.Round(Neto / (1 + (ValueIVA / 100.0)), CInt(GlobalCompoments.Preferences.CurrentEmpresa.DecimalesVenta), MidpointRounding.AwayFromZero)
         ' The cost is PMP scaled by FactorConversion. With factor 1 the cost is PMP itself.
-        LeftMrgPMP = PMP * FactorConversion
+        CosteUnidad = PMP * FactorConversion
         ' A zero net price gives margin 0 instead of dividing by zero.
-        MrgNeto = If(LeftMrgNeto = 0, 0, System.Math.Round((((LeftMrgNeto - LeftMrgPMP) * 100) / LeftMrgNeto), 2, MidpointRounding.AwayFromZero))
+        MrgNeto = If(NetoSinIVA = 0, 0, System.Math.Round((((NetoSinIVA - CosteUnidad) * 100) / NetoSinIVA), 2, MidpointRounding.AwayFromZero))
         ' A zero cost gives markup 0 instead of dividing by zero.
-        MrgPMP = If(LeftMrgPMP = 0, 0, System.Math.Round((((LeftMrgNeto - LeftMrgPMP) * 100) / LeftMrgPMP), 2, MidpointRounding.AwayFromZero))
+        MrgPMP = If(CosteUnidad = 0, 0, System.Math.Round((((NetoSinIVA - CosteUnidad) * 100) / CosteUnidad), 2, MidpointRounding.AwayFromZero))
     End Sub
 
     ''' <summary>
