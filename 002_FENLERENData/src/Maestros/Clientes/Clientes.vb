@@ -1127,31 +1127,31 @@ Public Class Clientes
         Using RDR As SqlClient.SqlDataReader = ICONN.ExecuteRead(SQL, {ART, DSD, DST, CLI})
 
             If RDR Is Nothing Then Return
-            Dim GRS As New Dictionary(Of String, ListViewGroup)
-            Dim NII As ListViewItem
+            Dim Grupos As New Dictionary(Of String, ListViewGroup)
+            Dim Fila As ListViewItem
 
             Control.BeginUpdate()
 
             Do While RDR.Read
                 If RDR("Mes") = 13 Then
-                    NII = New ListViewItem("TOTAL")
-                    NII.BackColor = Color.AliceBlue
+                    Fila = New ListViewItem("TOTAL")
+                    Fila.BackColor = Color.AliceBlue
                 Else
-                    NII = New ListViewItem(Globalization.CultureInfo.CurrentCulture.TextInfo.ToTitleCase(Globalization.CultureInfo.CurrentCulture.DateTimeFormat.GetMonthName(CInt(RDR("Mes")))))
+                    Fila = New ListViewItem(Globalization.CultureInfo.CurrentCulture.TextInfo.ToTitleCase(Globalization.CultureInfo.CurrentCulture.DateTimeFormat.GetMonthName(CInt(RDR("Mes")))))
                 End If
-                NII.SubItems.Add(FormatNumber(RDR("Unidades"), Preferences.CurrentEmpresa.DecimalesUnidades))
-                NII.SubItems.Add(FormatNumber(RDR("Importe"), 2))
-                NII.SubItems.Add(FormatNumber(RDR("Beneficio"), 2))
-                NII.SubItems.Add(FormatNumber(RDR("Margen"), 2))
-                NII.SubItems.Add(If(RDR("Desviacion") = 0, String.Empty, FormatNumber(RDR("Desviacion"), 2)))
+                Fila.SubItems.Add(FormatNumber(RDR("Unidades"), Preferences.CurrentEmpresa.DecimalesUnidades))
+                Fila.SubItems.Add(FormatNumber(RDR("Importe"), 2))
+                Fila.SubItems.Add(FormatNumber(RDR("Beneficio"), 2))
+                Fila.SubItems.Add(FormatNumber(RDR("Margen"), 2))
+                Fila.SubItems.Add(If(RDR("Desviacion") = 0, String.Empty, FormatNumber(RDR("Desviacion"), 2)))
 
-                If Not GRS.ContainsKey(RDR("Año")) Then
-                    GRS(RDR("Año")) = New ListViewGroup(RDR("Año"))
-                    Control.Groups.Add(GRS(RDR("Año")))
+                If Not Grupos.ContainsKey(RDR("Año")) Then
+                    Grupos(RDR("Año")) = New ListViewGroup(RDR("Año"))
+                    Control.Groups.Add(Grupos(RDR("Año")))
                 End If
-                NII.Group = GRS(RDR("Año"))
+                Fila.Group = Grupos(RDR("Año"))
 
-                Control.Items.Add(NII)
+                Control.Items.Add(Fila)
             Loop
 
             Control.SetGroupState(Pribeza.WinForms.ListViewGroupState.Expanded)
