@@ -1115,7 +1115,7 @@ Public Class Clientes
             SQL = String.Format(My.Resources.DbQueriesAlmacen.GetDiagVentaArt_Det, [Schema], "WHERE ISNULL(B.Proveedor, '') = @Filtro", "AND Cliente = @Cliente")
         End If
 
-        Dim ART As New SqlClient.SqlParameter("@Filtro", If(Filtro, String.Empty))
+        Dim FLT As New SqlClient.SqlParameter("@Filtro", If(Filtro, String.Empty))
         Dim DSD As New SqlClient.SqlParameter("@Desde", Inicio - (Cuantos - 1))
         Dim DST As New SqlClient.SqlParameter("@Hasta", Inicio)
         Dim CLI As New SqlClient.SqlParameter("@Cliente", Me.ID)
@@ -1124,7 +1124,7 @@ Public Class Clientes
         Control.Groups.Clear()
         Control.ListViewItemSorter = Nothing
 
-        Using RDR As SqlClient.SqlDataReader = ICONN.ExecuteRead(SQL, {ART, DSD, DST, CLI})
+        Using RDR As SqlClient.SqlDataReader = ICONN.ExecuteRead(SQL, {FLT, DSD, DST, CLI})
 
             If RDR Is Nothing Then Return
             Dim Grupos As New Dictionary(Of String, ListViewGroup)

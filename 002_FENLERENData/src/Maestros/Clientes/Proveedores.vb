@@ -594,13 +594,13 @@ Public Class Proveedores
         Control.Groups.Clear()
         Control.ListViewItemSorter = Nothing
 
-        Dim ART As New SqlClient.SqlParameter("@Filtro", If(Filtro, String.Empty))
+        Dim FLT As New SqlClient.SqlParameter("@Filtro", If(Filtro, String.Empty))
         Dim DSD As New SqlClient.SqlParameter("@Desde", Inicio - (Cuantos - 1))
         Dim DST As New SqlClient.SqlParameter("@Hasta", Inicio)
         Dim PRV As New SqlClient.SqlParameter("@Proveedor", Me.ID)
         Dim ACR As New SqlClient.SqlParameter("@EsAcreedor", Me.EsAcreedor)
 
-        Using RDR As SqlClient.SqlDataReader = ICONN.ExecuteRead(SQL, {ART, DSD, DST, PRV, ACR})
+        Using RDR As SqlClient.SqlDataReader = ICONN.ExecuteRead(SQL, {FLT, DSD, DST, PRV, ACR})
 
             If RDR Is Nothing Then Return
             Dim Grupos As New Dictionary(Of String, ListViewGroup)
