@@ -58,9 +58,9 @@ Namespace Maestros.Clientes
             End If
 
             Dim sqlc As String = String.Format("SELECT ID FROM {0} WHERE Nombre = @Nombre", SQLTableName)
-            Dim p As String = CStr(ICONN.ExecuteScalar(sqlc, TRS, New SqlParameter("@Nombre", Name)))
+            Dim IdEncontrado As String = CStr(ICONN.ExecuteScalar(sqlc, TRS, New SqlParameter("@Nombre", Name)))
 
-            If (IsDBNull(p) = True) Or (String.IsNullOrEmpty(p) = True) Then
+            If (IsDBNull(IdEncontrado) = True) Or (String.IsNullOrEmpty(IdEncontrado) = True) Then
                 ' Clearing first means no field from a previously loaded record goes into the
                 ' insert.
                 Me.Clear()
@@ -69,7 +69,7 @@ Namespace Maestros.Clientes
                 Return Me.Update
             End If
 
-            Return Me.Read(p)
+            Return Me.Read(IdEncontrado)
         End Function
 
 #End Region
