@@ -71,14 +71,14 @@ Namespace Maestros.Contabilidad
             ' back to the current year.
             sEjercicio = CStr(If(IsNumeric(SearchKey), SearchKey, Today.Year))
 
-            Dim sColumn As String
+            Dim sSubquery As String
             ' The balance per centre is the sum of Debe minus Haber, so Debe 150 and Haber 40 give
             ' 110. Only accounts whose length equals PgcChars are counted.
-            sColumn = String.Format("(SELECT CCoste, SUM(Debe - Haber) AS Saldo FROM {0}.Saldos WHERE Ejercicio = {1} AND LEN(Cuenta) = {2} GROUP BY Ejercicio, CCoste)",
+            sSubquery = String.Format("(SELECT CCoste, SUM(Debe - Haber) AS Saldo FROM {0}.Saldos WHERE Ejercicio = {1} AND LEN(Cuenta) = {2} GROUP BY Ejercicio, CCoste)",
                                     Schema, sEjercicio, Preferences.CurrentEmpresa.PgcChars)
             ' A left join keeps cost centres that have no balance rows. Their Saldo comes back
             ' empty.
-            e.AddRelation(String.Empty, sColumn, "ID", "CCoste", Pribeza.Data.RelationType.LeftJoin, "SD").IsSubQuery = True
+            e.AddRelation(String.Empty, sSubquery, "ID", "CCoste", Pribeza.Data.RelationType.LeftJoin, "SD").IsSubQuery = True
             ' Columnas a mostrar
             e.AddColumn("Nombre")
             ' Right alignment lines up the amounts by their decimals.
