@@ -275,17 +275,17 @@ Namespace Maestros.Otros
                                     T1.Id = RDR("ID")
 
                                     If RDR("RelatedTable") IsNot Nothing Then
-                                        Dim T2 As Type
+                                        Dim TipoTabla As Type
                                         Dim TextFilterRelatedTable As String = RDR("RelatedTable")
 
 #Disable Warning BC42016 ' La conversión de "String" en "Type" no puede determinar su valor.
                                         ' Type.GetType returns Nothing for a name it cannot
                                         ' resolve, and the filter is then left without a related
                                         ' table.
-                                        T2 = Type.GetType(TextFilterRelatedTable)
+                                        TipoTabla = Type.GetType(TextFilterRelatedTable)
 #Enable Warning BC42016 ' La conversión de "String" en "Type" no puede determinar su valor.
-                                        If T2 IsNot Nothing Then
-                                            T1.RelatedTable = Activator.CreateInstance(T2)
+                                        If TipoTabla IsNot Nothing Then
+                                            T1.RelatedTable = Activator.CreateInstance(TipoTabla)
                                         End If
                                     End If
 
