@@ -220,9 +220,9 @@ Partial Public Module Extensions
         Dim Decimales As Long = System.Math.Abs(Decimal.ToInt64(CDec((Number - Entero) * System.Math.Pow(10, LenDecimales))))
         ' Positives take a leading space where negatives take "N", so the integer part is
         ' LenEntero wide either way when it fits. Example: 123.45 with 5 and 2 gives " 012345".
-        Dim val1 As String = If(Number >= 0, " " & Entero.ToString.PadLeft(LenEntero - 1, "0"c), "N" & System.Math.Abs(Entero).ToString.PadLeft(LenEntero - 1, "0"c))
-        Dim val2 As String = Decimales.ToString.PadLeft(LenDecimales, "0"c)
-        Return val1 & val2
+        Dim ParteEntera As String = If(Number >= 0, " " & Entero.ToString.PadLeft(LenEntero - 1, "0"c), "N" & System.Math.Abs(Entero).ToString.PadLeft(LenEntero - 1, "0"c))
+        Dim ParteDecimal As String = Decimales.ToString.PadLeft(LenDecimales, "0"c)
+        Return ParteEntera & ParteDecimal
     End Function
 
 
