@@ -187,8 +187,8 @@ Namespace Movimientos.Tesoreria
 
             ' Each item carries "NOT NULL" or "NULL", tested against this table's Remesa column.
             ' Item order matters: index 0 is Remesado, index 1 is pending.
-            Dim fRemesado As New Pribeza.Data.SearchComboBoxField("Filtro Remesado", 7, New Pribeza.WinForms.ExtendedComboItem() {New Pribeza.WinForms.ExtendedComboItem("Remesado", "NOT NULL"), New Pribeza.WinForms.ExtendedComboItem("Pendientes de Remesar", "NULL")}, MyBase.TableName & ".Remesa")
-            fRemesado.ResultType = 2
+            Dim fRemesado As New Pribeza.Data.SearchComboBoxField("Filtro Remesado", SearchCondition.IS, New Pribeza.WinForms.ExtendedComboItem() {New Pribeza.WinForms.ExtendedComboItem("Remesado", "NOT NULL"), New Pribeza.WinForms.ExtendedComboItem("Pendientes de Remesar", "NULL")}, MyBase.TableName & ".Remesa")
+            fRemesado.ResultType = Pribeza.WinForms.DbContentType.ForeignKey
             Dim sfRem = fRemesado
                 ' Under the "DevolucionRecibos" search key the screen opens on lines already
                 ' remitted (index 0, Remesa NOT NULL) and not yet returned (index 1 of the other
@@ -199,18 +199,18 @@ Namespace Movimientos.Tesoreria
                 e.SearchFields.Add(sfRem)
 
             ' Item order matters: index 0 is returned (NOT NULL), index 1 is not returned (NULL).
-            Dim fDevuelto As New Pribeza.Data.SearchComboBoxField("Filtro Devuelto", 7, New Pribeza.WinForms.ExtendedComboItem() {New Pribeza.WinForms.ExtendedComboItem("Devuelto", "NOT NULL"), New Pribeza.WinForms.ExtendedComboItem("NO Devuelto", "NULL")}, MyBase.TableName & ".DevolucionReciboCobro")
-            fDevuelto.ResultType = 2
+            Dim fDevuelto As New Pribeza.Data.SearchComboBoxField("Filtro Devuelto", SearchCondition.IS, New Pribeza.WinForms.ExtendedComboItem() {New Pribeza.WinForms.ExtendedComboItem("Devuelto", "NOT NULL"), New Pribeza.WinForms.ExtendedComboItem("NO Devuelto", "NULL")}, MyBase.TableName & ".DevolucionReciboCobro")
+            fDevuelto.ResultType = Pribeza.WinForms.DbContentType.ForeignKey
             Dim sfDev = fDevuelto
                 If MyBase.SearchKey = "DevolucionRecibos" Then
                     sfDev.SelectedIndex = 1
                 End If
                 e.SearchFields.Add(sfDev)
 
-            e.AddDatePickerFilter("Desde Fecha Emisión", 5, "R.FechaEmision")
-            e.AddDatePickerFilter("Hasta Fecha Emisión", 4, "R.FechaEmision")
-            e.AddDatePickerFilter("Desde Fecha Vencimiento", 5, "R.FechaVcto")
-            e.AddDatePickerFilter("Hasta Fecha Vencimiento", 4, "R.FechaVcto")
+            e.AddDatePickerFilter("Desde Fecha Emisión", SearchCondition.MoreOrEqual, "R.FechaEmision")
+            e.AddDatePickerFilter("Hasta Fecha Emisión", SearchCondition.LessOrEqual, "R.FechaEmision")
+            e.AddDatePickerFilter("Desde Fecha Vencimiento", SearchCondition.MoreOrEqual, "R.FechaVcto")
+            e.AddDatePickerFilter("Hasta Fecha Vencimiento", SearchCondition.LessOrEqual, "R.FechaVcto")
 
             ' The invoice range uses FacturasVenta for lookups. The width of 10 matches the
             ' Factura field length.

@@ -129,12 +129,12 @@ Namespace Movimientos.Tesoreria
 
 
             e.Title = "Búsqueda de movimientos"
-            e.AddTextFilter("Concepto", 0, "Descripcion")
+            e.AddTextFilter("Concepto", SearchCondition.Like, "Descripcion")
             ' The items repeat the TiposDeMovimiento names in enum order; keep the two lists in
             ' the same order.
-            e.AddComboBoxFilter("Tipo de movimiento", SearchCondition.Equals, New String() {"Ingreso", "Gasto"}, "TipoMovimiento").ResultType = 1
-            e.AddDatePickerFilter("Desde Fecha", 5, "Fecha")
-            e.AddDatePickerFilter("Hasta Fecha", 4, "Fecha")
+            e.AddComboBoxFilter("Tipo de movimiento", SearchCondition.Equals, New String() {"Ingreso", "Gasto"}, "TipoMovimiento").ResultType = Pribeza.WinForms.DbContentType.Index
+            e.AddDatePickerFilter("Desde Fecha", SearchCondition.MoreOrEqual, "Fecha")
+            e.AddDatePickerFilter("Hasta Fecha", SearchCondition.LessOrEqual, "Fecha")
 
             e.AddTextFilter("Desde Vendedor", SearchCondition.MoreOrEqual, True, 3, "Vendedor").RelatedTable = V
             e.AddTextFilter("Hasta Vendedor", SearchCondition.LessOrEqual, True, 3, "Vendedor").RelatedTable = V
