@@ -189,23 +189,21 @@ Namespace Movimientos.Tesoreria
             ' Item order matters: index 0 is Remesado, index 1 is pending.
             Dim fRemesado As New Pribeza.Data.SearchComboBoxField("Filtro Remesado", SearchCondition.IS, New Pribeza.WinForms.ExtendedComboItem() {New Pribeza.WinForms.ExtendedComboItem("Remesado", "NOT NULL"), New Pribeza.WinForms.ExtendedComboItem("Pendientes de Remesar", "NULL")}, MyBase.TableName & ".Remesa")
             fRemesado.ResultType = Pribeza.WinForms.DbContentType.ForeignKey
-            Dim sfRem = fRemesado
                 ' Under the "DevolucionRecibos" search key the screen opens on lines already
                 ' remitted (index 0, Remesa NOT NULL) and not yet returned (index 1 of the other
                 ' combo, DevolucionReciboCobro NULL).
                 If MyBase.SearchKey = "DevolucionRecibos" Then
-                    sfRem.SelectedIndex = 0
+                    fRemesado.SelectedIndex = 0
                 End If
-                e.SearchFields.Add(sfRem)
+                e.SearchFields.Add(fRemesado)
 
             ' Item order matters: index 0 is returned (NOT NULL), index 1 is not returned (NULL).
             Dim fDevuelto As New Pribeza.Data.SearchComboBoxField("Filtro Devuelto", SearchCondition.IS, New Pribeza.WinForms.ExtendedComboItem() {New Pribeza.WinForms.ExtendedComboItem("Devuelto", "NOT NULL"), New Pribeza.WinForms.ExtendedComboItem("NO Devuelto", "NULL")}, MyBase.TableName & ".DevolucionReciboCobro")
             fDevuelto.ResultType = Pribeza.WinForms.DbContentType.ForeignKey
-            Dim sfDev = fDevuelto
                 If MyBase.SearchKey = "DevolucionRecibos" Then
-                    sfDev.SelectedIndex = 1
+                    fDevuelto.SelectedIndex = 1
                 End If
-                e.SearchFields.Add(sfDev)
+                e.SearchFields.Add(fDevuelto)
 
             e.AddDatePickerFilter("Desde Fecha Emisión", SearchCondition.MoreOrEqual, "R.FechaEmision")
             e.AddDatePickerFilter("Hasta Fecha Emisión", SearchCondition.LessOrEqual, "R.FechaEmision")
