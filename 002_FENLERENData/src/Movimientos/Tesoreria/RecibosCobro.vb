@@ -451,14 +451,14 @@ Public Class RecibosCobro
 	                                WHERE A.ID = @LineaRemesa", GlobalCompoments.Preferences.CurrentSchema, GlobalCompoments.Preferences.CurrentSchema)
 
         Using dtb = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(qry, TRS, New SqlClient.SqlParameter() {pmsLR})
-            Using rpt As New DetalleRemesas,
+            Using drem As New DetalleRemesas,
                 rcb As New RecibosCobro
                 If dtb Is Nothing Then Throw GlobalCompoments.Preferences.CurrentConection.LastErrorMsg
                 ' Missing remittance line: nothing is deleted and nothing is re-created.
                 If dtb.Rows.Count = 0 Then Exit Sub
 
                 'Borramos la linea del Recibo Agrupado
-                If Not rpt.Delete(LineaRemesa, TRS) Then Throw rpt.ICONN.LastErrorMsg
+                If Not drem.Delete(LineaRemesa, TRS) Then Throw drem.ICONN.LastErrorMsg
                 ' Every row comes from the same remittance line, so the first row's Original is
                 ' the grouped receipt to remove.
                 ' The delivery links go back from the grouped receipt to the remittance.
@@ -473,12 +473,12 @@ Public Class RecibosCobro
                 For Each row As DataRow In dtb.Rows
                     'Remesamos los recibos del agrupado
                     If row.IsNull("Recibo") Then Continue For
-                    rpt.Clear()
-                    rpt.Remesa = row("Remesa")
-                    rpt.Recibo = row("Recibo")
-                    rpt.SortIndex = row("SortIndex")
-                    rpt.Importe = row("Importe")
-                    If Not rpt.Update(TRS) Then Throw rpt.ICONN.LastErrorMsg
+                    drem.Clear()
+                    drem.Remesa = row("Remesa")
+                    drem.Recibo = row("Recibo")
+                    drem.SortIndex = row("SortIndex")
+                    drem.Importe = row("Importe")
+                    If Not drem.Update(TRS) Then Throw drem.ICONN.LastErrorMsg
                 Next
             End Using
         End Using
