@@ -405,15 +405,15 @@ Namespace Movimientos.Tesoreria
                                       ByVal TipoFra As Movimientos.Almacen.TiposFactura, _
                                       ByVal TRS As SqlClient.SqlTransaction) As Boolean
         Dim sqls, sqlr As String
-        Dim lparams As SqlClient.SqlParameter
+        Dim ParamFactura As SqlClient.SqlParameter
 
         If (Not Me.Update(TRS)) Then Return False
 
-        lparams = New SqlClient.SqlParameter("@Factura", Factura)
+        ParamFactura = New SqlClient.SqlParameter("@Factura", Factura)
 
         Dim tPago, tPend As Decimal
-        Dim TFVta As New Dictionary(Of String, Decimal)
-        Dim TRecCob As New Dictionary(Of String, Decimal)
+        Dim PendienteAlbaranes As New Dictionary(Of String, Decimal)
+        Dim PendienteRecibos As New Dictionary(Of String, Decimal)
 
 
         tPago = Importe
@@ -426,22 +426,22 @@ Namespace Movimientos.Tesoreria
             sqls = String.Format("SELECT ID, Pendiente FROM {0}.AlbaranesVenta WHERE Factura = @Factura AND Pendiente <> 0 ORDER BY Fecha ASC, ID ASC", Schema)
         End If
 
-        Using Reader = CType(ICONN.ExecuteRead(sqls, TRS, lparams), SqlClient.SqlDataReader)
+        Using Reader = CType(ICONN.ExecuteRead(sqls, TRS, ParamFactura), SqlClient.SqlDataReader)
             If (Reader Is Nothing) Then Return False
 
             While Reader.Read
                 ' IDs are dictionary keys, so a repeated ID keeps only its last pending amount.
-                TFVta(Reader("ID")) = Reader("Pendiente")
+                PendienteAlbaranes(Reader("ID")) = Reader("Pendiente")
             End While
         End Using
 
         sqlr = String.Format("SELECT ID, Pendiente FROM {0}.RecibosCobro WHERE Factura = @Factura AND Pendiente <> 0 ORDER BY FechaVcto ASC, NumeroVcto ASC", Schema)
 
-        Using Reader = CType(ICONN.ExecuteRead(sqlr, TRS, lparams), SqlClient.SqlDataReader)
+        Using Reader = CType(ICONN.ExecuteRead(sqlr, TRS, ParamFactura), SqlClient.SqlDataReader)
             If (Reader Is Nothing) Then Return False
 
             While Reader.Read
-                TRecCob(Reader("ID")) = Reader("Pendiente")
+                PendienteRecibos(Reader("ID")) = Reader("Pendiente")
             End While
         End Using
 
@@ -449,21 +449,21 @@ Namespace Movimientos.Tesoreria
         ' remaining balance carries over to the next note. For example, after 50 of a 60 note is
         ' applied to a receipt of 50, that receipt drops to 0 and is skipped from then on, and the
         ' note's remaining 10 moves on to the next receipt.
-        For Each FVta As String In TFVta.Keys
-            tPend = Math.Math.RelativeMin(tPago, TFVta(FVta))
+        For Each Albaran As String In PendienteAlbaranes.Keys
+            tPend = Math.Math.RelativeMin(tPago, PendienteAlbaranes(Albaran))
 
             ' Receipt balances change inside this loop, so the keys are copied first. Changing a
             ' value while enumerating the live Keys collection throws.
-            For Each Recibo As String In TRecCob.Keys.ToList()
-                If (TRecCob(Recibo) = 0) Then Continue For
+            For Each Recibo As String In PendienteRecibos.Keys.ToList()
+                If (PendienteRecibos(Recibo) = 0) Then Continue For
 
-                Dim tImporte = Math.Math.RelativeMin(tPend, TRecCob(Recibo))
+                Dim tImporte = Math.Math.RelativeMin(tPend, PendienteRecibos(Recibo))
 
                 tPago -= tImporte
                 tPend -= tImporte
-                TRecCob(Recibo) -= tImporte
+                PendienteRecibos(Recibo) -= tImporte
 
-                If (Not InsertDetail(String.Empty, FVta, Factura, Recibo, String.Empty, String.Empty, tImporte, TRS)) Then Return False
+                If (Not InsertDetail(String.Empty, Albaran, Factura, Recibo, String.Empty, String.Empty, tImporte, TRS)) Then Return False
 
                 If (tPend = 0) Then Exit For
             Next
