@@ -229,26 +229,26 @@ Namespace Movimientos.Tesoreria
 
             ' The filter is hidden and preset, so every search is limited to the current year and
             ' the user cannot widen it.
-            Dim NumericFactura As Pribeza.Data.SearchNumericField = e.AddNumericFilter("Ejercicio Factura", Pribeza.Data.SearchCondition.EqualTo, {"Ejercicio"})
-            NumericFactura.Result = CDec(GlobalCompoments.Preferences.CurrentEjercicio)
-            NumericFactura.Hidden = True
+            Dim FiltroEjercicio As Pribeza.Data.SearchNumericField = e.AddNumericFilter("Ejercicio Factura", Pribeza.Data.SearchCondition.EqualTo, {"Ejercicio"})
+            FiltroEjercicio.Result = CDec(GlobalCompoments.Preferences.CurrentEjercicio)
+            FiltroEjercicio.Hidden = True
 
             e.AddTextFilter("Desde Factura", Pribeza.Data.SearchCondition.GreaterThanOrEqualTo, True, 6, {"Factura"}).RelatedTable = Facturas
             e.AddTextFilter("Hasta Factura", Pribeza.Data.SearchCondition.LessThanOrEqualTo, True, 6, {"Factura"}).RelatedTable = Facturas
 
             e.AddNumericFilter("Desde Importe", Pribeza.Data.SearchCondition.GreaterThanOrEqualTo, 2, {"Importe"})
             e.AddNumericFilter("Hasta Importe", Pribeza.Data.SearchCondition.LessThanOrEqualTo, 2, {"Importe"})
-            Dim Combo As Pribeza.Data.SearchComboBoxField = e.AddComboBoxFilter("Acreedor o Proveedor", Pribeza.Data.SearchCondition.EqualTo, {"Proveedor", "Acreedor"}, {"RecibosPago.EsAcreedor"})
-            Combo.CanDelete = True
-            Combo.ResultType = Pribeza.WinForms.DbContentType.Boolean
+            Dim FiltroTercero As Pribeza.Data.SearchComboBoxField = e.AddComboBoxFilter("Acreedor o Proveedor", Pribeza.Data.SearchCondition.EqualTo, {"Proveedor", "Acreedor"}, {"RecibosPago.EsAcreedor"})
+            FiltroTercero.CanDelete = True
+            FiltroTercero.ResultType = Pribeza.WinForms.DbContentType.Boolean
 
             ' Only a Pendiente of exactly 0 maps to 'NO'. Any other balance, negative ones
             ' included, counts as pending. SelectedIndex 0 opens the screen showing pending
             ' receipts only.
-            Dim Combo2 As Pribeza.Data.SearchComboBoxField = e.AddComboBoxFilter("Filtro por cobro", Pribeza.Data.SearchCondition.EqualTo, {New Pribeza.WinForms.ExtendedComboItem("Recibos pendientes de pago", "SI"), New Pribeza.WinForms.ExtendedComboItem("Recibos pagados", "NO")}, {"CASE WHEN Pendiente = 0 THEN 'NO' ELSE 'SI' END"})
-            Combo2.CanDelete = True
-            Combo2.ResultType = Pribeza.WinForms.DbContentType.VarChar
-            Combo2.SelectedIndex = 0
+            Dim FiltroPendiente As Pribeza.Data.SearchComboBoxField = e.AddComboBoxFilter("Filtro por cobro", Pribeza.Data.SearchCondition.EqualTo, {New Pribeza.WinForms.ExtendedComboItem("Recibos pendientes de pago", "SI"), New Pribeza.WinForms.ExtendedComboItem("Recibos pagados", "NO")}, {"CASE WHEN Pendiente = 0 THEN 'NO' ELSE 'SI' END"})
+            FiltroPendiente.CanDelete = True
+            FiltroPendiente.ResultType = Pribeza.WinForms.DbContentType.VarChar
+            FiltroPendiente.SelectedIndex = 0
             e.AddRelation(GlobalCompoments.Preferences.CurrentSchema, "FPagos", "FPago", "ID", Pribeza.Data.RelationType.LeftJoin, "F")
             ' The join uses two columns because one code can name either a supplier or a creditor,
             ' and EsAcreedor tells which row matches. The unqualified NombreFiscal and
