@@ -305,10 +305,10 @@ Namespace Movimientos.Almacen
                 Return True
             End If
 
-            Dim Por As New SqlClient.SqlParameter("@ID", Value)
+            Dim ParamValor As New SqlClient.SqlParameter("@ID", Value)
             ' Campo is inserted as a bracketed column name, not a parameter, so any "]" is doubled
             ' to keep it inside the brackets. The searched value itself travels as @ID.
-            ID = ICONN.ExecuteScalar(String.Format("SELECT ID FROM {0}.Firmadigital WHERE [{1}] = @ID", Schema, If(Campo, "").Replace("]", "]]")), Por)
+            ID = ICONN.ExecuteScalar(String.Format("SELECT ID FROM {0}.Firmadigital WHERE [{1}] = @ID", Schema, If(Campo, "").Replace("]", "]]")), ParamValor)
             ' No matching row, or an empty ID, is handled like an empty value: a fresh record is
             ' prepared for that document instead of loading one.
             If IsDBNull(ID) OrElse String.IsNullOrEmpty(ID) Then
