@@ -667,22 +667,22 @@ Public Class PedidosAProveedor
     Public Function GetObservaciones(ByVal Pedidos() As String, ByVal TRS As SqlTransaction, ByRef ObsPantalla As String, ByRef ObsImprimir As String) As Boolean
         Dim Q As String = String.Format("SELECT ObsPantalla, ObsImprimir FROM {0} WHERE ID IN (SELECT ID FROM @Pedidos)", SQLTableName)
         Dim DOCS As New SqlDataTypes.ListaDocumentos(Pedidos)
-        Dim IOP As New Text.StringBuilder, IOI As New Text.StringBuilder
+        Dim TextoPantalla As New Text.StringBuilder, TextoImprimir As New Text.StringBuilder
         Using RD As SqlDataReader = DirectCast(ICONN.ExecuteRead(Q, TRS, DOCS.ToSqlParameter("@Pedidos")), SqlDataReader)
             ' When no reader is returned, the result is False and both ByRef arguments keep their
             ' previous values.
             If RD Is Nothing Then Return False
             While RD.Read
                 If RD("ObsPantalla") <> String.Empty Then
-                    IOP.AppendLine(CStr(RD("obsPantalla")))
+                    TextoPantalla.AppendLine(CStr(RD("obsPantalla")))
                 End If
                 If RD("ObsImprimir") <> String.Empty Then
-                    IOI.AppendLine(CStr(RD("ObsImprimir")))
+                    TextoImprimir.AppendLine(CStr(RD("ObsImprimir")))
                 End If
             End While
         End Using
-        ObsPantalla = IOP.ToString
-        ObsImprimir = IOI.ToString
+        ObsPantalla = TextoPantalla.ToString
+        ObsImprimir = TextoImprimir.ToString
         Return True
     End Function
 
