@@ -59,7 +59,7 @@ Namespace DataTools
         End Function
         Public Function ConnectDb(Connection As Common.DbConfig, Upgrade As Boolean, Preferences As AppPreferences, Optional MaxPoolSize As Integer? = Nothing) As Common.DbConnectResult
             Dim SQLConnection As New CnnSQLServer(Connection.InstanceName, Not Connection.AuthSQL) With {.MaxPoolSize = MaxPoolSize}
-            Dim DbVersion As Decimal, DbResult As Common.DbConnectResult
+            Dim DbVersion As Decimal
 
             Preferences.CurrentConection = SQLConnection
             ' ExecStoredProcedure builds its connections from IConn.DefaultConnection.
@@ -91,8 +91,7 @@ Namespace DataTools
                 Case Is < SupportedDBVersion
                     '¡Por favor, actualize la base de datos!
                     If Upgrade AndAlso UpgradeDB(SQLConnection, Connection.DbName, DbVersion) Then
-                        DbResult = OnConnectingToDb(SQLConnection, Upgrade, Connection.DbName, SupportedDBVersion)
-                        Return DbResult
+                        Return OnConnectingToDb(SQLConnection, Upgrade, Connection.DbName, SupportedDBVersion)
                     Else
                         SQLConnection.Dispose()
                         Return Common.DbConnectResult.UpgradeDb
@@ -100,8 +99,7 @@ Namespace DataTools
 
             End Select
 
-            DbResult = OnConnectingToDb(SQLConnection, Upgrade, Connection.DbName, DbVersion)
-            Return DbResult
+            Return OnConnectingToDb(SQLConnection, Upgrade, Connection.DbName, DbVersion)
         End Function
         Public Sub ExecuteScript(CMD As DbCommand, Script As String)
             ' Splits on lines that hold only GO, with optional spaces, and end in CRLF. The
