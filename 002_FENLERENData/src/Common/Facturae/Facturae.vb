@@ -283,16 +283,16 @@ Public Module Facturae
                             header.AppendChild(xml.CreateElement("Modality")).InnerText = "I"
                             header.AppendChild(xml.CreateElement("InvoiceIssuerType")).InnerText = "EM"
                             'Creamos el subnodo con la información de importes
-                            Dim FileInfo As XmlNode = header.AppendChild(xml.CreateElement("Batch"))
+                            Dim Batch As XmlNode = header.AppendChild(xml.CreateElement("Batch"))
                             ' The seller NIF and the invoice ID are joined with no separator. For
                             ' example, "B12345678" and "F001" give "B12345678F001".
-                            FileInfo.AppendChild(xml.CreateElement("BatchIdentifier")).InnerText = Preferences.CurrentEmpresa.NIF & IDFactura
-                            FileInfo.AppendChild(xml.CreateElement("InvoicesCount")).InnerText = "1"
-                            FileInfo.AppendChild(xml.CreateElement("TotalInvoicesAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(Factura.Liquido, 2)
-                            FileInfo.AppendChild(xml.CreateElement("TotalOutstandingAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(Factura.Liquido, 2)
+                            Batch.AppendChild(xml.CreateElement("BatchIdentifier")).InnerText = Preferences.CurrentEmpresa.NIF & IDFactura
+                            Batch.AppendChild(xml.CreateElement("InvoicesCount")).InnerText = "1"
+                            Batch.AppendChild(xml.CreateElement("TotalInvoicesAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(Factura.Liquido, 2)
+                            Batch.AppendChild(xml.CreateElement("TotalOutstandingAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(Factura.Liquido, 2)
                             ' Liquido already has the IRPF withheld taken off, so it is the executable amount.
-                            FileInfo.AppendChild(xml.CreateElement("TotalExecutableAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(Factura.Liquido, 2)
-                            FileInfo.AppendChild(xml.CreateElement("InvoiceCurrencyCode")).InnerText = "EUR"
+                            Batch.AppendChild(xml.CreateElement("TotalExecutableAmount")).AppendChild(xml.CreateElement("TotalAmount")).InnerText = XmlFormatNumber(Factura.Liquido, 2)
+                            Batch.AppendChild(xml.CreateElement("InvoiceCurrencyCode")).InnerText = "EUR"
 
                             'Creamos el nodo con los datos de la empresa
                             Dim Parties As XmlNode = Root.AppendChild(xml.CreateElement("Parties"))
@@ -603,19 +603,19 @@ Public Module Facturae
                                                                              "Error de configuración", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                         Return False
                                     End If
-                                    Dim vt As XmlNode = Pagos.AppendChild(xml.CreateElement("Installment"))
+                                    Dim Installment As XmlNode = Pagos.AppendChild(xml.CreateElement("Installment"))
                                     Credito = Nothing
-                                    vt.AppendChild(xml.CreateElement("InstallmentDueDate")).InnerText = Format(Reg("FechaVcto"), "yyyy-MM-dd")
-                                    vt.AppendChild(xml.CreateElement("InstallmentAmount")).InnerText = XmlFormatNumber(Reg("Importe"), 2)
+                                    Installment.AppendChild(xml.CreateElement("InstallmentDueDate")).InnerText = Format(Reg("FechaVcto"), "yyyy-MM-dd")
+                                    Installment.AppendChild(xml.CreateElement("InstallmentAmount")).InnerText = XmlFormatNumber(Reg("Importe"), 2)
                                     ' The payment type is left-padded to two digits, so 4 becomes
                                     ' "04".
-                                    vt.AppendChild(xml.CreateElement("PaymentMeans")).InnerText = Reg("TipoFacturae").ToString.PadLeft(2, "0")
+                                    Installment.AppendChild(xml.CreateElement("PaymentMeans")).InnerText = Reg("TipoFacturae").ToString.PadLeft(2, "0")
                                     ' Type 4 writes the account as AccountToBeCredited. Other
                                     ' types write it as AccountToBeDebited when the receipt has an IBAN.
                                     If Reg("TipoFacturae") = 4 Then
-                                        Credito = vt.AppendChild(xml.CreateElement("AccountToBeCredited"))
+                                        Credito = Installment.AppendChild(xml.CreateElement("AccountToBeCredited"))
                                     ElseIf Reg("IBAN").ToString.Trim <> "" Then
-                                        Credito = vt.AppendChild(xml.CreateElement("AccountToBeDebited"))
+                                        Credito = Installment.AppendChild(xml.CreateElement("AccountToBeDebited"))
                                     End If
                                     If Credito IsNot Nothing Then
                                         ' Spaces are removed before the 24-character length check,
