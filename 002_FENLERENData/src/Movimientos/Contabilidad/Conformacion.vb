@@ -102,10 +102,10 @@ Namespace Movimientos.Contabilidad
                                     WHERE Albaran = @Albaran OR Devolucion = @Devolucion",
                                     GlobalCompoments.Preferences.CurrentSchema, GlobalCompoments.Preferences.CurrentSchema, GlobalCompoments.Preferences.CurrentSchema)
 
-            Dim P4 As New SqlClient.SqlParameter("@Albaran", Albaran)
-            Dim P5 As New SqlClient.SqlParameter("@Devolucion", Devolucion)
+            Dim ParamAlbaran As New SqlClient.SqlParameter("@Albaran", Albaran)
+            Dim ParamDevolucion As New SqlClient.SqlParameter("@Devolucion", Devolucion)
 
-            Using RDR As SqlClient.SqlDataReader = DirectCast(GlobalCompoments.Preferences.CurrentConection.ExecuteRead(CmdText, P4, P5), SqlClient.SqlDataReader)
+            Using RDR As SqlClient.SqlDataReader = DirectCast(GlobalCompoments.Preferences.CurrentConection.ExecuteRead(CmdText, ParamAlbaran, ParamDevolucion), SqlClient.SqlDataReader)
 
                 ' This exit comes before BeginUpdate, so no EndUpdate is owed.
                 If RDR Is Nothing Then Exit Sub
