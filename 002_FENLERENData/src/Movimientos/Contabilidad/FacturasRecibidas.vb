@@ -568,10 +568,10 @@ Namespace Movimientos.Contabilidad
                                     "AND ID <> @ID",
                                     SQLTableName, Ejercicio)
 
-            Dim oParam1 As New SqlClient.SqlParameter("@Factura", Factura)
-            Dim oParam2 As New SqlClient.SqlParameter("@Nif", Nif)
-            Dim oParam3 As New SqlClient.SqlParameter("@ID", ID)
-            Return ICONN.ExecuteScalar(Sql, oParam1, oParam2, oParam3)
+            Dim ParamFactura As New SqlClient.SqlParameter("@Factura", Factura)
+            Dim ParamNif As New SqlClient.SqlParameter("@Nif", Nif)
+            Dim ParamID As New SqlClient.SqlParameter("@ID", ID)
+            Return ICONN.ExecuteScalar(Sql, ParamFactura, ParamNif, ParamID)
         End Function
 
         ''' <summary>
@@ -584,9 +584,9 @@ Namespace Movimientos.Contabilidad
                                     "WHERE Nfra = @Factura AND PrNif = @Nif AND Ejercicio = {1}",
                                     GlobalCompoments.Preferences.CurrentSchema, Ejercicio)
 
-            Dim oParam1 As New SqlClient.SqlParameter("@Factura", Factura)
-            Dim oParam2 As New SqlClient.SqlParameter("@Nif", Nif)
-            Return CType(GlobalCompoments.Preferences.CurrentConection, IConn).ExecuteScalar(Sql, oParam1, oParam2) > 0
+            Dim ParamFactura As New SqlClient.SqlParameter("@Factura", Factura)
+            Dim ParamNif As New SqlClient.SqlParameter("@Nif", Nif)
+            Return CType(GlobalCompoments.Preferences.CurrentConection, IConn).ExecuteScalar(Sql, ParamFactura, ParamNif) > 0
         End Function
 
         ''' <summary>
