@@ -297,7 +297,7 @@ Namespace Movimientos.Almacen
         ''' <summary>
         ''' Key of the row the private amount properties act on; only SelectRow sets it.
         ''' </summary>
-        Private AccessCode As TipoIVA
+        Private IvaSeleccionado As TipoIVA
 
         ''' <summary>
         ''' One entry per IVA code and surcharge flag, rebuilt by every ComputeTotals.
@@ -315,42 +315,42 @@ Namespace Movimientos.Almacen
         ''' </summary>
         Private Property Bruto As Decimal
             Get
-                Return DCIva(AccessCode).Bruto
+                Return DCIva(IvaSeleccionado).Bruto
             End Get
             Set(ByVal value As Decimal)
-                DCIva(AccessCode).Bruto = value
+                DCIva(IvaSeleccionado).Bruto = value
             End Set
         End Property
         Private Property BrutoConIva As Decimal
             Get
-                Return DCIva(AccessCode).BrutoConIva
+                Return DCIva(IvaSeleccionado).BrutoConIva
             End Get
             Set(ByVal value As Decimal)
-                DCIva(AccessCode).BrutoConIva = value
+                DCIva(IvaSeleccionado).BrutoConIva = value
             End Set
         End Property
         Private Property Portes As Decimal
             Get
-                Return DCIva(AccessCode).Portes
+                Return DCIva(IvaSeleccionado).Portes
             End Get
             Set(ByVal value As Decimal)
-                DCIva(AccessCode).Portes = value
+                DCIva(IvaSeleccionado).Portes = value
             End Set
         End Property
         Private Property Centimo As Decimal
             Get
-                Return DCIva(AccessCode).Centimo
+                Return DCIva(IvaSeleccionado).Centimo
             End Get
             Set(ByVal value As Decimal)
-                DCIva(AccessCode).Centimo = value
+                DCIva(IvaSeleccionado).Centimo = value
             End Set
         End Property
         Private Property ImpEspecial As Decimal
             Get
-                Return DCIva(AccessCode).ImpEspecial
+                Return DCIva(IvaSeleccionado).ImpEspecial
             End Get
             Set(ByVal value As Decimal)
-                DCIva(AccessCode).ImpEspecial = value
+                DCIva(IvaSeleccionado).ImpEspecial = value
             End Set
         End Property
 
@@ -566,14 +566,14 @@ Namespace Movimientos.Almacen
         ''' <summary>
         ''' A row is created on first use with its IVA rate, and its surcharge rate when UseReq,
         ''' looked up at RequiredValues.Fecha. Later lines with the same key reuse those rates.
-        ''' AccessCode stays on this key for the Bruto, BrutoConIva, Portes, Centimo and ImpEspecial
+        ''' IvaSeleccionado stays on this key for the Bruto, BrutoConIva, Portes, Centimo and ImpEspecial
         ''' properties until the next call.
         ''' </summary>
         Private Sub SelectRow(ByVal CodIva As String, ByVal UseReq As Boolean, ByVal TRS As IDbTransaction)
-            AccessCode = New TipoIVA(CodIva, UseReq)
-            If Not DCIva.ContainsKey(AccessCode) Then
-                DCIva(AccessCode) = New LineaIva With {.IVA = CacheIVA.GetIva(CodIva, Me.RequiredValues.Fecha, TRS)}
-                If UseReq Then DCIva(AccessCode).Req = CacheIVA.GetRecargo(CodIva, RequiredValues.Fecha, TRS)
+            IvaSeleccionado = New TipoIVA(CodIva, UseReq)
+            If Not DCIva.ContainsKey(IvaSeleccionado) Then
+                DCIva(IvaSeleccionado) = New LineaIva With {.IVA = CacheIVA.GetIva(CodIva, Me.RequiredValues.Fecha, TRS)}
+                If UseReq Then DCIva(IvaSeleccionado).Req = CacheIVA.GetRecargo(CodIva, RequiredValues.Fecha, TRS)
             End If
         End Sub
         ''' <summary>
