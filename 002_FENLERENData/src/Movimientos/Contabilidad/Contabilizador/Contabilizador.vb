@@ -1456,7 +1456,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
             Dim RemeParam As New SqlParameter("@Remesa", Remesa)
             Dim ntmp As Integer = 0
             Dim EID As BookEntryKey
-            Dim AsientoEntries As New BookDictionary, Comentario As String = String.Empty
+            Dim AsientoEntries As New BookDictionary, CentroCoste As String = String.Empty
 
             Using TAsiento As New Asientos,
                     TAsientoLin As New DetalleAsientos,
@@ -1506,15 +1506,15 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         If Not TRecibo.Read(CStr(LineaRemesa.Item("Recibo")), TRS) Then Return ResultadoContabilizacion.Fail
                         If Not TCliente.Read(TRecibo.Cliente, TRS) Then Return ResultadoContabilizacion.Fail
                         Dim idcuenta As String = ResuelveCuentaCliente(TCliente)
-                        Dim comment As String = ResuelveComentarioCliente(TCliente, TRemesa, TRecibo)
-                        ' Comentario stays empty, so remittance lines carry no cost centre.
-                        EID = New BookEntryKey(idcuenta, comment, Comentario, DebeHaber.Haber, ntmp)
+                        Dim Comentario As String = ResuelveComentarioCliente(TCliente, TRemesa, TRecibo)
+                        ' CentroCoste stays empty, so remittance lines carry no cost centre.
+                        EID = New BookEntryKey(idcuenta, Comentario, CentroCoste, DebeHaber.Haber, ntmp)
                         If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                         AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
                         ntmp += 1
 
                         If TipoCta = MainTables.TiposCtaRemesas.CuentaUnica Then
-                            EID = New BookEntryKey(CuentaUnica, comment, Comentario, DebeHaber.Debe, ntmp)
+                            EID = New BookEntryKey(CuentaUnica, Comentario, CentroCoste, DebeHaber.Debe, ntmp)
                             If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                             AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
                             ntmp += 1
@@ -1527,7 +1527,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                                 TPGC.Nombre = TCliente.NombreFiscal
                                 If Not TPGC.Update(TRS) Then Return ResultadoContabilizacion.Fail
                             End If
-                            EID = New BookEntryKey(idcuenta, comment, Comentario, DebeHaber.Debe, ntmp)
+                            EID = New BookEntryKey(idcuenta, Comentario, CentroCoste, DebeHaber.Debe, ntmp)
                             If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                             AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
                             ntmp += 1
@@ -1536,12 +1536,12 @@ Namespace Movimientos.Contabilidad.Contabilizador
                             ' These keys repeat for every recibo, so the discount line and the
                             ' treasury line each total the whole remittance. They take the two
                             ' highest SortPriority values.
-                            EID = New BookEntryKey(TNuestroBanco.CuentaDtoEfectos, String.Format("Anticipo Crédito Remesa Nº {0}", Remesa), Comentario, DebeHaber.Haber, Integer.MaxValue - 1)
+                            EID = New BookEntryKey(TNuestroBanco.CuentaDtoEfectos, String.Format("Anticipo Crédito Remesa Nº {0}", Remesa), CentroCoste, DebeHaber.Haber, Integer.MaxValue - 1)
                             If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                             AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
                         End If
 
-                        EID = New BookEntryKey(TNuestroBanco.CuentaTesoreria, String.Format("Remesa Nº {0}", Remesa), Comentario, DebeHaber.Debe, Integer.MaxValue)
+                        EID = New BookEntryKey(TNuestroBanco.CuentaTesoreria, String.Format("Remesa Nº {0}", Remesa), CentroCoste, DebeHaber.Debe, Integer.MaxValue)
                         If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                         AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
                     Next
