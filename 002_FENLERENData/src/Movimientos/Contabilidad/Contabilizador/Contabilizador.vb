@@ -1758,7 +1758,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
 
         Public Function ContabilizarTransferencia(TRS As SqlTransaction, Transferencia As String, NumDocumento As String, CCoste As String, Version As Byte(), Fecha As Date, ByRef Asiento As String) As ResultadoContabilizacion
             Dim Squeri As String = String.Format("SELECT * FROM {0}.DetalleTransferencias WHERE Transferencia = @Transferencia", GlobalCompoments.Preferences.CurrentSchema)
-            Dim RemeParam As New SqlParameter("@Transferencia", Transferencia)
+            Dim TransferenciaParam As New SqlParameter("@Transferencia", Transferencia)
             Dim ntmp As Integer = 0
             Dim EID As BookEntryKey
             Dim AsientoEntries As New BookDictionary
@@ -1770,7 +1770,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                     TPGC As New Maestros.Contabilidad.PGC
 
                 Using BTransferencias As System.Data.DataTable = GlobalCompoments.Preferences.CurrentConection.ExecuteReadToTable(Squeri, TRS,
-                            {RemeParam})
+                            {TransferenciaParam})
                     If BTransferencias Is Nothing Then Return ResultadoContabilizacion.Fail
                     If Not TTransferencia.Read(Transferencia, TRS) Then Return ResultadoContabilizacion.Fail
                     If Not TTransferencia.Found Then
