@@ -1614,7 +1614,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                 TAsiento.NumDocumento = NumDocumento
                 If Not TAsiento.Update(TRS) Then Return ResultadoContabilizacion.Fail
 
-                Dim idcliente As String, iComentario As String
+                Dim CuentaTercero As String, iComentario As String
                 For Each Vencimiento As String In Pagos.Keys
                     ' Cargamos el recibo !
                     If Pagos(Vencimiento) <> 0 Then
@@ -1631,8 +1631,8 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         End If
                         TProveedor.EsAcreedor = TRecibo.EsAcreedor
                         If Not TProveedor.Read(TRecibo.Proveedor, TRS) Then Return ResultadoContabilizacion.Fail
-                        idcliente = ResuelveCuentaProveedor(TProveedor)
-                        If String.IsNullOrEmpty(idcliente) Then
+                        CuentaTercero = ResuelveCuentaProveedor(TProveedor)
+                        If String.IsNullOrEmpty(CuentaTercero) Then
                             TRecibo.ICONN.LastErrorMsg = New System.InvalidOperationException(String.Format("No se ha definido una cuenta contable para el {0} {1}", If(TProveedor.EsAcreedor, "Acreedor", "Proveedor"), TProveedor.ID))
                             TRS.Rollback()
                             Return ResultadoContabilizacion.Fail
@@ -1641,7 +1641,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         iComentario = ResuelveComentarioProveedor(TProveedor, TRecibo, "Compensación")
                         ' All pago lines share SortPriority 1, so two recibos with the same
                         ' account and comment add together.
-                        EID = New BookEntryKey(idcliente, iComentario, CCoste, DebeHaber.Debe, 1)
+                        EID = New BookEntryKey(CuentaTercero, iComentario, CCoste, DebeHaber.Debe, 1)
                         If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                         AsientoEntries(EID) += Pagos(Vencimiento)
 
@@ -1673,14 +1673,14 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         End If
                         If Not TCliente.Read(TReciboCobro.Cliente, TRS) Then Return ResultadoContabilizacion.Fail
                         If Not TFacturaCobro.Read(TReciboCobro.Factura, TRS) Then Return ResultadoContabilizacion.Fail
-                        idcliente = ResuelveCuentaCliente(TCliente)
-                        If String.IsNullOrEmpty(idcliente) Then
+                        CuentaTercero = ResuelveCuentaCliente(TCliente)
+                        If String.IsNullOrEmpty(CuentaTercero) Then
                             TReciboCobro.ICONN.LastErrorMsg = New System.InvalidOperationException("No se ha definido una cuenta contable del cliente " & TCliente.ID)
                             TRS.Rollback()
                             Return ResultadoContabilizacion.Fail
                         End If
 
-                        EID = New BookEntryKey(idcliente, ResuelveComentarioCliente(TCliente, TReciboCobro, "Compensación"), CCoste, DebeHaber.Haber, 1)
+                        EID = New BookEntryKey(CuentaTercero, ResuelveComentarioCliente(TCliente, TReciboCobro, "Compensación"), CCoste, DebeHaber.Haber, 1)
                         If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                         AsientoEntries(EID) += Cobros(Vencimiento)
 
