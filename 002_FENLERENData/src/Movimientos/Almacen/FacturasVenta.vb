@@ -806,15 +806,15 @@ Namespace Movimientos.Almacen
             Dim almacenes As New Maestros.Articulos.Almacenes
             Dim articulos As New Maestros.Articulos.Articulos
 
-            Dim srDlg As SearchRelation
+            Dim RelDelegacion As SearchRelation
 
             ' Delegations are keyed per customer, so the join needs both Cliente and the
             ' delegation ID. It is a left join, so invoices with no delegation still appear.
-            srDlg = e.AddRelation(MyBase.Schema, "Delegaciones", RelationType.Left, "D")
-            srDlg.LeftFields.Add(New SearchRelationField("Cliente"))
-            srDlg.LeftFields.Add(New SearchRelationField("Delegacion"))
-            srDlg.RightFields.Add(New SearchRelationField("Cliente"))
-            srDlg.RightFields.Add(New SearchRelationField("ID"))
+            RelDelegacion = e.AddRelation(MyBase.Schema, "Delegaciones", RelationType.Left, "D")
+            RelDelegacion.LeftFields.Add(New SearchRelationField("Cliente"))
+            RelDelegacion.LeftFields.Add(New SearchRelationField("Delegacion"))
+            RelDelegacion.RightFields.Add(New SearchRelationField("Cliente"))
+            RelDelegacion.RightFields.Add(New SearchRelationField("ID"))
 
             ' The chain goes lines to articles, then to variants and barcodes. This lets an
             ' invoice be found through any of its articles' references or barcodes.
