@@ -721,12 +721,12 @@ Public Class PedidosAProveedor
         ' negative and Substring throws. For example, "... WHERE AM.ID = '01' GROUP BY ..." gives
         ' "AM.Almacen = '01'". The rename is needed because the needs query filters on AM.Almacen
         ' where the report filters on AM.ID.
-        Dim O As String = e.SQL.Substring(idx, e.SQL.IndexOf("GROUP BY") - idx).Substring(5).Replace("AM.ID", "AM.Almacen").Trim
+        Dim Condiciones As String = e.SQL.Substring(idx, e.SQL.IndexOf("GROUP BY") - idx).Substring(5).Replace("AM.ID", "AM.Almacen").Trim
         ' "CODEMP" in the resource becomes the current schema. "--WHERE" is replaced by "AND" plus
         ' the report's conditions, so the marker must sit where it can extend an existing
         ' condition. The report's own SQL follows on a new line, with "[@Data]" turned into
         ' "@Data" so both statements share that parameter.
-        Return My.Resources.DbQueriesAlmacen.NecesidadCompra.Replace("CODEMP", GlobalCompoments.Preferences.CurrentSchema).Replace("--WHERE", "AND " & O) & vbNewLine & e.SQL.Replace("[@Data]", "@Data")
+        Return My.Resources.DbQueriesAlmacen.NecesidadCompra.Replace("CODEMP", GlobalCompoments.Preferences.CurrentSchema).Replace("--WHERE", "AND " & Condiciones) & vbNewLine & e.SQL.Replace("[@Data]", "@Data")
     End Function
 
 #End Region
