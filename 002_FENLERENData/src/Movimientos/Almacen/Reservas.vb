@@ -321,12 +321,12 @@ Namespace Movimientos.Almacen
             ' A reservation with no Ticket is pending and one with a Ticket has been served. The
             ' Estado column below uses the same rule, so keep the two in step. Ticket is qualified
             ' with the table name so it stays unambiguous once the joined tables are in the query.
-            Dim f2 As SearchComboBoxField = e.AddComboBoxFilter("Estado de la reserva", SearchCondition.NotEqual, lista.ToArray, Me.TableName & ".Ticket")
-            f2.CanDelete = True
-            f2.ResultType = DbContentType.IsNull
+            Dim FiltroEstado As SearchComboBoxField = e.AddComboBoxFilter("Estado de la reserva", SearchCondition.NotEqual, lista.ToArray, Me.TableName & ".Ticket")
+            FiltroEstado.CanDelete = True
+            FiltroEstado.ResultType = DbContentType.IsNull
             ' The search opens filtered to pending reservations. CanDelete lets the user clear the
             ' filter to see all of them.
-            f2.SelectedIndex = 0
+            FiltroEstado.SelectedIndex = 0
 
             ' The aliases A, V and L are referenced by the filters above ("V.Nombre",
             ' "L.Descripcion", "L.Articulo"). Renaming an alias here breaks those filters.

@@ -23,10 +23,10 @@ Namespace Movimientos.Almacen
 
       ' The expression gives 0 when Credito equals Pagado, meaning nothing is left to collect, and
       ' 1 otherwise. The two options filter on that value read as a boolean.
-      Dim oExtraWhere As SearchComboBoxField = e.AddComboBoxFilter("Filtro por cobro", SearchCondition.IsOk, New String() {"Solo Tickets Pagados", "Solo Pendientes de cobro"}, New String() {"CASE WHEN Credito = Pagado THEN 0 ELSE 1 END"})
-      oExtraWhere.ResultType = DbContentType.Boolean
+      Dim FiltroCobro As SearchComboBoxField = e.AddComboBoxFilter("Filtro por cobro", SearchCondition.IsOk, New String() {"Solo Tickets Pagados", "Solo Pendientes de cobro"}, New String() {"CASE WHEN Credito = Pagado THEN 0 ELSE 1 END"})
+      FiltroCobro.ResultType = DbContentType.Boolean
       ' This filter can be removed, so a search may run with no payment condition at all.
-      oExtraWhere.CanDelete = True
+      FiltroCobro.CanDelete = True
 
       Dim oCaj, oCli As Common.DataTable
       oCaj = New Cajas
