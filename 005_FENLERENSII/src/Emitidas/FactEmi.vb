@@ -724,7 +724,7 @@ Public Class FactEmi
     Public ReadOnly Property Hash As Byte()
         Get
             Using MS As New IO.MemoryStream
-                Using Sha1 As New System.Security.Cryptography.SHA256Managed
+                Using Sha256 As New System.Security.Cryptography.SHA256Managed
                     Dim L As New XmlSerializerNamespaces()
                     Dim Contraparte = Factura.FacturaExpedida.Contraparte
                     Dim Registro = Compile()
@@ -740,7 +740,7 @@ Public Class FactEmi
                     ' Rewind after serializing. Otherwise ComputeHash starts at the end of the
                     ' stream and hashes no bytes.
                     MS.Position = 0
-                    Return Sha1.ComputeHash(MS)
+                    Return Sha256.ComputeHash(MS)
                 End Using
             End Using
 
