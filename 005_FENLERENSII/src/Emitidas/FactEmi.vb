@@ -725,17 +725,17 @@ Public Class FactEmi
         Get
             Using MS As New IO.MemoryStream
                 Using Sha256 As New System.Security.Cryptography.SHA256Managed
-                    Dim L As New XmlSerializerNamespaces()
+                    Dim Ns As New XmlSerializerNamespaces()
                     Dim Contraparte = Factura.FacturaExpedida.Contraparte
                     Dim Registro = Compile()
 
                     ' The prefix names and namespace URIs are part of the hashed XML. Changing
                     ' either one changes the hash.
-                    L.Add("sii", "https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroInformacion.xsd")
-                    L.Add("siiLR", "https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")
+                    Ns.Add("sii", "https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroInformacion.xsd")
+                    Ns.Add("siiLR", "https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")
                     Dim Serializer As New XmlSerializer((GetType(LRfacturasEmitidasType)))
 
-                    Serializer.Serialize(MS, Registro, L)
+                    Serializer.Serialize(MS, Registro, Ns)
                     Factura.FacturaExpedida.Contraparte = Contraparte
                     ' Rewind after serializing. Otherwise ComputeHash starts at the end of the
                     ' stream and hashes no bytes.
