@@ -549,12 +549,12 @@ Namespace Recibidas
                 ' changing them changes every hash.
                 Using stream As New IO.MemoryStream
                     Using hashMgr As New Security.Cryptography.SHA256Managed
-                        Dim A As SumFactRecb.LRFacturasRecibidasType = Compile()
+                        Dim Registro As SumFactRecb.LRFacturasRecibidasType = Compile()
                         Dim ns As New Xml.Serialization.XmlSerializerNamespaces
                         ns.Add("sii", "https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroInformacion.xsd")
                         ns.Add("siiLR", "https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")
                         Dim xs As New Xml.Serialization.XmlSerializer(GetType(SumFactRecb.LRFacturasRecibidasType))
-                        xs.Serialize(stream, A, ns)
+                        xs.Serialize(stream, Registro, ns)
                         ' Serialize leaves the position at the end of the stream. Without
                         ' rewinding, the hash would cover no bytes.
                         stream.Position = 0
