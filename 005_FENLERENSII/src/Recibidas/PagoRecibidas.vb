@@ -74,14 +74,14 @@ Namespace Recibidas
 			Set(value As String)
 				value = value.ToUpper.Trim
 				If value <> "ES" Then
-					Dim cl As CountryType2
+					Dim Pais As CountryType2
 					Try
-						cl = CType([Enum].Parse(GetType(CountryType2), value), CountryType2)
+						Pais = CType([Enum].Parse(GetType(CountryType2), value), CountryType2)
 					Catch ex As Exception
 						Throw New ArgumentException("El código de país que ha indicado no es válido.", ex)
 					End Try
 					ProveedorExtranjero = True
-					CType(Factura.IDFactura.IDEmisorFactura.Item, IDOtroType).CodigoPais = cl
+					CType(Factura.IDFactura.IDEmisorFactura.Item, IDOtroType).CodigoPais = Pais
 					CType(Factura.IDFactura.IDEmisorFactura.Item, IDOtroType).CodigoPaisSpecified = True
 				Else
 					ProveedorExtranjero = False
