@@ -144,8 +144,8 @@ Namespace Emitidas
                         Ns.Add("sii", "https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroInformacion.xsd")
                         Ns.Add("siiLR", "https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")
 
-                        Dim Sal As New Xml.Serialization.XmlSerializer(GetType(SumCobrosEmitidas.LRCobrosEmitidasType))
-                        Sal.Serialize(ms, Factura, Ns)
+                        Dim Serializador As New Xml.Serialization.XmlSerializer(GetType(SumCobrosEmitidas.LRCobrosEmitidasType))
+                        Serializador.Serialize(ms, Factura, Ns)
                         ' Serialize leaves the stream at its end. Without rewinding, the hash
                         ' would cover no bytes.
                         ms.Position = 0

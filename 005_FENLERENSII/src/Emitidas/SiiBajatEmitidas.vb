@@ -316,8 +316,8 @@ Namespace Emitidas
                 Namespaces.Add("sii", "https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroInformacion.xsd")
                 Namespaces.Add("siiLR", "https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")
 
-                Dim Sal As New Xml.Serialization.XmlSerializer(GetType(SumFactEmi.BajaLRFacturasEmitidas))
-                Sal.Serialize(fs, Base, Namespaces)
+                Dim Serializador As New Xml.Serialization.XmlSerializer(GetType(SumFactEmi.BajaLRFacturasEmitidas))
+                Serializador.Serialize(fs, Base, Namespaces)
             End Using
         End Sub
 
