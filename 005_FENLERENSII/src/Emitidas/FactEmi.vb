@@ -463,7 +463,7 @@ Public Class FactEmi
         End Get
         Set(value As Char)
             ' Only "N" maps to enum value 1. Every other character, not just "S", stores 0.
-            Factura.FacturaExpedida.VariosDestinatarios = CType(If(value = "N", 1, 0), VariosDestinatariosType)
+            Factura.FacturaExpedida.VariosDestinatarios = If(value = "N", VariosDestinatariosType.N, VariosDestinatariosType.S)
         End Set
     End Property
     Public Property EmitidaPorTerceros As Char
@@ -472,7 +472,7 @@ Public Class FactEmi
         End Get
         Set(value As Char)
             ' Same mapping as VariosDestinatarios.
-            Factura.FacturaExpedida.EmitidaPorTercerosODestinatario = CType(If(value = "N", 1, 0), EmitidaPorTercerosType)
+            Factura.FacturaExpedida.EmitidaPorTercerosODestinatario = If(value = "N", EmitidaPorTercerosType.N, EmitidaPorTercerosType.S)
             ' The element is marked as present only for "S". "N" and any other character leave it
             ' out.
             Factura.FacturaExpedida.EmitidaPorTercerosODestinatarioSpecified = value = "S"
