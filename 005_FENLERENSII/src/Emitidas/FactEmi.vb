@@ -615,7 +615,7 @@ Public Class FactEmi
             Factura.FacturaExpedida.TipoFactura = CType(value, ClaveTipoFacturaType)
             ' TipoRectificativa is marked as present only when the invoice type's underlying value
             ' is between 2 and 6.
-            Factura.FacturaExpedida.TipoRectificativaSpecified = CByte(value) >= 2 AndAlso CByte(value) <= 6
+            Factura.FacturaExpedida.TipoRectificativaSpecified = value >= TiposFacturas.Rectificativa_801_2 AndAlso value <= TiposFacturas.Rectificativa_Simplificada
         End Set
     End Property
     Public Property Periodo As Byte

@@ -365,7 +365,7 @@ Namespace Recibidas
                 Factura.FacturaRecibida.TipoFactura = value
                 ' TipoRectificativa is serialized only for invoice types 2 through 6. Setting
                 ' TipoRectificativa on its own does not change this flag.
-                Factura.FacturaRecibida.TipoRectificativaSpecified = CByte(value) >= 2 AndAlso CByte(value) <= 6
+                Factura.FacturaRecibida.TipoRectificativaSpecified = value >= TiposFacturas.Rectificativa_801_2 AndAlso value <= TiposFacturas.Rectificativa_Simplificada
             End Set
         End Property
 
