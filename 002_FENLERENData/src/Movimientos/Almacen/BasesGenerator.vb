@@ -1591,7 +1591,7 @@ Namespace Movimientos.Almacen
                         If Not CacheArticulos.IsCached(CStr(Fila("Articulo"))) Then LectorArticulos.Read(CStr(Fila("Articulo")), TRS)
                         Dim CodIva As String = CStr(Fila("IVA"))
                         Dim CodArt As String = CStr(Fila("Articulo"))
-                        Dim UseReq As Boolean = MainTable("RegimenIva") = 1 AndAlso CacheArticulos.SujetoaRecargo(CodArt)
+                        Dim UseReq As Boolean = MainTable("RegimenIva") = Maestros.Clientes.RegimenesDeIva.Recargo AndAlso CacheArticulos.SujetoaRecargo(CodArt)
                         Generador.SelectRow(CodIva, UseReq, TRS)
                         Generador.Bruto += Fila("Importe")
                         ' Same rule as the grid version: Centimo goes only on the first rate row.
@@ -1638,7 +1638,7 @@ Namespace Movimientos.Almacen
                 Linea.Neto += Linea.ImpGasFinan
                 Linea.Neto += Linea.ImpEspecial + Linea.Portes
                 Linea.ImpIRPF = Math.Math.Round(CDec(Linea.Neto * MainTable("IRPF") / 100D), 2)
-                If MainTable("RegimenIVA") <= 1 Then
+                If MainTable("RegimenIVA") <= Maestros.Clientes.RegimenesDeIva.Recargo Then
                     Linea.ImpIva = Math.Math.Round(Linea.Neto * Linea.IVA / 100, 2)
                     Linea.ImpReq = Math.Math.Round(Linea.Neto * Linea.Req / 100, 2)
                 End If
