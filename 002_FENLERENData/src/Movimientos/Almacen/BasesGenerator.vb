@@ -1090,7 +1090,7 @@ Namespace Movimientos.Almacen
             Dim Cells = DGV.Rows(RowIndex).Cells
             Dim ClArticulo As Integer = RequiredValues.ClArticulo.ColumnIndex
             Dim ClUdMedida As Integer = RequiredValues.ClUdMedida.ColumnIndex
-            Dim ClUdMedOrigen As Integer = RequiredValues.ClUnidades.ColumnIndex
+            Dim ClUnidades As Integer = RequiredValues.ClUnidades.ColumnIndex
             Dim ClVariante As Integer = RequiredValues.ClVariante.ColumnIndex
             Dim ClAlmacen As Integer = RequiredValues.ClAlmacen.ColumnIndex
             Dim ClUbicacion As Integer = RequiredValues.ClUbicacion.ColumnIndex
@@ -1122,7 +1122,7 @@ Namespace Movimientos.Almacen
                     If Not LaFila.IsNewRow AndAlso LaFila.Cells(ClArticulo).Value = Cells(ClArticulo).Value _
                             AndAlso LaFila.Cells(ClVariante).Value = Cells(ClVariante).Value _
                             AndAlso LaFila.Cells(ClAlmacen).Value = Cells(ClAlmacen).Value Then
-                        LosEnPantalla.AddUbicacion(CStr(LaFila.Cells(ClUdMedida).DataValue), CStr(LaFila.Cells(ClUbicacion).Value), CStr(LaFila.Cells(ClLote).Value), LaFila.Cells(ClUdMedOrigen).Value * Multiplier)
+                        LosEnPantalla.AddUbicacion(CStr(LaFila.Cells(ClUdMedida).DataValue), CStr(LaFila.Cells(ClUbicacion).Value), CStr(LaFila.Cells(ClLote).Value), LaFila.Cells(ClUnidades).Value * Multiplier)
                     End If
                 Next
                 StockReport.CustomParams.Add(LosEnPantalla.ToSqlParameter("@OnScreen"))
@@ -1145,7 +1145,7 @@ Namespace Movimientos.Almacen
             Dim Cells = DGV.Rows(RowIndex).Cells
             Dim ClArticulo As Integer = RequiredValues.ClArticulo.ColumnIndex
             Dim ClUdMedida As Integer = RequiredValues.ClUdMedida.ColumnIndex
-            Dim ClUdMedOrigen As Integer = RequiredValues.ClUnidades.ColumnIndex
+            Dim ClUnidades As Integer = RequiredValues.ClUnidades.ColumnIndex
             Dim ClVariante As Integer = RequiredValues.ClVariante.ColumnIndex
             Dim ClAlmacenOrigen As Integer = RequiredValues.ClAlmacen.ColumnIndex
             Dim ClUbicacionOrigen As Integer = RequiredValues.ClUbicacion.ColumnIndex
@@ -1170,10 +1170,10 @@ Namespace Movimientos.Almacen
                         If Not LaFila.IsNewRow AndAlso LaFila.Cells(ClArticulo).Value = Cells(ClArticulo).Value _
                                 AndAlso LaFila.Cells(ClVariante).Value = Cells(ClVariante).Value Then
                             If LaFila.Cells(ClAlmacenOrigen).Value = Cells(ClAlmacenOrigen).Value Then
-                                LosEnPantallaOrigen.AddUbicacion(CStr(LaFila.Cells(ClUdMedida).DataValue), CStr(LaFila.Cells(ClUbicacionOrigen).Value), CStr(LaFila.Cells(ClLote).Value), LaFila.Cells(ClUdMedOrigen).Value * -1)
+                                LosEnPantallaOrigen.AddUbicacion(CStr(LaFila.Cells(ClUdMedida).DataValue), CStr(LaFila.Cells(ClUbicacionOrigen).Value), CStr(LaFila.Cells(ClLote).Value), LaFila.Cells(ClUnidades).Value * -1)
                             End If
                             If LaFila.Cells(ClAlmacenDestino).Value = Cells(ClAlmacenDestino).Value Then
-                                LosEnPantallaDestino.AddUbicacion(CStr(LaFila.Cells(ClUdMedida).DataValue), CStr(LaFila.Cells(ClUbicacionDestino).Value), CStr(LaFila.Cells(ClLote).Value), LaFila.Cells(ClUdMedOrigen).Value)
+                                LosEnPantallaDestino.AddUbicacion(CStr(LaFila.Cells(ClUdMedida).DataValue), CStr(LaFila.Cells(ClUbicacionDestino).Value), CStr(LaFila.Cells(ClLote).Value), LaFila.Cells(ClUnidades).Value)
                             End If
                         End If
                     Next
@@ -1213,7 +1213,7 @@ Namespace Movimientos.Almacen
             Dim DGV As DGV = RequiredValues.DGV
             Dim Cells = DGV.Rows(RowIndex).Cells
             Dim ClArticulo As Integer = RequiredValues.ClArticulo.ColumnIndex
-            Dim ClUdMedOrigen As Integer = RequiredValues.ClUnidades.ColumnIndex
+            Dim ClUnidades As Integer = RequiredValues.ClUnidades.ColumnIndex
             Dim ClUdMedida As Integer = RequiredValues.ClUdMedida.ColumnIndex
             Dim ClVariante As Integer = RequiredValues.ClVariante.ColumnIndex
             Dim ClAlmacen As Integer = RequiredValues.ClAlmacen.ColumnIndex
@@ -1237,7 +1237,7 @@ Namespace Movimientos.Almacen
                     If Not LaFila.IsNewRow AndAlso LaFila.Cells(ClArticulo).Value = Cells(ClArticulo).Value _
                             AndAlso LaFila.Cells(ClVariante).Value = Cells(ClVariante).Value _
                             AndAlso LaFila.Cells(ClAlmacen).Value = Cells(ClAlmacen).Value Then
-                        LosEnPantalla.AddRow(CStr(LaFila.Cells(ClUdMedida).DataValue), CStr(LaFila.Cells(ClLote).Value), LaFila.Cells(ClUdMedOrigen).Value * Multiplier)
+                        LosEnPantalla.AddRow(CStr(LaFila.Cells(ClUdMedida).DataValue), CStr(LaFila.Cells(ClLote).Value), LaFila.Cells(ClUnidades).Value * Multiplier)
                     End If
                 Next
 
