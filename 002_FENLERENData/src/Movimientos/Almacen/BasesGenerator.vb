@@ -1260,10 +1260,8 @@ Namespace Movimientos.Almacen
             Dim DGV As DGV = RequiredValues.DGV
             Dim Cells = DGV.Rows(RowIndex).Cells
             Dim ClArticulo As Integer = RequiredValues.ClArticulo.ColumnIndex
-            ' Here ClUdMedida holds the units column and ClUdMed the measure column, the reverse
-            ' of the other methods.
-            Dim ClUdMedida As Integer = RequiredValues.ClUnidades.ColumnIndex
-            Dim ClUdMed As Integer = RequiredValues.ClUdMedida.ColumnIndex
+            Dim ClUnidades As Integer = RequiredValues.ClUnidades.ColumnIndex
+            Dim ClUdMedida As Integer = RequiredValues.ClUdMedida.ColumnIndex
             Dim ClVariante As Integer = RequiredValues.ClVariante.ColumnIndex
             Dim ClAlmacenOrigen As Integer = RequiredValues.ClAlmacen.ColumnIndex
             Dim ClLote As Integer = RequiredValues.ClLote.ColumnIndex
@@ -1273,7 +1271,7 @@ Namespace Movimientos.Almacen
             StockReport.CustomParams.Add(New SqlClient.SqlParameter("@AlmacenDestino", Cells(ClAlmacenDestino).Value))
             StockReport.CustomParams.Add(New SqlClient.SqlParameter("@Albaran", CurrentID))
             StockReport.CustomParams.Add(New SqlClient.SqlParameter("@Articulo", Cells(ClArticulo).Value))
-            StockReport.CustomParams.Add(New SqlClient.SqlParameter("@UdMedida", Cells(ClUdMed).DataValue))
+            StockReport.CustomParams.Add(New SqlClient.SqlParameter("@UdMedida", Cells(ClUdMedida).DataValue))
             If Cells(ClVariante).Value = String.Empty Then
                 StockReport.CustomParams.Add(New SqlClient.SqlParameter("@Variante", DBNull.Value))
             Else
@@ -1285,10 +1283,10 @@ Namespace Movimientos.Almacen
                         If Not LaFila.IsNewRow AndAlso LaFila.Cells(ClArticulo).Value = Cells(ClArticulo).Value _
                                 AndAlso LaFila.Cells(ClVariante).Value = Cells(ClVariante).Value Then
                             If LaFila.Cells(ClAlmacenOrigen).Value = Cells(ClAlmacenOrigen).Value Then
-                                LosEnPantallaOrigen.AddRow(CStr(LaFila.Cells(ClUdMed).DataValue), CStr(LaFila.Cells(ClLote).Value), LaFila.Cells(ClUdMedida).Value * -1)
+                                LosEnPantallaOrigen.AddRow(CStr(LaFila.Cells(ClUdMedida).DataValue), CStr(LaFila.Cells(ClLote).Value), LaFila.Cells(ClUnidades).Value * -1)
                             End If
                             If LaFila.Cells(ClAlmacenDestino).Value = Cells(ClAlmacenDestino).Value Then
-                                LosEnPantallaDestino.AddRow(CStr(LaFila.Cells(ClUdMed).DataValue), CStr(LaFila.Cells(ClLote).Value), LaFila.Cells(ClUdMedida).Value)
+                                LosEnPantallaDestino.AddRow(CStr(LaFila.Cells(ClUdMedida).DataValue), CStr(LaFila.Cells(ClLote).Value), LaFila.Cells(ClUnidades).Value)
                             End If
                         End If
                     Next
