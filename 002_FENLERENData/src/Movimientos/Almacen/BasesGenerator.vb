@@ -1375,14 +1375,14 @@ Namespace Movimientos.Almacen
                     ' take stock first. Negative stock gives 0 units. Example: 100 base units with
                     ' factor 12 and maximum 5 gives 5 units out of 8.33 available and leaves 40
                     ' for the next row.
-                    Dim Multiplier As Decimal = System.Math.Max(0D, Existencias(TKey).Item1 / FactorConversion)
+                    Dim UnidadesFila As Decimal = System.Math.Max(0D, Existencias(TKey).Item1 / FactorConversion)
 
                     ' A negative maximum is copied into the units as it is. Since it is subtracted
                     ' below, it adds back to the running stock.
-                    Multiplier = CDec(If(LaFila.Cells(ClUdsMax).Value >= 0, System.Math.Min(Multiplier, LaFila.Cells(ClUdsMax).Value), LaFila.Cells(ClUdsMax).Value))
-                    LaFila.Cells(ClUnidades).Value = Multiplier
+                    UnidadesFila = CDec(If(LaFila.Cells(ClUdsMax).Value >= 0, System.Math.Min(UnidadesFila, LaFila.Cells(ClUdsMax).Value), LaFila.Cells(ClUdsMax).Value))
+                    LaFila.Cells(ClUnidades).Value = UnidadesFila
                     LaFila.Cells(ClPMP).Value = Existencias(TKey).Item2
-                    Existencias(TKey) = New Tuple(Of Decimal, Decimal)(Existencias(TKey).Item1 - Multiplier * FactorConversion, Existencias(TKey).Item2)
+                    Existencias(TKey) = New Tuple(Of Decimal, Decimal)(Existencias(TKey).Item1 - UnidadesFila * FactorConversion, Existencias(TKey).Item2)
 
                 End If
             Next
