@@ -855,7 +855,7 @@ Namespace Movimientos.Almacen
                 With e.AddNumericFilter("Tipo Factura", SearchCondition.Equal, New String() {"FacturasVenta.Tipo"})
                     .Hidden = True
                     .Decimals = 0
-                    .Result = 1
+                    .Result = TiposFactura.Vinculada
                 End With
                 e.AddColumn("Importe Vinculado", "FacturasVenta.Vinculado")
             End If

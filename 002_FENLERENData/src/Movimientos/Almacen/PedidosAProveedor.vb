@@ -783,7 +783,7 @@ Public Class PedidosAProveedor
         'la fecha, la fecha de entrega y el estado.
         Fecha = GlobalCompoments.Preferences.WorkDate
         FechaEntrega = Nothing
-        Estado = 0
+        Estado = EstadoPedidos.Pendiente
         MyBase.OnCopyRow(e)
     End Sub
 
