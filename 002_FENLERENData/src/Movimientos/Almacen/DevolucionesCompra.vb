@@ -660,12 +660,12 @@ Namespace Movimientos.Almacen
       End Property
 
       Protected Overrides Sub OnSearchBegin(ByVal e As SearchEventArgs)
-         Dim Cli As Maestros.Clientes.Proveedores = Nothing
+         Dim DtProveedores As Maestros.Clientes.Proveedores = Nothing
          Dim Alm As Maestros.Articulos.Almacenes = Nothing
 
          e.Title = "Buscar Devoluciones a proveedor"
 
-         Cli = New Maestros.Clientes.Proveedores
+         DtProveedores = New Maestros.Clientes.Proveedores
          Alm = New Maestros.Articulos.Almacenes
 
          ' Lines, articles, variants and barcodes are left-joined, so returns with no lines or no
@@ -695,8 +695,8 @@ Namespace Movimientos.Almacen
          e.AddTextFilter("Desde Número", SearchCondition.GreatEqualThan, True, 10, New String() {TableName & ".ID"})
          e.AddTextFilter("Hasta Número", SearchCondition.LessEqualThan, True, 10, New String() {TableName & ".ID"})
 
-         ' The filter offers a lookup against the supplier master through Cli.
-         e.AddTextFilter("Código de Proveedor", SearchCondition.Like, True, 6, New String() {TableName & ".Proveedor"}).RelatedTable = Cli
+         ' The filter offers a lookup against the supplier master through DtProveedores.
+         e.AddTextFilter("Código de Proveedor", SearchCondition.Like, True, 6, New String() {TableName & ".Proveedor"}).RelatedTable = DtProveedores
          ' The filter offers a lookup against the warehouse master through Alm.
          e.AddTextFilter("Código de Almacén", SearchCondition.Like, True, 2, New String() {TableName & ".Almacen"}).RelatedTable = Alm
 
