@@ -881,9 +881,9 @@ Namespace Movimientos.Contabilidad.Contabilizador
                     End If
 
                     Dim Importe As Decimal
-                    Dim ComentarioGrp As String
+                    Dim CCosteFila As String
 
-                    ComentarioGrp = String.Empty
+                    CCosteFila = String.Empty
                     Dim Consultas = String.Format(My.Resources.DbQueriesContabilidad.SelectContabilizarFactEmi, TFactura.Schema).Split(New String() {vbCrLf & "GO" & vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
 
                     Using BDetalles As System.Data.DataTable = TFactura.ICONN.ExecuteReadToTable(Consultas(1), TRS,
@@ -894,10 +894,10 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         For Each drw As DataRow In BDetalles.Rows
                             ' Cargando datos de la linea
                             If Not Tiva.Read(CStr(drw.Item("IDIVA")), TRS) Then Return ResultadoContabilizacion.Fail
-                            ' ComentarioGrp holds the row's cost centre, or the CCoste argument
+                            ' CCosteFila holds the row's cost centre, or the CCoste argument
                             ' when the row has none. It fills the cost-centre slot of every key
                             ' built for this row.
-                            ComentarioGrp = CStr(If(IsDBNull(drw.Item("CCoste")), CCoste, drw.Item("CCoste")))
+                            CCosteFila = CStr(If(IsDBNull(drw.Item("CCoste")), CCoste, drw.Item("CCoste")))
 
                             Importe = drw.Item("BaseAsiento")
 
@@ -912,7 +912,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                                         Comentario = CStr(If(String.IsNullOrEmpty(CStr(Dreader("Comentario"))), TCliente.ComentCtaContrapartida, Dreader("Comentario")))
                                         Comentario = If(EsAgrupado, "Asiento de facturas agrupado", ResuelveComentarioVentas(Comentario, TFactura))
 
-                                        EID = New BookEntryKey(CStr(Dreader("Cuenta")), Comentario, ComentarioGrp, DebeHaber.Haber, 1)
+                                        EID = New BookEntryKey(CStr(Dreader("Cuenta")), Comentario, CCosteFila, DebeHaber.Haber, 1)
                                         If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                                         AsientoEntries.Item(EID) += Dreader("Importe")
                                         Importe -= Dreader("Importe")
@@ -932,7 +932,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                                 End If
                                 Comentario = If(EsAgrupado, "Asiento de facturas agrupado", ResuelveComentarioVentas(TCliente.ComentCtaContrapartida, TFactura))
 
-                                EID = New BookEntryKey(Cuenta, Comentario, ComentarioGrp, DebeHaber.Haber, 1)
+                                EID = New BookEntryKey(Cuenta, Comentario, CCosteFila, DebeHaber.Haber, 1)
                                 If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                                 AsientoEntries.Item(EID) += Importe
                                 LineasCount += 1
@@ -952,7 +952,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                                 End If
                                 Comentario = If(EsAgrupado, "Portes de venta agrupados", String.Format("Portes Factura {0} {1}", TFactura.Nfra, TCliente.NombreFiscal))
 
-                                EID = New BookEntryKey(Cuenta, Comentario, ComentarioGrp, DebeHaber.Haber, 2)
+                                EID = New BookEntryKey(Cuenta, Comentario, CCosteFila, DebeHaber.Haber, 2)
                                 If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                                 AsientoEntries.Item(EID) += drw.Item("Portes")
                                 LineasCount += 1
@@ -967,7 +967,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                                 Comentario = If(EsAgrupado, "Dto Pp de venta agrupado", String.Format("Dto Pp Factura {0} {1}", TFactura.Nfra, TCliente.NombreFiscal))
 
                                 ' Forzamos 'Debe' para este tipo de inclusiones en el asiento de IVA
-                                EID = New BookEntryKey(GlobalCompoments.Preferences.CurrentEmpresa.CtaDtoPpVentas, Comentario, ComentarioGrp, DebeHaber.Debe, 3)
+                                EID = New BookEntryKey(GlobalCompoments.Preferences.CurrentEmpresa.CtaDtoPpVentas, Comentario, CCosteFila, DebeHaber.Debe, 3)
                                 If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                                 AsientoEntries.Item(EID) += drw.Item("DtoPp")
                                 LineasCount += 1
@@ -981,7 +981,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
 
                                 Comentario = If(EsAgrupado, "Asiento de facturas agrupado", ResuelveComentarioVentas(TCliente.ComentCtaContrapartida, TFactura))
 
-                                EID = New BookEntryKey(Cuenta, Comentario, ComentarioGrp, DebeHaber.Haber, 1)
+                                EID = New BookEntryKey(Cuenta, Comentario, CCosteFila, DebeHaber.Haber, 1)
                                 If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                                 AsientoEntries.Item(EID) += drw.Item("DtoPp")
                                 LineasCount += 1
@@ -997,7 +997,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                                     Return ResultadoContabilizacion.Fail
                                 End If
                                 Comentario = If(EsAgrupado, "IVA de venta agrupado", String.Format("IVA Factura {0} {1}", TFactura.Nfra, TCliente.NombreFiscal))
-                                EID = New BookEntryKey(Cuenta, Comentario, ComentarioGrp, DebeHaber.Haber, 4)
+                                EID = New BookEntryKey(Cuenta, Comentario, CCosteFila, DebeHaber.Haber, 4)
                                 If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                                 AsientoEntries.Item(EID) += drw.Item("ImpIva")
                                 LineasCount += 1
@@ -1016,7 +1016,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                                     Return ResultadoContabilizacion.Fail
                                 End If
                                 Comentario = If(EsAgrupado, "Recargo Equivalencia de venta agrupado", String.Format("R. Equiv. Factura {0} {1}", TFactura.Nfra, TCliente.NombreFiscal))
-                                EID = New BookEntryKey(Cuenta, Comentario, ComentarioGrp, DebeHaber.Haber, 5)
+                                EID = New BookEntryKey(Cuenta, Comentario, CCosteFila, DebeHaber.Haber, 5)
                                 If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                                 AsientoEntries.Item(EID) += drw.Item("ImpReq")
                                 LineasCount += 1
@@ -1027,7 +1027,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                             If drw.Item("IRPF") <> 0 Then
                                 Cuenta = ResuelveCuentaIRPF(TCliente)
                                 Comentario = If(EsAgrupado, "IRPF de venta agrupado", ResuelveComentarioIRPF(TCliente, TFactura))
-                                EID = New BookEntryKey(Cuenta, Comentario, ComentarioGrp, DebeHaber.Debe, 6)
+                                EID = New BookEntryKey(Cuenta, Comentario, CCosteFila, DebeHaber.Debe, 6)
                                 If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                                 AsientoEntries.Item(EID) += drw.Item("IRPF")
                                 LineasCount += 1
@@ -1041,7 +1041,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                                     Return ResultadoContabilizacion.Fail
                                 End If
                                 Comentario = If(EsAgrupado, "Retenciones de venta agrupadas", String.Format("Retención Factura {0} {1}", TFactura.Nfra, TCliente.NombreFiscal))
-                                EID = New BookEntryKey(Cuenta, Comentario, ComentarioGrp, DebeHaber.Debe, 7)
+                                EID = New BookEntryKey(Cuenta, Comentario, CCosteFila, DebeHaber.Debe, 7)
                                 If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                                 AsientoEntries.Item(EID) += drw.Item("Retencion")
                                 LineasCount += 1
