@@ -454,7 +454,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                 If Not TProveedor.Read(TRecibida.Proveedor, TRS) Then Return ResultadoContabilizacion.Fail
 
                 Dim Importe As Decimal
-                Dim ComentarioGrp As String
+                Dim CCosteContrapartidas As String
                 Dim Consultas As String()
 
                 ' Suplidos and aranceles come from the invoice header and are posted once, before
@@ -522,10 +522,10 @@ Namespace Movimientos.Contabilidad.Contabilizador
                     AsientoEntries(eID) += TRecibida.Aranceles
                 End If
 
-                ' ComentarioGrp stays empty throughout this method, so contrapartida lines are
+                ' CCosteContrapartidas stays empty throughout this method, so contrapartida lines are
                 ' keyed without a cost centre and merge across rows whenever account and comment
                 ' repeat.
-                ComentarioGrp = String.Empty
+                CCosteContrapartidas = String.Empty
 
                 ' The resource holds several SQL batches separated by lines reading GO. This
                 ' method runs batch 1 for the detail rows and batch 2 for the contrapartidas, so
@@ -566,7 +566,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
                                         Comentario = CStr(If(String.IsNullOrEmpty(CStr(Dreader("Comentario"))), TProveedor.ComentCtaContrapartida, Dreader("Comentario")))
                                         Comentario = ResuelveComentarioCompras(Comentario, TRecibida)
                                         ' Forzamos 'Debe' por que las retenciones por recargo a proveedores ya lo mantienen por su naturaleza
-                                        eID = New BookEntryKey(CStr(Dreader("Cuenta")), Comentario, ComentarioGrp, DebeHaber.Debe, 1)
+                                        eID = New BookEntryKey(CStr(Dreader("Cuenta")), Comentario, CCosteContrapartidas, DebeHaber.Debe, 1)
                                         If Not AsientoEntries.ContainsKey(eID) Then AsientoEntries.Item(eID) = 0
                                         AsientoEntries.Item(eID) += Dreader("Importe")
                                         Importe -= Dreader("Importe")
