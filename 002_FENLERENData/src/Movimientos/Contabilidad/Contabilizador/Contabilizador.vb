@@ -1454,7 +1454,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
         Public Function ContabilizarRemesa(TRS As System.Data.SqlClient.SqlTransaction, Remesa As String, Version As Byte(), Fecha As Date, Documento As String, TipoCta As MainTables.TiposCtaRemesas, CuentaUnica As String) As ResultadoContabilizacion
             Dim Squeri As String = String.Format("SELECT Recibo, Importe FROM {0}.DetalleRemesas WHERE Remesa = @Remesa", GlobalCompoments.Preferences.CurrentSchema)
             Dim RemeParam As New SqlParameter("@Remesa", Remesa)
-            Dim ntmp As Integer = 0
+            Dim OrdenLinea As Integer = 0
             Dim EID As BookEntryKey
             Dim AsientoEntries As New BookDictionary, CentroCoste As String = String.Empty
 
@@ -1508,16 +1508,16 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         Dim idcuenta As String = ResuelveCuentaCliente(TCliente)
                         Dim Comentario As String = ResuelveComentarioCliente(TCliente, TRemesa, TRecibo)
                         ' CentroCoste stays empty, so remittance lines carry no cost centre.
-                        EID = New BookEntryKey(idcuenta, Comentario, CentroCoste, DebeHaber.Haber, ntmp)
+                        EID = New BookEntryKey(idcuenta, Comentario, CentroCoste, DebeHaber.Haber, OrdenLinea)
                         If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                         AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
-                        ntmp += 1
+                        OrdenLinea += 1
 
                         If TipoCta = MainTables.TiposCtaRemesas.CuentaUnica Then
-                            EID = New BookEntryKey(CuentaUnica, Comentario, CentroCoste, DebeHaber.Debe, ntmp)
+                            EID = New BookEntryKey(CuentaUnica, Comentario, CentroCoste, DebeHaber.Debe, OrdenLinea)
                             If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                             AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
-                            ntmp += 1
+                            OrdenLinea += 1
                         ElseIf TipoCta = MainTables.TiposCtaRemesas.CuentaEspecifica Then
                             ' The client's efectos account is created in the chart under the
                             ' client's fiscal name when it is missing.
@@ -1527,10 +1527,10 @@ Namespace Movimientos.Contabilidad.Contabilizador
                                 TPGC.Nombre = TCliente.NombreFiscal
                                 If Not TPGC.Update(TRS) Then Return ResultadoContabilizacion.Fail
                             End If
-                            EID = New BookEntryKey(idcuenta, Comentario, CentroCoste, DebeHaber.Debe, ntmp)
+                            EID = New BookEntryKey(idcuenta, Comentario, CentroCoste, DebeHaber.Debe, OrdenLinea)
                             If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                             AsientoEntries.Item(EID) += LineaRemesa.Item("Importe")
-                            ntmp += 1
+                            OrdenLinea += 1
                         End If
                         If TipoCta <> MainTables.TiposCtaRemesas.SinContabilizar Then
                             ' These keys repeat for every recibo, so the discount line and the
@@ -1759,7 +1759,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
         Public Function ContabilizarTransferencia(TRS As SqlTransaction, Transferencia As String, NumDocumento As String, CCoste As String, Version As Byte(), Fecha As Date, ByRef Asiento As String) As ResultadoContabilizacion
             Dim Squeri As String = String.Format("SELECT * FROM {0}.DetalleTransferencias WHERE Transferencia = @Transferencia", GlobalCompoments.Preferences.CurrentSchema)
             Dim TransferenciaParam As New SqlParameter("@Transferencia", Transferencia)
-            Dim ntmp As Integer = 0
+            Dim OrdenLinea As Integer = 0
             Dim EID As BookEntryKey
             Dim AsientoEntries As New BookDictionary
 
@@ -1814,10 +1814,10 @@ Namespace Movimientos.Contabilidad.Contabilizador
                     ' Each line debits its own account under its Concepto. The treasury credit key
                     ' repeats, so that line totals the whole transfer.
                     For Each BLinea As DataRow In BTransferencias.Rows
-                        EID = New BookEntryKey(CStr(BLinea.Item("CuentaContable")), CStr(BLinea.Item("Concepto")), CCoste, DebeHaber.Debe, ntmp)
+                        EID = New BookEntryKey(CStr(BLinea.Item("CuentaContable")), CStr(BLinea.Item("Concepto")), CCoste, DebeHaber.Debe, OrdenLinea)
                         If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                         AsientoEntries.Item(EID) += BLinea.Item("Importe")
-                        ntmp += 1
+                        OrdenLinea += 1
 
                         EID = New BookEntryKey(TNuestroBanco.CuentaTesoreria, String.Format("Remesa Transferencia Nº {0}", Transferencia), CCoste, DebeHaber.Haber, Integer.MaxValue)
                         If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
@@ -2017,7 +2017,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
         Public Function ContabilizarEntregasACuenta(TRS As SqlTransaction, CCoste As String, Fecha As Date, ByRef Asiento As String, ParamArray Entregas() As String) As ResultadoContabilizacion
             Dim EID As BookEntryKey
             Dim AsientoEntries As New BookDictionary
-            Dim ntmp As Integer = 1
+            Dim OrdenLinea As Integer = 1
 
             Using TAsiento As New Asientos,
                     TAsientoLin As New DetalleAsientos,
@@ -2087,12 +2087,12 @@ Namespace Movimientos.Contabilidad.Contabilizador
                         TRS.Rollback()
                         Return ResultadoContabilizacion.Fail
                     End If
-                    ' ntmp starts at 1 and gives each client line its own SortPriority. The caja
+                    ' OrdenLinea starts at 1 and gives each client line its own SortPriority. The caja
                     ' lines use 0 and add up per payment type across entregas.
-                    EID = New BookEntryKey(Cuenta, Detalle, CCoste, DebeHaber.Haber, ntmp)
+                    EID = New BookEntryKey(Cuenta, Detalle, CCoste, DebeHaber.Haber, OrdenLinea)
                     If Not AsientoEntries.ContainsKey(EID) Then AsientoEntries.Item(EID) = 0
                     AsientoEntries(EID) += TEntrega.Importe
-                    ntmp += 1
+                    OrdenLinea += 1
 
                     Select Case TEntrega.TipoPago
                         Case Movimientos.Tesoreria.EnumTiposPago.Efectivo
