@@ -335,7 +335,7 @@ Namespace Movimientos.Contabilidad.Contabilizador
         Private Function ResuelveCuentaIVAVentas(Tiva As Maestros.Tesoreria.Impuestos, Regimen As Maestros.Clientes.RegimenesDeIva, TipoFra As TiposFacturasRecibidas?) As String
             '  CtaIvaVentas
             '  CtaIvaVentasUE
-            If TipoFra IsNot Nothing AndAlso CByte(TipoFra) = 3 Then
+            If TipoFra IsNot Nothing AndAlso CByte(TipoFra) = TiposFacturasRecibidas.ISP Then
                 If Not String.IsNullOrEmpty(Tiva.CtaISPVentas) Then
                     Return Tiva.CtaISPVentas
                 ElseIf Not String.IsNullOrEmpty(GlobalCompoments.Preferences.CurrentEmpresa.CtaISPVentas) Then
