@@ -29,16 +29,16 @@ Namespace Movimientos.Contabilidad
 
       ' The "0" prefix makes these columns Casilla01 to Casilla09, so every box name has at least
       ' two digits.
-      For Each ap As Integer In {1, 2, 3, 4, 5, 6, 7, 8, 9}
-        FieldCollection.AddNumeric($"Casilla0{ap}", 2)
+      For Each NumCasilla As Integer In {1, 2, 3, 4, 5, 6, 7, 8, 9}
+        FieldCollection.AddNumeric($"Casilla0{NumCasilla}", 2)
       Next
 
       ' Only the box numbers listed here get a column, and the list is not in numeric order. Check
       ' it before adding or reading a CasillaNN field.
-      For Each ap As Integer In {10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24, 25, 26,
+      For Each NumCasilla As Integer In {10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24, 25, 26,
                                  28, 29, 30, 31, 32, 33, 34, 35, 36, 37, 38, 39, 40, 41, 42, 43, 44,
                                  59, 60, 61, 120, 122, 123, 124, 62, 63, 74, 75, 76, 65, 66, 77, 110, 78, 68, 70}
-        FieldCollection.AddNumeric($"Casilla{ap}", 2)
+        FieldCollection.AddNumeric($"Casilla{NumCasilla}", 2)
       Next
 
       FieldCollection.AddText("Nif", 9)
