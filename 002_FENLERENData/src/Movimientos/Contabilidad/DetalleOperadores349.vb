@@ -245,7 +245,7 @@ Namespace Movimientos.Contabilidad
         Public ReadOnly Property PeriodoRecMod349 As String
             Get
                 If PeriodoRec = Periodos349.NotSet Then Return "  "
-                If CShort(PeriodoRec) <= 3 Then
+                If CShort(PeriodoRec) <= Periodos349.CuartoTrimestre Then
                     Return CStr(CShort(PeriodoRec) + 1) & "T"
                 Else
                     Return CStr(CShort(PeriodoRec) - 3).PadLeft(2, "0"c)

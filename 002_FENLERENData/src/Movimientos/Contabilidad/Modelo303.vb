@@ -351,7 +351,7 @@ Namespace Movimientos.Contabilidad
     ''' </summary>
     Public ReadOnly Property PeriodoMod303 As String
       Get
-        If Periodo <= 3 Then
+        If Periodo <= Periodos303.CuartoTrimestre Then
           Return $"{Periodo + 1}T"
         Else
           Return (Periodo - 3).ToString.PadLeft(2, "0"c)

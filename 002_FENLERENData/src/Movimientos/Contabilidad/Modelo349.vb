@@ -146,7 +146,7 @@ Namespace Movimientos.Contabilidad
                 ' Values 0 to 3 are quarters and give "1T" to "4T", so 2 becomes "3T". Values
                 ' above 3 are months shifted by 3 and padded to two digits, so 4 becomes "01" and
                 ' 15 becomes "12".
-                If CShort(Periodo) <= 3 Then
+                If CShort(Periodo) <= Periodos349.CuartoTrimestre Then
                     Return CStr(CShort(Periodo) + 1) & "T"
                 Else
                     Return CStr(CShort(Periodo) - 3).PadLeft(2, "0"c)
