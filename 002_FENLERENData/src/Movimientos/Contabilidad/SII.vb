@@ -220,7 +220,7 @@ Namespace Movimientos.Contabilidad
             Get
                 ' Returns Nothing when the column holds no value; otherwise the stored byte is
                 ' cast to the enum.
-                If CObj(Me("TipoNIF")) Is Nothing Then Return Nothing
+                If Me("TipoNIF") Is Nothing Then Return Nothing
                 Return CType(Me("TipoNIF"), TiposDeDocumentoIVA)
             End Get
             Set(ByVal value As Nullable(Of TiposDeDocumentoIVA))
