@@ -187,14 +187,14 @@ Namespace ShellExtensions
                 ' The data object fills store. The Finally releases it even if reading the names
                 ' fails.
                 Data.GetData(filesFormat, store)
-                Dim numFiles, i As Integer
+                Dim lastIndex, i As Integer
                 ' Index -1 makes DragQueryFile return the file count. Subtracting one gives the
                 ' last index, so 3 files give 0 to 2 and an empty drop gives -1, skipping the
                 ' loop.
-                numFiles = DragQueryFile(store.data, -1, Nothing, 0) - 1
+                lastIndex = DragQueryFile(store.data, -1, Nothing, 0) - 1
 
 
-                For i = 0 To numFiles
+                For i = 0 To lastIndex
                     Dim strbFilename As Text.StringBuilder
                     ' Each name is read into a buffer of MAX_PATH characters, and that capacity is
                     ' passed as the size limit.
