@@ -475,7 +475,7 @@ Namespace WinForms
 
             ' The top edge starts 17 px in from the left, so the left side becomes a slope down to
             ' the bottom-left corner.
-            Rect.X += 17
+            Rect.X += TabBorder
 
             Ruta.AddArc(Rect, 225, 45)
 
@@ -537,7 +537,7 @@ Namespace WinForms
             End If
 
             Using Icono As Bitmap = Pestañas(index).Form.Icon.ToBitmap
-                G.DrawImage(Icono, Bounds.X + 17 + FontPadding, CInt((HeaderSize - 16) / 2), 16, 16)
+                G.DrawImage(Icono, Bounds.X + TabBorder + FontPadding, CInt((HeaderSize - 16) / 2), 16, 16)
             End Using
 
             If Index = HotIndex Then
