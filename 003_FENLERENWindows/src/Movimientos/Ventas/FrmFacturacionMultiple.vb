@@ -119,12 +119,12 @@ Public Class FrmFacturacionMultiple
                                                 CType(LstAlbaranes.GetVirtualValue(idx, "Version"), Byte()))
             Next idx
             ' Los números de factura quedará serie+número
-            Dim partida As String = TxtNumero.Text
-            If partida = String.Empty Then
-                partida = TxtSerie.Text
+            Dim Serie As String = TxtNumero.Text
+            If Serie = String.Empty Then
+                Serie = TxtSerie.Text
             End If
             ' Creamos el threading
-            Dim resultado As Object = New ProgressDialog(AddressOf Facturar, Me).Start("Realizando Facturación", True, New Object() {partida, TxtFecha.DateValue, dic})
+            Dim resultado As Object = New ProgressDialog(AddressOf Facturar, Me).Start("Realizando Facturación", True, New Object() {Serie, TxtFecha.DateValue, dic})
             ' Result codes from Facturar: 1 is a user cancel and shows nothing, 2 is a failure and
             ' shows the database error, and a List(Of String) means success.
             If TypeOf resultado Is Integer Then
@@ -291,13 +291,13 @@ Public Class FrmFacturacionMultiple
         ' removed.
         If Me.IsDisposed Then Return
         If LstAlbaranes.SelectedIndices.Count = 0 Then Return
-        Dim Clv As String = LstAlbaranes.GetVirtualItem(LstAlbaranes.SelectedIndices(0)).Text
+        Dim IdAlbaran As String = LstAlbaranes.GetVirtualItem(LstAlbaranes.SelectedIndices(0)).Text
         ' The list reloads only if the closed form still shows the selected albarán. It is then
         ' selected again by ID, because Busca replaces all rows.
-        If CType(sender, FrmAlbaranesVenta).TAlbaranesVenta.ID = Clv Then
+        If CType(sender, FrmAlbaranesVenta).TAlbaranesVenta.ID = IdAlbaran Then
             Busca(False)
             For j As Integer = 0 To LstAlbaranes.VirtualListSize - 1
-                If LstAlbaranes.GetVirtualItem(j).Text = Clv Then
+                If LstAlbaranes.GetVirtualItem(j).Text = IdAlbaran Then
                     LstAlbaranes.SelectedIndices.Add(j)
                     LstAlbaranes.EnsureVisible(j)
                     Exit For
@@ -308,11 +308,11 @@ Public Class FrmFacturacionMultiple
     Private Sub OnCloseCliente(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.IsDisposed Then Return
         If LstAlbaranes.SelectedIndices.Count = 0 Then Return
-        Dim Clv As String = CStr(LstAlbaranes.GetVirtualValue(LstAlbaranes.SelectedIndices(0), "Cliente"))
-        If CType(sender, FENLEREN.Windows.Maestros.Clientes.FrmClientes).TClientes.ID = Clv Then
+        Dim IdCliente As String = CStr(LstAlbaranes.GetVirtualValue(LstAlbaranes.SelectedIndices(0), "Cliente"))
+        If CType(sender, FENLEREN.Windows.Maestros.Clientes.FrmClientes).TClientes.ID = IdCliente Then
             Busca(False)
             For j As Integer = 0 To LstAlbaranes.VirtualListSize - 1
-                If Convert.ToString(LstAlbaranes.GetVirtualValue(j, "Cliente")) = Clv Then
+                If Convert.ToString(LstAlbaranes.GetVirtualValue(j, "Cliente")) = IdCliente Then
                     LstAlbaranes.SelectedIndices.Add(j)
                     LstAlbaranes.EnsureVisible(j)
                     Exit For
