@@ -9,7 +9,7 @@ Public Class DlgImprimirEtiquetaEnvio
         Me.InitializeComponent()
 
         Me.CmbPlantilla.LoadTable(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "Plantillas", "Nombre", New Pribeza.Data.SearchField() {
-            New Pribeza.Data.SearchNumericField("", Pribeza.Data.SearchCondition.IsEqual, "Tipo", New Decimal(101)) _
+            New Pribeza.Data.SearchNumericField("", Pribeza.Data.SearchCondition.IsEqual, "Tipo", CDec(FENLEREN.Data.Maestros.Otros.TipoPlantillas.EtiquetaEnvio)) _
         })
 
         For Each Impresora As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
