@@ -55,26 +55,26 @@ Namespace Movimientos.Ventas
                 ToolStripManager.Merge(Me.SecondaryStrip, Me.MainStrip)
 
                 'Creating Basses Generator
-                Dim v As New Data.Movimientos.Almacen.BasesRequiredValues
+                Dim RequiredValues As New Data.Movimientos.Almacen.BasesRequiredValues
 
                 ' Every grid column that the bases generator reads is mapped here before the
                 ' generator is built. A new price-related column has to be added to this map as
                 ' well.
-                v.DGV = DgvArticulos
-                v.ClArticulo = ClArticulo
-                v.ClImporte = ClImporte
-                v.ClNeto = ClNeto
-                v.ClUdMedida = ClUndMedida
-                v.ClUnidades = ClUds
-                v.ClIva = ClIVA
-                v.ClCoste = ClCoste
-                v.ClVariante = ClVariante
-                v.ClPrecio = ClPrecio
-                v.ClDto1 = ClDto1
-                v.ClDto2 = ClDto2
-                v.ClDto3 = ClDto3
+                RequiredValues.DGV = DgvArticulos
+                RequiredValues.ClArticulo = ClArticulo
+                RequiredValues.ClImporte = ClImporte
+                RequiredValues.ClNeto = ClNeto
+                RequiredValues.ClUdMedida = ClUndMedida
+                RequiredValues.ClUnidades = ClUds
+                RequiredValues.ClIva = ClIVA
+                RequiredValues.ClCoste = ClCoste
+                RequiredValues.ClVariante = ClVariante
+                RequiredValues.ClPrecio = ClPrecio
+                RequiredValues.ClDto1 = ClDto1
+                RequiredValues.ClDto2 = ClDto2
+                RequiredValues.ClDto3 = ClDto3
 
-                Bases = New Data.Movimientos.Almacen.BasesGenerator(Data.Movimientos.Almacen.BasesGenerator.TipoDocumento.LineaFacturaVinculadaVenta, v)
+                Bases = New Data.Movimientos.Almacen.BasesGenerator(Data.Movimientos.Almacen.BasesGenerator.TipoDocumento.LineaFacturaVinculadaVenta, RequiredValues)
 
                 'Fijando las propiedades del artículo
                 TArticulos.FixedLenght = Preferences.CurrentEmpresa.CdArFixed
@@ -168,17 +168,17 @@ Namespace Movimientos.Ventas
                 ' cancels the save.
                 Dim controla_stoks As Nullable(Of Boolean)
 
-                For Each v In DgvArticulos.Rows
+                For Each Fila In DgvArticulos.Rows
 
-                    If Not v.IsNewRow Then
+                    If Not Fila.IsNewRow Then
 
                         'Check the last row (be aware of the groups)
                         If Not controla_stoks.HasValue Then
-                            controla_stoks = Data.Cache.Cache.Articulos.ControlaStock(v.Cells(ClArticulo.ColumnIndex).Value)
+                            controla_stoks = Data.Cache.Cache.Articulos.ControlaStock(Fila.Cells(ClArticulo.ColumnIndex).Value)
                         End If
 
                         'If ControlaStock is different, the Msg and exit
-                        If controla_stoks.Value <> Data.Cache.Cache.Articulos.ControlaStock(v.Cells(ClArticulo.ColumnIndex).Value) Then
+                        If controla_stoks.Value <> Data.Cache.Cache.Articulos.ControlaStock(Fila.Cells(ClArticulo.ColumnIndex).Value) Then
                             MessageBox.Show("Está mezclando bienes y servicios en una venta a las islas canarias desde la península. Esto no está permitido con la legislación fiscal actual. Por favor revise y corrija el documento de venta.", "Datos no válidos", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             e.Cancel = True
                             Exit Sub

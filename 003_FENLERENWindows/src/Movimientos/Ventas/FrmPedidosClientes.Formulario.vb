@@ -37,7 +37,7 @@ Partial Public Class FrmPedidosClientes
         ' Agrega cualquier inicialización después de la llamada a InitializeComponent().
         ToolStripManager.Merge(Me.SecondaryStrip, Me.MainStrip)
 
-        Dim v As New BasesRequiredValues With {
+        Dim RequiredValues As New BasesRequiredValues With {
             .DGV = Me.DgvArticulos,
             .ClArticulo = Me.ClArticulo,
             .ClImporte = Me.ClImporte,
@@ -47,7 +47,7 @@ Partial Public Class FrmPedidosClientes
             .ClIva = Me.ClIVA,
             .ClCoste = Me.ClCoste}
         ' The tax bases are built from these grid columns and later saved in OnDBAfterSave.
-        Me.Bases = New BasesGenerator(BasesGenerator.TipoDocumento.Pedido, v)
+        Me.Bases = New BasesGenerator(BasesGenerator.TipoDocumento.Pedido, RequiredValues)
 
         Me.TArticulos.FixedLenght = Preferences.CurrentEmpresa.CdArFixed
         Me.TArticulos.MaxIdLenght = Preferences.CurrentEmpresa.CdArChars
