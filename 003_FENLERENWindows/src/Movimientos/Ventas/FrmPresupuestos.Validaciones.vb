@@ -391,7 +391,7 @@ Namespace Movimientos.Ventas
                     End If
                 End If
                 ' Lineas con almacén distinto, actualización de valores:
-                Using ld As New Data.SqlDataTypes.LinesOnScreen
+                Using LinesForPMP As New Data.SqlDataTypes.LinesOnScreen
                     Dim AlmacenColumnIndex As Integer = ClAlmacen.ColumnIndex
                     Dim NombreAlmacenColumnIndex As Integer = ClNombreAlmacen.ColumnIndex
                     Dim UndMedidaColumnIndex As Integer = ClUndMedida.ColumnIndex
@@ -411,14 +411,14 @@ Namespace Movimientos.Ventas
                             ' The grid row index goes in as the sort index. The reader below uses
                             ' SortIndex to put each PMP back on its row, so rows must not be
                             ' added, removed or reordered between the two steps.
-                            ld.AddRow(row.Cells(ArticuloColumnIndex).Value, TAlmacenes.ID, row.Cells(UndMedidaColumnIndex).DataValue, row.Cells(VarianteColumnIndex).Value, nLinea)
+                            LinesForPMP.AddRow(row.Cells(ArticuloColumnIndex).Value, TAlmacenes.ID, row.Cells(UndMedidaColumnIndex).DataValue, row.Cells(VarianteColumnIndex).Value, nLinea)
                         End If
                     Next
 
                     AvoidCallStack = False
 
                     ' Se comprueban los PMPs y se colocan
-                    Using DrResult As SqlClient.SqlDataReader = TArticulos.GetPmpDataGrid(ld, False)
+                    Using DrResult As SqlClient.SqlDataReader = TArticulos.GetPmpDataGrid(LinesForPMP, False)
                         ' A Nothing reader leaves the costs unchanged and also skips the totals
                         ' and stock refresh below, after showing the error.
                         If DrResult Is Nothing Then Tools.ShowDbErrorMessage() : Exit Sub
