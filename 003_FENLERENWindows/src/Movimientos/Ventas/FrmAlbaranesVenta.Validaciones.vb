@@ -59,7 +59,7 @@ Namespace Movimientos.Ventas
                 Dim ColIdxCantidad As Int32 = ClUds.ColumnIndex
                 ' Stays Nothing until the first line is seen under IVA10. After that it holds that
                 ' line's ControlaStock value, and every later line must return the same value.
-                Dim DebeGenerarFactura As Boolean? = Nothing
+                Dim SonBienes As Boolean? = Nothing
                 ' The regime comes from the combo's SelectedIndex, so the combo items must stay in
                 ' the same order as the RegimenesDeIva values.
                 Dim TipoIVA As RegimenesDeIva = CType(CmbRegimenIva.SelectedIndex, RegimenesDeIva)
@@ -70,8 +70,8 @@ Namespace Movimientos.Ventas
 
                         ' Recorremos las filas para ver si tiene artículos y servicios
                         If TipoIVA = RegimenesDeIva.IVA10 Then
-                            If DebeGenerarFactura Is Nothing Then DebeGenerarFactura = FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(row.Cells(ColIdxArticulo).Value)
-                            If DebeGenerarFactura.Value <> FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(row.Cells(ColIdxArticulo).Value) Then
+                            If SonBienes Is Nothing Then SonBienes = FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(row.Cells(ColIdxArticulo).Value)
+                            If SonBienes.Value <> FENLEREN.Data.Cache.Cache.Articulos.ControlaStock(row.Cells(ColIdxArticulo).Value) Then
                                 MessageBox.Show("Está mezclando bienes y servicios en una venta a las islas canarias desde la península. Esto no está permitido con la legislación fiscal actual. Por favor revise y corrija el documento de venta.", "Datos no válidos", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                 e.Cancel = True
                                 Exit Sub
@@ -82,8 +82,8 @@ Namespace Movimientos.Ventas
                 Next
 
                 ' Terminados de recorrer los artículos, hay que ver si hay mezcolanza con portes
-                If DebeGenerarFactura IsNot Nothing Then
-                    If DebeGenerarFactura.Value Then
+                If SonBienes IsNot Nothing Then
+                    If SonBienes.Value Then
                         ' Same index-to-enum rule as the VAT regime: the combo order must match
                         ' TiposDePortes.
                         Dim ValorPortes As TiposDePortes = CType(CmbTipoPortes.SelectedIndex, TiposDePortes)
