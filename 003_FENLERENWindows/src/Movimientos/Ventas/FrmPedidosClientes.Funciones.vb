@@ -196,14 +196,14 @@ Partial Public Class FrmPedidosClientes
             ' With fixed-length item codes, typed codes are left-padded with zeros, e.g. "123"
             ' with 6 characters becomes "000123".
             If GlobalCompoments.Preferences.CurrentEmpresa.CdArFixed Then Articulo = Articulo.PadLeft(GlobalCompoments.Preferences.CurrentEmpresa.CdArChars, "0"c)
-            Dim UDValoracion As Decimal = 0
+            Dim Cantidad As Decimal = 0
             Dim UndMedidaVenta As String = String.Empty
             Dim Variante As String = Nothing
             Data.Validations.Validations.UnPackEan128(e.NewValue, String.Empty, Nothing)
             ' The barcode lookup is tried first. The plain code is read only if that lookup
             ' returns False. When both return False, the cell keeps what was typed and no error is
             ' marked.
-            If Not TArticulos.ReadByBarcode(e.NewValue, UndMedidaVenta, Variante, UDValoracion) AndAlso Not TArticulos.Read(Articulo) Then
+            If Not TArticulos.ReadByBarcode(e.NewValue, UndMedidaVenta, Variante, Cantidad) AndAlso Not TArticulos.Read(Articulo) Then
                 Exit Sub
             ElseIf Not TArticulos.Found Then
                 Me.DgvArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "El Código de Artículo es un campo obligatorio."
@@ -243,7 +243,7 @@ Partial Public Class FrmPedidosClientes
                     ' A sales unit that comes from the barcode wins over the item's default sales
                     ' unit.
                     .Cells(ClUndMedida).DataValue = If(String.IsNullOrEmpty(UndMedidaVenta), TArticulos.UndMedidaVenta, UndMedidaVenta)
-                    .Cells(ClUds).Value = UDValoracion
+                    .Cells(ClUds).Value = Cantidad
                     .Cells(ClIVA).Value = TArticulos.IVA
                     If TArticulos.Aviso <> String.Empty Then
                         MessageBox.Show(TArticulos.Aviso, "Aviso de artículo", MessageBoxButtons.OK, MessageBoxIcon.Information)
