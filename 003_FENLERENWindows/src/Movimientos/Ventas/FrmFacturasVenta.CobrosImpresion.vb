@@ -327,43 +327,43 @@ Partial Public Class FrmFacturasVenta
         ' the selected tab.
         If MainTabControl.SelectedTab IsNot TbpMasDatos Then Exit Sub
         Me.TEntregas.LoadEntregas("Factura", Me.IDTextBox.Text, Me.LstPagos)
-        Using RRC As System.Data.SqlClient.SqlDataReader = Data.Movimientos.Tesoreria.RecibosCobro.ListRecibos(Me.IDTextBox.Text)
+        Using RdRecibos As System.Data.SqlClient.SqlDataReader = Data.Movimientos.Tesoreria.RecibosCobro.ListRecibos(Me.IDTextBox.Text)
             ' A Nothing reader signals a database error, and exiting here also skips the
             ' delivery-note list.
-            If RRC Is Nothing Then Tools.Tools.ShowDbErrorMessage(TEntregas.ICONN.LastErrorMsg) : Exit Sub
+            If RdRecibos Is Nothing Then Tools.Tools.ShowDbErrorMessage(TEntregas.ICONN.LastErrorMsg) : Exit Sub
             Me.LstRecibosCobro.BeginUpdate()
             Me.LstRecibosCobro.Items.Clear()
-            While RRC.Read
-                Dim itm As New ListViewItem(RRC("ID").ToString)
-                itm.SubItems.Add(Format$(RRC("FechaVcto"), "dd/MM/yyyy"))
-                itm.SubItems.Add(RRC("NumeroVcto").ToString)
-                itm.SubItems.Add(FormatNumber(RRC("Importe"), 2, TriState.True, TriState.False, TriState.True))
-                itm.SubItems.Add(FormatNumber(RRC("Pendiente"), 2, TriState.True, TriState.False, TriState.True))
-                itm.SubItems.Add(RRC("Observaciones"))
+            While RdRecibos.Read
+                Dim itm As New ListViewItem(RdRecibos("ID").ToString)
+                itm.SubItems.Add(Format$(RdRecibos("FechaVcto"), "dd/MM/yyyy"))
+                itm.SubItems.Add(RdRecibos("NumeroVcto").ToString)
+                itm.SubItems.Add(FormatNumber(RdRecibos("Importe"), 2, TriState.True, TriState.False, TriState.True))
+                itm.SubItems.Add(FormatNumber(RdRecibos("Pendiente"), 2, TriState.True, TriState.False, TriState.True))
+                itm.SubItems.Add(RdRecibos("Observaciones"))
                 ' The Tag keeps the raw ID value rather than the displayed text.
-                itm.Tag = RRC("ID")
+                itm.Tag = RdRecibos("ID")
                 Me.LstRecibosCobro.Items.Add(itm)
             End While
             Me.LstRecibosCobro.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
             Me.LstRecibosCobro.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
             Me.LstRecibosCobro.EndUpdate()
         End Using
-        Using RRC As System.Data.SqlClient.SqlDataReader = Data.Movimientos.Almacen.AlbaranesVenta.ListAlbaranes(Me.IDTextBox.Text)
-            If RRC Is Nothing Then Tools.Tools.ShowDbErrorMessage(TEntregas.ICONN.LastErrorMsg) : Exit Sub
+        Using RdAlbaranes As System.Data.SqlClient.SqlDataReader = Data.Movimientos.Almacen.AlbaranesVenta.ListAlbaranes(Me.IDTextBox.Text)
+            If RdAlbaranes Is Nothing Then Tools.Tools.ShowDbErrorMessage(TEntregas.ICONN.LastErrorMsg) : Exit Sub
             Me.LstAlbaranes.BeginUpdate()
             Me.LstAlbaranes.Items.Clear()
-            While RRC.Read
-                Dim itm As New ListViewItem(RRC("ID").ToString)
-                itm.SubItems.Add(Format$(RRC("Fecha"), "dd/MM/yyyy"))
-                itm.SubItems.Add(RRC("Cliente"))
-                itm.SubItems.Add(RRC("ClNombreFiscal"))
-                itm.SubItems.Add(RRC("Delegacion"))
-                itm.SubItems.Add(RRC("NombreDelegacion"))
-                itm.SubItems.Add(RRC("Vendedor"))
-                itm.SubItems.Add(RRC("NombreVendedor"))
-                itm.SubItems.Add(FormatNumber(RRC("Liquido"), 2, TriState.True, TriState.False, TriState.True))
-                itm.SubItems.Add(FormatNumber(RRC("Pendiente"), 2, TriState.True, TriState.False, TriState.True))
-                itm.SubItems.Add(RRC("Referencia"))
+            While RdAlbaranes.Read
+                Dim itm As New ListViewItem(RdAlbaranes("ID").ToString)
+                itm.SubItems.Add(Format$(RdAlbaranes("Fecha"), "dd/MM/yyyy"))
+                itm.SubItems.Add(RdAlbaranes("Cliente"))
+                itm.SubItems.Add(RdAlbaranes("ClNombreFiscal"))
+                itm.SubItems.Add(RdAlbaranes("Delegacion"))
+                itm.SubItems.Add(RdAlbaranes("NombreDelegacion"))
+                itm.SubItems.Add(RdAlbaranes("Vendedor"))
+                itm.SubItems.Add(RdAlbaranes("NombreVendedor"))
+                itm.SubItems.Add(FormatNumber(RdAlbaranes("Liquido"), 2, TriState.True, TriState.False, TriState.True))
+                itm.SubItems.Add(FormatNumber(RdAlbaranes("Pendiente"), 2, TriState.True, TriState.False, TriState.True))
+                itm.SubItems.Add(RdAlbaranes("Referencia"))
                 Me.LstAlbaranes.Items.Add(itm)
             End While
             Me.LstAlbaranes.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
