@@ -14,9 +14,9 @@ Namespace Movimientos.Ventas.ReportFunctions
             Dim rpt As New ReportDefinition(IConn.DefaultConnection, "FacturasVenta", Preferences.CurrentSchema, "F")
             rpt.DataSetName = "comando"
             rpt.Title = "Facturas de Venta"
-            Dim v As New FENLEREN.Data.Maestros.Otros.Vendedores
-            Dim cl As New Data.Maestros.Clientes.Clientes
-            Dim s As New Data.Maestros.Clientes.Sectores
+            Dim TVendedores As New FENLEREN.Data.Maestros.Otros.Vendedores
+            Dim TClientes As New Data.Maestros.Clientes.Clientes
+            Dim TSectores As New Data.Maestros.Clientes.Sectores
             Dim Zona As New Data.Maestros.Clientes.Zonas
             rpt.AddRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.LeftJoin, "C")
             ' Here V is the payment method. In the per-customer report V is the seller, so the
@@ -35,14 +35,14 @@ Namespace Movimientos.Ventas.ReportFunctions
             rpt.AddDatePickerFilter("Hasta Fecha", SearchCondition.Menor, "F.Fecha")
             rpt.AddTextFilter("Desde Nº Factura", SearchCondition.MayorIgual, True, 10, "F.ID")
             rpt.AddTextFilter("Hasta Nº Factura", SearchCondition.Menor, True, 10, "F.ID")
-            rpt.AddTextFilter("Desde Cliente", SearchCondition.MayorIgual, True, 6, "F.Cliente").RelatedTable = cl
-            rpt.AddTextFilter("Hasta Cliente", SearchCondition.Menor, True, 6, "F.Cliente").RelatedTable = cl
+            rpt.AddTextFilter("Desde Cliente", SearchCondition.MayorIgual, True, 6, "F.Cliente").RelatedTable = TClientes
+            rpt.AddTextFilter("Hasta Cliente", SearchCondition.Menor, True, 6, "F.Cliente").RelatedTable = TClientes
             rpt.AddTextFilter("Delegación", SearchCondition.Like, "D.Nombre")
             rpt.AddTextFilter("Referencia", SearchCondition.Like, "F.Referencia")
-            rpt.AddTextFilter("Desde Sector Act. Cliente", SearchCondition.MayorIgual, True, 6, "C.Sector").RelatedTable = s
-            rpt.AddTextFilter("Hasta Sector Act. Cliente", SearchCondition.Menor, True, 6, "C.Sector").RelatedTable = s
-            rpt.AddTextFilter("Desde Vendedor", SearchCondition.MayorIgual, True, 3, "F.Vendedor").RelatedTable = v
-            rpt.AddTextFilter("Hasta Vendedor", SearchCondition.Menor, True, 3, "F.Vendedor").RelatedTable = v
+            rpt.AddTextFilter("Desde Sector Act. Cliente", SearchCondition.MayorIgual, True, 6, "C.Sector").RelatedTable = TSectores
+            rpt.AddTextFilter("Hasta Sector Act. Cliente", SearchCondition.Menor, True, 6, "C.Sector").RelatedTable = TSectores
+            rpt.AddTextFilter("Desde Vendedor", SearchCondition.MayorIgual, True, 3, "F.Vendedor").RelatedTable = TVendedores
+            rpt.AddTextFilter("Hasta Vendedor", SearchCondition.Menor, True, 3, "F.Vendedor").RelatedTable = TVendedores
             rpt.AddTextFilter("Desde Zona Cliente", SearchCondition.MayorIgual, True, 4, "C.ZONA").RelatedTable = Zona
             rpt.AddTextFilter("Hasta Zona Cliente", SearchCondition.Menor, True, 4, "C.ZONA").RelatedTable = Zona
 
@@ -75,8 +75,8 @@ Namespace Movimientos.Ventas.ReportFunctions
 
             Dim frm As New FrmReportWindow()
             frm.ReportDefinition = rpt
-            Dim nf As New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.FacturasVenta()
-            frm.LocalReport = nf
+            Dim Informe As New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.FacturasVenta()
+            frm.LocalReport = Informe
             frm.ShowReport(MdiParent)
         End Sub
 
@@ -117,9 +117,9 @@ Namespace Movimientos.Ventas.ReportFunctions
             Dim rpt As New ReportDefinition(IConn.DefaultConnection, "FacturasVenta", Preferences.CurrentSchema, "F")
             rpt.DataSetName = "comando"
             rpt.Title = "Facturas de Venta pendientes de cobro"
-            Dim v As New FENLEREN.Data.Maestros.Otros.Vendedores
-            Dim cl As New Data.Maestros.Clientes.Clientes
-            Dim s As New Data.Maestros.Clientes.Sectores
+            Dim TVendedores As New FENLEREN.Data.Maestros.Otros.Vendedores
+            Dim TClientes As New Data.Maestros.Clientes.Clientes
+            Dim TSectores As New Data.Maestros.Clientes.Sectores
             Dim Zona As New Data.Maestros.Clientes.Zonas
             rpt.AddRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.LeftJoin, "C")
             With rpt.AddRelation(Preferences.CurrentSchema, "Delegaciones", "Cliente", "Cliente", RelationType.LeftJoin, "D")
@@ -130,14 +130,14 @@ Namespace Movimientos.Ventas.ReportFunctions
             rpt.AddDatePickerFilter("Hasta Fecha", SearchCondition.Menor, "F.Fecha")
             rpt.AddTextFilter("Desde Nº Factura", SearchCondition.MayorIgual, True, 10, "F.ID")
             rpt.AddTextFilter("Hasta Nº Factura", SearchCondition.Menor, True, 10, "F.ID")
-            rpt.AddTextFilter("Desde Cliente", SearchCondition.MayorIgual, True, 6, "F.Cliente").RelatedTable = cl
-            rpt.AddTextFilter("Hasta Cliente", SearchCondition.Menor, True, 6, "F.Cliente").RelatedTable = cl
+            rpt.AddTextFilter("Desde Cliente", SearchCondition.MayorIgual, True, 6, "F.Cliente").RelatedTable = TClientes
+            rpt.AddTextFilter("Hasta Cliente", SearchCondition.Menor, True, 6, "F.Cliente").RelatedTable = TClientes
             rpt.AddTextFilter("Delegación", SearchCondition.Like, "D.Nombre")
             rpt.AddTextFilter("Referencia", SearchCondition.Like, "F.Referencia")
-            rpt.AddTextFilter("Desde Sector Act. Cliente", SearchCondition.MayorIgual, True, 6, "C.Sector").RelatedTable = s
-            rpt.AddTextFilter("Hasta Sector Act. Cliente", SearchCondition.Menor, True, 6, "C.Sector").RelatedTable = s
-            rpt.AddTextFilter("Desde Vendedor", SearchCondition.MayorIgual, True, 3, "F.Vendedor").RelatedTable = v
-            rpt.AddTextFilter("Hasta Vendedor", SearchCondition.Menor, True, 3, "F.Vendedor").RelatedTable = v
+            rpt.AddTextFilter("Desde Sector Act. Cliente", SearchCondition.MayorIgual, True, 6, "C.Sector").RelatedTable = TSectores
+            rpt.AddTextFilter("Hasta Sector Act. Cliente", SearchCondition.Menor, True, 6, "C.Sector").RelatedTable = TSectores
+            rpt.AddTextFilter("Desde Vendedor", SearchCondition.MayorIgual, True, 3, "F.Vendedor").RelatedTable = TVendedores
+            rpt.AddTextFilter("Hasta Vendedor", SearchCondition.Menor, True, 3, "F.Vendedor").RelatedTable = TVendedores
             rpt.AddTextFilter("Desde Zona Cliente", SearchCondition.MayorIgual, True, 4, "C.ZONA").RelatedTable = Zona
             rpt.AddTextFilter("Hasta Zona Cliente", SearchCondition.Menor, True, 4, "C.ZONA").RelatedTable = Zona
 
@@ -165,8 +165,8 @@ Namespace Movimientos.Ventas.ReportFunctions
 
             Dim frm As New FrmReportWindow()
             frm.ReportDefinition = rpt
-            Dim nf As New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.FacturasVentasPendientesCobro()
-            frm.LocalReport = nf
+            Dim Informe As New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.FacturasVentasPendientesCobro()
+            frm.LocalReport = Informe
             frm.ShowReport(MdiParent)
         End Sub
 
@@ -180,9 +180,9 @@ Namespace Movimientos.Ventas.ReportFunctions
             Dim rpt As New ReportDefinition(IConn.DefaultConnection, "FacturasVenta", Preferences.CurrentSchema, "F")
             rpt.DataSetName = "comando"
             rpt.Title = "Facturas de Venta por Cliente"
-            Dim v As New FENLEREN.Data.Maestros.Otros.Vendedores
-            Dim cl As New Data.Maestros.Clientes.Clientes
-            Dim s As New Data.Maestros.Clientes.Sectores
+            Dim TVendedores As New FENLEREN.Data.Maestros.Otros.Vendedores
+            Dim TClientes As New Data.Maestros.Clientes.Clientes
+            Dim TSectores As New Data.Maestros.Clientes.Sectores
             Dim Zona As New Data.Maestros.Clientes.Zonas
             rpt.AddRelation(Preferences.CurrentSchema, "Clientes", "Cliente", "ID", RelationType.LeftJoin, "C")
             With rpt.AddRelation(Preferences.CurrentSchema, "Delegaciones", "Cliente", "Cliente", RelationType.LeftJoin, "D")
@@ -196,14 +196,14 @@ Namespace Movimientos.Ventas.ReportFunctions
             rpt.AddDatePickerFilter("Hasta Fecha", SearchCondition.Menor, "F.Fecha")
             rpt.AddTextFilter("Desde Nº Factura", SearchCondition.MayorIgual, True, 10, "F.ID")
             rpt.AddTextFilter("Hasta Nº Factura", SearchCondition.Menor, True, 10, "F.ID")
-            rpt.AddTextFilter("Desde Cliente", SearchCondition.MayorIgual, True, 6, "F.Cliente").RelatedTable = cl
-            rpt.AddTextFilter("Hasta Cliente", SearchCondition.Menor, True, 6, "F.Cliente").RelatedTable = cl
+            rpt.AddTextFilter("Desde Cliente", SearchCondition.MayorIgual, True, 6, "F.Cliente").RelatedTable = TClientes
+            rpt.AddTextFilter("Hasta Cliente", SearchCondition.Menor, True, 6, "F.Cliente").RelatedTable = TClientes
             rpt.AddTextFilter("Delegación", SearchCondition.Like, "D.Nombre")
             rpt.AddTextFilter("Referencia", SearchCondition.Like, "F.Referencia")
-            rpt.AddTextFilter("Desde Sector Act. Cliente", SearchCondition.MayorIgual, True, 6, "C.Sector").RelatedTable = s
-            rpt.AddTextFilter("Hasta Sector Act. Cliente", SearchCondition.Menor, True, 6, "C.Sector").RelatedTable = s
-            rpt.AddTextFilter("Desde Vendedor", SearchCondition.MayorIgual, True, 3, "F.Vendedor").RelatedTable = v
-            rpt.AddTextFilter("Hasta Vendedor", SearchCondition.Menor, True, 3, "F.Vendedor").RelatedTable = v
+            rpt.AddTextFilter("Desde Sector Act. Cliente", SearchCondition.MayorIgual, True, 6, "C.Sector").RelatedTable = TSectores
+            rpt.AddTextFilter("Hasta Sector Act. Cliente", SearchCondition.Menor, True, 6, "C.Sector").RelatedTable = TSectores
+            rpt.AddTextFilter("Desde Vendedor", SearchCondition.MayorIgual, True, 3, "F.Vendedor").RelatedTable = TVendedores
+            rpt.AddTextFilter("Hasta Vendedor", SearchCondition.Menor, True, 3, "F.Vendedor").RelatedTable = TVendedores
             rpt.AddTextFilter("Desde Zona Cliente", SearchCondition.MayorIgual, True, 4, "C.ZONA").RelatedTable = Zona
             rpt.AddTextFilter("Hasta Zona Cliente", SearchCondition.Menor, True, 4, "C.ZONA").RelatedTable = Zona
 
@@ -231,8 +231,8 @@ Namespace Movimientos.Ventas.ReportFunctions
 
             Dim frm As New FrmReportWindow()
             frm.ReportDefinition = rpt
-            Dim nf As New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.FacturasVentaxCliente()
-            frm.LocalReport = nf
+            Dim Informe As New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.FacturasVentaxCliente()
+            frm.LocalReport = Informe
             frm.ShowReport(MdiParent)
         End Sub
 
@@ -272,8 +272,8 @@ Namespace Movimientos.Ventas.ReportFunctions
 
             Dim frm As New FrmReportWindow()
             frm.ReportDefinition = rpt
-            Dim nf As New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.FacturasVentaIntrastatDetallado()
-            frm.LocalReport = nf
+            Dim Informe As New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.FacturasVentaIntrastatDetallado()
+            frm.LocalReport = Informe
             frm.ShowReport(MdiParent)
         End Sub
 
@@ -308,8 +308,8 @@ Namespace Movimientos.Ventas.ReportFunctions
 
             Dim frm As New FrmReportWindow()
             frm.ReportDefinition = rpt
-            Dim nf As New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.FacturasVentaIntrastatResumido()
-            frm.LocalReport = nf
+            Dim Informe As New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.FacturasVentaIntrastatResumido()
+            frm.LocalReport = Informe
             frm.ShowReport(MdiParent)
         End Sub
 
@@ -344,8 +344,8 @@ Namespace Movimientos.Ventas.ReportFunctions
             rpt.AddColumn("*")
             Dim frm As New FrmReportWindow()
             frm.ReportDefinition = rpt
-            Dim nf As New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.SecuenciaFacturas()
-            frm.LocalReport = nf
+            Dim Informe As New FENLEREN.Windows.Movimientos.Ventas.ReportFiles.SecuenciaFacturas()
+            frm.LocalReport = Informe
             frm.ShowReport(MdiParent)
         End Sub
 
