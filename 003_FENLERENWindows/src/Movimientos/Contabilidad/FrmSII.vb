@@ -438,7 +438,7 @@ Public Class FrmSII
                 If EstadoEnvio = "OK" Then Continue For
                 ' Only "BAJA", "MOD" and "REV" change the type. "ALTA" and any other text keep the
                 ' zero value of TipoComunicacion, so they are all sent together in one group.
-                If EstadoEnvio = "BAJA" Then Envío = TipoComunicacion.Baja Else If CBool(EstadoEnvio = "MOD" OrElse EstadoEnvio = "REV") = True Then Envío = TipoComunicacion.Modificación
+                If EstadoEnvio = "BAJA" Then Envío = TipoComunicacion.Baja Else If (EstadoEnvio = "MOD" OrElse EstadoEnvio = "REV") = True Then Envío = TipoComunicacion.Modificación
 
                 ' A row whose ID is DBNull is still grouped for sending but is left out of the
                 ' version check.
@@ -761,7 +761,7 @@ Public Class FrmSII
                 If EstadoEnvio = "OK" Then Continue For
                 ' "ALTA" and any unlisted text keep the zero value of TipoComunicacion and share
                 ' one group.
-                If EstadoEnvio = "BAJA" Then Envío = TipoComunicacion.Baja Else If CBool(EstadoEnvio = "MOD" OrElse EstadoEnvio = "REV") = True Then Envío = TipoComunicacion.Modificación
+                If EstadoEnvio = "BAJA" Then Envío = TipoComunicacion.Baja Else If (EstadoEnvio = "MOD" OrElse EstadoEnvio = "REV") = True Then Envío = TipoComunicacion.Modificación
 
                 If Not IsDBNull(LstFacturasEmitidas.GetVirtualValue(Index, "ID")) Then
                     Lista.AddRow(ID, LstFacturasEmitidas.GetVirtualValue(Index, "Version"))
