@@ -187,7 +187,7 @@ Namespace Movimientos.Contabilidad
 
                 ' Index 1 of CmbRegimenIva is the surcharge regime. Indexes above 1 are the exempt
                 ' options checked in the IVA branch.
-                If e.NewValue <> 0 AndAlso Not CmbRegimenIva.SelectedIndex = 1 Then
+                If e.NewValue <> 0 AndAlso Not CmbRegimenIva.SelectedIndex = Data.Maestros.Clientes.RegimenesDeIva.RecargoEquivalencia Then
                     DgvDetalle.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "No se puede indicar un importe para el recargo de equivalencia si no se selecciona ""Recargo"" en el desplegable de Régimen de IVA"
                     e.Cancel = True
                     Exit Sub
@@ -200,7 +200,7 @@ Namespace Movimientos.Contabilidad
 
             ElseIf e.ColumnIndex = ClImpIVA.ColumnIndex Then
 
-                If e.NewValue <> 0 AndAlso CmbRegimenIva.SelectedIndex > 1 Then
+                If e.NewValue <> 0 AndAlso CmbRegimenIva.SelectedIndex > Data.Maestros.Clientes.RegimenesDeIva.RecargoEquivalencia Then
                     DgvDetalle.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "No se puede indicar un importe para el IVA cuando se selecciona una opción exenta en el desplegable de Régimen de IVA"
                     e.Cancel = True
                     Exit Sub
@@ -231,7 +231,7 @@ Namespace Movimientos.Contabilidad
                 ' IVA is recalculated only for the general and surcharge regimes outside reverse
                 ' charge. Otherwise the IVA cell keeps its value, and validation only allows zero
                 ' there.
-                If CmbRegimenIva.SelectedIndex <= 1 AndAlso TipoFact <> TiposFacturasEmitidas.SujetoPasivo Then
+                If CmbRegimenIva.SelectedIndex <= Data.Maestros.Clientes.RegimenesDeIva.RecargoEquivalencia AndAlso TipoFact <> TiposFacturasEmitidas.SujetoPasivo Then
                     Dim Iva As Decimal = FENLEREN.Data.Cache.Cache.IVA.GetIva(CStr(FilaActual.Cells(ClIVA).Value), TxtFecha.DateValue.Value)
                     ' The rate is looked up by IVA code at the invoice date and rounded half away
                     ' from zero. For example, a base of 0.50 at 5% gives 0.025, which becomes
@@ -241,7 +241,7 @@ Namespace Movimientos.Contabilidad
 
                 ' The surcharge is filled in only under regime index 1. Otherwise ClImpReq is left
                 ' as it is.
-                If CmbRegimenIva.SelectedIndex = 1 AndAlso TipoFact <> TiposFacturasEmitidas.SujetoPasivo Then
+                If CmbRegimenIva.SelectedIndex = Data.Maestros.Clientes.RegimenesDeIva.RecargoEquivalencia AndAlso TipoFact <> TiposFacturasEmitidas.SujetoPasivo Then
                     Dim Req As Decimal = FENLEREN.Data.Cache.Cache.IVA.GetRecargo(CStr(FilaActual.Cells(ClIVA).Value), TxtFecha.DateValue.Value)
                     FilaActual.Cells(ClImpReq).Value = Math.Round((FilaActual.Cells(e.ColumnIndex).Value * Req) / 100, 2, MidpointRounding.AwayFromZero)
                 End If

@@ -325,8 +325,8 @@ Partial Public Class FrmFacturasEmitidas
             ' Index 1 is the only régimen that keeps recargo amounts, and indexes above 1 also
             ' clear IVA. For example, index 2 sets both IVA and recargo to 0 on every line, while
             ' index 0 keeps both.
-            If CmbRegimenIva.SelectedIndex <> 1 Then DGVRow.Cells(ClImpReq).Value = 0
-            If CmbRegimenIva.SelectedIndex > 1 Then DGVRow.Cells(ClImpIVA).Value = 0
+            If CmbRegimenIva.SelectedIndex <> Data.Maestros.Clientes.RegimenesDeIva.RecargoEquivalencia Then DGVRow.Cells(ClImpReq).Value = 0
+            If CmbRegimenIva.SelectedIndex > Data.Maestros.Clientes.RegimenesDeIva.RecargoEquivalencia Then DGVRow.Cells(ClImpIVA).Value = 0
         Next
     End Sub
 
@@ -334,7 +334,7 @@ Partial Public Class FrmFacturasEmitidas
         ' Having no tipo selected is treated as index 0. Inversión del sujeto pasivo is accepted
         ' only together with régimen index 0.
         Dim TipoFactura As TiposFacturasEmitidas = CByte(If(CmbTipoFactura.SelectedIndex < 0, 0, CmbTipoFactura.SelectedIndex))
-        If Not CmbRegimenIva.SelectedIndex = 0 AndAlso TipoFactura = TiposFacturasEmitidas.SujetoPasivo Then
+        If Not CmbRegimenIva.SelectedIndex = Data.Maestros.Clientes.RegimenesDeIva.General AndAlso TipoFactura = TiposFacturasEmitidas.SujetoPasivo Then
 
             ErrorProvider.SetIconPadding(CType(sender, Control), -40)
             e.Cancel = True
@@ -439,7 +439,7 @@ Partial Public Class FrmFacturasEmitidas
         ' untouched in CmbRegimenIva_SelectedIndexChanged, so this loop clears IVA and recargo on
         ' every line itself.
         If TipoFactura = TiposFacturasEmitidas.SujetoPasivo Then
-            CmbRegimenIva.SelectedIndex = 0
+            CmbRegimenIva.SelectedIndex = Data.Maestros.Clientes.RegimenesDeIva.General
             For Each DGVRow As DGVRow In DgvDetalle.Rows
                 If DGVRow.IsNewRow Then Continue For
 
