@@ -460,7 +460,7 @@ Partial Public Class FrmFacturasRecibidas
                     ' is disabled below.
                     TxtSuplidos.Value = 0
                     ' No se puede mantener un tipo de fra de acreedor si es un asiento de importación
-                    If CmbTipoFactura.SelectedIndex > 1 Then CmbTipoFactura.SelectedIndex = 0
+                    If CmbTipoFactura.SelectedIndex > TiposFacturasRecibidas.BienesInversion Then CmbTipoFactura.SelectedIndex = TiposFacturasRecibidas.Normal
                     TxtNif.Text = GlobalCompoments.Preferences.CurrentEmpresa.NIF
                     ' TxtNombreFiscal is set here, but the three assignments below raise
                     ' UpdateNombreFiscal, so the final fiscal name is whatever CreateName builds
