@@ -253,8 +253,8 @@ Partial Public Class FrmFacturasEmitidas
         If f.DateValue.HasValue Then
             ' Only the year is compared with the exercise, so any date in another year is
             ' rejected. An empty date passes here and is handled by ValidationFails.
-            Dim fechaVal As Decimal = f.DateValue.Value.Year
-            If fechaVal <> TxtEjercicio.Value Then
+            Dim EjercicioFecha As Decimal = f.DateValue.Value.Year
+            If EjercicioFecha <> TxtEjercicio.Value Then
                 ErrorProvider.SetIconPadding(CType(sender, Control), -40)
                 e.Cancel = True
                 ErrorProvider.SetError(CType(sender, Control), "La fecha que ha indicado no pertenece al ejercicio actual.")
