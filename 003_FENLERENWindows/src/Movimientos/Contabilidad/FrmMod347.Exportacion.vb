@@ -420,24 +420,24 @@ Partial Public Class FrmMod347
    End Sub
 
    ''' <summary>
-   ''' T1 sums client amounts and T2 sums all other rows. The total is T1 + T2.
+   ''' TotalClientes sums client amounts and TotalProveedores sums all other rows. The total is TotalClientes + TotalProveedores.
    ''' </summary>
    Private Sub CalculaTotales()
-      Dim T1 As Decimal = 0
-      Dim T2 As Decimal = 0
+      Dim TotalClientes As Decimal = 0
+      Dim TotalProveedores As Decimal = 0
 
       For Each Row As DGVRow In DgvOperadores.Rows
          If Row.Cells(ClEsAcreedor.ColumnIndex).DataValue = TipoTerceroMod347.Cliente Then ' Es un cliente.
-            T1 += Row.Cells(ClImporte.ColumnIndex).DataValue
+            TotalClientes += Row.Cells(ClImporte.ColumnIndex).DataValue
          Else ' Un proveedor.
-            T2 += Row.Cells(ClImporte.ColumnIndex).DataValue
+            TotalProveedores += Row.Cells(ClImporte.ColumnIndex).DataValue
          End If
 
          ' The boxes are refreshed after every row, so they hold the full totals once the loop
          ' ends. With no rows they keep their previous values.
-         TxtTTTE.Value = T1
-         TxtTTTA.Value = T2
-         TxtTotal.Value = T1 + T2
+         TxtTTTE.Value = TotalClientes
+         TxtTTTA.Value = TotalProveedores
+         TxtTotal.Value = TotalClientes + TotalProveedores
 
       Next
 
