@@ -288,7 +288,7 @@ Partial Public Class FrmMod347
 
       ' Only a client operator reads issued invoices. Any other tercero type reads received
       ' invoices.
-      If TDetalleOperadores347.TipoTercero = TipoMod349.Cliente Then
+      If TDetalleOperadores347.TipoTercero = TipoTerceroMod347.Cliente Then
 
          ' FechaOperacion appears twice and the literal 'Cliente' is added so this query returns
          ' the same 14 columns, in the same order, as the received-invoice query. Both results
