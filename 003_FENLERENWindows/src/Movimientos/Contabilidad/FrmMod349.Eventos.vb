@@ -368,10 +368,10 @@ Partial Public Class FrmMod349
                     ' gives 0 and 0, so no row is written.
                     If Not (TDetalleOperadores349.BaseImponibleAnt = 0 AndAlso TDetalleOperadores349.BaseImponible = 0).GetValueOrDefault() Then
                         If Not CType(TDetalleOperadores349, Pribeza.Data.DataTable).Update(Tran) Then Tools.Tools.ShowDbErrorMessage() : Exit Sub
-                        Dim TipoTercero As String = "FR"
+                        Dim Sufijo As String = "FR"
                         ' The suffix picks the column pair EjercicioFE/IDFE or EjercicioFR/IDFR.
                         ' These are the same columns the earlier-return query joins on.
-                        If Dc0.TipoTercero = Data.Movimientos.Contabilidad.TipoMod349.B Then TipoTercero = "FE"
+                        If Dc0.TipoTercero = Data.Movimientos.Contabilidad.TipoMod349.B Then Sufijo = "FE"
                         For Each CdFact In DC(Dc0).Documentos
                             ' Under RPTipo 1, invoices already linked to the same key in the
                             ' earlier return are not linked again, so only the new ones back the
@@ -383,7 +383,7 @@ Partial Public Class FrmMod349
                                 Dim EjercicioParam As New SqlClient.SqlParameter("@EjFact", CdFact.Ejercicio)
                                 Dim IdFactParam As New SqlClient.SqlParameter("@IdFact", CdFact.Numero)
                                 SqlDetalleFactura = String.Format("INSERT INTO {0}.DetalleFacturas349 (DetMod349, Ejercicio{1}, ID{2})
-                                VALUES (@IdOperadores349, @EjFact, @IdFact)", Preferences.CurrentSchema, TipoTercero, TipoTercero)
+                                VALUES (@IdOperadores349, @EjFact, @IdFact)", Preferences.CurrentSchema, Sufijo, Sufijo)
                                 If Not Preferences.CurrentConection.ExecuteNonQuery(SqlDetalleFactura, Tran, {IdParam, EjercicioParam, IdFactParam}) Then Tools.Tools.ShowDbErrorMessage() : Exit Sub
                             End If
                         Next
