@@ -305,15 +305,15 @@ Namespace Movimientos.Contabilidad
             Dim PrinterSettings As PrinterSettings = Cache.Plantillas.CachePlantillas.SelectPrinter()
             If PrinterSettings Is Nothing Then Exit Sub
 
-            ' Inside this block RP is the Crystal report. It hides the form's query definition of
-            ' the same name, which is reached through GetReport.
-            Using RP As New ExtractoCompleto()
+            ' Inside this block Rpt is the Crystal report. The form's query definition RP is
+            ' reached through GetReport.
+            Using Rpt As New ExtractoCompleto()
                 ' Fixed day/month/year layout, independent of the machine's culture.
-                CType(RP.ReportDefinition.ReportObjects.Item("TxtPrintDate"), TextObject).Text = Format(Now.Date, "dd/MM/yyyy")
-                CType(RP.ReportDefinition.ReportObjects.Item("TxtEmpresa"), TextObject).Text = Preferences.CurrentEmpresa.NombreFiscal
+                CType(Rpt.ReportDefinition.ReportObjects.Item("TxtPrintDate"), TextObject).Text = Format(Now.Date, "dd/MM/yyyy")
+                CType(Rpt.ReportDefinition.ReportObjects.Item("TxtEmpresa"), TextObject).Text = Preferences.CurrentEmpresa.NombreFiscal
                 ' Crystal formula: when the setting is on, even-numbered records are shaded
                 ' silver. Otherwise every row is left uncoloured.
-                RP.DataDefinition.FormulaFields.Item("AlternateRows").Text = If(Config.ShowAlternateRowColorOnReport, "if RecordNumber mod 2 = 0 then crSilver else crNoColor", "crNoColor")
+                Rpt.DataDefinition.FormulaFields.Item("AlternateRows").Text = If(Config.ShowAlternateRowColorOnReport, "if RecordNumber mod 2 = 0 then crSilver else crNoColor", "crNoColor")
                 Dim Ds As DataSet = Me.GetReport.CreateDataSet(False, Nothing, True)
                 ' A failed query yields Nothing. The error is shown and nothing is printed; Using
                 ' still disposes the report.
@@ -321,10 +321,10 @@ Namespace Movimientos.Contabilidad
                     ShowDbErrorMessage()
                     Exit Sub
                 End If
-                SetDataSourceHelper(RP, Ds)
+                SetDataSourceHelper(Rpt, Ds)
                 ' False asks Crystal for uncollated copies. Paper and margins come from the chosen
                 ' printer's default page settings.
-                RP.PrintToPrinter(PrinterSettings, PrinterSettings.DefaultPageSettings, False)
+                Rpt.PrintToPrinter(PrinterSettings, PrinterSettings.DefaultPageSettings, False)
             End Using
         End Sub
 
@@ -360,21 +360,21 @@ Namespace Movimientos.Contabilidad
 
                 If Not SaveFileDialog.ShowDialog = DialogResult.OK Then Exit Sub
 
-                Using RP As New ExtractoCompleto()
-                    CType(RP.ReportDefinition.ReportObjects.Item("TxtPrintDate"), TextObject).Text = Format(Now.Date, "dd/MM/yyyy")
-                    CType(RP.ReportDefinition.ReportObjects.Item("TxtEmpresa"), TextObject).Text = Preferences.CurrentEmpresa.NombreFiscal
-                    RP.DataDefinition.FormulaFields.Item("AlternateRows").Text = If(Config.ShowAlternateRowColorOnReport, "if RecordNumber mod 2 = 0 then crSilver else crNoColor", "crNoColor")
+                Using Rpt As New ExtractoCompleto()
+                    CType(Rpt.ReportDefinition.ReportObjects.Item("TxtPrintDate"), TextObject).Text = Format(Now.Date, "dd/MM/yyyy")
+                    CType(Rpt.ReportDefinition.ReportObjects.Item("TxtEmpresa"), TextObject).Text = Preferences.CurrentEmpresa.NombreFiscal
+                    Rpt.DataDefinition.FormulaFields.Item("AlternateRows").Text = If(Config.ShowAlternateRowColorOnReport, "if RecordNumber mod 2 = 0 then crSilver else crNoColor", "crNoColor")
                     Dim Ds As DataSet = Me.GetReport.CreateDataSet(False, Nothing, True)
                     If Ds Is Nothing Then
                         ShowDbErrorMessage()
                         Exit Sub
                     End If
-                    SetDataSourceHelper(RP, Ds)
+                    SetDataSourceHelper(Rpt, Ds)
 
                     Try
 
                         ' Export failures are reported to the user and the file is not opened.
-                        RP.ExportToDisk(ExportFormatType.PortableDocFormat, SaveFileDialog.FileName)
+                        Rpt.ExportToDisk(ExportFormatType.PortableDocFormat, SaveFileDialog.FileName)
                     Catch ex As Exception
                         MessageBox.Show("No se ha podido guardar el documento en la ubicación indicada:" & vbNewLine & ex.Message, "Error exportando documento", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Exit Sub
@@ -401,20 +401,20 @@ Namespace Movimientos.Contabilidad
                 End With
 
                 If Not SaveFileDialog.ShowDialog = DialogResult.OK Then Exit Sub
-                Using RP As New ExtractoCompleto()
-                    CType(RP.ReportDefinition.ReportObjects.Item("TxtPrintDate"), TextObject).Text = Format(Now.Date, "dd/MM/yyyy")
-                    CType(RP.ReportDefinition.ReportObjects.Item("TxtEmpresa"), TextObject).Text = Preferences.CurrentEmpresa.NombreFiscal
-                    RP.DataDefinition.FormulaFields.Item("AlternateRows").Text = If(Config.ShowAlternateRowColorOnReport, "if RecordNumber mod 2 = 0 then crSilver else crNoColor", "crNoColor")
+                Using Rpt As New ExtractoCompleto()
+                    CType(Rpt.ReportDefinition.ReportObjects.Item("TxtPrintDate"), TextObject).Text = Format(Now.Date, "dd/MM/yyyy")
+                    CType(Rpt.ReportDefinition.ReportObjects.Item("TxtEmpresa"), TextObject).Text = Preferences.CurrentEmpresa.NombreFiscal
+                    Rpt.DataDefinition.FormulaFields.Item("AlternateRows").Text = If(Config.ShowAlternateRowColorOnReport, "if RecordNumber mod 2 = 0 then crSilver else crNoColor", "crNoColor")
                     Dim Ds As DataSet = Me.GetReport.CreateDataSet(False, Nothing, True)
                     If Ds Is Nothing Then
                         ShowDbErrorMessage()
                         Exit Sub
                     End If
-                    SetDataSourceHelper(RP, Ds)
+                    SetDataSourceHelper(Rpt, Ds)
                     Try
                         ' Uses the same report layout and data as the PDF export, written in
                         ' Crystal's Excel format.
-                        RP.ExportToDisk(ExportFormatType.Excel, SaveFileDialog.FileName)
+                        Rpt.ExportToDisk(ExportFormatType.Excel, SaveFileDialog.FileName)
                     Catch ex As Exception
                         MessageBox.Show("No se ha podido guardar el documento en la ubicación indicada:" & vbNewLine & ex.Message, "Error exportando documento", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Exit Sub
