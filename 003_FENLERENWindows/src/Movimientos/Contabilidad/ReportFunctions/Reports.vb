@@ -137,10 +137,10 @@ Namespace Movimientos.Contabilidad.ReportFunctions
 
             ' With SearchCondition.Are the item value completes the condition: Acreedor means
             ' F.EsAcreedor is not null, Proveedor means it is null.
-            Dim sectorAcreedor As SearchComboBoxField = ReportDefinition.AddComboBoxFilter("¿Acreedor o Proveedor?", SearchCondition.Are, New ExtendedComboItem() {New ExtendedComboItem("Acreedor", "NOT NULL"), _
+            Dim FiltroAcreedor As SearchComboBoxField = ReportDefinition.AddComboBoxFilter("¿Acreedor o Proveedor?", SearchCondition.Are, New ExtendedComboItem() {New ExtendedComboItem("Acreedor", "NOT NULL"), _
                                                                                                                                                                  New ExtendedComboItem("Proveedor", "NULL")}, New String() {"F.EsAcreedor"})
-            sectorAcreedor.ResultType = Pribeza.WinForms.DbContentType.String
-            sectorAcreedor.CanDelete = True
+            FiltroAcreedor.ResultType = Pribeza.WinForms.DbContentType.String
+            FiltroAcreedor.CanDelete = True
 
             ReportDefinition.AddTextFilter("Desde Proveedor", SearchCondition.MayorIgual, True, 6, New String() {"F.Proveedor"})
             ReportDefinition.AddTextFilter("Hasta Proveedor", SearchCondition.Menor, True, 6, New String() {"F.Proveedor"})
