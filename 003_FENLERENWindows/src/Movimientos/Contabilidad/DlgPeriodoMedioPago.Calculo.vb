@@ -17,7 +17,7 @@ Partial Public Class DlgPeriodoMedioPago
 
         ' Only an empty year label skips the work. Any other text must be numeric, or the CDbl and
         ' CInt calls below throw before any grid is filled.
-        If TxtEjercicio.Text.ToString <> String.Empty Then
+        If TxtEjercicio.Text <> String.Empty Then
             RatioACT = 0
             RatioBACT = 0
             ' Converting through the short date string drops the time of day, so day counts run
@@ -26,7 +26,7 @@ Partial Public Class DlgPeriodoMedioPago
             ' The cutoff never passes 31 December of the current fiscal year. Pending receipts are
             ' aged up to that date at most, even when the dialog is opened later.
             If FFin > CDate("31/12/" & GlobalCompoments.Preferences.CurrentEjercicio) Then FFin = CDate("31/12/" & GlobalCompoments.Preferences.CurrentEjercicio)
-            LblEjerActual.Text = "Ejercicio " & TxtEjercicio.Text.ToString
+            LblEjerActual.Text = "Ejercicio " & TxtEjercicio.Text
             LblEjerAnt.Text = "Ejercicio " & CDbl(TxtEjercicio.Text) - 1
             ' The ratios come back as sums of amount times days. Dividing by the matching total
             ' gives an amount-weighted average, e.g. 1000 paid at 30 days plus 500 at 60 days
@@ -77,9 +77,9 @@ Partial Public Class DlgPeriodoMedioPago
                 LblPeriodoAnt.Text = 0 & " Días"
             End If
 
-            LblPendientesActual.Text = "PENDIENTES EJERCICIO " & TxtEjercicio.Text.ToString
+            LblPendientesActual.Text = "PENDIENTES EJERCICIO " & TxtEjercicio.Text
             LblPendientesAnterior.Text = "PENDIENTES EJERCICIO " & (CDbl(TxtEjercicio.Text) - 1).ToString
-            LblPagadosAct.Text = "PAGADOS EJERCICIO " & TxtEjercicio.Text.ToString
+            LblPagadosAct.Text = "PAGADOS EJERCICIO " & TxtEjercicio.Text
             LblPagadosAnt.Text = "PAGADOS EJERCICIO " & (CDbl(TxtEjercicio.Text) - 1).ToString
             ' Pending receipts issued in the selected year. The reference date is the invoice
             ' date, or the issue date when there is no invoice. Days are 0 when the cutoff falls
