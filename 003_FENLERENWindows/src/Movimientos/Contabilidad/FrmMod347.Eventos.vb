@@ -414,14 +414,14 @@ Partial Public Class FrmMod347
 
         ' The lists are virtual, so items are fetched by index. The item text holds the invoice
         ' ID.
-        Dim EmItem As ListViewItem = LstEmitidas.GetVirtualItem(LstEmitidas.SelectedIndices.Item(0))
+        Dim ItemFactura As ListViewItem = LstEmitidas.GetVirtualItem(LstEmitidas.SelectedIndices.Item(0))
 
         Dim Frm As BaseWindow = Nothing
         Frm = CType(ShowForm(GetType(FrmFacturasEmitidas)), BaseWindow)
         ' ShowForm can return Nothing, in which case nothing is opened. Otherwise the ID is typed
         ' in and validated so the target form loads that invoice.
         If Frm IsNot Nothing Then
-            Frm.IDTextBox.Text = EmItem.Text
+            Frm.IDTextBox.Text = ItemFactura.Text
             Frm.IDTextBox.Validar()
         End If
     End Sub
@@ -429,12 +429,12 @@ Partial Public Class FrmMod347
     Private Sub LstRecibidas_ItemActivate(sender As Object, e As EventArgs) Handles LstRecibidas.ItemActivate
         If LstRecibidas.SelectedIndices.Count = 0 Then Exit Sub
 
-        Dim EmItem As ListViewItem = LstRecibidas.GetVirtualItem(LstRecibidas.SelectedIndices.Item(0))
+        Dim ItemFactura As ListViewItem = LstRecibidas.GetVirtualItem(LstRecibidas.SelectedIndices.Item(0))
 
         Dim Frm As BaseWindow = Nothing
         Frm = CType(ShowForm(GetType(FrmFacturasRecibidas)), BaseWindow)
         If Frm IsNot Nothing Then
-            Frm.IDTextBox.Text = EmItem.Text
+            Frm.IDTextBox.Text = ItemFactura.Text
             Frm.IDTextBox.Validar()
         End If
     End Sub
@@ -442,17 +442,17 @@ Partial Public Class FrmMod347
     Private Sub LstFacturasOperacion_ItemActivate(sender As Object, e As EventArgs) Handles LstFacturasOperacion.ItemActivate
         If LstFacturasOperacion.SelectedIndices.Count = 0 Then Exit Sub
 
-        Dim EmItem As ListViewItem = LstFacturasOperacion.GetVirtualItem(LstFacturasOperacion.SelectedIndices.Item(0))
+        Dim ItemFactura As ListViewItem = LstFacturasOperacion.GetVirtualItem(LstFacturasOperacion.SelectedIndices.Item(0))
 
         Dim Frm As BaseWindow = Nothing
         ' Only the exact text "Cliente" opens issued invoices. Any other tipo opens received ones.
-        If EmItem.SubItems(ClNTipoTercero.Index).Text = "Cliente" Then
+        If ItemFactura.SubItems(ClNTipoTercero.Index).Text = "Cliente" Then
             Frm = CType(ShowForm(GetType(FrmFacturasEmitidas)), BaseWindow)
         Else
             Frm = CType(ShowForm(GetType(FrmFacturasRecibidas)), BaseWindow)
         End If
         If Frm IsNot Nothing Then
-            Frm.IDTextBox.Text = EmItem.Text
+            Frm.IDTextBox.Text = ItemFactura.Text
             Frm.IDTextBox.Validar()
         End If
     End Sub
@@ -460,12 +460,12 @@ Partial Public Class FrmMod347
     Private Sub LstFacturasInmuebles_ItemActivate(sender As Object, e As EventArgs) Handles LstFacturasInmueble.ItemActivate
         If LstFacturasInmueble.SelectedIndices.Count = 0 Then Exit Sub
 
-        Dim EmItem As ListViewItem = LstFacturasInmueble.GetVirtualItem(LstFacturasInmueble.SelectedIndices.Item(0))
+        Dim ItemFactura As ListViewItem = LstFacturasInmueble.GetVirtualItem(LstFacturasInmueble.SelectedIndices.Item(0))
 
         ' Invoices for a leased property are always received invoices.
         Dim Frm As BaseWindow = CType(ShowForm(GetType(FrmFacturasRecibidas)), BaseWindow)
         If Frm IsNot Nothing Then
-            Frm.IDTextBox.Text = EmItem.Text
+            Frm.IDTextBox.Text = ItemFactura.Text
             Frm.IDTextBox.Validar()
         End If
     End Sub
