@@ -24,7 +24,7 @@ Partial Public Class FrmExtracto
 
 		' The new state is the opposite of the last clicked row's tick, and every highlighted cell
 		' is set to that one state rather than each being flipped.
-		Dim Tipo As Boolean = Not DgvApuntes.Rows(LastRow).Cells(ClPunteado).DataValue
+		Dim Punteado As Boolean = Not DgvApuntes.Rows(LastRow).Cells(ClPunteado).DataValue
 		Dim SQLs As String
 		Dim Params As New List(Of SqlParameter)
 		Dim ParamName As New List(Of String)
@@ -34,13 +34,13 @@ Partial Public Class FrmExtracto
 		For Each V As DGVCell In HighlightedCells
 			' Rows already in the target state are left out of both the update and the totals, so
 			' ticking twice does not count an amount twice.
-			If DgvApuntes.Rows(V.RowIndex).Cells(ClPunteado).Value <> Tipo Then
+			If DgvApuntes.Rows(V.RowIndex).Cells(ClPunteado).Value <> Punteado Then
 				Dim Value As String = DgvApuntes.Rows(V.RowIndex).Cells(ClIDApunte).Value
 				Dim PN As String = "@Param" + Params.Count.ToString
 				Params.Add(New SqlParameter(PN, Value))
 				ParamName.Add(PN)
 
-				If Tipo Then
+				If Punteado Then
 					_Debe += DgvApuntes.Rows(V.RowIndex).Cells(ClDebe).Value
 					_Haber += DgvApuntes.Rows(V.RowIndex).Cells(ClHaber).Value
 				Else
@@ -50,7 +50,7 @@ Partial Public Class FrmExtracto
 			End If
 		Next
 
-		SQLs = String.Format("UPDATE {0}.DetalleAsientos SET Punteado = {1}" + " WHERE ID IN ({2})", FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, If(Tipo, 1, 0).ToString, String.Join(",", ParamName.ToArray))
+		SQLs = String.Format("UPDATE {0}.DetalleAsientos SET Punteado = {1}" + " WHERE ID IN ({2})", FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, If(Punteado, 1, 0).ToString, String.Join(",", ParamName.ToArray))
 
 		If Not FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(SQLs, Params.ToArray) Then
 			FENLEREN.Windows.Tools.Tools.ShowDbErrorMessage()
@@ -60,7 +60,7 @@ Partial Public Class FrmExtracto
 		' The grid is changed only after the database update succeeds, so the ticks on screen
 		' never show a state that was not saved.
 		For Each V As DGVCell In HighlightedCells
-			DgvApuntes.Rows(V.RowIndex).Cells(ClPunteado).Value = Tipo
+			DgvApuntes.Rows(V.RowIndex).Cells(ClPunteado).Value = Punteado
 		Next
 
 		TxtDebePunteado.Value = _Debe
