@@ -87,6 +87,16 @@ Public Class SearchConditionTests
         Assert.Equal("(((Nombre LIKE @Param000000)))", Campo.ToSQLClausule(Cnn, Nothing, Params))
         Assert.Equal("%O'Hara%", Params(0).Value)
 
+        ' A combo the user can type into, under IS: only an IS keyword is written as SQL; other typed text travels as
+        ' a parameter (quoted without a parameter list), as in the text field.
+        Dim Combo As New SearchComboBoxField("Remesa", SearchCondition.IS, New String() {}, "Remesa") With {.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDown, .Resultado = "TRUE"}
+        Params.Clear()
+        Assert.Equal("(Remesa  IS  TRUE)", Combo.ToSQLClausule(Cnn, Nothing, Params))
+        Combo.Resultado = "pendiente"
+        Assert.Equal("(Remesa  IS  @Param000000)", Combo.ToSQLClausule(Cnn, Nothing, Params))
+        Assert.Equal("pendiente", Params(0).Value)
+        Assert.Equal("(Remesa  IS  'pendiente')", Combo.ToSQLClausule(Cnn, Nothing))
+
         ' An empty value, or only separators, adds no condition.
         Campo = New SearchTextField("Nombre", SearchCondition.Equal, New String() {"Nombre"}) With {.Result = " ? & "}
         Assert.Equal("", Campo.ToSQLClausule(Cnn, Nothing))

@@ -283,13 +283,14 @@ Namespace Data
             If String.IsNullOrEmpty(sResultText) Then Return String.Empty
             If Params Is Nothing Then
                 ' In the literal path the wildcards are added before quoting. Index values stay as
-                ' unquoted numbers, and IS keeps the text raw so it can act as a keyword.
+                ' unquoted numbers, and IS keeps the text raw only when it is one of the IS keywords
+                ' (NULL, NOT NULL, TRUE...), as SearchTextField does; other typed text is quoted.
                 If Condition = SearchCondition.Contains Then sResultText = CType(iConn.LikeOperator, String) & sResultText & CType(iConn.LikeOperator, String)
                 If Condition = SearchCondition.StartsWith Then sResultText &= CType(iConn.LikeOperator, String)
-                If ResultType <> DbContentType.Index AndAlso Condition <> SearchCondition.IS Then sResultText = "'" & sResultText.Replace("'", "''") & "'"
+                If ResultType <> DbContentType.Index AndAlso Not (Condition = SearchCondition.IS AndAlso SearchTextField.IsPredicateKeyword(sResultText)) Then sResultText = "'" & sResultText.Replace("'", "''") & "'"
             Else
-                ' For IS conditions the reserved name is replaced by the raw result text and no
-                ' parameter is added.
+                ' For IS conditions with one of the IS keywords the reserved name is replaced by the
+                ' raw result text and no parameter is added; other typed text goes as a parameter.
                 Dim sPar As String = "@Param" & Params.Count.ToString.PadLeft(6, "0"c)
                 sResultText = sPar
                 Select Case ResultType
@@ -302,7 +303,7 @@ Namespace Data
                             Params.Add(iConn.NewParameter(sResultText, CInt(Result.Codigo)))
                         End If
                     Case DbContentType.Code, DbContentType.SqlString
-                        If Condition = SearchCondition.IS Then
+                        If Condition = SearchCondition.IS AndAlso SearchTextField.IsPredicateKeyword(ResultText) Then
                             sResultText = ResultText
                         ElseIf Condition = SearchCondition.Contains Then
                             Params.Add(iConn.NewParameter(sResultText, CType(iConn.LikeOperator, String) & Result.Codigo & CType(iConn.LikeOperator, String)))
@@ -312,7 +313,7 @@ Namespace Data
                             Params.Add(iConn.NewParameter(sResultText, Result.Codigo))
                         End If
                     Case Else
-                        If Condition = SearchCondition.IS Then
+                        If Condition = SearchCondition.IS AndAlso SearchTextField.IsPredicateKeyword(ResultText) Then
                             sResultText = ResultText
                         ElseIf Condition = SearchCondition.Contains Then
                             Params.Add(iConn.NewParameter(sResultText, CType(iConn.LikeOperator, String) & Result.Nombre & CType(iConn.LikeOperator, String)))
@@ -573,7 +574,7 @@ Namespace Data
         End Function
         ''' <summary>Indica si el valor es un operando del operador IS (NULL, NOT NULL, TRUE, FALSE, UNKNOWN).</summary>
         ''' <param name="Value">Valor introducido.</param>
-        Private Shared Function IsPredicateKeyword(Value As String) As Boolean
+        Friend Shared Function IsPredicateKeyword(Value As String) As Boolean
             ' " not null " matches. "NULLS" and "IS NULL" do not.
             Return Regex.IsMatch(Value, "^\s*(NOT\s+)?(NULL|TRUE|FALSE|UNKNOWN)\s*$", RegexOptions.IgnoreCase)
         End Function
