@@ -386,6 +386,58 @@ Public Class HerramientasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The login dialog's Opciones: in Nueva configuración the wizard's first page, with a name and a repeated
+    ''' password that differs, stays there and says so; repeated alike it goes on to the server page. Editar on a
+    ''' profile with a password (asked first) goes on without retyping it.
+    ''' </summary>
+    <Fact>
+    Public Sub H23_ElAsistenteDeConexionNoSigueSiLaContraseñaRepetidaNoCoincide()
+        Programa.VentanaPrincipal()
+        Dim Cfg = Perfil()
+        Cfg.Name = "H Con clave"
+        Cfg.Password = "clave"
+        Windows.Config.DbConfigList.Add(Cfg.ID, Cfg)
+        Dim Vistos As New List(Of String)
+        Dim Paginas As New List(Of String)
+        Try
+            For Each Menu In {"MnuNuevaConfig", "MnuEditaConfig"}
+                Using Dlg As CommonDialogs.DlgLogin = Pribeza.Injection.Injection.Resolve(Of CommonDialogs.DlgLogin)()
+                    Vistos.AddRange(Contestando(Sub() Dlg.Login(),
+                                                Sub(Ventana)
+                                                    If TypeOf Ventana Is CommonDialogs.DlgLogin Then
+                                                        CType(Ventana, CommonDialogs.DlgLogin).CmbConfig.IdValue = Cfg.ID
+                                                        Campo(Of ToolStripMenuItem)(Ventana, Menu).PerformClick()
+                                                        Ventana.Close()
+                                                    ElseIf Ventana.GetType.Name = "FrmInput" Then
+                                                        Escribe(Ventana, "TextBox", "clave")
+                                                        Campo(Of Button)(Ventana, "CmdOk").PerformClick()
+                                                    ElseIf Ventana.GetType.Name = "WizardForm" Then
+                                                        Dim Asistente = Campo(Of Pribeza.WinForms.Wizard)(Ventana, "Wizard")
+                                                        If Menu = "MnuNuevaConfig" Then
+                                                            Escribe(Asistente(0), "TxtNombre", "H Nueva")
+                                                            Escribe(Asistente(0), "TxtPassWord", "clave")
+                                                            Escribe(Asistente(0), "TextBox1", "calve")
+                                                            Campo(Of Button)(Ventana, "CmdSiguiente").PerformClick()
+                                                            Paginas.Add(Asistente.CurrentPage.GetType.Name)
+                                                            Escribe(Asistente(0), "TextBox1", "clave")
+                                                        End If
+                                                        Campo(Of Button)(Ventana, "CmdSiguiente").PerformClick()
+                                                        Paginas.Add(Asistente.CurrentPage.GetType.Name)
+                                                        Ventana.Close()
+                                                    Else
+                                                        Ventana.Close()
+                                                    End If
+                                                End Sub))
+                End Using
+            Next
+            Assert.Equal({"CW_Page1", "CW_Page2", "CW_Page2"}, Paginas.ToArray)
+            Assert.Contains("Confirmar contraseña", Vistos)
+        Finally
+            Windows.Config.DbConfigList.Remove(Cfg.ID)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub H08_EmpresaWizardCreaUnaSegundaEmpresaDesdeLaSeleccionDeEmpresa()
         Programa.VentanaPrincipal()

@@ -13,14 +13,21 @@ Namespace Wizards
         End Sub
 
         ''' <summary>
-        ''' Stops the wizard from leaving this page while the name is empty. A name of only spaces
-        ''' passes.
+        ''' Stops the wizard from leaving this page while the name is empty or the password and its
+        ''' repetition differ. A name of only spaces passes.
         ''' </summary>
         Protected Overrides Sub OnValidatePage(ByVal e As System.ComponentModel.CancelEventArgs)
             If TxtNombre.Text = String.Empty Then
                 MessageBox.Show("Debe indicar un nombre para la configuración.", "Datos requeridos", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
                 Me.Activate()
                 TxtNombre.Select()
+                e.Cancel = True
+                Exit Sub
+            End If
+            If String.Compare(TxtPassWord.Text, TextBox1.Text) <> 0 Then
+                MessageBox.Show("La contraseña y su repetición no coinciden.", "Confirmar contraseña", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
+                Me.Activate()
+                TextBox1.Select()
                 e.Cancel = True
                 Exit Sub
             End If

@@ -51,6 +51,7 @@ Namespace Wizards
         Private Sub LoadConfig(ByVal CFG As FENLEREN.Data.Common.DbConfig)
             CType(Me.Page(0), CW_Page1).TxtNombre.Text = CFG.Name
             CType(Me.Page(0), CW_Page1).TxtPassWord.Text = CFG.Password
+            CType(Me.Page(0), CW_Page1).TextBox1.Text = CFG.Password
             If CFG.InstanceName <> String.Empty Then
                 CType(Me.Page(1), CW_Page2).CmbSqlInstance.SelectedItem = Nothing
             End If
