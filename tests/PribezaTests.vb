@@ -60,6 +60,12 @@ Public Class CnnSQLServerTests
             Assert.Contains("User ID=sa;", Cnn.ConnectionString)
             Assert.DoesNotContain("PassWord", Cnn.ConnectionString)
             Assert.Equal(1, CInt(Cnn.ExecuteScalar("SELECT 1")))
+            ' A clone keeps the connection's pool size and opens the same database.
+            Cnn.MaxPoolSize = 7
+            Using Copia = Cnn.Clone()
+                Assert.Contains("Max Pool Size=7;", Copia.ConnectionString)
+                Assert.Equal(Cnn.DataBase, Copia.DataBase)
+            End Using
         End Using
     End Sub
 

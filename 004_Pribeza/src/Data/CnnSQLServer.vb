@@ -330,7 +330,7 @@ Namespace Data
 		Public Function Clone() As CnnSQLServer
 			' A connection that is not open yields Nothing instead of a clone.
 			If Me.Conn.State <> ConnectionState.Open Then Return Nothing
-			Dim NewCn As New CnnSQLServer(Me.Instance, Me.Auth)
+			Dim NewCn As New CnnSQLServer(Me.Instance, Me.Auth) With {.UseLocalDB = Me.UseLocalDB, .MaxPoolSize = Me.MaxPoolSize}
 			Try
 				Dim DB As String = Me.DataBase
 			Catch ex As Exception
