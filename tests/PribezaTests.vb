@@ -106,6 +106,12 @@ Public Class SearchConditionTests
         ' An empty value, or only separators, adds no condition.
         Campo = New SearchTextField("Nombre", SearchCondition.Equal, New String() {"Nombre"}) With {.Result = " ? & "}
         Assert.Equal("", Campo.ToSQLClausule(Cnn, Nothing))
+
+        ' A report's text filter added with a default value starts with that value.
+        Licencia.Activar()
+        Using R As New ReportDefinition(Cnn, "T")
+            Assert.Equal("(((T.ID = 'A1')))", R.AddTextFilter("Código", "A1", SearchCondition.Equal, False, 10, "T.ID").ToSQLClausule(Cnn, Nothing))
+        End Using
     End Sub
 
 End Class

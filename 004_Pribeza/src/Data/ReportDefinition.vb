@@ -967,7 +967,7 @@ Public Class ReportDefinition
                                   AutoFill As Boolean, Length As Integer,
                                   ParamArray Fields As String()
                             ) As SearchTextField
-        Dim sc As New SearchTextField(Text, Condition, AutoFill, CByte(Length), Fields)
+        Dim sc As New SearchTextField(Text, DefaultValue, Condition, AutoFill, CByte(Length), Fields)
         FiltrosWhere.Add(sc)
         Return sc
     End Function
