@@ -134,10 +134,11 @@ Public Class DlgCobroVales
 
     Public Overloads Function ShowDialog() As DialogResult
         DgvVales.Rows.Clear()
-        ' Restores the last accepted snapshot, so rows edited before a cancel are discarded each
-        ' time the dialog is reopened.
+        ' Restores copies of the last accepted snapshot, so rows edited before a cancel are
+        ' discarded each time the dialog is reopened. The snapshot's new row is left out: the
+        ' grid keeps its own.
         For Each Row As DGVRow In Backup
-            DgvVales.Rows.Add(Row)
+            If Not Row.IsNewRow Then DgvVales.Rows.Add(DirectCast(Row.Clone, DGVRow))
         Next
 
         Call Me.CalculaImportes()
