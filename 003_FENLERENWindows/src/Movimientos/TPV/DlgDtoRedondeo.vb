@@ -48,7 +48,7 @@ Public Class DlgDtoRedondeo
                     TxtEurosAConsumir.Maxvalue = 0
                     TxtEurosAConsumir.MinValue = System.Math.Max(CDec(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos), CDec(TxtResultadoDtos.Value))
                     TxtPuntosAConsumir.Maxvalue = 0
-                    TxtPuntosAConsumir.MinValue = CInt(TxtEurosAConsumir.Maxvalue * CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos))
+                    TxtPuntosAConsumir.MinValue = CInt(TxtEurosAConsumir.MinValue * CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos))
                 Else
                     If GbPuntos.Enabled Then
                         TxtEurosAConsumir.MinValue = 0
@@ -78,7 +78,7 @@ Public Class DlgDtoRedondeo
                     TxtEurosAConsumir.Maxvalue = 0
                     TxtEurosAConsumir.MinValue = System.Math.Max(CDec(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos), CDec(TxtResultadoDtos.Value))
                     TxtPuntosAConsumir.Maxvalue = 0
-                    TxtPuntosAConsumir.MinValue = CInt(TxtEurosAConsumir.Maxvalue * CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos))
+                    TxtPuntosAConsumir.MinValue = CInt(TxtEurosAConsumir.MinValue * CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos))
                 Else
                     If GbPuntos.Enabled Then
                         TxtEurosAConsumir.MinValue = 0
