@@ -122,6 +122,17 @@ Public Class VinculadasTests
             Assert.Equal(12.5D, Ligado)
             ConMensajes(Sub() Assert.True(Valida(DF.IDTextBox, Id)))
             Assert.Equal(Ligado, CDec(Ctl(Of Control)(F, "TxtPedVinculado").GetType.GetProperty("Value").GetValue(Ctl(Of Control)(F, "TxtPedVinculado"))))
+            ' Saved again and reopened, the invoice still shows no linked delivery notes: the orders' amount is not
+            ' written into them.
+            ConMensajes(Sub()
+                            If Not DF.Save() Then Throw New Exception("No se grabó: " & DF.DB.ICONN.LastErrorMsg?.Message)
+                        End Sub, Msgs)
+            ConMensajes(Sub()
+                            Assert.True(Valida(DF.IDTextBox, ""))
+                            Assert.True(Valida(DF.IDTextBox, Id))
+                        End Sub)
+            Assert.Equal(0D, CDec(Ctl(Of Control)(F, "TxtVinculado").GetType.GetProperty("Value").GetValue(Ctl(Of Control)(F, "TxtVinculado"))))
+            Assert.Equal(Ligado, CDec(Ctl(Of Control)(F, "TxtPedVinculado").GetType.GetProperty("Value").GetValue(Ctl(Of Control)(F, "TxtPedVinculado"))))
         Catch ex As Exception
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally

@@ -236,7 +236,7 @@ Partial Class FrmFacturasVinculadas
         'TxtPedVinculado
         '
         Me.TxtPedVinculado.BackColor = System.Drawing.Color.Empty
-        Me.TxtPedVinculado.DataBaseField = "Vinculado"
+        Me.TxtPedVinculado.DataBaseField = ""
         Me.TxtPedVinculado.DataBaseValue = New Decimal(New Integer() {0, 0, 0, 131072})
         Me.TxtPedVinculado.Decimals = CType(2, Byte)
         Me.TxtPedVinculado.Dock = System.Windows.Forms.DockStyle.Fill

@@ -151,6 +151,13 @@ Namespace Movimientos.Ventas
             MyBase.OnDBLoadFields(e)
         End Sub
 
+        Protected Overrides Sub OnDBClearFields(ByVal e As System.EventArgs)
+            ' The orders' amount has no field of its own, so the form's clearing leaves it: it is
+            ' emptied here as the bound boxes are.
+            TxtPedVinculado.ClearData()
+            MyBase.OnDBClearFields(e)
+        End Sub
+
         Protected Overrides Sub OnDBBeforeSave(e As Pribeza.Data.DBSaveEventArgs)
 
             'No bases are nor allowed
