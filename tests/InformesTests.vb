@@ -695,6 +695,48 @@ Public Class InformesTests
     End Sub
 
     ''' <summary>
+    ''' The collection-receipt listings (Recibos Cobro by due date and by customer) over a receipt of a customer with no
+    ''' invoice linked, as a grouped or hand-made one is: the customer range gives it, with the customer's name.
+    ''' </summary>
+    <Fact>
+    Public Sub ListadosDeRecibosDeCobroSinFactura()
+        Assert.True(ClientesCreados.Value)
+        Using B As New Maestros.Tesoreria.NuestrosBancos
+            If Not (B.Read("IB01") AndAlso B.Found) Then
+                B.Clear()
+                B.ID = "IB01"
+                B.Item("Nombre") = "BANCO INFORMES"
+                Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        Using R As New Movimientos.Tesoreria.RecibosCobro
+            If Not (R.Read("IRC0000001") AndAlso R.Found) Then
+                R.Clear()
+                R.ID = "IRC0000001"
+                R.Item("Cliente") = "IC0003"
+                R.Item("SuFactura") = "IFC-1"
+                R.Item("FechaEmision") = New Date(2026, 11, 1)
+                R.Item("FechaVcto") = New Date(2026, 12, 1)
+                R.Item("NumeroVcto") = 1
+                R.Item("FPago") = "001"
+                R.Item("Banco") = "IB01"
+                R.Item("Importe") = 80D
+                Assert.True(R.Update(), R.ICONN.LastErrorMsg?.Message)
+            End If
+        End Using
+        For Each Menu In {"MnuRecibosCobrosPorFechaVto", "MnuRecibosCobroPorCliente"}
+            Dim Ventana = Informe(Menu, New Dictionary(Of String, Object) From {{"Desde Cliente", "IC0003"}, {"Hasta Cliente", "IC0003"}})
+            Try
+                Dim Tabla = Datos(Ventana.LocalReport).Tables(0)
+                Assert.Equal({"IRC0000001"}, Columna(Tabla, "ID"))
+                Assert.Equal({"MERCERIA ITZIAR"}, Columna(Tabla, "Nombcliente"))
+            Finally
+                Programa.Cierra(Ventana)
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>
     ''' CRM's listing (Listado de Oportunidades Comerciales) over two opportunities of a customer made with the data
     ''' class: the description filter gives them, sorted by code and with the customer's name, and they export to
     ''' PDF and Excel.

@@ -102,8 +102,8 @@ Namespace Movimientos.Tesoreria.ReportFunctions
 
             ' FacturasVenta is joined twice under two aliases, F through Factura and FX through
             ' SuFactura, so each reference column has its own row to read from.
-            comando.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "Factura", "ID", Pribeza.Data.RelationType.InnerJoin, "F")
-            comando.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "SuFactura", "ID", Pribeza.Data.RelationType.InnerJoin, "FX")
+            comando.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "Factura", "ID", Pribeza.Data.RelationType.LeftJoin, "F")
+            comando.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "SuFactura", "ID", Pribeza.Data.RelationType.LeftJoin, "FX")
 
 
             Dim vendedores As New FENLEREN.Data.Maestros.Otros.Vendedores
@@ -197,8 +197,8 @@ Namespace Movimientos.Tesoreria.ReportFunctions
             Dim rel As New Pribeza.Data.SearchRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "TipoPago", "TipoPago", "ID", Pribeza.Data.RelationType.InnerJoin, "TP")
             comando.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "FPagos", "FPago", "ID", Pribeza.Data.RelationType.InnerJoin, "FP", rel)
 
-            comando.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "Factura", "ID", Pribeza.Data.RelationType.InnerJoin, "F")
-            comando.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "SuFactura", "ID", Pribeza.Data.RelationType.InnerJoin, "FX")
+            comando.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "Factura", "ID", Pribeza.Data.RelationType.LeftJoin, "F")
+            comando.AddRelation(FENLEREN.Data.GlobalCompoments.Preferences.CurrentSchema, "FacturasVenta", "SuFactura", "ID", Pribeza.Data.RelationType.LeftJoin, "FX")
 
 
             Dim vendedores As New FENLEREN.Data.Maestros.Otros.Vendedores
