@@ -208,6 +208,40 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
+    Public Sub H23_ElPermisoYLaClavePuestosConUnaEmpresaElegidaSonDeEsaEmpresa()
+        Programa.VentanaPrincipal()
+        Dim Empresa = BaseDeDatos.EmpresaDePrueba()
+        Dim Objeto = GetType(Maestros.Clientes.FrmSectores).FullName
+        ' FrmBloqueos of a group, the company chosen in its list as the user clicks it.
+        Dim Elige = Sub(B As Form, Id As String)
+                        For Each Item As ListViewItem In Campo(Of ListView)(B, "LstEmpresas").Items
+                            Item.Selected = Item.Text = Id
+                        Next
+                        Application.DoEvents()
+                    End Sub
+        Dim Fila = Function(B As Form) Campo(Of Pribeza.WinForms.DGV)(B, "DgvBloqueos").Rows.Cast(Of Pribeza.WinForms.DGVRow).Single(Function(R) CStr(R.Cells(5).Value) = Objeto)
+        Using B As New Herramientas.Dialogos.FrmBloqueos("HG9", "Grupo H9", Nothing, Nothing)
+            B.Show()
+            Application.DoEvents()
+            Elige(B, Empresa)
+            Dim Dgv = Campo(Of Pribeza.WinForms.DGV)(B, "DgvBloqueos")
+            Celda(Dgv, Fila(B).RowIndex, "ClPermiso", "Denegar")
+            Celda(Dgv, Fila(B).RowIndex, "ClClave", "h9")
+        End Using
+        ' Opened again: both belong to that company, none to all companies.
+        Using B As New Herramientas.Dialogos.FrmBloqueos("HG9", "Grupo H9", Nothing, Nothing)
+            B.Show()
+            Application.DoEvents()
+            Assert.Equal(CInt(Common.TiposDeAcceso.SinAsignar), CInt(Fila(B).Cells(3).DataValue))
+            Assert.Equal("", CStr(Fila(B).Cells(4).Value))
+            Elige(B, Empresa)
+            Assert.Equal(CInt(Common.TiposDeAcceso.Denegar), CInt(Fila(B).Cells(3).DataValue))
+            Assert.Equal("h9", CStr(Fila(B).Cells(4).Value))
+        End Using
+        Assert.Equal(Empresa, CStr(Sql("SELECT Empresa FROM Main.Permisos WHERE Grupo = 'HG9' AND Objeto = @p0", Objeto)))
+    End Sub
+
+    <Fact>
     Public Sub H20_LaClaveCambiadaEnCambiarContrasenaEsLaUnicaQueEntra()
         Programa.VentanaPrincipal()
         Dim Cfg = Perfil()

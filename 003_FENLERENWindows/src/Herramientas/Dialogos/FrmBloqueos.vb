@@ -299,7 +299,7 @@ Public Class FrmBloqueos
 
     Private Sub DgvBloqueos_CellValidating(ByVal sender As Object, ByVal e As DGVCellValidatingEventArgs) Handles DgvBloqueos.CellValidating
         Dim Row As DGVRow = Me.DgvBloqueos.Rows(e.RowIndex)
-        Dim SelectedCompany As String = CStr(Me.LstEmpresas.SelectedItems(0).Tag)
+        Dim SelectedCompany As String = Me.LstEmpresas.SelectedItems(0).Text
 
         ' Row.Tag holds the permission record ID. When it is empty there is no record yet and
         ' Clear prepares an insert.
