@@ -816,4 +816,34 @@ Public Class MaestrosTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The seller boxes of the customers' change of seller (DlgCambioVendedorCliente, from FrmClientes): the right click
+    ''' of each box's search button opens the sellers' form on the seller typed.
+    ''' </summary>
+    <Fact>
+    Public Sub ElCambioDeVendedorAbreLaFichaDelVendedorDeCadaCasilla()
+        Programa.VentanaPrincipal()
+        Nuevo(New FENLEREN.Data.Maestros.Otros.Vendedores, "MV1", "VENDEDOR MV1")
+        Using Dlg As New FENLEREN.Windows.Maestros.Clientes.Dialogos.DlgCambioVendedorCliente("", "")
+            Dlg.Show()
+            Application.DoEvents()
+            Campo(Of Control)(Dlg, "TxtCodVendedorViejo").Text = "MV1"
+            Campo(Of Control)(Dlg, "TxtCodVendedorNuevo").Text = "MV1"
+            For Each Boton In {"CmdSearchVendedorViejo", "CmdSearchVendedorNuevo"}
+                Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+                Dim B = Campo(Of Pribeza.WinForms.SearchButton)(Dlg, Boton)
+                B.GetType.GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(B, {New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)})
+                Application.DoEvents()
+                Dim Ficha = Application.OpenForms.OfType(Of Pribeza.WinForms.DataForm).Except(Antes.OfType(Of Pribeza.WinForms.DataForm)).FirstOrDefault
+                Try
+                    Assert.IsType(Of FENLEREN.Windows.Maestros.Otros.FrmVendedores)(Ficha)
+                    Assert.Equal("MV1", Ficha.IDTextBox.Text)
+                    Assert.Equal("VENDEDOR MV1", Campo(Of Control)(Ficha, "TxtNombre").Text)
+                Finally
+                    If Ficha IsNot Nothing Then Cerrar(Ficha)
+                End Try
+            Next
+        End Using
+    End Sub
+
 End Class

@@ -96,7 +96,7 @@ Partial Class DlgCambioVendedorCliente
         Me.TxtCodVendedorViejo.MaxLength = 3
         Me.TxtCodVendedorViejo.Name = "TxtCodVendedorViejo"
         Me.TxtCodVendedorViejo.ReadOnlyBackColor = System.Drawing.Color.White
-        Me.TxtCodVendedorViejo.RelatedForm = GetType(FENLEREN.Windows.Maestros.Articulos.FrmArticulos)
+        Me.TxtCodVendedorViejo.RelatedForm = GetType(FENLEREN.Windows.Maestros.Otros.FrmVendedores)
         Me.TxtCodVendedorViejo.RelatedTable = Me.TVendedores
         Me.TxtCodVendedorViejo.Size = New System.Drawing.Size(146, 20)
         Me.TxtCodVendedorViejo.TabIndex = 1
@@ -158,7 +158,7 @@ Partial Class DlgCambioVendedorCliente
         Me.TxtCodVendedorNuevo.MaxLength = 3
         Me.TxtCodVendedorNuevo.Name = "TxtCodVendedorNuevo"
         Me.TxtCodVendedorNuevo.ReadOnlyBackColor = System.Drawing.Color.White
-        Me.TxtCodVendedorNuevo.RelatedForm = GetType(FENLEREN.Windows.Maestros.Articulos.FrmArticulos)
+        Me.TxtCodVendedorNuevo.RelatedForm = GetType(FENLEREN.Windows.Maestros.Otros.FrmVendedores)
         Me.TxtCodVendedorNuevo.RelatedTable = Me.TVendedores
         Me.TxtCodVendedorNuevo.Size = New System.Drawing.Size(146, 20)
         Me.TxtCodVendedorNuevo.TabIndex = 3
