@@ -642,7 +642,7 @@ Public Class FrmSII
                 ' accepted send, nothing reportable has changed. Only LastRowVersion moves to the
                 ' current Version, and the invoice is dropped from the batch so it is not sent
                 ' again.
-                If TSii.Read(Factura.Fecha, Preferences.CurrentEmpresa.NIF, Factura.Numero, TiposRegistroSII.SII_Recibidas, TRS, TransactionSaveName) = False Then Throw Preferences.CurrentConection.LastErrorMsg
+                If TSii.Read(Factura.Fecha, Factura.NifProveedor, Factura.Numero, TiposRegistroSII.SII_Recibidas, TRS, TransactionSaveName) = False Then Throw Preferences.CurrentConection.LastErrorMsg
                 TSii.LastRowVersion = LstFacturasRecibidas.GetVirtualValue(Index, "Version")
                 If TSii.Update(TRS, TransactionSaveName) = False Then Throw TDetalleSII.ICONN.LastErrorMsg
                 ' Removing here is possible because the loop walks Indices, not
