@@ -426,7 +426,7 @@ Public Class HerramientasTests
     ''' profile with a password (asked first) goes on without retyping it.
     ''' </summary>
     <Fact>
-    Public Sub H23_ElAsistenteDeConexionNoSigueSiLaContraseñaRepetidaNoCoincide()
+    Public Sub H24_ElAsistenteDeConexionNoSigueSiLaContraseñaRepetidaNoCoincide()
         Programa.VentanaPrincipal()
         Dim Cfg = Perfil()
         Cfg.Name = "H Con clave"
