@@ -157,6 +157,16 @@ Public Class ContabilidadTests
                                                                  New SqlClient.SqlParameter("@Nif", Nif), New SqlClient.SqlParameter("@Nombre", Nombre)), Preferences.CurrentConection.LastErrorMsg?.Message)
     End Sub
 
+    ''' <summary>The company's certificate (tests/run sets SII_CERTIFICADO), stored without a password as the company record keeps it.</summary>
+    Private Shared Sub CertificadoDeLaEmpresa()
+        Using Cert As New Security.Cryptography.X509Certificates.X509Certificate2(Environment.GetEnvironmentVariable("SII_CERTIFICADO"), "x", Security.Cryptography.X509Certificates.X509KeyStorageFlags.Exportable)
+            Preferences.CurrentEmpresa.Certificado = Cert.Export(Security.Cryptography.X509Certificates.X509ContentType.Pkcs12, "")
+        End Using
+        Dim Tr = Preferences.CurrentConection.NewTransaction
+        Assert.True(Preferences.CurrentEmpresa.Update(Tr), Preferences.CurrentConection.LastErrorMsg?.Message)
+        Tr.Commit()
+    End Sub
+
     ''' <summary>
     ''' FrmSII sends the checked issued invoices to the agency's stand-in (tests/run starts it and sets SII_SERVIDOR
     ''' and SII_CERTIFICADO) with the company's certificate, and stores the state each record gets back.
@@ -164,13 +174,7 @@ Public Class ContabilidadTests
     <Fact>
     Public Sub FrmSIIEnviaLasFacturasEmitidasYGuardaElEstadoDeCadaUna()
         Inicio()
-        ' The company's certificate, stored without a password as the company record keeps it.
-        Using Cert As New Security.Cryptography.X509Certificates.X509Certificate2(Environment.GetEnvironmentVariable("SII_CERTIFICADO"), "x", Security.Cryptography.X509Certificates.X509KeyStorageFlags.Exportable)
-            Preferences.CurrentEmpresa.Certificado = Cert.Export(Security.Cryptography.X509Certificates.X509ContentType.Pkcs12, "")
-        End Using
-        Dim Tr = Preferences.CurrentConection.NewTransaction
-        Assert.True(Preferences.CurrentEmpresa.Update(Tr), Preferences.CurrentConection.LastErrorMsg?.Message)
-        Tr.Commit()
+        CertificadoDeLaEmpresa()
         Dim Serie As String = ""
         Dim F As Form = AbreVentana("MnuSII")
         Dim R As New Respuesta("Aceptar")
@@ -209,6 +213,57 @@ Public Class ContabilidadTests
             Dim Envios = Enumerable.Range(0, L.VirtualListSize).Where(Function(i) CStr(L.GetVirtualValue(i, "NFra")).StartsWith(Serie)).
                 OrderBy(Function(i) CStr(L.GetVirtualValue(i, "NFra"))).Select(Function(i) CStr(L.GetVirtualValue(i, "Envio"))).ToArray
             Assert.Equal({"OK", "ALTA"}, Envios)
+        Finally
+            Cierra(F)
+            R.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The received invoices' tab of FrmSII: a posted supplier's invoice is sent with its deductible VAT and shows as sent.
+    ''' Saved again unchanged it is offered again (MOD); sent, it is found as the agency has it (the same hash), so
+    ''' nothing goes out and the row shows as sent again, on the supplier's one SII record.
+    ''' </summary>
+    <Fact>
+    Public Sub FrmSIIEnviaLasFacturasRecibidasYUnaGuardadaSinCambiosQuedaEnviada()
+        Inicio()
+        CertificadoDeLaEmpresa()
+        Dim Nfra As String = ""
+        Dim F As Form = AbreVentana("MnuSII")
+        Dim R As New Respuesta("Aceptar")
+        Dim Registros = Function() CInt(Escalar("SELECT COUNT(*) FROM {0}.SII WHERE TipoRegistro = 1 AND Nfra = '" & Nfra & "'"))
+        Try
+            Control(Of TabControl)(F, "MainTabControl").SelectedTab = Control(Of TabPage)(F, "TbpRecibidas")
+            Dim L = Control(Of Pribeza.WinForms.ListView)(F, "LstFacturasRecibidas")
+            Dim Fila = Function() Enumerable.Range(0, L.VirtualListSize).Single(Function(i) CStr(L.GetVirtualValue(i, "NFra")) = Nfra)
+            Dim Enviar = Sub()
+                             F.GetType.GetMethod("DoSearch", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, New Object() {False})
+                             L.SetVirtualItemCheck(Fila(), True)
+                             Assert.Equal(1, L.VirtualCheckedIndices.Count)
+                             GC.Collect() : GC.WaitForPendingFinalizers()
+                             Control(Of ToolStrip)(F, "MainToolStrip").Items.Find("TsEnviarDatos", True).First.PerformClick()
+                             Application.DoEvents()
+                         End Sub
+            ' A send lost by Mono's TLS client stores nothing: sent again as a new invoice (see the issued invoices' test).
+            For Intento As Integer = 1 To 2
+                Nfra = "TR" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+                Assert.True(Preferences.CurrentConection.ExecuteNonQuery(String.Format("INSERT INTO {0}.FacturasRecibidas (ID, Ejercicio, FechaFactura, FechaValor, FechaContable, Nfra, Comentario, ImporteTotal, ImporteBase, ImporteIVA, PrNif, PrNombreFiscal, Contabilizable)" &
+                    " VALUES (@ID, @Ej, @Fecha, @Fecha, @Fecha, @Nfra, 'Compra T', 121, 100, 21, 'B87654321', 'PROVEEDOR T SL', 1);" &
+                    " INSERT INTO {0}.DetalleFacturasRecibidas (ID, Ejercicio, FacturaRecibida, IDIva, BaseImponible, ImpIVA) VALUES (@ID, @Ej, @ID, '01', 100, 21)", Preferences.CurrentSchema),
+                    New SqlClient.SqlParameter("@ID", "T9920" & Intento), New SqlClient.SqlParameter("@Ej", Preferences.CurrentEjercicio),
+                    New SqlClient.SqlParameter("@Fecha", Today), New SqlClient.SqlParameter("@Nfra", Nfra)), Preferences.CurrentConection.LastErrorMsg?.Message)
+                Enviar()
+                If Registros() > 0 Then Exit For
+            Next
+            Assert.True(Registros() > 0, String.Join(" / ", R.Todos))
+            Assert.Equal(CInt(FENLEREN.Data.Movimientos.Contabilidad.EstadosSII.Aceptada), CInt(Escalar("SELECT Estado FROM {0}.SII WHERE TipoRegistro = 1 AND NIF = 'B87654321' AND Nfra = '" & Nfra & "'")))
+            Assert.Equal("OK", CStr(L.GetVirtualValue(Fila(), "Envio")))
+
+            ' Saved again with nothing changed: a new version of the invoice, so the list offers it again.
+            Assert.True(Preferences.CurrentConection.ExecuteNonQuery(String.Format("UPDATE {0}.FacturasRecibidas SET Comentario = Comentario WHERE Nfra = @Nfra", Preferences.CurrentSchema), New SqlClient.SqlParameter("@Nfra", Nfra)))
+            Enviar()
+            Assert.Equal("OK", CStr(L.GetVirtualValue(Fila(), "Envio")))
+            Assert.Equal(1, Registros())
         Finally
             Cierra(F)
             R.Dispose()

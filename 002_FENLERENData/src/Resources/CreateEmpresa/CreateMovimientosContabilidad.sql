@@ -153,6 +153,7 @@ CREATE TABLE CODEMP.[DetalleFacturasRecibidas] (
 	[IRPF] numeric(18,2) NOT NULL DEFAULT (0),
 	[Total] numeric(18,2) NOT NULL DEFAULT (0),
 	[NoDeducible] numeric(18,2) NOT NULL DEFAULT (0),
+	[Deducible] AS (ImpIVA + ImpReq - NoDeducible),
 	[Portes] numeric(18,2) NOT NULL DEFAULT (0),
 	[DtoPp] numeric(18,2) NOT NULL DEFAULT (0),
 	[CCoste] nvarchar(4) NULL,
