@@ -421,7 +421,8 @@ Public Class TpvTests
 
     ''' <summary>
     ''' A return ticket (-1 x 10,00) is given back as a credit voucher (DlgCobroTicket's Vales): saving it issues a
-    ''' voucher of 10,00 for its customer. A later ticket of 25,00 of that customer takes it in DlgCobroVales and the
+    ''' voucher of 10,00 for its customer. The customer has 500 points at 100 a euro: Descuentos (DlgDtoRedondeo), accepted
+    ''' as it opens, spends none of them, and -10,00 is still what is given back. A later ticket of 25,00 of that customer takes it in DlgCobroVales and the
     ''' rest, 15,00, in cash: the voucher is then spent (Pagado 10,00) and its use is kept with the ticket.
     ''' </summary>
     <Fact>
@@ -431,6 +432,12 @@ Public Class TpvTests
         Dim Msgs As New List(Of String)
         Dim DF = DirectCast(F, DataForm)
         Dim Vale As String = Nothing
+        Dim Empresa = GlobalCompoments.Preferences.CurrentEmpresa
+        Dim Cambio = Empresa.CambioEuroPuntos
+        Empresa.CambioEuroPuntos = 100
+        Assert.True(Empresa.Update(), Empresa.ICONN.LastErrorMsg?.Message)
+        Sql("UPDATE {E}.Clientes SET PuntosAcumulados = 500, PuntosConsumidos = 0 WHERE ID = 'P00001'")
+        Dim Devolver, Puntos As Decimal
         Dim Ticket = Sub(Articulo As String, Unidades As Decimal, Precio As Decimal, Responde As Func(Of Form, Boolean))
                          ConMensajes(Sub()
                                          Cabecera(F)
@@ -443,13 +450,25 @@ Public Class TpvTests
                      End Sub
         Try
             Ticket("P0001", -1D, 10D, Function(Dlg)
-                                          If Dlg.GetType.Name <> "DlgCobroTicket" Then Return False
-                                          Caja(Dlg, "TxtEfectivo").Value = 0D
-                                          Pulsa(Dlg, "CmdVales")
-                                          Dlg.AcceptButton.PerformClick()
+                                          Select Case Dlg.GetType.Name
+                                              Case "DlgCobroTicket"
+                                                  Caja(Dlg, "TxtEfectivo").Value = 0D
+                                                  Pulsa(Dlg, "CmdDescuentos")
+                                                  Devolver = Caja(Dlg, "TxtTotal").Value.GetValueOrDefault()
+                                                  Pulsa(Dlg, "CmdVales")
+                                                  Dlg.AcceptButton.PerformClick()
+                                              Case "DlgDtoRedondeo"
+                                                  Puntos = Campo(Of NumericTextBox)(Dlg, "TxtPuntosAConsumir").Value.GetValueOrDefault()
+                                                  Pulsa(Dlg, "CmdOk")
+                                              Case Else
+                                                  Return False
+                                          End Select
                                           Return True
                                       End Function)
             Dim Devolucion = DF.DB.ID
+            Assert.Equal(0D, Puntos)
+            Assert.Equal(-10D, Devolver)
+            Assert.Equal(0D, CDec(Sql("SELECT ISNULL(PuntosConsumidos, 0) FROM {E}.Tickets WHERE ID = @p0", Devolucion)))
             Assert.Equal(-10D, CDec(Sql("SELECT Vales FROM {E}.Tickets WHERE ID = @p0", Devolucion)))
             Vale = CStr(Sql("SELECT ID FROM {E}.ValesAbono WHERE TicketOrigen = @p0", Devolucion))
             Assert.False(String.IsNullOrEmpty(Vale), String.Join(" | ", Msgs))
@@ -482,6 +501,8 @@ Public Class TpvTests
             Throw New Exception(String.Join(" | ", Msgs), ex)
         Finally
             Cerrar(F)
+            Empresa.CambioEuroPuntos = Cambio
+            Empresa.Update()
         End Try
     End Sub
 

@@ -46,7 +46,7 @@ Public Class DlgDtoRedondeo
             If GbPuntos.Enabled Then
                 If TxtBase.Value < 0 Then
                     TxtEurosAConsumir.Maxvalue = 0
-                    TxtEurosAConsumir.MinValue = System.Math.Max(CDec(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos), CDec(TxtResultadoDtos.Value))
+                    TxtEurosAConsumir.MinValue = System.Math.Max(-CDec(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos), CDec(TxtResultadoDtos.Value))
                     TxtPuntosAConsumir.Maxvalue = 0
                     TxtPuntosAConsumir.MinValue = CInt(TxtEurosAConsumir.MinValue * CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos))
                 Else
@@ -76,7 +76,7 @@ Public Class DlgDtoRedondeo
             If GbPuntos.Enabled Then
                 If TxtBase.Value < 0 Then
                     TxtEurosAConsumir.Maxvalue = 0
-                    TxtEurosAConsumir.MinValue = System.Math.Max(CDec(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos), CDec(TxtResultadoDtos.Value))
+                    TxtEurosAConsumir.MinValue = System.Math.Max(-CDec(TxtPuntosDisponibles.Value / FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos), CDec(TxtResultadoDtos.Value))
                     TxtPuntosAConsumir.Maxvalue = 0
                     TxtPuntosAConsumir.MinValue = CInt(TxtEurosAConsumir.MinValue * CDec(FENLEREN.Data.GlobalCompoments.Preferences.CurrentEmpresa.CambioEuroPuntos))
                 Else
