@@ -951,7 +951,7 @@ Public Class ContabilidadTests
     ''' <summary>
     ''' FrmMod303: a new return of the third quarter takes the quarter's issued invoice (base 1.000 at 21%) and received
     ''' one (base 400 at 21%): its boxes show them, accrued in 01-03 and deductible in 28-29, with the result 126 in 71;
-    ''' it lists both, and each invoice, now in the return, opens read-only.
+    ''' it lists both, the window's search shows it with that result, and each invoice, now in the return, opens read-only.
     ''' </summary>
     <Fact>
     Public Sub ElModelo303TomaLasFacturasDeSuTrimestre()
@@ -981,6 +981,19 @@ Public Class ContabilidadTests
                     Dim L = Ctl(Of Pribeza.WinForms.ListView)(F, Lista.Item1)
                     Assert.Equal({Lista.Item2}, Enumerable.Range(0, L.VirtualListSize).Select(Function(i) L.GetVirtualItem(i).Text.Trim))
                 Next
+                ' The window's search lists the stored return with its result, 126.
+                Dim Resultado As String = Nothing
+                Vistos = ConMensajes(Sub() F.Search(), Responde:=
+                    Function(Dlg)
+                        If Dlg.GetType.Name <> "SearchWindow" Then Return False
+                        Pulsa(Dlg, "CmdBuscar")
+                        Dim L = Ctl(Of System.Windows.Forms.ListView)(Dlg, "Lista")
+                        Dim Fila = L.Items.Cast(Of ListViewItem).FirstOrDefault(Function(I) I.Text.Trim = Id303)
+                        If Fila IsNot Nothing Then Resultado = Fila.SubItems(L.Columns.Cast(Of ColumnHeader).First(Function(C) C.Text = "Resultado").Index).Text
+                        Return False
+                    End Function)
+                Assert.True(Resultado IsNot Nothing, String.Join(" / ", Vistos))
+                Assert.Equal(126D, Decimal.Parse(Resultado, Globalization.CultureInfo.GetCultureInfo("es-ES")))
             Finally
                 Cerrar(F)
             End Try

@@ -275,6 +275,7 @@ CREATE TABLE CODEMP.[Modelo303] (
 	[Casilla78] numeric(18,2) NOT NULL DEFAULT (0),
 	[Casilla68] numeric(18,2) NOT NULL DEFAULT (0),
 	[Casilla70] numeric(18,2) NOT NULL DEFAULT (0),
+	[Casilla71] AS (Casilla66 + Casilla77 - Casilla78 + Casilla68 - Casilla70),
 	[Nif] nvarchar(9) NOT NULL DEFAULT (N''),
 	[Nombre] nvarchar(20) NOT NULL DEFAULT (N''),
 	[Apellidos] nvarchar(60) NOT NULL DEFAULT (N''),
