@@ -30,23 +30,23 @@ Public Class HorariosProveedor
 
     <[ReadOnly](True)> _
     <Browsable(False)> _
-    Public Property Cliente() As String
+    Public Property EsAcreedor() As Boolean
         Get
-            Return MyBase.Item("Cliente")
+            Return MyBase.Item("EsAcreedor")
         End Get
-        Set(ByVal value As String)
-            MyBase.Item("Cliente") = value
+        Set(ByVal value As Boolean)
+            MyBase.Item("EsAcreedor") = value
         End Set
     End Property
 
     <[ReadOnly](True)> _
     <Browsable(False)> _
-    Public Property Delegacion() As String
+    Public Property Proveedor() As String
         Get
-            Return MyBase.Item("Delegacion")
+            Return MyBase.Item("Proveedor")
         End Get
         Set(ByVal value As String)
-            MyBase.Item("Delegacion") = value
+            MyBase.Item("Proveedor") = value
         End Set
     End Property
 
