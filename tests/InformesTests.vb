@@ -637,14 +637,8 @@ Public Class InformesTests
         End Try
     End Sub
 
-    ''' <summary>
-    ''' A treasury listing (Recibos Pagos por Proveedor) over two payment receipts of a supplier made with the data
-    ''' classes: the supplier range gives them, with the supplier's name, and they export to PDF and Excel.
-    ''' </summary>
-    <Fact>
-    Public Sub ListadoDeRecibosDePagoDeUnProveedor()
-        BaseDeDatos.EmpresaDePrueba()
-        ' The listing joins the receipt's bank to ours (the company's Bancos).
+    ''' <summary>Our bank IB01 (the company's Bancos), which the treasury listings join each receipt's bank to.</summary>
+    Private Shared Sub NuestroBancoIB01()
         Using B As New Maestros.Tesoreria.NuestrosBancos
             If Not (B.Read("IB01") AndAlso B.Found) Then
                 B.Clear()
@@ -653,6 +647,17 @@ Public Class InformesTests
                 Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
             End If
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' A treasury listing (Recibos Pagos por Proveedor) over two payment receipts of a supplier made with the data
+    ''' classes: the supplier range gives them, with the supplier's name, and they export to PDF and Excel.
+    ''' </summary>
+    <Fact>
+    Public Sub ListadoDeRecibosDePagoDeUnProveedor()
+        BaseDeDatos.EmpresaDePrueba()
+        ' The listing joins the receipt's bank to ours (the company's Bancos).
+        NuestroBancoIB01()
         Using P As New Maestros.Clientes.Proveedores
             P.EsAcreedor = False
             If Not (P.Read("IPT001") AndAlso P.Found) Then
@@ -701,14 +706,7 @@ Public Class InformesTests
     <Fact>
     Public Sub ListadosDeRecibosDeCobroSinFactura()
         Assert.True(ClientesCreados.Value)
-        Using B As New Maestros.Tesoreria.NuestrosBancos
-            If Not (B.Read("IB01") AndAlso B.Found) Then
-                B.Clear()
-                B.ID = "IB01"
-                B.Item("Nombre") = "BANCO INFORMES"
-                Assert.True(B.Update(), B.ICONN.LastErrorMsg?.Message)
-            End If
-        End Using
+        NuestroBancoIB01()
         Using R As New Movimientos.Tesoreria.RecibosCobro
             If Not (R.Read("IRC0000001") AndAlso R.Found) Then
                 R.Clear()
