@@ -637,6 +637,28 @@ Public Class InformesTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The received invoices' summary by date (Resumen Facturas Recibidas por fecha) filtered by the accounting date
+    ''' lists the invoice booked in that range, under its invoice date, with its base.
+    ''' </summary>
+    <Fact>
+    Public Sub ResumenDeFacturasRecibidasPorFechaContable()
+        BaseDeDatos.EmpresaDePrueba()
+        Dim Ej = Preferences.CurrentEjercicio
+        Sql("IF NOT EXISTS (SELECT 1 FROM {E}.FacturasRecibidas WHERE Ejercicio = @p1 AND ID = @p0)" &
+            " BEGIN INSERT INTO {E}.FacturasRecibidas (ID, Ejercicio, FechaFactura, FechaValor, FechaContable, Nfra, ImporteBase, ImporteIVA, ImporteTotal) VALUES (@p0, @p1, @p2, @p2, @p3, @p0, 100, 21, 121);" &
+            " INSERT INTO {E}.DetalleFacturasRecibidas (ID, Ejercicio, FacturaRecibida, IDIva, BaseImponible, ImpIVA, Total) VALUES (@p0, @p1, @p0, '01', 100, 21, 121) END",
+            "IFR001", Ej, New Date(Ej, 2, 27), New Date(Ej, 3, 2))
+        Dim Ventana = Informe("MnuInformeResumenFactRecPorFecha", New Dictionary(Of String, Object) From {{"Desde Fecha Contable", New Date(Ej, 3, 2)}, {"Hasta Fecha Contable", New Date(Ej, 3, 3)}})
+        Try
+            Dim Fila = Datos(Ventana.LocalReport).Tables(0).Rows.Cast(Of DataRow).Single(Function(R) CDate(R("FechaFactura")) = New Date(Ej, 2, 27))
+            Assert.Equal(1, CInt(Fila("NFact")))
+            Assert.Equal(100D, CDec(Fila("ImporteBase")))
+        Finally
+            Programa.Cierra(Ventana)
+        End Try
+    End Sub
+
     ''' <summary>Our bank IB01 (the company's Bancos), which the treasury listings join each receipt's bank to.</summary>
     Private Shared Sub NuestroBancoIB01()
         Using B As New Maestros.Tesoreria.NuestrosBancos

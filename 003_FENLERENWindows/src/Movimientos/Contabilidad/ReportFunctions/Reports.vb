@@ -126,8 +126,8 @@ Namespace Movimientos.Contabilidad.ReportFunctions
             ReportDefinition.AddDatePickerFilter("Desde Fecha Factura", SearchCondition.MayorIgual, "F.FechaFactura")
             ReportDefinition.AddDatePickerFilter("Hasta Fecha Factura", SearchCondition.Menor, "F.FechaFactura")
 
-            ReportDefinition.AddDatePickerFilter("Desde Fecha Contable", SearchCondition.MayorIgual, "B.FechaContable")
-            ReportDefinition.AddDatePickerFilter("Hasta Fecha Contable", SearchCondition.Menor, "B.FechaContable")
+            ReportDefinition.AddDatePickerFilter("Desde Fecha Contable", SearchCondition.MayorIgual, "F.FechaContable")
+            ReportDefinition.AddDatePickerFilter("Hasta Fecha Contable", SearchCondition.Menor, "F.FechaContable")
 
             ReportDefinition.AddDatePickerFilter("Desde Fecha Valor", SearchCondition.MayorIgual, "F.FechaValor")
             ReportDefinition.AddDatePickerFilter("Hasta Fecha Valor", SearchCondition.Menor, "F.FechaValor")
