@@ -905,6 +905,44 @@ Public Class ContabilidadTests
     End Sub
 
     ''' <summary>
+    ''' The received invoices' search (FrmFacturasRecibidas, its window's search) with "¿Ha sido conformada?" NO and the
+    ''' regime "Extranjero, Importación" lists the unconformed import invoice (VAT regime 4) once, though it has two
+    ''' lines, and not the unconformed one of the general regime.
+    ''' </summary>
+    <Fact>
+    Public Sub LaBusquedaDeFacturasRecibidasListaLasNoConformadasDeSuRegimen()
+        Inicio()
+        For Each Fra In {("T99F41", 4), ("T99F40", 0)}
+            Sql("IF NOT EXISTS (SELECT 1 FROM {E}.FacturasRecibidas WHERE Ejercicio = @p1 AND ID = @p0)" &
+                " BEGIN INSERT INTO {E}.FacturasRecibidas (ID, Ejercicio, FechaFactura, FechaValor, FechaContable, Nfra, TipoIva, ImporteBase, ImporteIVA, ImporteTotal) VALUES (@p0, @p1, @p2, @p2, @p2, @p0, @p3, 100, 21, 121);" &
+                " INSERT INTO {E}.DetalleFacturasRecibidas (ID, Ejercicio, FacturaRecibida, IDIva, BaseImponible, ImpIVA) VALUES (@p4, @p1, @p0, '01', 60, 12.6);" &
+                " INSERT INTO {E}.DetalleFacturasRecibidas (ID, Ejercicio, FacturaRecibida, IDIva, BaseImponible, ImpIVA) VALUES (@p5, @p1, @p0, '01', 40, 8.4) END",
+                Fra.Item1, Preferences.CurrentEjercicio, New Date(Preferences.CurrentEjercicio, 4, 20), Fra.Item2, Fra.Item1 & "A", Fra.Item1 & "B")
+        Next
+        Dim F As DataForm = CType(AbreVentana("MnuFactRecb"), DataForm)
+        Dim Hallados As New List(Of String)
+        Try
+            Dim Vistos = ConMensajes(Sub() F.Search(), Responde:=
+                Function(Dlg)
+                    If Dlg.GetType.Name <> "SearchWindow" Then Return False
+                    Dim Filtros = Ctl(Of DGV)(Dlg, "GrFiltros").Rows.Cast(Of DGVRow).ToList
+                    For Each Eleccion In {("¿Ha sido conformada?", 1), ("Régimen de IVA", 4)}
+                        Dim Lista = CType(Filtros.First(Function(R) CStr(R.Cells(0).Value) = Eleccion.Item1).Cells(2), DGVComboBoxCell)
+                        Lista.Value = Lista.Items(Eleccion.Item2)
+                    Next
+                    Pulsa(Dlg, "CmdBuscar")
+                    Hallados.AddRange(Ctl(Of System.Windows.Forms.ListView)(Dlg, "Lista").Items.Cast(Of ListViewItem).Select(Function(I) I.Text.Trim))
+                    Return False
+                End Function)
+            Assert.True(Hallados.Contains("T99F41"), String.Join(" / ", Vistos) & " | " & String.Join(", ", Hallados))
+            Assert.Equal(1, Hallados.Where(Function(H) H = "T99F41").Count)
+            Assert.DoesNotContain("T99F40", Hallados)
+        Finally
+            Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The year-end closing and opening (FrmAsientos, Herramientas > Crear asientos cierre/apertura) of the working year
     ''' 2011, set in the main window's status bar, with two entries posted in the form: cash 570 +1.300, supplier 400 -300
     ''' and sales 700 -1.000. The closing entry of 31/12 cancels the balances of groups 1 to 5 (570 credit 1.300, 400 debit

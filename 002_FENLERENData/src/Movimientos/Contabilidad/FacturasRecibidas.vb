@@ -450,7 +450,7 @@ Namespace Movimientos.Contabilidad
                             "Ejercicio", RelationType.Inner, "DT")
                 .LeftFields.Add(New SearchRelationField("ID"))
                 .RightFields.Add(New SearchRelationField("FacturaRecibida"))
-                .Relations.Add(New SearchRelation(Schema, "Conformacion", "ID", "DetalleFactura", RelationType.Inner, "CF"))
+                .Relations.Add(New SearchRelation(Schema, "Conformacion", "ID", "DetalleFactura", RelationType.LeftJoin, "CF"))
             End With
 
             ' Every "Desde" filter uses GreaterOrEqual, so the lower bound is inclusive, as is
