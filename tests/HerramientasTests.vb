@@ -181,8 +181,12 @@ Public Class HerramientasTests
             Dim Dgv = Campo(Of Pribeza.WinForms.DGV)(B, "DgvBloqueos")
             Dim Fila = Dgv.Rows.Cast(Of Pribeza.WinForms.DGVRow).Single(Function(R) CStr(R.Cells(5).Value) = GetType(Maestros.Clientes.FrmZonas).FullName)
             Dgv.CurrentCell = Fila.Cells(1)
+            ' Diseñar on the row does after the menu what it did before: it still finds FrmZonas's type.
+            Dim Diseña = Function() ConMensajes(Sub() Campo(Of ToolStripButton)(B, "TsDiseñar").PerformClick())
+            Dim Antes = Diseña()
             Campo(Of ToolStripMenuItem)(B, "TsGrupoDenegar").PerformClick()
             Assert.Equal(CInt(Common.TiposDeAcceso.Denegar), CInt(Fila.Cells(3).DataValue))
+            Assert.Equal(Antes, Diseña())
         End Using
         CreaUsuario("HU4", "", Grupo:="HG1")
         Using U As New MainTables.Usuarios

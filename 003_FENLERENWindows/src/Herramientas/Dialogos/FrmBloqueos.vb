@@ -210,7 +210,7 @@ Public Class FrmBloqueos
                     FENLEREN.Windows.Tools.Tools.ShowDbErrorMessage()
                     Exit Sub
                 End If
-                Row.Cells(Me.ClObjectName).Tag = Me.TPermisos.ID
+                Row.Cells(Me.ClGrupo).Tag = Me.TPermisos.ID
             Next
             Transaction.Commit()
 
@@ -223,7 +223,7 @@ Public Class FrmBloqueos
                 Row.Cells(Me.ClPermiso).DataValue = CInt(Permiso)
                 ' IDs are copied into Row.Tag only after the commit. If an update fails, the Using
                 ' disposes the uncommitted transaction and every Row.Tag keeps its previous ID.
-                Row.Tag = Row.Cells(Me.ClObjectName).Tag
+                Row.Tag = Row.Cells(Me.ClGrupo).Tag
             Next
         End Using
     End Sub
