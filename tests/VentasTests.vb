@@ -389,6 +389,40 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>
+    ''' Servir Pedidos shows in red a note whose advance is bigger than its amount, also when the amount is 0: an order
+    ''' of goods at price 0 with an advance of 5, served in full, shows red in the notes' preview.
+    ''' </summary>
+    <Fact>
+    Public Sub UnPedidoDeImporteCeroConAnticipoSeVeEnRojoAlServirlo()
+        Dim Pedido = PedidoDePrueba("0000090011")
+        Sql("UPDATE {E}.LineasPedCli SET Precio = 0, Neto = 0, Importe = 0 WHERE Pedido = @p0", Pedido)
+        Sql("UPDATE {E}.PedidosCliente SET Anticipo = 5 WHERE ID = @p0", Pedido)
+        Dim F = AbreVentana("MnuServirPedidos")
+        Dim Msgs As New List(Of String)
+        Dim Antes = Application.OpenForms.Cast(Of Form).ToList
+        Try
+            ConMensajes(Sub()
+                            Dim L = Campo(Of Pribeza.WinForms.ListView)(F, "LstPedidos")
+                            Dim Ids = Enumerable.Range(0, L.VirtualListSize).Select(Function(i) L.GetVirtualItem(i).Text.Trim).ToList
+                            Assert.True(L.SetVirtualItemCheck(Ids.IndexOf(Pedido), True))
+                            L.OnVirtualCheckChanged(EventArgs.Empty)
+                            Pulsa(F, "CmdSiguiente")
+                            Pulsa(F, "CmdAll")
+                            Dim Fila = Ctl(Of System.Windows.Forms.ListView)(F, "LstPreview").Items.Cast(Of ListViewItem).Single
+                            Assert.Equal({"0,00", "5,00"}, {Fila.SubItems(1).Text, Fila.SubItems(2).Text})
+                            Assert.Equal(Drawing.Color.Red, Fila.ForeColor)
+                        End Sub, Msgs)
+        Catch ex As Exception
+            Throw New Exception(String.Join(" | ", Msgs), ex)
+        Finally
+            For Each Fo In Application.OpenForms.Cast(Of Form).Except(Antes).ToList
+                Cerrar(Fo)
+            Next
+            If Not F.IsDisposed Then Cerrar(F)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A delivery note typed in FrmAlbaranesVenta (V0001 x 2 at 10, 21% VAT; V0002 x 3 at 5, 10% VAT) and invoiced from
     ''' the form (TsFacturar, DlgDatosFactura): stock leaves the warehouse, the note is charged in cash (CmdCobrar), the invoice takes the note's totals
     ''' (35 + 4,20 + 1,50 = 40,70) and opens in FrmFacturasVenta. The invoice is in the issued-invoice register:

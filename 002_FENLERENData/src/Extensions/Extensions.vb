@@ -61,10 +61,11 @@ Partial Public Module Extensions
     ''' <example> If 6 . IsBigger(3) Then ' Validation Process</example>
     <Extension>
     Public Function IsBigger(Value As Decimal, CompareWith As Decimal) As Boolean
-        ' The test follows the sign of CompareWith. With a positive bound it checks for a value
-        ' above it, and with a zero or negative bound for a value below it. Example:
-        ' (-5D).IsBigger(-3D) is True and 5D.IsBigger(-3D) is False.
-        Return If(CompareWith > 0, Value > CompareWith, Value < CompareWith)
+        ' The test follows the sign of CompareWith, as Math.RelativeBigger does. With a positive
+        ' bound it checks for a value above it, with a negative bound for a value below it, and a
+        ' zero bound counts any nonzero value. Example: (-5D).IsBigger(-3D) and 5D.IsBigger(0D)
+        ' are True, 5D.IsBigger(-3D) is False.
+        Return If(CompareWith = 0, Value <> 0, If(CompareWith > 0, Value > CompareWith, Value < CompareWith))
     End Function
 
     ''' <summary>
