@@ -291,8 +291,8 @@ Namespace Maestros.CRM
             MyBase.FieldCollection.AddText("Interlocutor", 50)
             ' The length of 3 matches MaxIdLenght of CrmCategorias.
             MyBase.FieldCollection.AddText("Categoria", 3, True)
-            MyBase.FieldCollection.AddText("Contacto", 3, True)
-            MyBase.FieldCollection.AddText("Resultado", 3, True)
+            MyBase.FieldCollection.AddText("Contacto", 4, True)
+            MyBase.FieldCollection.AddText("Resultado", 4, True)
             MyBase.FieldCollection.AddText("Observaciones", 200)
         End Sub
 

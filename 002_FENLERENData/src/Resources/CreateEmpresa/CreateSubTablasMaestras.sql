@@ -379,8 +379,8 @@ CREATE TABLE CODEMP.[CrmCliPotContacto] (
 	[Vendedor] nvarchar(3) NULL,
 	[Interlocutor] nvarchar(50) NOT NULL DEFAULT (N''),
 	[Categoria] nvarchar(3) NULL,
-	[Contacto] nvarchar(3) NULL,
-	[Resultado] nvarchar(3) NULL,
+	[Contacto] nvarchar(4) NULL,
+	[Resultado] nvarchar(4) NULL,
 	[Observaciones] nvarchar(200) NOT NULL DEFAULT (N''),
 	[Version] rowversion NOT NULL,
 	CONSTRAINT PK_CrmCliPotContacto PRIMARY KEY (ID)
