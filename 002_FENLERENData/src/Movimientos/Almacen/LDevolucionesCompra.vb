@@ -216,11 +216,11 @@ Public Class LDevolucionesCompra
         End Set
     End Property
     <ComponentModel.Browsable(False), ComponentModel.ReadOnly(True)>
-    Public Property Caducidad As Date
+    Public Property Caducidad As Nullable(Of Date)
         Get
             Return Me("Caducidad")
         End Get
-        Set(ByVal value As Date)
+        Set(ByVal value As Nullable(Of Date))
             Me("Caducidad") = value
         End Set
     End Property
