@@ -57,8 +57,8 @@ Module DocumentTraking
         Private _DocumentSchema As String
 
         ''' <summary>
-        ''' Uploads the whole current file into its row. Any error is discarded, so a failed save
-        ''' waits for the next change event.
+        ''' Uploads the whole current file into its row. A file that cannot be read or a failed
+        ''' update is reported to the user; nothing is retried until the next change event.
         ''' </summary>
         Public Sub Update()
             Try
@@ -70,12 +70,12 @@ Module DocumentTraking
                         Dim P As New System.Data.SqlClient.SqlParameter("@Data", FStream.ToArray)
                         Dim ID As New System.Data.SqlClient.SqlParameter("@ID", Me.DocumentID)
                         Dim SQL As String = String.Format("UPDATE {0}.Documentos SET Documento = @Data WHERE ID = @ID", Me.DocumentSchema)
-                        FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(SQL, P, ID)
+                        If Not FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.ExecuteNonQuery(SQL, P, ID) Then Tools.ShowDbErrorMessage(FENLEREN.Data.GlobalCompoments.Preferences.CurrentConection.LastErrorMsg)
                     End Using
                 End Using
 
             Catch ex As Exception
-                Return
+                MessageBox.Show(String.Format("No se ha podido guardar el documento {0}:", IO.Path.GetFileName(Me.DocumentPath)) & vbCrLf & ex.Message, "Error al guardar documento", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
         End Sub
