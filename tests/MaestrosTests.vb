@@ -460,6 +460,36 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>
+    ''' A prospect (CRM > Clientes, FrmClientesPot) saved with a contact whose medium and result have four-character
+    ''' codes, as their masters give them: read back, the contact shows that medium and that result.
+    ''' </summary>
+    <Fact>
+    Public Sub UnContactoDeUnClientePotencialGuardaSuMedioYSuResultado()
+        Programa.VentanaPrincipal()
+        Nuevo(New FENLEREN.Data.Maestros.CRM.CrmContactos, "MK01", "MEDIO M")
+        Nuevo(New FENLEREN.Data.Maestros.CRM.CrmResultados, "MR01", "RESULTADO M")
+        Dim Ventana = Abre("MnuClientesCrm")
+        Try
+            Assert.True(Codigo(Ventana, "MCP1"))
+            Dim Id = Ventana.IDTextBox.Text
+            Campo(Of Control)(Ventana, "TxtNombre").Text = "PEDRO"
+            Dim G = Campo(Of Pribeza.WinForms.DGV)(Ventana, "DgvContactos")
+            Celda(G, 0, "ClFecha", Today)
+            Celda(G, 0, "ClContacto", "MEDIO M")
+            Celda(G, 0, "ClResultado", "RESULTADO M")
+            Dim Vistos As New List(Of String), Ok As Boolean
+            ConMensajes(Sub() Ok = Ventana.Save(), Vistos)
+            Assert.True(Ok, String.Join(" | ", Vistos))
+            Ventana.ClearForm()
+            Assert.True(Codigo(Ventana, Id))
+            Assert.Equal({"MEDIO M", "RESULTADO M"}, {"ClContacto", "ClResultado"}.Select(Function(C) G.Rows(0).Cells(Col(G, C)).Value?.ToString))
+            Assert.True(Borra(Ventana))
+        Finally
+            Cierra(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' An article with a price in its tariffs grid and a bar code is saved with the form's "Cambios
     ''' guardados", and its lines are stored as the article's own (Variante NULL, as the form reads them back).
     ''' </summary>

@@ -30,7 +30,7 @@ Namespace WinForms
         IntegerField = Index : IntegerNumber = Index : IntegerValue = Index : TinyInt = Index : Number = Index : Numbers = Index
         Numeric = Index : NumericContent = Index : NumericValue = Index : NumericList = Index : DbNumeric = Index : [Decimal] = Index
         Bit = Index : Bool = Index : [Boolean] = Index : BooleanValue = Index : CheckBox = Index : YesNoSelection = Index
-        IsFalse = Index : [Enum] = Index : Enums = Index : Enumeration = Index : ListIndex = Index : IndexID = Index
+        IsFalse = Index : [Enum] = Index : Enums = Index : ListIndex = Index : IndexID = Index
         Options = Index : Selection = Index : Discrete = Index : List = Index : Listas = Index
         ListBased = Index : Items = Index : Array = Index : LiteralList = Index : StaticList = Index : StringList = Index
         CustomList = Index : ListItemLabel = Index : Fixed = Index : Moneda = Index
@@ -57,6 +57,9 @@ Namespace WinForms
         ' EmployeeName: FrmEmpleados' lists over other tables' records (contract type, nationality, bank), each item's code.
         EmployeeName = ForeignKey
         IsNull = NullForeignKey
+        ' Enumeration: FrmClientesPot's contact grid, combos over CrmCategorias, CrmContactos and CrmResultados into
+        ' nullable text fields (Categoria, Contacto, Resultado), each item's code or Nothing.
+        Enumeration = NullForeignKey
         [Byte] = Index : Características = Index : [JOIN] = ForeignKey
     End Enum
 End Namespace
