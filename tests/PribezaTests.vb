@@ -49,6 +49,35 @@ Public Class PribezaTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A scan saved as PDF (FrmScanImage with two pages, or one page through Item.Transfer): each entry of the file's
+    ''' cross-reference table gives where its object starts, as a PDF reader looks the objects up.
+    ''' </summary>
+    <Fact>
+    Public Sub CadaEntradaDelXrefDelPdfEscaneadoApuntaASuObjeto()
+        Dim Pdfs = GetType(Pribeza.Devices.WIA.Item).GetMethods(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Where(Function(M) M.Name = "ImageToPDF")
+        Assert.Equal(2, Pdfs.Count)
+        For Each Pdf In Pdfs
+            Using Pagina1 As New System.Drawing.Bitmap(100, 140), Pagina2 As New System.Drawing.Bitmap(140, 100), Fichero As New System.IO.MemoryStream
+                If Pdf.GetParameters.Length = 2 Then
+                    Pdf.Invoke(Nothing, New Object() {Fichero, New System.Drawing.Image() {Pagina1, Pagina2}})
+                Else
+                    Pdf.Invoke(Nothing, New Object() {Fichero, 595, 833, Pagina1})
+                End If
+                Dim Texto = System.Text.Encoding.GetEncoding(28591).GetString(Fichero.ToArray)
+                Dim Inicio = CInt(Texto.Substring(Texto.LastIndexOf("startxref") + 10).Split(Chr(10))(0))
+                Dim Lineas = Texto.Substring(Inicio).Split(Chr(10))
+                Assert.Equal("xref", Lineas(0))
+                Dim Objetos = CInt(Lineas(1).Split(" "c)(1))
+                Assert.Equal(If(Pdf.GetParameters.Length = 2, 9, 6), Objetos)
+                For N = 1 To Objetos - 1
+                    Dim Desde = CInt(Lineas(N + 2).Substring(0, 10))
+                    Assert.Equal(N & " 0 obj", Texto.Substring(Desde, (N & " 0 obj").Length))
+                Next
+            End Using
+        Next
+    End Sub
+
 End Class
 
 Public Class CnnSQLServerTests

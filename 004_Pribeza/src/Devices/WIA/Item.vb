@@ -156,6 +156,10 @@ Namespace Devices.WIA
                     cnt += 3
                 Next
             Next
+            ' Each offset above was taken after an object, so it is where the next one starts: the
+            ' slot after the catalog holds object 3 and the last slot holds where the page tree
+            ' starts. That last offset is object 2's and moves to its slot, index 2.
+            XREF.Insert(2, XREF(XREF.Count - 1)) : XREF.RemoveAt(XREF.Count - 1)
             ' The page tree is written last because its Kids list and Count are only known after
             ' every frame is done.
             Dim P2 As String = "2 0 obj{0}<<{0}/Type /Pages {0}/Kids [{1}] {0}/Count {2}{0}>>{0}endobj{0}"
@@ -208,6 +212,8 @@ Namespace Devices.WIA
                 XREF.Add(Stream.Length.ToString.PadLeft(10, "0") & " 00000 n ")
                 cnt += 3
             Next
+            ' The last offset is where the page tree starts, so it moves to object 2's slot.
+            XREF.Insert(2, XREF(XREF.Count - 1)) : XREF.RemoveAt(XREF.Count - 1)
             Dim P2 As String = "2 0 obj{0}<<{0}/Type /Pages {0}/Kids [{1}] {0}/Count {2}{0}>>{0}endobj{0}"
             sw.Write(String.Format(P2, vbLf, String.Join(" ", pages.ToArray), pages.Count.ToString))
             Dim reftable As Integer = Stream.Length
