@@ -239,7 +239,7 @@ Namespace ShellExtensions
         ''' Uses the Unicode entry point, so file names keep all their characters.
         ''' </summary>
         <EditorBrowsable(EditorBrowsableState.Never)> _
-        Private Declare Unicode Function DragQueryFile Lib "shell32" Alias "DragQueryFileW" (ByVal hDrop As Integer, ByVal iFile As Integer, ByVal lpszFile As System.Text.StringBuilder, ByVal cch As Integer) As Integer
+        Private Declare Unicode Function DragQueryFile Lib "shell32" Alias "DragQueryFileW" (ByVal hDrop As IntPtr, ByVal iFile As Integer, ByVal lpszFile As System.Text.StringBuilder, ByVal cch As Integer) As Integer
 #End Region
 
 

@@ -18,7 +18,7 @@ Namespace ShellExtensions.ComClasses
         ''' <summary>
         ''' The data member. This can be one of three different members of the union, or an IStream, depending upon the value of the tymed member.
         ''' </summary>
-        Public data As Integer
+        Public data As IntPtr
         ''' <summary>
         ''' Provides the COM particulars for the STGMEDIUM structure.
         ''' </summary>
