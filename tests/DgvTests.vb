@@ -216,4 +216,37 @@ Public Class DgvTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A cell's error message replaced by another while the first still blinks (about a second later): once both
+    ''' blinks are over, the cell shows its error icon.
+    ''' </summary>
+    <Fact>
+    Public Sub ElIconoDeErrorQuedaVisibleSiElMensajeCambiaMientrasParpadea()
+        Licencia.Activar()
+        Using W As New Form With {.Width = 400, .Height = 200}
+            Dim G As New DGV With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False}
+            G.Columns.Add(New DGVTextBoxColumn With {.ColumnTitle = "Código"})
+            W.Controls.Add(G)
+            G.Rows.Add("A")
+            W.Show()
+            Application.DoEvents()
+            Dim Espera = Sub(Ms As Integer)
+                             Dim Reloj = Diagnostics.Stopwatch.StartNew
+                             While Reloj.ElapsedMilliseconds < Ms
+                                 Application.DoEvents()
+                                 Threading.Thread.Sleep(10)
+                             End While
+                         End Sub
+            ' The second message comes between two steps of the first blink (500 ms apart), and the wait outlasts
+            ' the second blink (about 4 s).
+            Dim C As DGVCell = G.Rows(0).Cells(0)
+            C.ErrorText = "Campo Requerido"
+            Espera(1250)
+            C.ErrorText = "El código no existe"
+            Espera(5000)
+            Dim Icono = GetType(DGVCell).GetProperty("DrawErrorIcon", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.True(CBool(Icono.GetValue(C)))
+        End Using
+    End Sub
+
 End Class

@@ -77,9 +77,9 @@ Public MustInherit Class DGVCell
             DataGrid.Contenido.ResizeEditor()
 
             If Not Value = String.Empty Then
-                ' Each new non-empty message starts its own blink. Eight toggles 500 ms apart take
-                ' about four seconds and leave ErrorVisible True, so the icon stays shown
-                ' afterwards.
+                ' Each new non-empty message starts its own blink. Eight repaints 500 ms apart,
+                ' hidden and shown by turns, take about four seconds and end shown, so the icon
+                ' stays shown afterwards.
                 ErrorVisible = True
                 Dim BlinkThread As New Thread(AddressOf Blink)
                 ' A background thread does not keep the application alive on exit.
@@ -449,6 +449,9 @@ Public MustInherit Class DGVCell
     Private Delegate Sub InvalidateCallBack()
     Private Sub Blink()
         For n As Integer = 0 To 7
+            ' The phase follows the step, not the last phase, and is set before its repaint: the
+            ' last step (7) repaints the icon shown, whichever of two blinks ends last.
+            ErrorVisible = (n Mod 2 = 1)
             Dim DoInvalidate As New InvalidateCallBack(AddressOf Invalidate)
             ' The blink runs on its own thread, so the repaint is handed to the grid's thread.
             Dim Grid As DGV = DataGrid
@@ -457,7 +460,6 @@ Public MustInherit Class DGVCell
             Else
                 DoInvalidate.Invoke()
             End If
-            ErrorVisible = Not ErrorVisible
             Thread.Sleep(500)
         Next
     End Sub
