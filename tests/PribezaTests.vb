@@ -78,6 +78,43 @@ Public Class PribezaTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' A warehouse opened from a transfer's origin box (F2), given a new code and a name, then closed answering Cancel
+    ''' to the save prompt: the warehouse stays open, the transfer's box keeps its value, and F2 again brings that same
+    ''' warehouse window forward instead of opening another.
+    ''' </summary>
+    <Fact>
+    Public Sub CancelarElCierreDeUnaFichaAbiertaDesdeUnaCajaDejaLaCajaComoEstaba()
+        Dim F = Programa.AbreVentana("MnuTraspasosAlmacen")
+        Dim Almacenes = Function() Application.OpenForms.OfType(Of FENLEREN.Windows.Maestros.Articulos.FrmAlmacenes).ToList
+        Try
+            Dim Origen = Formularios.Ctl(Of Pribeza.WinForms.TextBox)(F, "TxtAlmacenOrigen")
+            Dim Antes = Origen.Text
+            Dim F2 = Sub()
+                         Origen.Focus()
+                         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Origen, New Object() {New KeyEventArgs(Keys.F2)})
+                         Application.DoEvents()
+                     End Sub
+            Formularios.ConMensajes(F2)
+            Dim Almacen = Almacenes().Single
+            Formularios.Escribe(Almacen, Almacen.IDTextBox.Name, "P9")
+            Formularios.Escribe(Almacen, "TxtNombre", "ALMACEN P9")
+            Dim Vistos = Formularios.ConMensajes(Sub() Almacen.Close(), Boton:="Cancelar|Cancel")
+            Assert.Equal(1, Vistos.Count)
+            Assert.StartsWith("¿Guardar cambios?", Vistos(0))
+            Assert.False(Almacen.IsDisposed)
+            Assert.Equal(Antes, Origen.Text)
+            Formularios.ConMensajes(F2)
+            Assert.Equal({Almacen}, Almacenes().ToArray)
+            Assert.Equal("P9", Almacen.IDTextBox.Text)
+        Finally
+            For Each Almacen In Almacenes()
+                Formularios.Cerrar(Almacen)
+            Next
+            Formularios.Cerrar(F)
+        End Try
+    End Sub
+
 End Class
 
 Public Class CnnSQLServerTests

@@ -443,9 +443,9 @@ Public Class DataForm
     e.Cancel = Not Validar()
     MyBase.OnFormClosing(e)
     If e.Cancel Then AutoValidate = System.Windows.Forms.AutoValidate.EnablePreventFocusChange
-    If IDTextBox.Text = String.Empty Then Exit Sub
-    ' Copies the current ID back into the control that opened this form, unless it is gone,
-    ' read-only or already holds it.
+    If e.Cancel OrElse IDTextBox.Text = String.Empty Then Exit Sub
+    ' Once the form really closes, copies the current ID back into the control that opened this
+    ' form, unless it is gone, read-only or already holds it.
     If SaveIDOn Is Nothing OrElse SaveIDOn.IsDisposed Then Exit Sub
     If Tools.FindType(SaveIDOn, GetType(Windows.Forms.TextBox)) AndAlso
          CType(SaveIDOn, Windows.Forms.TextBox).ReadOnly Then Exit Sub
