@@ -51,7 +51,8 @@ Public Class PribezaTests
 
     ''' <summary>
     ''' A scan saved as PDF (FrmScanImage with two pages, or one page through Item.Transfer): each entry of the file's
-    ''' cross-reference table gives where its object starts, as a PDF reader looks the objects up.
+    ''' cross-reference table gives where its object starts, as a PDF reader looks the objects up, and each image
+    ''' object holds the image's JPEG.
     ''' </summary>
     <Fact>
     Public Sub CadaEntradaDelXrefDelPdfEscaneadoApuntaASuObjeto()
@@ -74,6 +75,10 @@ Public Class PribezaTests
                     Dim Desde = CInt(Lineas(N + 2).Substring(0, 10))
                     Assert.Equal(N & " 0 obj", Texto.Substring(Desde, (N & " 0 obj").Length))
                 Next
+                Assert.Equal("trailer", Lineas(Objetos + 2))
+                ' Each image's stream holds its JPEG from the first byte (FF D8).
+                Dim Marca = "/Type /XObject" & Chr(10) & ">>" & Chr(10) & "stream" & Chr(10)
+                Assert.Equal(Chr(255) & Chr(216), Texto.Substring(Texto.IndexOf(Marca) + Marca.Length, 2))
             End Using
         Next
     End Sub

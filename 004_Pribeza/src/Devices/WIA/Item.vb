@@ -166,7 +166,7 @@ Namespace Devices.WIA
             sw.Write(String.Format(P2, vbLf, String.Join(" ", pages.ToArray), pages.Count.ToString))
             ' startxref must hold the offset where the xref keyword begins.
             Dim reftable As Integer = Stream.Length
-            sw.Write("xref" & vbLf & "0 " & XREF.Count.ToString & vbLf & String.Join(vbLf, XREF.ToArray))
+            sw.Write("xref" & vbLf & "0 " & XREF.Count.ToString & vbLf & String.Join(vbLf, XREF.ToArray) & vbLf)
             Dim Cola As String = "trailer{0}<</Root 1 0 R /Size {1}>>{0}startxref{0}{2}{0}%%EOF{0}"
             sw.Write(String.Format(Cola, vbLf, XREF.Count.ToString, reftable.ToString))
         End Sub
@@ -203,6 +203,8 @@ Namespace Devices.WIA
                 XREF.Add(Stream.Length.ToString.PadLeft(10, "0") & " 00000 n ")
                 Dim SubStream As New System.IO.MemoryStream()
                 Image.Save(SubStream, System.Drawing.Imaging.ImageFormat.Jpeg)
+                ' Save leaves the position at the end: rewound, the copy starts at the first JPEG byte.
+                SubStream.Position = 0
                 Dim T4 As String = "{0} 0 obj{4}<<{4}/Subtype /Image {4}/Length {1}{4}/Filter /DCTDecode {4}/BitsPerComponent 8 {4}"
                 T4 &= "/ColorSpace /DeviceRGB {4}/Width {2} {4}/Height {3} {4}/Type /XObject{4}>>{4}stream{4}"
                 sw.Write(String.Format(T4, cnt + 3, SubStream.Length, Image.Width, Image.Height, vbLf))
@@ -217,7 +219,7 @@ Namespace Devices.WIA
             Dim P2 As String = "2 0 obj{0}<<{0}/Type /Pages {0}/Kids [{1}] {0}/Count {2}{0}>>{0}endobj{0}"
             sw.Write(String.Format(P2, vbLf, String.Join(" ", pages.ToArray), pages.Count.ToString))
             Dim reftable As Integer = Stream.Length
-            sw.Write("xref" & vbLf & "0 " & XREF.Count.ToString & vbLf & String.Join(vbLf, XREF.ToArray))
+            sw.Write("xref" & vbLf & "0 " & XREF.Count.ToString & vbLf & String.Join(vbLf, XREF.ToArray) & vbLf)
             Dim Cola As String = "trailer{0}<</Root 1 0 R /Size {1}>>{0}startxref{0}{2}{0}%%EOF{0}"
             sw.Write(String.Format(Cola, vbLf, XREF.Count.ToString, reftable.ToString))
         End Sub
