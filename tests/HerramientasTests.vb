@@ -181,12 +181,27 @@ Public Class HerramientasTests
             Dim Dgv = Campo(Of Pribeza.WinForms.DGV)(B, "DgvBloqueos")
             Dim Fila = Dgv.Rows.Cast(Of Pribeza.WinForms.DGVRow).Single(Function(R) CStr(R.Cells(5).Value) = GetType(Maestros.Clientes.FrmZonas).FullName)
             Dgv.CurrentCell = Fila.Cells(1)
-            ' Diseñar on the row does after the menu what it did before: it still finds FrmZonas's type.
-            Dim Diseña = Function() ConMensajes(Sub() Campo(Of ToolStripButton)(B, "TsDiseñar").PerformClick())
-            Dim Antes = Diseña()
+            ' Diseñar on the row opens the designer of FrmZonas, before the menu and after it (it still finds the
+            ' type). The user picks TxtNombre there and sets its Visible to NO; the second opening shows that NO.
+            Dim Visible As String = Nothing
+            Dim Diseña = Function(Valor As String) Contestando(Sub() Campo(Of ToolStripButton)(B, "TsDiseñar").PerformClick(),
+                                                          Sub(D)
+                                                              If TypeOf D Is Herramientas.Dialogos.DlgFormDesigner(Of Maestros.Clientes.FrmZonas) Then
+                                                                  Dim Cmb = Campo(Of ComboBox)(D, "CmbSelectedItem")
+                                                                  Cmb.SelectedItem = Cmb.Items.Cast(Of Object).Single(Function(I) I.ToString = "TextBox: TxtNombre")
+                                                                  Dim Props = Campo(Of Pribeza.WinForms.DGV)(D, "DgvPropiedades")
+                                                                  Dim Fv = Props.Rows.Cast(Of Pribeza.WinForms.DGVRow).Single(Function(R) CStr(R.Cells(0).Value) = "Visible")
+                                                                  If Valor IsNot Nothing Then Celda(Props, Fv.RowIndex, "ClValor", Valor)
+                                                                  Visible = CStr(Fv.Cells(2).FormattedValue)
+                                                              End If
+                                                              D.Close()
+                                                          End Sub)
+            Assert.Equal({"Editor de permisos de grupo/usuario"}, Diseña("NO"))
             Campo(Of ToolStripMenuItem)(B, "TsGrupoDenegar").PerformClick()
             Assert.Equal(CInt(Common.TiposDeAcceso.Denegar), CInt(Fila.Cells(3).DataValue))
-            Assert.Equal(Antes, Diseña())
+            Visible = Nothing
+            Assert.Equal({"Editor de permisos de grupo/usuario"}, Diseña(Nothing))
+            Assert.Equal("NO", Visible)
         End Using
         CreaUsuario("HU4", "", Grupo:="HG1")
         Using U As New MainTables.Usuarios

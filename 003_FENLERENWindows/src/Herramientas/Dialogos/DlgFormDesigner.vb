@@ -243,8 +243,11 @@ Namespace Herramientas.Dialogos
         Private Function IsVisible(ByVal Control As Control) As Boolean
             ' The hidden form is never shown, so the public Visible property would report False
             ' for every control on it. This reads an internal state flag of the control through
-            ' reflection instead. The Object result is converted to Boolean implicitly.
-            Return GetType(Control).GetMethod("GetState", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Control, New Object() {2})
+            ' reflection instead. The Object result is converted to Boolean implicitly. Mono's
+            ' Control has no GetState and keeps the same flag in its is_visible field.
+            Dim GetState As Reflection.MethodInfo = GetType(Control).GetMethod("GetState", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            If GetState Is Nothing Then Return GetType(Control).GetField("is_visible", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Control)
+            Return GetState.Invoke(Control, New Object() {2})
         End Function
 
         Private Sub RecursivePaint(ByVal Origen As Control, ByVal image As Bitmap, ByVal Coordinates As Point)
